@@ -1,0 +1,145 @@
+Partial Public Class frm_cad_permissao
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Copies each permission column of TB's current row into its checkbox. TB must already be on
+    ''' the row of the user being shown. This method neither moves nor saves TB, so it only displays
+    ''' rights and never changes them.
+    ''' </summary>
+    Private Sub Atualizar_Form()
+        ' With this, a failing line is skipped and the next one runs. A missing column, a Null
+        ' value or TB having no current row never stops the other boxes from loading. A box whose
+        ' line fails keeps the state it had before the call, which may be a value left from an
+        ' earlier load.
+        On Error Resume Next
+
+        ' The field's Object value is converted to Boolean, so a nonzero number or True ticks the
+        ' box and zero or False clears it. Null cannot be converted to Boolean, so a Null column
+        ' skips the line as above rather than clearing the box.
+        chk_centro_custo.Checked = IIf(TB.Fields("centro_custo").Value, True, False)
+        chk_forma_pagamento.Checked = IIf(TB.Fields("forma_pagamento").Value, True, False)
+        chk_condicao_pagamento.Checked = IIf(TB.Fields("condicao_pagamento").Value, True, False)
+        ' Column names do not always follow the checkbox names. This box reads the column
+        ' observacao. Renaming controls or columns by pattern has to keep each pair as written
+        ' here.
+        chk_observacoes_nfe.Checked = IIf(TB.Fields("observacao").Value, True, False)
+        chk_cfop.Checked = IIf(TB.Fields("cfop").Value, True, False)
+        chk_transportadora.Checked = IIf(TB.Fields("transportadora").Value, True, False)
+        chk_carros.Checked = IIf(TB.Fields("carros").Value, True, False)
+        chk_unidade_medida.Checked = IIf(TB.Fields("unidade_medida").Value, True, False)
+        chk_familia.Checked = IIf(TB.Fields("familia").Value, True, False)
+        ' The column is subfamilia, with no underscore, unlike the control name.
+        chk_sub_familia.Checked = IIf(TB.Fields("subfamilia").Value, True, False)
+        chk_produtos.Checked = IIf(TB.Fields("produtos").Value, True, False)
+        chk_lista_preco.Checked = IIf(TB.Fields("lista_preco").Value, True, False)
+        chk_lista_estoque.Checked = IIf(TB.Fields("lista_estoque").Value, True, False)
+        chk_lista_preco_valor_zero.Checked = IIf(TB.Fields("lista_preco_valor_zero").Value, True, False)
+        chk_lista_estoque_min_max.Checked = IIf(TB.Fields("lista_estoque_min_max").Value, True, False)
+        chk_rma.Checked = IIf(TB.Fields("rma").Value, True, False)
+        chk_cadastro_ordem_compra.Checked = IIf(TB.Fields("cadastro_ordem_compra").Value, True, False)
+        ' The control is spelled reimpremir while the column is reimprimir.
+        chk_reimpremir_ordem_compra.Checked = IIf(TB.Fields("reimprimir_ordem_compra").Value, True, False)
+        chk_lista_ordem_compra.Checked = IIf(TB.Fields("lista_ordem_compra").Value, True, False)
+        chk_lista_produtos_comprados.Checked = IIf(TB.Fields("lista_produtos_comprados").Value, True, False)
+        chk_cadastro_cliente.Checked = IIf(TB.Fields("cadastro_cliente").Value, True, False)
+        chk_cadastro_contas_receber.Checked = IIf(TB.Fields("cadastro_contas_receber").Value, True, False)
+        chk_cadastro_credito_cliente.Checked = IIf(TB.Fields("cadastro_credito_cliente").Value, True, False)
+        chk_cobracas_efetuadas.Checked = IIf(TB.Fields("cobrancas_efetuadas").Value, True, False)
+        chk_pesquisa_cliente.Checked = IIf(TB.Fields("pesquisa_cliente").Value, True, False)
+        chk_pesquisa_titulo_cliente.Checked = IIf(TB.Fields("pesquisa_titulo_cliente").Value, True, False)
+        chk_valores_a_receber.Checked = IIf(TB.Fields("valores_a_receber").Value, True, False)
+        chk_alterar_status_cliente.Checked = IIf(TB.Fields("alterar_status_cliente").Value, True, False)
+        chk_relacao_cliente.Checked = IIf(TB.Fields("relacao_cliente").Value, True, False)
+        chk_relacao_titulos_cliente.Checked = IIf(TB.Fields("relacao_titulos_cliente").Value, True, False)
+        chk_relacao_limite_credito.Checked = IIf(TB.Fields("relacao_limite_credito").Value, True, False)
+        chk_relacao_aniversariante.Checked = IIf(TB.Fields("relacao_aniversariante").Value, True, False)
+        chk_relacao_titulos_cr.Checked = IIf(TB.Fields("relacao_titulos_cr").Value, True, False)
+        chk_relacao_maiores_clientes.Checked = IIf(TB.Fields("relacao_maiores_clientes").Value, True, False)
+        chk_baixa_varios_titulos_cr.Checked = IIf(TB.Fields("baixa_varios_titulos_cr").Value, True, False)
+        chk_cadastro_fornecedor.Checked = IIf(TB.Fields("cadastro_fornecedor").Value, True, False)
+        chk_cadastro_contas_pagar.Checked = IIf(TB.Fields("cadastro_contas_pagar").Value, True, False)
+        chk_lancar_varios_titulos_cp.Checked = IIf(TB.Fields("lancar_varios_titulos_cp").Value, True, False)
+        chk_pesquisa_fornecedor.Checked = IIf(TB.Fields("pesquisa_fornecedor").Value, True, False)
+        chk_pesquisa_titulo_fornecedor.Checked = IIf(TB.Fields("pesquisa_titulo_fornecedor").Value, True, False)
+        chk_relacao_fornecedor.Checked = IIf(TB.Fields("relacao_fornecedor").Value, True, False)
+        chk_relacao_titulo_fornecedor.Checked = IIf(TB.Fields("relacao_titulo_fornecedor").Value, True, False)
+        chk_relacao_titulos_cp.Checked = IIf(TB.Fields("relacao_titulos_cp").Value, True, False)
+        chk_baixa_varios_titulos_cp.Checked = IIf(TB.Fields("baixa_varios_titulos_cp").Value, True, False)
+        chk_cadastro_banco.Checked = IIf(TB.Fields("cadastro_banco").Value, True, False)
+        chk_cadastro_conta_corrente.Checked = IIf(TB.Fields("cadastro_conta_corrente").Value, True, False)
+        chk_historico_conta.Checked = IIf(TB.Fields("historico_conta").Value, True, False)
+        chk_conta_contabil.Checked = IIf(TB.Fields("conta_contabil").Value, True, False)
+        chk_lancamento_conta_corrente.Checked = IIf(TB.Fields("lancamento_conta_corrente").Value, True, False)
+        chk_cadastro_cheque_sem_fundos.Checked = IIf(TB.Fields("cadastro_cheque_sem_fundos").Value, True, False)
+        chk_relacao_saldo_conta_corrente.Checked = IIf(TB.Fields("relacao_saldo_conta_corrente").Value, True, False)
+        chk_relacao_extrato_conta_corrente.Checked = IIf(TB.Fields("relacao_extrato_conta_corrente").Value, True, False)
+        chk_lancamento_cheque_compensado.Checked = IIf(TB.Fields("lancamento_cheque_compensado").Value, True, False)
+        chk_relacao_cheque_compensar.Checked = IIf(TB.Fields("relacao_cheque_compensar").Value, True, False)
+        chk_relacao_receita_despesa.Checked = IIf(TB.Fields("relacao_receita_despesa").Value, True, False)
+        chk_cadastro_atendimento.Checked = IIf(TB.Fields("cadastro_atendimento").Value, True, False)
+        chk_vender.Checked = IIf(TB.Fields("vender").Value, True, False)
+        chk_configura_venda.Checked = IIf(TB.Fields("configura_venda").Value, True, False)
+        chk_excluir_venda.Checked = IIf(TB.Fields("excluir_venda").Value, True, False)
+        chk_custo_adicional.Checked = IIf(TB.Fields("custo_adicional").Value, True, False)
+        chk_pesquisa_venda_dia.Checked = IIf(TB.Fields("pesquisa_venda_dia").Value, True, False)
+        chk_relacao_entrega_agendada.Checked = IIf(TB.Fields("relacao_entrega_agendada").Value, True, False)
+        chk_relacao_vales_excluidos.Checked = IIf(TB.Fields("relacao_vales_excluidos").Value, True, False)
+        chk_relacao_vendas.Checked = IIf(TB.Fields("relacao_vendas").Value, True, False)
+        ' The control name ends in clientes but the column is relacao_vendas_cliente.
+        chk_relacao_vendas_clientes.Checked = IIf(TB.Fields("relacao_vendas_cliente").Value, True, False)
+        chk_relacao_comissao.Checked = IIf(TB.Fields("relacao_comissao").Value, True, False)
+        chk_pos_venda.Checked = IIf(TB.Fields("pos_venda").Value, True, False)
+        ' The control name contains a ç, while the column is spelled relacao_ordem_servico.
+        chk_relacao_ordem_serviço.Checked = IIf(TB.Fields("relacao_ordem_servico").Value, True, False)
+        chk_relacao_produtos_vendidos.Checked = IIf(TB.Fields("relacao_produtos_vendidos").Value, True, False)
+        chk_nota_fiscal_entrada.Checked = IIf(TB.Fields("nota_fiscal_entrada").Value, True, False)
+        chk_cadastro_funcionario.Checked = IIf(TB.Fields("cadastro_funcionario").Value, True, False)
+        chk_observacao_usuario.Checked = IIf(TB.Fields("observacao_usuario").Value, True, False)
+        chk_perca_produto.Checked = IIf(TB.Fields("perca_produto").Value, True, False)
+        chk_lista_produto_perdido.Checked = IIf(TB.Fields("lista_produto_perdido").Value, True, False)
+        chk_equipe_montagem.Checked = IIf(TB.Fields("equipe_montagem").Value, True, False)
+        chk_controle_montagem.Checked = IIf(TB.Fields("controle_montagem").Value, True, False)
+        chk_recibo_entrega_mercadoria.Checked = IIf(TB.Fields("recibo_entrega_mercadoria").Value, True, False)
+        chk_empresa.Checked = IIf(TB.Fields("empresa").Value, True, False)
+        chk_mensageiro.Checked = IIf(TB.Fields("mensageiro").Value, True, False)
+        chk_limpar_tabelas.Checked = IIf(TB.Fields("limpar_tabelas").Value, True, False)
+        chk_permissao.Checked = IIf(TB.Fields("permissao").Value, True, False)
+        chk_relacao_atendimento.Checked = IIf(TB.Fields("relacao_atendimento").Value, True, False)
+        chk_relacao_custo_adicional.Checked = IIf(TB.Fields("relacao_custo_adicional").Value, True, False)
+        chk_lancamento_conta_corrente.Checked = IIf(TB.Fields("lancamento_conta_corrente").Value, True, False)
+        chk_nfe_saida.Checked = IIf(TB.Fields("nfe_saida").Value, True, False)
+        chk_cad_backup.Checked = IIf(TB.Fields("cad_backup").Value, True, False)
+        chk_rel_atendimento_medicao.Checked = IIf(TB.Fields("rel_atendimento_medicao").Value, True, False)
+        chk_etiqueta_produto.Checked = IIf(TB.Fields("etiqueta_produto").Value, True, False)
+        chk_cad_vale_funcionario.Checked = IIf(TB.Fields("cad_vale_funcionario").Value, True, False)
+        chk_pesq_vale_funcionario.Checked = IIf(TB.Fields("pesq_vale_funcionario").Value, True, False)
+        chk_rel_nfe_entrada.Checked = IIf(TB.Fields("rel_nfe_entrada").Value, True, False)
+        chk_rel_pos_venda.Checked = IIf(TB.Fields("rel_pos_venda").Value, True, False)
+        chk_producao_funcionario.Checked = IIf(TB.Fields("producao_funcionario").Value, True, False)
+        chk_comparativo_venda.Checked = IIf(TB.Fields("comparativo_venda").Value, True, False)
+        chk_data_pedido_fabrica.Checked = IIf(TB.Fields("data_pedido_fabrica").Value, True, False)
+        chk_rel_pedido_fabrica.Checked = IIf(TB.Fields("rel_pedido_fabrica").Value, True, False)
+        chk_cad_lcto_avulso_estoque.Checked = IIf(TB.Fields("cad_lcto_avulso_estoque").Value, True, False)
+        chk_lista_casamento.Checked = IIf(TB.Fields("lista_casamento").Value, True, False)
+        chk_rel_cobrancas_efetuadas.Checked = IIf(TB.Fields("rel_cobrancas_efetuadas").Value, True, False)
+        ' This box reads rel_propaganda, not a column named after the control.
+        chk_investimento_propaganda.Checked = IIf(TB.Fields("rel_propaganda").Value, True, False)
+        chk_rel_ordem_montagem.Checked = IIf(TB.Fields("rel_ordem_montagem").Value, True, False)
+        chk_rel_fluxo_caixa.Checked = IIf(TB.Fields("rel_fluxo_caixa").Value, True, False)
+        chk_rel_orcamento.Checked = IIf(TB.Fields("rel_orcamento").Value, True, False)
+        ' This box reads cad_arquiteto, not a column named like the control.
+        chk_arquiteto.Checked = IIf(TB.Fields("cad_arquiteto").Value, True, False)
+        chk_cad_falta_funcionario.Checked = IIf(TB.Fields("cad_falta_funcionario").Value, True, False)
+        chk_cad_horas_extras.Checked = IIf(TB.Fields("cad_horas_extras").Value, True, False)
+        chk_cad_montar_pagamento.Checked = IIf(TB.Fields("cad_montar_pagamento").Value, True, False)
+        chk_cad_condominio.Checked = IIf(TB.Fields("cad_condominio").Value, True, False)
+        chk_cad_financeira.Checked = IIf(TB.Fields("cad_financeira").Value, True, False)
+        chk_rel_apuracao_resultado.Checked = IIf(TB.Fields("rel_apuracao_resultado").Value, True, False)
+        chk_rel_comissoes_externas.Checked = IIf(TB.Fields("rel_comissoes_externas").Value, True, False)
+        chk_liberacao_financeira.Checked = IIf(TB.Fields("liberacao_financeira").Value, True, False)
+        chk_revisao_projeto.Checked = IIf(TB.Fields("revisao_projeto").Value, True, False)
+        chk_acompanhamento_venda.Checked = IIf(TB.Fields("acompanhamento_venda").Value, True, False)
+        chk_cad_permuta.Checked = IIf(TB.Fields("cad_permuta").Value, True, False)
+        chk_rel_kardex.Checked = IIf(TB.Fields("rel_kardex").Value, True, False)
+    End Sub
+End Class

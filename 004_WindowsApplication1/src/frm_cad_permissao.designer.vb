@@ -1,0 +1,1702 @@
+Partial Class frm_cad_permissao
+    Inherits System.Windows.Forms.Form
+
+    'Observação: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.chk_marcar_desmascar = New System.Windows.Forms.CheckBox
+        Me.cmb_nome_usuario = New System.Windows.Forms.ComboBox
+        Me.txt_id_usuario = New System.Windows.Forms.TextBox
+        Me.bt_salvar = New System.Windows.Forms.Button
+        Me.bt_sair = New System.Windows.Forms.Button
+        Me.bt_limpar = New System.Windows.Forms.Button
+        Me.tab_controle = New System.Windows.Forms.TabControl
+        Me.TabPage1 = New System.Windows.Forms.TabPage
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.chk_empresa = New System.Windows.Forms.CheckBox
+        Me.chk_cad_financeira = New System.Windows.Forms.CheckBox
+        Me.chk_cad_condominio = New System.Windows.Forms.CheckBox
+        Me.chk_arquiteto = New System.Windows.Forms.CheckBox
+        Me.chk_carros = New System.Windows.Forms.CheckBox
+        Me.chk_transportadora = New System.Windows.Forms.CheckBox
+        Me.chk_cfop = New System.Windows.Forms.CheckBox
+        Me.chk_observacoes_nfe = New System.Windows.Forms.CheckBox
+        Me.chk_condicao_pagamento = New System.Windows.Forms.CheckBox
+        Me.chk_forma_pagamento = New System.Windows.Forms.CheckBox
+        Me.chk_centro_custo = New System.Windows.Forms.CheckBox
+        Me.TabPage2 = New System.Windows.Forms.TabPage
+        Me.chk_rel_kardex = New System.Windows.Forms.CheckBox
+        Me.chk_cad_lcto_avulso_estoque = New System.Windows.Forms.CheckBox
+        Me.chk_etiqueta_produto = New System.Windows.Forms.CheckBox
+        Me.chk_rma = New System.Windows.Forms.CheckBox
+        Me.chk_lista_produtos_comprados = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_ordem_compra = New System.Windows.Forms.CheckBox
+        Me.chk_reimpremir_ordem_compra = New System.Windows.Forms.CheckBox
+        Me.chk_lista_estoque_min_max = New System.Windows.Forms.CheckBox
+        Me.chk_lista_ordem_compra = New System.Windows.Forms.CheckBox
+        Me.chk_unidade_medida = New System.Windows.Forms.CheckBox
+        Me.chk_familia = New System.Windows.Forms.CheckBox
+        Me.chk_sub_familia = New System.Windows.Forms.CheckBox
+        Me.chk_produtos = New System.Windows.Forms.CheckBox
+        Me.chk_lista_preco = New System.Windows.Forms.CheckBox
+        Me.chk_lista_estoque = New System.Windows.Forms.CheckBox
+        Me.chk_lista_preco_valor_zero = New System.Windows.Forms.CheckBox
+        Me.TabPage3 = New System.Windows.Forms.TabPage
+        Me.chk_cad_permuta = New System.Windows.Forms.CheckBox
+        Me.chk_liberacao_financeira = New System.Windows.Forms.CheckBox
+        Me.chk_rel_cobrancas_efetuadas = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_titulos_cr = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_maiores_clientes = New System.Windows.Forms.CheckBox
+        Me.chk_baixa_varios_titulos_cr = New System.Windows.Forms.CheckBox
+        Me.chk_pesquisa_titulo_cliente = New System.Windows.Forms.CheckBox
+        Me.chk_alterar_status_cliente = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_titulos_cliente = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_credito_cliente = New System.Windows.Forms.CheckBox
+        Me.chk_cobracas_efetuadas = New System.Windows.Forms.CheckBox
+        Me.chk_pesquisa_cliente = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_contas_receber = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_cliente = New System.Windows.Forms.CheckBox
+        Me.chk_valores_a_receber = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_cliente = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_limite_credito = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_aniversariante = New System.Windows.Forms.CheckBox
+        Me.TabPage4 = New System.Windows.Forms.TabPage
+        Me.chk_cadastro_fornecedor = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_contas_pagar = New System.Windows.Forms.CheckBox
+        Me.chk_pesquisa_fornecedor = New System.Windows.Forms.CheckBox
+        Me.chk_lancar_varios_titulos_cp = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_titulo_fornecedor = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_titulos_cp = New System.Windows.Forms.CheckBox
+        Me.chk_baixa_varios_titulos_cp = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_fornecedor = New System.Windows.Forms.CheckBox
+        Me.chk_pesquisa_titulo_fornecedor = New System.Windows.Forms.CheckBox
+        Me.TabPage5 = New System.Windows.Forms.TabPage
+        Me.chk_rel_fluxo_caixa = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_receita_despesa = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_banco = New System.Windows.Forms.CheckBox
+        Me.chk_conta_contabil = New System.Windows.Forms.CheckBox
+        Me.chk_lancamento_conta_corrente = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_saldo_conta_corrente = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_conta_corrente = New System.Windows.Forms.CheckBox
+        Me.chk_historico_conta = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_cheque_sem_fundos = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_extrato_conta_corrente = New System.Windows.Forms.CheckBox
+        Me.chk_lancamento_cheque_compensado = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_cheque_compensar = New System.Windows.Forms.CheckBox
+        Me.TabPage6 = New System.Windows.Forms.TabPage
+        Me.chk_rel_comissoes_externas = New System.Windows.Forms.CheckBox
+        Me.chk_rel_apuracao_resultado = New System.Windows.Forms.CheckBox
+        Me.chk_rel_orcamento = New System.Windows.Forms.CheckBox
+        Me.chk_investimento_propaganda = New System.Windows.Forms.CheckBox
+        Me.chk_lista_casamento = New System.Windows.Forms.CheckBox
+        Me.chk_comparativo_venda = New System.Windows.Forms.CheckBox
+        Me.chk_rel_pos_venda = New System.Windows.Forms.CheckBox
+        Me.chk_rel_atendimento_medicao = New System.Windows.Forms.CheckBox
+        Me.chk_custo_adicional = New System.Windows.Forms.CheckBox
+        Me.chk_excluir_venda = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_vendas = New System.Windows.Forms.CheckBox
+        Me.chk_configura_venda = New System.Windows.Forms.CheckBox
+        Me.chk_vender = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_produtos_vendidos = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_atendimento = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_entrega_agendada = New System.Windows.Forms.CheckBox
+        Me.chk_pesquisa_venda_dia = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_vales_excluidos = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_vendas_clientes = New System.Windows.Forms.CheckBox
+        Me.chk_pos_venda = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_ordem_serviço = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_atendimento = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_custo_adicional = New System.Windows.Forms.CheckBox
+        Me.chk_relacao_comissao = New System.Windows.Forms.CheckBox
+        Me.TabPage7 = New System.Windows.Forms.TabPage
+        Me.chk_rel_nfe_entrada = New System.Windows.Forms.CheckBox
+        Me.chk_nfe_saida = New System.Windows.Forms.CheckBox
+        Me.chk_nota_fiscal_entrada = New System.Windows.Forms.CheckBox
+        Me.TabPage8 = New System.Windows.Forms.TabPage
+        Me.chk_cad_montar_pagamento = New System.Windows.Forms.CheckBox
+        Me.chk_cad_horas_extras = New System.Windows.Forms.CheckBox
+        Me.chk_cad_falta_funcionario = New System.Windows.Forms.CheckBox
+        Me.chk_producao_funcionario = New System.Windows.Forms.CheckBox
+        Me.chk_pesq_vale_funcionario = New System.Windows.Forms.CheckBox
+        Me.chk_cad_vale_funcionario = New System.Windows.Forms.CheckBox
+        Me.chk_permissao = New System.Windows.Forms.CheckBox
+        Me.chk_observacao_usuario = New System.Windows.Forms.CheckBox
+        Me.chk_cadastro_funcionario = New System.Windows.Forms.CheckBox
+        Me.TabPage9 = New System.Windows.Forms.TabPage
+        Me.chk_acompanhamento_venda = New System.Windows.Forms.CheckBox
+        Me.chk_revisao_projeto = New System.Windows.Forms.CheckBox
+        Me.chk_rel_ordem_montagem = New System.Windows.Forms.CheckBox
+        Me.chk_rel_pedido_fabrica = New System.Windows.Forms.CheckBox
+        Me.chk_data_pedido_fabrica = New System.Windows.Forms.CheckBox
+        Me.chk_perca_produto = New System.Windows.Forms.CheckBox
+        Me.chk_lista_produto_perdido = New System.Windows.Forms.CheckBox
+        Me.chk_equipe_montagem = New System.Windows.Forms.CheckBox
+        Me.chk_controle_montagem = New System.Windows.Forms.CheckBox
+        Me.chk_recibo_entrega_mercadoria = New System.Windows.Forms.CheckBox
+        Me.TabPage10 = New System.Windows.Forms.TabPage
+        Me.chk_cad_backup = New System.Windows.Forms.CheckBox
+        Me.chk_mensageiro = New System.Windows.Forms.CheckBox
+        Me.chk_limpar_tabelas = New System.Windows.Forms.CheckBox
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.GroupBox1.SuspendLayout()
+        Me.tab_controle.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        Me.TabPage2.SuspendLayout()
+        Me.TabPage3.SuspendLayout()
+        Me.TabPage4.SuspendLayout()
+        Me.TabPage5.SuspendLayout()
+        Me.TabPage6.SuspendLayout()
+        Me.TabPage7.SuspendLayout()
+        Me.TabPage8.SuspendLayout()
+        Me.TabPage9.SuspendLayout()
+        Me.TabPage10.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GroupBox1.Controls.Add(Me.chk_marcar_desmascar)
+        Me.GroupBox1.Controls.Add(Me.cmb_nome_usuario)
+        Me.GroupBox1.Controls.Add(Me.txt_id_usuario)
+        Me.GroupBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GroupBox1.Location = New System.Drawing.Point(6, 5)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(988, 60)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Usuário"
+        '
+        'chk_marcar_desmascar
+        '
+        Me.chk_marcar_desmascar.AutoSize = True
+        Me.chk_marcar_desmascar.Location = New System.Drawing.Point(693, 22)
+        Me.chk_marcar_desmascar.Name = "chk_marcar_desmascar"
+        Me.chk_marcar_desmascar.Size = New System.Drawing.Size(176, 17)
+        Me.chk_marcar_desmascar.TabIndex = 3
+        Me.chk_marcar_desmascar.Text = "Marcar ou Desmarcar tudo"
+        Me.chk_marcar_desmascar.UseVisualStyleBackColor = True
+        '
+        'cmb_nome_usuario
+        '
+        Me.cmb_nome_usuario.FormattingEnabled = True
+        Me.cmb_nome_usuario.Location = New System.Drawing.Point(178, 19)
+        Me.cmb_nome_usuario.Name = "cmb_nome_usuario"
+        Me.cmb_nome_usuario.Size = New System.Drawing.Size(496, 21)
+        Me.cmb_nome_usuario.TabIndex = 2
+        '
+        'txt_id_usuario
+        '
+        Me.txt_id_usuario.Enabled = False
+        Me.txt_id_usuario.Location = New System.Drawing.Point(60, 19)
+        Me.txt_id_usuario.Name = "txt_id_usuario"
+        Me.txt_id_usuario.Size = New System.Drawing.Size(100, 20)
+        Me.txt_id_usuario.TabIndex = 1
+        '
+        'bt_salvar
+        '
+        Me.bt_salvar.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.bt_salvar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_salvar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bt_salvar.Image = My.Resources.Resources.adicionar
+        Me.bt_salvar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_salvar.Location = New System.Drawing.Point(323, 11)
+        Me.bt_salvar.Name = "bt_salvar"
+        Me.bt_salvar.Size = New System.Drawing.Size(124, 46)
+        Me.bt_salvar.TabIndex = 74
+        Me.bt_salvar.Text = "Salvar [F2]"
+        Me.bt_salvar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.bt_salvar.UseVisualStyleBackColor = True
+        '
+        'bt_sair
+        '
+        Me.bt_sair.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_sair.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bt_sair.Image = My.Resources.Resources.sair
+        Me.bt_sair.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_sair.Location = New System.Drawing.Point(583, 12)
+        Me.bt_sair.Name = "bt_sair"
+        Me.bt_sair.Size = New System.Drawing.Size(124, 46)
+        Me.bt_sair.TabIndex = 76
+        Me.bt_sair.Text = "Sair [Esc]"
+        Me.bt_sair.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.bt_sair.UseVisualStyleBackColor = True
+        '
+        'bt_limpar
+        '
+        Me.bt_limpar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_limpar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bt_limpar.Image = My.Resources.Resources.limpar
+        Me.bt_limpar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_limpar.Location = New System.Drawing.Point(453, 12)
+        Me.bt_limpar.Name = "bt_limpar"
+        Me.bt_limpar.Size = New System.Drawing.Size(124, 46)
+        Me.bt_limpar.TabIndex = 75
+        Me.bt_limpar.Text = "Limpar [F5]"
+        Me.bt_limpar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.bt_limpar.UseVisualStyleBackColor = True
+        '
+        'tab_controle
+        '
+        Me.tab_controle.Controls.Add(Me.TabPage1)
+        Me.tab_controle.Controls.Add(Me.TabPage2)
+        Me.tab_controle.Controls.Add(Me.TabPage3)
+        Me.tab_controle.Controls.Add(Me.TabPage4)
+        Me.tab_controle.Controls.Add(Me.TabPage5)
+        Me.tab_controle.Controls.Add(Me.TabPage6)
+        Me.tab_controle.Controls.Add(Me.TabPage7)
+        Me.tab_controle.Controls.Add(Me.TabPage8)
+        Me.tab_controle.Controls.Add(Me.TabPage9)
+        Me.tab_controle.Controls.Add(Me.TabPage10)
+        Me.tab_controle.Enabled = False
+        Me.tab_controle.Location = New System.Drawing.Point(6, 71)
+        Me.tab_controle.Name = "tab_controle"
+        Me.tab_controle.SelectedIndex = 0
+        Me.tab_controle.Size = New System.Drawing.Size(992, 406)
+        Me.tab_controle.TabIndex = 2
+        '
+        'TabPage1
+        '
+        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.chk_empresa)
+        Me.TabPage1.Controls.Add(Me.chk_cad_financeira)
+        Me.TabPage1.Controls.Add(Me.chk_cad_condominio)
+        Me.TabPage1.Controls.Add(Me.chk_arquiteto)
+        Me.TabPage1.Controls.Add(Me.chk_carros)
+        Me.TabPage1.Controls.Add(Me.chk_transportadora)
+        Me.TabPage1.Controls.Add(Me.chk_cfop)
+        Me.TabPage1.Controls.Add(Me.chk_observacoes_nfe)
+        Me.TabPage1.Controls.Add(Me.chk_condicao_pagamento)
+        Me.TabPage1.Controls.Add(Me.chk_forma_pagamento)
+        Me.TabPage1.Controls.Add(Me.chk_centro_custo)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "Parâmetros"
+        Me.TabPage1.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Red
+        Me.Label1.Location = New System.Drawing.Point(477, 160)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(299, 13)
+        Me.Label1.TabIndex = 14
+        Me.Label1.Text = "Selecione os campos no qual o usuário terá acesso"
+        '
+        'chk_empresa
+        '
+        Me.chk_empresa.AutoSize = True
+        Me.chk_empresa.Location = New System.Drawing.Point(56, 226)
+        Me.chk_empresa.Name = "chk_empresa"
+        Me.chk_empresa.Size = New System.Drawing.Size(67, 17)
+        Me.chk_empresa.TabIndex = 11
+        Me.chk_empresa.Text = "Empresa"
+        Me.chk_empresa.UseVisualStyleBackColor = True
+        '
+        'chk_cad_financeira
+        '
+        Me.chk_cad_financeira.AutoSize = True
+        Me.chk_cad_financeira.Location = New System.Drawing.Point(56, 249)
+        Me.chk_cad_financeira.Name = "chk_cad_financeira"
+        Me.chk_cad_financeira.Size = New System.Drawing.Size(75, 17)
+        Me.chk_cad_financeira.TabIndex = 10
+        Me.chk_cad_financeira.Text = "Financeira"
+        Me.chk_cad_financeira.UseVisualStyleBackColor = True
+        '
+        'chk_cad_condominio
+        '
+        Me.chk_cad_condominio.AutoSize = True
+        Me.chk_cad_condominio.Location = New System.Drawing.Point(56, 203)
+        Me.chk_cad_condominio.Name = "chk_cad_condominio"
+        Me.chk_cad_condominio.Size = New System.Drawing.Size(143, 17)
+        Me.chk_cad_condominio.TabIndex = 9
+        Me.chk_cad_condominio.Text = "Cadastro de Condomínio"
+        Me.chk_cad_condominio.UseVisualStyleBackColor = True
+        '
+        'chk_arquiteto
+        '
+        Me.chk_arquiteto.AutoSize = True
+        Me.chk_arquiteto.Location = New System.Drawing.Point(56, 180)
+        Me.chk_arquiteto.Name = "chk_arquiteto"
+        Me.chk_arquiteto.Size = New System.Drawing.Size(73, 17)
+        Me.chk_arquiteto.TabIndex = 7
+        Me.chk_arquiteto.Text = "Arquitetos"
+        Me.chk_arquiteto.UseVisualStyleBackColor = True
+        '
+        'chk_carros
+        '
+        Me.chk_carros.AutoSize = True
+        Me.chk_carros.Location = New System.Drawing.Point(56, 156)
+        Me.chk_carros.Name = "chk_carros"
+        Me.chk_carros.Size = New System.Drawing.Size(56, 17)
+        Me.chk_carros.TabIndex = 6
+        Me.chk_carros.Text = "Carros"
+        Me.chk_carros.UseVisualStyleBackColor = True
+        '
+        'chk_transportadora
+        '
+        Me.chk_transportadora.AutoSize = True
+        Me.chk_transportadora.Location = New System.Drawing.Point(56, 133)
+        Me.chk_transportadora.Name = "chk_transportadora"
+        Me.chk_transportadora.Size = New System.Drawing.Size(98, 17)
+        Me.chk_transportadora.TabIndex = 5
+        Me.chk_transportadora.Text = "Transportadora"
+        Me.chk_transportadora.UseVisualStyleBackColor = True
+        '
+        'chk_cfop
+        '
+        Me.chk_cfop.AutoSize = True
+        Me.chk_cfop.Location = New System.Drawing.Point(56, 110)
+        Me.chk_cfop.Name = "chk_cfop"
+        Me.chk_cfop.Size = New System.Drawing.Size(66, 17)
+        Me.chk_cfop.TabIndex = 4
+        Me.chk_cfop.Text = "C.F.O.P."
+        Me.chk_cfop.UseVisualStyleBackColor = True
+        '
+        'chk_observacoes_nfe
+        '
+        Me.chk_observacoes_nfe.AutoSize = True
+        Me.chk_observacoes_nfe.Location = New System.Drawing.Point(56, 87)
+        Me.chk_observacoes_nfe.Name = "chk_observacoes_nfe"
+        Me.chk_observacoes_nfe.Size = New System.Drawing.Size(112, 17)
+        Me.chk_observacoes_nfe.TabIndex = 3
+        Me.chk_observacoes_nfe.Text = "Observações NFe"
+        Me.chk_observacoes_nfe.UseVisualStyleBackColor = True
+        '
+        'chk_condicao_pagamento
+        '
+        Me.chk_condicao_pagamento.AutoSize = True
+        Me.chk_condicao_pagamento.Location = New System.Drawing.Point(56, 64)
+        Me.chk_condicao_pagamento.Name = "chk_condicao_pagamento"
+        Me.chk_condicao_pagamento.Size = New System.Drawing.Size(142, 17)
+        Me.chk_condicao_pagamento.TabIndex = 2
+        Me.chk_condicao_pagamento.Text = "Condição de pagamento"
+        Me.chk_condicao_pagamento.UseVisualStyleBackColor = True
+        '
+        'chk_forma_pagamento
+        '
+        Me.chk_forma_pagamento.AutoSize = True
+        Me.chk_forma_pagamento.Location = New System.Drawing.Point(56, 41)
+        Me.chk_forma_pagamento.Name = "chk_forma_pagamento"
+        Me.chk_forma_pagamento.Size = New System.Drawing.Size(126, 17)
+        Me.chk_forma_pagamento.TabIndex = 1
+        Me.chk_forma_pagamento.Text = "Forma de pagamento"
+        Me.chk_forma_pagamento.UseVisualStyleBackColor = True
+        '
+        'chk_centro_custo
+        '
+        Me.chk_centro_custo.AutoSize = True
+        Me.chk_centro_custo.Location = New System.Drawing.Point(56, 18)
+        Me.chk_centro_custo.Name = "chk_centro_custo"
+        Me.chk_centro_custo.Size = New System.Drawing.Size(102, 17)
+        Me.chk_centro_custo.TabIndex = 0
+        Me.chk_centro_custo.Text = "Centro de Custo"
+        Me.chk_centro_custo.UseVisualStyleBackColor = True
+        '
+        'TabPage2
+        '
+        Me.TabPage2.Controls.Add(Me.chk_rel_kardex)
+        Me.TabPage2.Controls.Add(Me.chk_cad_lcto_avulso_estoque)
+        Me.TabPage2.Controls.Add(Me.chk_etiqueta_produto)
+        Me.TabPage2.Controls.Add(Me.chk_rma)
+        Me.TabPage2.Controls.Add(Me.chk_lista_produtos_comprados)
+        Me.TabPage2.Controls.Add(Me.chk_cadastro_ordem_compra)
+        Me.TabPage2.Controls.Add(Me.chk_reimpremir_ordem_compra)
+        Me.TabPage2.Controls.Add(Me.chk_lista_estoque_min_max)
+        Me.TabPage2.Controls.Add(Me.chk_lista_ordem_compra)
+        Me.TabPage2.Controls.Add(Me.chk_unidade_medida)
+        Me.TabPage2.Controls.Add(Me.chk_familia)
+        Me.TabPage2.Controls.Add(Me.chk_sub_familia)
+        Me.TabPage2.Controls.Add(Me.chk_produtos)
+        Me.TabPage2.Controls.Add(Me.chk_lista_preco)
+        Me.TabPage2.Controls.Add(Me.chk_lista_estoque)
+        Me.TabPage2.Controls.Add(Me.chk_lista_preco_valor_zero)
+        Me.TabPage2.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage2.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage2.TabIndex = 1
+        Me.TabPage2.Text = "Cont.Estoque"
+        Me.TabPage2.UseVisualStyleBackColor = True
+        '
+        'chk_rel_kardex
+        '
+        Me.chk_rel_kardex.AutoSize = True
+        Me.chk_rel_kardex.Location = New System.Drawing.Point(367, 18)
+        Me.chk_rel_kardex.Name = "chk_rel_kardex"
+        Me.chk_rel_kardex.Size = New System.Drawing.Size(101, 17)
+        Me.chk_rel_kardex.TabIndex = 16
+        Me.chk_rel_kardex.Text = "Relação kardex"
+        Me.chk_rel_kardex.UseVisualStyleBackColor = True
+        '
+        'chk_cad_lcto_avulso_estoque
+        '
+        Me.chk_cad_lcto_avulso_estoque.AutoSize = True
+        Me.chk_cad_lcto_avulso_estoque.Location = New System.Drawing.Point(55, 342)
+        Me.chk_cad_lcto_avulso_estoque.Name = "chk_cad_lcto_avulso_estoque"
+        Me.chk_cad_lcto_avulso_estoque.Size = New System.Drawing.Size(231, 17)
+        Me.chk_cad_lcto_avulso_estoque.TabIndex = 15
+        Me.chk_cad_lcto_avulso_estoque.Text = "Cadastro de lançamento avulso de estoque"
+        Me.chk_cad_lcto_avulso_estoque.UseVisualStyleBackColor = True
+        '
+        'chk_etiqueta_produto
+        '
+        Me.chk_etiqueta_produto.AutoSize = True
+        Me.chk_etiqueta_produto.Location = New System.Drawing.Point(55, 318)
+        Me.chk_etiqueta_produto.Name = "chk_etiqueta_produto"
+        Me.chk_etiqueta_produto.Size = New System.Drawing.Size(119, 17)
+        Me.chk_etiqueta_produto.TabIndex = 14
+        Me.chk_etiqueta_produto.Text = "Etiqueta de produto"
+        Me.chk_etiqueta_produto.UseVisualStyleBackColor = True
+        '
+        'chk_rma
+        '
+        Me.chk_rma.AutoSize = True
+        Me.chk_rma.Location = New System.Drawing.Point(55, 202)
+        Me.chk_rma.Name = "chk_rma"
+        Me.chk_rma.Size = New System.Drawing.Size(50, 17)
+        Me.chk_rma.TabIndex = 13
+        Me.chk_rma.Text = "RMA"
+        Me.chk_rma.UseVisualStyleBackColor = True
+        '
+        'chk_lista_produtos_comprados
+        '
+        Me.chk_lista_produtos_comprados.AutoSize = True
+        Me.chk_lista_produtos_comprados.Location = New System.Drawing.Point(55, 294)
+        Me.chk_lista_produtos_comprados.Name = "chk_lista_produtos_comprados"
+        Me.chk_lista_produtos_comprados.Size = New System.Drawing.Size(164, 17)
+        Me.chk_lista_produtos_comprados.TabIndex = 12
+        Me.chk_lista_produtos_comprados.Text = "Lista de Produtos Comprados"
+        Me.chk_lista_produtos_comprados.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_ordem_compra
+        '
+        Me.chk_cadastro_ordem_compra.AutoSize = True
+        Me.chk_cadastro_ordem_compra.Location = New System.Drawing.Point(55, 225)
+        Me.chk_cadastro_ordem_compra.Name = "chk_cadastro_ordem_compra"
+        Me.chk_cadastro_ordem_compra.Size = New System.Drawing.Size(171, 17)
+        Me.chk_cadastro_ordem_compra.TabIndex = 11
+        Me.chk_cadastro_ordem_compra.Text = "Cadastro de Ordem de Compra"
+        Me.chk_cadastro_ordem_compra.UseVisualStyleBackColor = True
+        '
+        'chk_reimpremir_ordem_compra
+        '
+        Me.chk_reimpremir_ordem_compra.AutoSize = True
+        Me.chk_reimpremir_ordem_compra.Location = New System.Drawing.Point(55, 248)
+        Me.chk_reimpremir_ordem_compra.Name = "chk_reimpremir_ordem_compra"
+        Me.chk_reimpremir_ordem_compra.Size = New System.Drawing.Size(162, 17)
+        Me.chk_reimpremir_ordem_compra.TabIndex = 9
+        Me.chk_reimpremir_ordem_compra.Text = "Reimprimir Ordem de Compra"
+        Me.chk_reimpremir_ordem_compra.UseVisualStyleBackColor = True
+        '
+        'chk_lista_estoque_min_max
+        '
+        Me.chk_lista_estoque_min_max.AutoSize = True
+        Me.chk_lista_estoque_min_max.Location = New System.Drawing.Point(55, 179)
+        Me.chk_lista_estoque_min_max.Name = "chk_lista_estoque_min_max"
+        Me.chk_lista_estoque_min_max.Size = New System.Drawing.Size(182, 17)
+        Me.chk_lista_estoque_min_max.TabIndex = 8
+        Me.chk_lista_estoque_min_max.Text = "Lista de Estoque Minimo/Maximo"
+        Me.chk_lista_estoque_min_max.UseVisualStyleBackColor = True
+        '
+        'chk_lista_ordem_compra
+        '
+        Me.chk_lista_ordem_compra.AutoSize = True
+        Me.chk_lista_ordem_compra.Location = New System.Drawing.Point(55, 271)
+        Me.chk_lista_ordem_compra.Name = "chk_lista_ordem_compra"
+        Me.chk_lista_ordem_compra.Size = New System.Drawing.Size(151, 17)
+        Me.chk_lista_ordem_compra.TabIndex = 7
+        Me.chk_lista_ordem_compra.Text = "Lista de Ordem de Compra"
+        Me.chk_lista_ordem_compra.UseVisualStyleBackColor = True
+        '
+        'chk_unidade_medida
+        '
+        Me.chk_unidade_medida.AutoSize = True
+        Me.chk_unidade_medida.Location = New System.Drawing.Point(55, 18)
+        Me.chk_unidade_medida.Name = "chk_unidade_medida"
+        Me.chk_unidade_medida.Size = New System.Drawing.Size(119, 17)
+        Me.chk_unidade_medida.TabIndex = 6
+        Me.chk_unidade_medida.Text = "Unidade de Medida"
+        Me.chk_unidade_medida.UseVisualStyleBackColor = True
+        '
+        'chk_familia
+        '
+        Me.chk_familia.AutoSize = True
+        Me.chk_familia.Location = New System.Drawing.Point(55, 41)
+        Me.chk_familia.Name = "chk_familia"
+        Me.chk_familia.Size = New System.Drawing.Size(118, 17)
+        Me.chk_familia.TabIndex = 5
+        Me.chk_familia.Text = "Familia de Produtos"
+        Me.chk_familia.UseVisualStyleBackColor = True
+        '
+        'chk_sub_familia
+        '
+        Me.chk_sub_familia.AutoSize = True
+        Me.chk_sub_familia.Location = New System.Drawing.Point(55, 64)
+        Me.chk_sub_familia.Name = "chk_sub_familia"
+        Me.chk_sub_familia.Size = New System.Drawing.Size(146, 17)
+        Me.chk_sub_familia.TabIndex = 4
+        Me.chk_sub_familia.Text = "Sub - Familia de Produtos"
+        Me.chk_sub_familia.UseVisualStyleBackColor = True
+        '
+        'chk_produtos
+        '
+        Me.chk_produtos.AutoSize = True
+        Me.chk_produtos.Location = New System.Drawing.Point(55, 87)
+        Me.chk_produtos.Name = "chk_produtos"
+        Me.chk_produtos.Size = New System.Drawing.Size(68, 17)
+        Me.chk_produtos.TabIndex = 3
+        Me.chk_produtos.Text = "Produtos"
+        Me.chk_produtos.UseVisualStyleBackColor = True
+        '
+        'chk_lista_preco
+        '
+        Me.chk_lista_preco.AutoSize = True
+        Me.chk_lista_preco.Location = New System.Drawing.Point(55, 110)
+        Me.chk_lista_preco.Name = "chk_lista_preco"
+        Me.chk_lista_preco.Size = New System.Drawing.Size(99, 17)
+        Me.chk_lista_preco.TabIndex = 2
+        Me.chk_lista_preco.Text = "Lista de Preços"
+        Me.chk_lista_preco.UseVisualStyleBackColor = True
+        '
+        'chk_lista_estoque
+        '
+        Me.chk_lista_estoque.AutoSize = True
+        Me.chk_lista_estoque.Location = New System.Drawing.Point(55, 133)
+        Me.chk_lista_estoque.Name = "chk_lista_estoque"
+        Me.chk_lista_estoque.Size = New System.Drawing.Size(105, 17)
+        Me.chk_lista_estoque.TabIndex = 1
+        Me.chk_lista_estoque.Text = "Lista de Estoque"
+        Me.chk_lista_estoque.UseVisualStyleBackColor = True
+        '
+        'chk_lista_preco_valor_zero
+        '
+        Me.chk_lista_preco_valor_zero.AutoSize = True
+        Me.chk_lista_preco_valor_zero.Location = New System.Drawing.Point(55, 156)
+        Me.chk_lista_preco_valor_zero.Name = "chk_lista_preco_valor_zero"
+        Me.chk_lista_preco_valor_zero.Size = New System.Drawing.Size(208, 17)
+        Me.chk_lista_preco_valor_zero.TabIndex = 0
+        Me.chk_lista_preco_valor_zero.Text = "Lista de Preços com Valor 0,00 ( zero )"
+        Me.chk_lista_preco_valor_zero.UseVisualStyleBackColor = True
+        '
+        'TabPage3
+        '
+        Me.TabPage3.Controls.Add(Me.chk_cad_permuta)
+        Me.TabPage3.Controls.Add(Me.chk_liberacao_financeira)
+        Me.TabPage3.Controls.Add(Me.chk_rel_cobrancas_efetuadas)
+        Me.TabPage3.Controls.Add(Me.chk_relacao_titulos_cr)
+        Me.TabPage3.Controls.Add(Me.chk_relacao_maiores_clientes)
+        Me.TabPage3.Controls.Add(Me.chk_baixa_varios_titulos_cr)
+        Me.TabPage3.Controls.Add(Me.chk_pesquisa_titulo_cliente)
+        Me.TabPage3.Controls.Add(Me.chk_alterar_status_cliente)
+        Me.TabPage3.Controls.Add(Me.chk_relacao_titulos_cliente)
+        Me.TabPage3.Controls.Add(Me.chk_cadastro_credito_cliente)
+        Me.TabPage3.Controls.Add(Me.chk_cobracas_efetuadas)
+        Me.TabPage3.Controls.Add(Me.chk_pesquisa_cliente)
+        Me.TabPage3.Controls.Add(Me.chk_cadastro_contas_receber)
+        Me.TabPage3.Controls.Add(Me.chk_cadastro_cliente)
+        Me.TabPage3.Controls.Add(Me.chk_valores_a_receber)
+        Me.TabPage3.Controls.Add(Me.chk_relacao_cliente)
+        Me.TabPage3.Controls.Add(Me.chk_relacao_limite_credito)
+        Me.TabPage3.Controls.Add(Me.chk_relacao_aniversariante)
+        Me.TabPage3.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage3.Name = "TabPage3"
+        Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage3.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage3.TabIndex = 2
+        Me.TabPage3.Text = "Contas Receber"
+        Me.TabPage3.UseVisualStyleBackColor = True
+        '
+        'chk_cad_permuta
+        '
+        Me.chk_cad_permuta.AutoSize = True
+        Me.chk_cad_permuta.Location = New System.Drawing.Point(328, 38)
+        Me.chk_cad_permuta.Name = "chk_cad_permuta"
+        Me.chk_cad_permuta.Size = New System.Drawing.Size(124, 17)
+        Me.chk_cad_permuta.TabIndex = 28
+        Me.chk_cad_permuta.Text = "Cadastro de permuta"
+        Me.chk_cad_permuta.UseVisualStyleBackColor = True
+        '
+        'chk_liberacao_financeira
+        '
+        Me.chk_liberacao_financeira.AutoSize = True
+        Me.chk_liberacao_financeira.Location = New System.Drawing.Point(328, 14)
+        Me.chk_liberacao_financeira.Name = "chk_liberacao_financeira"
+        Me.chk_liberacao_financeira.Size = New System.Drawing.Size(122, 17)
+        Me.chk_liberacao_financeira.TabIndex = 27
+        Me.chk_liberacao_financeira.Text = "Liberação financeira"
+        Me.chk_liberacao_financeira.UseVisualStyleBackColor = True
+        '
+        'chk_rel_cobrancas_efetuadas
+        '
+        Me.chk_rel_cobrancas_efetuadas.AutoSize = True
+        Me.chk_rel_cobrancas_efetuadas.Location = New System.Drawing.Point(56, 360)
+        Me.chk_rel_cobrancas_efetuadas.Name = "chk_rel_cobrancas_efetuadas"
+        Me.chk_rel_cobrancas_efetuadas.Size = New System.Drawing.Size(184, 17)
+        Me.chk_rel_cobrancas_efetuadas.TabIndex = 26
+        Me.chk_rel_cobrancas_efetuadas.Text = "Relação de cobranças efetuadas"
+        Me.chk_rel_cobrancas_efetuadas.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_titulos_cr
+        '
+        Me.chk_relacao_titulos_cr.AutoSize = True
+        Me.chk_relacao_titulos_cr.Location = New System.Drawing.Point(56, 290)
+        Me.chk_relacao_titulos_cr.Name = "chk_relacao_titulos_cr"
+        Me.chk_relacao_titulos_cr.Size = New System.Drawing.Size(226, 17)
+        Me.chk_relacao_titulos_cr.TabIndex = 25
+        Me.chk_relacao_titulos_cr.Text = "Relação de Titulos Vencer e Vencidos CR"
+        Me.chk_relacao_titulos_cr.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_maiores_clientes
+        '
+        Me.chk_relacao_maiores_clientes.AutoSize = True
+        Me.chk_relacao_maiores_clientes.Location = New System.Drawing.Point(56, 313)
+        Me.chk_relacao_maiores_clientes.Name = "chk_relacao_maiores_clientes"
+        Me.chk_relacao_maiores_clientes.Size = New System.Drawing.Size(161, 17)
+        Me.chk_relacao_maiores_clientes.TabIndex = 24
+        Me.chk_relacao_maiores_clientes.Text = "Relação de Maiores Clientes"
+        Me.chk_relacao_maiores_clientes.UseVisualStyleBackColor = True
+        '
+        'chk_baixa_varios_titulos_cr
+        '
+        Me.chk_baixa_varios_titulos_cr.AutoSize = True
+        Me.chk_baixa_varios_titulos_cr.Location = New System.Drawing.Point(56, 336)
+        Me.chk_baixa_varios_titulos_cr.Name = "chk_baixa_varios_titulos_cr"
+        Me.chk_baixa_varios_titulos_cr.Size = New System.Drawing.Size(222, 17)
+        Me.chk_baixa_varios_titulos_cr.TabIndex = 23
+        Me.chk_baixa_varios_titulos_cr.Text = "Baixa de Vários Titulos Contas a Receber"
+        Me.chk_baixa_varios_titulos_cr.UseVisualStyleBackColor = True
+        '
+        'chk_pesquisa_titulo_cliente
+        '
+        Me.chk_pesquisa_titulo_cliente.AutoSize = True
+        Me.chk_pesquisa_titulo_cliente.Location = New System.Drawing.Point(56, 129)
+        Me.chk_pesquisa_titulo_cliente.Name = "chk_pesquisa_titulo_cliente"
+        Me.chk_pesquisa_titulo_cliente.Size = New System.Drawing.Size(153, 17)
+        Me.chk_pesquisa_titulo_cliente.TabIndex = 22
+        Me.chk_pesquisa_titulo_cliente.Text = "Pesquisa Titulos do Cliente"
+        Me.chk_pesquisa_titulo_cliente.UseVisualStyleBackColor = True
+        '
+        'chk_alterar_status_cliente
+        '
+        Me.chk_alterar_status_cliente.AutoSize = True
+        Me.chk_alterar_status_cliente.Location = New System.Drawing.Point(56, 175)
+        Me.chk_alterar_status_cliente.Name = "chk_alterar_status_cliente"
+        Me.chk_alterar_status_cliente.Size = New System.Drawing.Size(139, 17)
+        Me.chk_alterar_status_cliente.TabIndex = 21
+        Me.chk_alterar_status_cliente.Text = "Alterar Status do Cliente"
+        Me.chk_alterar_status_cliente.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_titulos_cliente
+        '
+        Me.chk_relacao_titulos_cliente.AutoSize = True
+        Me.chk_relacao_titulos_cliente.Location = New System.Drawing.Point(56, 221)
+        Me.chk_relacao_titulos_cliente.Name = "chk_relacao_titulos_cliente"
+        Me.chk_relacao_titulos_cliente.Size = New System.Drawing.Size(168, 17)
+        Me.chk_relacao_titulos_cliente.TabIndex = 20
+        Me.chk_relacao_titulos_cliente.Text = "Relação de Titulos por Cliente"
+        Me.chk_relacao_titulos_cliente.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_credito_cliente
+        '
+        Me.chk_cadastro_credito_cliente.AutoSize = True
+        Me.chk_cadastro_credito_cliente.Location = New System.Drawing.Point(56, 60)
+        Me.chk_cadastro_credito_cliente.Name = "chk_cadastro_credito_cliente"
+        Me.chk_cadastro_credito_cliente.Size = New System.Drawing.Size(139, 17)
+        Me.chk_cadastro_credito_cliente.TabIndex = 19
+        Me.chk_cadastro_credito_cliente.Text = "Cadastro Crédito Cliente"
+        Me.chk_cadastro_credito_cliente.UseVisualStyleBackColor = True
+        '
+        'chk_cobracas_efetuadas
+        '
+        Me.chk_cobracas_efetuadas.AutoSize = True
+        Me.chk_cobracas_efetuadas.Location = New System.Drawing.Point(56, 83)
+        Me.chk_cobracas_efetuadas.Name = "chk_cobracas_efetuadas"
+        Me.chk_cobracas_efetuadas.Size = New System.Drawing.Size(128, 17)
+        Me.chk_cobracas_efetuadas.TabIndex = 18
+        Me.chk_cobracas_efetuadas.Text = "Cobranças Efetuadas"
+        Me.chk_cobracas_efetuadas.UseVisualStyleBackColor = True
+        '
+        'chk_pesquisa_cliente
+        '
+        Me.chk_pesquisa_cliente.AutoSize = True
+        Me.chk_pesquisa_cliente.Location = New System.Drawing.Point(56, 106)
+        Me.chk_pesquisa_cliente.Name = "chk_pesquisa_cliente"
+        Me.chk_pesquisa_cliente.Size = New System.Drawing.Size(104, 17)
+        Me.chk_pesquisa_cliente.TabIndex = 17
+        Me.chk_pesquisa_cliente.Text = "Pesquisa Cliente"
+        Me.chk_pesquisa_cliente.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_contas_receber
+        '
+        Me.chk_cadastro_contas_receber.AutoSize = True
+        Me.chk_cadastro_contas_receber.Location = New System.Drawing.Point(56, 37)
+        Me.chk_cadastro_contas_receber.Name = "chk_cadastro_contas_receber"
+        Me.chk_cadastro_contas_receber.Size = New System.Drawing.Size(185, 17)
+        Me.chk_cadastro_contas_receber.TabIndex = 16
+        Me.chk_cadastro_contas_receber.Text = "Manutenção de Contas à receber"
+        Me.chk_cadastro_contas_receber.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_cliente
+        '
+        Me.chk_cadastro_cliente.AutoSize = True
+        Me.chk_cadastro_cliente.Location = New System.Drawing.Point(56, 14)
+        Me.chk_cadastro_cliente.Name = "chk_cadastro_cliente"
+        Me.chk_cadastro_cliente.Size = New System.Drawing.Size(183, 17)
+        Me.chk_cadastro_cliente.TabIndex = 15
+        Me.chk_cadastro_cliente.Text = "Cadastro/Manutenção de Cliente"
+        Me.chk_cadastro_cliente.UseVisualStyleBackColor = True
+        '
+        'chk_valores_a_receber
+        '
+        Me.chk_valores_a_receber.AutoSize = True
+        Me.chk_valores_a_receber.Location = New System.Drawing.Point(56, 152)
+        Me.chk_valores_a_receber.Name = "chk_valores_a_receber"
+        Me.chk_valores_a_receber.Size = New System.Drawing.Size(114, 17)
+        Me.chk_valores_a_receber.TabIndex = 14
+        Me.chk_valores_a_receber.Text = "Valores à Receber"
+        Me.chk_valores_a_receber.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_cliente
+        '
+        Me.chk_relacao_cliente.AutoSize = True
+        Me.chk_relacao_cliente.Location = New System.Drawing.Point(56, 198)
+        Me.chk_relacao_cliente.Name = "chk_relacao_cliente"
+        Me.chk_relacao_cliente.Size = New System.Drawing.Size(121, 17)
+        Me.chk_relacao_cliente.TabIndex = 13
+        Me.chk_relacao_cliente.Text = "Relação de Clientes"
+        Me.chk_relacao_cliente.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_limite_credito
+        '
+        Me.chk_relacao_limite_credito.AutoSize = True
+        Me.chk_relacao_limite_credito.Location = New System.Drawing.Point(56, 244)
+        Me.chk_relacao_limite_credito.Name = "chk_relacao_limite_credito"
+        Me.chk_relacao_limite_credito.Size = New System.Drawing.Size(162, 17)
+        Me.chk_relacao_limite_credito.TabIndex = 12
+        Me.chk_relacao_limite_credito.Text = "Relação de Limite de Crédito"
+        Me.chk_relacao_limite_credito.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_aniversariante
+        '
+        Me.chk_relacao_aniversariante.AutoSize = True
+        Me.chk_relacao_aniversariante.Location = New System.Drawing.Point(56, 267)
+        Me.chk_relacao_aniversariante.Name = "chk_relacao_aniversariante"
+        Me.chk_relacao_aniversariante.Size = New System.Drawing.Size(156, 17)
+        Me.chk_relacao_aniversariante.TabIndex = 11
+        Me.chk_relacao_aniversariante.Text = "Relação de Aniversariantes"
+        Me.chk_relacao_aniversariante.UseVisualStyleBackColor = True
+        '
+        'TabPage4
+        '
+        Me.TabPage4.Controls.Add(Me.chk_cadastro_fornecedor)
+        Me.TabPage4.Controls.Add(Me.chk_cadastro_contas_pagar)
+        Me.TabPage4.Controls.Add(Me.chk_pesquisa_fornecedor)
+        Me.TabPage4.Controls.Add(Me.chk_lancar_varios_titulos_cp)
+        Me.TabPage4.Controls.Add(Me.chk_relacao_titulo_fornecedor)
+        Me.TabPage4.Controls.Add(Me.chk_relacao_titulos_cp)
+        Me.TabPage4.Controls.Add(Me.chk_baixa_varios_titulos_cp)
+        Me.TabPage4.Controls.Add(Me.chk_relacao_fornecedor)
+        Me.TabPage4.Controls.Add(Me.chk_pesquisa_titulo_fornecedor)
+        Me.TabPage4.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage4.Name = "TabPage4"
+        Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage4.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage4.TabIndex = 3
+        Me.TabPage4.Text = "Contas Pagar"
+        Me.TabPage4.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_fornecedor
+        '
+        Me.chk_cadastro_fornecedor.AutoSize = True
+        Me.chk_cadastro_fornecedor.Location = New System.Drawing.Point(51, 16)
+        Me.chk_cadastro_fornecedor.Name = "chk_cadastro_fornecedor"
+        Me.chk_cadastro_fornecedor.Size = New System.Drawing.Size(205, 17)
+        Me.chk_cadastro_fornecedor.TabIndex = 33
+        Me.chk_cadastro_fornecedor.Text = "Cadastro/Manutenção de Fornecedor"
+        Me.chk_cadastro_fornecedor.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_contas_pagar
+        '
+        Me.chk_cadastro_contas_pagar.AutoSize = True
+        Me.chk_cadastro_contas_pagar.Location = New System.Drawing.Point(51, 39)
+        Me.chk_cadastro_contas_pagar.Name = "chk_cadastro_contas_pagar"
+        Me.chk_cadastro_contas_pagar.Size = New System.Drawing.Size(177, 17)
+        Me.chk_cadastro_contas_pagar.TabIndex = 32
+        Me.chk_cadastro_contas_pagar.Text = "Manutenção de Contas à Pagar"
+        Me.chk_cadastro_contas_pagar.UseVisualStyleBackColor = True
+        '
+        'chk_pesquisa_fornecedor
+        '
+        Me.chk_pesquisa_fornecedor.AutoSize = True
+        Me.chk_pesquisa_fornecedor.Location = New System.Drawing.Point(51, 85)
+        Me.chk_pesquisa_fornecedor.Name = "chk_pesquisa_fornecedor"
+        Me.chk_pesquisa_fornecedor.Size = New System.Drawing.Size(126, 17)
+        Me.chk_pesquisa_fornecedor.TabIndex = 31
+        Me.chk_pesquisa_fornecedor.Text = "Pesquisa Fornecedor"
+        Me.chk_pesquisa_fornecedor.UseVisualStyleBackColor = True
+        '
+        'chk_lancar_varios_titulos_cp
+        '
+        Me.chk_lancar_varios_titulos_cp.AutoSize = True
+        Me.chk_lancar_varios_titulos_cp.Location = New System.Drawing.Point(51, 62)
+        Me.chk_lancar_varios_titulos_cp.Name = "chk_lancar_varios_titulos_cp"
+        Me.chk_lancar_varios_titulos_cp.Size = New System.Drawing.Size(125, 17)
+        Me.chk_lancar_varios_titulos_cp.TabIndex = 29
+        Me.chk_lancar_varios_titulos_cp.Text = "Lançar Vários Titulos"
+        Me.chk_lancar_varios_titulos_cp.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_titulo_fornecedor
+        '
+        Me.chk_relacao_titulo_fornecedor.AutoSize = True
+        Me.chk_relacao_titulo_fornecedor.Location = New System.Drawing.Point(51, 154)
+        Me.chk_relacao_titulo_fornecedor.Name = "chk_relacao_titulo_fornecedor"
+        Me.chk_relacao_titulo_fornecedor.Size = New System.Drawing.Size(190, 17)
+        Me.chk_relacao_titulo_fornecedor.TabIndex = 28
+        Me.chk_relacao_titulo_fornecedor.Text = "Relação de Titulos por Fornecedor"
+        Me.chk_relacao_titulo_fornecedor.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_titulos_cp
+        '
+        Me.chk_relacao_titulos_cp.AutoSize = True
+        Me.chk_relacao_titulos_cp.Location = New System.Drawing.Point(51, 177)
+        Me.chk_relacao_titulos_cp.Name = "chk_relacao_titulos_cp"
+        Me.chk_relacao_titulos_cp.Size = New System.Drawing.Size(223, 17)
+        Me.chk_relacao_titulos_cp.TabIndex = 27
+        Me.chk_relacao_titulos_cp.Text = "Relação de Titulos vencer e vencidos CP"
+        Me.chk_relacao_titulos_cp.UseVisualStyleBackColor = True
+        '
+        'chk_baixa_varios_titulos_cp
+        '
+        Me.chk_baixa_varios_titulos_cp.AutoSize = True
+        Me.chk_baixa_varios_titulos_cp.Location = New System.Drawing.Point(51, 200)
+        Me.chk_baixa_varios_titulos_cp.Name = "chk_baixa_varios_titulos_cp"
+        Me.chk_baixa_varios_titulos_cp.Size = New System.Drawing.Size(209, 17)
+        Me.chk_baixa_varios_titulos_cp.TabIndex = 26
+        Me.chk_baixa_varios_titulos_cp.Text = "Baixa de Vários Titulos Contas a Pagar"
+        Me.chk_baixa_varios_titulos_cp.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_fornecedor
+        '
+        Me.chk_relacao_fornecedor.AutoSize = True
+        Me.chk_relacao_fornecedor.Location = New System.Drawing.Point(51, 131)
+        Me.chk_relacao_fornecedor.Name = "chk_relacao_fornecedor"
+        Me.chk_relacao_fornecedor.Size = New System.Drawing.Size(138, 17)
+        Me.chk_relacao_fornecedor.TabIndex = 25
+        Me.chk_relacao_fornecedor.Text = "Relação de Fornecedor"
+        Me.chk_relacao_fornecedor.UseVisualStyleBackColor = True
+        '
+        'chk_pesquisa_titulo_fornecedor
+        '
+        Me.chk_pesquisa_titulo_fornecedor.AutoSize = True
+        Me.chk_pesquisa_titulo_fornecedor.Location = New System.Drawing.Point(51, 107)
+        Me.chk_pesquisa_titulo_fornecedor.Name = "chk_pesquisa_titulo_fornecedor"
+        Me.chk_pesquisa_titulo_fornecedor.Size = New System.Drawing.Size(175, 17)
+        Me.chk_pesquisa_titulo_fornecedor.TabIndex = 20
+        Me.chk_pesquisa_titulo_fornecedor.Text = "Pesquisa Titulos do Fornecedor"
+        Me.chk_pesquisa_titulo_fornecedor.UseVisualStyleBackColor = True
+        '
+        'TabPage5
+        '
+        Me.TabPage5.Controls.Add(Me.chk_rel_fluxo_caixa)
+        Me.TabPage5.Controls.Add(Me.chk_relacao_receita_despesa)
+        Me.TabPage5.Controls.Add(Me.chk_cadastro_banco)
+        Me.TabPage5.Controls.Add(Me.chk_conta_contabil)
+        Me.TabPage5.Controls.Add(Me.chk_lancamento_conta_corrente)
+        Me.TabPage5.Controls.Add(Me.chk_relacao_saldo_conta_corrente)
+        Me.TabPage5.Controls.Add(Me.chk_cadastro_conta_corrente)
+        Me.TabPage5.Controls.Add(Me.chk_historico_conta)
+        Me.TabPage5.Controls.Add(Me.chk_cadastro_cheque_sem_fundos)
+        Me.TabPage5.Controls.Add(Me.chk_relacao_extrato_conta_corrente)
+        Me.TabPage5.Controls.Add(Me.chk_lancamento_cheque_compensado)
+        Me.TabPage5.Controls.Add(Me.chk_relacao_cheque_compensar)
+        Me.TabPage5.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage5.Name = "TabPage5"
+        Me.TabPage5.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage5.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage5.TabIndex = 4
+        Me.TabPage5.Text = "Controle Bancário"
+        Me.TabPage5.UseVisualStyleBackColor = True
+        '
+        'chk_rel_fluxo_caixa
+        '
+        Me.chk_rel_fluxo_caixa.AutoSize = True
+        Me.chk_rel_fluxo_caixa.Location = New System.Drawing.Point(54, 274)
+        Me.chk_rel_fluxo_caixa.Name = "chk_rel_fluxo_caixa"
+        Me.chk_rel_fluxo_caixa.Size = New System.Drawing.Size(149, 17)
+        Me.chk_rel_fluxo_caixa.TabIndex = 29
+        Me.chk_rel_fluxo_caixa.Text = "Relação de fluxo de caixa"
+        Me.chk_rel_fluxo_caixa.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_receita_despesa
+        '
+        Me.chk_relacao_receita_despesa.AutoSize = True
+        Me.chk_relacao_receita_despesa.Location = New System.Drawing.Point(54, 250)
+        Me.chk_relacao_receita_despesa.Name = "chk_relacao_receita_despesa"
+        Me.chk_relacao_receita_despesa.Size = New System.Drawing.Size(185, 17)
+        Me.chk_relacao_receita_despesa.TabIndex = 28
+        Me.chk_relacao_receita_despesa.Text = "Relação de Receitas e Despesas"
+        Me.chk_relacao_receita_despesa.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_banco
+        '
+        Me.chk_cadastro_banco.AutoSize = True
+        Me.chk_cadastro_banco.Location = New System.Drawing.Point(54, 20)
+        Me.chk_cadastro_banco.Name = "chk_cadastro_banco"
+        Me.chk_cadastro_banco.Size = New System.Drawing.Size(57, 17)
+        Me.chk_cadastro_banco.TabIndex = 27
+        Me.chk_cadastro_banco.Text = "Banco"
+        Me.chk_cadastro_banco.UseVisualStyleBackColor = True
+        '
+        'chk_conta_contabil
+        '
+        Me.chk_conta_contabil.AutoSize = True
+        Me.chk_conta_contabil.Location = New System.Drawing.Point(54, 89)
+        Me.chk_conta_contabil.Name = "chk_conta_contabil"
+        Me.chk_conta_contabil.Size = New System.Drawing.Size(95, 17)
+        Me.chk_conta_contabil.TabIndex = 26
+        Me.chk_conta_contabil.Text = "Conta Contabil"
+        Me.chk_conta_contabil.UseVisualStyleBackColor = True
+        '
+        'chk_lancamento_conta_corrente
+        '
+        Me.chk_lancamento_conta_corrente.AutoSize = True
+        Me.chk_lancamento_conta_corrente.Location = New System.Drawing.Point(54, 112)
+        Me.chk_lancamento_conta_corrente.Name = "chk_lancamento_conta_corrente"
+        Me.chk_lancamento_conta_corrente.Size = New System.Drawing.Size(176, 17)
+        Me.chk_lancamento_conta_corrente.TabIndex = 25
+        Me.chk_lancamento_conta_corrente.Text = "Lançamento em Conta Corrente"
+        Me.chk_lancamento_conta_corrente.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_saldo_conta_corrente
+        '
+        Me.chk_relacao_saldo_conta_corrente.AutoSize = True
+        Me.chk_relacao_saldo_conta_corrente.Location = New System.Drawing.Point(54, 158)
+        Me.chk_relacao_saldo_conta_corrente.Name = "chk_relacao_saldo_conta_corrente"
+        Me.chk_relacao_saldo_conta_corrente.Size = New System.Drawing.Size(213, 17)
+        Me.chk_relacao_saldo_conta_corrente.TabIndex = 24
+        Me.chk_relacao_saldo_conta_corrente.Text = "Relação do (s) Saldo (s) Conta Corrente"
+        Me.chk_relacao_saldo_conta_corrente.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_conta_corrente
+        '
+        Me.chk_cadastro_conta_corrente.AutoSize = True
+        Me.chk_cadastro_conta_corrente.Location = New System.Drawing.Point(54, 43)
+        Me.chk_cadastro_conta_corrente.Name = "chk_cadastro_conta_corrente"
+        Me.chk_cadastro_conta_corrente.Size = New System.Drawing.Size(97, 17)
+        Me.chk_cadastro_conta_corrente.TabIndex = 23
+        Me.chk_cadastro_conta_corrente.Text = "Conta Corrente"
+        Me.chk_cadastro_conta_corrente.UseVisualStyleBackColor = True
+        '
+        'chk_historico_conta
+        '
+        Me.chk_historico_conta.AutoSize = True
+        Me.chk_historico_conta.Location = New System.Drawing.Point(54, 66)
+        Me.chk_historico_conta.Name = "chk_historico_conta"
+        Me.chk_historico_conta.Size = New System.Drawing.Size(113, 17)
+        Me.chk_historico_conta.TabIndex = 22
+        Me.chk_historico_conta.Text = "Histórico de Conta"
+        Me.chk_historico_conta.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_cheque_sem_fundos
+        '
+        Me.chk_cadastro_cheque_sem_fundos.AutoSize = True
+        Me.chk_cadastro_cheque_sem_fundos.Location = New System.Drawing.Point(54, 135)
+        Me.chk_cadastro_cheque_sem_fundos.Name = "chk_cadastro_cheque_sem_fundos"
+        Me.chk_cadastro_cheque_sem_fundos.Size = New System.Drawing.Size(178, 17)
+        Me.chk_cadastro_cheque_sem_fundos.TabIndex = 21
+        Me.chk_cadastro_cheque_sem_fundos.Tag = ""
+        Me.chk_cadastro_cheque_sem_fundos.Text = "Cadastro de Cheque sem Fundo"
+        Me.chk_cadastro_cheque_sem_fundos.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_extrato_conta_corrente
+        '
+        Me.chk_relacao_extrato_conta_corrente.AutoSize = True
+        Me.chk_relacao_extrato_conta_corrente.Location = New System.Drawing.Point(54, 181)
+        Me.chk_relacao_extrato_conta_corrente.Name = "chk_relacao_extrato_conta_corrente"
+        Me.chk_relacao_extrato_conta_corrente.Size = New System.Drawing.Size(206, 17)
+        Me.chk_relacao_extrato_conta_corrente.TabIndex = 20
+        Me.chk_relacao_extrato_conta_corrente.Text = "Relação de Extrato de Conta Corrente"
+        Me.chk_relacao_extrato_conta_corrente.UseVisualStyleBackColor = True
+        '
+        'chk_lancamento_cheque_compensado
+        '
+        Me.chk_lancamento_cheque_compensado.AutoSize = True
+        Me.chk_lancamento_cheque_compensado.Location = New System.Drawing.Point(54, 204)
+        Me.chk_lancamento_cheque_compensado.Name = "chk_lancamento_cheque_compensado"
+        Me.chk_lancamento_cheque_compensado.Size = New System.Drawing.Size(233, 17)
+        Me.chk_lancamento_cheque_compensado.TabIndex = 19
+        Me.chk_lancamento_cheque_compensado.Text = "Lançamento de Cheque (s) Compensado (s)"
+        Me.chk_lancamento_cheque_compensado.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_cheque_compensar
+        '
+        Me.chk_relacao_cheque_compensar.AutoSize = True
+        Me.chk_relacao_cheque_compensar.Location = New System.Drawing.Point(54, 227)
+        Me.chk_relacao_cheque_compensar.Name = "chk_relacao_cheque_compensar"
+        Me.chk_relacao_cheque_compensar.Size = New System.Drawing.Size(186, 17)
+        Me.chk_relacao_cheque_compensar.TabIndex = 18
+        Me.chk_relacao_cheque_compensar.Text = "Relação de Cheque a Compensar"
+        Me.chk_relacao_cheque_compensar.UseVisualStyleBackColor = True
+        '
+        'TabPage6
+        '
+        Me.TabPage6.Controls.Add(Me.chk_rel_comissoes_externas)
+        Me.TabPage6.Controls.Add(Me.chk_rel_apuracao_resultado)
+        Me.TabPage6.Controls.Add(Me.chk_rel_orcamento)
+        Me.TabPage6.Controls.Add(Me.chk_investimento_propaganda)
+        Me.TabPage6.Controls.Add(Me.chk_lista_casamento)
+        Me.TabPage6.Controls.Add(Me.chk_comparativo_venda)
+        Me.TabPage6.Controls.Add(Me.chk_rel_pos_venda)
+        Me.TabPage6.Controls.Add(Me.chk_rel_atendimento_medicao)
+        Me.TabPage6.Controls.Add(Me.chk_custo_adicional)
+        Me.TabPage6.Controls.Add(Me.chk_excluir_venda)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_vendas)
+        Me.TabPage6.Controls.Add(Me.chk_configura_venda)
+        Me.TabPage6.Controls.Add(Me.chk_vender)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_produtos_vendidos)
+        Me.TabPage6.Controls.Add(Me.chk_cadastro_atendimento)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_entrega_agendada)
+        Me.TabPage6.Controls.Add(Me.chk_pesquisa_venda_dia)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_vales_excluidos)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_vendas_clientes)
+        Me.TabPage6.Controls.Add(Me.chk_pos_venda)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_ordem_serviço)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_atendimento)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_custo_adicional)
+        Me.TabPage6.Controls.Add(Me.chk_relacao_comissao)
+        Me.TabPage6.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage6.Name = "TabPage6"
+        Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage6.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage6.TabIndex = 5
+        Me.TabPage6.Text = "Vendas"
+        Me.TabPage6.UseVisualStyleBackColor = True
+        '
+        'chk_rel_comissoes_externas
+        '
+        Me.chk_rel_comissoes_externas.AutoSize = True
+        Me.chk_rel_comissoes_externas.Location = New System.Drawing.Point(393, 207)
+        Me.chk_rel_comissoes_externas.Name = "chk_rel_comissoes_externas"
+        Me.chk_rel_comissoes_externas.Size = New System.Drawing.Size(176, 17)
+        Me.chk_rel_comissoes_externas.TabIndex = 44
+        Me.chk_rel_comissoes_externas.Text = "Relação de comissões externas"
+        Me.chk_rel_comissoes_externas.UseVisualStyleBackColor = True
+        '
+        'chk_rel_apuracao_resultado
+        '
+        Me.chk_rel_apuracao_resultado.AutoSize = True
+        Me.chk_rel_apuracao_resultado.Location = New System.Drawing.Point(393, 183)
+        Me.chk_rel_apuracao_resultado.Name = "chk_rel_apuracao_resultado"
+        Me.chk_rel_apuracao_resultado.Size = New System.Drawing.Size(201, 17)
+        Me.chk_rel_apuracao_resultado.TabIndex = 43
+        Me.chk_rel_apuracao_resultado.Text = "Relação de Apuração de Resultados"
+        Me.chk_rel_apuracao_resultado.UseVisualStyleBackColor = True
+        '
+        'chk_rel_orcamento
+        '
+        Me.chk_rel_orcamento.AutoSize = True
+        Me.chk_rel_orcamento.Location = New System.Drawing.Point(393, 160)
+        Me.chk_rel_orcamento.Name = "chk_rel_orcamento"
+        Me.chk_rel_orcamento.Size = New System.Drawing.Size(134, 17)
+        Me.chk_rel_orcamento.TabIndex = 43
+        Me.chk_rel_orcamento.Text = "Relação de orçamento"
+        Me.chk_rel_orcamento.UseVisualStyleBackColor = True
+        '
+        'chk_investimento_propaganda
+        '
+        Me.chk_investimento_propaganda.AutoSize = True
+        Me.chk_investimento_propaganda.Location = New System.Drawing.Point(393, 136)
+        Me.chk_investimento_propaganda.Name = "chk_investimento_propaganda"
+        Me.chk_investimento_propaganda.Size = New System.Drawing.Size(163, 17)
+        Me.chk_investimento_propaganda.TabIndex = 42
+        Me.chk_investimento_propaganda.Text = "Investimento em propaganda"
+        Me.chk_investimento_propaganda.UseVisualStyleBackColor = True
+        '
+        'chk_lista_casamento
+        '
+        Me.chk_lista_casamento.AutoSize = True
+        Me.chk_lista_casamento.Location = New System.Drawing.Point(393, 112)
+        Me.chk_lista_casamento.Name = "chk_lista_casamento"
+        Me.chk_lista_casamento.Size = New System.Drawing.Size(118, 17)
+        Me.chk_lista_casamento.TabIndex = 41
+        Me.chk_lista_casamento.Text = "Lista de casamento"
+        Me.chk_lista_casamento.UseVisualStyleBackColor = True
+        '
+        'chk_comparativo_venda
+        '
+        Me.chk_comparativo_venda.AutoSize = True
+        Me.chk_comparativo_venda.Location = New System.Drawing.Point(393, 88)
+        Me.chk_comparativo_venda.Name = "chk_comparativo_venda"
+        Me.chk_comparativo_venda.Size = New System.Drawing.Size(138, 17)
+        Me.chk_comparativo_venda.TabIndex = 40
+        Me.chk_comparativo_venda.Text = "Comparativo de vendas"
+        Me.chk_comparativo_venda.UseVisualStyleBackColor = True
+        '
+        'chk_rel_pos_venda
+        '
+        Me.chk_rel_pos_venda.AutoSize = True
+        Me.chk_rel_pos_venda.Location = New System.Drawing.Point(393, 62)
+        Me.chk_rel_pos_venda.Name = "chk_rel_pos_venda"
+        Me.chk_rel_pos_venda.Size = New System.Drawing.Size(134, 17)
+        Me.chk_rel_pos_venda.TabIndex = 39
+        Me.chk_rel_pos_venda.Text = "Relação de pós venda"
+        Me.chk_rel_pos_venda.UseVisualStyleBackColor = True
+        '
+        'chk_rel_atendimento_medicao
+        '
+        Me.chk_rel_atendimento_medicao.AutoSize = True
+        Me.chk_rel_atendimento_medicao.Location = New System.Drawing.Point(393, 42)
+        Me.chk_rel_atendimento_medicao.Name = "chk_rel_atendimento_medicao"
+        Me.chk_rel_atendimento_medicao.Size = New System.Drawing.Size(197, 17)
+        Me.chk_rel_atendimento_medicao.TabIndex = 38
+        Me.chk_rel_atendimento_medicao.Text = "Relação de medições a serem feitas"
+        Me.chk_rel_atendimento_medicao.UseVisualStyleBackColor = True
+        '
+        'chk_custo_adicional
+        '
+        Me.chk_custo_adicional.AutoSize = True
+        Me.chk_custo_adicional.Location = New System.Drawing.Point(52, 111)
+        Me.chk_custo_adicional.Name = "chk_custo_adicional"
+        Me.chk_custo_adicional.Size = New System.Drawing.Size(99, 17)
+        Me.chk_custo_adicional.TabIndex = 37
+        Me.chk_custo_adicional.Text = "Custo Adicional"
+        Me.chk_custo_adicional.UseVisualStyleBackColor = True
+        '
+        'chk_excluir_venda
+        '
+        Me.chk_excluir_venda.AutoSize = True
+        Me.chk_excluir_venda.Location = New System.Drawing.Point(52, 88)
+        Me.chk_excluir_venda.Name = "chk_excluir_venda"
+        Me.chk_excluir_venda.Size = New System.Drawing.Size(91, 17)
+        Me.chk_excluir_venda.TabIndex = 36
+        Me.chk_excluir_venda.Text = "Excluir Venda"
+        Me.chk_excluir_venda.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_vendas
+        '
+        Me.chk_relacao_vendas.AutoSize = True
+        Me.chk_relacao_vendas.Location = New System.Drawing.Point(52, 203)
+        Me.chk_relacao_vendas.Name = "chk_relacao_vendas"
+        Me.chk_relacao_vendas.Size = New System.Drawing.Size(120, 17)
+        Me.chk_relacao_vendas.TabIndex = 35
+        Me.chk_relacao_vendas.Text = "Relação de Vendas"
+        Me.chk_relacao_vendas.UseVisualStyleBackColor = True
+        '
+        'chk_configura_venda
+        '
+        Me.chk_configura_venda.AutoSize = True
+        Me.chk_configura_venda.Location = New System.Drawing.Point(52, 65)
+        Me.chk_configura_venda.Name = "chk_configura_venda"
+        Me.chk_configura_venda.Size = New System.Drawing.Size(117, 17)
+        Me.chk_configura_venda.TabIndex = 34
+        Me.chk_configura_venda.Text = "Assistência técnica"
+        Me.chk_configura_venda.UseVisualStyleBackColor = True
+        '
+        'chk_vender
+        '
+        Me.chk_vender.AutoSize = True
+        Me.chk_vender.Location = New System.Drawing.Point(52, 42)
+        Me.chk_vender.Name = "chk_vender"
+        Me.chk_vender.Size = New System.Drawing.Size(60, 17)
+        Me.chk_vender.TabIndex = 33
+        Me.chk_vender.Text = "Vender"
+        Me.chk_vender.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_produtos_vendidos
+        '
+        Me.chk_relacao_produtos_vendidos.AutoSize = True
+        Me.chk_relacao_produtos_vendidos.Location = New System.Drawing.Point(52, 318)
+        Me.chk_relacao_produtos_vendidos.Name = "chk_relacao_produtos_vendidos"
+        Me.chk_relacao_produtos_vendidos.Size = New System.Drawing.Size(173, 17)
+        Me.chk_relacao_produtos_vendidos.TabIndex = 32
+        Me.chk_relacao_produtos_vendidos.Text = "Relação de Produtos Vendidos"
+        Me.chk_relacao_produtos_vendidos.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_atendimento
+        '
+        Me.chk_cadastro_atendimento.AutoSize = True
+        Me.chk_cadastro_atendimento.Location = New System.Drawing.Point(52, 19)
+        Me.chk_cadastro_atendimento.Name = "chk_cadastro_atendimento"
+        Me.chk_cadastro_atendimento.Size = New System.Drawing.Size(85, 17)
+        Me.chk_cadastro_atendimento.TabIndex = 31
+        Me.chk_cadastro_atendimento.Text = "Atendimento"
+        Me.chk_cadastro_atendimento.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_entrega_agendada
+        '
+        Me.chk_relacao_entrega_agendada.AutoSize = True
+        Me.chk_relacao_entrega_agendada.Location = New System.Drawing.Point(52, 157)
+        Me.chk_relacao_entrega_agendada.Name = "chk_relacao_entrega_agendada"
+        Me.chk_relacao_entrega_agendada.Size = New System.Drawing.Size(183, 17)
+        Me.chk_relacao_entrega_agendada.TabIndex = 30
+        Me.chk_relacao_entrega_agendada.Text = "Relação de Entregas Agendadas"
+        Me.chk_relacao_entrega_agendada.UseVisualStyleBackColor = True
+        '
+        'chk_pesquisa_venda_dia
+        '
+        Me.chk_pesquisa_venda_dia.AutoSize = True
+        Me.chk_pesquisa_venda_dia.Location = New System.Drawing.Point(52, 134)
+        Me.chk_pesquisa_venda_dia.Name = "chk_pesquisa_venda_dia"
+        Me.chk_pesquisa_venda_dia.Size = New System.Drawing.Size(137, 17)
+        Me.chk_pesquisa_venda_dia.TabIndex = 29
+        Me.chk_pesquisa_venda_dia.Text = "Pesquisa Venda do Dia"
+        Me.chk_pesquisa_venda_dia.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_vales_excluidos
+        '
+        Me.chk_relacao_vales_excluidos.AutoSize = True
+        Me.chk_relacao_vales_excluidos.Location = New System.Drawing.Point(52, 180)
+        Me.chk_relacao_vales_excluidos.Name = "chk_relacao_vales_excluidos"
+        Me.chk_relacao_vales_excluidos.Size = New System.Drawing.Size(158, 17)
+        Me.chk_relacao_vales_excluidos.TabIndex = 28
+        Me.chk_relacao_vales_excluidos.Text = "Relação de Vales Excluidos"
+        Me.chk_relacao_vales_excluidos.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_vendas_clientes
+        '
+        Me.chk_relacao_vendas_clientes.AutoSize = True
+        Me.chk_relacao_vendas_clientes.Location = New System.Drawing.Point(52, 226)
+        Me.chk_relacao_vendas_clientes.Name = "chk_relacao_vendas_clientes"
+        Me.chk_relacao_vendas_clientes.Size = New System.Drawing.Size(187, 17)
+        Me.chk_relacao_vendas_clientes.TabIndex = 27
+        Me.chk_relacao_vendas_clientes.Text = "Relação de Vendas de um Cliente"
+        Me.chk_relacao_vendas_clientes.UseVisualStyleBackColor = True
+        '
+        'chk_pos_venda
+        '
+        Me.chk_pos_venda.AutoSize = True
+        Me.chk_pos_venda.Location = New System.Drawing.Point(52, 272)
+        Me.chk_pos_venda.Name = "chk_pos_venda"
+        Me.chk_pos_venda.Size = New System.Drawing.Size(84, 17)
+        Me.chk_pos_venda.TabIndex = 26
+        Me.chk_pos_venda.Text = "Pós - Venda"
+        Me.chk_pos_venda.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_ordem_serviço
+        '
+        Me.chk_relacao_ordem_serviço.AutoSize = True
+        Me.chk_relacao_ordem_serviço.Location = New System.Drawing.Point(52, 295)
+        Me.chk_relacao_ordem_serviço.Name = "chk_relacao_ordem_serviço"
+        Me.chk_relacao_ordem_serviço.Size = New System.Drawing.Size(169, 17)
+        Me.chk_relacao_ordem_serviço.TabIndex = 25
+        Me.chk_relacao_ordem_serviço.Text = "Relação de Ordem de Serviço"
+        Me.chk_relacao_ordem_serviço.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_atendimento
+        '
+        Me.chk_relacao_atendimento.AutoSize = True
+        Me.chk_relacao_atendimento.Location = New System.Drawing.Point(52, 341)
+        Me.chk_relacao_atendimento.Name = "chk_relacao_atendimento"
+        Me.chk_relacao_atendimento.Size = New System.Drawing.Size(148, 17)
+        Me.chk_relacao_atendimento.TabIndex = 24
+        Me.chk_relacao_atendimento.Text = "Relação de Atendimentos"
+        Me.chk_relacao_atendimento.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_custo_adicional
+        '
+        Me.chk_relacao_custo_adicional.AutoSize = True
+        Me.chk_relacao_custo_adicional.Location = New System.Drawing.Point(393, 19)
+        Me.chk_relacao_custo_adicional.Name = "chk_relacao_custo_adicional"
+        Me.chk_relacao_custo_adicional.Size = New System.Drawing.Size(157, 17)
+        Me.chk_relacao_custo_adicional.TabIndex = 23
+        Me.chk_relacao_custo_adicional.Text = "Relação de Custo Adicional"
+        Me.chk_relacao_custo_adicional.UseVisualStyleBackColor = True
+        '
+        'chk_relacao_comissao
+        '
+        Me.chk_relacao_comissao.AutoSize = True
+        Me.chk_relacao_comissao.Location = New System.Drawing.Point(52, 249)
+        Me.chk_relacao_comissao.Name = "chk_relacao_comissao"
+        Me.chk_relacao_comissao.Size = New System.Drawing.Size(132, 17)
+        Me.chk_relacao_comissao.TabIndex = 22
+        Me.chk_relacao_comissao.Text = "Relação de Comissão "
+        Me.chk_relacao_comissao.UseVisualStyleBackColor = True
+        '
+        'TabPage7
+        '
+        Me.TabPage7.Controls.Add(Me.chk_rel_nfe_entrada)
+        Me.TabPage7.Controls.Add(Me.chk_nfe_saida)
+        Me.TabPage7.Controls.Add(Me.chk_nota_fiscal_entrada)
+        Me.TabPage7.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage7.Name = "TabPage7"
+        Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage7.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage7.TabIndex = 6
+        Me.TabPage7.Text = "Nota fiscal"
+        Me.TabPage7.UseVisualStyleBackColor = True
+        '
+        'chk_rel_nfe_entrada
+        '
+        Me.chk_rel_nfe_entrada.AutoSize = True
+        Me.chk_rel_nfe_entrada.Location = New System.Drawing.Point(58, 41)
+        Me.chk_rel_nfe_entrada.Name = "chk_rel_nfe_entrada"
+        Me.chk_rel_nfe_entrada.Size = New System.Drawing.Size(159, 17)
+        Me.chk_rel_nfe_entrada.TabIndex = 1
+        Me.chk_rel_nfe_entrada.Text = "Relação de NFE de entrada"
+        Me.chk_rel_nfe_entrada.UseVisualStyleBackColor = True
+        '
+        'chk_nfe_saida
+        '
+        Me.chk_nfe_saida.AutoSize = True
+        Me.chk_nfe_saida.Location = New System.Drawing.Point(449, 17)
+        Me.chk_nfe_saida.Name = "chk_nfe_saida"
+        Me.chk_nfe_saida.Size = New System.Drawing.Size(76, 17)
+        Me.chk_nfe_saida.TabIndex = 2
+        Me.chk_nfe_saida.Text = "NFe Saida"
+        Me.chk_nfe_saida.UseVisualStyleBackColor = True
+        '
+        'chk_nota_fiscal_entrada
+        '
+        Me.chk_nota_fiscal_entrada.AutoSize = True
+        Me.chk_nota_fiscal_entrada.Location = New System.Drawing.Point(58, 17)
+        Me.chk_nota_fiscal_entrada.Name = "chk_nota_fiscal_entrada"
+        Me.chk_nota_fiscal_entrada.Size = New System.Drawing.Size(134, 17)
+        Me.chk_nota_fiscal_entrada.TabIndex = 0
+        Me.chk_nota_fiscal_entrada.Text = "Nota Fiscal de Entrada"
+        Me.chk_nota_fiscal_entrada.UseVisualStyleBackColor = True
+        '
+        'TabPage8
+        '
+        Me.TabPage8.Controls.Add(Me.chk_cad_montar_pagamento)
+        Me.TabPage8.Controls.Add(Me.chk_cad_horas_extras)
+        Me.TabPage8.Controls.Add(Me.chk_cad_falta_funcionario)
+        Me.TabPage8.Controls.Add(Me.chk_producao_funcionario)
+        Me.TabPage8.Controls.Add(Me.chk_pesq_vale_funcionario)
+        Me.TabPage8.Controls.Add(Me.chk_cad_vale_funcionario)
+        Me.TabPage8.Controls.Add(Me.chk_permissao)
+        Me.TabPage8.Controls.Add(Me.chk_observacao_usuario)
+        Me.TabPage8.Controls.Add(Me.chk_cadastro_funcionario)
+        Me.TabPage8.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage8.Name = "TabPage8"
+        Me.TabPage8.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage8.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage8.TabIndex = 7
+        Me.TabPage8.Text = "Dept.Pessoal"
+        Me.TabPage8.UseVisualStyleBackColor = True
+        '
+        'chk_cad_montar_pagamento
+        '
+        Me.chk_cad_montar_pagamento.AutoSize = True
+        Me.chk_cad_montar_pagamento.Location = New System.Drawing.Point(449, 86)
+        Me.chk_cad_montar_pagamento.Name = "chk_cad_montar_pagamento"
+        Me.chk_cad_montar_pagamento.Size = New System.Drawing.Size(148, 17)
+        Me.chk_cad_montar_pagamento.TabIndex = 10
+        Me.chk_cad_montar_pagamento.Text = "Montagem de Pagamento"
+        Me.chk_cad_montar_pagamento.UseVisualStyleBackColor = True
+        '
+        'chk_cad_horas_extras
+        '
+        Me.chk_cad_horas_extras.AutoSize = True
+        Me.chk_cad_horas_extras.Location = New System.Drawing.Point(449, 63)
+        Me.chk_cad_horas_extras.Name = "chk_cad_horas_extras"
+        Me.chk_cad_horas_extras.Size = New System.Drawing.Size(163, 17)
+        Me.chk_cad_horas_extras.TabIndex = 9
+        Me.chk_cad_horas_extras.Text = "Lançamento de Horas Extras"
+        Me.chk_cad_horas_extras.UseVisualStyleBackColor = True
+        '
+        'chk_cad_falta_funcionario
+        '
+        Me.chk_cad_falta_funcionario.AutoSize = True
+        Me.chk_cad_falta_funcionario.Location = New System.Drawing.Point(449, 40)
+        Me.chk_cad_falta_funcionario.Name = "chk_cad_falta_funcionario"
+        Me.chk_cad_falta_funcionario.Size = New System.Drawing.Size(214, 17)
+        Me.chk_cad_falta_funcionario.TabIndex = 8
+        Me.chk_cad_falta_funcionario.Text = "Lançamento de Faltas dos Funcionários"
+        Me.chk_cad_falta_funcionario.UseVisualStyleBackColor = True
+        '
+        'chk_producao_funcionario
+        '
+        Me.chk_producao_funcionario.AutoSize = True
+        Me.chk_producao_funcionario.Location = New System.Drawing.Point(449, 17)
+        Me.chk_producao_funcionario.Name = "chk_producao_funcionario"
+        Me.chk_producao_funcionario.Size = New System.Drawing.Size(142, 17)
+        Me.chk_producao_funcionario.TabIndex = 7
+        Me.chk_producao_funcionario.Text = "Produção de funcionário"
+        Me.chk_producao_funcionario.UseVisualStyleBackColor = True
+        '
+        'chk_pesq_vale_funcionario
+        '
+        Me.chk_pesq_vale_funcionario.AutoSize = True
+        Me.chk_pesq_vale_funcionario.Location = New System.Drawing.Point(53, 110)
+        Me.chk_pesq_vale_funcionario.Name = "chk_pesq_vale_funcionario"
+        Me.chk_pesq_vale_funcionario.Size = New System.Drawing.Size(194, 17)
+        Me.chk_pesq_vale_funcionario.TabIndex = 6
+        Me.chk_pesq_vale_funcionario.Text = "Pesquisa/Relatório vale funcionário"
+        Me.chk_pesq_vale_funcionario.UseVisualStyleBackColor = True
+        '
+        'chk_cad_vale_funcionario
+        '
+        Me.chk_cad_vale_funcionario.AutoSize = True
+        Me.chk_cad_vale_funcionario.Location = New System.Drawing.Point(53, 86)
+        Me.chk_cad_vale_funcionario.Name = "chk_cad_vale_funcionario"
+        Me.chk_cad_vale_funcionario.Size = New System.Drawing.Size(142, 17)
+        Me.chk_cad_vale_funcionario.TabIndex = 5
+        Me.chk_cad_vale_funcionario.Text = "Cad Vale de Funcionário"
+        Me.chk_cad_vale_funcionario.UseVisualStyleBackColor = True
+        '
+        'chk_permissao
+        '
+        Me.chk_permissao.AutoSize = True
+        Me.chk_permissao.Location = New System.Drawing.Point(53, 63)
+        Me.chk_permissao.Name = "chk_permissao"
+        Me.chk_permissao.Size = New System.Drawing.Size(74, 17)
+        Me.chk_permissao.TabIndex = 4
+        Me.chk_permissao.Text = "Permissão"
+        Me.chk_permissao.UseVisualStyleBackColor = True
+        '
+        'chk_observacao_usuario
+        '
+        Me.chk_observacao_usuario.AutoSize = True
+        Me.chk_observacao_usuario.Location = New System.Drawing.Point(53, 40)
+        Me.chk_observacao_usuario.Name = "chk_observacao_usuario"
+        Me.chk_observacao_usuario.Size = New System.Drawing.Size(123, 17)
+        Me.chk_observacao_usuario.TabIndex = 3
+        Me.chk_observacao_usuario.Text = "Observação Usuário"
+        Me.chk_observacao_usuario.UseVisualStyleBackColor = True
+        '
+        'chk_cadastro_funcionario
+        '
+        Me.chk_cadastro_funcionario.AutoSize = True
+        Me.chk_cadastro_funcionario.Location = New System.Drawing.Point(53, 17)
+        Me.chk_cadastro_funcionario.Name = "chk_cadastro_funcionario"
+        Me.chk_cadastro_funcionario.Size = New System.Drawing.Size(86, 17)
+        Me.chk_cadastro_funcionario.TabIndex = 0
+        Me.chk_cadastro_funcionario.Text = "Funcionários"
+        Me.chk_cadastro_funcionario.UseVisualStyleBackColor = True
+        '
+        'TabPage9
+        '
+        Me.TabPage9.Controls.Add(Me.chk_acompanhamento_venda)
+        Me.TabPage9.Controls.Add(Me.chk_revisao_projeto)
+        Me.TabPage9.Controls.Add(Me.chk_rel_ordem_montagem)
+        Me.TabPage9.Controls.Add(Me.chk_rel_pedido_fabrica)
+        Me.TabPage9.Controls.Add(Me.chk_data_pedido_fabrica)
+        Me.TabPage9.Controls.Add(Me.chk_perca_produto)
+        Me.TabPage9.Controls.Add(Me.chk_lista_produto_perdido)
+        Me.TabPage9.Controls.Add(Me.chk_equipe_montagem)
+        Me.TabPage9.Controls.Add(Me.chk_controle_montagem)
+        Me.TabPage9.Controls.Add(Me.chk_recibo_entrega_mercadoria)
+        Me.TabPage9.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage9.Name = "TabPage9"
+        Me.TabPage9.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage9.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage9.TabIndex = 8
+        Me.TabPage9.Text = "Compra/Expedição"
+        Me.TabPage9.UseVisualStyleBackColor = True
+        '
+        'chk_acompanhamento_venda
+        '
+        Me.chk_acompanhamento_venda.AutoSize = True
+        Me.chk_acompanhamento_venda.Location = New System.Drawing.Point(408, 19)
+        Me.chk_acompanhamento_venda.Name = "chk_acompanhamento_venda"
+        Me.chk_acompanhamento_venda.Size = New System.Drawing.Size(145, 17)
+        Me.chk_acompanhamento_venda.TabIndex = 10
+        Me.chk_acompanhamento_venda.Text = "Acompanhamento venda"
+        Me.chk_acompanhamento_venda.UseVisualStyleBackColor = True
+        '
+        'chk_revisao_projeto
+        '
+        Me.chk_revisao_projeto.AutoSize = True
+        Me.chk_revisao_projeto.Location = New System.Drawing.Point(52, 43)
+        Me.chk_revisao_projeto.Name = "chk_revisao_projeto"
+        Me.chk_revisao_projeto.Size = New System.Drawing.Size(100, 17)
+        Me.chk_revisao_projeto.TabIndex = 9
+        Me.chk_revisao_projeto.Text = "Revisão projeto"
+        Me.chk_revisao_projeto.UseVisualStyleBackColor = True
+        '
+        'chk_rel_ordem_montagem
+        '
+        Me.chk_rel_ordem_montagem.AutoSize = True
+        Me.chk_rel_ordem_montagem.Location = New System.Drawing.Point(52, 208)
+        Me.chk_rel_ordem_montagem.Name = "chk_rel_ordem_montagem"
+        Me.chk_rel_ordem_montagem.Size = New System.Drawing.Size(180, 17)
+        Me.chk_rel_ordem_montagem.TabIndex = 8
+        Me.chk_rel_ordem_montagem.Text = "Relação de ordem de montagem"
+        Me.chk_rel_ordem_montagem.UseVisualStyleBackColor = True
+        '
+        'chk_rel_pedido_fabrica
+        '
+        Me.chk_rel_pedido_fabrica.AutoSize = True
+        Me.chk_rel_pedido_fabrica.Location = New System.Drawing.Point(52, 185)
+        Me.chk_rel_pedido_fabrica.Name = "chk_rel_pedido_fabrica"
+        Me.chk_rel_pedido_fabrica.Size = New System.Drawing.Size(165, 17)
+        Me.chk_rel_pedido_fabrica.TabIndex = 7
+        Me.chk_rel_pedido_fabrica.Text = "Relação de pedidos à fabrica"
+        Me.chk_rel_pedido_fabrica.UseVisualStyleBackColor = True
+        '
+        'chk_data_pedido_fabrica
+        '
+        Me.chk_data_pedido_fabrica.AutoSize = True
+        Me.chk_data_pedido_fabrica.Location = New System.Drawing.Point(52, 19)
+        Me.chk_data_pedido_fabrica.Name = "chk_data_pedido_fabrica"
+        Me.chk_data_pedido_fabrica.Size = New System.Drawing.Size(143, 17)
+        Me.chk_data_pedido_fabrica.TabIndex = 6
+        Me.chk_data_pedido_fabrica.Text = "Data de pedido à fábrica"
+        Me.chk_data_pedido_fabrica.UseVisualStyleBackColor = True
+        '
+        'chk_perca_produto
+        '
+        Me.chk_perca_produto.AutoSize = True
+        Me.chk_perca_produto.Location = New System.Drawing.Point(52, 70)
+        Me.chk_perca_produto.Name = "chk_perca_produto"
+        Me.chk_perca_produto.Size = New System.Drawing.Size(109, 17)
+        Me.chk_perca_produto.TabIndex = 5
+        Me.chk_perca_produto.Text = "Perca de Produto"
+        Me.chk_perca_produto.UseVisualStyleBackColor = True
+        '
+        'chk_lista_produto_perdido
+        '
+        Me.chk_lista_produto_perdido.AutoSize = True
+        Me.chk_lista_produto_perdido.Location = New System.Drawing.Point(52, 93)
+        Me.chk_lista_produto_perdido.Name = "chk_lista_produto_perdido"
+        Me.chk_lista_produto_perdido.Size = New System.Drawing.Size(152, 17)
+        Me.chk_lista_produto_perdido.TabIndex = 4
+        Me.chk_lista_produto_perdido.Text = "Lista de Produtos Perdidos"
+        Me.chk_lista_produto_perdido.UseVisualStyleBackColor = True
+        '
+        'chk_equipe_montagem
+        '
+        Me.chk_equipe_montagem.AutoSize = True
+        Me.chk_equipe_montagem.Location = New System.Drawing.Point(52, 116)
+        Me.chk_equipe_montagem.Name = "chk_equipe_montagem"
+        Me.chk_equipe_montagem.Size = New System.Drawing.Size(127, 17)
+        Me.chk_equipe_montagem.TabIndex = 3
+        Me.chk_equipe_montagem.Text = "Equipe de Montagem"
+        Me.chk_equipe_montagem.UseVisualStyleBackColor = True
+        '
+        'chk_controle_montagem
+        '
+        Me.chk_controle_montagem.AutoSize = True
+        Me.chk_controle_montagem.Location = New System.Drawing.Point(52, 139)
+        Me.chk_controle_montagem.Name = "chk_controle_montagem"
+        Me.chk_controle_montagem.Size = New System.Drawing.Size(133, 17)
+        Me.chk_controle_montagem.TabIndex = 2
+        Me.chk_controle_montagem.Text = "Controle de Montagem"
+        Me.chk_controle_montagem.UseVisualStyleBackColor = True
+        '
+        'chk_recibo_entrega_mercadoria
+        '
+        Me.chk_recibo_entrega_mercadoria.AutoSize = True
+        Me.chk_recibo_entrega_mercadoria.Location = New System.Drawing.Point(52, 162)
+        Me.chk_recibo_entrega_mercadoria.Name = "chk_recibo_entrega_mercadoria"
+        Me.chk_recibo_entrega_mercadoria.Size = New System.Drawing.Size(186, 17)
+        Me.chk_recibo_entrega_mercadoria.TabIndex = 1
+        Me.chk_recibo_entrega_mercadoria.Text = "Recibo de Entrega de Mercadoria"
+        Me.chk_recibo_entrega_mercadoria.UseVisualStyleBackColor = True
+        '
+        'TabPage10
+        '
+        Me.TabPage10.Controls.Add(Me.chk_cad_backup)
+        Me.TabPage10.Controls.Add(Me.chk_mensageiro)
+        Me.TabPage10.Controls.Add(Me.chk_limpar_tabelas)
+        Me.TabPage10.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage10.Name = "TabPage10"
+        Me.TabPage10.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage10.Size = New System.Drawing.Size(984, 380)
+        Me.TabPage10.TabIndex = 9
+        Me.TabPage10.Text = "Sobre"
+        Me.TabPage10.UseVisualStyleBackColor = True
+        '
+        'chk_cad_backup
+        '
+        Me.chk_cad_backup.AutoSize = True
+        Me.chk_cad_backup.Location = New System.Drawing.Point(54, 76)
+        Me.chk_cad_backup.Name = "chk_cad_backup"
+        Me.chk_cad_backup.Size = New System.Drawing.Size(151, 17)
+        Me.chk_cad_backup.TabIndex = 5
+        Me.chk_cad_backup.Text = "Backup / Restore Sistema"
+        Me.chk_cad_backup.UseVisualStyleBackColor = True
+        '
+        'chk_mensageiro
+        '
+        Me.chk_mensageiro.AutoSize = True
+        Me.chk_mensageiro.Location = New System.Drawing.Point(54, 29)
+        Me.chk_mensageiro.Name = "chk_mensageiro"
+        Me.chk_mensageiro.Size = New System.Drawing.Size(81, 17)
+        Me.chk_mensageiro.TabIndex = 3
+        Me.chk_mensageiro.Text = "Mensageiro"
+        Me.chk_mensageiro.UseVisualStyleBackColor = True
+        '
+        'chk_limpar_tabelas
+        '
+        Me.chk_limpar_tabelas.AutoSize = True
+        Me.chk_limpar_tabelas.Location = New System.Drawing.Point(54, 52)
+        Me.chk_limpar_tabelas.Name = "chk_limpar_tabelas"
+        Me.chk_limpar_tabelas.Size = New System.Drawing.Size(98, 17)
+        Me.chk_limpar_tabelas.TabIndex = 4
+        Me.chk_limpar_tabelas.Text = "Limpar Tabelas"
+        Me.chk_limpar_tabelas.UseVisualStyleBackColor = True
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.SteelBlue
+        Me.Panel1.Controls.Add(Me.bt_salvar)
+        Me.Panel1.Controls.Add(Me.bt_sair)
+        Me.Panel1.Controls.Add(Me.bt_limpar)
+        Me.Panel1.Location = New System.Drawing.Point(6, 483)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(990, 76)
+        Me.Panel1.TabIndex = 3
+        '
+        'frm_cad_permissao
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(1005, 563)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.tab_controle)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(262, 1)
+        Me.Name = "frm_cad_permissao"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Cadastro de Permissão"
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.tab_controle.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        Me.TabPage1.PerformLayout()
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabPage2.PerformLayout()
+        Me.TabPage3.ResumeLayout(False)
+        Me.TabPage3.PerformLayout()
+        Me.TabPage4.ResumeLayout(False)
+        Me.TabPage4.PerformLayout()
+        Me.TabPage5.ResumeLayout(False)
+        Me.TabPage5.PerformLayout()
+        Me.TabPage6.ResumeLayout(False)
+        Me.TabPage6.PerformLayout()
+        Me.TabPage7.ResumeLayout(False)
+        Me.TabPage7.PerformLayout()
+        Me.TabPage8.ResumeLayout(False)
+        Me.TabPage8.PerformLayout()
+        Me.TabPage9.ResumeLayout(False)
+        Me.TabPage9.PerformLayout()
+        Me.TabPage10.ResumeLayout(False)
+        Me.TabPage10.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,98 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_pesq_carro
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.dbg_carro = New System.Windows.Forms.DataGridView
+        Me.placa = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.modelo = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.bt_sair = New System.Windows.Forms.Button
+        Me.Panel1 = New System.Windows.Forms.Panel
+        CType(Me.dbg_carro, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'dbg_carro
+        '
+        Me.dbg_carro.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dbg_carro.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.placa, Me.modelo})
+        Me.dbg_carro.Location = New System.Drawing.Point(12, 12)
+        Me.dbg_carro.Name = "dbg_carro"
+        Me.dbg_carro.Size = New System.Drawing.Size(362, 279)
+        Me.dbg_carro.TabIndex = 0
+        '
+        'placa
+        '
+        Me.placa.HeaderText = "Placa"
+        Me.placa.Name = "placa"
+        '
+        'modelo
+        '
+        Me.modelo.HeaderText = "Modelo"
+        Me.modelo.Name = "modelo"
+        '
+        'bt_sair
+        '
+        Me.bt_sair.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_sair.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bt_sair.Image = My.Resources.Resources.sair
+        Me.bt_sair.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_sair.Location = New System.Drawing.Point(223, 14)
+        Me.bt_sair.Name = "bt_sair"
+        Me.bt_sair.Size = New System.Drawing.Size(124, 46)
+        Me.bt_sair.TabIndex = 17
+        Me.bt_sair.Text = "Sair [Esc]"
+        Me.bt_sair.UseVisualStyleBackColor = True
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.SteelBlue
+        Me.Panel1.Controls.Add(Me.bt_sair)
+        Me.Panel1.Location = New System.Drawing.Point(12, 297)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(359, 72)
+        Me.Panel1.TabIndex = 18
+        '
+        'frm_pesq_carro
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(389, 382)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.dbg_carro)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(262, 1)
+        Me.Name = "frm_pesq_carro"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Pesquisa Carro"
+        CType(Me.dbg_carro, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents dbg_carro As System.Windows.Forms.DataGridView
+    Friend WithEvents bt_sair As System.Windows.Forms.Button
+    Friend WithEvents placa As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents modelo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+End Class

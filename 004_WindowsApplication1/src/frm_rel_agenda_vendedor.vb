@@ -1,0 +1,166 @@
+Public Class frm_rel_agenda_vendedor
+
+    Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frm_rel_agenda_vendedor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.Escape Then
+            Me.Close()
+        ElseIf e.KeyCode = Keys.F3 Then
+            dbg_vendedor.Rows.Clear()
+            Carregar_Grid()
+        End If
+    End Sub
+
+    Private Sub frm_rel_agenda_vendedor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+        If e.KeyChar = Convert.ToChar(13) Then
+            'transforma Enter em Tab
+            e.Handled = True
+            SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+    Private Sub bt_pesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Carregar_Grid()
+    End Sub
+    Private Sub frm_rel_agenda_vendedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        txt_id_usuario.Text = vUsuario
+        TB = New ADODB.Recordset
+        ' A client-side cursor gives a real RecordCount, which the check below depends on; a
+        ' server-side cursor can report -1.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        Dim Cmd As New ADODB.Command
+        Cmd.ActiveConnection = Conexao
+        Cmd.CommandText = "Select * from usuario where id_usuario = ?"
+        ' ADO needs a positive size for a variable-length parameter, so an empty user code is
+        ' still sent with size 1.
+        Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_usuario.Text)), txt_id_usuario.Text))
+        TB.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If TB.RecordCount > 0 Then
+            TB.MoveFirst()
+            txt_nome_usuario.Text = TB.Fields("nome").Value
+        End If
+        TB.Close()
+
+        dbg_vendedor.AlternatingRowsDefaultCellStyle.BackColor = Color.LightYellow
+        dbg_vendedor.Columns(0).Width = 70
+        dbg_vendedor.Columns(1).Width = 350
+        dbg_vendedor.Columns(2).Width = 90
+        dbg_vendedor.Columns(3).Width = 90
+        dbg_vendedor.Columns(4).Width = 90
+        dbg_vendedor.Columns(5).Width = 90
+        dbg_vendedor.Columns(6).Width = 100
+
+        Carregar_Grid()
+    End Sub
+
+    ''' <summary>
+    ''' TB is shared with Carregar_Linha_Grid, which reads its current row, so TB must stay open and
+    ''' positioned until each call returns.
+    ''' </summary>
+    Private Sub Carregar_Grid()
+
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        ' All open records are fetched, and the date range is applied per row below, with both
+        ' ends inclusive.
+        TB.Open("Select * from atendimento where status = 'Aberto'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If TB.RecordCount > 0 Then
+            On Error Resume Next
+            TB.MoveFirst()
+            While Not TB.EOF
+                ' If no option is checked, the loop runs but no row is added.
+                If rb_dt_medicao.Checked = True Then
+                    If TB.Fields("data_medicao").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_medicao").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                        Carregar_Linha_Grid()
+                    End If
+                ElseIf rb_dt_apresentacao.Checked = True Then
+                    If TB.Fields("data_apresentacao").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_apresentacao").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                        Carregar_Linha_Grid()
+                    End If
+                ElseIf rb_dt_religar.Checked = True Then
+                    If TB.Fields("ligar_em").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("ligar_em").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                        Carregar_Linha_Grid()
+                    End If
+                ElseIf opt_previsao_fechamento.Checked = True Then
+                    If TB.Fields("data_previsao_fechamento").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_previsao_fechamento").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                        Carregar_Linha_Grid()
+                    End If
+                End If
+                ' This must run for every row, matched or not, or the loop never ends.
+                TB.MoveNext()
+            End While
+        End If
+        TB.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Cell order must match the designer's column order: atendimento, cliente, medição,
+    ''' apresentação, previsão, ligar em, usuário.
+    ''' </summary>
+    Private Sub Carregar_Linha_Grid()
+        Dim r As New DataGridViewRow
+        ' If a field fails, its cell stays empty and the row is still added.
+        On Error Resume Next
+        r.CreateCells(dbg_vendedor)
+        r.Cells(0).Value = TB.Fields("id_atendimento").Value
+        r.Cells(1).Value = TB.Fields("nome_cliente").Value
+        r.Cells(2).Value = Format(TB.Fields("data_medicao").Value, "dd/MM/yyyy")
+        r.Cells(3).Value = Format(TB.Fields("data_apresentacao").Value, "dd/MM/yyyy")
+        r.Cells(4).Value = Format(TB.Fields("data_previsao_fechamento").Value, "dd/MM/yyyy")
+        r.Cells(5).Value = Format(TB.Fields("ligar_em").Value, "dd/MM/yyyy")
+        r.Cells(6).Value = TB.Fields("id_usuario").Value
+        dbg_vendedor.Rows.Add(r)
+    End Sub
+
+    Private Sub bt_pesquisar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_pesquisar.Click
+        ' Carregar_Grid only appends, so the grid is cleared first.
+        dbg_vendedor.Rows.Clear()
+        Carregar_Grid()
+    End Sub
+
+    Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter
+
+    End Sub
+
+    ''' <summary>
+    ''' This also runs when focus leaves the box with the code unchanged, which reloads the grid.
+    ''' </summary>
+    Private Sub txt_id_usuario_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_id_usuario.LostFocus
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        Dim Cmd As New ADODB.Command
+        Cmd.ActiveConnection = Conexao
+        Cmd.CommandText = "Select * from usuario where id_usuario = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_usuario.Text)), txt_id_usuario.Text))
+        TB.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If TB.RecordCount > 0 Then
+            ' The role checked is that of the code typed in the box.
+            If TB.Fields("cargo").Value = "Gerente" Then
+                TB.MoveFirst()
+                txt_nome_usuario.Text = TB.Fields("nome").Value
+            Else
+                MsgBox("Você não tem permissão para alterar código.", MsgBoxStyle.Information, "Informação.")
+                ' The grid and name stay as they were, and the typed code stays in the box.
+                Exit Sub
+            End If
+            TB.Close()
+
+            dbg_vendedor.AlternatingRowsDefaultCellStyle.BackColor = Color.LightYellow
+            dbg_vendedor.Columns(0).Width = 70
+            dbg_vendedor.Columns(1).Width = 250
+            dbg_vendedor.Columns(2).Width = 90
+            dbg_vendedor.Columns(3).Width = 90
+            dbg_vendedor.Columns(4).Width = 90
+            dbg_vendedor.Columns(5).Width = 90
+            dbg_vendedor.Columns(6).Width = 100
+
+            dbg_vendedor.Rows.Clear()
+            Carregar_Grid()
+        Else
+            MsgBox("Usuário não encontrado.", MsgBoxStyle.Information, "Informação.")
+            txt_id_usuario.Text = ""
+        End If
+    End Sub
+End Class

@@ -1,0 +1,21 @@
+Module mod_diversas_rotinas
+    ''' <summary>
+    ''' Returns the key code to keep it or 0 to drop it; digits, dot, comma, backspace, Enter and
+    ''' space pass.
+    ''' </summary>
+    Public Function SoNumeros(ByVal Keyascii As Short) As Short
+        If InStr("1234567890.,", Chr(Keyascii)) = 0 Then
+            SoNumeros = 0
+        Else
+            SoNumeros = Keyascii
+        End If
+        Select Case Keyascii
+            Case 8
+                SoNumeros = Keyascii
+            Case 13
+                SoNumeros = Keyascii
+            Case 32
+                SoNumeros = Keyascii
+        End Select
+    End Function
+End Module

@@ -1,0 +1,4 @@
+Partial Class frm_agenda
+    Inherits System.Windows.Forms.Form
+
+End Class

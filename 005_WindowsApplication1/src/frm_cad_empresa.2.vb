@@ -1,0 +1,250 @@
+Imports SyroVo.ManipulacaoXml
+Imports SyroVo.Configuracao
+Imports SyroVo.ManipulacaoArquivo
+Partial Public Class frm_cad_empresa
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Carregar_Feriados()
+        ' Clearing first keeps a reload, such as the one after a delete, from appending duplicate
+        ' rows.
+        dbg_feriados.Rows.Clear()
+        TB = New ADODB.Recordset
+        ' A client-side cursor makes RecordCount return the real row count. A server cursor can
+        ' report -1, which the check below would treat as empty.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from feriado", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' An empty table leaves the grid cleared and skips MoveFirst, which needs at least one
+        ' row.
+        If Not TB.RecordCount <= 0 Then
+            TB.MoveFirst()
+            Do While Not TB.EOF
+                Dim Linha As New DataGridViewRow
+                Linha.CreateCells(dbg_feriados)
+                ' From here to the end of the procedure, a field that fails to read or format does
+                ' not stop the loop. The row is still added, with that cell left unset, and the
+                ' next record is read.
+                On Error Resume Next
+                ' The cell holds formatted text rather than a date value, so sorting this column
+                ' compares the strings day first.
+                Linha.Cells(0).Value = Format(TB.Fields("data_feriado").Value, "dd/MM/yyyy").ToString
+                Linha.Cells(1).Value = TB.Fields("motivo_feriado").Value
+                dbg_feriados.Rows.Add(Linha)
+                TB.MoveNext()
+            Loop
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' SoNumeros returns 0 for a key it rejects. Marking the event handled keeps that character out
+    ''' of the box. The other KeyPress handlers here follow the same rule.
+    ''' </summary>
+    Private Sub txt_imposto_acumulado_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub txt_imposto_acumulado_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_imposto_acumulado.Text <> "" Then
+            ' CDbl parses with the current culture, so "1,5" reads as one and a half only where
+            ' comma is the decimal separator.
+            Dim Recebe_Valor As Double = CDbl(txt_imposto_acumulado.Text)
+            ' This rounds to two places in the current culture. For example, 3.456 shows as 3,46
+            ' and 12 as 12,00 under a comma-decimal culture.
+            txt_imposto_acumulado.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            ' Blank text becomes zero, so the box never stays empty. This literal uses a comma
+            ' whatever the culture.
+            txt_imposto_acumulado.Text = "0,00"
+        End If
+    End Sub
+
+    Private Sub txt_comissao_montador_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same blank-to-zero and two-decimal rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_comissao_montador_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_comissao_montador.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_comissao_montador.Text)
+            txt_comissao_montador.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_comissao_montador.Text = "0,00"
+        End If
+    End Sub
+
+    Private Sub bt_ferramentas_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        frm_acesso.Atualizar_Tabelas()
+    End Sub
+
+    Private Sub txt_valor_acrescimo_nota_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_valor_acrescimo_nota_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_valor_acrescimo_nota.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_valor_acrescimo_nota.Text)
+            txt_valor_acrescimo_nota.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_valor_acrescimo_nota.Text = "0,00"
+        End If
+    End Sub
+
+    Private Sub txt_media_consumo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub txt_valor_combustivel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub txt_aditivo_consumo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub txt_medida_dc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub txt_medida_fc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_media_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_media_consumo.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_media_consumo.Text)
+            txt_media_consumo.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_media_consumo.Text = "0,00"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_valor_combustivel_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_valor_combustivel.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_valor_combustivel.Text)
+            txt_valor_combustivel.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_valor_combustivel.Text = "0,00"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_aditivo_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_aditivo_consumo.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_aditivo_consumo.Text)
+            txt_aditivo_consumo.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_aditivo_consumo.Text = "0,00"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_medida_dc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_medida_dc.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_medida_dc.Text)
+            txt_medida_dc.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_medida_dc.Text = "0,00"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_medida_fc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_medida_fc.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_medida_fc.Text)
+            txt_medida_fc.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_medida_fc.Text = "0,00"
+        End If
+    End Sub
+
+    Private Sub bt_excluir_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        vPesquisa0 = MsgBox("Deseja realmente excluir TODOS os feriados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exclusão")
+        If vPesquisa0 = vbNo Then Exit Sub
+        ' With no WHERE clause, every holiday row in the table is removed, not only the rows
+        ' selected in the grid.
+        Conexao.Execute("delete from feriado")
+        ' Reloading makes the grid show the now-empty table instead of the deleted rows.
+        Carregar_Feriados()
+    End Sub
+
+    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+        Rotina_Salvar_Feriados()
+    End Sub
+
+    Private Sub txt_maior_desconto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_maior_desconto.TextChanged
+
+    End Sub
+
+    Private Sub txt_taxa_juros_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as txt_imposto_acumulado_LostFocus.
+    ''' </summary>
+    Private Sub txt_taxa_juros_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        If txt_taxa_juros.Text <> "" Then
+            Dim Recebe_Valor As Double = CDbl(txt_taxa_juros.Text)
+            txt_taxa_juros.Text = Recebe_Valor.ToString("#0.00")
+        Else
+            txt_taxa_juros.Text = "0,00"
+        End If
+    End Sub
+
+    Private Sub txt_empresa_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+End Class

@@ -1,0 +1,416 @@
+Partial Public Class frm_cad_ordem_compra
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Doubles backslashes and single quotes so a value can sit inside a quoted MySQL literal,
+    ''' where backslash is an escape character. Nothing becomes an empty string.
+    ''' </summary>
+    Private Function Texto_Sql(ByVal valor As Object) As String
+        Return Replace(Replace(valor & "", "\", "\\"), "'", "''")
+    End Function
+
+    Private Sub txt_id_ordem_compra_LostFocus(sender As Object, e As EventArgs) Handles txt_id_ordem_compra.LostFocus
+
+        If vAutonumeracao_OC = "Sim" Then
+
+            If txt_id_ordem_compra.Text = "" Then
+
+                vPesquisa1 = ""
+
+                TB = New ADODB.Recordset
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from empresa where id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+
+                If TB.RecordCount > 0 Then
+
+                    TB.MoveFirst()
+
+                    If TB.Fields("prox_oc").Value <> "" Then
+
+                        vPesquisa1 = TB.Fields("prox_oc").Value
+                        ' Order numbers are kept as 9-digit zero-padded strings, e.g. "125"
+                        ' becomes "000000125", so lookups match stored ids.
+                        vPesquisa1 = vPesquisa1.PadLeft(9, "0")
+                        txt_id_ordem_compra.Text = vPesquisa1
+
+                    Else
+
+                        MsgBox("Verifique o cadastro de empresa. Falta o número da ordem de compra. Não será possível continuar como orçamento/venda.", MsgBoxStyle.Critical, "Erro.")
+                        Me.Close()
+
+                    End If
+
+                    ' The next number is reserved as soon as the field is left, before anything is
+                    ' saved, so an order that is never saved still uses up its number. CDbl drops
+                    ' the padding: "000000125" gives 125, and 126 is stored.
+                    sql = "update empresa set prox_oc = '" & CDbl(vPesquisa1) + 1 & "' where id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'"
+                    Conexao.Execute(sql)
+
+                    vStatus = "Inclusao"
+
+                Else
+
+                    MsgBox("Erro no cadastro da empresa. Falta registro.", MsgBoxStyle.Critical, "Erro.")
+                    Me.Close()
+
+                End If
+
+                TB.Close()
+
+            Else
+
+                ' Typed numbers are padded the same way, so "125" finds order "000000125".
+                txt_id_ordem_compra.Text = txt_id_ordem_compra.Text.PadLeft(9, "0")
+
+                TB = New ADODB.Recordset
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from ordem_compra_a where id_ordem_compra = '" & Texto_Sql(txt_id_ordem_compra.Text) & "'and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+
+                If TB.RecordCount > 0 Then
+
+                    TB.MoveFirst()
+
+                    Call Atualizar_Form_Ordem_Compra()
+                    Call Carregar_Grid_Ordem_Compra()
+
+                    vStatus = "Alteracao"
+
+                Else
+
+                    MsgBox("Ordem de compra não encontrada.", MsgBoxStyle.Information, "Informação.")
+                    txt_id_ordem_compra.Text = ""
+                    txt_id_ordem_compra.Focus()
+
+
+                End If
+
+                TB.Close()
+
+            End If
+
+
+        ElseIf vAutonumeracao_OC = "Nao" Then
+
+            If txt_id_ordem_compra.Text = "" Then
+                MsgBox("Informe uma ordem de compra para incluir ou pesquisar alguma ordem de compra.", MsgBoxStyle.MsgBoxHelp, "Informação")
+            Else
+
+                txt_id_ordem_compra.Text = txt_id_ordem_compra.Text.PadLeft(9, "0")
+
+                TB = New ADODB.Recordset
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from ordem_compra_a where id_ordem_compra = '" & Texto_Sql(txt_id_ordem_compra.Text) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+
+                If TB.RecordCount > 0 Then
+
+                    TB.MoveFirst()
+
+                    Call Atualizar_Form_Ordem_Compra()
+                    Call Carregar_Grid_Ordem_Compra()
+
+                    vStatus = "Alteracao"
+
+                Else
+
+                    MsgBox("Ordem de compra não encontrada. Será feita uma inclusão.", MsgBoxStyle.Information, "Informação.")
+                    cmb_fornecedor.Focus()
+                    vStatus = "Inclusao"
+                End If
+
+                TB.Close()
+
+            End If
+
+        End If
+
+    End Sub
+
+    Sub Atualizar_Form_Ordem_Compra()
+
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from ordem_compra_a where id_ordem_compra = '" & Texto_Sql(txt_id_ordem_compra.Text) & "'and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+
+        If TB.RecordCount > 0 Then
+
+            TB.MoveFirst()
+
+            ' From here on, a field that cannot be assigned, such as a null column, is skipped and
+            ' that control keeps its previous text. This stays in effect for the rest of the
+            ' procedure.
+            On Error Resume Next
+
+            dt_data_emissao.Value = TB.Fields("data_emissao").Value
+            txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
+            cmb_fornecedor.Text = TB.Fields("razao_social").Value
+            txt_id_cp.Text = TB.Fields("id_cp").Value
+            cmb_cp.Text = TB.Fields("descricao_cp").Value
+            txt_id_fp.Text = TB.Fields("id_fp").Value
+            cmb_fp.Text = TB.Fields("descricao_fp").Value
+            txt_observacao.Text = TB.Fields("observacao").Value
+            dt_prazo_entrega.Value = TB.Fields("prazo_entrega").Value
+            cmb_frete.Text = TB.Fields("frete").Value
+            txt_contato.Text = TB.Fields("contato").Value
+            txt_subtotal.Text = Format(TB.Fields("sub_total").Value, "####0.00").ToString
+            txt_valor_ipi_total.Text = Format(TB.Fields("total_ipi").Value, "####0.00").ToString
+            txt_valor_frete.Text = Format(TB.Fields("total_frete").Value, "####0.00").ToString
+            txt_valor_total.Text = Format(TB.Fields("valor_total").Value, "###0.00").ToString
+            txt_requisicao_compra.Text = TB.Fields("cod_requisicao").Value
+            txt_numero_pedido_fornecedor.Text = TB.Fields("numero_pedido_fornecedor").Value
+            txt_id_venda.Text = TB.Fields("id_venda").Value
+
+        End If
+
+        TB.Close()
+
+    End Sub
+
+    Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmb_descricao_produto_LostFocus(sender As Object, e As EventArgs) Handles cmb_descricao_produto.LostFocus
+        If cmb_descricao_produto.Text <> "" Then
+
+            TB = New ADODB.Recordset
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from produto where descricao = '" & Texto_Sql(cmb_descricao_produto.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+
+            If TB.RecordCount > 0 Then
+                TB.MoveFirst()
+
+
+                txt_id_produto.Text = TB.Fields("id_produto").Value
+                txt_cod_um.Text = TB.Fields("unidade_medida").Value
+                txt_valor_unitario.Text = Format(TB.Fields("valor_base").Value, "####0.00").ToString
+                txt_percentual_ipi.Text = Format(TB.Fields("mais_ipi").Value, "###0.00").ToString()
+
+            Else
+
+                ' An unknown description still fills the product id with zeros, so the item can be
+                ' added with zero price and zero IPI.
+                txt_id_produto.Text = "000000"
+                txt_percentual_ipi.Text = "0,00"
+                txt_valor_unitario.Text = "0,00"
+
+            End If
+
+            TB.Close()
+
+        End If
+
+    End Sub
+
+    Private Sub Calcular_Valor_Unitario()
+        ' The text boxes are converted to numbers using the current culture. For example, 3 ×
+        ' 12,50 = 37,50, and with 10 % IPI the IPI is 3,75.
+        txt_valor_total_unitario.Text = Format(txt_quantidade_unitario.Text * txt_valor_unitario.Text, "####0.00").ToString()
+        ' When the rate is zero, the IPI value box is not touched.
+        If txt_percentual_ipi.Text > 0 Then
+            txt_valor_ipi_unitario.Text = Format(txt_valor_total_unitario.Text * (txt_percentual_ipi.Text / 100), "####0.00").ToString()
+        End If
+    End Sub
+
+    Private Sub bt_adicionar_produto_Click(sender As Object, e As EventArgs) Handles bt_adicionar_produto.Click
+
+        If txt_id_fornecedor.Text = "" Then
+            MsgBox("Informe o fornecedor para começar a incluir os produtos.", MsgBoxStyle.Information, "Informação")
+            cmb_fornecedor.Focus()
+            Exit Sub
+        End If
+
+        If txt_id_produto.Text = "" Then
+            MsgBox("Informe o produto.", MsgBoxStyle.Information, "Informação.")
+            txt_id_produto.Focus()
+        Else
+
+            If cmb_descricao_produto.Text = "" Then
+                MsgBox("Informe o prouto.", MsgBoxStyle.Information, "Informação.")
+                cmb_descricao_produto.Focus()
+            Else
+
+                If txt_quantidade_unitario.Text = 0 Then
+
+                    MsgBox("Informe a quantidade de produto.", MsgBoxStyle.Information, "Informação.")
+                    txt_quantidade_unitario.Focus()
+
+                Else
+
+
+                    ' A total that is already filled in is kept. It is only calculated when it is
+                    ' zero.
+                    If txt_valor_total_unitario.Text = 0 Then
+
+                        Call Calcular_Valor_Unitario()
+
+                    End If
+
+                    ' Items are stored under the all-zero order number until save renumbers them.
+                    ' Decimal commas become points for SQL. The invoice number starts as zeros and
+                    ' delivery as "Nao".
+                    sql = "insert into ordem_compra_b(id_ordem_compra,id_produto,descricao_produto,unidade_medida,quantidade,valor_unitario,valor_total,numero_nf,mercadoria_entregue, aliquota_ipi,total_ipi,id_venda,id_interno_venda,complemento_produto,id_empresa,cod_requisicao,cod_requisicao_item,numero_pedido_fornecedor) values ('000000000 ','" & Texto_Sql(txt_id_produto.Text) & "','" & Texto_Sql(cmb_descricao_produto.Text) & "','" & Texto_Sql(txt_cod_um.Text) & "', '" & Texto_Sql(Replace(txt_quantidade_unitario.Text, ",", ".")) & "','" & Texto_Sql(Replace(txt_valor_unitario.Text, ",", ".")) & "','" & Texto_Sql(Replace(txt_valor_total_unitario.Text, ",", ".")) & "', '000000','Nao','" & Texto_Sql(Replace(txt_percentual_ipi.Text, ",", ".")) & "','" & Texto_Sql(Replace(txt_valor_ipi_unitario.Text, ",", ".")) & "','" & Texto_Sql(txt_id_venda.Text) & "','" & Texto_Sql(txt_id_interno_venda.Text) & "', '" & Texto_Sql(txt_complemento_produto.Text) & "','" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "','" & Texto_Sql(txt_requisicao_compra.Text) & "','" & Texto_Sql(txt_id_requisicao.Text) & "','" & Texto_Sql(txt_numero_pedido_fornecedor.Text) & "')"
+                    Conexao.Execute(sql)
+
+                    ' A linked sale gets the order's issue date as its real project start date.
+                    If txt_id_venda.Text <> "" Then
+
+                        sql = "update acompanhamento set implantacao_projeto_real = '" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "' where id_venda = '" & Texto_Sql(txt_id_venda.Text) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'"
+                        Conexao.Execute(sql)
+
+                    End If
+
+                    ' The sale item this line came from is assigned the chosen supplier.
+                    sql = "update venda_b set id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "', razao_social = '" & Texto_Sql(cmb_fornecedor.Text) & "' where id_interno = '" & CInt(txt_id_interno_venda.Text) & "'"
+                    Conexao.Execute(sql)
+
+
+                    Call Limpar_Form_B()
+
+                    txt_id_produto.Focus()
+                    ' While items are being entered, the grid shows the rows still stored under
+                    ' the all-zero number.
+                    vPesquisa3 = "000000000"
+                    Call Carregar_Grid_Ordem_Compra()
+
+
+                End If
+
+
+            End If
+
+
+        End If
+
+    End Sub
+
+
+    Sub Carregar_Grid_Ordem_Compra()
+
+        Dim Consulta As DataGridViewRow
+
+        dbg_produto.Rows.Clear()
+
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        ' Rows are selected by vPesquisa3, not by the text box, so the caller sets which order is
+        ' shown.
+        TB.Open("Select * from ordem_compra_b where id_ordem_compra = '" & Texto_Sql(vPesquisa3) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+
+        If TB.RecordCount > 0 Then
+
+            TB.MoveFirst()
+
+            Do While Not TB.EOF
+
+                Consulta = New DataGridViewRow()
+
+                With Consulta
+
+                    .CreateCells(dbg_produto)
+
+                    ' The cell order must match the grid columns. Somar_Itens reads columns by
+                    ' name, and save reads cells 0, 9 and 10 by position.
+                    .Cells(0).Value = TB.Fields("id_interno").Value
+                    .Cells(1).Value = TB.Fields("id_produto").Value
+                    .Cells(2).Value = TB.Fields("descricao_produto").Value
+                    .Cells(3).Value = TB.Fields("unidade_medida").Value
+                    .Cells(4).Value = Format(TB.Fields("quantidade").Value, "###0.00").ToString()
+                    .Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "###0.00").ToString()
+                    .Cells(6).Value = Format(TB.Fields("valor_total").Value, "###0.00").ToString()
+                    .Cells(7).Value = Format(TB.Fields("aliquota_ipi").Value, "###0.00").ToString()
+                    .Cells(8).Value = Format(TB.Fields("total_ipi").Value, "###0.00").ToString()
+                    .Cells(9).Value = TB.Fields("id_interno_venda").Value
+                    .Cells(10).Value = TB.Fields("numero_pedido_fornecedor").Value
+
+                    dbg_produto.Rows.Add(Consulta)
+
+                    TB.MoveNext()
+
+                End With
+
+            Loop
+
+        End If
+
+        Call Somar_Itens()
+
+    End Sub
+
+    Private Sub Somar_Itens()
+
+        ' Freight is reset to zero and never taken from the rows. With an empty grid every total
+        ' stays 0,00.
+        txt_subtotal.Text = "0,00"
+        txt_valor_ipi_total.Text = "0,00"
+        txt_valor_frete.Text = "0,00"
+        txt_valor_total.Text = "0,00"
+
+
+        For i = 0 To dbg_produto.RowCount - 1
+
+            txt_subtotal.Text = Format(CDbl(txt_subtotal.Text) + CDbl(dbg_produto.Rows(i).Cells("valor_total").Value), "###0.00").ToString()
+            txt_valor_ipi_total.Text = Format(CDbl(txt_valor_ipi_total.Text) + CDbl(dbg_produto.Rows(i).Cells("total_ipi").Value), "###0.00").ToString()
+
+            ' The total is recalculated after each row, so the last pass holds the final value.
+            ' For example, rows of 37,50 and 20,00 with IPI 3,75 and 0 give a total of 61,25.
+            txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00").ToString()
+
+        Next
+
+    End Sub
+
+    Private Sub bt_limpar_Click(sender As Object, e As EventArgs) Handles bt_limpar.Click
+        Call Rotina_Limpar()
+    End Sub
+
+    Private Sub Rotina_Limpar()
+        Call Limpar_Form_A()
+        Call Limpar_Form_B()
+        txt_id_ordem_compra.Focus()
+        ' Totals are calculated from the loaded rows before the grid is emptied.
+        Call Carregar_Grid_Ordem_Compra()
+        dbg_produto.Rows.Clear()
+    End Sub
+
+    Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
+
+        Dim QTD, VLRUNIT, VLRTOTAL, VLRIPI As Double
+
+        ' The order number must be final before the staged items are moved onto it.
+        Call Gerando_Numero_Ordem_Compra()
+
+        ' Every item still under the all-zero number is moved onto this order.
+        sql = "update ordem_compra_b set id_ordem_compra = '" & Texto_Sql(txt_id_ordem_compra.Text) & "' where id_ordem_compra = '000000000'"
+        Conexao.Execute(sql)
+
+        For x = 0 To dbg_produto.RowCount - 1
+
+            ' Each cell is converted to Double and back to text using the current culture. The
+            ' commas are then swapped for points, e.g. "37,50" becomes 37.5, then "37,5", then
+            ' "37.5".
+            QTD = dbg_produto.Rows(x).Cells("quantidade").Value
+            VLRUNIT = dbg_produto.Rows(x).Cells("vlr_unit").Value
+            VLRTOTAL = dbg_produto.Rows(x).Cells("valor_total").Value
+            VLRIPI = dbg_produto.Rows(x).Cells("total_ipi").Value
+
+            sql = "update ordem_compra_b set quantidade = '" & Replace(QTD, ",", ".") & "', valor_unitario = '" & Replace(VLRUNIT, ",", ".") & "',valor_total = '" & Replace(VLRTOTAL, ",", ".") & "',total_ipi = '" & Replace(VLRIPI, ",", ".") & "', numero_pedido_fornecedor = '" & Texto_Sql(dbg_produto.Rows(x).Cells(10).Value) & "' where id_interno = '" & CInt(dbg_produto.Rows(x).Cells(0).Value) & "'"
+            Conexao.Execute(sql)
+
+            ' The sale item's cost is set to the line total without IPI.
+            sql = "update venda_b set custo_promob = '" & Replace(VLRTOTAL, ",", ".") & "', numero_pedido_fornecedor = '" & Texto_Sql(dbg_produto.Rows(x).Cells(10).Value) & "' where id_interno = '" & CInt(dbg_produto.Rows(x).Cells(9).Value) & "'"
+            Conexao.Execute(sql)
+
+            ' The requisition line is matched by id_ambiente against the sale item id from column
+            ' 9.
+            sql = "update requisicao_compra_b set produto_comprado = 'Sim' where id_ambiente = '" & Texto_Sql(dbg_produto.Rows(x).Cells(9).Value) & "'"
+            Conexao.Execute(sql)
+
+
+        Next
+
+        ' Runs after the items have been updated.
+        Call Rotina_Salvar()
+
+    End Sub
+
+End Class

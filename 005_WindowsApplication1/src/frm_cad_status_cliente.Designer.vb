@@ -1,0 +1,277 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class frm_cad_status_cliente
+    Inherits System.Windows.Forms.Form
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.bt_salvar = New System.Windows.Forms.Button()
+        Me.bt_sair = New System.Windows.Forms.Button()
+        Me.bt_limpar = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txt_id_cliente = New System.Windows.Forms.TextBox()
+        Me.cmb_razao_social = New System.Windows.Forms.ComboBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.cmb_status = New System.Windows.Forms.ComboBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txt_limite = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txt_observacao = New System.Windows.Forms.TextBox()
+        Me.chk_bloqueio_automatico = New System.Windows.Forms.CheckBox()
+        Me.lbl_quantos_dias = New System.Windows.Forms.Label()
+        Me.txt_quantos_dias = New System.Windows.Forms.TextBox()
+        Me.dt_data_hoje = New System.Windows.Forms.DateTimePicker()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        '
+        'bt_salvar
+        '
+        Me.bt_salvar.BackColor = System.Drawing.Color.SlateGray
+        Me.bt_salvar.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.bt_salvar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_salvar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_salvar.ForeColor = System.Drawing.Color.White
+        Me.bt_salvar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_salvar.Location = New System.Drawing.Point(498, 366)
+        Me.bt_salvar.Name = "bt_salvar"
+        Me.bt_salvar.Size = New System.Drawing.Size(135, 45)
+        Me.bt_salvar.TabIndex = 8
+        Me.bt_salvar.Text = "Salvar [F2]"
+        Me.bt_salvar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.bt_salvar.UseVisualStyleBackColor = False
+        '
+        'bt_sair
+        '
+        Me.bt_sair.BackColor = System.Drawing.Color.SlateGray
+        Me.bt_sair.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_sair.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_sair.ForeColor = System.Drawing.Color.White
+        Me.bt_sair.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_sair.Location = New System.Drawing.Point(780, 366)
+        Me.bt_sair.Name = "bt_sair"
+        Me.bt_sair.Size = New System.Drawing.Size(135, 45)
+        Me.bt_sair.TabIndex = 10
+        Me.bt_sair.Text = "Sair [Esc]"
+        Me.bt_sair.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.bt_sair.UseVisualStyleBackColor = False
+        '
+        'bt_limpar
+        '
+        Me.bt_limpar.BackColor = System.Drawing.Color.SlateGray
+        Me.bt_limpar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_limpar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_limpar.ForeColor = System.Drawing.Color.White
+        Me.bt_limpar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_limpar.Location = New System.Drawing.Point(639, 366)
+        Me.bt_limpar.Name = "bt_limpar"
+        Me.bt_limpar.Size = New System.Drawing.Size(135, 45)
+        Me.bt_limpar.TabIndex = 9
+        Me.bt_limpar.Text = "Limpar [F5]"
+        Me.bt_limpar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.bt_limpar.UseVisualStyleBackColor = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(371, 193)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(46, 13)
+        Me.Label1.TabIndex = 35
+        Me.Label1.Text = "Cliente"
+        '
+        'txt_id_cliente
+        '
+        Me.txt_id_cliente.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_id_cliente.Enabled = False
+        Me.txt_id_cliente.Location = New System.Drawing.Point(421, 190)
+        Me.txt_id_cliente.Name = "txt_id_cliente"
+        Me.txt_id_cliente.Size = New System.Drawing.Size(85, 20)
+        Me.txt_id_cliente.TabIndex = 36
+        '
+        'cmb_razao_social
+        '
+        Me.cmb_razao_social.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.cmb_razao_social.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb_razao_social.FormattingEnabled = True
+        Me.cmb_razao_social.Location = New System.Drawing.Point(508, 190)
+        Me.cmb_razao_social.Name = "cmb_razao_social"
+        Me.cmb_razao_social.Size = New System.Drawing.Size(563, 21)
+        Me.cmb_razao_social.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(375, 221)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(43, 13)
+        Me.Label2.TabIndex = 38
+        Me.Label2.Text = "Status"
+        '
+        'cmb_status
+        '
+        Me.cmb_status.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.cmb_status.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb_status.FormattingEnabled = True
+        Me.cmb_status.Items.AddRange(New Object() {"", "Ativo", "Inativo"})
+        Me.cmb_status.Location = New System.Drawing.Point(421, 218)
+        Me.cmb_status.Name = "cmb_status"
+        Me.cmb_status.Size = New System.Drawing.Size(160, 21)
+        Me.cmb_status.TabIndex = 2
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(378, 248)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(40, 13)
+        Me.Label3.TabIndex = 40
+        Me.Label3.Text = "Limite"
+        '
+        'txt_limite
+        '
+        Me.txt_limite.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_limite.Location = New System.Drawing.Point(421, 245)
+        Me.txt_limite.Name = "txt_limite"
+        Me.txt_limite.Size = New System.Drawing.Size(85, 20)
+        Me.txt_limite.TabIndex = 3
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.Location = New System.Drawing.Point(345, 274)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(75, 13)
+        Me.Label4.TabIndex = 42
+        Me.Label4.Text = "Observação"
+        '
+        'txt_observacao
+        '
+        Me.txt_observacao.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_observacao.Location = New System.Drawing.Point(421, 271)
+        Me.txt_observacao.Multiline = True
+        Me.txt_observacao.Name = "txt_observacao"
+        Me.txt_observacao.Size = New System.Drawing.Size(645, 54)
+        Me.txt_observacao.TabIndex = 4
+        '
+        'chk_bloqueio_automatico
+        '
+        Me.chk_bloqueio_automatico.AutoSize = True
+        Me.chk_bloqueio_automatico.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.chk_bloqueio_automatico.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_bloqueio_automatico.Location = New System.Drawing.Point(348, 333)
+        Me.chk_bloqueio_automatico.Name = "chk_bloqueio_automatico"
+        Me.chk_bloqueio_automatico.Size = New System.Drawing.Size(138, 17)
+        Me.chk_bloqueio_automatico.TabIndex = 5
+        Me.chk_bloqueio_automatico.Text = "Bloqueio automático"
+        Me.chk_bloqueio_automatico.UseVisualStyleBackColor = True
+        '
+        'lbl_quantos_dias
+        '
+        Me.lbl_quantos_dias.AutoSize = True
+        Me.lbl_quantos_dias.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_quantos_dias.Location = New System.Drawing.Point(516, 336)
+        Me.lbl_quantos_dias.Name = "lbl_quantos_dias"
+        Me.lbl_quantos_dias.Size = New System.Drawing.Size(81, 13)
+        Me.lbl_quantos_dias.TabIndex = 45
+        Me.lbl_quantos_dias.Text = "Quantos dias"
+        Me.lbl_quantos_dias.Visible = False
+        '
+        'txt_quantos_dias
+        '
+        Me.txt_quantos_dias.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_quantos_dias.Location = New System.Drawing.Point(603, 334)
+        Me.txt_quantos_dias.Name = "txt_quantos_dias"
+        Me.txt_quantos_dias.Size = New System.Drawing.Size(100, 20)
+        Me.txt_quantos_dias.TabIndex = 6
+        Me.txt_quantos_dias.Visible = False
+        '
+        'dt_data_hoje
+        '
+        Me.dt_data_hoje.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dt_data_hoje.Location = New System.Drawing.Point(421, 158)
+        Me.dt_data_hoje.Name = "dt_data_hoje"
+        Me.dt_data_hoje.Size = New System.Drawing.Size(85, 20)
+        Me.dt_data_hoje.TabIndex = 0
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.Location = New System.Drawing.Point(383, 161)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(34, 13)
+        Me.Label5.TabIndex = 48
+        Me.Label5.Text = "Data"
+        '
+        'frm_cad_status_cliente
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(1328, 645)
+        Me.Controls.Add(Me.bt_salvar)
+        Me.Controls.Add(Me.bt_limpar)
+        Me.Controls.Add(Me.bt_sair)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.dt_data_hoje)
+        Me.Controls.Add(Me.txt_quantos_dias)
+        Me.Controls.Add(Me.lbl_quantos_dias)
+        Me.Controls.Add(Me.chk_bloqueio_automatico)
+        Me.Controls.Add(Me.txt_observacao)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.txt_limite)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.cmb_status)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.cmb_razao_social)
+        Me.Controls.Add(Me.txt_id_cliente)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(262, 1)
+        Me.Name = "frm_cad_status_cliente"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Cadastro de Status do Cliente"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents bt_salvar As System.Windows.Forms.Button
+    Friend WithEvents bt_sair As System.Windows.Forms.Button
+    Friend WithEvents bt_limpar As System.Windows.Forms.Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txt_id_cliente As TextBox
+    Friend WithEvents cmb_razao_social As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents cmb_status As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txt_limite As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txt_observacao As TextBox
+    Friend WithEvents chk_bloqueio_automatico As CheckBox
+    Friend WithEvents lbl_quantos_dias As Label
+    Friend WithEvents txt_quantos_dias As TextBox
+    Friend WithEvents dt_data_hoje As DateTimePicker
+    Friend WithEvents Label5 As Label
+End Class

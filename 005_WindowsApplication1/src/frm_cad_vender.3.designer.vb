@@ -1,0 +1,4 @@
+Partial Public Class frm_cad_vender
+    Inherits System.Windows.Forms.Form
+
+End Class

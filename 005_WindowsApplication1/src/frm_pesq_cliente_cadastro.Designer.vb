@@ -1,0 +1,128 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_pesq_cliente_cadastro
+    Inherits System.Windows.Forms.Form
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.txt_pesquisa = New System.Windows.Forms.TextBox()
+        Me.dbg_cliente = New System.Windows.Forms.DataGridView()
+        Me.codigo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.razao_social = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.nome_fantasia = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cnpj = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.telefone = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.bt_sair = New System.Windows.Forms.Button()
+        CType(Me.dbg_cliente, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'txt_pesquisa
+        '
+        Me.txt_pesquisa.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_pesquisa.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_pesquisa.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_pesquisa.Location = New System.Drawing.Point(162, 12)
+        Me.txt_pesquisa.Name = "txt_pesquisa"
+        Me.txt_pesquisa.Size = New System.Drawing.Size(896, 20)
+        Me.txt_pesquisa.TabIndex = 0
+        '
+        'dbg_cliente
+        '
+        Me.dbg_cliente.BackgroundColor = System.Drawing.Color.White
+        Me.dbg_cliente.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
+        Me.dbg_cliente.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dbg_cliente.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigo, Me.razao_social, Me.nome_fantasia, Me.cnpj, Me.telefone})
+        Me.dbg_cliente.Location = New System.Drawing.Point(162, 38)
+        Me.dbg_cliente.Name = "dbg_cliente"
+        Me.dbg_cliente.RowHeadersVisible = False
+        Me.dbg_cliente.Size = New System.Drawing.Size(896, 511)
+        Me.dbg_cliente.TabIndex = 1
+        '
+        'codigo
+        '
+        Me.codigo.HeaderText = "Código"
+        Me.codigo.Name = "codigo"
+        '
+        'razao_social
+        '
+        Me.razao_social.HeaderText = "Razão Social"
+        Me.razao_social.Name = "razao_social"
+        '
+        'nome_fantasia
+        '
+        Me.nome_fantasia.HeaderText = "Fantasia/Apelido"
+        Me.nome_fantasia.Name = "nome_fantasia"
+        '
+        'cnpj
+        '
+        Me.cnpj.HeaderText = "CNPJ"
+        Me.cnpj.Name = "cnpj"
+        '
+        'telefone
+        '
+        Me.telefone.HeaderText = "Telefone(s)"
+        Me.telefone.Name = "telefone"
+        '
+        'bt_sair
+        '
+        Me.bt_sair.BackColor = System.Drawing.Color.SlateGray
+        Me.bt_sair.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_sair.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_sair.ForeColor = System.Drawing.Color.White
+        Me.bt_sair.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_sair.Location = New System.Drawing.Point(12, 12)
+        Me.bt_sair.Name = "bt_sair"
+        Me.bt_sair.Size = New System.Drawing.Size(135, 45)
+        Me.bt_sair.TabIndex = 18
+        Me.bt_sair.Text = "Sair [Esc]"
+        Me.bt_sair.UseVisualStyleBackColor = False
+        '
+        'frm_pesq_cliente_cadastro
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(1068, 560)
+        Me.Controls.Add(Me.bt_sair)
+        Me.Controls.Add(Me.dbg_cliente)
+        Me.Controls.Add(Me.txt_pesquisa)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_pesq_cliente_cadastro"
+        Me.Padding = New System.Windows.Forms.Padding(9)
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Pesquisa Clientes Cadastrados"
+        CType(Me.dbg_cliente, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txt_pesquisa As System.Windows.Forms.TextBox
+    Friend WithEvents dbg_cliente As System.Windows.Forms.DataGridView
+    Friend WithEvents bt_sair As System.Windows.Forms.Button
+    Friend WithEvents codigo As DataGridViewTextBoxColumn
+    Friend WithEvents razao_social As DataGridViewTextBoxColumn
+    Friend WithEvents nome_fantasia As DataGridViewTextBoxColumn
+    Friend WithEvents cnpj As DataGridViewTextBoxColumn
+    Friend WithEvents telefone As DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,11 @@
+Public Class frm_rel_cad_vendas_GranMarm
+
+    Private Sub frm_rel_cad_vendas_GranMarm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Shows only the sale whose id is in vPesquisa0. Set it before opening.
+        rpt_venda_marmoraria1.RecordSelectionFormula = "{venda_a1.id_venda} = '" & Replace(vPesquisa0, "'", "''") & "'"
+        relatorio.ReportSource = rpt_venda_marmoraria1
+        relatorio.Refresh()
+
+    End Sub
+End Class

@@ -1,0 +1,69 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_rel_ordem_compra_mostra
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.relatorio = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+        Me.rpt_ordem_compra1 = New WindowsApplication1.rpt_ordem_compra()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'relatorio
+        '
+        Me.relatorio.ActiveViewIndex = 0
+        Me.relatorio.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.relatorio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.relatorio.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.relatorio.Location = New System.Drawing.Point(0, 0)
+        Me.relatorio.Name = "relatorio"
+        Me.relatorio.ReportSource = Me.rpt_ordem_compra1
+        Me.relatorio.Size = New System.Drawing.Size(589, 351)
+        Me.relatorio.TabIndex = 0
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(492, 4)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.TabIndex = 1
+        Me.Button1.Text = "Fechar"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'frm_rel_ordem_compra_mostra
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(589, 351)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.relatorio)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Name = "frm_rel_ordem_compra_mostra"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Ordem de Compra"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents rpt_ordem_compra1 As WindowsApplication1.rpt_ordem_compra
+    Private WithEvents relatorio As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,322 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_rel_ordem_montagem
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.txt_id_venda_inicial = New System.Windows.Forms.TextBox()
+        Me.txt_id_venda_final = New System.Windows.Forms.TextBox()
+        Me.cmb_montagem_terminada = New System.Windows.Forms.ComboBox()
+        Me.dt_emissao_montagem_inicial = New System.Windows.Forms.DateTimePicker()
+        Me.dt_emissao_montagem_final = New System.Windows.Forms.DateTimePicker()
+        Me.dt_termino_montagem_inicial = New System.Windows.Forms.DateTimePicker()
+        Me.dt_termino_montagem_final = New System.Windows.Forms.DateTimePicker()
+        Me.bt_sair = New System.Windows.Forms.Button()
+        Me.bt_gerar = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.txt_equipe_inicial = New System.Windows.Forms.TextBox()
+        Me.txt_equipe_final = New System.Windows.Forms.TextBox()
+        Me.SuspendLayout()
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(262, 16)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(88, 13)
+        Me.Label3.TabIndex = 2
+        Me.Label3.Text = "I.D. Venda Inicial"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.Location = New System.Drawing.Point(458, 15)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(83, 13)
+        Me.Label4.TabIndex = 3
+        Me.Label4.Text = "I.D. Venda Final"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.Location = New System.Drawing.Point(237, 50)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(112, 13)
+        Me.Label5.TabIndex = 4
+        Me.Label5.Text = "Montagem terminada?"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.Location = New System.Drawing.Point(184, 82)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(164, 13)
+        Me.Label6.TabIndex = 5
+        Me.Label6.Text = "Data de emissão da venda Inicial"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label7.Location = New System.Drawing.Point(510, 82)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(29, 13)
+        Me.Label7.TabIndex = 6
+        Me.Label7.Text = "Final"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.Location = New System.Drawing.Point(170, 114)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(179, 13)
+        Me.Label8.TabIndex = 7
+        Me.Label8.Text = "Data de termino da montagem Inicial"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label9.Location = New System.Drawing.Point(510, 115)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(29, 13)
+        Me.Label9.TabIndex = 8
+        Me.Label9.Text = "Final"
+        '
+        'txt_id_venda_inicial
+        '
+        Me.txt_id_venda_inicial.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_id_venda_inicial.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_id_venda_inicial.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_id_venda_inicial.Location = New System.Drawing.Point(352, 12)
+        Me.txt_id_venda_inicial.Name = "txt_id_venda_inicial"
+        Me.txt_id_venda_inicial.Size = New System.Drawing.Size(100, 20)
+        Me.txt_id_venda_inicial.TabIndex = 0
+        '
+        'txt_id_venda_final
+        '
+        Me.txt_id_venda_final.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_id_venda_final.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_id_venda_final.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_id_venda_final.Location = New System.Drawing.Point(543, 13)
+        Me.txt_id_venda_final.Name = "txt_id_venda_final"
+        Me.txt_id_venda_final.Size = New System.Drawing.Size(100, 20)
+        Me.txt_id_venda_final.TabIndex = 1
+        '
+        'cmb_montagem_terminada
+        '
+        Me.cmb_montagem_terminada.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.cmb_montagem_terminada.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmb_montagem_terminada.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmb_montagem_terminada.FormattingEnabled = True
+        Me.cmb_montagem_terminada.Items.AddRange(New Object() {"", "Nao", "Sim"})
+        Me.cmb_montagem_terminada.Location = New System.Drawing.Point(352, 46)
+        Me.cmb_montagem_terminada.Name = "cmb_montagem_terminada"
+        Me.cmb_montagem_terminada.Size = New System.Drawing.Size(100, 21)
+        Me.cmb_montagem_terminada.TabIndex = 2
+        '
+        'dt_emissao_montagem_inicial
+        '
+        Me.dt_emissao_montagem_inicial.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dt_emissao_montagem_inicial.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dt_emissao_montagem_inicial.Location = New System.Drawing.Point(352, 78)
+        Me.dt_emissao_montagem_inicial.Name = "dt_emissao_montagem_inicial"
+        Me.dt_emissao_montagem_inicial.Size = New System.Drawing.Size(100, 20)
+        Me.dt_emissao_montagem_inicial.TabIndex = 3
+        '
+        'dt_emissao_montagem_final
+        '
+        Me.dt_emissao_montagem_final.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dt_emissao_montagem_final.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dt_emissao_montagem_final.Location = New System.Drawing.Point(543, 79)
+        Me.dt_emissao_montagem_final.Name = "dt_emissao_montagem_final"
+        Me.dt_emissao_montagem_final.Size = New System.Drawing.Size(100, 20)
+        Me.dt_emissao_montagem_final.TabIndex = 4
+        '
+        'dt_termino_montagem_inicial
+        '
+        Me.dt_termino_montagem_inicial.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dt_termino_montagem_inicial.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dt_termino_montagem_inicial.Location = New System.Drawing.Point(352, 111)
+        Me.dt_termino_montagem_inicial.Name = "dt_termino_montagem_inicial"
+        Me.dt_termino_montagem_inicial.Size = New System.Drawing.Size(100, 20)
+        Me.dt_termino_montagem_inicial.TabIndex = 5
+        '
+        'dt_termino_montagem_final
+        '
+        Me.dt_termino_montagem_final.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dt_termino_montagem_final.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dt_termino_montagem_final.Location = New System.Drawing.Point(543, 112)
+        Me.dt_termino_montagem_final.Name = "dt_termino_montagem_final"
+        Me.dt_termino_montagem_final.Size = New System.Drawing.Size(100, 20)
+        Me.dt_termino_montagem_final.TabIndex = 6
+        '
+        'bt_sair
+        '
+        Me.bt_sair.BackColor = System.Drawing.Color.SlateGray
+        Me.bt_sair.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_sair.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_sair.ForeColor = System.Drawing.Color.White
+        Me.bt_sair.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_sair.Location = New System.Drawing.Point(12, 61)
+        Me.bt_sair.Name = "bt_sair"
+        Me.bt_sair.Size = New System.Drawing.Size(135, 45)
+        Me.bt_sair.TabIndex = 10
+        Me.bt_sair.Text = "Sair [Esc]"
+        Me.bt_sair.UseVisualStyleBackColor = False
+        '
+        'bt_gerar
+        '
+        Me.bt_gerar.BackColor = System.Drawing.Color.SlateGray
+        Me.bt_gerar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_gerar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_gerar.ForeColor = System.Drawing.Color.White
+        Me.bt_gerar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_gerar.Location = New System.Drawing.Point(12, 12)
+        Me.bt_gerar.Name = "bt_gerar"
+        Me.bt_gerar.Size = New System.Drawing.Size(135, 45)
+        Me.bt_gerar.TabIndex = 9
+        Me.bt_gerar.Text = "Gerar [F4]"
+        Me.bt_gerar.UseVisualStyleBackColor = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Blue
+        Me.Label1.Location = New System.Drawing.Point(41, 180)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(602, 13)
+        Me.Label1.TabIndex = 19
+        Me.Label1.Text = "Quando a escolha pra montagem terminada for igual a Não, não precisa informar o te" & _
+    "rmino da montagem."
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(280, 145)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(70, 13)
+        Me.Label2.TabIndex = 20
+        Me.Label2.Text = "Equipe Inicial"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.Location = New System.Drawing.Point(479, 146)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(62, 13)
+        Me.Label10.TabIndex = 21
+        Me.Label10.Text = "Equipe final"
+        '
+        'txt_equipe_inicial
+        '
+        Me.txt_equipe_inicial.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_equipe_inicial.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_equipe_inicial.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_equipe_inicial.Location = New System.Drawing.Point(352, 142)
+        Me.txt_equipe_inicial.Name = "txt_equipe_inicial"
+        Me.txt_equipe_inicial.Size = New System.Drawing.Size(100, 20)
+        Me.txt_equipe_inicial.TabIndex = 7
+        '
+        'txt_equipe_final
+        '
+        Me.txt_equipe_final.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_equipe_final.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_equipe_final.Location = New System.Drawing.Point(543, 143)
+        Me.txt_equipe_final.Name = "txt_equipe_final"
+        Me.txt_equipe_final.Size = New System.Drawing.Size(100, 20)
+        Me.txt_equipe_final.TabIndex = 8
+        '
+        'frm_rel_ordem_montagem
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(665, 216)
+        Me.Controls.Add(Me.bt_gerar)
+        Me.Controls.Add(Me.bt_sair)
+        Me.Controls.Add(Me.txt_equipe_final)
+        Me.Controls.Add(Me.txt_equipe_inicial)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.dt_termino_montagem_final)
+        Me.Controls.Add(Me.dt_termino_montagem_inicial)
+        Me.Controls.Add(Me.dt_emissao_montagem_final)
+        Me.Controls.Add(Me.dt_emissao_montagem_inicial)
+        Me.Controls.Add(Me.cmb_montagem_terminada)
+        Me.Controls.Add(Me.txt_id_venda_final)
+        Me.Controls.Add(Me.txt_id_venda_inicial)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label3)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Name = "frm_rel_ordem_montagem"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "Relatório de Ordem de Montagem"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txt_id_venda_inicial As System.Windows.Forms.TextBox
+    Friend WithEvents txt_id_venda_final As System.Windows.Forms.TextBox
+    Friend WithEvents cmb_montagem_terminada As System.Windows.Forms.ComboBox
+    Friend WithEvents dt_emissao_montagem_inicial As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt_emissao_montagem_final As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt_termino_montagem_inicial As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt_termino_montagem_final As System.Windows.Forms.DateTimePicker
+    Friend WithEvents bt_sair As System.Windows.Forms.Button
+    Friend WithEvents bt_gerar As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txt_equipe_inicial As System.Windows.Forms.TextBox
+    Friend WithEvents txt_equipe_final As System.Windows.Forms.TextBox
+End Class
