@@ -1,6 +1,6 @@
 Imports SyroVo
 Imports Microsoft.Win32
-Imports TalroLioSO
+Imports TalroLio
 Imports System
 
 ''' <summary>

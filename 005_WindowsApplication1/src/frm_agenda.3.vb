@@ -3,18 +3,6 @@ Imports ADODB
 Partial Public Class frm_agenda
     Inherits System.Windows.Forms.Form
 
-    Private Function Criar_Comando(ByVal vSql As String, ByVal ParamArray vValores() As String) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = Conexao
-        cmd.CommandText = vSql
-        For Each vValor As String In vValores
-            ' ADO rejects a zero-length varchar parameter, so the size is at least 1 and an empty
-            ' text box still binds. Values bind to the "?" marks in the order they are passed.
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vValor)), vValor))
-        Next
-        Return cmd
-    End Function
-
     Private Sub bt_pesquisar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_pesquisar.Click
         TB = New ADODB.Recordset
         ' A client-side cursor makes RecordCount a real count, which Carregar_Grid relies on

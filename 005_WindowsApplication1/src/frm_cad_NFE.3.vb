@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports SyroVo.infNFe
-Imports TalroLioSO.Module1
+Imports TalroLio.Module1
 Imports SyroVo
 Imports SyroVo.StaticMembers
 Imports SyroVo.ObjetosNfe.Led

@@ -1,5 +1,5 @@
 Imports ADODB
-Imports TalroLioSO
+Imports TalroLio
 Public Class frm_cad_descontos_venda
 
     ''' <summary>

@@ -1,5 +1,5 @@
 Imports SyroVo
-Imports TalroLioSO
+Imports TalroLio
 Imports CrystalDecisions
 
 Imports CrystalDecisions.CrystalReports.Engine

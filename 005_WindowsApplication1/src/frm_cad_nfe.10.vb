@@ -1,5 +1,5 @@
 Imports ADODB
-Imports TalroLioSO
+Imports TalroLio
 
 Partial Public Class frm_cad_nfe
     Inherits System.Windows.Forms.Form

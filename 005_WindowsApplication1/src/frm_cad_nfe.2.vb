@@ -1,15 +1,15 @@
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
 Imports System.Security.Cryptography.X509Certificates
-Imports TalroLioSO
+Imports TalroLio
 
 Partial Class frm_cad_nfe
     Inherits System.Windows.Forms.Form
 
     Dim NF As New SyroVo.NFe
-    Dim TALROLIO_NFE As New TalroLioSO.Alsalia_NFe
-    Private talrolio_xml As New TalroLioSO.Alsalia_XML
-    Dim envios As New TalroLioSO.Alsalia_NFe
+    Dim TALROLIO_NFE As New TalroLio.Alsalia_NFe
+    Private talrolio_xml As New TalroLio.Alsalia_XML
+    Dim envios As New TalroLio.Alsalia_NFe
     ''' <summary>
     ''' Fixed when the form is created to the executable's folder, independent of the process's
     ''' current directory.

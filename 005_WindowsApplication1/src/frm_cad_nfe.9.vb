@@ -22,7 +22,7 @@ Partial Public Class frm_cad_nfe
         '#################################################################################
 
 
-        TALROLIO_NFE = New TalroLioSO.Alsalia_NFe
+        TALROLIO_NFE = New TalroLio.Alsalia_NFe
 
         ' A new component is created on every call, so no setting from an earlier send carries
         ' over. The certificate is chosen and the service queried before any XML is built.
@@ -568,7 +568,7 @@ Partial Public Class frm_cad_nfe
                             '#################################################################################
                             'ZONA DE PROTOCOLOS #############################################################
                             '#################################################################################
-                            TALROLIO_NFE = New TalroLioSO.Alsalia_NFe
+                            TALROLIO_NFE = New TalroLio.Alsalia_NFe
 
                             TALROLIO_NFE.Ambiente = vAmbiente
                             TALROLIO_NFE.Estado = txt_cod_uf_dados_emitente.Text

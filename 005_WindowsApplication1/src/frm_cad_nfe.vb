@@ -1,7 +1,7 @@
 Imports SyroVo
 Imports System.Windows.Forms
 Imports System.ComponentModel
-Imports TalroLioSO
+Imports TalroLio
 
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

@@ -162,23 +162,6 @@ Trata_Erro:
     ''' Builds a command on the shared connection, with one input parameter per value, in the order
     ''' given.
     ''' </summary>
-    Private Function Criar_Comando(ByVal texto As String, ByVal ParamArray valores() As String) As ADODB.Command
-
-        Dim cmd As New ADODB.Command
-        Dim valor_parametro As String
-
-        cmd.ActiveConnection = Conexao
-        cmd.CommandText = texto
-
-        For Each valor_parametro In valores
-            ' Parameters are positional and unnamed, and all are sent as wide text. The size is at
-            ' least 1, so an empty string still gets a defined length.
-            cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(valor_parametro)), valor_parametro))
-        Next
-
-        Return cmd
-    End Function
-
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         grp_produto.Visible = False

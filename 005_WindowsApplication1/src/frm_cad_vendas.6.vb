@@ -1,20 +1,6 @@
 Partial Public Class frm_cad_vendas
     Inherits System.Windows.Forms.Form
 
-    Private Function Criar_Comando(ByVal texto_sql As String, ByVal ParamArray valores() As String) As ADODB.Command
-        Dim comando As New ADODB.Command
-        comando.ActiveConnection = Conexao
-        comando.CommandType = ADODB.CommandTypeEnum.adCmdText
-        comando.CommandText = texto_sql
-        For Each valor As String In valores
-            ' Each value becomes a positional varchar input parameter, bound to the ? marks in
-            ' order, so the number of values must match the number of placeholders. The size is at
-            ' least 1 so that an empty string still declares a non-zero length.
-            comando.Parameters.Append(comando.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(valor), 1), valor))
-        Next
-        Return comando
-    End Function
-
     Sub Atualizar_Form_Venda()
         TB = New ADODB.Recordset
         ' A client-side cursor (3) makes RecordCount return the real row count, which the checks

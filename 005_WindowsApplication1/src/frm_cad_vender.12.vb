@@ -179,16 +179,6 @@ Partial Public Class frm_cad_vender
     ''' sent as varchar(255), so the order of the arguments must match the order of the
     ''' placeholders.
     ''' </summary>
-    Private Function Criar_Comando(texto As String, ParamArray valores() As Object) As Command
-        Dim cmd As New Command
-        cmd.ActiveConnection = Conexao
-        cmd.CommandText = texto
-        For Each valor As Object In valores
-            cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, valor))
-        Next
-        Return cmd
-    End Function
-
     Private Sub Atualizar_Grid_Montagem()
         TB = New Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient

@@ -7,16 +7,6 @@ Partial Public Class frm_cad_vender
     ''' Values bind to the "?" markers in the order they are passed, all as input varchar. Size is
     ''' at least 1 so an empty value still gets a positive variable-length size.
     ''' </summary>
-    Private Function Criar_Comando(ByVal sql As String, ByVal ParamArray valores() As String) As Command
-        Dim cmd As New Command
-        cmd.ActiveConnection = Conexao
-        cmd.CommandText = sql
-        For Each valor As String In valores
-            cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(Len(valor), 1), valor))
-        Next
-        Return cmd
-    End Function
-
     Private Sub BT_IMPRIMIR_Click(sender As Object, e As EventArgs) Handles BT_IMPRIMIR.Click
         If TXT_ID_VENDA.Text <> "" Then
             ' The sale id is padded to 9 digits, so "123" becomes "000000123". vPesquisa0 is

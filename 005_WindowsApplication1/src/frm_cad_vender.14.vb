@@ -1,5 +1,5 @@
-Imports TalroLioSO.BoletoX
-Imports TalroLioSO.BoletoX.EnuTamCodigoBarras
+Imports TalroLio.BoletoX
+Imports TalroLio.BoletoX.EnuTamCodigoBarras
 Imports System.Drawing.Color
 Imports SyroVo
 Imports SyroVo.Util
@@ -581,16 +581,4 @@ Partial Public Class frm_cad_vender
     ''' in the same order as the placeholders appear in the SQL. The command carries its own
     ''' connection, which is why the TB.Open calls that use it leave the connection argument empty.
     ''' </summary>
-    Private Function Criar_Comando(ByVal vSql As String, ByVal ParamArray vValores() As String) As ADODB.Command
-        Dim vComando As New ADODB.Command
-        vComando.ActiveConnection = Conexao
-        vComando.CommandText = vSql
-        For Each vValor As String In vValores
-            ' Every value is sent as varchar. The size is the text length with a floor of 1,
-            ' because ADO rejects a variable-length parameter of size 0. An empty string gets size
-            ' 1, and "ABC" gets size 3.
-            vComando.Parameters.Append(vComando.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vValor)), vValor))
-        Next
-        Return vComando
-    End Function
 End Class

@@ -1,4 +1,4 @@
-Imports TalroLioSO
+Imports TalroLio
 Imports SyroVo.NFe
 Imports SyroVo.UniDanfeCore
 

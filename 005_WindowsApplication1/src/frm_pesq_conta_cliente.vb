@@ -1,4 +1,4 @@
-Imports TalroLioSO
+Imports TalroLio
 ''' <summary>
 ''' Lists one customer's installments for a chosen status and totals the count and value of open,
 ''' overdue and paid ones.

@@ -1,6 +1,6 @@
 Imports ADODB
 Imports SyroVo
-Imports TalroLioSO
+Imports TalroLio
 Public Class frm_pesq_cp_por_receita
     Private Sub frm_pesq_cp_por_receita_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then

@@ -6,21 +6,6 @@ Partial Public Class frm_pesq_gerenciamento_venda
     ''' Every value is bound in order to a ? placeholder as Unicode text. Nothing or a null becomes
     ''' "" through the &amp; "" concatenation.
     ''' </summary>
-    Private Function Criar_Comando(ByVal texto_sql As String, ByVal ParamArray valores() As Object) As ADODB.Command
-        Dim comando As New ADODB.Command
-        Dim valor As Object
-        Dim texto As String
-        comando.ActiveConnection = conexao
-        comando.CommandText = texto_sql
-        For Each valor In valores
-            texto = valor & ""
-            ' The size is never below 1, so an empty string still gets a valid parameter length.
-            ' For example, "" gets size 1 and "abc" gets size 3.
-            comando.Parameters.Append(comando.CreateParameter(, DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(texto)), texto))
-        Next
-        Return comando
-    End Function
-
     Private Sub cmb_filtro_LostFocus(sender As Object, e As System.EventArgs) Handles cmb_filtro.LostFocus
         cmb_fornecedor.Visible = False
         ' Each lookup combo is shown only while its matching filter is selected.
