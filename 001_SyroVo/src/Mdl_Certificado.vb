@@ -22,7 +22,7 @@ Module Mdl_Certificado
 
         Try
             Do
-                store = New X509Store("MY", StoreLocation.CurrentUser)
+                store = New X509Store("My", StoreLocation.CurrentUser)
                 store.Open(OpenFlags.OpenExistingOnly)
 
                 ' validOnly True keeps only certificates that are within their validity period now
@@ -74,7 +74,7 @@ Module Mdl_Certificado
         Dim store As X509Store
 
         Try
-            store = New X509Store("MY", StoreLocation.CurrentUser)
+            store = New X509Store("My", StoreLocation.CurrentUser)
             store.Open(OpenFlags.OpenExistingOnly)
 
             Certificado1 = store.Certificates.Find(X509FindType.FindByTimeValid, DateTime.Now(), True)

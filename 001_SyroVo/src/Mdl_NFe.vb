@@ -123,7 +123,7 @@ Module Mdl_NFe
             Reg = Registry.CurrentUser.OpenSubKey("nfe", True)
             numSerieCertificadoDigital = Reg.GetValue("NoSerieCertificado").ToString
 
-            url = Reg.GetValue("nfeconsultaCadastro")
+            url = Reg.GetValue("NfeConsultaNF")
             Dim cUF As Integer = Reg.GetValue("UnidadeFederadaCodigo")
             Dim UF_sigla As String = Reg.GetValue("UnidadeFederada")
             Dim Ambiente As Integer = Reg.GetValue("Ambiente")
@@ -606,9 +606,9 @@ Module Mdl_NFe
             url = Reg.GetValue("NfeInutilizacao").ToString
             cUF = Reg.GetValue("UnidadeFederadaCodigo")
             Ambiente = Reg.GetValue("Ambiente")
-            Modelo = Reg.GetValue("modelo")
-            Serie = Reg.GetValue("serie")
-            CNPJ = Reg.GetValue("cnpj")
+            Modelo = Reg.GetValue("Modelo")
+            Serie = Reg.GetValue("Serie")
+            CNPJ = Reg.GetValue("CNPJ")
             PathPrincipal = Reg.GetValue("PathPrincipal")
             Reg.Close()
 
@@ -840,7 +840,7 @@ Module Mdl_NFe
         Try
 
             objCertificado = New X509Certificate2()
-            store = New X509Store("MY", StoreLocation.CurrentUser)
+            store = New X509Store("My", StoreLocation.CurrentUser)
             store.Open(OpenFlags.OpenExistingOnly)
             Relacao = New X509Certificate2Collection
 
@@ -880,7 +880,7 @@ Module Mdl_NFe
         Try
             objCertificado = New X509Certificate2()
 
-            store = New X509Store("MY", StoreLocation.CurrentUser)
+            store = New X509Store("My", StoreLocation.CurrentUser)
             store.Open(OpenFlags.OpenExistingOnly)
             certCollection = store.Certificates
 
@@ -919,7 +919,7 @@ Module Mdl_NFe
         Try
             objCertificado = New X509Certificate2()
 
-            store = New X509Store("MY", StoreLocation.CurrentUser)
+            store = New X509Store("My", StoreLocation.CurrentUser)
             store.Open(OpenFlags.OpenExistingOnly)
             certCollection = store.Certificates
 

@@ -7,7 +7,7 @@ Imports System.IO
 
 ''' <summary>
 ''' Signing routines for XML files. Each saves the signed copy as
-''' &lt;folder&gt;\Assinado\&lt;name&gt;-assinado.xml, and all except Assinar_old then move the
+''' &lt;folder&gt;\assinado\&lt;name&gt;-assinado.xml, and all except Assinar_old then move the
 ''' input to &lt;folder&gt;\Gerados\&lt;name&gt;.xml, so the input path no longer exists
 ''' afterwards. assinar references one element by its Id; the others sign the whole document.
 ''' </summary>
@@ -99,11 +99,10 @@ Module mAssinarXML
 
             Dim DiretorioDosa3 As String = System.IO.Path.GetDirectoryName(NomeArquivo)
             strRaizNome = System.IO.Path.GetFileNameWithoutExtension(NomeArquivo)
-            System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\Assinado")
+            System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\assinado")
             System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\Gerados")
 
-            ' Windows paths ignore case and collapse the doubled separator, so this names the
-            ' Assinado folder created above.
+            ' The doubled separator collapses, so this names the assinado folder created above.
             Dim strCaminhoSalvoAssinatura As String = DiretorioDosa3 & "\assinado\\" & strRaizNome & "-assinado.xml"
             Dim strCaminhoSalvoGerado As String = DiretorioDosa3 & "\Gerados\\" & strRaizNome & ".xml"
 
@@ -388,9 +387,9 @@ Module mAssinarXML
             'store
             Dim coll As X509Certificate2Collection = Nothing
             Dim cert As X509Certificate2 = New X509Certificate2
-            ' "MY" is the personal store; OpenExistingOnly makes a missing store throw instead
+            ' "My" is the personal store; OpenExistingOnly makes a missing store throw instead
             ' of being created.
-            Dim store As New X509Store("MY", StoreLocation.CurrentUser)
+            Dim store As New X509Store("My", StoreLocation.CurrentUser)
             store.Open(OpenFlags.OpenExistingOnly)
             ' validOnly True returns only certificates that pass chain validation, so an
             ' expired or untrusted one counts as no match.
