@@ -22,6 +22,8 @@ Partial Class frm_rel_cliente
     'Não o modifique com o editor de códigos.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.txt_cliente_inicial = New System.Windows.Forms.TextBox()
+        Me.txt_cliente_final = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.cmb_cliente_inicial = New System.Windows.Forms.ComboBox()
@@ -64,7 +66,7 @@ Partial Class frm_rel_cliente
         Me.cmb_cliente_inicial.FormattingEnabled = True
         Me.cmb_cliente_inicial.Location = New System.Drawing.Point(96, 9)
         Me.cmb_cliente_inicial.Name = "cmb_cliente_inicial"
-        Me.cmb_cliente_inicial.Size = New System.Drawing.Size(564, 21)
+        Me.cmb_cliente_inicial.Size = New System.Drawing.Size(450, 21)
         Me.cmb_cliente_inicial.TabIndex = 1
         '
         'cmb_cliente_final
@@ -72,7 +74,7 @@ Partial Class frm_rel_cliente
         Me.cmb_cliente_final.FormattingEnabled = True
         Me.cmb_cliente_final.Location = New System.Drawing.Point(94, 36)
         Me.cmb_cliente_final.Name = "cmb_cliente_final"
-        Me.cmb_cliente_final.Size = New System.Drawing.Size(564, 21)
+        Me.cmb_cliente_final.Size = New System.Drawing.Size(452, 21)
         Me.cmb_cliente_final.TabIndex = 2
         '
         'GroupBox1
@@ -180,12 +182,30 @@ Partial Class frm_rel_cliente
         Me.Panel1.Size = New System.Drawing.Size(646, 75)
         Me.Panel1.TabIndex = 9
         '
+        'txt_cliente_inicial
+        '
+        Me.txt_cliente_inicial.Location = New System.Drawing.Point(552, 9)
+        Me.txt_cliente_inicial.MaxLength = 6
+        Me.txt_cliente_inicial.Name = "txt_cliente_inicial"
+        Me.txt_cliente_inicial.Size = New System.Drawing.Size(106, 20)
+        Me.txt_cliente_inicial.TabIndex = 2
+        '
+        'txt_cliente_final
+        '
+        Me.txt_cliente_final.Location = New System.Drawing.Point(552, 36)
+        Me.txt_cliente_final.MaxLength = 6
+        Me.txt_cliente_final.Name = "txt_cliente_final"
+        Me.txt_cliente_final.Size = New System.Drawing.Size(106, 20)
+        Me.txt_cliente_final.TabIndex = 4
+        '
         'frm_rel_cliente
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(670, 305)
+        Me.Controls.Add(Me.txt_cliente_inicial)
+        Me.Controls.Add(Me.txt_cliente_final)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.txt_email)
         Me.Controls.Add(Me.GroupBox1)
@@ -219,4 +239,6 @@ Partial Class frm_rel_cliente
     Friend WithEvents opt_string_email As System.Windows.Forms.RadioButton
     Friend WithEvents txt_email As System.Windows.Forms.TextBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txt_cliente_inicial As System.Windows.Forms.TextBox
+    Friend WithEvents txt_cliente_final As System.Windows.Forms.TextBox
 End Class

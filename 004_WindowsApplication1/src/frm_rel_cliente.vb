@@ -43,6 +43,8 @@ Public Class frm_rel_cliente
         Rotina_Gerar()
     End Sub
     Private Sub Rotina_Gerar()
+        If txt_cliente_inicial.Text = "" Then txt_cliente_inicial.Text = "000000"
+        If txt_cliente_final.Text = "" Then txt_cliente_final.Text = "999999"
         ' Initial client, final client, then report option are checked in turn; a failure focuses
         ' the missing field.
         If cmb_cliente_inicial.Text <> "" Then

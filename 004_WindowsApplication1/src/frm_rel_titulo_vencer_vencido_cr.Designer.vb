@@ -22,6 +22,10 @@ Partial Class frm_rel_titulo_vencer_vencido_cr
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.lbl_empresa_inicial = New System.Windows.Forms.Label()
+        Me.TXT_EMPRESA_INICIAL = New System.Windows.Forms.TextBox()
+        Me.lbl_empresa_final = New System.Windows.Forms.Label()
+        Me.TXT_EMPRESA_FINAL = New System.Windows.Forms.TextBox()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.cmb_cliente_final = New System.Windows.Forms.ComboBox
         Me.Label2 = New System.Windows.Forms.Label
@@ -304,12 +308,48 @@ Partial Class frm_rel_titulo_vencer_vencido_cr
         Me.Panel1.Size = New System.Drawing.Size(777, 75)
         Me.Panel1.TabIndex = 9
         '
+        'lbl_empresa_inicial
+        '
+        Me.lbl_empresa_inicial.AutoSize = True
+        Me.lbl_empresa_inicial.Location = New System.Drawing.Point(440, 233)
+        Me.lbl_empresa_inicial.Name = "lbl_empresa_inicial"
+        Me.lbl_empresa_inicial.Size = New System.Drawing.Size(78, 13)
+        Me.lbl_empresa_inicial.Text = "Empresa Inicial"
+        '
+        'TXT_EMPRESA_INICIAL
+        '
+        Me.TXT_EMPRESA_INICIAL.Location = New System.Drawing.Point(537, 230)
+        Me.TXT_EMPRESA_INICIAL.MaxLength = 3
+        Me.TXT_EMPRESA_INICIAL.Name = "TXT_EMPRESA_INICIAL"
+        Me.TXT_EMPRESA_INICIAL.Size = New System.Drawing.Size(40, 20)
+        Me.TXT_EMPRESA_INICIAL.TabIndex = 14
+        '
+        'lbl_empresa_final
+        '
+        Me.lbl_empresa_final.AutoSize = True
+        Me.lbl_empresa_final.Location = New System.Drawing.Point(440, 263)
+        Me.lbl_empresa_final.Name = "lbl_empresa_final"
+        Me.lbl_empresa_final.Size = New System.Drawing.Size(73, 13)
+        Me.lbl_empresa_final.Text = "Empresa Final"
+        '
+        'TXT_EMPRESA_FINAL
+        '
+        Me.TXT_EMPRESA_FINAL.Location = New System.Drawing.Point(537, 260)
+        Me.TXT_EMPRESA_FINAL.MaxLength = 3
+        Me.TXT_EMPRESA_FINAL.Name = "TXT_EMPRESA_FINAL"
+        Me.TXT_EMPRESA_FINAL.Size = New System.Drawing.Size(40, 20)
+        Me.TXT_EMPRESA_FINAL.TabIndex = 15
+        '
         'frm_rel_titulo_vencer_vencido_cr
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(801, 441)
+        Me.Controls.Add(Me.lbl_empresa_inicial)
+        Me.Controls.Add(Me.TXT_EMPRESA_INICIAL)
+        Me.Controls.Add(Me.lbl_empresa_final)
+        Me.Controls.Add(Me.TXT_EMPRESA_FINAL)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.GroupBox5)
         Me.Controls.Add(Me.cmb_status)
@@ -361,4 +401,8 @@ Partial Class frm_rel_titulo_vencer_vencido_cr
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_empresa_inicial As System.Windows.Forms.Label
+    Friend WithEvents TXT_EMPRESA_INICIAL As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_empresa_final As System.Windows.Forms.Label
+    Friend WithEvents TXT_EMPRESA_FINAL As System.Windows.Forms.TextBox
 End Class

@@ -54,6 +54,8 @@ Public Class frm_rel_titulo_vencer_vencido_cr
     End Sub
 
     Private Sub Rotina_Gerar()
+        If TXT_EMPRESA_INICIAL.Text = "" Then TXT_EMPRESA_INICIAL.Text = "000"
+        If TXT_EMPRESA_FINAL.Text = "" Then TXT_EMPRESA_FINAL.Text = "999"
         ' Fields are checked in screen order and only the first empty one is reported. The date
         ' pickers always hold a value, so they are not checked.
         If Me.cmb_cliente_inicial.Text <> "" Then

@@ -61,6 +61,8 @@ Public Class frm_rel_titulos_cliente
     End Sub
 
     Private Sub Rotina_Gerar()
+        If TXT_EMPRESA_INICIAL.Text = "" Then TXT_EMPRESA_INICIAL.Text = "000"
+        If TXT_EMPRESA_FINAL.Text = "" Then TXT_EMPRESA_FINAL.Text = "999"
         ' The report opens only once a customer code has been filled in from the combo's LostFocus
         ' lookup; txt_cliente is disabled, so it cannot be typed.
         If txt_cliente.Text <> "" Then

@@ -22,6 +22,10 @@ Partial Class frm_rel_titulos_fornecedor
     'Não o modifique usando o editor de códigos.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.lbl_empresa_inicial = New System.Windows.Forms.Label()
+        Me.TXT_EMPRESA_INICIAL = New System.Windows.Forms.TextBox()
+        Me.lbl_empresa_final = New System.Windows.Forms.Label()
+        Me.TXT_EMPRESA_FINAL = New System.Windows.Forms.TextBox()
         Me.bt_sair = New System.Windows.Forms.Button()
         Me.bt_gerar = New System.Windows.Forms.Button()
         Me.cmb_status = New System.Windows.Forms.ComboBox()
@@ -171,12 +175,48 @@ Partial Class frm_rel_titulos_fornecedor
         Me.Panel1.Size = New System.Drawing.Size(757, 78)
         Me.Panel1.TabIndex = 14
         '
+        'lbl_empresa_inicial
+        '
+        Me.lbl_empresa_inicial.AutoSize = True
+        Me.lbl_empresa_inicial.Location = New System.Drawing.Point(300, 125)
+        Me.lbl_empresa_inicial.Name = "lbl_empresa_inicial"
+        Me.lbl_empresa_inicial.Size = New System.Drawing.Size(78, 13)
+        Me.lbl_empresa_inicial.Text = "Empresa Inicial"
+        '
+        'TXT_EMPRESA_INICIAL
+        '
+        Me.TXT_EMPRESA_INICIAL.Location = New System.Drawing.Point(384, 122)
+        Me.TXT_EMPRESA_INICIAL.MaxLength = 3
+        Me.TXT_EMPRESA_INICIAL.Name = "TXT_EMPRESA_INICIAL"
+        Me.TXT_EMPRESA_INICIAL.Size = New System.Drawing.Size(40, 20)
+        Me.TXT_EMPRESA_INICIAL.TabIndex = 7
+        '
+        'lbl_empresa_final
+        '
+        Me.lbl_empresa_final.AutoSize = True
+        Me.lbl_empresa_final.Location = New System.Drawing.Point(450, 125)
+        Me.lbl_empresa_final.Name = "lbl_empresa_final"
+        Me.lbl_empresa_final.Size = New System.Drawing.Size(73, 13)
+        Me.lbl_empresa_final.Text = "Empresa Final"
+        '
+        'TXT_EMPRESA_FINAL
+        '
+        Me.TXT_EMPRESA_FINAL.Location = New System.Drawing.Point(529, 122)
+        Me.TXT_EMPRESA_FINAL.MaxLength = 3
+        Me.TXT_EMPRESA_FINAL.Name = "TXT_EMPRESA_FINAL"
+        Me.TXT_EMPRESA_FINAL.Size = New System.Drawing.Size(40, 20)
+        Me.TXT_EMPRESA_FINAL.TabIndex = 8
+        '
         'frm_rel_titulos_fornecedor
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(808, 253)
+        Me.Controls.Add(Me.lbl_empresa_inicial)
+        Me.Controls.Add(Me.TXT_EMPRESA_INICIAL)
+        Me.Controls.Add(Me.lbl_empresa_final)
+        Me.Controls.Add(Me.TXT_EMPRESA_FINAL)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.cmb_status)
         Me.Controls.Add(Me.Label4)
@@ -210,4 +250,8 @@ Partial Class frm_rel_titulos_fornecedor
     Friend WithEvents txt_fornecedor As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_empresa_inicial As System.Windows.Forms.Label
+    Friend WithEvents TXT_EMPRESA_INICIAL As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_empresa_final As System.Windows.Forms.Label
+    Friend WithEvents TXT_EMPRESA_FINAL As System.Windows.Forms.TextBox
 End Class

@@ -64,6 +64,8 @@ Public Class frm_rel_titulos_fornecedor
         TB.Close()
     End Sub
     Private Sub Rotina_Gerar()
+        If TXT_EMPRESA_INICIAL.Text = "" Then TXT_EMPRESA_INICIAL.Text = "000"
+        If TXT_EMPRESA_FINAL.Text = "" Then TXT_EMPRESA_FINAL.Text = "999"
         If (txt_fornecedor.Text <> "") Then
             frm_rel_titulos_fornecedor_mostra.Show()
         Else

@@ -22,6 +22,12 @@ Partial Class frm_rel_titulos_vencer_vencido_cp
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.lbl_empresa_inicial = New System.Windows.Forms.Label()
+        Me.TXT_EMPRESA_INICIAL = New System.Windows.Forms.TextBox()
+        Me.lbl_empresa_final = New System.Windows.Forms.Label()
+        Me.TXT_EMPRESA_FINAL = New System.Windows.Forms.TextBox()
+        Me.lbl_ordenar_por = New System.Windows.Forms.Label()
+        Me.cmb_ordenar_por = New System.Windows.Forms.ComboBox()
         Me.bt_sair = New System.Windows.Forms.Button()
         Me.bt_gerar = New System.Windows.Forms.Button()
         Me.cmb_status = New System.Windows.Forms.ComboBox()
@@ -249,12 +255,67 @@ Partial Class frm_rel_titulos_vencer_vencido_cp
         Me.Panel1.Size = New System.Drawing.Size(777, 79)
         Me.Panel1.TabIndex = 13
         '
+        'lbl_empresa_inicial
+        '
+        Me.lbl_empresa_inicial.AutoSize = True
+        Me.lbl_empresa_inicial.Location = New System.Drawing.Point(300, 218)
+        Me.lbl_empresa_inicial.Name = "lbl_empresa_inicial"
+        Me.lbl_empresa_inicial.Size = New System.Drawing.Size(78, 13)
+        Me.lbl_empresa_inicial.Text = "Empresa Inicial"
+        '
+        'TXT_EMPRESA_INICIAL
+        '
+        Me.TXT_EMPRESA_INICIAL.Location = New System.Drawing.Point(382, 215)
+        Me.TXT_EMPRESA_INICIAL.MaxLength = 3
+        Me.TXT_EMPRESA_INICIAL.Name = "TXT_EMPRESA_INICIAL"
+        Me.TXT_EMPRESA_INICIAL.Size = New System.Drawing.Size(40, 20)
+        Me.TXT_EMPRESA_INICIAL.TabIndex = 14
+        '
+        'lbl_empresa_final
+        '
+        Me.lbl_empresa_final.AutoSize = True
+        Me.lbl_empresa_final.Location = New System.Drawing.Point(432, 218)
+        Me.lbl_empresa_final.Name = "lbl_empresa_final"
+        Me.lbl_empresa_final.Size = New System.Drawing.Size(73, 13)
+        Me.lbl_empresa_final.Text = "Empresa Final"
+        '
+        'TXT_EMPRESA_FINAL
+        '
+        Me.TXT_EMPRESA_FINAL.Location = New System.Drawing.Point(508, 215)
+        Me.TXT_EMPRESA_FINAL.MaxLength = 3
+        Me.TXT_EMPRESA_FINAL.Name = "TXT_EMPRESA_FINAL"
+        Me.TXT_EMPRESA_FINAL.Size = New System.Drawing.Size(40, 20)
+        Me.TXT_EMPRESA_FINAL.TabIndex = 15
+        '
+        'lbl_ordenar_por
+        '
+        Me.lbl_ordenar_por.AutoSize = True
+        Me.lbl_ordenar_por.Location = New System.Drawing.Point(560, 218)
+        Me.lbl_ordenar_por.Name = "lbl_ordenar_por"
+        Me.lbl_ordenar_por.Size = New System.Drawing.Size(62, 13)
+        Me.lbl_ordenar_por.Text = "Ordenar por"
+        '
+        'cmb_ordenar_por
+        '
+        Me.cmb_ordenar_por.Items.AddRange(New Object() {"Vencimento", "Pagamento"})
+        Me.cmb_ordenar_por.Location = New System.Drawing.Point(628, 215)
+        Me.cmb_ordenar_por.Name = "cmb_ordenar_por"
+        Me.cmb_ordenar_por.Size = New System.Drawing.Size(163, 21)
+        Me.cmb_ordenar_por.TabIndex = 16
+        Me.cmb_ordenar_por.Text = "Vencimento"
+        '
         'frm_rel_titulos_vencer_vencido_cp
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(804, 335)
+        Me.Controls.Add(Me.lbl_empresa_inicial)
+        Me.Controls.Add(Me.TXT_EMPRESA_INICIAL)
+        Me.Controls.Add(Me.lbl_empresa_final)
+        Me.Controls.Add(Me.TXT_EMPRESA_FINAL)
+        Me.Controls.Add(Me.lbl_ordenar_por)
+        Me.Controls.Add(Me.cmb_ordenar_por)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.cmb_status)
         Me.Controls.Add(Me.Label7)
@@ -298,4 +359,10 @@ Partial Class frm_rel_titulos_vencer_vencido_cp
     Friend WithEvents cmb_fornecedor_inicial As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_empresa_inicial As System.Windows.Forms.Label
+    Friend WithEvents TXT_EMPRESA_INICIAL As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_empresa_final As System.Windows.Forms.Label
+    Friend WithEvents TXT_EMPRESA_FINAL As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_ordenar_por As System.Windows.Forms.Label
+    Friend WithEvents cmb_ordenar_por As System.Windows.Forms.ComboBox
 End Class

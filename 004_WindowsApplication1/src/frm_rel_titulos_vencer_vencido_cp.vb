@@ -47,6 +47,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp
     End Sub
 
     Private Sub Rotina_Gerar()
+        If TXT_EMPRESA_INICIAL.Text = "" Then TXT_EMPRESA_INICIAL.Text = "000"
+        If TXT_EMPRESA_FINAL.Text = "" Then TXT_EMPRESA_FINAL.Text = "999"
         ' Only the first missing choice is reported and focused. The date pickers always hold a
         ' value, so they are not checked.
         If cmb_fornecedor_inicial.Text = "" Then

@@ -47,19 +47,19 @@ Partial Public Class frm_rel_apura_resultado
             If TB.RecordCount > 0 Then
                 txt_id_cliente.Text = TB.Fields("id_cliente").Value
                 txt_nome_cliente.Text = TB.Fields("razao_social").Value
-                txt_valor_venda_bruto.Text = Format(TB.Fields("total_geral").Value, "##0.00")
+                txt_valor_venda_bruto.Text = Strings.Format(TB.Fields("total_geral").Value, "##0.00")
                 txt_indice_financeira.Text = TB.Fields("coeficiente_cp").Value
-                txt_valor_entrada.Text = Format(TB.Fields("valor_entrada").Value, "##0.00")
-                txt_valor_parcela.Text = Format(TB.Fields("corrigir_valor").Value, "##0.00")
-                txt_custo_adicional.Text = Format(TB.Fields("valor_custo").Value, "##0.00")
+                txt_valor_entrada.Text = Strings.Format(TB.Fields("valor_entrada").Value, "##0.00")
+                txt_valor_parcela.Text = Strings.Format(TB.Fields("corrigir_valor").Value, "##0.00")
+                txt_custo_adicional.Text = Strings.Format(TB.Fields("valor_custo").Value, "##0.00")
                 txt_id_pagamento.Text = TB.Fields("id_fp").Value
                 txt_pagamento.Text = TB.Fields("descricao_fp").Value
                 txt_id_condicao_pag.Text = TB.Fields("id_cp").Value
                 txt_condicao_pag.Text = TB.Fields("descricao_cp").Value
 
-                dt_venda.Text = Format(TB.Fields("data_venda").Value, "")
-                dt_previsao_entrega.Text = Format(TB.Fields("data_entrega").Value, "")
-                dt_previsao_montagem.Text = Format(TB.Fields("data_entrega").Value, "")
+                dt_venda.Text = Strings.Format(TB.Fields("data_venda").Value, "")
+                dt_previsao_entrega.Text = Strings.Format(TB.Fields("data_entrega").Value, "")
+                dt_previsao_montagem.Text = Strings.Format(TB.Fields("data_entrega").Value, "")
 
                 txt_id_vendedor.Text = TB.Fields("id_usuario").Value
                 txt_vendedor.Text = TB.Fields("nome_usuario").Value
@@ -68,8 +68,8 @@ Partial Public Class frm_rel_apura_resultado
                 ' payment. For example, an installment of 110,00 with coefficient 0.11 gives 1000,
                 ' and a down payment of 200,00 makes 1200,00. It reads back the three boxes filled
                 ' above, so they must hold numbers in the current culture.
-                txt_venda_liquida.Text = Format(CDbl(txt_valor_parcela.Text) / CDbl(txt_indice_financeira.Text) + CDbl(txt_valor_entrada.Text), "##0.00")
-                txt_juros_pagos.Text = Format(TB.Fields("valor_juros").Value, "##0.00")
+                txt_venda_liquida.Text = Strings.Format(CDbl(txt_valor_parcela.Text) / CDbl(txt_indice_financeira.Text) + CDbl(txt_valor_entrada.Text), "##0.00")
+                txt_juros_pagos.Text = Strings.Format(TB.Fields("valor_juros").Value, "##0.00")
             End If
             TB.Close()
 
@@ -87,8 +87,8 @@ Partial Public Class frm_rel_apura_resultado
                     Linha_Produto.Cells(0).Value = TB.Fields("codigo_produto").Value
                     Linha_Produto.Cells(1).Value = TB.Fields("quantidade").Value
                     Linha_Produto.Cells(2).Value = TB.Fields("descricao_produto").Value
-                    Linha_Produto.Cells(3).Value = Format(TB.Fields("valor_final").Value, "##0.00")
-                    Linha_Produto.Cells(4).Value = Format(TB.Fields("valor_custo").Value, "##0.00")
+                    Linha_Produto.Cells(3).Value = Strings.Format(TB.Fields("valor_final").Value, "##0.00")
+                    Linha_Produto.Cells(4).Value = Strings.Format(TB.Fields("valor_custo").Value, "##0.00")
                     Linha_Produto.Cells(5).Value = TB.Fields("id_interno").Value
                     dbg_produto_adquirido.Rows.Add(Linha_Produto)
                     TB.MoveNext()
@@ -104,14 +104,14 @@ Partial Public Class frm_rel_apura_resultado
                 TB.Open(Criar_Comando("Select * from atendimento where id_atendimento= ?", txt_codigo_atendimento.Text), , adOpenDynamic, adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
-                    dt_atendimento.Text = Format(TB.Fields("data_emissao").Value, "")
+                    dt_atendimento.Text = Strings.Format(TB.Fields("data_emissao").Value, "")
                     txt_id_arquiteto.Text = TB.Fields("id_arquiteto").Value
                     txt_arquiteto.Text = TB.Fields("nome_arquiteto").Value
                     txt_conhecimento_loja.Text = TB.Fields("como_conheceu").Value
-                    txt_perspectiva_investimento.Text = Format(TB.Fields("perspectiva_investimento").Value, "##0.00")
-                    dt_medicao.Text = Format(TB.Fields("data_medicao").Value, "")
-                    dt_apresentacao.Text = Format(TB.Fields("data_apresentacao").Value, "")
-                    dt_fechamento.Text = Format(TB.Fields("data_previsao_fechamento").Value, "")
+                    txt_perspectiva_investimento.Text = Strings.Format(TB.Fields("perspectiva_investimento").Value, "##0.00")
+                    dt_medicao.Text = Strings.Format(TB.Fields("data_medicao").Value, "")
+                    dt_apresentacao.Text = Strings.Format(TB.Fields("data_apresentacao").Value, "")
+                    dt_fechamento.Text = Strings.Format(TB.Fields("data_previsao_fechamento").Value, "")
                 End If
                 TB.Close()
             End If
@@ -135,7 +135,7 @@ Partial Public Class frm_rel_apura_resultado
                 End While
             End If
             TB.Close()
-            txt_valor_nfe_entrada.Text = Format(vValor, "##0.00")
+            txt_valor_nfe_entrada.Text = Strings.Format(vValor, "##0.00")
 
             'POS-VENDA
             TB = New Recordset
@@ -165,7 +165,7 @@ Partial Public Class frm_rel_apura_resultado
                 End While
                 ' The commission box is only written when rows exist. Otherwise it keeps its
                 ' previous text.
-                txt_comissao_montador.Text = Format(vSoma_Total, "##0.00")
+                txt_comissao_montador.Text = Strings.Format(vSoma_Total, "##0.00")
             End If
             TB.Close()
 
@@ -207,13 +207,13 @@ Partial Public Class frm_rel_apura_resultado
                 While Not TB.EOF
                     cmb_nfe_saida.Items.Add(TB.Fields("numero_nf").Value)
                     cmb_nota_saida.Items.Add(TB.Fields("numero_nf").Value)
-                    txt_valor_nfe_saida.Text = Format(CDbl(txt_valor_nfe_saida.Text) + TB.Fields("valor_total_nota").Value, "##0.00")
+                    txt_valor_nfe_saida.Text = Strings.Format(CDbl(txt_valor_nfe_saida.Text) + TB.Fields("valor_total_nota").Value, "##0.00")
                     TB.MoveNext()
                 End While
             End If
             TB.Close()
             'calculo do imposto sobre a nota de saida do simples
-            txt_imposto_nfe_saida.Text = Format(CDbl(txt_valor_nfe_saida.Text) * (vAliquota_Simples / 100), "##0.00")
+            txt_imposto_nfe_saida.Text = Strings.Format(CDbl(txt_valor_nfe_saida.Text) * (vAliquota_Simples / 100), "##0.00")
 
             'CUSTO ADICIONAL
             txt_custo_adicional.Text = "0,00"
@@ -226,7 +226,7 @@ Partial Public Class frm_rel_apura_resultado
 
                     ' The running total is kept as formatted text and parsed again on every row,
                     ' so each partial sum is rounded to two decimals.
-                    txt_custo_adicional.Text = Format(CDbl(txt_custo_adicional.Text) + TB.Fields("custo_adicional").Value, "##0.00")
+                    txt_custo_adicional.Text = Strings.Format(CDbl(txt_custo_adicional.Text) + TB.Fields("custo_adicional").Value, "##0.00")
 
                     TB.MoveNext()
                 End While
@@ -255,7 +255,7 @@ Partial Public Class frm_rel_apura_resultado
                 TB.Open(Criar_Comando("Select * from nf_compra_a where numero_nf = ? and id_empresa = ?", cmb_n_nfe.Text, frm_menu.TXT_ID_EMPRESA.Text), , adOpenDynamic, adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
-                    dt_emissao.Text = Format(TB.Fields("data_emissao").Value, "")
+                    dt_emissao.Text = Strings.Format(TB.Fields("data_emissao").Value, "")
                     txt_chave_acesso_ent.Text = TB.Fields("chave_acesso").Value
                     txt_protocolo.Text = TB.Fields("protocolo_autorizacao").Value
                     txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
@@ -311,7 +311,7 @@ Partial Public Class frm_rel_apura_resultado
                 TB.Open(Criar_Comando("Select * from nf_saida_a where numero_nf = ? and id_empresa = ?", cmb_nfe_saida.Text, frm_menu.TXT_ID_EMPRESA.Text), , adOpenDynamic, adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
-                    dt_emissao.Text = Format(TB.Fields("data_emissao").Value, "")
+                    dt_emissao.Text = Strings.Format(TB.Fields("data_emissao").Value, "")
                     ' This replaces the total of all output invoices set by Rotina_Pesquisa with
                     ' the value of this one invoice.
                     txt_valor_nfe_saida.Text = TB.Fields("valor_total_nota").Value
