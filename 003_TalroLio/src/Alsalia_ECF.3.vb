@@ -13,7 +13,7 @@ Partial Public Class Alsalia_ECF
     ''' Elgin report 1, while Epson reports 0. Any brand not matched below leaves the Boolean at its
     ''' default, so the call returns False.
     ''' </summary>
-    Public Function Enviar_Fundo(Optional ByVal Valor As String = "", Optional ByVal CodPagamento As String = "", Optional ByVal Pagamento As String = "") As Boolean
+    Public Function Enviar_Fundo(Optional ByVal Valor As String = "", Optional ByVal CodPagamento As String = "", Optional ByVal Pagamento As String = "") As Boolean Implements TalroLioECF.Enviar_Fundo
 
         ' Repeats for as long as the operator keeps answering Yes. The only ways out are the
         ' printer reporting on or the operator refusing.
@@ -144,7 +144,7 @@ Partial Public Class Alsalia_ECF
     ''' Opens a management report. There is no confirmation message on cancel, unlike the other
     ''' three commands.
     ''' </summary>
-    Public Function Enviar_Gerencial() As Boolean
+    Public Function Enviar_Gerencial() As Boolean Implements TalroLioECF.Enviar_Gerencial
 
         While Ligada() = False
 
@@ -288,7 +288,7 @@ Partial Public Class Alsalia_ECF
     ''' no adjustment. After any accepted sale, Consultar_Item and Consultar_SubTotal run so the
     ''' current item and subtotal are read back. Unknown brands return False.
     ''' </summary>
-    Public Function Enviar_Item(Optional ByVal Codigo As String = "", Optional ByVal Descricao As String = "", Optional ByVal Unidade As String = "UND", Optional ByVal Aliquota As String = "", Optional ByVal Quantidade As Double = 0, Optional ByVal Valor As String = "0", Optional ByVal Desconto As Double = 0, Optional ByVal TpDesconto As String = "$") As Boolean
+    Public Function Enviar_Item(Optional ByVal Codigo As String = "", Optional ByVal Descricao As String = "", Optional ByVal Unidade As String = "UND", Optional ByVal Aliquota As String = "", Optional ByVal Quantidade As Double = 0, Optional ByVal Valor As String = "0", Optional ByVal Desconto As Double = 0, Optional ByVal TpDesconto As String = "$") As Boolean Implements TalroLioECF.Enviar_Item
 
         While Ligada() = False
 
@@ -743,7 +743,7 @@ Partial Public Class Alsalia_ECF
     ''' Records a payment. CodPagamento reaches only Epson and DATAREGIS. The other brands identify
     ''' the payment by the Pagamento text.
     ''' </summary>
-    Public Function Enviar_Pagamento(ByVal CodPagamento As String, ByVal Pagamento As String, ByVal Valor As String) As Boolean
+    Public Function Enviar_Pagamento(ByVal CodPagamento As String, ByVal Pagamento As String, ByVal Valor As String) As Boolean Implements TalroLioECF.Enviar_Pagamento
 
         While Ligada() = False
 

@@ -12,7 +12,7 @@ Partial Public Class Alsalia_ECF
     ''' MsgBox("Sangria enviada com sucesso.")
     ''' End If
     ''' </example>
-    Public Function Enviar_Sangria(ByVal Valor As String, Optional ByVal Texto As String = "") As Boolean
+    Public Function Enviar_Sangria(ByVal Valor As String, Optional ByVal Texto As String = "") As Boolean Implements TalroLioECF.Enviar_Sangria
 
         ' Sends a cash withdrawal to the brand named in Impressora. The method first blocks until
         ' Ligada() reports the printer on or the operator answers No. Each retry waits with
@@ -141,7 +141,7 @@ Partial Public Class Alsalia_ECF
     ''' MsgBox("Suprimento enviado com sucesso.")
     ''' End If
     ''' </example>
-    Public Function Enviar_Suprimento(Optional ByVal Valor As String = "", Optional ByVal CodPagamento As String = "", Optional ByVal Forma As String = "") As Boolean
+    Public Function Enviar_Suprimento(Optional ByVal Valor As String = "", Optional ByVal CodPagamento As String = "", Optional ByVal Forma As String = "") As Boolean Implements TalroLioECF.Enviar_Suprimento
 
         ' This is the same wait as in Enviar_Sangria, placed before the cash addition so that an
         ' operator refusal returns False without touching the printer.
@@ -265,7 +265,7 @@ Partial Public Class Alsalia_ECF
     ''' Exit Sub
     ''' End If
     ''' </example>
-    Public Function Enviar_Total(Optional ByVal Desconto_Acrescimo As String = "A", Optional ByVal Tipo_Desconto_Acrescimo As String = "$", Optional ByVal Valor_Desconto_Acrescimo As String = "0", Optional ByVal CodPagamento As String = "0", Optional ByVal Pagamento As String = "0", Optional ByVal Valor As String = "0") As Boolean
+    Public Function Enviar_Total(Optional ByVal Desconto_Acrescimo As String = "A", Optional ByVal Tipo_Desconto_Acrescimo As String = "$", Optional ByVal Valor_Desconto_Acrescimo As String = "0", Optional ByVal CodPagamento As String = "0", Optional ByVal Pagamento As String = "0", Optional ByVal Valor As String = "0") As Boolean Implements TalroLioECF.Enviar_Total
 
         Dim ind As Integer
 
@@ -393,7 +393,7 @@ Partial Public Class Alsalia_ECF
     ''' Exit Sub
     ''' End If
     ''' </example>
-    Public Function Enviar_Vinculado(Optional ByVal CodPagamento As String = "", Optional ByVal Pagamento As String = "", Optional ByVal Valor As String = "", Optional ByVal Cupom As String = "") As Boolean
+    Public Function Enviar_Vinculado(Optional ByVal CodPagamento As String = "", Optional ByVal Pagamento As String = "", Optional ByVal Valor As String = "", Optional ByVal Cupom As String = "") As Boolean Implements TalroLioECF.Enviar_Vinculado
 
         ' Unlike the withdrawal and addition methods, answering No here returns False without a
         ' cancellation message. Fechar_Gerencial and Fechar_Vinculado behave the same way.
@@ -492,7 +492,7 @@ Partial Public Class Alsalia_ECF
     ''' Label1.Text = <b>Param</b>.ACK & <b>Param</b>.ST1 & <b>Param</b>.ST2 & <b>Param</b>.ST3
     ''' End If
     ''' </example>
-    Public Function Estado() As Boolean
+    Public Function Estado() As Boolean Implements TalroLioECF.Estado
 
         ' The status fields are reset before each read so that values from an earlier call never
         ' remain. DARUMA and DATAREGIS leave all four at 0, DARUMA32 leaves ST3 at 0, and EPSON
@@ -545,7 +545,7 @@ Partial Public Class Alsalia_ECF
     ''' Loop
     ''' End Sub
     ''' </example>
-    Public Function Fechar_Gerencial() As Boolean
+    Public Function Fechar_Gerencial() As Boolean Implements TalroLioECF.Fechar_Gerencial
 
         ' Closes the management report. The wait runs before the close so that a printer that is
         ' off never receives a half-sent command from this method.
@@ -642,7 +642,7 @@ Partial Public Class Alsalia_ECF
     ''' <b>Param</b>.Fechar_Vinculado()
     ''' End Sub
     ''' </example>
-    Public Function Fechar_Vinculado() As Boolean
+    Public Function Fechar_Vinculado() As Boolean Implements TalroLioECF.Fechar_Vinculado
 
         ' Closes the linked receipt. The per-brand result rules differ below, so a True result
         ' does not always mean the printer accepted the command.
@@ -741,7 +741,7 @@ Partial Public Class Alsalia_ECF
     ''' <example>
     ''' <b>Param</b>.Gaveta()
     ''' </example>
-    Public Function Gaveta() As Boolean
+    Public Function Gaveta() As Boolean Implements TalroLioECF.Gaveta
 
         ' The drawer is driven only when Registro returns a non-empty value for "Gaveta";
         ' otherwise no command is sent to any brand.

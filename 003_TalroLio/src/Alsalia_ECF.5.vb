@@ -315,7 +315,7 @@ Partial Public Class Alsalia_ECF
     ''' EPSON and DATAREGIS are always reported as on, so the retry loops in HorarioVerao and
     ''' Z_Reducao never wait for them.
     ''' </summary>
-    Public Function Ligada() As Boolean
+    Public Function Ligada() As Boolean Implements TalroLioECF.Ligada
         If Impressora = "DARUMA32" Then
 
             iRetorno = Daruma_FI_VerificaImpressoraLigada()

@@ -7,7 +7,7 @@ Partial Public Class Alsalia_ECF
     ''' C:\Sintegra.TXT directly, and Daruma32 uses its own generator with the Inicio and Final
     ''' range. Returns True only when the library returned 1.
     ''' </summary>
-    Public Function Gerar_Sintegra(ByVal Razao As String, ByVal Inicio As String, ByVal Final As String, ByVal Mes As String, ByVal Ano As String, ByVal Municipio As String, ByVal Fax As String, ByVal Cod_Convenio As String, ByVal Cod_Natureza As String, ByVal Cod_Finalidade As String, ByVal Logradouro As String, ByVal Numero As String, ByVal Complemento As String, ByVal Bairro As String, ByVal CEP As String, ByVal Contato As String, ByVal Telefone As String) As Boolean
+    Public Function Gerar_Sintegra(ByVal Razao As String, ByVal Inicio As String, ByVal Final As String, ByVal Mes As String, ByVal Ano As String, ByVal Municipio As String, ByVal Fax As String, ByVal Cod_Convenio As String, ByVal Cod_Natureza As String, ByVal Cod_Finalidade As String, ByVal Logradouro As String, ByVal Numero As String, ByVal Complemento As String, ByVal Bairro As String, ByVal CEP As String, ByVal Contato As String, ByVal Telefone As String) As Boolean Implements TalroLioECF.Gerar_Sintegra
         Dim Opcao As Integer
         Dim file_origem, file_destino As String
 
@@ -150,7 +150,7 @@ Partial Public Class Alsalia_ECF
     ''' Adds one line of text to the management report. Returns False if the user gives up while
     ''' the printer is off. The success code depends on the brand.
     ''' </summary>
-    Public Function Texto_Gerencial(Optional ByVal Mensagem As String = "") As Boolean
+    Public Function Texto_Gerencial(Optional ByVal Mensagem As String = "") As Boolean Implements TalroLioECF.Texto_Gerencial
 
         ' Loops until Ligada reports the printer on. Answering No returns False without
         ' sending anything. Answering Yes waits with Tempo(2000) and checks again.
@@ -251,7 +251,7 @@ Partial Public Class Alsalia_ECF
     ''' Adds one line of text to the open linked receipt. Unlike Texto_Gerencial, most branches
     ''' return False on failure without calling RetornoErro, so no error message appears.
     ''' </summary>
-    Public Function Texto_Vinculado(Optional ByVal Mensagem As String = "") As Boolean
+    Public Function Texto_Vinculado(Optional ByVal Mensagem As String = "") As Boolean Implements TalroLioECF.Texto_Vinculado
 
         While Not Ligada()
             Dim Resposta2 As MsgBoxResult = MsgBox("A Impressora se encontra DESLIGADA. Tentar novamente ? " & vbCr & vbCr & "Momento: Antes de enviar a mensagem para o Comprovante Vinculado.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "TalroLio")
@@ -336,7 +336,7 @@ Partial Public Class Alsalia_ECF
     ''' PorData chooses whether the range holds dates or reduction numbers. Returns True only
     ''' when the last library call returned 1.
     ''' </summary>
-    Public Function Ver_MemoriaMFD(ByVal Inicio As String, ByVal Final As String, Optional ByVal Impresso As Boolean = True, Optional ByVal Completa As Boolean = True, Optional ByVal PorData As Boolean = True) As Boolean
+    Public Function Ver_MemoriaMFD(ByVal Inicio As String, ByVal Final As String, Optional ByVal Impresso As Boolean = True, Optional ByVal Completa As Boolean = True, Optional ByVal PorData As Boolean = True) As Boolean Implements TalroLioECF.Ver_MemoriaMFD
 
         While Not Ligada()
             Dim Resposta2 As MsgBoxResult = MsgBox("A Impressora se encontra DESLIGADA. Tentar novamente ? " & vbCr & vbCr & "Momento: Antes de enviar a Leitura da Memória Fiscal.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "TalroLio")

@@ -9,7 +9,7 @@ Partial Public Class Alsalia_ECF
     ''' Each brand branch returns False unless it assigns True. DARUMA, EPSON, DATAREGIS and SWEDA
     ''' do nothing here.
     ''' </summary>
-    Public Function Ver_ArquivoMFD(ByVal Inicio As String, ByVal Final As String, Optional ByVal PorData As Boolean = True, Optional ByVal ChavePublica As String = "", Optional ByVal ChavePrivada As String = "") As Boolean
+    Public Function Ver_ArquivoMFD(ByVal Inicio As String, ByVal Final As String, Optional ByVal PorData As Boolean = True, Optional ByVal ChavePublica As String = "", Optional ByVal ChavePrivada As String = "") As Boolean Implements TalroLioECF.Ver_ArquivoMFD
         Ver_ArquivoMFD = False
         If Impressora = "DARUMA" Then
 
@@ -95,7 +95,7 @@ Partial Public Class Alsalia_ECF
     ''' Only the DARUMA32 branch assigns the result. Every other brand returns False even when the
     ''' mirror was produced.
     ''' </summary>
-    Function Ver_EspelhoMFD(ByVal Inicio As String, ByVal Final As String, Optional ByVal PorData As Boolean = True, Optional ByVal ChavePublica As String = "", Optional ByVal ChavePrivada As String = "") As Boolean
+    Function Ver_EspelhoMFD(ByVal Inicio As String, ByVal Final As String, Optional ByVal PorData As Boolean = True, Optional ByVal ChavePublica As String = "", Optional ByVal ChavePrivada As String = "") As Boolean Implements TalroLioECF.Ver_EspelhoMFD
         Dim Modelo As String = ModeloECF
         If Impressora = "DARUMA" Then
 
@@ -182,7 +182,7 @@ Partial Public Class Alsalia_ECF
 #End Region
 
 
-    Public Function Status_Cupom() As Boolean
+    Public Function Status_Cupom() As Boolean Implements TalroLioECF.Status_Cupom
         Dim Estado As Integer
         If Impressora = "DARUMA32" Then
             ' The reply is written into this preallocated two-character buffer.
@@ -259,7 +259,7 @@ Partial Public Class Alsalia_ECF
         End If
     End Function
 
-    Public Function Status_Gerencial() As Boolean
+    Public Function Status_Gerencial() As Boolean Implements TalroLioECF.Status_Gerencial
         Dim Estado As Integer
         ' This two-character buffer serves DARUMA32. EPSON replaces it with 57 characters.
         Str_Informacao = Space(2)
@@ -309,7 +309,7 @@ Partial Public Class Alsalia_ECF
         End If
     End Function
 
-    Public Function Status_Vinculado() As Boolean
+    Public Function Status_Vinculado() As Boolean Implements TalroLioECF.Status_Vinculado
         ' This two-character buffer serves DARUMA32. EPSON replaces it with 57 characters.
         Str_Informacao = Space(2)
         If Impressora = "DARUMA" Then

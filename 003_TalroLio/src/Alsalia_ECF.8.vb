@@ -5,8 +5,8 @@ Imports System.Runtime.InteropServices
 Imports System.Text
 
 Partial Public Class Alsalia_ECF
-    Inherits TalroLio.Alsalia_Funcao
-    Implements TalroLio.TalroLioECF
+    Inherits Alsalia_Funcao
+    Implements TalroLioECF
 
     ''' <summary>
     ''' Esta função é apenas para verificar se o último horário gravado do ECF está correto.
@@ -18,7 +18,7 @@ Partial Public Class Alsalia_ECF
     ''' </example>
     ''' </summary>
     ''' <returns>Somente Epson retorna valor e este retorno deve ser desprezado.</returns>
-    Public Function Z_UltimaVez() As String Implements TalroLio.TalroLioECF.Z_UltimaVez
+    Public Function Z_UltimaVez() As String Implements TalroLioECF.Z_UltimaVez
         Z_UltimaVez = ""
 
         ' Each buffer is pre-filled with spaces to the length the native call writes into, and the
@@ -134,7 +134,7 @@ Partial Public Class Alsalia_ECF
     ''' Esta função é para Daruma apenas.
     ''' </summary>
     ''' <returns>Daruma não efetua leitura de dados da MFD para gerar arquivo, somente faz download da MFD por COO.</returns>
-    Public Function Consultar_Movimento() As String Implements TalroLio.TalroLioECF.Consultar_Movimento
+    Public Function Consultar_Movimento() As String Implements TalroLioECF.Consultar_Movimento
 
         ' No printer call is made here. Each branch only checks the iRetorno left by whatever call
         ' ran last, and the result is always the empty string.
@@ -175,7 +175,7 @@ Partial Public Class Alsalia_ECF
     ''' Branches that never assign the result (DARUMA, EPSON, DATAREGIS) return False, the default
     ''' of a Boolean function.
     ''' </summary>
-    Public Function Ver_DownloadMFD(ByVal ArquivoMFD As String, ByVal Inicio As String, ByVal Final As String, Optional ByVal PorData As Boolean = True) As Boolean Implements TalroLio.TalroLioECF.Ver_DownloadMFD
+    Public Function Ver_DownloadMFD(ByVal ArquivoMFD As String, ByVal Inicio As String, ByVal Final As String, Optional ByVal PorData As Boolean = True) As Boolean Implements TalroLioECF.Ver_DownloadMFD
 
         If Impressora = "DARUMA" Then
             'Aguardando Retorno da Daruma
@@ -264,7 +264,7 @@ Partial Public Class Alsalia_ECF
     ''' Para verificar a ECF efetuar o comando Teclado a cada instrução enviada.
     ''' </summary>
     ''' <returns>Este retorno é interno e não deve ser utilizado no aplicativo.</returns>
-    Public Function RetornoErro() As Boolean Implements TalroLio.TalroLioECF.RetornoErro
+    Public Function RetornoErro() As Boolean Implements TalroLioECF.RetornoErro
 
         Dim Status As String
         Dim Erro1 As String

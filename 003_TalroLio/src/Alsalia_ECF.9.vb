@@ -3,7 +3,7 @@ Option Explicit On
 Imports System.IO
 Imports System.Text
 Partial Public Class Alsalia_ECF
-    Inherits TalroLio.Alsalia_Funcao
+    Inherits Alsalia_Funcao
     Implements TalroLioECF
     ''' <summary>
     ''' Registers a management report name on the printer named by Impressora. Only Bematech, Sweda

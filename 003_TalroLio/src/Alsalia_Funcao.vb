@@ -33,6 +33,8 @@ Public Class Alsalia_Funcao
     Public Declare Function MoveWindow Lib "user32.dll" Alias "MoveWindow" (ByVal hWnd As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal bRepaint As Boolean) As Boolean
     Public Declare Function ShowWindow Lib "user32.dll" Alias "ShowWindow" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Integer
     Public Declare Function BlockInput Lib "user32.dll" Alias "BlockInput" (ByVal fBlockIt As Boolean) As Boolean
+    Public Declare Function GetSystemMenu Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal bRevert As Boolean) As IntPtr
+    Public Declare Function RemoveMenu Lib "user32.dll" (ByVal hMenu As IntPtr, ByVal nPosition As Integer, ByVal wFlags As Integer) As Integer
     Public Shared Sub MostraInstancia(ByVal p As System.Diagnostics.Process)
         ShowWindow(p.MainWindowHandle, SW_RESTORE)
         SetForegroundWindow(p.MainWindowHandle)

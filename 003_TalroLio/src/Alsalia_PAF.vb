@@ -744,7 +744,7 @@ Public Class Alsalia_PAF
     ''' </summary>
     Public Function Arquivo_WinPAF(ByVal Serie As String, ByVal GdeTotal As String, ByVal ChavePublica As String, ByVal ChavePrivada As String, _
     ByVal Md5 As String, ByVal CNPJd As String, ByVal IEd As String, ByVal IMd As String, ByVal Razaod As String, ByVal Aplicativo As String, _
-    ByVal Versao As String, ByVal Laudo As String, ByVal Endereco As String, ByVal MD5Txt As String) As Boolean
+    ByVal Versao As String, ByVal Laudo As String, ByVal Endereco As String, ByVal MD5Txt As String) As Boolean Implements TalroLioPAF.Arquivo_WinPAF
 
         Try
             Dim XmlSet As New XmlWriterSettings()

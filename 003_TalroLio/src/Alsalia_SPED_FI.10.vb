@@ -8,7 +8,7 @@ Partial Public Class Alsalia_SPED_FI
     ''' total. Conta9900 is never reset here, so it carries on from whatever value it holds on
     ''' entry, and a second call without resetting it elsewhere gives larger counts.
     ''' </summary>
-    Public Function Registro_9900() As Boolean
+    Public Function Registro_9900() As Boolean Implements SPED_FI.Registro_9900
         Try
             ' A record type with a zero or negative counter gets no 9900 line at all. Conta9900
             ' rises only when a line is written, so it stays equal to the number of 9900 lines

@@ -19,7 +19,7 @@ Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "",
 Optional ByVal CstCOFINS As String = "", Optional ByVal VL_BC_COFINS As String = "", _
 Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_COFINS As String = "", _
 Optional ByVal PERC_REC_RECEB As String = "", Optional ByVal IND_NAT_EMP As String = "", _
-Optional ByVal INF_COMP As String = "") As Boolean
+Optional ByVal INF_COMP As String = "") As Boolean Implements SPED_FI.Registro_F200
 
         ' When any step throws, the message box is shown and nothing is rethrown. The line is not
         ' written, ContaF200 is not raised, and the caller goes on to the next record.
@@ -127,7 +127,7 @@ Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_CRED_PIS_ACUM As St
 Optional ByVal VL_CRED_PIS_DESC_ANT As String = "", Optional ByVal VL_CRED_PIS_DESC As String = "", _
 Optional ByVal VL_CRED_PIS_DESC_FUT As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", _
 Optional ByVal VL_CRED_COFINS_ACUM As String = "", Optional ByVal VL_CRED_COFINS_DESC_ANT As String = "", _
-Optional ByVal VL_CRED_COFINS_DESC As String = "", Optional ByVal VL_CRED_COFINS_DESC_FUT As String = "") As Boolean
+Optional ByVal VL_CRED_COFINS_DESC As String = "", Optional ByVal VL_CRED_COFINS_DESC_FUT As String = "") As Boolean Implements SPED_FI.Registro_F205
 
         Try
 
@@ -188,7 +188,7 @@ Optional ByVal VL_CRED_COFINS_DESC As String = "", Optional ByVal VL_CRED_COFINS
 Optional ByVal VL_CUS_ORC_AJU As String = "", Optional ByVal VL_BC_CRED As String = "", _
 Optional ByVal CstPIS As String = "", Optional ByVal AliquotaPIS As String = "", _
 Optional ByVal VL_CRED_PIS_UTIL As String = "", Optional ByVal CstCOFINS As String = "", _
-Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_CRED_COFINS_UTIL As String = "") As Boolean
+Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_CRED_COFINS_UTIL As String = "") As Boolean Implements SPED_FI.Registro_F210
 
         Try
 
@@ -245,7 +245,7 @@ Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_CRED_COFINS_UTIL
     ''' Writes one F211 line. Both values are copied as given. IND_PROC is not zero-padded here,
     ''' while F509 and F519 pad it.
     ''' </summary>
-    Public Function Registro_F211(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean
+    Public Function Registro_F211(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_FI.Registro_F211
 
         Try
 
@@ -279,7 +279,7 @@ Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "",
 Optional ByVal CstCOFINS As String = "", Optional ByVal VL_DESC_COFINS As String = "", _
 Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", _
 Optional ByVal VL_COFINS As String = "", Optional ByVal COD_MOD As String = "", _
-Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optional ByVal INFO_COMPL As String = "") As Boolean
+Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optional ByVal INFO_COMPL As String = "") As Boolean Implements SPED_FI.Registro_F500
 
         Try
 
@@ -335,7 +335,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
     ''' <summary>
     ''' Writes one F509 line. IND_PROC is padded to two characters, so "1" becomes "01".
     ''' </summary>
-    Public Function Registro_F509(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean
+    Public Function Registro_F509(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_FI.Registro_F509
 
         Try
 
@@ -369,7 +369,7 @@ Optional ByVal AliquotaPIS_QUANT As String = "", Optional ByVal VL_PIS As String
 Optional ByVal CstCOFINS As String = "", Optional ByVal VL_DESC_COFINS As String = "", _
 Optional ByVal QUANT_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS_QUANT As String = "", _
 Optional ByVal VL_COFINS As String = "", Optional ByVal COD_MOD As String = "", _
-Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optional ByVal INFO_COMPL As String = "") As Boolean
+Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optional ByVal INFO_COMPL As String = "") As Boolean Implements SPED_FI.Registro_F510
 
         Try
 
@@ -420,7 +420,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
     ''' Writes one F519 line. It has the same layout and padding as F509 but its own counter,
     ''' ContaF519.
     ''' </summary>
-    Public Function Registro_F519(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean
+    Public Function Registro_F519(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_FI.Registro_F519
 
         Try
 
@@ -448,7 +448,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
     ''' Writes one F525 line. Only VL_REC and VL_REC_DET are parsed as numbers. CnpjCpf, NUM_DOC,
     ''' COD_ITEM, INFO_COMPL and COD_CTA are copied exactly as passed.
     ''' </summary>
-    Public Function Registro_F525(Optional ByVal VL_REC As String = "", Optional ByVal IND_REC As String = "", Optional ByVal CnpjCpf As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal COD_ITEM As String = "", Optional ByVal VL_REC_DET As String = "", Optional ByVal CstPIS As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal INFO_COMPL As String = "", Optional ByVal COD_CTA As String = "") As Boolean
+    Public Function Registro_F525(Optional ByVal VL_REC As String = "", Optional ByVal IND_REC As String = "", Optional ByVal CnpjCpf As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal COD_ITEM As String = "", Optional ByVal VL_REC_DET As String = "", Optional ByVal CstPIS As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal INFO_COMPL As String = "", Optional ByVal COD_CTA As String = "") As Boolean Implements SPED_FI.Registro_F525
 
         Try
 
@@ -487,7 +487,7 @@ Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "",
 Optional ByVal CstCOFINS As String = "", Optional ByVal VL_DESC_COFINS As String = "", _
 Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", _
 Optional ByVal VL_COFINS As String = "", Optional ByVal COD_MOD As String = "", _
-Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optional ByVal INFO_COMPL As String = "") As Boolean
+Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optional ByVal INFO_COMPL As String = "") As Boolean Implements SPED_FI.Registro_F550
 
         Try
 

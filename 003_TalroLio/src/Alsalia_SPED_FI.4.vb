@@ -401,7 +401,7 @@ Partial Public Class Alsalia_SPED_FI
     ''' This builder has no Implements clause, so it is callable only through the class and not
     ''' through SPED_FI.
     ''' </summary>
-    Public Function Registro_C111(Optional ByVal Processo As String = "", Optional ByVal Origem As String = "") As Boolean
+    Public Function Registro_C111(Optional ByVal Processo As String = "", Optional ByVal Origem As String = "") As Boolean Implements SPED_FI.Registro_C111
 
         '       C111 PROCESSO REFERENCIADO
         Try

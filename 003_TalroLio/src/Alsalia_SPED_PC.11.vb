@@ -5,7 +5,7 @@ Partial Public Class Alsalia_SPED_PC
 	Inherits Alsalia_Funcao
 	Implements SPED_PC
 	' Registro D001
-  Public Function Registro_D001(Optional ByVal Movimento As String = "0") As Boolean
+  Public Function Registro_D001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_D001
     ' Opens the block. Movimento goes into the record exactly as passed, and the record is written
     ' and counted even when the message box has been shown.
     Try
@@ -26,7 +26,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	' Registro D010
-  Public Function Registro_D010(Optional ByVal CNPJ As String = "", Optional ByVal QTD_REG_BLC As String = "") As Boolean
+  Public Function Registro_D010(Optional ByVal CNPJ As String = "", Optional ByVal QTD_REG_BLC As String = "") As Boolean Implements SPED_PC.Registro_D010
     ' Texto is shared by every Registro method and is overwritten at the start of each call.
     Try
       Me.Texto = "|D010|"
@@ -40,7 +40,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D100(Optional ByVal IND_OPER As String = "", Optional ByVal IND_EMIT As String = "", Optional ByVal COD_PART As String = "", Optional ByVal COD_MOD As String = "", Optional ByVal COD_SIT As String = "", Optional ByVal SER As String = "", Optional ByVal SUBSERIE As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal CHV_CTE As String = "", Optional ByVal DT_DOC As String = "", Optional ByVal DT_A_P As String = "", Optional ByVal TPCTe As String = "", Optional ByVal CHV_CTE_REF As String = "", Optional ByVal VL_DOC As String = "", Optional ByVal VL_DESC As String = "", Optional ByVal IND_FRT As String = "", Optional ByVal VL_SERV As String = "", Optional ByVal VL_BC_ICMS As String = "", Optional ByVal VL_ICMS As String = "", Optional ByVal VL_NT As String = "", Optional ByVal COD_INF As String = "", Optional ByVal COD_CTA As String = "") As Boolean
+  Public Function Registro_D100(Optional ByVal IND_OPER As String = "", Optional ByVal IND_EMIT As String = "", Optional ByVal COD_PART As String = "", Optional ByVal COD_MOD As String = "", Optional ByVal COD_SIT As String = "", Optional ByVal SER As String = "", Optional ByVal SUBSERIE As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal CHV_CTE As String = "", Optional ByVal DT_DOC As String = "", Optional ByVal DT_A_P As String = "", Optional ByVal TPCTe As String = "", Optional ByVal CHV_CTE_REF As String = "", Optional ByVal VL_DOC As String = "", Optional ByVal VL_DESC As String = "", Optional ByVal IND_FRT As String = "", Optional ByVal VL_SERV As String = "", Optional ByVal VL_BC_ICMS As String = "", Optional ByVal VL_ICMS As String = "", Optional ByVal VL_NT As String = "", Optional ByVal COD_INF As String = "", Optional ByVal COD_CTA As String = "") As Boolean Implements SPED_PC.Registro_D100
     ' Fields are positional, so each one is written in layout order followed by a pipe, whether it
     ' is filled or empty.
     Try
@@ -98,7 +98,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D101(Optional ByVal IND_NAT_FRT As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal CstPIS As String = "", Optional ByVal NAT_BC_CRED As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "", Optional ByVal COD_CTA As String = "") As Boolean
+  Public Function Registro_D101(Optional ByVal IND_NAT_FRT As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal CstPIS As String = "", Optional ByVal NAT_BC_CRED As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "", Optional ByVal COD_CTA As String = "") As Boolean Implements SPED_PC.Registro_D101
     ' PIS detail for the D100 document. VL_ITEM is required, and the base, rate and tax value may
     ' be left empty.
     Try
@@ -132,7 +132,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D105(Optional ByVal IND_NAT_FRT As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal NAT_BC_CRED As String = "", Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_COFINS As String = "", Optional ByVal COD_CTA As String = "") As Boolean
+  Public Function Registro_D105(Optional ByVal IND_NAT_FRT As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal NAT_BC_CRED As String = "", Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_COFINS As String = "", Optional ByVal COD_CTA As String = "") As Boolean Implements SPED_PC.Registro_D105
     ' Same layout and empty-field rules as D101, with COFINS fields in place of PIS.
     Try
       Me.Texto = "|D105|"
@@ -163,7 +163,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D111(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean
+  Public Function Registro_D111(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_D111
     ' Legal-process reference. Both values are written as given, and an empty one still writes its
     ' pipe.
     Try
@@ -177,7 +177,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D200(Optional ByVal COD_MOD As String = "", Optional ByVal COD_SIT As String = "", Optional ByVal SER As String = "", Optional ByVal SUBSERIE As String = "", Optional ByVal NUM_DOC_INI As String = "", Optional ByVal NUM_DOC_FIN As String = "", Optional ByVal CFOP As String = "", Optional ByVal DT_REF As String = "", Optional ByVal VL_DOC As String = "", Optional ByVal VL_DESC As String = "") As Boolean
+  Public Function Registro_D200(Optional ByVal COD_MOD As String = "", Optional ByVal COD_SIT As String = "", Optional ByVal SER As String = "", Optional ByVal SUBSERIE As String = "", Optional ByVal NUM_DOC_INI As String = "", Optional ByVal NUM_DOC_FIN As String = "", Optional ByVal CFOP As String = "", Optional ByVal DT_REF As String = "", Optional ByVal VL_DOC As String = "", Optional ByVal VL_DESC As String = "") As Boolean Implements SPED_PC.Registro_D200
     ' Consolidated document range from NUM_DOC_INI to NUM_DOC_FIN. VL_DOC is required, and an
     ' empty VL_DESC becomes an empty field.
     Try
@@ -204,7 +204,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D201(Optional ByVal CstPIS As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "", Optional ByVal COD_CTA As String = "") As Boolean
+  Public Function Registro_D201(Optional ByVal CstPIS As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "", Optional ByVal COD_CTA As String = "") As Boolean Implements SPED_PC.Registro_D201
     ' PIS detail for D200. The CST comes first, ahead of VL_ITEM, which is the reverse of the
     ' order in D101.
     Try
@@ -234,7 +234,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D205(Optional ByVal CstCOFINS As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_COFINS As String = "", Optional ByVal COD_CTA As String = "") As Boolean
+  Public Function Registro_D205(Optional ByVal CstCOFINS As String = "", Optional ByVal VL_ITEM As String = "", Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_COFINS As String = "", Optional ByVal COD_CTA As String = "") As Boolean Implements SPED_PC.Registro_D205
     ' COFINS counterpart of D201, with the same order and the same empty-field rules.
     Try
       Me.Texto = "|D205|"
@@ -263,7 +263,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D209(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean
+  Public Function Registro_D209(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_D209
     ' Same two fields as D111, under its own record code and counter.
     Try
       Me.Texto = "|D209|"
@@ -276,7 +276,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D300(Optional ByVal COD_MOD As String = "", Optional ByVal SER As String = "", Optional ByVal SUBSERIE As String = "", Optional ByVal NUM_DOC_INI As String = "", Optional ByVal NUM_DOC_FIN As String = "", Optional ByVal CFOP As String = "", Optional ByVal DT_REF As String = "", Optional ByVal VL_DOC As String = "", Optional ByVal VL_DESC As String = "", Optional ByVal CstPIS As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_COFINS As String = "", Optional ByVal COD_CTA As String = "") As Boolean
+  Public Function Registro_D300(Optional ByVal COD_MOD As String = "", Optional ByVal SER As String = "", Optional ByVal SUBSERIE As String = "", Optional ByVal NUM_DOC_INI As String = "", Optional ByVal NUM_DOC_FIN As String = "", Optional ByVal CFOP As String = "", Optional ByVal DT_REF As String = "", Optional ByVal VL_DOC As String = "", Optional ByVal VL_DESC As String = "", Optional ByVal CstPIS As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal VL_BC_COFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_COFINS As String = "", Optional ByVal COD_CTA As String = "") As Boolean Implements SPED_PC.Registro_D300
     ' A single record carries both PIS and COFINS, each as CST, base, rate and value in that
     ' order. Only VL_DOC is required, and every other amount may be empty.
     Try
@@ -335,7 +335,7 @@ Partial Public Class Alsalia_SPED_PC
     End Try
   End Function
 	
-  Public Function Registro_D309(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean
+  Public Function Registro_D309(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_D309
     ' Same two fields as D111 and D209, under its own record code and counter.
     Try
       Me.Texto = "|D309|"

@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 Partial Public Class Alsalia_SPED_PC
-    Inherits TalroLio.Alsalia_Funcao
-    Implements TalroLio.SPED_PC
+    Inherits Alsalia_Funcao
+    Implements SPED_PC
 
     ''' <summary>
     ''' Builds and appends one F205 line from string inputs. Failures are reported in a message box

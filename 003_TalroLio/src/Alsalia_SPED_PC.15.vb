@@ -1,7 +1,7 @@
 Partial Public Class Alsalia_SPED_PC
     Inherits Alsalia_Funcao
     'BLOCO F 
-    Public Function Registro_F569(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean
+    Public Function Registro_F569(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_F569
         ' Each record goes out as one line that starts and ends with a pipe. The counter is raised
         ' only after the write returns, so a record that fails is neither written nor counted.
         Try
@@ -23,7 +23,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Writes one withholding line. The receipt nature and the description indicator are written as
     ''' passed.
     ''' </summary>
-    Public Function Registro_F600(Optional ByVal IND_NAT_RET As String = "", Optional ByVal DT_RET As String = "", Optional ByVal VL_BC_RET As String = "", Optional ByVal VL_RET As String = "", Optional ByVal COD_RET As String = "", Optional ByVal IND_NAT_REC As String = "", Optional ByVal CNPJ As String = "", Optional ByVal VL_RET_PIS As String = "", Optional ByVal VL_RET_COFINS As String = "", Optional ByVal IND_DESC As String = "") As Boolean
+    Public Function Registro_F600(Optional ByVal IND_NAT_RET As String = "", Optional ByVal DT_RET As String = "", Optional ByVal VL_BC_RET As String = "", Optional ByVal VL_RET As String = "", Optional ByVal COD_RET As String = "", Optional ByVal IND_NAT_REC As String = "", Optional ByVal CNPJ As String = "", Optional ByVal VL_RET_PIS As String = "", Optional ByVal VL_RET_COFINS As String = "", Optional ByVal IND_DESC As String = "") As Boolean Implements SPED_PC.Registro_F600
         Try
             Texto = "|F600|"
             ' PadLeft only widens, so "1" becomes "01" and an empty code becomes "00". A code of
@@ -52,7 +52,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Writes one deduction line. Only the origin indicator is padded, and the nature indicator is
     ''' written as passed.
     ''' </summary>
-    Public Function Registro_F700(Optional ByVal IND_ORI_DED As String = "", Optional ByVal IND_NAT_DED As String = "", Optional ByVal VL_DED_PIS As String = "", Optional ByVal VL_DED_COFINS As String = "", Optional ByVal VL_BC_OPER As String = "", Optional ByVal CNPJ As String = "", Optional ByVal INF_COMP As String = "") As Boolean
+    Public Function Registro_F700(Optional ByVal IND_ORI_DED As String = "", Optional ByVal IND_NAT_DED As String = "", Optional ByVal VL_DED_PIS As String = "", Optional ByVal VL_DED_COFINS As String = "", Optional ByVal VL_BC_OPER As String = "", Optional ByVal CNPJ As String = "", Optional ByVal INF_COMP As String = "") As Boolean Implements SPED_PC.Registro_F700
         Try
             Texto = "|F700|"
             Texto = Texto & IND_ORI_DED.ToString().PadLeft(2, "0") & "|"
@@ -72,7 +72,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' <summary>
     ''' Writes one event line. Both the event nature and the credit code are padded to two digits.
     ''' </summary>
-    Public Function Registro_F800(Optional ByVal IND_NAT_EVEN As String = "", Optional ByVal DT_EVEN As String = "", Optional ByVal CNPJ_SUCED As String = "", Optional ByVal PA_CONT_CRED As String = "", Optional ByVal COD_CRED As String = "", Optional ByVal VL_CRED_PIS As String = "", Optional ByVal VL_CRED_COFINS As String = "", Optional ByVal PER_CRED_CIS As String = "") As Boolean
+    Public Function Registro_F800(Optional ByVal IND_NAT_EVEN As String = "", Optional ByVal DT_EVEN As String = "", Optional ByVal CNPJ_SUCED As String = "", Optional ByVal PA_CONT_CRED As String = "", Optional ByVal COD_CRED As String = "", Optional ByVal VL_CRED_PIS As String = "", Optional ByVal VL_CRED_COFINS As String = "", Optional ByVal PER_CRED_CIS As String = "") As Boolean Implements SPED_PC.Registro_F800
         Try
             Texto = "|F800|"
             Texto = Texto & IND_NAT_EVEN.ToString().PadLeft(2, "0") & "|"
@@ -97,7 +97,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Writes the block F closing line. It must be the last block F call, because records written
     ''' after it are not in its total.
     ''' </summary>
-    Public Function Registro_F990() As Boolean
+    Public Function Registro_F990() As Boolean Implements SPED_PC.Registro_F990
         Try
             Texto = "|F990|"
             ' The counter is raised before the sum so the closing line counts itself. With one
@@ -113,7 +113,7 @@ Partial Public Class Alsalia_SPED_PC
     End Function
 
     'BLOCO M
-    Public Function Registro_M001(Optional ByVal Movimento As String = "0") As Boolean
+    Public Function Registro_M001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_M001
         Try
             ' The warning does not stop the record. Whatever value was passed is still written and
             ' counted.
@@ -132,7 +132,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Writes one PIS credit line. Fields are positional, so their order here must follow the
     ''' record layout.
     ''' </summary>
-    Public Function Registro_M100(Optional ByVal COD_CRED As String = "", Optional ByVal IND_CRED_ORI As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal QUANT_BC_PIS As String = "", Optional ByVal AliquotaPIS_QUANT As String = "", Optional ByVal VL_CRED As String = "", Optional ByVal VL_AJUS_ACRES As String = "", Optional ByVal VL_AJUS_REDUC As String = "", Optional ByVal VL_CRED_DIF As String = "", Optional ByVal VL_CRED_DISP As String = "", Optional ByVal IND_DESC_CRED As String = "", Optional ByVal VL_CRED_DESC As String = "", Optional ByVal SLD_CRED As String = "") As Boolean
+    Public Function Registro_M100(Optional ByVal COD_CRED As String = "", Optional ByVal IND_CRED_ORI As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal QUANT_BC_PIS As String = "", Optional ByVal AliquotaPIS_QUANT As String = "", Optional ByVal VL_CRED As String = "", Optional ByVal VL_AJUS_ACRES As String = "", Optional ByVal VL_AJUS_REDUC As String = "", Optional ByVal VL_CRED_DIF As String = "", Optional ByVal VL_CRED_DISP As String = "", Optional ByVal IND_DESC_CRED As String = "", Optional ByVal VL_CRED_DESC As String = "", Optional ByVal SLD_CRED As String = "") As Boolean Implements SPED_PC.Registro_M100
         Try
             Texto = "|M100|"
             Texto = Texto & COD_CRED & "|"
@@ -169,7 +169,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' <summary>
     ''' Writes one credit base line. Both the nature code and the CST are padded to two digits.
     ''' </summary>
-    Public Function Registro_M105(Optional ByVal NAT_BC_CRED As String = "", Optional ByVal CstPIS As String = "", Optional ByVal VL_BC_PIS_TOT As String = "", Optional ByVal VL_BC_PIS_CUM As String = "", Optional ByVal VL_BC_PIS_NC As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal QUANT_BC_PIS_TOT As String = "", Optional ByVal QUANT_BC_PIS As String = "", Optional ByVal DESC_CRED As String = "") As Boolean
+    Public Function Registro_M105(Optional ByVal NAT_BC_CRED As String = "", Optional ByVal CstPIS As String = "", Optional ByVal VL_BC_PIS_TOT As String = "", Optional ByVal VL_BC_PIS_CUM As String = "", Optional ByVal VL_BC_PIS_NC As String = "", Optional ByVal VL_BC_PIS As String = "", Optional ByVal QUANT_BC_PIS_TOT As String = "", Optional ByVal QUANT_BC_PIS As String = "", Optional ByVal DESC_CRED As String = "") As Boolean Implements SPED_PC.Registro_M105
         Try
             Texto = "|M105|"
             Texto = Texto & NAT_BC_CRED.ToString().PadLeft(2, "0") & "|"
@@ -187,7 +187,7 @@ Partial Public Class Alsalia_SPED_PC
             MsgBox("Erro no sistema Função Registro M105: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
-    Public Function Registro_M110(Optional ByVal IND_AJ As String = "", Optional ByVal VL_AJ As String = "", Optional ByVal COD_AJ As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal DESCR_AJ As String = "", Optional ByVal DT_REF As String = "") As Boolean
+    Public Function Registro_M110(Optional ByVal IND_AJ As String = "", Optional ByVal VL_AJ As String = "", Optional ByVal COD_AJ As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal DESCR_AJ As String = "", Optional ByVal DT_REF As String = "") As Boolean Implements SPED_PC.Registro_M110
         Try
             Texto = "|M110|"
             ' Unlike M220, the adjustment indicator here is written without zero-padding.
@@ -207,7 +207,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Amounts are grouped as the non-cumulative regime, then the cumulative regime, then the total
     ''' to be collected. Each group is marked by a blank source line.
     ''' </summary>
-    Public Function Registro_M200(Optional ByVal VL_TOT_CONT_NC_PER As String = "", Optional ByVal VL_TOT_CRED_DESC As String = "", Optional ByVal VL_TOT_CRED_DESC_ANT As String = "", Optional ByVal VL_TOT_CONT_NC_DEV As String = "", Optional ByVal VL_RET_NC As String = "", Optional ByVal VL_OUT_DED_NC As String = "", Optional ByVal VL_CONT_NC_REC As String = "", Optional ByVal VL_TOT_CONT_CUM_PER As String = "", Optional ByVal VL_RET_CUM As String = "", Optional ByVal VL_OUT_DED_CUM As String = "", Optional ByVal VL_CONT_CUM_REC As String = "", Optional ByVal VL_TOT_CONT_REC As String = "") As Boolean
+    Public Function Registro_M200(Optional ByVal VL_TOT_CONT_NC_PER As String = "", Optional ByVal VL_TOT_CRED_DESC As String = "", Optional ByVal VL_TOT_CRED_DESC_ANT As String = "", Optional ByVal VL_TOT_CONT_NC_DEV As String = "", Optional ByVal VL_RET_NC As String = "", Optional ByVal VL_OUT_DED_NC As String = "", Optional ByVal VL_CONT_NC_REC As String = "", Optional ByVal VL_TOT_CONT_CUM_PER As String = "", Optional ByVal VL_RET_CUM As String = "", Optional ByVal VL_OUT_DED_CUM As String = "", Optional ByVal VL_CONT_CUM_REC As String = "", Optional ByVal VL_TOT_CONT_REC As String = "") As Boolean Implements SPED_PC.Registro_M200
         Try
             Texto = "|M200|"
             Texto = Texto & Format(CDbl(VL_TOT_CONT_NC_PER), "0.00") & "|"
@@ -236,7 +236,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Writes one contribution line. The code is padded to two digits, and the amount fields follow
     ''' the same blank-rate rule as M100.
     ''' </summary>
-    Public Function Registro_M210(Optional ByVal COD_CONT As String = "", Optional ByVal VL_REC_BRT As String = "", Optional ByVal VL_BC_CONT As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal QUANT_BC_PIS As String = "", Optional ByVal AliquotaPIS_QUANT As String = "", Optional ByVal VL_CONT_APUR As String = "", Optional ByVal VL_AJUS_ACRES As String = "", Optional ByVal VL_AJUS_REDUC As String = "", Optional ByVal VL_CONT_DIFER As String = "", Optional ByVal VL_CONT_DIFER_ANT As String = "", Optional ByVal VL_CONT_PER As String = "") As Boolean
+    Public Function Registro_M210(Optional ByVal COD_CONT As String = "", Optional ByVal VL_REC_BRT As String = "", Optional ByVal VL_BC_CONT As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal QUANT_BC_PIS As String = "", Optional ByVal AliquotaPIS_QUANT As String = "", Optional ByVal VL_CONT_APUR As String = "", Optional ByVal VL_AJUS_ACRES As String = "", Optional ByVal VL_AJUS_REDUC As String = "", Optional ByVal VL_CONT_DIFER As String = "", Optional ByVal VL_CONT_DIFER_ANT As String = "", Optional ByVal VL_CONT_PER As String = "") As Boolean Implements SPED_PC.Registro_M210
         Try
             Texto = "|M210|"
             Texto = Texto & COD_CONT.ToString().PadLeft(2, "0") & "|"
@@ -269,7 +269,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Writes one cooperative exclusion line. The type indicator is padded to two digits and all
     ''' four amounts are required.
     ''' </summary>
-    Public Function Registro_M211(Optional ByVal IND_TIP_COOP As String = "", Optional ByVal VL_BC_CONT_ANT_EXC_COOP As String = "", Optional ByVal VL_EXC_COOP_GER As String = "", Optional ByVal VL_EXC_ESP_COOP As String = "", Optional ByVal VL_BC_CONT As String = "") As Boolean
+    Public Function Registro_M211(Optional ByVal IND_TIP_COOP As String = "", Optional ByVal VL_BC_CONT_ANT_EXC_COOP As String = "", Optional ByVal VL_EXC_COOP_GER As String = "", Optional ByVal VL_EXC_ESP_COOP As String = "", Optional ByVal VL_BC_CONT As String = "") As Boolean Implements SPED_PC.Registro_M211
         Try
             Texto = "|M211|"
             Texto = Texto & IND_TIP_COOP.ToString().PadLeft(2, "0") & "|"
@@ -287,7 +287,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' Writes one contribution adjustment line. Both the indicator and the code are padded to two
     ''' digits and the date uses the day-month-year mask.
     ''' </summary>
-    Public Function Registro_M220(Optional ByVal IND_AJ As String = "", Optional ByVal VL_AJ As String = "", Optional ByVal COD_AJ As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal DESCR_AJ As String = "", Optional ByVal DT_REF As String = "") As Boolean
+    Public Function Registro_M220(Optional ByVal IND_AJ As String = "", Optional ByVal VL_AJ As String = "", Optional ByVal COD_AJ As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal DESCR_AJ As String = "", Optional ByVal DT_REF As String = "") As Boolean Implements SPED_PC.Registro_M220
         Try
             Texto = "|M220|"
             Texto = Texto & IND_AJ.ToString().PadLeft(2, "0") & "|"

@@ -3,26 +3,10 @@ Partial Public Class Alsalia_SPED_PC
     Implements SPED_PC
 
     ''' <summary>
-    ''' Each Registro method overwrites Texto with the line it builds, so after a call it holds only
-    ''' the last record line written.
-    ''' </summary>
-    Public Property Texto As String Implements SPED_PC.Texto
-    Public Property Arquivo As String Implements SPED_PC.Arquivo
-    ''' <summary>
     ''' One counter per record type, raised only after GravaArquivo returns without throwing. No
     ''' shown method resets them, so reusing an instance for a second file carries the earlier
     ''' counts over.
     ''' </summary>
-    Public Property Conta0000 As Integer Implements SPED_PC.Conta0000
-    Public Property Conta0001 As Integer Implements SPED_PC.Conta0001
-    Public Property Conta0100 As Integer Implements SPED_PC.Conta0100
-    Public Property Conta0110 As Integer Implements SPED_PC.Conta0110
-    Public Property Conta0111 As Integer Implements SPED_PC.Conta0111
-    Public Property Conta0120 As Integer Implements SPED_PC.Conta0120
-    Public Property Conta0140 As Integer Implements SPED_PC.Conta0140
-    Public Property Conta0145 As Integer Implements SPED_PC.Conta0145
-    Public Property Conta0150 As Integer Implements SPED_PC.Conta0150
-    Public Property Conta0190 As Integer Implements SPED_PC.Conta0190
     Public Property ContaD350 As Integer Implements SPED_PC.ContaD350
     Public Property ContaD359 As Integer Implements SPED_PC.ContaD359
     Public Property ContaD500 As Integer Implements SPED_PC.ContaD500

@@ -193,7 +193,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' <summary>
     ''' Only "0" or "1" is accepted without a warning. The default is "0".
     ''' </summary>
-    Public Function Registro_1001(Optional ByVal Movimento As String = "0") As Boolean
+    Public Function Registro_1001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_1001
         Try
             ' The warning does not stop the method. The line is still written with whatever value
             ' was passed.
@@ -213,7 +213,7 @@ Partial Public Class Alsalia_SPED_PC
 #End Region
 
 #Region "Funções do Registro 1010 - Processos Judiciais"
-    Public Function Registro_1010(Optional ByVal NUM_PROC As String = "", Optional ByVal ID_SEC_JUD As String = "", Optional ByVal ID_VARA As String = "", Optional ByVal IND_NAT_ACAO As String = "", Optional ByVal DESC_DEC_JUD As String = "", Optional ByVal DT_SENT_JUD As String = "") As Boolean
+    Public Function Registro_1010(Optional ByVal NUM_PROC As String = "", Optional ByVal ID_SEC_JUD As String = "", Optional ByVal ID_VARA As String = "", Optional ByVal IND_NAT_ACAO As String = "", Optional ByVal DESC_DEC_JUD As String = "", Optional ByVal DT_SENT_JUD As String = "") As Boolean Implements SPED_PC.Registro_1010
         Try
             Texto = "|1010|"
             Texto = Texto & NUM_PROC & "|"
@@ -233,7 +233,7 @@ Partial Public Class Alsalia_SPED_PC
 #End Region
 
 #Region "Funções do Registro 1020 - Processos Administrativos"
-    Public Function Registro_1020(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_NAT_ACAO As String = "", Optional ByVal DT_DEC_ADM As String = "") As Boolean
+    Public Function Registro_1020(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_NAT_ACAO As String = "", Optional ByVal DT_DEC_ADM As String = "") As Boolean Implements SPED_PC.Registro_1020
         Try
             Texto = "|1020|"
             Texto = Texto & NUM_PROC & "|"
@@ -249,7 +249,7 @@ Partial Public Class Alsalia_SPED_PC
 #End Region
 
 #Region "Funções do Registro 1100 - Detalhamento das Contribuições"
-    Public Function Registro_1100(Optional ByVal PER_APU_CRED As String = "", Optional ByVal ORIG_CRED As String = "", Optional ByVal CNPJ_SUC As String = "", Optional ByVal COD_CRED As String = "", Optional ByVal VL_CRED_APU As String = "", Optional ByVal VL_CRED_EXT_APU As String = "", Optional ByVal VL_TOT_CRED_APU As String = "", Optional ByVal VL_CRED_DESC_PA_ANT As String = "", Optional ByVal VL_CRED_PER_PA_ANT As String = "", Optional ByVal VL_CRED_DCOMP_PA_ANT As String = "", Optional ByVal SD_CRED_DISP_EFD As String = "", Optional ByVal VL_CRED_DESC_EFD As String = "", Optional ByVal VL_CRED_PER_EFD As String = "", Optional ByVal VL_CRED_DCOMP_EDF As String = "", Optional ByVal VL_CRED_TRANS As String = "", Optional ByVal VL_CRED_OUT As String = "", Optional ByVal SLD_CRED_FIM As String = "") As Boolean
+    Public Function Registro_1100(Optional ByVal PER_APU_CRED As String = "", Optional ByVal ORIG_CRED As String = "", Optional ByVal CNPJ_SUC As String = "", Optional ByVal COD_CRED As String = "", Optional ByVal VL_CRED_APU As String = "", Optional ByVal VL_CRED_EXT_APU As String = "", Optional ByVal VL_TOT_CRED_APU As String = "", Optional ByVal VL_CRED_DESC_PA_ANT As String = "", Optional ByVal VL_CRED_PER_PA_ANT As String = "", Optional ByVal VL_CRED_DCOMP_PA_ANT As String = "", Optional ByVal SD_CRED_DISP_EFD As String = "", Optional ByVal VL_CRED_DESC_EFD As String = "", Optional ByVal VL_CRED_PER_EFD As String = "", Optional ByVal VL_CRED_DCOMP_EDF As String = "", Optional ByVal VL_CRED_TRANS As String = "", Optional ByVal VL_CRED_OUT As String = "", Optional ByVal SLD_CRED_FIM As String = "") As Boolean Implements SPED_PC.Registro_1100
         Try
             Texto = "|1100|"
             Texto = Texto & PER_APU_CRED & "|"
@@ -295,7 +295,7 @@ Partial Public Class Alsalia_SPED_PC
                                    Optional ByVal AliquotaPIS As String = "", Optional ByVal VL_PIS As String = "", _
                                    Optional ByVal COD_CTA As String = "", Optional ByVal COD_CCUS As String = "", _
                                    Optional ByVal DESC_COMPL As String = "", Optional ByVal PER_ESCRIT As String = "", _
-                                   Optional ByVal CNPJ As String = "") As Boolean
+                                   Optional ByVal CNPJ As String = "") As Boolean Implements SPED_PC.Registro_1101
         Try
             Texto = "|1101|"
             Texto = Texto & COD_PART & "|"
@@ -335,7 +335,7 @@ Partial Public Class Alsalia_SPED_PC
 #End Region
 
 #Region "Funções do Registro 1102 - Detalhamento Equiparação Exportador"
-    Public Function Registro_1102(Optional ByVal VL_CRED_PIS_TRIB_MI As String = "", Optional ByVal VL_CRED_PIS_NT_MI As String = "", Optional ByVal VL_CRED_PIS_EXP As String = "") As Boolean
+    Public Function Registro_1102(Optional ByVal VL_CRED_PIS_TRIB_MI As String = "", Optional ByVal VL_CRED_PIS_NT_MI As String = "", Optional ByVal VL_CRED_PIS_EXP As String = "") As Boolean Implements SPED_PC.Registro_1102
         Try
             Texto = "|1102|"
             ' These amounts are written exactly as passed, without the 0.00 formatting used
@@ -352,7 +352,7 @@ Partial Public Class Alsalia_SPED_PC
 #End Region
 
 #Region "Funções do Registro 1200 - Controle de Crtédito Acumulada (PIS/PASEP)"
-    Public Function Registro_1200(Optional ByVal PER_APUR_ANT As String = "", Optional ByVal NAT_CONT_REC As String = "", Optional ByVal VL_CONT_APUR As String = "", Optional ByVal VL_CRED_PIS_DESC As String = "", Optional ByVal VL_CONT_DEV As String = "", Optional ByVal VL_OUT_DED As String = "", Optional ByVal VL_CONT_EXT As String = "", Optional ByVal VL_MUL As String = "", Optional ByVal VL_JUR As String = "", Optional ByVal DT_RECOL As String = "") As Boolean
+    Public Function Registro_1200(Optional ByVal PER_APUR_ANT As String = "", Optional ByVal NAT_CONT_REC As String = "", Optional ByVal VL_CONT_APUR As String = "", Optional ByVal VL_CRED_PIS_DESC As String = "", Optional ByVal VL_CONT_DEV As String = "", Optional ByVal VL_OUT_DED As String = "", Optional ByVal VL_CONT_EXT As String = "", Optional ByVal VL_MUL As String = "", Optional ByVal VL_JUR As String = "", Optional ByVal DT_RECOL As String = "") As Boolean Implements SPED_PC.Registro_1200
         Try
             Texto = "|1200|"
             Texto = Texto & PER_APUR_ANT & "|" 'PER_APUR_ANT

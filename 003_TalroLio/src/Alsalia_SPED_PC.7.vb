@@ -7,7 +7,7 @@ Partial Public Class Alsalia_SPED_PC
     ''' and passes the whole text to GravaArquivo. Conta9900 is not reset here, and the worked
     ''' numbers below assume it is zero on entry.
     ''' </summary>
-    Public Function Registro_9900() As Boolean
+    Public Function Registro_9900() As Boolean Implements SPED_PC.Registro_9900
         Try
             '9900 - Registros do Arquivo
             If Conta0000 > 0 Then

@@ -526,7 +526,7 @@ Public Class Alsalia_Sintegra
     ''' first line and its 10 and 11 records. Returns the new path, or an empty string if anything
     ''' throws.
     ''' </summary>
-    Public Function UnirECFNFe(ByVal ArquivoNFe As String, ByVal ArquivoECF As String) As String
+    Public Function UnirECFNFe(ByVal ArquivoNFe As String, ByVal ArquivoECF As String) As String Implements TalroLioSintegra.UnirECFNFe
         Dim objArquivo As StreamReader = Nothing
         Try
             UnirECFNFe = ""

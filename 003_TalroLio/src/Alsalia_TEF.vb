@@ -474,7 +474,7 @@ Imports System.Runtime.InteropServices
             MsgBox("Erro no sistema na Função Verificar Gerenciador: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
-    Public Function TEFAtiva() As Boolean
+    Public Function TEFAtiva() As Boolean Implements TalroLioTEF.TEFAtiva
         Try
             ' Calls Processo for "tef_dial" and "visanet", then starts the executable from a fixed
             ' path on drive C.

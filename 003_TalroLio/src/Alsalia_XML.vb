@@ -17,7 +17,7 @@
     ''' </summary>
     Public TextoXML As System.Xml.XmlWriter = Nothing
     Public Function Alsalia_Inicio(ByVal NFeChave As String, _
-                         ByVal Versao As String, ByVal SalvarEm As String) As Boolean Implements NFeXML.Alsalia_NFeXMLInicio
+                         ByVal Versao As String, ByVal SalvarEm As String) As Boolean Implements NFeXML.Alsalia_Inicio
         Try
             ' SalvarEm is concatenated directly with the key, so it must end with a path
             ' separator. The file name is always the key plus "-nfe.XML".
@@ -64,7 +64,7 @@
     Public Function Alsalia_ChaveNFe(ByVal UFCodigo As Integer, ByVal DtEmissao As Date, _
                          ByVal CNPJ As String, ByVal Modelo As Integer, _
                          ByVal Serie As Integer, ByVal TpEmissao As Integer, ByVal Nota As Integer) As String _
-                                              Implements NFeXML.Alsalia_NFeChave
+                                              Implements NFeXML.Alsalia_ChaveNFe
         Dim UF As String = String.Format("{0:D2}", UFCodigo)
         Dim Ano As String = Format(DtEmissao, "yyMM")
         Dim CNPJNFe As String = String.Format("{0:D14}", SoNumero(CNPJ))
@@ -104,7 +104,7 @@
     ''' Returns Calculo_DV11 over the given key. The caller passes the 43 digits without the check
     ''' digit, as Alsalia_ChaveNFe does.
     ''' </summary>
-    Public Function Alsalia_Digito(Optional ByVal Chave As String = "") As String Implements NFeXML.Alsalia_DigitoVERIFICADOR
+    Public Function Alsalia_Digito(Optional ByVal Chave As String = "") As String Implements NFeXML.Alsalia_Digito
         Alsalia_Digito = Calculo_DV11(Chave)
     End Function
     ''' <summary>
@@ -118,7 +118,7 @@
                             ByVal TpEmis As Integer, ByVal IdAmbiente As Integer, ByVal Finalidade As Integer, _
                             ByVal Processo As Integer, Optional ByVal Versao As String = "", _
                             Optional ByVal CNPJ As String = "", Optional ByVal Digito As String = "0", _
-                            Optional ByVal dhCont As String = "", Optional ByVal xJust As String = "") As Boolean Implements NFeXML.Alsalia_NFeIdentificacao
+                            Optional ByVal dhCont As String = "", Optional ByVal xJust As String = "") As Boolean Implements NFeXML.Alsalia_IDNFE
 
         Dim Resultado As Boolean = True
 
@@ -233,7 +233,7 @@
     ''' <summary>
     ''' Writes an "NFref" group with all reference sub-elements, filled or empty.
     ''' </summary>
-    Public Function Alsalia_Referencia(ByVal refNFe As String, ByVal cUF As Integer, ByVal DtEmissao As String, ByVal CNPJ As String, ByVal Modelo As Integer, ByVal Serie As Integer, ByVal nNF As Single, Optional ByVal cUFProdutor As String = "", Optional ByVal DtEmissaoProdutor As String = "", Optional ByVal CNPJProdutor As String = "", Optional ByVal CPFProdutor As String = "", Optional ByVal IE As String = "", Optional ByVal ModeloProdutor As String = "", Optional ByVal SerieProdutor As String = "", Optional ByVal nNFProdutor As String = "", Optional ByVal refCTe As String = "", Optional ByVal ModeloECF As String = "", Optional ByVal nECF As String = "", Optional ByVal nCOO As String = "") As Boolean Implements NFeXML.Alsalia_NFeReferencia
+    Public Function Alsalia_Referencia(ByVal refNFe As String, ByVal cUF As Integer, ByVal DtEmissao As String, ByVal CNPJ As String, ByVal Modelo As Integer, ByVal Serie As Integer, ByVal nNF As Single, Optional ByVal cUFProdutor As String = "", Optional ByVal DtEmissaoProdutor As String = "", Optional ByVal CNPJProdutor As String = "", Optional ByVal CPFProdutor As String = "", Optional ByVal IE As String = "", Optional ByVal ModeloProdutor As String = "", Optional ByVal SerieProdutor As String = "", Optional ByVal nNFProdutor As String = "", Optional ByVal refCTe As String = "", Optional ByVal ModeloECF As String = "", Optional ByVal nECF As String = "", Optional ByVal nCOO As String = "") As Boolean Implements NFeXML.Alsalia_Referencia
         Dim Resultado As Boolean = False
 
         With TextoXML
@@ -290,7 +290,7 @@
                            Optional ByVal CodMunicipio As String = "", Optional ByVal Municipio As String = "", _
                            Optional ByVal UF As String = "", Optional ByVal CEP As String = "", _
                            Optional ByVal CodPais As String = "", Optional ByVal NomePais As String = "", _
-                           Optional ByVal Telefone As String = "", Optional ByVal CRT As Integer = 1) As Boolean Implements NFeXML.Alsalia_NFeEmitente
+                           Optional ByVal Telefone As String = "", Optional ByVal CRT As Integer = 1) As Boolean Implements NFeXML.Alsalia_Emitente
 
         'Todas as seções inicializam como resultado Falso.
         Dim Resultado As Boolean = False
@@ -388,7 +388,7 @@
                                        Optional ByVal CEP As String = "", Optional ByVal CodPais As String = "", _
                                        Optional ByVal NomePais As String = "", Optional ByVal Telefone As String = "", _
                                        Optional ByVal IE As String = "", Optional ByVal Suframa As String = "", _
-                                       Optional ByVal Email As String = "") As Boolean Implements NFeXML.Alsalia_NFeDestinatario
+                                       Optional ByVal Email As String = "") As Boolean Implements NFeXML.Alsalia_Destinatario
 
         'Todas as seções inicializam como resultado Falso.
         Dim Resultado As Boolean = False
@@ -487,7 +487,7 @@
                                    Optional ByVal Bairro As String = "", _
                                    Optional ByVal CodMunicipio As String = "", _
                                     Optional ByVal Municipio As String = "", _
-                                    Optional ByVal UF As String = "") As Boolean Implements NFeXML.Alsalia_NFeRetirada
+                                    Optional ByVal UF As String = "") As Boolean Implements NFeXML.Alsalia_Retirada
 
         'Todas as seções inicializam como resultado Falso.
         Dim Resultado As Boolean = False
@@ -545,7 +545,7 @@
                                    Optional ByVal Bairro As String = "", _
                                    Optional ByVal CodMunicipio As String = "", _
                                     Optional ByVal Municipio As String = "", _
-                                    Optional ByVal UF As String = "") As Boolean Implements NFeXML.Alsalia_NFeEntrega
+                                    Optional ByVal UF As String = "") As Boolean Implements NFeXML.Alsalia_Entrega
 
         'Todas as seções inicializam como resultado Falso.
         Dim Resultado As Boolean = False
@@ -611,7 +611,7 @@
                            Optional ByVal vUnTrib As Double = 0.0, Optional ByVal vFrete As Double = 0.0, Optional ByVal vSeg As Double = 0.0, _
                            Optional ByVal VDesconto As Double = 0.0, Optional ByVal vOutro As Double = 0.0, _
                            Optional ByVal indTotal As Integer = 1, Optional ByVal NumPedido As String = "", _
-                           Optional ByVal NumItemPedido As String = "") As Boolean Implements NFeXML.Alsalia_NFeProduto
+                           Optional ByVal NumItemPedido As String = "") As Boolean Implements NFeXML.Alsalia_Produto
 
         Try
             'Todas as seções inicializam como resultado Falso.
@@ -707,7 +707,7 @@
     ''' Opens "DI" inside the open "prod" and does not close it. The following
     ''' Alsalia_AdicaoImportacao calls write their "adi" children into it.
     ''' </summary>
-    Public Function Alsalia_Importacao(ByVal nDi As String, ByVal dDi As Date, ByVal xLocDesemb As String, ByVal UFDesemb As String, ByVal dDesemb As Date, Optional ByVal cExportador As String = "") As Boolean Implements NFeXML.Alsalia_NFeImportacao
+    Public Function Alsalia_Importacao(ByVal nDi As String, ByVal dDi As Date, ByVal xLocDesemb As String, ByVal UFDesemb As String, ByVal dDesemb As Date, Optional ByVal cExportador As String = "") As Boolean Implements NFeXML.Alsalia_Importacao
         'Importação
         Dim Resultado As Boolean = False
 
@@ -738,7 +738,7 @@
     ''' <summary>
     ''' Writes one "adi" inside the open "DI". vDescDI is written only when positive.
     ''' </summary>
-    Public Function Alsalia_AdicaoImportacao(Optional ByVal nAdicao As Integer = 0, Optional ByVal nSeqAdic As Integer = 0, Optional ByVal cFabricante As String = "", Optional ByVal vDescDI As Double = 0.0, Optional ByVal FimTag As Boolean = True) As Boolean Implements NFeXML.Alsalia_NFeAdicaoImportacao
+    Public Function Alsalia_AdicaoImportacao(Optional ByVal nAdicao As Integer = 0, Optional ByVal nSeqAdic As Integer = 0, Optional ByVal cFabricante As String = "", Optional ByVal vDescDI As Double = 0.0, Optional ByVal FimTag As Boolean = True) As Boolean Implements NFeXML.Alsalia_AdicaoImportacao
         If Trim(nAdicao) = "" Then MsgBox("O campo 'Numero da adição', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
         If Trim(nSeqAdic) = "" Then MsgBox("O campo 'Numero seqüencial do item dentro da adição', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
         If Trim(nSeqAdic) = "" Then MsgBox("O campo 'Numero seqüencial do item dentro da adição', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
@@ -775,7 +775,7 @@
                            Optional ByVal NumMotor As String = "", Optional ByVal CMKG As String = "", Optional ByVal Distancia As String = "", _
                            Optional ByVal RENAVAM As String = "", Optional ByVal AnoModelo As String = "", Optional ByVal AnoFabricacao As String = "", _
                            Optional ByVal TpPintura As String = "", Optional ByVal TpVeiculo As String = "", Optional ByVal EspVeiculo As String = "", _
-                           Optional ByVal Vin As String = "", Optional ByVal CondicaoVeiculo As String = "", Optional ByVal CodigoMarca As String = "") As Boolean Implements NFeXML.Alsalia_NFeVeiculo
+                           Optional ByVal Vin As String = "", Optional ByVal CondicaoVeiculo As String = "", Optional ByVal CodigoMarca As String = "") As Boolean Implements NFeXML.Alsalia_Veiculo
         Dim Resultado As Boolean = False
 
         If Trim(TipoOP) = "" Then MsgBox("O campo 'Tipo da operação', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
@@ -833,7 +833,7 @@
     End Function
     Public Function Alsalia_Medicamento(Optional ByVal nLote As String = "", _
                            Optional ByVal qLote As String = "", Optional ByVal dFab As String = "", _
-                           Optional ByVal dVal As String = "", Optional ByVal vPMC As String = "") As Boolean Implements NFeXML.Alsalia_NFeMedicamento
+                           Optional ByVal dVal As String = "", Optional ByVal vPMC As String = "") As Boolean Implements NFeXML.Alsalia_Medicamento
 
         Dim Resultado As Boolean = False
 
@@ -856,7 +856,7 @@
     End Function
     Public Function Alsalia_Armamento(Optional ByVal tpArma As String = "", _
                            Optional ByVal nSerie As String = "", Optional ByVal nCano As String = "", _
-                           Optional ByVal descr As String = "") As Boolean Implements NFeXML.Alsalia_NFeArmamento
+                           Optional ByVal descr As String = "") As Boolean Implements NFeXML.Alsalia_Armamento
         Dim Resultado As Boolean = False
         If Trim(tpArma) <> "" Then MsgBox("O campo 'Indicador do tipo de arma de fogo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
         If Trim(nSerie) <> "" Then MsgBox("O campo 'Número de série da arma', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
@@ -883,7 +883,7 @@
                               Optional ByVal UFConsumo As String = "", _
                               Optional ByVal BcCIDE As Double = 0.0, _
                               Optional ByVal AliquotaCIDE As Double = 0.0, _
-                              Optional ByVal ValorCIDE As Double = 0.0) As Boolean Implements NFeXML.Alsalia_NFeCombustivel
+                              Optional ByVal ValorCIDE As Double = 0.0) As Boolean Implements NFeXML.Alsalia_Combustivel
         Dim Resultado As Boolean = False
 
         'Todas as seções inicializam como resultado Falso.
@@ -933,7 +933,7 @@
     ''' Closes exactly one element, the "prod" opened by Alsalia_Produto, so that "imposto" can be
     ''' opened as its sibling inside "det".
     ''' </summary>
-    Public Function Alsalia_ProdutoFIM() As Boolean Implements NFeXML.Alsalia_NFeProdutoFIM
+    Public Function Alsalia_ProdutoFIM() As Boolean Implements NFeXML.Alsalia_ProdutoFIM
         'Foi colocado esta seção para escrita do final citado nas Notas Técnicas de 2010/005 item 2.3
         TextoXML.WriteEndElement()
     End Function
@@ -961,7 +961,7 @@
                       Optional ByVal vCredICMSSN As Double = 0.0, _
                       Optional ByVal pCredSN As Double = 0.0, _
                       Optional ByVal pBCOp As Double = 0.0, _
-                      Optional ByVal UFST As String = "") As Boolean Implements NFeXML.Alsalia_NFeICMS
+                      Optional ByVal UFST As String = "") As Boolean Implements NFeXML.Alsalia_ICMS
 
         Dim Resultado As Boolean = False
 
@@ -1524,7 +1524,7 @@
                               Optional ByVal vUnid As Double = 0.0, _
                               Optional ByVal qUnid As Double = 0.0, _
                               Optional ByVal IPIporAliquota As Boolean = False) _
-                              As Boolean Implements NFeXML.Alsalia_NFeIPI
+                              As Boolean Implements NFeXML.Alsalia_IPI
         'Todas as seções inicializam como resultado Falso.
         Dim Resultado As Boolean = False
 
@@ -1587,7 +1587,7 @@
     Public Function Alsalia_ImpImportacao(ByVal vBC As Double, _
                               ByVal VDespAdu As Double, _
                               ByVal VII As Double, _
-                              ByVal VIOF As Double) As Boolean Implements NFeXML.Alsalia_NFeImpImportacao
+                              ByVal VIOF As Double) As Boolean Implements NFeXML.Alsalia_ImpImportacao
         Dim Resultado As Boolean = False
 
         TextoXML.WriteStartElement("II")
@@ -1608,7 +1608,7 @@
                               Optional ByVal vPIS As Double = 0.0, _
                               Optional ByVal qBCProdPIS As Double = 0.0, _
                               Optional ByVal vAliqProdPIS As Double = 0.0 _
-                             ) As Boolean Implements NFeXML.Alsalia_NFePIS
+                             ) As Boolean Implements NFeXML.Alsalia_PIS
 
         Dim Resultado As Boolean = False
 
@@ -1728,7 +1728,7 @@
     ''' <summary>
     ''' Writes "PISST" with both the rate and quantity fields, always, zero values included.
     ''' </summary>
-    Public Function Alsalia_PISST(ByVal vBC As Double, ByVal pPIS As Double, ByVal qBCProd As Double, ByVal vAliqProd As Double, ByVal vPIS As Double) As Boolean Implements NFeXML.Alsalia_NFePISST
+    Public Function Alsalia_PISST(ByVal vBC As Double, ByVal pPIS As Double, ByVal qBCProd As Double, ByVal vAliqProd As Double, ByVal vPIS As Double) As Boolean Implements NFeXML.Alsalia_PISST
         Dim Resultado As Boolean = False
 
 
@@ -1755,7 +1755,7 @@
     ''' Writes "COFINS" and mirrors Alsalia_PIS: the same CST lists, the same four subgroups, and an
     ''' empty COFINS element for an unlisted code.
     ''' </summary>
-    Public Function Alsalia_COFINS(ByVal CSTConfins As String, Optional ByVal vBCCofins As Double = 0.0, Optional ByVal PConfins As Double = 0.0, Optional ByVal VConfins As Double = 0.0, Optional ByVal qBCProd As Double = 0.0, Optional ByVal vAliqProd As Double = 0.0) As Boolean Implements NFeXML.Alsalia_NFeCOFINS
+    Public Function Alsalia_COFINS(ByVal CSTConfins As String, Optional ByVal vBCCofins As Double = 0.0, Optional ByVal PConfins As Double = 0.0, Optional ByVal VConfins As Double = 0.0, Optional ByVal qBCProd As Double = 0.0, Optional ByVal vAliqProd As Double = 0.0) As Boolean Implements NFeXML.Alsalia_COFINS
         Dim Resultado As Boolean = False
 
         'ITEM 11 Grupo COFINS (Contribuição para financiamento da seguridade social)
@@ -1810,7 +1810,7 @@
     ''' <summary>
     ''' Writes "COFINSST" with every field always present, like Alsalia_PISST.
     ''' </summary>
-    Public Function Alsalia_COFINSST(ByVal vBC As Double, ByVal pCOFINS As Double, ByVal qBCProd As Double, ByVal vAliqProd As Double, ByVal vCOFINS As Double) As Boolean Implements NFeXML.Alsalia_NFeCOFINSST
+    Public Function Alsalia_COFINSST(ByVal vBC As Double, ByVal pCOFINS As Double, ByVal qBCProd As Double, ByVal vAliqProd As Double, ByVal vCOFINS As Double) As Boolean Implements NFeXML.Alsalia_COFINSST
         Dim Resultado As Boolean = False
 
         'Todas as seções inicializam como resultado Falso.
@@ -1842,7 +1842,7 @@
     ''' "imposto" when called right after the tax groups. infAdProd is then written into its parent
     ''' "det", and the second WriteEndElement closes that "det".
     ''' </summary>
-    Public Function Alsalia_ImpostoFecha(Optional ByVal Adicional As String = "") As Boolean
+    Public Function Alsalia_ImpostoFecha(Optional ByVal Adicional As String = "") As Boolean Implements NFeXML.Alsalia_ImpostoFecha
         With TextoXML
             .WriteEndElement()
             If Adicional <> "" Then
@@ -1863,7 +1863,7 @@
                              Optional ByVal vISSQN As Double = 0.0, _
                              Optional ByVal cMunFG As String = "", _
                              Optional ByVal cListServ As String = "", _
-                             Optional ByVal cSitTrib As String = "") As Boolean
+                             Optional ByVal cSitTrib As String = "") As Boolean Implements NFeXML.Alsalia_ISSQN
         With TextoXML
             .WriteStartElement("ISSQN")
             .WriteElementString("vBC", vBC.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
@@ -1902,7 +1902,7 @@
                        Optional ByVal vBCIRRF As Double = 0.0, _
                        Optional ByVal vIRRF As Double = 0.0, _
                        Optional ByVal vBCRetPrev As Double = 0.0, _
-                       Optional ByVal vRetPrev As Double = 0.0) As Boolean
+                       Optional ByVal vRetPrev As Double = 0.0) As Boolean Implements NFeXML.Alsalia_Total
         ' ICMSTot always writes all fifteen values, zeros included, with TotalImposto going to
         ' vTotTrib.
         TextoXML.WriteStartElement("total")
@@ -2003,7 +2003,7 @@
                          Optional ByVal RNTCReboque As String = "", _
                          Optional ByVal nLacre As String = "", _
                          Optional ByVal Balsa As String = "", _
-                         Optional ByVal Vagao As String = "") As Boolean
+                         Optional ByVal Vagao As String = "") As Boolean Implements NFeXML.Alsalia_Transporte
         'Vagao e balsa não são utilizados atualmente na SEFAZ, ficando segregados em uma TAG especificada como futura.
         Dim Resultado As Boolean = False
 
@@ -2107,7 +2107,7 @@
                           Optional ByVal Volume As String = "", _
                           Optional ByVal PesoLiquido As Double = 0.0, _
                           Optional ByVal PesoBruto As Double = 0.0, _
-                          Optional ByVal FimTAG As Boolean = True) As Boolean
+                          Optional ByVal FimTAG As Boolean = True) As Boolean Implements NFeXML.Alsalia_Volume
 
         Try
             ' A volume is written only when Especie is given and QVolumes is not "0". An empty
@@ -2155,7 +2155,7 @@
     Public Function Alsalia_Cobranca(Optional ByVal Numero As String = "", _
                            Optional ByVal VOriginal As Double = 0.0, _
                            Optional ByVal VDesconto As Double = 0.0, _
-                           Optional ByVal VLiquido As Double = 0.0) As Boolean
+                           Optional ByVal VLiquido As Double = 0.0) As Boolean Implements NFeXML.Alsalia_Cobranca
         Try
             With TextoXML
                 ' cobr is opened even when no invoice number is given, so duplicatas can follow.
@@ -2186,7 +2186,7 @@
     Public Function Alsalia_Duplicata(ByVal NumDuplica As String, _
                             ByVal Vencimento As Date, _
                             ByVal Valor As Double, _
-                            ByVal FimTag As Boolean) As Boolean Implements NFeXML.Alsalia_NFeDuplicata
+                            ByVal FimTag As Boolean) As Boolean Implements NFeXML.Alsalia_Duplicata
         Try
             With TextoXML
                 .WriteStartElement("dup")
@@ -2214,7 +2214,7 @@
                             Optional ByVal nProc As String = "", _
                             Optional ByVal indProc As String = "", _
                             Optional ByVal MenContribuinte As String = "", _
-                            Optional ByVal MenFisco As String = "") As Boolean Implements NFeXML.Alsalia_NFeAdicional
+                            Optional ByVal MenFisco As String = "") As Boolean Implements NFeXML.Alsalia_Adicional
 
         Dim Resultado As Boolean = False
 
@@ -2271,7 +2271,7 @@
 
     End Function
     Public Function Alsalia_GExporta(Optional ByVal UFembarq As String = "", _
-                           Optional ByVal xLocEmbarq As String = "") As Boolean
+                           Optional ByVal xLocEmbarq As String = "") As Boolean Implements NFeXML.Alsalia_GExporta
         Dim Resultado As Boolean 'Retorno que acusa erro ou tudo ocorreu perfeitamente.
 
         ' exporta is written only when UFembarq is given. xLocEmbarq is then written even when
@@ -2288,7 +2288,7 @@
 
     Public Function Alsalia_GCompra(Optional ByVal xNEmp As String = "", _
                           Optional ByVal xPed As String = "", _
-                          Optional ByVal xCont As String = "") As Boolean
+                          Optional ByVal xCont As String = "") As Boolean Implements NFeXML.Alsalia_GCompra
         Dim Resultado As Boolean = False
 
         ' compra is written only when xNEmp is given. xPed and xCont are then written even when
@@ -2307,7 +2307,7 @@
         End If
     End Function
     'Rodapé da NFe. Fecha tag principal.
-    Public Function Alsalia_Rodape() As String Implements NFeXML.Alsalia_NFeRodape
+    Public Function Alsalia_Rodape() As String Implements NFeXML.Alsalia_Rodape
         Try
             ' Closes "infNFe". WriteEndDocument then closes every element still open, here "NFe",
             ' so any element a caller left unbalanced is closed silently at this point rather than
@@ -2356,7 +2356,7 @@
     ''' COFINS, COFINSST and ISSQN groups are written into it in that order, and
     ''' Alsalia_ImpostoFecha closes it. Always returns True.
     ''' </summary>
-    Public Function Alsalia_ImpostoAbre(Optional ByVal ValorImposto As Double = 0.0) As Boolean
+    Public Function Alsalia_ImpostoAbre(Optional ByVal ValorImposto As Double = 0.0) As Boolean Implements NFeXML.Alsalia_ImpostoAbre
         'Inicializar a função
         Alsalia_ImpostoAbre = True
         With TextoXML

@@ -110,6 +110,7 @@ Public Interface TalroLioECF
     ''' All five arguments are required text.
     ''' </summary>
     Function IdentificacaoPAF(ByVal Telefone As String, ByVal Contato As String, ByVal Arquivos As String, ByVal MD5DemaisArquivos As String, ByVal NumerosFabricacao As String) As Boolean
+    Function Enviar_GdeTotal() As Boolean
     Property COO() As String
     Property CRO() As String
     Property CRZ() As String

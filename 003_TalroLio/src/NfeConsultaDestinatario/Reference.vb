@@ -15,4 +15,8 @@ Namespace NfeConsultaDestinatario
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
     Public Delegate Sub nfeConsultaNFDestCompletedEventHandler(ByVal sender As Object, ByVal e As nfeConsultaNFDestCompletedEventArgs)
     
+    Public Class nfeConsultaNFDestCompletedEventArgs
+        Inherits System.EventArgs
+    End Class
+
 End Namespace

@@ -1,0 +1,32 @@
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
+
+Namespace ConsultaCadastro
+
+    <System.Web.Services.WebServiceBindingAttribute(Name:="CadConsultaCadastro2Soap12", [Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/CadConsultaCadastro2")> _
+    Public Class CadConsultaCadastro2
+        Inherits SoapHttpClientProtocol
+
+        Public nfeCabecMsgValue As nfeCabecMsg
+
+        Public Sub New(ByVal V_Url As String)
+            MyBase.New()
+            Me.SoapVersion = SoapProtocolVersion.Soap12
+            Me.Url = V_Url
+        End Sub
+
+        <SoapHeaderAttribute("nfeCabecMsgValue", Direction:=SoapHeaderDirection.InOut), _
+         SoapDocumentMethodAttribute("http://www.portalfiscal.inf.br/nfe/wsdl/CadConsultaCadastro2/consultaCadastro2", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=SoapParameterStyle.Bare)> _
+        Public Function consultaCadastro2(<XmlElementAttribute([Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/CadConsultaCadastro2")> ByVal nfeDadosMsg As System.Xml.XmlNode) As <XmlElementAttribute([Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/CadConsultaCadastro2")> System.Xml.XmlNode
+            Return CType(Me.Invoke("consultaCadastro2", New Object() {nfeDadosMsg})(0), System.Xml.XmlNode)
+        End Function
+    End Class
+
+    <XmlTypeAttribute([Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/CadConsultaCadastro2"), XmlRootAttribute([Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/CadConsultaCadastro2", IsNullable:=False)> _
+    Public Class nfeCabecMsg
+        Inherits SoapHeader
+        Public cUF As String
+        Public versaoDados As String
+    End Class
+
+End Namespace
