@@ -9,10 +9,7 @@ using System.Text;
 
 namespace nfec
 {
-    [ClassInterface(ClassInterfaceType.AutoDual)]
-    [ComVisible(true)]
-    [ProgId("nfec.nfecsharp")]
-    public class nfecsharp : Infecsharp
+    public partial class nfecsharp : Infecsharp
     {
         public string GerarLote(string pathNFe, int idLote)
         {

@@ -14,9 +14,6 @@ namespace nfec
 	/// <summary>
 	/// Descrição resumida de nfecsharp.
 	/// </summary>
-	[ComVisible(true)]
-	[ClassInterface(ClassInterfaceType.AutoDual)]
-	[ProgId("nfec.nfecsharp")]
     public partial class nfecsharp : Infecsharp
     {
         public string NfeInutilizacao(string ano, string nNFIni, string nNFFin, string xJust)

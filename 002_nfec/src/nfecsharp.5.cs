@@ -1,13 +1,9 @@
 using System;
 using System.Runtime.InteropServices;
 using System.Windows.Forms;
-using nfe;
 
 namespace nfec
 {	
-	[ComVisible(true)]
-	[ProgId("nfec.nfecsharp")]
-	[ClassInterface(ClassInterfaceType.AutoDual)]
 	public partial class nfecsharp : Infecsharp
 	{		
 		public string NfeRetRecepcao(string nRec)

@@ -13,10 +13,6 @@ namespace nfec
 {
     public partial class nfecsharp : Infecsharp
     {
-        [DllImport("nfedel.dll", CallingConvention = CallingConvention.StdCall,
-            EntryPoint = "ImprimeDanfe", CharSet = CharSet.Ansi)]
-        private static extern bool ImprimeDanfe(string pathXML, string pathPDF, int ambiente, int tipoImp, bool formSeguranca);
-
         #region INFe Members
 
         public string NfeCancelamento(string chNFe, string nProt, string xJust)

@@ -17,6 +17,18 @@ namespace nfec
         [DllImport("nfedel.dll", EntryPoint = "ImprimeDanfe", CharSet = CharSet.Ansi, CallingConvention = CallingConvention.StdCall)]
         static extern bool ImprimeDanfe(String pathXML, String pathPDF, Int32 ambiente, Int32 tipoImp, bool formSeguranca);
         #endregion
+
+        /// <summary>Dígito verificador da chave de acesso: módulo 11, pesos 2 a 9 da direita; resto 0 ou 1 dá 0.</summary>
+        private static int DigitoModulo11(string chave)
+        {
+            int soma = 0, peso = 2;
+            for (int i = chave.Length - 1; i >= 0; i--)
+            {
+                soma += (chave[i] - '0') * peso;
+                peso = (peso == 9) ? 2 : peso + 1;
+            }
+            return (soma % 11 < 2) ? 0 : 11 - soma % 11;
+        }
     }
     #endregion
 }

@@ -22,7 +22,7 @@ namespace nfec
                 nfec.NFeInutilizacao2.NfeInutilizacao2 cteWS = new nfec.NFeInutilizacao2.NfeInutilizacao2();
                 nfec.NFeInutilizacao2.nfeCabecMsg cabecWS = new nfec.NFeInutilizacao2.nfeCabecMsg();
                 //Cabeçalho...
-                cabecWS.cUF = Convert.ToString(this.CodUFIBGE(chaveReg.GetValue("VALOR_UF_PLACEHOLDER").ToString()));
+                cabecWS.cUF = Convert.ToString(CodUFIBGE(chaveReg.GetValue("VALOR_UF_PLACEHOLDER").ToString()));
                 cabecWS.versaoDados = chaveReg.GetValue("VALOR_VERSAO_PLACEHOLDER").ToString();
                 cteWS.Url = hostWS;
                 cteWS.nfeCabecMsgValue = cabecWS;

@@ -33,7 +33,7 @@ namespace nfec
                 System.Xml.XmlDocument doc = new System.Xml.XmlDocument();
                 System.Xml.XmlNode NodeRetorno;
 
-                Cab.cUF = this.CodUFIBGE(RegAcess.GetValue("UFResponsavel").ToString()).ToString();
+                Cab.cUF = CodUFIBGE(RegAcess.GetValue("UFResponsavel").ToString()).ToString();
                 Cab.versaoDados = RegAcess.GetValue("ServVerNFeConsulta").ToString();
                 NfeConsulta2.Url = hostWS;
                 NfeConsulta2.nfeCabecMsgValue = Cab;

@@ -3,7 +3,7 @@ using System.Security.Permissions;
 using System.Web;
 
 namespace nfec {
-	internal class util {
+	internal partial class util {
 		public static string TirarAcentos(string texto) {
     string s = "";
     string c = "";

@@ -5,9 +5,10 @@ using System.Text.RegularExpressions;
 
 namespace nfec
 {
-    class util
+    partial class util
     {
         public static bool ret = false;
+        private const string namespaceNFe = "http://www.portalfiscal.inf.br/nfe";
 
         public static int CodUFIBGE(string UF)
         {
