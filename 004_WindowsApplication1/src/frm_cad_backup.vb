@@ -384,13 +384,12 @@ Public Class frm_cad_backup
                 Dim sTexto As String
                 ' The path is wrapped in double quotes (Chr(34)) so a file name with spaces
                 ' reaches mysqldump as one argument. -r makes mysqldump write the dump to that
-                ' file itself. The executable is called by its full path, so it must exist at that
-                ' location.
-                sTexto = "C:\Program Files\MySQL\MySQL Server 5.0\bin\mysqldump --opt --password=YOUR_PASSWORD --user=root --database commerce -r " & Chr(34) & Caminho_de_Backup & Chr(34) & " "
+                ' file itself, with the credentials, host and port of the program's connection.
+                sTexto = "mysqldump --opt --password=" & MyConex.Senha & " --user=" & MyConex.User & " --host=" & MyConex.Host & " --port=" & MyConex.Porta & " --databases commerce -r " & Chr(34) & Caminho_de_Backup & Chr(34) & " "
                 ' Shell throws only when the process cannot be started, for example when the
-                ' executable is not at that path. An error reported by mysqldump itself does not
+                ' executable is not found. An error reported by mysqldump itself does not
                 ' reach the Catch below.
-                Shell(sTexto, vbMinimizedFocus)
+                Shell(sTexto, vbMinimizedFocus, True)
                 MsgBox("Backup realizado com sucesso.", MsgBoxStyle.Information, "Informação")
             Catch ex As Exception
                 MsgBox("Erro ao fazer cópia de segurança. Tente novamente.", MsgBoxStyle.Critical, "Erro.")
@@ -415,9 +414,9 @@ Public Class frm_cad_backup
                 Dim sTexto As String
                 ' The chosen file name is quoted with Chr(34) in the same way as in the backup, so
                 ' a path with spaces stays one piece.
-                sTexto = "C:\Program Files\MySQL\MySQL Server 5.0\bin\mysql -user=root -password=YOUR_PASSWORD database commerce < " & Chr(34) & vcaminho & Chr(34) & ""
+                sTexto = "mysql --user=" & MyConex.User & " --password=" & MyConex.Senha & " --host=" & MyConex.Host & " --port=" & MyConex.Porta & " --database=commerce -e " & Chr(34) & "source " & vcaminho & Chr(34) & ""
 
-                Shell(sTexto)
+                Shell(sTexto, , True)
                 MsgBox("Restauração efetuada com sucesso.", MsgBoxStyle.Information, "Informação.")
 
             Catch ex As Exception

@@ -53,6 +53,8 @@ Partial Public Class frm_menu
             vInicio_Montagem_SMS = TB!inicio_montagem_sms
             vTermino_Montagem_SMS = TB!termino_montagem_sms
             vEntrega_Mercadoria_SMS = TB!entrega_mercadoria_sms
+            vSmtp_Empresa = TB!smtp_empresa
+            vPorta = TB!porta
 
             vAutonumeracao_OC = TB!autonumeracao_oc
 

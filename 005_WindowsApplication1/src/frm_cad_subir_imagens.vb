@@ -19,7 +19,7 @@ Public Class frm_cad_subir_imagens
         ' Any failure, including an error reply from the server, is rethrown as a plain Exception
         ' that carries only the message.
         Try
-            path = ("ftp://www.uploads.example" & "/projetos/" & txt_id_venda.Text)
+            path = (My.Settings.Servidor_FTP & "/projetos/" & txt_id_venda.Text)
             ftpRequest = DirectCast(System.Net.FtpWebRequest.Create(New Uri(path)), System.Net.FtpWebRequest)
             ftpRequest.Method = System.Net.WebRequestMethods.Ftp.MakeDirectory
             ftpRequest.UseBinary = True 'false, for text files.
@@ -113,7 +113,7 @@ Public Class frm_cad_subir_imagens
             If txt_observacao.Text <> "" Then
                 If txt_caminho_imagem.Text <> "" Then
                     Dim pasta As String = Path.GetFileName(txt_caminho_imagem.Text)
-                    Dim UrlFtp As String = "ftp://www.uploads.example" & "/projetos/" & txt_id_venda.Text & "/"
+                    Dim UrlFtp As String = My.Settings.Servidor_FTP & "/projetos/" & txt_id_venda.Text & "/"
                     ' Only the file name is kept, and overwrite is on, so a second file with the
                     ' same name replaces the first on the server while another row is still
                     ' inserted.
@@ -213,7 +213,7 @@ Public Class frm_cad_subir_imagens
         nome_imagem = dbg_imagem(2, dbg_imagem.CurrentRow.Index).Value
         ' The preview URL is built from the padded id and the file name in column 2, the same
         ' names used for the upload.
-        Dim url_da_imagem As String = "https://www.uploads.example/uploads.example/admin/projetos/" & txt_id_venda.Text & "/" & nome_imagem
+        Dim url_da_imagem As String = My.Settings.Servidor_Imagens & "/projetos/" & txt_id_venda.Text & "/" & nome_imagem
         pct_imagem.ImageLocation = url_da_imagem
     End Sub
 

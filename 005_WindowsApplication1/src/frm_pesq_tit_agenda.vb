@@ -84,7 +84,7 @@ Public Class frm_pesq_tit_agenda
         Dim attachment As System.Net.Mail.Attachment
 
         Dim vEnviado As Boolean = False
-        smtp = New System.Net.Mail.SmtpClient("mail.empresa.example", "587")
+        smtp = New System.Net.Mail.SmtpClient(My.Settings.Servidor_SMTP, My.Settings.Porta_SMTP)
         message = New System.Net.Mail.MailMessage
 
         message.To.Add(New System.Net.Mail.MailAddress(vPesquisa1, "Aviso de vencimento"))

@@ -57,7 +57,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://services.example:443/webservices/webservice.php")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:40200/webservices/webservice.php")>  _
         Public ReadOnly Property WinNet_WebServicePelvatec_ServicosPelvatec() As String
             Get
                 Return CType(Me("WinNet_WebServicePelvatec_ServicosPelvatec"),String)
