@@ -54,14 +54,14 @@ Module Mdl_Funcoes
     ''' The first digitos characters of texto.
     ''' </summary>
     Public Function CortaTexto(ByVal texto As String, ByVal digitos As Integer) As String
-        Return IIf(texto.Length > digitos, texto.Substring(0, digitos), texto)
+        Return If(texto.Length > digitos, texto.Substring(0, digitos), texto)
     End Function
 
     ''' <summary>
     ''' The last digitos characters of texto: 2012 and 2 give "12".
     ''' </summary>
     Public Function CortaTextoEsquerda(ByVal texto As String, ByVal digitos As Integer) As String
-        Return IIf(texto.Length > digitos, texto.Substring(texto.Length - digitos), texto)
+        Return If(texto.Length > digitos, texto.Substring(texto.Length - digitos), texto)
     End Function
 
 End Module
