@@ -71,6 +71,12 @@ Partial Public Class frm_menu
             vCGC_EMITENTE = TB!CNPJ
             ' vAliquota_Simples is filled from the aliquota_icms column.
             vAliquota_Simples = TB!aliquota_icms
+            vSmtp_Empresa = TB!smtp_empresa
+            vPorta = TB!porta
+            vData_Entrega_Automatica = TB!data_entrega_automatica
+            vAgenda_Vendas = TB!agenda_vendas
+            vSistema_Comissao_Montador = TB!sistema_comissao_montador
+            vPrazo_Entrega_Futura = TB!prazo_entrega_futura
             ' The title uses razao_social from the same first row. It only appears when the
             ' company row exists.
             Me.Text = "Menu do sistema WMobile. Usuário: " & vUsuario & " Empresa: " & TB.Fields!razao_social.Value
@@ -103,6 +109,8 @@ Partial Public Class frm_menu
             TB.MoveFirst()
             ' This value is stored for later use rather than applied to a menu item.
             vRevisao_Projeto_Acesso = TB!revisao_projeto
+            vAltera_Valor_Promob = TB!altera_valor_promob
+            vAstec_C_Zero = TB!astec_c_zero
             ' Each flag below enables its item only when it equals the text "1". Any other value,
             ' including "0", disables it.
             If TB!empresa = "1" Then
@@ -742,7 +750,51 @@ Partial Public Class frm_menu
                 BackupRestoreToolStripMenuItem.Enabled = False
             End If
         End If
+        Carregar_Empresas()
 
+        'Abre o gerenciamento escolhido no cadastro do usuário
+        Select Case vTipo_Agenda
+            Case "Venda"
+                frm_agenda.MdiParent = Me
+                frm_agenda.Show()
+            Case "Administrativo"
+                frm_pesq_gerenciamento_venda.MdiParent = Me
+                frm_pesq_gerenciamento_venda.Show()
+            Case "Financeiro"
+                frm_agenda_financeiro.MdiParent = Me
+                frm_agenda_financeiro.Show()
+            Case "Compras"
+                frm_agenda_compra.MdiParent = Me
+                frm_agenda_compra.Show()
+        End Select
+    End Sub
+
+    Private vIds_Empresa As New List(Of String)
+
+    Private Sub Carregar_Empresas()
+        TB = New ADODB.Recordset
+        TB.CursorLocation = CursorLocationEnum.adUseClient
+        TB.Open("Select id_empresa, razao_social from empresa order by id_empresa", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        CMB_RAZAO_EMPRESA.Items.Clear()
+        vIds_Empresa.Clear()
+        Do While Not TB.EOF
+            vIds_Empresa.Add(TB.Fields("id_empresa").Value & "")
+            CMB_RAZAO_EMPRESA.Items.Add(TB.Fields("razao_social").Value & "")
+            TB.MoveNext()
+        Loop
+        TB.Close()
+        If vId_Empresa_Menu <> "" Then
+            TXT_ID_EMPRESA.Text = vId_Empresa_Menu
+            CMB_RAZAO_EMPRESA.Text = vRazao_Empresa_Menu
+        ElseIf CMB_RAZAO_EMPRESA.Items.Count > 0 Then
+            CMB_RAZAO_EMPRESA.SelectedIndex = 0
+        End If
+    End Sub
+
+    Private Sub CMB_RAZAO_EMPRESA_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMB_RAZAO_EMPRESA.SelectedIndexChanged
+        If CMB_RAZAO_EMPRESA.SelectedIndex >= 0 Then
+            TXT_ID_EMPRESA.Text = vIds_Empresa(CMB_RAZAO_EMPRESA.SelectedIndex)
+        End If
     End Sub
 
 #End Region

@@ -39,4 +39,6 @@ Partial Class frm_menu
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CadastroPermuta As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FichaKardexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMB_RAZAO_EMPRESA As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents TXT_ID_EMPRESA As System.Windows.Forms.ToolStripTextBox
 End Class

@@ -423,8 +423,8 @@ Partial Public Class frm_menu
 
     Private Sub ConfigurarVendaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfigurarVendaToolStripMenuItem.Click
 
-        frm_cad_config_venda.MdiParent = Me
-        frm_cad_config_venda.Show()
+        frm_cad_astec.MdiParent = Me
+        frm_cad_astec.Show()
     End Sub
 
     Private Sub PósVendaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PósVendaToolStripMenuItem.Click
@@ -666,5 +666,123 @@ Partial Public Class frm_menu
         frm_cad_perca_produto.MdiParent = Me
         frm_cad_perca_produto.Show()
 
+    End Sub
+    Private Sub EmpresaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmpresaToolStripMenuItem1.Click
+        frm_cad_empresa.MdiParent = Me
+        frm_cad_empresa.Show()
+    End Sub
+
+    Private Sub FinanceiraToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FinanceiraToolStripMenuItem.Click
+        frm_cad_financeira.MdiParent = Me
+        frm_cad_financeira.Show()
+    End Sub
+
+    Private Sub CadastroDeCondominioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CadastroDeCondominioToolStripMenuItem.Click
+        frm_cad_condominio.MdiParent = Me
+        frm_cad_condominio.Show()
+    End Sub
+
+    Private Sub FichaKardexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FichaKardexToolStripMenuItem.Click
+        frm_rel_kardex.MdiParent = Me
+        frm_rel_kardex.Show()
+    End Sub
+
+    Private Sub CadastroLiberacaoFinanceira_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CadastroLiberacaoFinanceira.Click
+        frm_cad_liberacao_financeira.MdiParent = Me
+        frm_cad_liberacao_financeira.Show()
+    End Sub
+
+    Private Sub CadastroPermuta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CadastroPermuta.Click
+        frm_cad_permuta.MdiParent = Me
+        frm_cad_permuta.Show()
+    End Sub
+
+    Private Sub RelaçãoDeComissãoExternaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RelaçãoDeComissãoExternaToolStripMenuItem.Click
+        frm_rel_comissoes_externas.MdiParent = Me
+        frm_rel_comissoes_externas.Show()
+    End Sub
+
+    Private Sub RelaçãoDeApuraçãoDeResultadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RelaçãoDeApuraçãoDeResultadosToolStripMenuItem.Click
+        frm_rel_apura_resultado.MdiParent = Me
+        frm_rel_apura_resultado.Show()
+    End Sub
+
+    Private Sub LançamentoDeFaltasDosFuncionárioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LançamentoDeFaltasDosFuncionárioToolStripMenuItem.Click
+        frm_cad_falta_funcionario.MdiParent = Me
+        frm_cad_falta_funcionario.Show()
+    End Sub
+
+    Private Sub LançamentoDeHorasExtrasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LançamentoDeHorasExtrasToolStripMenuItem.Click
+        frm_cad_horas_extras.MdiParent = Me
+        frm_cad_horas_extras.Show()
+    End Sub
+
+    Private Sub MontagemDePagametoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MontagemDePagametoToolStripMenuItem.Click
+        frm_cad_montar_pagamento.MdiParent = Me
+        frm_cad_montar_pagamento.Show()
+    End Sub
+
+    Private Sub acompanhamentodevenda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles acompanhamentodevenda.Click
+        frm_pesq_acompanhamento_venda.MdiParent = Me
+        frm_pesq_acompanhamento_venda.Show()
+    End Sub
+
+    Private Sub ListaDeProdutosPerdidosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListaDeProdutosPerdidosToolStripMenuItem.Click
+        frm_rel_perca_produto.MdiParent = Me
+        frm_rel_perca_produto.Show()
+    End Sub
+
+    Private Sub ReciboDeEntregaDeMercadoriaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReciboDeEntregaDeMercadoriaToolStripMenuItem.Click
+        frm_rel_recibo_entrega.MdiParent = Me
+        frm_rel_recibo_entrega.Show()
+    End Sub
+
+    Private Sub ControleDeMontagemToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControleDeMontagemToolStripMenuItem.Click
+        frm_cad_controle_montagem.MdiParent = Me
+        frm_cad_controle_montagem.Show()
+    End Sub
+
+    Private Sub RelaçãoDePedidoÀFábricaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RelaçãoDePedidoÀFábricaToolStripMenuItem.Click
+        frm_rel_pedido_fabrica.MdiParent = Me
+        frm_rel_pedido_fabrica.Show()
+    End Sub
+
+    Private Sub RelaçãoDeOrdemDeMontagemToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RelaçãoDeOrdemDeMontagemToolStripMenuItem.Click
+        frm_rel_ordem_montagem.MdiParent = Me
+        frm_rel_ordem_montagem.Show()
+    End Sub
+
+    Private Sub BackupRestoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupRestoreToolStripMenuItem.Click, LimparTabelasToolStripMenuItem.Click
+        frm_cad_backup.MdiParent = Me
+        frm_cad_backup.Show()
+    End Sub
+
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+        frm_cad_atendimento.MdiParent = Me
+        frm_cad_atendimento.Show()
+    End Sub
+
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+        frm_cad_vendas.MdiParent = Me
+        frm_cad_vendas.Show()
+    End Sub
+
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        frm_cad_astec.MdiParent = Me
+        frm_cad_astec.Show()
+    End Sub
+
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+        frm_cad_condominio.MdiParent = Me
+        frm_cad_condominio.Show()
+    End Sub
+
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+        frm_pesq_resumo_cliente.MdiParent = Me
+        frm_pesq_resumo_cliente.Show()
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        Me.Close()
     End Sub
 End Class

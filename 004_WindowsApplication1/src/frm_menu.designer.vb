@@ -139,6 +139,8 @@ Partial Class frm_menu
         Me.ToolStripButton6 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton7 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.CMB_RAZAO_EMPRESA = New System.Windows.Forms.ToolStripComboBox()
+        Me.TXT_ID_EMPRESA = New System.Windows.Forms.ToolStripTextBox()
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Me.BottomToolStripPanel = New System.Windows.Forms.ToolStripPanel()
         Me.TopToolStripPanel = New System.Windows.Forms.ToolStripPanel()
@@ -936,7 +938,7 @@ Partial Class frm_menu
         'ToolStrip
         '
         Me.ToolStrip.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton4, Me.ToolStripButton3, Me.ToolStripButton5, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton2})
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton4, Me.ToolStripButton3, Me.ToolStripButton5, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton2, Me.CMB_RAZAO_EMPRESA, Me.TXT_ID_EMPRESA})
         Me.ToolStrip.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip.Name = "ToolStrip"
         Me.ToolStrip.Size = New System.Drawing.Size(1370, 38)
@@ -1009,6 +1011,18 @@ Partial Class frm_menu
         Me.ToolStripButton2.Size = New System.Drawing.Size(32, 35)
         Me.ToolStripButton2.Text = "Sair"
         Me.ToolStripButton2.TextImageRelation = System.Windows.Forms.TextImageRelation.TextAboveImage
+        '
+        'CMB_RAZAO_EMPRESA
+        '
+        Me.CMB_RAZAO_EMPRESA.Name = "CMB_RAZAO_EMPRESA"
+        Me.CMB_RAZAO_EMPRESA.Size = New System.Drawing.Size(250, 38)
+        Me.CMB_RAZAO_EMPRESA.ToolTipText = "Empresa"
+        '
+        'TXT_ID_EMPRESA
+        '
+        Me.TXT_ID_EMPRESA.Name = "TXT_ID_EMPRESA"
+        Me.TXT_ID_EMPRESA.ReadOnly = True
+        Me.TXT_ID_EMPRESA.Size = New System.Drawing.Size(40, 38)
         '
         'BottomToolStripPanel
         '

@@ -161,4 +161,17 @@ Module mod_declara_variavel
     ''' As on the line above, every SMS setting here is String because of the shared As.
     ''' </summary>
     Public vDestino_1_SMS, vDestino_2_SMS, vVenda_SMS, vVenda_Cliente_SMS, vUsar_SMS As String
+
+    'Usados pelas telas da versao 005
+    Public TBX As New ADODB.Recordset, TBPesqX As New ADODB.Recordset, TBPesq1X As New ADODB.Recordset, TBProd As New ADODB.Recordset
+    Public vNomeDoComputador, vNome_Usuario, vId_Empresa_Menu, vRazao_Empresa_Menu, vPesquisa4, vOnde_Vou, vArquivo, vCodEmpresaNF, vRazaoEmpresaNF, vHistorio_Parcelamento As String
+    Public vSmtp_Empresa, vPorta, vE_Mail_de_Envio, vSenha_E_Mail, vReferencia_Obrigatoria, vData_Entrega_Automatica, vDias_Uteis_Corridos_Entrega, vProduto_Planejado As String
+    Public vAgenda_Vendas, vTipo_Agenda, vSistema_Comissao_Montador, vAltera_Valor_Promob As String
+    Public vHoraNormal, vHNDomingo, vHNSegunda, vHNTerca, vHNQuarta, vHNQuinta, vHNSexta, vHNSabado As String
+    Public vHoraSomada, vHoraSomada1, vHoraSomada2, vMinutoSomado, vMinutoSomado1, vMinutoSomado2, vContador_Itens, vQtdeAmbienteSemValorPromob, vPrazo_Entrega_Futura, vAstec_C_Zero As Integer
+    Public vValor_Custo_Promob, xAliquota_ICMS, xFrete, xOutros, xMargem, xImposto, xComissao_Vendedor, xComissao_Indicador, xComissao_Montador As Double
+    Public xValor_ICMS, xValor_Frete, xValor_Outros, xValor_Vendedor, xValor_Indicador, xValor_Montador As Double
+    Public vValor_Aprox_Tributos, vAliq_Aprox_Tributos, vImposto_Federal, vImposto_Estadual, vCoeficienteLiquido As Double
+    Public vValor1, vValor2, vValor3, vValor4, vValor5, vValor6 As Double
+    Public vMedia_Consumo, vValor_Combustivel, vAditivo_Consumo, vMedida_DC, vMedida_FC As Double
 End Module

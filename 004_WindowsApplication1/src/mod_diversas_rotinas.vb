@@ -18,4 +18,13 @@ Module mod_diversas_rotinas
                 SoNumeros = Keyascii
         End Select
     End Function
+
+    'Guarda a rotina em execução para a mensagem de erro
+    Public Sub Rotina_Erro(ByVal vRotina As String)
+        smenserro = "Erro na rotina " & vRotina
+    End Sub
+
+    Public Function IsValidEmail(ByVal vEmail As String) As Boolean
+        Return System.Text.RegularExpressions.Regex.IsMatch(vEmail, "^[^@\s]+@[^@\s]+\.[^@\s]+$")
+    End Function
 End Module

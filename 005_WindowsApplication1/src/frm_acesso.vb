@@ -94,6 +94,7 @@ Public Class frm_acesso
 					vId_Empresa_Menu = TB.Fields("id_empresa_acesso").Value
 					vRazao_Empresa_Menu = TB.Fields("nome_empresa_acesso").Value
 					vAtend_Venda = TB.Fields("atend_venda").Value
+					vTipo_Agenda = TB.Fields("carregar_gerenciamento").Value
 					If vAtend_Venda = "" Then
 						vAtend_Venda = "Unico"
 					End If

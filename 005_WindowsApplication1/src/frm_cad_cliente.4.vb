@@ -152,12 +152,12 @@ L0:
         End If
     End Sub
     ''' <summary>
-    ''' SoNumerosMesmo returns 0 for a key it rejects. Marking that key handled keeps the character
+    ''' SoNumeros returns 0 for a key it rejects. Marking that key handled keeps the character
     ''' out of the box.
     ''' </summary>
     Private Sub txt_cep_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cep.KeyPress
         Dim Keyascii As Short = CShort(Asc(e.KeyChar))
-        Keyascii = SoNumerosMesmo(Keyascii)
+        Keyascii = SoNumeros(Keyascii)
         If Keyascii = 0 Then
             e.Handled = True
         End If

@@ -175,7 +175,7 @@ Public Class frm_pesq_conta_cliente
                         ' The value is positive when the installment is overdue and negative while
                         ' it is still due. For example, due 10/03 and today 15/03 gives 5, and due
                         ' 20/03 gives -5. It is 0 on the due day.
-                        Row.Cells.Item(8).Value = DateDiff(DateInterval.Day, vPesquisa0, vPesquisa1) ' aqui esta a diferença dos dias em aberto ou vencidos. 
+                        Row.Cells.Item(8).Value = DateDiff(DateInterval.Day, CDate(vPesquisa0), CDate(vPesquisa1)) ' aqui esta a diferença dos dias em aberto ou vencidos. 
 
 
                         vPesquisa0 = ""

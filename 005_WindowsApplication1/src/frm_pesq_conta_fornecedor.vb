@@ -153,7 +153,7 @@ Public Class frm_pesq_conta_fornecedor
                         ' Positive means days past due and negative means days left. Due 10/03
                         ' with today 15/03 gives 5; due 18/03 gives -3. Paid bills are also
                         ' counted up to today.
-                        dbg.Cells(8).Value = DateDiff(DateInterval.Day, vPesquisa0, vPesquisa1)
+                        dbg.Cells(8).Value = DateDiff(DateInterval.Day, CDate(vPesquisa0), CDate(vPesquisa1))
                         ' The payment date is shown only for paid bills, so open rows leave this
                         ' cell empty.
                         If TB.Fields("status").Value = "Pago" Then

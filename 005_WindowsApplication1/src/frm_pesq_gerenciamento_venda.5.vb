@@ -15,7 +15,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         If chk_entrega.Checked = True Then
             TB = New ADODB.Recordset
             TB.CursorLocation = adUseClient
-            TB.Open("Select * from venda_a where servico_terminado = 'Nao' and data_entrega >= '" & Format(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data_entrega <= '" & Format(dt_data_final.Value, "yyyy/MM/dd") & "' order by data_entrega", Conexao, adOpenDynamic, adLockOptimistic)
+            TB.Open("Select * from venda_a where servico_terminado = 'Nao' and data_entrega >= '" & Strings.Format(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data_entrega <= '" & Strings.Format(dt_data_final.Value, "yyyy/MM/dd") & "' order by data_entrega", Conexao, adOpenDynamic, adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -84,7 +84,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         celula.Cells(0).Value = TB.Fields("id_venda").Value
         celula.Cells(1).Value = TB.Fields("id_empresa").Value
         celula.Cells(2).Value = percentual1
-        celula.Cells(3).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
+        celula.Cells(3).Value = Strings.Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
 
         If vBandeira Then
             celula.Cells(4).Value = TB.Fields("razao_social").Value
@@ -92,11 +92,11 @@ Partial Public Class frm_pesq_gerenciamento_venda
             celula.Cells(4).Value = "***" & TB.Fields("razao_social").Value
         End If
 
-        celula.Cells(5).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
+        celula.Cells(5).Value = Strings.Format(TB.Fields("total_geral").Value, "##0.00").ToString
 
-        celula.Cells(10).Value = Format(vSoma1, "#####0.00").ToString
+        celula.Cells(10).Value = Strings.Format(vSoma1, "#####0.00").ToString
 
-        celula.Cells(11).Value = Format(vSoma1 * VCoeficienteLiquido, "##0.00").ToString
+        celula.Cells(11).Value = Strings.Format(vSoma1 * VCoeficienteLiquido, "##0.00").ToString
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
@@ -111,52 +111,52 @@ Partial Public Class frm_pesq_gerenciamento_venda
             Loop
         End If
 
-        celula.Cells(12).Value = Format(vSoma2, "##0.00").ToString
-        celula.Cells(15).Value = Format(vSoma3, "####0.00").ToString
+        celula.Cells(12).Value = Strings.Format(vSoma2, "##0.00").ToString
+        celula.Cells(15).Value = Strings.Format(vSoma3, "####0.00").ToString
 
-        celula.Cells(16).Value = Format(vSoma3 * VCoeficienteLiquido, "##0.00").ToString
+        celula.Cells(16).Value = Strings.Format(vSoma3 * VCoeficienteLiquido, "##0.00").ToString
 
-        celula.Cells(17).Value = Format(vSoma4, "###0.00").ToString
+        celula.Cells(17).Value = Strings.Format(vSoma4, "###0.00").ToString
 
 
         If celula.Cells(12).Value > 30 And celula.Cells(10).Value > 0 Then
-            celula.Cells(13).Value = Format(celula.Cells(11).Value / celula.Cells(12).Value, "##0.00")
+            celula.Cells(13).Value = Strings.Format(celula.Cells(11).Value / celula.Cells(12).Value, "##0.00")
         Else
             celula.Cells(13).Value = "0,00"
         End If
         If celula.Cells(12).Value > 30 And celula.Cells(7).Value > 0 Then
-            celula.Cells(14).Value = Format(celula.Cells(11).Value / celula.Cells(7).Value, "##0.00")
+            celula.Cells(14).Value = Strings.Format(celula.Cells(11).Value / celula.Cells(7).Value, "##0.00")
         Else
             celula.Cells(14).Value = "0,00"
         End If
 
         If celula.Cells(16).Value > 30 And celula.Cells(17).Value > 0 Then
-            celula.Cells(18).Value = Format(CDbl(celula.Cells(16).Value) / CDbl(celula.Cells(17).Value), "##0.00")
+            celula.Cells(18).Value = Strings.Format(CDbl(celula.Cells(16).Value) / CDbl(celula.Cells(17).Value), "##0.00")
         Else
             celula.Cells(18).Value = "0,00"
         End If
 
-        celula.Cells(20).Value = Format(CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value) - (CDbl(celula.Cells(12).Value) + CDbl(celula.Cells(17).Value)), "##0.00").ToString
+        celula.Cells(20).Value = Strings.Format(CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value) - (CDbl(celula.Cells(12).Value) + CDbl(celula.Cells(17).Value)), "##0.00").ToString
 
-        celula.Cells(21).Value = Format(celula.Cells(14).Value - celula.Cells(17).Value, "##0.00").ToString
+        celula.Cells(21).Value = Strings.Format(celula.Cells(14).Value - celula.Cells(17).Value, "##0.00").ToString
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from usuario where id_usuario = '" & TB.Fields("id_usuario").Value & "'", Conexao, adOpenDynamic, adLockOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
-            celula.Cells(22).Value = Format((CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value)) * (TBPesq.Fields("comissao").Value / 100), "##0.00").ToString
+            celula.Cells(22).Value = Strings.Format((CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value)) * (TBPesq.Fields("comissao").Value / 100), "##0.00").ToString
         End If
 
-        celula.Cells(23).Value = Format(((CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value)) * 0.07), "##0.00").ToString
+        celula.Cells(23).Value = Strings.Format(((CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value)) * 0.07), "##0.00").ToString
 
-        celula.Cells(24).Value = Format(((CDbl(celula.Cells(10).Value) + CDbl(celula.Cells(15).Value)) * 0.0743), "##0.00").ToString
+        celula.Cells(24).Value = Strings.Format(((CDbl(celula.Cells(10).Value) + CDbl(celula.Cells(15).Value)) * 0.0743), "##0.00").ToString
 
-        celula.Cells(25).Value = Format(((CDbl(celula.Cells(10).Value) + CDbl(celula.Cells(15).Value)) * 0.03), "##0.00").ToString
+        celula.Cells(25).Value = Strings.Format(((CDbl(celula.Cells(10).Value) + CDbl(celula.Cells(15).Value)) * 0.03), "##0.00").ToString
 
-        celula.Cells(26).Value = Format((CDbl(celula.Cells(22).Value) + CDbl(celula.Cells(23).Value) + CDbl(celula.Cells(24).Value) + CDbl(celula.Cells(25).Value)), "##0.00").ToString
+        celula.Cells(26).Value = Strings.Format((CDbl(celula.Cells(22).Value) + CDbl(celula.Cells(23).Value) + CDbl(celula.Cells(24).Value) + CDbl(celula.Cells(25).Value)), "##0.00").ToString
 
-        celula.Cells(27).Value = Format((CDbl(celula.Cells(20).Value) - CDbl(celula.Cells(26).Value)), "##0.00").ToString
+        celula.Cells(27).Value = Strings.Format((CDbl(celula.Cells(20).Value) - CDbl(celula.Cells(26).Value)), "##0.00").ToString
 
         celula.Cells(28).Value = TB.Fields("produto_chegou").Value
         celula.Cells(29).Value = TB.Fields("pedido_pago").Value
@@ -167,7 +167,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         celula.Cells(34).Value = TB.Fields("servico_terminado").Value
         celula.Cells(35).Value = TB.Fields("finalizado").Value
         celula.Cells(36).Value = TB.Fields("contrato_ok").Value
-        celula.Cells(37).Value = Format(TB.Fields("data_entrega").Value, "yyyy/MM/dd")
+        celula.Cells(37).Value = Strings.Format(TB.Fields("data_entrega").Value, "yyyy/MM/dd")
 
         celula.Cells(39).Value = percentual2
 

@@ -66,6 +66,16 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:40200/webservices/webservice.php")>  _
+        Public ReadOnly Property RenvaVo_WebServicePelvatec_ServicosPelvatec() As String
+            Get
+                Return CType(Me("RenvaVo_WebServicePelvatec_ServicosPelvatec"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Dsn=winnet;uid=root;pwd=YOUR_PASSWORD")>  _
         Public ReadOnly Property ConnectionString() As String
