@@ -275,7 +275,7 @@ Partial Public Class frm_cad_empresa
     ''' Resets quantidade_sms to '1.00' in every row of empresa, as the update has no WHERE clause,
     ''' and does so before the report is sent. If enviarSMS throws, the counter stays reset.
     ''' </summary>
-    Private Sub bt_enviar_quantidade_sms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_enviar_quantidade_sms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_enviar_quantidade_sms.Click
         sql = "update empresa set quantidade_sms = '1.00'"
         Conexao.Execute(sql)
         Dim ServicoSMS As New WebServicePelvatec.ServicosPelvatec
