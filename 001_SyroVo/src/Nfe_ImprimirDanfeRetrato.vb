@@ -69,6 +69,7 @@ Public Class Nfe_ImprimirDanfeRetrato
     Private Pagina As Integer
     Private ReadOnly Fonte As New Font("Arial", 7)
     Private ReadOnly Titulo As New Font("Arial", 5)
+    Private ReadOnly Linha As New StringFormat(StringFormatFlags.NoWrap)
     Private g As Graphics
     Private y As Single
 
@@ -91,7 +92,7 @@ Public Class Nfe_ImprimirDanfeRetrato
     End Sub
 
     ''' <summary>
-    ''' Draws a labelled box at the current line, x and w in hundredths of an inch.
+    ''' Draws a labelled box at the current line, x and w in points.
     ''' </summary>
     Private Sub Campo(ByVal rotulo As String, ByVal valor As String, ByVal x As Single, ByVal w As Single, Optional ByVal h As Single = 22)
         g.DrawRectangle(Pens.Black, x, y, w, h)
@@ -100,18 +101,21 @@ Public Class Nfe_ImprimirDanfeRetrato
     End Sub
 
     Private Sub Documento_PrintPage(sender As Object, e As PrintPageEventArgs) Handles Documento.PrintPage
+        ' Drawn in points (the page bounds come in hundredths of an inch), the one unit in which
+        ' Mono's printing places text and lines alike.
         g = e.Graphics
-        Dim esq As Single = e.MarginBounds.Left \ 2
-        Dim larg As Single = e.PageBounds.Width - 2 * esq
-        y = e.MarginBounds.Top \ 2
+        g.PageUnit = GraphicsUnit.Point
+        Dim esq As Single = e.MarginBounds.Left * 0.36F
+        Dim larg As Single = e.PageBounds.Width * 0.72F - 2 * esq
+        y = e.MarginBounds.Top * 0.36F
         Pagina += 1
 
         With Identificacao_Emitente
-            Campo("EMITENTE", .NOME & vbNewLine & .ENDERECO_COMPLETO & " - " & .MUNICIPIO & " - " & .UF & " CEP " & .CEP & " Fone " & .TELEFONE, esq, larg * 0.5, 50)
+            Campo("EMITENTE", .NOME & vbNewLine & .ENDERECO_COMPLETO & " - " & .MUNICIPIO & " - " & .UF & " CEP " & .CEP & " Fone " & .TELEFONE, esq, larg * 0.45, 50)
         End With
         With Dados_Nfe
-            Campo("DANFE", IIf(.TIPONOTA_NFE = 1, "1 - SAÍDA", "0 - ENTRADA") & vbNewLine & "Nº " & .NUMERO_NFE & "  Folha " & Pagina, esq + larg * 0.5, larg * 0.15, 50)
-            Campo("CHAVE DE ACESSO", .CHAVEACESSO_NFE, esq + larg * 0.65, larg * 0.35, 50)
+            Campo("DANFE", IIf(.TIPONOTA_NFE = 1, "1 - SAÍDA", "0 - ENTRADA") & vbNewLine & "Nº " & .NUMERO_NFE & "  Folha " & Pagina, esq + larg * 0.45, larg * 0.15, 50)
+            Campo("CHAVE DE ACESSO", System.Text.RegularExpressions.Regex.Replace(.CHAVEACESSO_NFE, "(\d{4})", "$1 "), esq + larg * 0.6, larg * 0.4, 50)
             y += 50
             Campo("NATUREZA DA OPERAÇÃO", .NATUREZA_NFE, esq, larg * 0.5)
             Campo("PROTOCOLO DE AUTORIZAÇÃO DE USO", .PROTOCOLO_NFE, esq + larg * 0.5, larg * 0.5)
@@ -149,9 +153,12 @@ Public Class Nfe_ImprimirDanfeRetrato
                 Dim c2() As String = {"VALOR DO FRETE", .VALOR_FRETE, "VALOR DO SEGURO", .VALOR_SEGURO, "DESCONTO", .DESCONTO, "OUTRAS DESPESAS", .OUTRAS_DESPESAS, "VALOR DO IPI", .VALOR_IPI}
                 For i As Integer = 0 To 4
                     Campo(c1(2 * i), c1(2 * i + 1), esq + i * larg / 5, larg / 5)
-                    Campo(c2(2 * i), c2(2 * i + 1), esq + i * larg / 5, larg / 5, 44)
                 Next
-                y += 44
+                y += 22
+                For i As Integer = 0 To 4
+                    Campo(c2(2 * i), c2(2 * i + 1), esq + i * larg / 5, larg / 5)
+                Next
+                y += 22
                 Campo("VALOR TOTAL DA NOTA", .VALOR_TOTAL_NOTA, esq + 4 * larg / 5, larg / 5)
             End With
             y += 30
@@ -168,8 +175,8 @@ Public Class Nfe_ImprimirDanfeRetrato
 
         ' Item table: one line per item, continued on the next page when the space runs out.
         Dim cols() As String = {"CÓDIGO", "DESCRIÇÃO", "NCM", "CST", "CFOP", "UN", "QUANT.", "V.UNIT.", "V.TOTAL", "BC ICMS", "V.ICMS", "V.IPI", "%ICMS", "%IPI"}
-        Dim w() As Single = {0.08, 0.24, 0.07, 0.04, 0.05, 0.04, 0.06, 0.07, 0.07, 0.07, 0.06, 0.05, 0.05, 0.05}
-        Dim rodape As Single = e.PageBounds.Height - e.MarginBounds.Top \ 2 - 60
+        Dim w() As Single = {0.08, 0.23, 0.08, 0.04, 0.05, 0.04, 0.06, 0.07, 0.07, 0.07, 0.06, 0.05, 0.05, 0.05}
+        Dim rodape As Single = e.PageBounds.Height * 0.72F - e.MarginBounds.Top * 0.36F - 60
         Dim x As Single = esq
         For i As Integer = 0 To cols.Length - 1
             Campo(cols(i), "", x, w(i) * larg, 10)
@@ -181,7 +188,7 @@ Public Class Nfe_ImprimirDanfeRetrato
                 Dim v() As String = {.DCodigoProd, .DDescricao, .DNCM, .DCST, .DCFOP, .DUNID, .DQT, .DVALORUNI, .DVALORTOTAL, .DBCALC_ICMS, .DVALORICMS, .DVALORIPI, .DALIQUOTAICMS, .DALIQUOTAIPI}
                 x = esq
                 For i As Integer = 0 To v.Length - 1
-                    g.DrawString(v(i), Fonte, Brushes.Black, New RectangleF(x + 1, y, w(i) * larg - 2, 12))
+                    g.DrawString(v(i), Fonte, Brushes.Black, New RectangleF(x + 1, y, w(i) * larg - 2, 12), Linha)
                     x += w(i) * larg
                 Next
             End With
