@@ -71,8 +71,6 @@ Partial Public Class frm_menu
             vCGC_EMITENTE = TB!CNPJ
             ' vAliquota_Simples is filled from the aliquota_icms column.
             vAliquota_Simples = TB!aliquota_icms
-            vSmtp_Empresa = TB!smtp_empresa
-            vPorta = TB!porta
             vData_Entrega_Automatica = TB!data_entrega_automatica
             vAgenda_Vendas = TB!agenda_vendas
             vSistema_Comissao_Montador = TB!sistema_comissao_montador
