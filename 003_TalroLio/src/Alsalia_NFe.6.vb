@@ -1642,6 +1642,21 @@ Partial Public Class Alsalia_NFe
 
             End Select
         End If
+        ' A server named in NFe\Servidor (the local SEFAZ stand-in, say) takes every service, each
+        ' under the page name of its address above.
+        Dim Servidor As String = Registro("Servidor", , "NFe")
+        If Servidor <> "" Then
+            URLRecepcao = Servidor & Mid(URLRecepcao, InStrRev(URLRecepcao, "/") + 1)
+            URLRetRecepcao = Servidor & Mid(URLRetRecepcao, InStrRev(URLRetRecepcao, "/") + 1)
+            URLCancelamento = Servidor & Mid(URLCancelamento, InStrRev(URLCancelamento, "/") + 1)
+            URLInutilizacao = Servidor & Mid(URLInutilizacao, InStrRev(URLInutilizacao, "/") + 1)
+            URLConsultaProtocolo = Servidor & Mid(URLConsultaProtocolo, InStrRev(URLConsultaProtocolo, "/") + 1)
+            URLStatusServico = Servidor & Mid(URLStatusServico, InStrRev(URLStatusServico, "/") + 1)
+            URLConsultaCadastro = Servidor & Mid(URLConsultaCadastro, InStrRev(URLConsultaCadastro, "/") + 1)
+            URLEvento = Servidor & Mid(URLEvento, InStrRev(URLEvento, "/") + 1)
+            URLDownloadNF = Servidor & Mid(URLDownloadNF, InStrRev(URLDownloadNF, "/") + 1)
+            URLConsultaDestino = Servidor & Mid(URLConsultaDestino, InStrRev(URLConsultaDestino, "/") + 1)
+        End If
         ' Returns the field rather than a local value, so when no Case matches, the caller
         ' receives the abbreviation left by the previous call.
         Return UFSigla

@@ -701,7 +701,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
 				oCertSelecionado = New System.Security.Cryptography.X509Certificates.X509Certificate2
 
 				'Abro o reservatório de certificados do usuário  
-				oStoreLocal = New System.Security.Cryptography.X509Certificates.X509Store("MY", System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
+				oStoreLocal = New System.Security.Cryptography.X509Certificates.X509Store("My", System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
 				' OpenExistingOnly throws if the MY store does not exist instead of creating it,
 				' and the Catch then returns False.
 				oStoreLocal.Open(System.Security.Cryptography.X509Certificates.OpenFlags.OpenExistingOnly)
@@ -751,7 +751,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
                 Dim oCertTemp As New System.Security.Cryptography.X509Certificates.X509Certificate2
 
                 'Abro o reservatório de certificados do usuário  
-                Dim oStore As New System.Security.Cryptography.X509Certificates.X509Store("MY", System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
+                Dim oStore As New System.Security.Cryptography.X509Certificates.X509Store("My", System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
                 oStore.Open(System.Security.Cryptography.X509Certificates.OpenFlags.OpenExistingOnly)
 
                 'Carrego os certificados encontrados  
@@ -1016,7 +1016,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
 
             ' carrega os certificados 
             Dim oCert As New System.Security.Cryptography.X509Certificates.X509Certificate2
-            Dim oStore As New System.Security.Cryptography.X509Certificates.X509Store("MY", System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
+            Dim oStore As New System.Security.Cryptography.X509Certificates.X509Store("My", System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
             oStore.Open(System.Security.Cryptography.X509Certificates.OpenFlags.OpenExistingOnly)
             Dim oCertCol As System.Security.Cryptography.X509Certificates.X509Certificate2Collection = oStore.Certificates
             ' Signing always takes the certificate from the CurrentUser MY store, found by the

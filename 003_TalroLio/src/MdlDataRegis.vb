@@ -45,7 +45,7 @@ Module MdlDataRegis
     Public DLLG2Handle As Integer
     Public CodErro As Integer
     Public NomeErro As String
-    Public Circunstancia As String
+    Public Circunstancia As String = ""
     Public ValorRetorno As String
     ''' <summary>
     ''' Every wrapper has a parameter with this same name, which hides this field inside the
@@ -58,7 +58,7 @@ Module MdlDataRegis
     ''' lookup leave the earlier value in place.
     ''' </summary>
     Public Retorno1 As String
-    Public Retorno2 As String
+    Public Retorno2 As String = ""
     Public Retorno3 As String
     ''' <summary>
     ''' Ret1 keeps ExecutaComando's result and Ret2 the error code read after it. The wrappers

@@ -47,6 +47,7 @@ Module MdlEpson
     Public Declare Function EPSON_Config_Aliquota Lib "InterfaceEpson.dll" (ByVal Aliquota As String, ByVal ISS As Boolean) As Integer
 
     Public Function RetornoEpson() As Boolean
+        If iRetorno = 0 Then Return True
         MsgBox("Retorno EPSON...!!!" & vbCr & vbCr & "Erro nº.: " & Hex(iRetorno), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TalroLio")
         Return False
     End Function
