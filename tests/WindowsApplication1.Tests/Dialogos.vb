@@ -1,0 +1,30 @@
+''' <summary>
+''' Answers the modal dialogs that a handler opens while a test runs it: a file dialog gets Arquivo, an
+''' input box gets Texto, a message box its first button (OK or Yes).
+''' </summary>
+Friend Class Dialogos
+    Implements IDisposable
+
+    Public Arquivo As String = ""
+    Public Texto As String = ""
+    Private WithEvents Relogio As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+
+    Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
+        For i As Integer = Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
+            Dim f As Windows.Forms.Form = Windows.Forms.Application.OpenForms(i)
+            If Not (f.Modal AndAlso f.Visible) Then Continue For
+            Dim botao As Windows.Forms.Button = Nothing
+            For Each c As Windows.Forms.Control In f.Controls
+                If c.GetType Is GetType(Windows.Forms.ComboBox) AndAlso Not c.Text.Contains("*") Then c.Text = Arquivo
+                If TypeOf c Is Windows.Forms.TextBox Then c.Text = Texto
+                If TypeOf c Is Windows.Forms.Button AndAlso c.Visible AndAlso (botao Is Nothing OrElse c.Text = "Save" OrElse c.Text = "Open") Then botao = CType(c, Windows.Forms.Button)
+            Next
+            f.BeginInvoke(New Windows.Forms.MethodInvoker(AddressOf botao.PerformClick))
+            Exit For
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Relogio.Dispose()
+    End Sub
+End Class
