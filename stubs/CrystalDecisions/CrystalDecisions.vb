@@ -67,7 +67,10 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Return "Relatório: " & ResourceName & vbCrLf & "Fórmula de seleção: " & RecordSelectionFormula
         End Function
 
+        ''' <summary>Writes what the viewer shows to fileName; the program's Windows paths (c:\...) become folders here.</summary>
         Public Sub ExportToDisk(formatType As [Shared].ExportFormatType, fileName As String)
+            fileName = fileName.Replace("\"c, IO.Path.DirectorySeparatorChar)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(fileName)))
             IO.File.WriteAllText(fileName, formatType.ToString() & vbCrLf & ToString())
         End Sub
     End Class
