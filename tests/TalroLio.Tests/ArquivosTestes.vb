@@ -1,0 +1,73 @@
+''' <summary>The exchange files: SPED Fiscal, SPED PIS/COFINS, Sintegra and the PAF-ECF files with their EAD signature.</summary>
+Public Class ArquivosTestes
+    Implements IClassFixture(Of Ambiente)
+
+    ''' <summary>Block 9 counts every record written, itself included, and 9999 the lines of the file.</summary>
+    <Fact>
+    Public Sub SPED_Fiscal_Com_Encerramento()
+        Dim s As New Global.TalroLio.Alsalia_SPED_FI With {.Arquivo = Ambiente.Pasta & "sped-fiscal.txt"}
+        s.Registro_0000("009", "0", "01/01/2024", "31/01/2024", "EMPRESA TESTE", "11.222.333/0001-81", "", "SP", "111111111111", "3550308", "", "", "A", "1")
+        s.Registro_0005("TESTE", "01001000", "RUA A", "1", "", "CENTRO", "1133334444", "", "")
+        s.Registro_0990()
+        s.Registro_9001("0")
+        s.Registro_9900()
+        s.Registro_9999()
+        Dim l() As String = File.ReadAllLines(s.Arquivo)
+        Assert.Equal("|0000|009|0|01012024|31012024|EMPRESA TESTE|11222333000181||SP|111111111111|3550308|||A|1|", l(0))
+        Assert.Equal({"|0990|4|", "|9001|0|", "|9900|0000|1|"}, l.Skip(3).Take(3))
+        Assert.Contains("|9900|9900|8|", l)
+        Assert.Equal("|9999|" & l.Length & "|", l.Last)
+    End Sub
+
+    <Fact>
+    Public Sub SPED_PIS_COFINS_Com_Encerramento()
+        Dim s As New Global.TalroLio.Alsalia_SPED_PC With {.Arquivo = Ambiente.Pasta & "sped-pc.txt"}
+        s.Registro_0000("002", "0", "0", "", "01/01/2024", "31/01/2024", "EMPRESA TESTE", "11222333000181", "SP", "3550308", "", "00", "1")
+        s.Registro_0990()
+        s.Registro_9001("0")
+        s.Registro_9900()
+        s.Registro_9999()
+        Dim l() As String = File.ReadAllLines(s.Arquivo)
+        Assert.Equal({"|0000|002|0|0||01012024|31012024|EMPRESA TESTE|11222333000181|SP|3550308||00|1|", "|0001|0|", "|0990|3|"}, l.Take(3))
+        Assert.Contains("|9900|9900|7|", l)
+        Assert.Equal("|9999|" & l.Length & "|", l.Last)
+    End Sub
+
+    <Fact>
+    Public Sub Sintegra_Registros_De_126_Posicoes()
+        Dim s As New Global.TalroLio.Alsalia_Sintegra With {.ArquivoSintegra = Ambiente.Pasta & "sintegra.txt"}
+        s.Registro_10("11222333000181", "111111111111", "EMPRESA TESTE", "SAO PAULO", "SP", "1133334444", "01/01/2024", "31/01/2024", "3", "3", "1")
+        s.Registro_11("RUA A", "1", "", "CENTRO", "01001000", "JOAO", "1133334444")
+        s.Registro_50("99888777000100", "ISENTO", "10/01/2024", "SP", "55", "1", "123", "5102", "P", 100, 100, 18, 0, 0, 18, "N")
+        Dim l() As String = File.ReadAllLines(s.ArquivoSintegra)
+        Assert.Equal({126, 126, 126}, l.Select(Function(x) x.Length))
+        Assert.Equal({"10", "11", "50"}, l.Select(Function(x) x.Substring(0, 2)))
+        Assert.StartsWith("1011222333000181", l(0))
+        Assert.EndsWith("2024010120240131331", l(0))
+    End Sub
+
+    ''' <summary>The product table of the PAF, then its MD5 and the EAD line signed with a new key pair.</summary>
+    <Fact>
+    Public Sub PAF_Tabela_De_Produtos_Assinada()
+        Dim p As New Global.TalroLio.Alsalia_PAF With {.ArquivoPAF = Ambiente.Pasta & "produtos.txt"}
+        If File.Exists(p.ArquivoPAF) Then File.Delete(p.ArquivoPAF)
+        p.Abrir_ArquivoProduto("11222333000181", "111111111111", "", "EMPRESA TESTE")
+        p.Enviar_ArquivoProduto("11222333000181", "001", "PRODUTO", "UN", "A", "T", "T", "1800", "10,00")
+        p.Fechar_ArquivoProduto("11222333000181", "111111111111", "1")
+        Dim md5 As String = BitConverter.ToString(Security.Cryptography.MD5.Create.ComputeHash(File.ReadAllBytes(p.ArquivoPAF))).Replace("-", "").ToLower
+        Assert.Equal(md5, p.Gerar_MD5(p.ArquivoPAF))
+        p.Gerar_Chave()
+        Assert.Equal(1, p.Assinatura(p.ArquivoPAF))
+        Dim l() As String = File.ReadAllLines(p.ArquivoPAF)
+        Assert.Equal({"P1", "P2", "P9", "EA"}, l.Select(Function(x) x.Substring(0, 2)))
+        Assert.Matches("^EAD[0-9A-F]{256}$", l.Last)
+    End Sub
+
+    <Fact>
+    Public Sub PAF_Registro_R01()
+        Dim p As New Global.TalroLio.Alsalia_PAF With {.ArquivoPAF = Ambiente.Pasta & "r.txt"}
+        If File.Exists(p.ArquivoPAF) Then File.Delete(p.ArquivoPAF)
+        p.Arquivo_R01("BE0101", "", "ECF-IF", "BEMATECH", "MP-4000", "01.00.00", "01/01/2024", "10:00:00", "1", "11222333000181", "111111111111", "01/01/2024", "31/01/2024", "1.0")
+        Assert.StartsWith("R01BE0101               ECF-IF BEMATECH            MP-4000             01.00.00  2024010110000000111222333000181", File.ReadAllText(p.ArquivoPAF))
+    End Sub
+End Class
