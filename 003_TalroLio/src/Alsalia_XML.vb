@@ -281,6 +281,13 @@
     ''' Writes "emit" with its address group "enderEmit". Optional elements are omitted when their
     ''' argument is empty. The remaining elements keep the layout sequence, so do not reorder them.
     ''' </summary>
+    ''' <summary>The referenced NF-e of a return or complement, by its access key (Modelo 55).</summary>
+    Public Function Alsalia_ReferenciaNFe(ByVal Modelo As String, ByVal Chave As String, Optional ByVal refCTe As String = "", Optional ByVal Devolucao As Boolean = False) As Boolean Implements NFeXML.Alsalia_ReferenciaNFe
+        TextoXML.WriteStartElement("NFref")
+        TextoXML.WriteElementString("refNFe", SoNumero(Chave))
+        TextoXML.WriteEndElement()
+        Return True
+    End Function
     Public Function Alsalia_Emitente(Optional ByVal CNPJ As String = "", _
                            Optional ByVal Nome As String = "", Optional ByVal Fantasia As String = "", _
                            Optional ByVal IE As String = "", Optional ByVal IEst As String = "", _
