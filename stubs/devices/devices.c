@@ -1,8 +1,9 @@
-/* Stand-in for the fiscal-printer, fuel-pump and signing DLLs that TalroLio declares (BemaFI32, Daruma32,
-   DarumaFrameWork, CONVECF, InterfaceEpson, Elgin, DLLG2, the pump concentrators, sign_bema, user32).
-   Every function appends its name to the log file named by TALROLIO_DEVICE_LOG (default
+/* Stand-in for the fiscal-printer, fuel-pump and signing DLLs that TalroLio declares (BemaFI32, BemaMFD2,
+   Daruma32, DarumaFrameWork, CONVECF, InterfaceEpson, Elgin, DLLG2, the pump concentrators, sign_bema,
+   user32). Every function appends its name to the log file named by TALROLIO_DEVICE_LOG (default
    /tmp/talrolio-devices.log), fills each all-blank text buffer it was handed with zeros, as an idle
-   device with empty counters would answer, and returns the success value its callers test for.
+   device with empty counters answers, and returns the success value its callers test for; the serial
+   readings also leave their text in the file the DLL uses (C:\Retorno.TXT, C:\IMPRESSAO.TXT).
    md5FromFile, genkkey and generateEAD do their real work (MD5 of a file, RSA-1024 key pair, EAD line).
    Build: gcc -shared -fPIC -o libtalrolio-devices.so devices.c -lcrypto */
 #include <stdio.h>
