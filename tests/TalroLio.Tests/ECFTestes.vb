@@ -12,6 +12,7 @@ Public Class ECFTestes
     <Fact>
     Public Sub Venda_Com_Abertura_Do_Dia()
         Ambiente.Chamadas()
+        Ambiente.Mensagens.Clear()
         Assert.True(ECF.Abrir_Porta("COM1"))
         Assert.True(ECF.Abrir_Dia(50, "01", "DINHEIRO"))
         Assert.True(ECF.Enviar_Fiscal("", "", ""))
@@ -22,6 +23,7 @@ Public Class ECFTestes
         Assert.Equal({"Bematech_FI_AbrePortaSerial", "Bematech_FI_AberturaDoDia", "Bematech_FI_AbreCupomMFD", "Bematech_FI_VendeItem", "Bematech_FI_IniciaFechamentoCupom", "Bematech_FI_EfetuaFormaPagamento", "Bematech_FI_TerminaFechamentoCupom"},
                      Feitas("AbrePortaSerial", "AberturaDoDia", "AbreCupomMFD", "VendeItem", "IniciaFechamentoCupom", "EfetuaFormaPagamento", "TerminaFechamentoCupom"))
         Assert.Equal("000000", ECF.COO)
+        Assert.Empty(Ambiente.Mensagens)
     End Sub
 
     <Fact>
