@@ -1,0 +1,113 @@
+Imports CrystalDecisions.Windows.Forms
+
+''' <summary>Report screens: filter form to viewer, report buttons, staging tables and PDF export, against MariaDB.</summary>
+Public Class Relatorios
+    Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+
+    Public Sub New()
+        MyConex.Driver = "{MySQL ODBC 3.51 Driver}"
+        MyConex.Host = "127.0.0.1"
+        MyConex.User = "root"
+        MyConex.Senha = "root"
+        MyConex.Porta = 40005
+        MyConex.Banco = "commerce"
+        Assert.True(Conexao_Mysql())
+        vID_EMPRESA = "001"
+    End Sub
+
+    ''' <summary>What the form's report viewer shows (report and selection formula); the form is then closed.</summary>
+    Private Function Visor(f As Windows.Forms.Form) As String
+        f.Show()
+        Dim pilha As New Stack(Of Windows.Forms.Control)({f})
+        Do While Not TypeOf pilha.Peek Is CrystalReportViewer
+            For Each c As Windows.Forms.Control In pilha.Pop.Controls
+                pilha.Push(c)
+            Next
+        Loop
+        Visor = CType(pilha.Peek, CrystalReportViewer).ReportSource.ToString
+        f.Close()
+    End Function
+
+    <Fact>
+    Public Sub Menu_Titulos_A_Pagar_Abre_O_Relatorio_Com_Os_Filtros()
+        Dim f = Forms.frm_rel_titulos_vencer_vencido_cp
+        f.Show()
+        f.cmb_fornecedor_inicial.Text = "A"
+        f.cmb_fornecedor_final.Text = "ZZ"
+        f.txt_ccusto_inicial.Text = "000001"
+        f.txt_ccusto_final.Text = "000009"
+        f.dt_data_inicial.Value = #3/1/2024#
+        f.dt_data_final.Value = #3/31/2024#
+        f.cmb_status.Text = "Pago"
+        f.cmb_ordenar_por.Text = "Pagamento"
+        f.bt_gerar.PerformClick()
+        f.Close()
+        Dim t As String = Visor(Forms.frm_rel_titulos_vencer_vencido_cp_mostra)
+        Assert.Contains("rpt_titulos_vencer_vencidos_cp.rpt", t)
+        Assert.Contains("{ct_pag1.status} = 'Pago' and {ct_pag1.data_pagamento} >= date(2024,03,01) and {ct_pag1.data_pagamento} <= date(2024,03,31)", t)
+        Assert.Contains("{ct_pag1.id_empresa} >= '000' and {ct_pag1.id_empresa} <= '999'", t)
+    End Sub
+
+    <Fact>
+    Public Sub Comissao_Enche_A_Tabela_E_Abre_O_Relatorio()
+        Conexao.Execute("delete from venda_a where id_usuario = 'T8'")
+        Conexao.Execute("delete from usuario where id_usuario = 'T8'")
+        Conexao.Execute("insert into usuario (id_usuario, nome, comissao) values ('T8', 'VENDEDOR T8', 5)")
+        Conexao.Execute("insert into venda_a (id_venda, data_venda, id_usuario, id_ccusto, total_geral, valor_entrada, coeficiente_cp, corrigir_valor) values ('T8V1', '2024-05-10', 'T8', '000001', 1000, 0, 1, 1000)")
+        Dim f = Forms.frm_rel_comissao
+        f.Show()
+        f.txt_vendedor_inicial.Text = "T8"
+        f.txt_vendedor_final.Text = "T8"
+        f.dt_data_inicial.Value = #5/1/2024#
+        f.dt_data_final.Value = #5/31/2024#
+        f.opt_fixo_usuario_venda.Checked = True
+        f.bt_gerar.PerformClick()
+        f.Close()
+        Assert.Contains("rel_comissao.rpt", Visor(Forms.frm_rel_comissao_mostra))
+        TB = New ADODB.Recordset
+        TB.Open("select valor_comissao from rel_comissao where id_venda = 'T8V1'", Conexao, 2, 3)
+        Assert.Equal(50.0, CDbl(TB.Fields("valor_comissao").Value))
+    End Sub
+
+    <Fact>
+    Public Sub Fluxo_De_Caixa_Grava_Os_Dias_E_Abre_O_Relatorio()
+        Conexao.Execute("delete from ct_rec where id_titulo = 'T8'")
+        Conexao.Execute("insert into ct_rec (id_titulo, id_parcela, id_empresa, status, data_vencimento, valor_total) values ('T8', '001', '001', 'Aberto', '2031-07-02', 123.45)")
+        Dim f = Forms.frm_rel_fluxo_caixa
+        f.Show()
+        f.dt_data_inicial.Value = #7/1/2031#
+        f.dt_data_final.Value = #7/3/2031#
+        f.chk_contas_receber.Checked = True
+        f.TXT_EMPRESA_INICIAL.Text = "000"
+        f.TXT_EMPRESA_FINAL.Text = "999"
+        f.Button1.PerformClick()
+        Assert.Contains("rpt_fluxo_caixa.rpt", Visor(Forms.frm_rel_fluxo_caixa_mostra))
+        f.Close()
+        TB = New ADODB.Recordset
+        TB.Open("select * from rel_fluxo_caixa where data_caixa = '2031-07-01' and contas_receber = 123.45 and saldo_atualizado = 123.45", Conexao, 2, 3)
+        Assert.Equal(1, TB.RecordCount)
+    End Sub
+
+    <Fact>
+    Public Sub Botao_Carne_Da_Venda_Abre_O_Relatorio_Da_Venda()
+        Dim f = Forms.frm_cad_vendas
+        Using d As New Dialogos
+            f.Show()
+            f.txt_id_venda_pesq.Text = "000000042"
+            f.Button10.PerformClick()
+            f.Close()
+        End Using
+        Assert.Contains("{ct_rec1.id_titulo}= '000000042'", Visor(Forms.frm_rel_carne_mostra))
+    End Sub
+
+    <Fact>
+    Public Sub Pedido_De_Venda_Gera_O_Pdf()
+        vPesquisa0 = "000000043"
+        vPesquisa1 = "c:\renvavo\clientes\T8\pedido_venda.pdf"
+        Dim arquivo As String = IO.Path.GetFullPath("c:/renvavo/clientes/T8/pedido_venda.pdf")
+        If IO.File.Exists(arquivo) Then IO.File.Delete(arquivo)
+        Dim t As String = Visor(Forms.frm_rel_cad_venda)
+        Assert.Contains("{venda_a1.id_venda} = '000000043'", t)
+        Assert.Contains(t, IO.File.ReadAllText(arquivo))
+    End Sub
+End Class
