@@ -133,6 +133,10 @@ Partial Public Class frm_cad_montar_pagamento
     End Sub
 
 
+    Private Sub dg_exibir_funcionarios_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        Call Carregar_Obs_Funcionario()
+    End Sub
+
     Private Sub dg_exibir_funcionarios_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg_exibir_funcionarios.CellContentClick
 
     End Sub

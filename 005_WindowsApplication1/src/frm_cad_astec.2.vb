@@ -312,4 +312,16 @@ Partial Public Class frm_cad_astec
             Next
         End If
     End Sub
+
+    Public Sub Consultar_Ordem_Servico()
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Comando_Sql("Select * from ordem_servico where id_ordem = ?", txt_id_os.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If TB.RecordCount > 0 Then
+            TB.MoveFirst()
+            Atualizar_Form_OS()
+        End If
+        TB.Close()
+    End Sub
+
 End Class

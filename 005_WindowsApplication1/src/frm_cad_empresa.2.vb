@@ -247,4 +247,19 @@ Partial Public Class frm_cad_empresa
 
     End Sub
 
+    Private Sub Rotina_Salvar_Feriados()
+        Conexao.Execute("delete from feriado")
+        For i = 0 To dbg_feriados.RowCount - 1
+            If dbg_feriados.Rows(i).Cells(0).Value & "" <> "" Then
+                Dim cmd As New ADODB.Command
+                cmd.ActiveConnection = Conexao
+                cmd.CommandText = "insert into feriado (data_feriado, motivo_feriado) values (?, ?)"
+                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 10, dbg_feriados.Rows(i).Cells(0).Value & ""))
+                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(dbg_feriados.Rows(i).Cells(1).Value & "")), dbg_feriados.Rows(i).Cells(1).Value & ""))
+                cmd.Execute()
+            End If
+        Next
+        Carregar_Feriados()
+    End Sub
+
 End Class

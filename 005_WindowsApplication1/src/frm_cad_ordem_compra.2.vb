@@ -413,4 +413,54 @@ Partial Public Class frm_cad_ordem_compra
 
     End Sub
 
+    Private Sub Gerando_Numero_Ordem_Compra()
+        If txt_id_ordem_compra.Text = "" Then txt_id_ordem_compra_LostFocus(txt_id_ordem_compra, EventArgs.Empty)
+    End Sub
+
+    Private Function Parametro(ByVal cmd As ADODB.Command, ByVal valor As Object) As String
+        cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(valor & "")), valor & ""))
+        Return "?"
+    End Function
+
+    Private Sub Rotina_Salvar()
+        If txt_id_ordem_compra.Text = "" Or txt_id_fornecedor.Text = "" Then
+            MsgBox("Informe a ordem de compra e o fornecedor.", MsgBoxStyle.Information, "Informação.")
+            Exit Sub
+        End If
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = Conexao
+        cmd.CommandText = "delete from ordem_compra_a where id_ordem_compra = " & Parametro(cmd, txt_id_ordem_compra.Text) & " and id_empresa = " & Parametro(cmd, frm_menu.TXT_ID_EMPRESA.Text)
+        cmd.Execute()
+        cmd = New ADODB.Command
+        cmd.ActiveConnection = Conexao
+        cmd.CommandText = "insert into ordem_compra_a (id_ordem_compra, id_empresa, data_emissao, id_fornecedor, razao_social, id_cp, descricao_cp, id_fp, descricao_fp, observacao, prazo_entrega, frete, contato, sub_total, total_ipi, total_frete, valor_total, cod_requisicao, numero_pedido_fornecedor, id_venda, mercadoria_entregue) values (" _
+            & Parametro(cmd, txt_id_ordem_compra.Text) & "," & Parametro(cmd, frm_menu.TXT_ID_EMPRESA.Text) & "," & Parametro(cmd, Format(dt_data_emissao.Value, "yyyy-MM-dd")) & "," _
+            & Parametro(cmd, txt_id_fornecedor.Text) & "," & Parametro(cmd, cmb_fornecedor.Text) & "," & Parametro(cmd, txt_id_cp.Text) & "," & Parametro(cmd, cmb_cp.Text) & "," _
+            & Parametro(cmd, txt_id_fp.Text) & "," & Parametro(cmd, cmb_fp.Text) & "," & Parametro(cmd, txt_observacao.Text) & "," & Parametro(cmd, Format(dt_prazo_entrega.Value, "yyyy-MM-dd")) & "," _
+            & Parametro(cmd, cmb_frete.Text) & "," & Parametro(cmd, txt_contato.Text) & "," & Parametro(cmd, Replace(txt_subtotal.Text, ",", ".")) & "," & Parametro(cmd, Replace(txt_valor_ipi_total.Text, ",", ".")) & "," _
+            & Parametro(cmd, Replace(txt_valor_frete.Text, ",", ".")) & "," & Parametro(cmd, Replace(txt_valor_total.Text, ",", ".")) & "," & Parametro(cmd, txt_requisicao_compra.Text) & "," _
+            & Parametro(cmd, txt_numero_pedido_fornecedor.Text) & "," & Parametro(cmd, txt_id_venda.Text) & ",'Nao')"
+        cmd.Execute()
+        MsgBox("Ordem de compra gravada.", MsgBoxStyle.Information, "Informação.")
+        Call Rotina_Limpar()
+    End Sub
+
+    Private Sub Rotina_Excluir()
+        If txt_id_ordem_compra.Text = "" Then Exit Sub
+        If MsgBox("Deseja realmente excluir a ordem de compra?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exclusão") = MsgBoxResult.No Then Exit Sub
+        For Each vTabela In {"ordem_compra_a", "ordem_compra_b"}
+            Dim cmd As New ADODB.Command
+            cmd.ActiveConnection = Conexao
+            cmd.CommandText = "delete from " & vTabela & " where id_ordem_compra = " & Parametro(cmd, txt_id_ordem_compra.Text) & " and id_empresa = " & Parametro(cmd, frm_menu.TXT_ID_EMPRESA.Text)
+            cmd.Execute()
+        Next
+        Call Rotina_Limpar()
+    End Sub
+
+    Private Sub rotina_Reimprimir()
+        vPesquisa2 = txt_id_ordem_compra.Text
+        frm_rel_ordem_compra_mostra.MdiParent = frm_menu
+        frm_rel_ordem_compra_mostra.Show()
+    End Sub
+
 End Class

@@ -403,4 +403,65 @@ Partial Public Class frm_cad_permissao
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
         Call Rotina_Salvar()
     End Sub
+    'Grava as permissões marcadas (uma coluna por caixa, como em Atualizar_Form)
+    Private Sub Rotina_Salvar()
+        If txt_id_usuario.Text = "" Then
+            MsgBox("Informe o usuário.", MsgBoxStyle.Information, "Informação.")
+            cmb_nome_usuario.Focus()
+            Exit Sub
+        End If
+        Dim vCampos() As String = {"centro_custo", "forma_pagamento", "condicao_pagamento", "observacao", "cfop", "transportadora", "carros", "unidade_medida",
+            "familia", "subfamilia", "produtos", "lista_preco", "lista_estoque", "lista_preco_valor_zero", "lista_estoque_min_max", "rma",
+            "cadastro_ordem_compra", "reimprimir_ordem_compra", "lista_ordem_compra", "lista_produtos_comprados", "cadastro_cliente", "cadastro_contas_receber", "cobrancas_efetuadas", "pesquisa_cliente",
+            "pesquisa_titulo_cliente", "relacao_cliente", "relacao_titulos_cliente", "relacao_limite_credito", "relacao_aniversariante", "relacao_titulos_cr", "relacao_maiores_clientes", "baixa_varios_titulos_cr",
+            "cadastro_fornecedor", "cadastro_contas_pagar", "lancar_varios_titulos_cp", "pesquisa_fornecedor", "pesquisa_titulo_fornecedor", "relacao_fornecedor", "relacao_titulo_fornecedor", "relacao_titulos_cp",
+            "baixa_varios_titulos_cp", "cadastro_banco", "cadastro_conta_corrente", "historico_conta", "conta_contabil", "lancamento_conta_corrente", "cadastro_cheque_sem_fundos", "relacao_saldo_conta_corrente",
+            "relacao_extrato_conta_corrente", "lancamento_cheque_compensado", "relacao_cheque_compensar", "relacao_receita_despesa", "cadastro_atendimento", "vender", "configura_venda", "excluir_venda",
+            "custo_adicional", "pesquisa_venda_dia", "relacao_entrega_agendada", "relacao_vales_excluidos", "relacao_vendas", "relacao_vendas_cliente", "relacao_comissao", "pos_venda",
+            "relacao_produtos_vendidos", "nota_fiscal_entrada", "cadastro_funcionario", "observacao_usuario", "perca_produto", "lista_produto_perdido", "equipe_montagem", "controle_montagem",
+            "recibo_entrega_mercadoria", "empresa", "mensageiro", "limpar_tabelas", "permissao", "relacao_atendimento", "relacao_custo_adicional", "nfe_saida",
+            "cad_backup", "rel_atendimento_medicao", "etiqueta_produto", "cad_vale_funcionario", "pesq_vale_funcionario", "rel_nfe_entrada", "rel_pos_venda", "producao_funcionario",
+            "comparativo_venda", "data_pedido_fabrica", "rel_pedido_fabrica", "cad_lcto_avulso_estoque", "lista_casamento", "rel_cobrancas_efetuadas", "rel_propaganda", "rel_ordem_montagem",
+            "rel_fluxo_caixa", "rel_orcamento", "cad_arquiteto", "cad_falta_funcionario", "cad_horas_extras", "cad_montar_pagamento", "cad_condominio", "cad_financeira",
+            "rel_apuracao_resultado", "rel_comissoes_externas", "liberacao_financeira", "revisao_projeto", "acompanhamento_venda", "cad_permuta", "rel_kardex", "rel_saida_funcionario",
+            "tipo_despesa", "pesq_cp_por_receita", "requisicao_compra", "relacao_requisicao_compra", "cartao_ponto", "gerenciamento_atendimento", "gerenciamento_venda", "rel_nfe_saida",
+            "resumo_cliente", "verifica_assistencia", "astec_c_zero", "altera_valor_promob", "importar_romaneio", "pesq_acompanha_atendimento", "pesquisa_aniversariante", "lanca_custo",
+            "gerenciamento_arquiteto", "pesq_tit_agenda"}
+        Dim vCaixas() As CheckBox = {chk_centro_custo, chk_forma_pagamento, chk_condicao_pagamento, chk_observacoes_nfe, chk_cfop, chk_transportadora,
+            chk_carros, chk_unidade_medida, chk_familia, chk_sub_familia, chk_produtos, chk_lista_preco,
+            chk_lista_estoque, chk_lista_preco_valor_zero, chk_lista_estoque_min_max, chk_rma, chk_cadastro_ordem_compra, chk_reimpremir_ordem_compra,
+            chk_lista_ordem_compra, chk_lista_produtos_comprados, chk_cadastro_cliente, chk_cadastro_contas_receber, chk_cobracas_efetuadas, chk_pesquisa_cliente,
+            chk_pesquisa_titulo_cliente, chk_relacao_cliente, chk_relacao_titulos_cliente, chk_relacao_limite_credito, chk_relacao_aniversariante, chk_relacao_titulos_cr,
+            chk_relacao_maiores_clientes, chk_baixa_varios_titulos_cr, chk_cadastro_fornecedor, chk_cadastro_contas_pagar, chk_lancar_varios_titulos_cp, chk_pesquisa_fornecedor,
+            chk_pesquisa_titulo_fornecedor, chk_relacao_fornecedor, chk_relacao_titulo_fornecedor, chk_relacao_titulos_cp, chk_baixa_varios_titulos_cp, chk_cadastro_banco,
+            chk_cadastro_conta_corrente, chk_historico_conta, chk_conta_contabil, chk_lancamento_conta_corrente, chk_cadastro_cheque_sem_fundos, chk_relacao_saldo_conta_corrente,
+            chk_relacao_extrato_conta_corrente, chk_lancamento_cheque_compensado, chk_relacao_cheque_compensar, chk_relacao_receita_despesa, chk_cadastro_atendimento, chk_vender,
+            chk_configura_venda, chk_excluir_venda, chk_custo_adicional, chk_pesquisa_venda_dia, chk_relacao_entrega_agendada, chk_relacao_vales_excluidos,
+            chk_relacao_vendas, chk_relacao_vendas_clientes, chk_relacao_comissao, chk_pos_venda, chk_relacao_produtos_vendidos, chk_nota_fiscal_entrada,
+            chk_cadastro_funcionario, chk_observacao_usuario, chk_perca_produto, chk_lista_produto_perdido, chk_equipe_montagem, chk_controle_montagem,
+            chk_recibo_entrega_mercadoria, chk_empresa, chk_mensageiro, chk_limpar_tabelas, chk_permissao, chk_relacao_atendimento,
+            chk_relacao_custo_adicional, chk_nfe_saida, chk_cad_backup, chk_rel_atendimento_medicao, chk_etiqueta_produto, chk_cad_vale_funcionario,
+            chk_pesq_vale_funcionario, chk_rel_nfe_entrada, chk_rel_pos_venda, chk_producao_funcionario, chk_comparativo_venda, chk_data_pedido_fabrica,
+            chk_rel_pedido_fabrica, chk_cad_lcto_avulso_estoque, chk_lista_casamento, chk_rel_cobrancas_efetuadas, chk_investimento_propaganda, chk_rel_ordem_montagem,
+            chk_rel_fluxo_caixa, chk_rel_orcamento, chk_arquiteto, chk_cad_falta_funcionario, chk_cad_horas_extras, chk_cad_montar_pagamento,
+            chk_cad_condominio, chk_cad_financeira, chk_rel_apuracao_resultado, chk_rel_comissoes_externas, chk_liberacao_financeira, chk_revisao_projeto,
+            chk_acompanhamento_venda, chk_cad_permuta, chk_rel_kardex, chk_rel_saida_funcionario, chk_tipo_despesa, chk_pesq_cp_por_receita,
+            chk_requisicao_compra, chk_relacao_requisicao_compra, chk_cartao_ponto, chk_gerenciamento_atendimento, chk_gerenciamento_venda, chk_rel_nfe_saida,
+            chk_resumo_cliente, chk_verifica_assistencia, chk_astec_c_zero, chk_altera_valor_promob, chk_importar_romaneio, chk_pesq_acompanha_atendimento,
+            chk_pesquisa_aniversariante, chk_lanca_custo, chk_gerenciamento_arquiteto, chk_pesq_tit_agenda}
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = Conexao
+        cmd.CommandText = "delete from permissao where id_usuario = ?"
+        cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_usuario.Text)), txt_id_usuario.Text))
+        cmd.Execute()
+        cmd = New ADODB.Command
+        cmd.ActiveConnection = Conexao
+        cmd.CommandText = "insert into permissao (id_usuario," & Join(vCampos, ",") & ") values (?" & Replace(Space(vCampos.Length), " ", ",?") & ")"
+        cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_usuario.Text)), txt_id_usuario.Text))
+        For i = 0 To vCampos.Length - 1
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 1, IIf(vCaixas(i).Checked, "1", "0")))
+        Next
+        cmd.Execute()
+        MsgBox("Permissões gravadas.", MsgBoxStyle.Information, "Informação.")
+    End Sub
 End Class
