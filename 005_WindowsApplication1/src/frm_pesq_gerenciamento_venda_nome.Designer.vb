@@ -1,0 +1,107 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_pesq_gerenciamento_venda_nome
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txt_pesquisa = New System.Windows.Forms.TextBox()
+        Me.bt_sair = New System.Windows.Forms.Button()
+        Me.dbg_cliente = New System.Windows.Forms.DataGridView()
+        Me.id_cliente = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.razao_social = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.telefone_1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.dbg_cliente, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Nome"
+        '
+        'txt_pesquisa
+        '
+        Me.txt_pesquisa.Location = New System.Drawing.Point(162, 12)
+        Me.txt_pesquisa.Name = "txt_pesquisa"
+        Me.txt_pesquisa.Size = New System.Drawing.Size(300, 20)
+        Me.txt_pesquisa.TabIndex = 0
+        '
+        'bt_sair
+        '
+        Me.bt_sair.Location = New System.Drawing.Point(12, 45)
+        Me.bt_sair.Name = "bt_sair"
+        Me.bt_sair.Size = New System.Drawing.Size(110, 30)
+        Me.bt_sair.TabIndex = 1
+        Me.bt_sair.Text = "Sair [Esc]"
+        Me.bt_sair.UseVisualStyleBackColor = True
+        '
+        'dbg_cliente
+        '
+        Me.dbg_cliente.AllowUserToAddRows = False
+        Me.dbg_cliente.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dbg_cliente.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.id_cliente, Me.razao_social, Me.telefone_1})
+        Me.dbg_cliente.Location = New System.Drawing.Point(12, 81)
+        Me.dbg_cliente.Name = "dbg_cliente"
+        Me.dbg_cliente.ReadOnly = True
+        Me.dbg_cliente.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dbg_cliente.Size = New System.Drawing.Size(760, 260)
+        Me.dbg_cliente.TabIndex = 2
+        '
+        'id_cliente
+        '
+        Me.id_cliente.HeaderText = "Código"
+        Me.id_cliente.Name = "id_cliente"
+        '
+        'razao_social
+        '
+        Me.razao_social.HeaderText = "Nome"
+        Me.razao_social.Name = "razao_social"
+        '
+        'telefone_1
+        '
+        Me.telefone_1.HeaderText = "Telefone"
+        Me.telefone_1.Name = "telefone_1"
+        '
+        'frm_pesq_gerenciamento_venda_nome
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(784, 353)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.txt_pesquisa)
+        Me.Controls.Add(Me.bt_sair)
+        Me.Controls.Add(Me.dbg_cliente)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Name = "frm_pesq_gerenciamento_venda_nome"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Pesquisa por Nome"
+        CType(Me.dbg_cliente, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txt_pesquisa As TextBox
+    Friend WithEvents bt_sair As Button
+    Friend WithEvents dbg_cliente As DataGridView
+    Friend WithEvents id_cliente As DataGridViewTextBoxColumn
+    Friend WithEvents razao_social As DataGridViewTextBoxColumn
+    Friend WithEvents telefone_1 As DataGridViewTextBoxColumn
+End Class

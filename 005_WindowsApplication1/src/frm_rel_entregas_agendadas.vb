@@ -1,0 +1,35 @@
+Public Class frm_rel_entregas_agendadas
+
+    Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frm_rel_entregas_agendadas_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.F4 Then
+            Rotina_Gerar()
+        ElseIf e.KeyCode = Keys.Escape Then
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub frm_rel_entregas_agendadas_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Convert.ToChar(Keys.Return) Then
+            e.Handled = True
+            System.Windows.Forms.SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+    Private Sub frm_rel_entregas_agendadas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        opt_entrega.Checked = True
+    End Sub
+
+    Private Sub bt_gerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_gerar.Click
+        Rotina_Gerar()
+    End Sub
+
+    Private Sub Rotina_Gerar()
+        ' The viewer reads the dates and the chosen option (by sale date or by delivery date).
+        frm_rel_entregas_agendadas_mostra.MdiParent = frm_menu
+        frm_rel_entregas_agendadas_mostra.Show()
+    End Sub
+End Class

@@ -1,0 +1,42 @@
+Public Class frm_rel_produtos_comprados
+
+    Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frm_rel_produtos_comprados_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.F4 Then
+            Rotina_Gerar()
+        ElseIf e.KeyCode = Keys.Escape Then
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub frm_rel_produtos_comprados_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Convert.ToChar(Keys.Return) Then
+            e.Handled = True
+            System.Windows.Forms.SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+    Private Sub frm_rel_produtos_comprados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        TB = New ADODB.Recordset
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from fornecedor order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Do While Not TB.EOF
+            cmb_fornecedor_inicial.Items.Add(TB.Fields("razao_social").Value)
+            cmb_fornecedor_final.Items.Add(TB.Fields("razao_social").Value)
+            TB.MoveNext()
+        Loop
+        TB.Close()
+    End Sub
+
+    Private Sub bt_gerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_gerar.Click
+        Rotina_Gerar()
+    End Sub
+
+    Private Sub Rotina_Gerar()
+        frm_rel_produtos_comprados_mostra.MdiParent = frm_menu
+        frm_rel_produtos_comprados_mostra.Show()
+    End Sub
+End Class

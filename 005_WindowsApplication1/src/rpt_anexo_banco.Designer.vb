@@ -1,0 +1,37 @@
+Option Strict Off
+Option Explicit On
+
+Public Class rpt_anexo_banco
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "rpt_anexo_banco.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+    
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+    
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "WindowsApplication1.rpt_anexo_banco.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+End Class
