@@ -10,6 +10,13 @@ Public Class Frm_Nfe_Cancel
     Private Sub Btn_NfeCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_NfeCancel.Click
 
         envios.Ambiente = "1"
+        envios.Estado = Mid(Txt_Chave.Text, 1, 2)
+        envios.LocalEnviado = "c:\Renvavo\nfe_saida\log\"
+        envios.LocalEsquema = "c:\Renvavo\nfe_saida\esquema2\"
+        envios.LocalRetorno = "c:\Renvavo\nfe_saida\log\"
+        envios.LocalCancela = "c:\Renvavo\nfe_saida\log\"
+        envios.Certificado = My.Settings.Certificado_Nome
+        envios.CertificadoSelecionar()
         envios.NFeChave = Txt_Chave.Text
         envios.NFeProtocolo = Txt_Protocolo.Text
         envios.NFeJustifica = Txt_Motivo.Text

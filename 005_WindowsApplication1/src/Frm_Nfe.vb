@@ -121,6 +121,7 @@ Public Class Frm_Nfe
         r.SetValue("NfeRecepcao", "https://hom.nfe.fazenda.gov.br/SCAN/NfeRecepcao2/NfeRecepcao2.asmx")
         r.SetValue("NfeRetRecepcao", "https://hom.nfe.fazenda.gov.br/SCAN/NfeRetRecepcao2/NfeRetRecepcao2.asmx")
         r.SetValue("NfeStatusServico", "https://hom.nfe.fazenda.gov.br/SCAN/NfeStatusServico2/NfeStatusServico2.asmx")
+        Nfe_Servidor_Sefaz(r)
     End Sub
 
     Private Sub NFe_Scan_Click(sender As Object, e As EventArgs) Handles NFe_Scan.Click
@@ -149,6 +150,7 @@ Public Class Frm_Nfe
     End Sub
 
     Private Sub Btn_RegWin_Click(sender As Object, e As EventArgs) Handles Btn_RegWin.Click
+        Frm_RegWin.Show()
     End Sub
 
     Private Sub Btn_CCE_Click(sender As Object, e As EventArgs) Handles Btn_CCE.Click

@@ -700,7 +700,7 @@ Module Mdl_NFe
         ' An unset state code of 0 is written as the default 35.
         k.SetValue("UnidadeFederadaCodigo", CStr(IIf(NFE.IDE.cdUF <> Nothing, NFE.IDE.cdUF, 35)))
         k.SetValue("Ambiente", CStr(IIf(NFE.IDE.tpAmb <> Nothing, NFE.IDE.tpAmb, 2)))
-        k.SetValue("NoSerieCertificado", "xxxx")
+        k.SetValue("NoSerieCertificado", My.Settings.Certificado_Serie)
         ' A blank issuer CNPJ writes a fixed fallback number instead of leaving the value out.
         k.SetValue("CNPJ", IIf(NFE.Emit.CNPJ <> "", OnlyNumeros(NFE.Emit.CNPJ), "11222334000181"))
         ' Integer arguments are stored as DWORD values, while the CStr calls above store strings,
@@ -758,6 +758,19 @@ Module Mdl_NFe
             End If
 
         End If
+        Nfe_Servidor_Sefaz(k)
 
+    End Sub
+
+    ''' <summary>
+    ''' With a SEFAZ server in the settings, every service address in the key keeps its file name on
+    ''' that server, and TalroLio sends its services there too.
+    ''' </summary>
+    Public Sub Nfe_Servidor_Sefaz(ByVal k As Microsoft.Win32.RegistryKey)
+        If My.Settings.Servidor_SEFAZ = "" Then Exit Sub
+        For Each nome As String In k.GetValueNames
+            If nome.StartsWith("Nfe") Then k.SetValue(nome, My.Settings.Servidor_SEFAZ & Mid(k.GetValue(nome), InStrRev(k.GetValue(nome), "/") + 1))
+        Next
+        Call New TalroLio.Alsalia_Funcao().Registro("Servidor", My.Settings.Servidor_SEFAZ, "NFe")
     End Sub
 End Module

@@ -139,6 +139,7 @@ Public Class Frm_RegWin
                 Key_NFE.SetValue("NfeConsultaProtocolo", "https://homologacao.nfe.fazenda.sp.gov.br/nfeweb/services/nfeconsulta2.asmx")
 
             End If
+            Nfe_Servidor_Sefaz(Key_NFE)
 
         Catch tociso As Exception
 

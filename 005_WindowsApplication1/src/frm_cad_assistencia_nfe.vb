@@ -109,7 +109,7 @@ Public Class frm_cad_assistencia_nfe
         End If
 
 
-        Dim retorno As String = NF.NfeInutilizacao(2012, txt_Nf1.Text, Txt_NF2.Text, txt_motivo.Text)
+        Dim retorno As String = NF.NfeInutilizacao(2012, CInt(txt_Nf1.Text), CInt(Txt_NF2.Text), txt_motivo.Text)
         Dim strArrRetorno() As String = retorno.Split(New Char() {"#"c})
 
 

@@ -60,6 +60,7 @@ Partial Public Class frm_cad_nfe
             TALROLIO_NFE.LocalEsquema = "c:\Renvavo\nfe_saida\esquema2\"
             TALROLIO_NFE.LocalRetorno = "c:\renvavo\nfe_saida\log\"
 
+            TALROLIO_NFE.Certificado = My.Settings.Certificado_Nome
             TALROLIO_NFE.CertificadoSelecionar()
 
             TALROLIO_NFE.ConsultarServico()
@@ -68,13 +69,13 @@ Partial Public Class frm_cad_nfe
             ' reason and returns False.
             If TALROLIO_NFE.NFeStatus = 107 Then
                 Inutilizar = False
-                envios.Ambiente = 1
-                envios.NFeDtEmissao = 17
-                envios.NFeSerie = "1"
-                envios.NFeJustifica = txt_canc_motivo_nf.Text
-                envios.NFeNota = txt_canc_nr_nfe.Text
-                envios.CNPJ = vCGC_EMITENTE
-                envios.NFeInutilizar()
+                TALROLIO_NFE.Ambiente = 1
+                TALROLIO_NFE.NFeDtEmissao = Format(Date.Now, "yy")
+                TALROLIO_NFE.NFeSerie = "1"
+                TALROLIO_NFE.NFeJustifica = txt_canc_motivo_nf.Text
+                TALROLIO_NFE.NFeNota = Convert.ToInt32(txt_canc_nr_nfe.Text)
+                TALROLIO_NFE.CNPJ = vCGC_EMITENTE
+                TALROLIO_NFE.NFeInutilizar()
                 ' 102 is the NF-e status for an accepted number voiding.
                 If TALROLIO_NFE.NFeStatus = "102" Then
                     MsgBox(TALROLIO_NFE.NFeMotivo)

@@ -30,14 +30,12 @@ Partial Public Class frm_cad_nfe
         TALROLIO_NFE.Estado = txt_cod_uf_dados_emitente.Text
 
         TALROLIO_NFE.TpEmissao = Mid(cmb_finalidade.Text, 1, 1)
-        ' LocalEnviado is passed to Alsalia_Inicio, while signing and validation below read
-        ' <chave>-nfe.xml from LocalRetorno. Both name the same folder, since Windows paths ignore
-        ' case, so changing one without the other points those steps at different folders.
         TALROLIO_NFE.LocalEnviado = "c:\Renvavo\nfe_saida\log\"
         TALROLIO_NFE.LocalAutoriza = "c:\Renvavo\nfe_saida\xmldestinatario\"
         TALROLIO_NFE.LocalEsquema = "c:\Renvavo\nfe_saida\esquema2\"
         TALROLIO_NFE.LocalRetorno = "c:\renvavo\nfe_saida\log\"
 
+        TALROLIO_NFE.Certificado = My.Settings.Certificado_Nome
         TALROLIO_NFE.CertificadoSelecionar()
         TALROLIO_NFE.ConsultarServico()
         '#################################################################################
@@ -67,7 +65,7 @@ Partial Public Class frm_cad_nfe
 
         '
         ' INICIALIZA AS VARIAVEIS
-        Alsalia_Inicio(txt_chave.Text, "3.10", TALROLIO_NFE.LocalEnviado)
+        Alsalia_Inicio(txt_chave.Text, "2.00", TALROLIO_NFE.LocalEnviado)
 
         'INICIO MENSAGEM
         'INSERE IDENTIFICAO DO NFE
@@ -419,15 +417,15 @@ Partial Public Class frm_cad_nfe
         '
 
 
-        TALROLIO_NFE.XML_Assinar(TALROLIO_NFE.LocalRetorno & txt_chave.Text & "-nfe.xml", TALROLIO_NFE.LocalRetorno & txt_chave.Text & "-nfe.xml")
+        TALROLIO_NFE.XMLAssinar(TALROLIO_NFE.LocalEnviado & txt_chave.Text & "-nfe.XML", TALROLIO_NFE.LocalEnviado & txt_chave.Text & "-nfe.XML")
 
         ' Signing writes over the same file it reads. The schema folder passed here is
         ' LocalEsquema without its trailing backslash, so keep both in step. Only a file that
         ' validates is sent.
-        If TALROLIO_NFE.XML_Validar(TALROLIO_NFE.LocalRetorno & txt_chave.Text & "-nfe.xml", "c:\Renvavo\nfe_saida\esquema2") = True Then
+        If TALROLIO_NFE.XMLValidar(TALROLIO_NFE.LocalEnviado & txt_chave.Text & "-nfe.XML", "c:\Renvavo\nfe_saida\esquema2") = True Then
 
             TALROLIO_NFE.LstArquivo.Clear()
-            TALROLIO_NFE.XML_Adicionar(TALROLIO_NFE.LocalRetorno & txt_chave.Text & "-nfe.xml")
+            TALROLIO_NFE.XMLAdicionar(TALROLIO_NFE.LocalEnviado & txt_chave.Text & "-nfe.XML")
 
 
             TALROLIO_NFE.NFeEnviar()
@@ -452,6 +450,7 @@ Partial Public Class frm_cad_nfe
             ' only.
             If TALROLIO_NFE.NFeStatus = 100 Then
                 Alsalia_NfeProtocolo = TALROLIO_NFE.NFeProtocolo
+                txt_protocolo.Text = Alsalia_NfeProtocolo
                 Alsalia_NfeStatus = "Autorizada"
                 Dim Alsalia_DHRecibo As Date = TALROLIO_NFE.NFeDHRecibo
 
@@ -585,6 +584,7 @@ Partial Public Class frm_cad_nfe
                             ' sending.
                             TALROLIO_NFE.CNPJ = vCGC_EMITENTE
 
+                            TALROLIO_NFE.Certificado = My.Settings.Certificado_Nome
                             TALROLIO_NFE.CertificadoSelecionar()
                             TALROLIO_NFE.ConsultarServico()
                             '#################################################################################
