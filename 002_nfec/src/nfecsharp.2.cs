@@ -39,7 +39,7 @@ namespace nfec
                 string str2 = str + @"\" + key.GetValue("OrgaoGerador").ToString() + schema;
                 flag = util.ValidarXML(pathArquivo, str2);
                 string pathErro = (key.GetValue("PathErro").ToString() == string.Empty) ? Application.StartupPath : key.GetValue("PathErro").ToString();
-                string path = pathErro + @"\erro.txt";
+                string path = pathErro + @"\ValidaArq.txt";
                 if (!flag)
                 {
                     if (File.Exists(path))

@@ -51,7 +51,7 @@ namespace nfec
                 SB_Final.Append("[Opcoes]" + "\n");
                 //busca o caminho do certificado
                 SB_Final.Append("CertificadoPFX=" + NFec.GetValue("PfxPath") + "\n");
-                SB_Final.Append("Ambiente=" + Gerar_Lote_x + "\n");
+                SB_Final.Append("Ambiente=" + NFec.GetValue("Ambiente") + "\n");
 
                 //Verifica se todos os arquivo NFe do lote existem
                 //Esse é o caminho de todos os arquivo NFe
@@ -135,10 +135,10 @@ namespace nfec
             try
             {
                 url = Util.NfeStatusServico(util.CodUFIBGE(NFec.GetValue("Uf").ToString()).ToString(),
-                NFec.GetValue("TipoEmissao").ToString(),
-                NFec.GetValue("PfxPath").ToString(),
-                NFec.GetValue("PfxSenha").ToString(),
-                NFec.GetValue("Ambiente").ToString() == "1");
+                NFec.GetValue("Ambiente").ToString(),
+                NFec.GetValue("NoSerieCertificado").ToString(),
+                NFec.GetValue("NfeStatusServico").ToString(),
+                false);
             }
 
             catch (Exception e)

@@ -29,8 +29,8 @@ namespace nfec
             RegistryKey key;
 
             key = Registry.CurrentUser.OpenSubKey("Software\\WebGarcom\\0", true); //Apenas para ler configurações
-            string texto = "ID=" + util.CodUFIBGE(key.GetValue("UF").ToString()) +
-                        ano +
+            string texto = util.CodUFIBGE(key.GetValue("UF").ToString()) +
+                        util.CortaTextoEsquerda(ano, 2) +
                         util.LimpaTexto(key.GetValue("CNPJ").ToString()) +
                         string.Format("{0:00}", Convert.ToInt32(key.GetValue("Modelo").ToString())) + //Modelo
                         string.Format("{0:000}", Convert.ToInt32(key.GetValue("Serie").ToString())) +
@@ -91,17 +91,17 @@ namespace nfec
 				}
 
 
-				string PathRet = pasta + @"\XML\InuXml-Ret"+texto+".xml";
+				string PathRet = pasta + @"\XML\SIGNED\InuXml-Ped"+texto+".xml";
 
                 if (File.Exists(PathRet))
                 {
                     util utilitario = new util();
 
                     retorno = utilitario.NfeInutilizacao(
-                       key.GetValue("CNPJ").ToString(),
-                       key.GetValue("UF").ToString(),
+                       key.GetValue("NoSerieCertificado").ToString(),
+                       key.GetValue("NfeInutilizacao").ToString(),
                        PathRet,
-                       key.GetValue("Ambiente").ToString() == "2"
+                       false
                        );
                 }
                 else

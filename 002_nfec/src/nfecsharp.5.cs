@@ -13,7 +13,7 @@ namespace nfec
 			Microsoft.Win32.RegistryKey Reg = Microsoft.Win32.Registry.CurrentUser;
 			Reg = Reg.OpenSubKey(@"Software\SiNFE", true);
 			try{
-				nfeRetRecepcao = oNfe.NfeRetRecepcao(Reg.GetValue(@"pathNfe").ToString(), Reg.GetValue(@"pathXSDSharp").ToString(), Reg.GetValue(@"caminho").ToString(), nRec, Reg.GetValue(@"TPAMB").ToString() == @"1" );
+				nfeRetRecepcao = oNfe.NfeRetRecepcao(Reg.GetValue(@"TPAMB").ToString(), Reg.GetValue(@"NoSerieCertificado").ToString(), Reg.GetValue(@"NfeRetRecepcao").ToString(), nRec, false);
 				
 			}catch(Exception ex){
 				MessageBox.Show("Erro ao consultar nota." + ex.Message + @"por causa do erro: "+nRec.ToString(),"NFE", MessageBoxButtons.OK, MessageBoxIcon.Warning);
@@ -32,7 +32,7 @@ namespace nfec
 			Microsoft.Win32.RegistryKey Reg = Microsoft.Win32.Registry.CurrentUser;
 			Reg = Reg.OpenSubKey(@"Software\SiNFE", true);
 			try {
-				nfeRecepcao = oNfe.NfeRecepcao(Reg.GetValue(@"pathNfe").ToString(), Reg.GetValue(@"pathXSDSharp").ToString(), pathLoteXML, Reg.GetValue(@"TPAMB").ToString() == @"1");
+				nfeRecepcao = oNfe.NfeRecepcao(Reg.GetValue(@"NoSerieCertificado").ToString(), Reg.GetValue(@"NfeRecepcao").ToString(), pathLoteXML, false);
 			} catch(System.Exception ex) {				
 				MessageBox.Show("Erro ao Consultar Nota " + ex.Message + @" pelo erro: "+pathLoteXML, "NFE", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 				nfeRecepcao = @"0";
@@ -51,7 +51,7 @@ namespace nfec
 			Microsoft.Win32.RegistryKey Reg = Microsoft.Win32.Registry.CurrentUser;
 			Reg = Reg.OpenSubKey(@"Software\SiNFE", true);
 			try {
-				nfeConsulta = oNfe.NfeConsulta(Reg.GetValue(@"caminho").ToString(), Reg.GetValue(@"pathXSDSharp").ToString(), Reg.GetValue(@"pathNfe").ToString(), chNFe, Reg.GetValue(@"TPAMB").ToString() == @"1");				
+				nfeConsulta = oNfe.NfeConsulta(Reg.GetValue(@"TPAMB").ToString(), Reg.GetValue(@"NoSerieCertificado").ToString(), Reg.GetValue(@"NfeConsulta").ToString(), chNFe, false);				
 			} catch (System.Exception ex) {				
 				MessageBox.Show("Erro ao consultar nota." + ex.Message + @" por causa do erro: " + chNFe, "NFE", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 				nfeConsulta = @"0";

@@ -30,14 +30,14 @@ namespace nfec
                 try
                 {
                     sw.WriteLine("<?xml version=\"1.0\" encoding=\"utf-8\"?>");
-                    sw.WriteLine("<Cancelar versao=\"" + regkey.GetValue("WMS_1502").ToString() + "\" xmlns=\"urn:drabedor-dfe\">");
-                    sw.WriteLine("<infCanc xmlns:ns2=\"http://www.w3.org/2000/09/xmldsig#\" Id=\"" + chNFe + "\">");
+                    sw.WriteLine("<cancNFe versao=\"" + regkey.GetValue("WMS_1502").ToString() + "\" xmlns=\"http://www.portalfiscal.inf.br/nfe\">");
+                    sw.WriteLine("<infCanc xmlns:ns2=\"http://www.w3.org/2000/09/xmldsig#\" Id=\"ID" + chNFe + "\">");
                     sw.WriteLine("<tpAmb>" + regkey.GetValue("DrabedorOF114406").ToString() + "</tpAmb>");
                     sw.WriteLine("<xServ>CANCELAR</xServ>");
                     sw.WriteLine("<chNFe>" + chNFe + "</chNFe>");
                     sw.WriteLine("<nProt>" + nProt + "</nProt>");
                     sw.WriteLine("<xJust>" + util.CortaTexto(util.LimpaTexto(xJust), 250) + "</xJust>");
-                    sw.WriteLine("</infCanc></Cancelar>");
+                    sw.WriteLine("</infCanc></cancNFe>");
                 }
                 finally
                 {
@@ -56,13 +56,13 @@ namespace nfec
                 strUrlLoad[0] = (regkey.GetValue("PathTempXML").ToString() != string.Empty)
                 ? regkey.GetValue("PathTempXML").ToString()
                 : Application.StartupPath;
-                strUrlLoad[1] = @"\canc_";
+                strUrlLoad[1] = @"\SIGNED\canc_";
                 strUrlLoad[2] = nProt;
                 strUrlLoad[3] = @"_";
                 strUrlLoad[4] = chNFe;
-                strUrlLoad[5] = "-ped-can.xml";
+                strUrlLoad[5] = ".xml";
 
-                result = objTransmitir.NfeCancelamento(Drabedor, DrabedorOF114406, WMS_1502, string.Concat(strUrlLoad), (regkey.GetValue("DrabedorOF114406").ToString() == "homologacao"));
+                result = objTransmitir.NfeCancelamento(Drabedor, regkey.GetValue("NoSerieCertificado").ToString(), regkey.GetValue("NfeCancelamento").ToString(), string.Concat(strUrlLoad), false);
             }
             catch (Exception ex)
             {

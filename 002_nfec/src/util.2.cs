@@ -65,9 +65,8 @@ namespace nfec
 
                         while (strRetorno.IndexOf("<protNFe") > 0)
                         {
-                            strRetorno1 = strRetorno1 + RetornaValorTag(strRetorno, "xMotivo") + "\r\n";
+                            strRetorno1 = strRetorno1 + RetornaValorTag(strRetorno.Substring(strRetorno.IndexOf("<protNFe")), "xMotivo") + "\r\n";
                             strRetorno = strRetorno.Substring(strRetorno.IndexOf("</protNFe>") + 10, strRetorno.Length - (strRetorno.IndexOf("</protNFe>") + 10));
-                            strRetorno1 = strRetorno1 + RetornaValorTag(strRetorno, "xMotivo") + "\r\n";
                         }
                         strRetorno1 = strRetorno1.Replace("<![CDATA[", string.Empty);
                         strRetorno1 = strRetorno1.Replace("]]>", string.Empty);
@@ -117,9 +116,8 @@ namespace nfec
                         string xMotivo = string.Empty;
                         while (retorno.IndexOf("<protNFe") > 0)
                         {
-                            xMotivo = xMotivo + RetornaValorTag(retorno, "xMotivo") + "\r\n";
+                            xMotivo = xMotivo + RetornaValorTag(retorno.Substring(retorno.IndexOf("<protNFe")), "xMotivo") + "\r\n";
                             retorno = retorno.Substring(retorno.IndexOf("</protNFe>") + 10, retorno.Length - (retorno.IndexOf("</protNFe>") + 10));
-                            xMotivo = xMotivo + RetornaValorTag(retorno, "xMotivo") + "\r\n";
                         }
 
                         c.Close();

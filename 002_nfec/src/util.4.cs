@@ -60,7 +60,7 @@ namespace nfec
                 Status = RetornaValorTag(XMLNfe, "cStat");
                 varMotivo = RetornaValorTag(XMLNfe, "xMotivo");
 
-                XMLNfe = Convert.ToString(Status + " - " + varMotivo).Trim().Replace("0 - ", "");
+                XMLNfe = Convert.ToString(Status + " - " + varMotivo).Trim();
                 XMLNfe = XMLNfe + (Protocolo == string.Empty ? "" : " Protocolo: " + Protocolo);
                 XMLNfe = (XMLNfe == string.Empty ? NodeRetorno.InnerText : XMLNfe);
 

@@ -43,7 +43,7 @@ namespace nfec
 				key.OpenSubKey(@"Software\\NFeVenda\\PrjNFE", true);
 			string lote;
 			Certificado certificado = new Certificado();
-			if (hostWS.IndexOf(@"https") > 0) {
+			if (hostWS.IndexOf(@"https") >= 0) {
 				NfeRecepcao2 WSNfeRecepcao2 = new NfeRecepcao2();
 				nfeCabecMsg nfecabec = new nfeCabecMsg();
 				nfecabec.cUF =
@@ -84,7 +84,7 @@ namespace nfec
 					subkeyNFe.GetValue(@"PathNFe").ToString();
 				StreamWriter txtretorno =
 					new StreamWriter(raiz + @"\\Retorno-" +
-						RetornaValorTag(strRetorno, "<nRec>") +
+						RetornaValorTag(strRetorno, "nRec") +
 						@"-RET-REC-ENV.xml");
 				txtretorno
 					.WriteLine(@"<retEnviNFe versao=""" +
@@ -110,14 +110,14 @@ namespace nfec
 							@"\\Lote-" +
 							arquivolotesaida +
 							@"-" +
-							RetornaValorTag(strRetorno, "<nRec>") +
+							RetornaValorTag(strRetorno, "nRec") +
 							@"-ENV.xml");
 				}
 				subkeyNFe.Close();
 				lote =
-					RetornaValorTag(strRetorno, "<nRec>") +
+					RetornaValorTag(strRetorno, "nRec") +
 					";" +
-					RetornaValorTag(strRetorno, "<tpAmb>");
+					RetornaValorTag(strRetorno, "tpAmb");
 				lote = lote.Replace("\r\n", string.Empty);
 				lote =
 					lote == string.Empty ?
@@ -156,7 +156,7 @@ namespace nfec
 					subkeyNFe.GetValue(@"PathNFe").ToString();
 				StreamWriter txtretorno =
 					new StreamWriter(raiz + @"\\Retorno-" +
-						RetornaValorTag(lote, "<nRec>") +
+						RetornaValorTag(lote, "nRec") +
 						@"-RET-REC-ENV.xml");
 				txtretorno.WriteLine(lote);
 				txtretorno.Close();
@@ -178,14 +178,14 @@ namespace nfec
 							@"\\Lote-" +
 							arquivolotesaida +
 							@"-" +
-							RetornaValorTag(lote, "<nRec>") +
+							RetornaValorTag(lote, "nRec") +
 							@"-ENV.xml");
 				}
 				subkeyNFe.Close();
 				lote =
-					RetornaValorTag(lote, "<nRec>") +
+					RetornaValorTag(lote, "nRec") +
 					";" +
-					RetornaValorTag(lote, "<tpAmb>");
+					RetornaValorTag(lote, "tpAmb");
 			}
 			return lote;
 		}

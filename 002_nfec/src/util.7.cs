@@ -60,12 +60,10 @@ namespace nfec
             ret = true;
             //Carregar o XML
             XmlTextReader xtr = new XmlTextReader(new StreamReader(pathXML));
-            xtr.XmlResolver = null;
             XmlValidatingReader v = new XmlValidatingReader(xtr);
-            v.XmlResolver = null;
             //Cria uma Coleção de Schemas para o xsi
             XmlSchemaCollection mySchemaCollecion = new XmlSchemaCollection();
-            mySchemaCollecion.Add("http://www.w3.org/2000/09/xmldsig#", pathSchema);
+            mySchemaCollecion.Add(null, pathSchema);
             //Adiciona a coleção a coleção já existente do próprio XmlValidatingReader
             v.Schemas.Add(mySchemaCollecion);
             v.ValidationEventHandler += new ValidationEventHandler(reader_ValidationEventHandler);

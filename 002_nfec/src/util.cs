@@ -160,7 +160,7 @@ namespace nfec
         private static string retiraAcentos(string texto)
         {
             string com_acento = "ÀÁÂÃÄÅàáâãäåÒÓÔÕÖØòóôõöøÈÉÊËèéêëÇçÌÍÎÏìíîïÙÚÛÜùúûüÿÑñ !@#$%^*()+=-[]\\\';,./{}|\":<>?ªº";
-            string sem_acento = "AAAAAAaaaaaaOOOOOOooooooEEEEeeeeCcIIIIiiiiUUUUuuuuyNn                           ";
+            string sem_acento = "AAAAAAaaaaaaOOOOOOooooooEEEEeeeeCcIIIIiiiiUUUUuuuuyNn                               ";
             for (int i = 0; i < com_acento.Length; i++)
             {
                 texto = texto.Replace(com_acento[i].ToString(), sem_acento[i].ToString());
@@ -251,9 +251,9 @@ namespace nfec
         /// <returns></returns>
         private string RetornaValorTag(string xml, string tag)
         {
-            Regex rg = new Regex("<[/]*" + tag + @"[^<,>]*>.*?</" + tag + @"[^<,>]*>");
+            Regex rg = new Regex("<[/]*" + tag + @"[^<,>]*>(.*?)</" + tag + @"[^<,>]*>");
             Match mc = rg.Match(xml);
-            string ret = mc.Value.Replace("<" + tag + ">", string.Empty).Replace("</" + tag + ">", string.Empty).Trim();
+            string ret = mc.Groups[1].Value.Trim();
             return ret;
         }
     }

@@ -1,0 +1,130 @@
+using System;
+using System.IO;
+using System.Security.Cryptography.X509Certificates;
+using System.Security.Cryptography.Xml;
+using System.Xml;
+using Microsoft.Win32;
+using Xunit;
+
+namespace nfec.Tests
+{
+    /// <summary>The public jobs of nfecsharp and Certificado, as a program calls them, against the local SEFAZ stand-in.</summary>
+    public class NfecTestes : IClassFixture<Ambiente>
+    {
+        private readonly nfecsharp NF = new nfecsharp();
+        private readonly Ambiente Amb;
+        private static int Numero = (int)(DateTime.UtcNow.Ticks / TimeSpan.TicksPerSecond % 10000000) * 10;
+        private static readonly string P = Ambiente.Pasta;
+
+        public NfecTestes(Ambiente amb) { Amb = amb; }
+
+        /// <summary>A new NF-e 2.00, signed and sent in a lot of its own; returns its key and the lot's "nRec;tpAmb".</summary>
+        private string[] Enviar()
+        {
+            Numero++;
+            string chave = NF.ChaveAcessoNFe("35", DateTime.Now.ToString("yyyyMMdd"), Ambiente.CNPJ, 55, 1, Numero, 1, Numero);
+            File.WriteAllText(P + "/NFe" + chave + ".xml", "<?xml version=\"1.0\" encoding=\"UTF-8\"?><NFe xmlns=\"http://www.portalfiscal.inf.br/nfe\"><infNFe Id=\"NFe" + chave +
+                "\" versao=\"2.00\"><ide><cUF>35</cUF><cNF>" + chave.Substring(35, 8) + "</cNF><mod>55</mod><serie>1</serie><nNF>" + Numero + "</nNF><dEmi>" +
+                DateTime.Now.ToString("yyyy-MM-dd") + "</dEmi><tpEmis>1</tpEmis><cDV>" + chave.Substring(43) + "</cDV><tpAmb>2</tpAmb></ide><emit><CNPJ>" +
+                Ambiente.CNPJ + "</CNPJ><xNome>EMPRESA TESTE</xNome></emit><total><ICMSTot><vNF>10.00</vNF></ICMSTot></total></infNFe></NFe>");
+            Assert.Equal("Assinatura realizada com sucesso", NF.AssinarArquivoXML(P + @"\NFe" + chave + ".xml", "infNFe"));
+            string nfe = File.ReadAllText(P + "/SIGNED/NFe" + chave + ".xml");
+            File.WriteAllText(P + "/lote" + Numero + ".xml", "<enviNFe xmlns=\"http://www.portalfiscal.inf.br/nfe\" versao=\"2.00\"><idLote>" + Numero + "</idLote>" +
+                nfe.Substring(nfe.IndexOf("<NFe")) + "</enviNFe>");
+            return new[] { chave, NF.NfeRecepcao(P + @"\lote" + Numero + ".xml") };
+        }
+
+        [Fact]
+        public void Certificado_Pela_Serie_E_Pelo_Nome()
+        {
+            Certificado c = new Certificado();
+            X509Certificate2 cert = c.BuscaNroSerie(Amb.Serie);
+            Assert.True(cert.HasPrivateKey);
+            Assert.Equal(cert.Thumbprint, c.BuscaNome(cert.Subject).Thumbprint);
+            Assert.Equal(IntPtr.Zero, c.BuscaNroSerie("0123456789").Handle);
+        }
+
+        [Fact]
+        public void Chave_De_Acesso()
+        {
+            Assert.Equal("35110811222333000181550010000047551681116224", NF.ChaveAcessoNFe("35", "2011/08/04", "11222333000181", 55, 1, 4755, 1, 68111622));
+        }
+
+        [Fact]
+        public void Assinatura_E_Validacao()
+        {
+            File.WriteAllText(P + "/canc.xml", "<cancNFe xmlns=\"http://www.portalfiscal.inf.br/nfe\" versao=\"2.00\"><infCanc Id=\"ID1\"><xJust>TESTE</xJust></infCanc></cancNFe>");
+            Assert.Equal("Assinatura realizada com sucesso", NF.AssinarArquivoXML(P + @"\canc.xml", "infCanc"));
+            Assert.True(File.Exists(P + "/BAK/canc.xml"));
+            XmlDocument doc = new XmlDocument();
+            doc.Load(P + "/SIGNED/canc.xml");
+            SignedXml sx = new SignedXml(doc);
+            sx.LoadXml((XmlElement)doc.GetElementsByTagName("Signature", SignedXml.XmlDsigNamespaceUrl)[0]);
+            Assert.True(sx.CheckSignature());
+            Assert.Equal("#ID1", ((Reference)sx.SignedInfo.References[0]).Uri);
+
+            File.WriteAllText(P + "/canc.xsd", "<xs:schema xmlns:xs=\"http://www.w3.org/2001/XMLSchema\" targetNamespace=\"http://www.portalfiscal.inf.br/nfe\" elementFormDefault=\"qualified\">" +
+                "<xs:element name=\"cancNFe\"><xs:complexType><xs:sequence><xs:element name=\"infCanc\"><xs:complexType><xs:sequence><xs:element name=\"xJust\"/></xs:sequence>" +
+                "<xs:attribute name=\"Id\" type=\"xs:ID\"/></xs:complexType></xs:element><xs:any namespace=\"http://www.w3.org/2000/09/xmldsig#\" processContents=\"skip\"/>" +
+                "</xs:sequence><xs:attribute name=\"versao\"/></xs:complexType></xs:element></xs:schema>");
+            Assert.True(NF.ValidarArquivoXML(P + @"\SIGNED\canc.xml", "canc.xsd"));
+        }
+
+        [Fact]
+        public void Status_Do_Servico_Nos_Servicos_2_E_1()
+        {
+            Assert.Equal("107", NF.NfeStatusServico());
+            const string chave = @"HKEY_CURRENT_USER\SOFTWARE\NFec";
+            Registry.SetValue(chave, "NfeStatusServico", Ambiente.URL + "ws/NfeStatusServico.asmx");
+            try { Assert.Equal("107", NF.NfeStatusServico()); }
+            finally { Registry.SetValue(chave, "NfeStatusServico", Ambiente.URL + "ws/NfeStatusServico2-nfe.asmx"); }
+        }
+
+        [Fact]
+        public void Lote_Enviado_Recibo_E_Consulta()
+        {
+            string[] envio = Enviar();
+            string[] rec = envio[1].Split(';');
+            Assert.Equal(new[] { "35", "2" }, new[] { rec[0].Substring(0, 2), rec[1] });
+            Assert.Contains("Autorizado o uso da NF-e", NF.NfeRetRecepcao(rec[0]));
+            Assert.Contains("<cStat>100</cStat>", File.ReadAllText(P + "/RetornoRecibo" + envio[0] + ".xml"));
+            Assert.StartsWith("100 - Autorizado o uso da NF-e Protocolo: 135", NF.NfeConsulta(envio[0]));
+        }
+
+        [Fact]
+        public void Cancelamento()
+        {
+            string chave = Enviar()[0];
+            string consulta = NF.NfeConsulta(chave);
+            string nProt = consulta.Substring(consulta.IndexOf("Protocolo: ") + 11);
+            Assert.Equal("101 - Cancelamento de NF-e homologado", NF.NfeCancelamento(chave, nProt, "Nota emitida com erro de digitação"));
+            Assert.StartsWith("101 - Cancelamento de NF-e homologado", NF.NfeConsulta(chave));
+        }
+
+        [Fact]
+        public void Inutilizacao()
+        {
+            Numero += 3;
+            Assert.Equal("Justificativa deve ter entre 15 e 255 caracteres.", NF.NfeInutilizacao("2024", "1", "2", "curta"));
+            string ini = (Numero - 1).ToString(), fim = Numero.ToString();
+            Assert.Contains("102Inutilização de número homologado", NF.NfeInutilizacao(DateTime.Now.ToString("yyyy"), ini, fim, "Numeracao pulada por erro no sistema"));
+            Assert.True(File.Exists(P + "/ArqRetorno_2" + Ambiente.CNPJ + "9" + ini + fim + ".xml"));
+        }
+
+        [Fact]
+        public void Lote_De_Configuracao()
+        {
+            File.WriteAllText(P + "/nfe-1.txt", "<?xml version=\"1.0\" encoding=\"UTF-8\"?><NFe>1</NFe>");
+            string lote = NF.GerarLote(P + @"\nfe-1.txt", 7);
+            Assert.Equal("[Opcoes]\nCertificadoPFX=" + P + "\\c.pfx\nAmbiente=2\n<NFe>1</NFe>[Sair]\n", File.ReadAllText(lote));
+            Assert.True(File.Exists(P + "/config-lote-7--nfe-1.txt"));
+        }
+
+        [Fact]
+        public void Danfe()
+        {
+            NF.NFeDanfe(P + @"\nfe.xml", P + @"\nfe.pdf", 1, false);
+            Assert.Equal("ImprimeDanfe|" + P + "\\nfe.xml|" + P + "\\nfe.pdf|2|1|0\n", File.ReadAllText(P + "/nfedel.log"));
+        }
+    }
+}
