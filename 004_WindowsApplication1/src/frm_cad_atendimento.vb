@@ -62,7 +62,7 @@ Partial Public Class frm_cad_atendimento
     Friend WithEvents lbl_id_usuario As System.Windows.Forms.Label
     Friend WithEvents Label49 As System.Windows.Forms.Label
 
-    Private Sub frm_cad_atendimento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_atendimento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then Call Rotina_Salvar()
         If e.KeyCode = Keys.F4 Then
             ' vNome_Formulario is set before Show so it is already in place when the search form
@@ -82,7 +82,7 @@ Partial Public Class frm_cad_atendimento
 
     End Sub
 
-    Private Sub frm_cad_atendimento_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_atendimento_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter is swallowed here and sent on as Tab, so pressing Enter moves to the next field
         ' instead of reaching the focused control.
         If e.KeyChar = Convert.ToChar(13) Then
@@ -115,7 +115,7 @@ Partial Public Class frm_cad_atendimento
 
     End Sub
 
-    Private Sub frm_cad_atendimento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_atendimento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form is cleared before the lists are filled.
         limpar_form()
         Carregar_Vendedor()

@@ -102,7 +102,7 @@ Partial Public Class frm_agenda
             MsgBox("Escolha o ID para fazer a conferência da medida real.", vbOKOnly + vbInformation, "Informação")
         End If
     End Sub
-    Private Sub frm_agenda_Load(sender As Object, e As EventArgs)
+    Private Sub frm_agenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.txt_usuario.Text = vUsuario
         ' Product-planning grid visibility depends on an exact match of the user name.
         If vUsuario = "FERNANDA" Then

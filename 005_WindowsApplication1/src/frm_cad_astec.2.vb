@@ -160,7 +160,7 @@ Partial Public Class frm_cad_astec
         If KeyAscii = 0 Then e.Handled = True
     End Sub
 
-    Private Sub dbg_itens_nota_entrada_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dbg_itens_nota_entrada_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_itens_nota_entrada.CellContentDoubleClick
         vPesquisa0 = dbg_itens_nota_entrada.Item(0, dbg_itens_nota_entrada.CurrentRow.Index).Value
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -192,7 +192,7 @@ Partial Public Class frm_cad_astec
         Me.Close()
     End Sub
 
-    Private Sub txt_valor_os_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_valor_os_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_os.LostFocus
         If txt_valor_os.Text <> "" Then
             ' The text must parse as a number under the current culture. Under a comma culture,
             ' "12,5" becomes "12,50".

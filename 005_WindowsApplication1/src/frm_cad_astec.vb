@@ -5,13 +5,13 @@ Imports ADODB
 Partial Public Class frm_cad_astec
     Inherits System.Windows.Forms.Form
 
-    Private Sub frm_cad_config_venda_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_config_venda_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub frm_cad_config_venda_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_config_venda_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Chr(13) is Enter. Marking it handled keeps it from reaching the control, and the TAB
         ' moves focus to the next field.
         If e.KeyChar = Chr(13) Then
@@ -20,7 +20,7 @@ Partial Public Class frm_cad_astec
         End If
     End Sub
 
-    Private Sub frm_cad_config_venda_Load(sender As Object, e As System.EventArgs)
+    Private Sub frm_cad_config_venda_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         Me.WindowState = FormWindowState.Maximized
 

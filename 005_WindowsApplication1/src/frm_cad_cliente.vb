@@ -11,7 +11,7 @@ Partial Public Class frm_cad_cliente
     ''' F2 saves, F3 deletes, F4 opens the search, F5 clears, F6 prints the client sheet and Esc
     ''' closes the form.
     ''' </summary>
-    Private Sub frm_cad_cliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_cliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
             Rotina_Salvar()
         ElseIf e.KeyCode = Keys.F3 Then
@@ -29,7 +29,7 @@ Partial Public Class frm_cad_cliente
         End If
     End Sub
 
-    Private Sub frm_cad_cliente_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_cliente_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves focus to the next control like Tab; marking it handled keeps the keystroke
         ' from reaching the focused control.
         If e.KeyChar = Convert.ToChar(13) Then
@@ -38,7 +38,7 @@ Partial Public Class frm_cad_cliente
         End If
     End Sub
 
-    Private Sub frm_cad_cliente_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_cliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         limpar_form()
         Carregar_Pais()
         Carregar_Condicao_Pagamento()

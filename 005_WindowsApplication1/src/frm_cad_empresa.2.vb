@@ -38,7 +38,7 @@ Partial Public Class frm_cad_empresa
     ''' SoNumeros returns 0 for a key it rejects. Marking the event handled keeps that character out
     ''' of the box. The other KeyPress handlers here follow the same rule.
     ''' </summary>
-    Private Sub txt_imposto_acumulado_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_imposto_acumulado_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_imposto_acumulado.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -46,7 +46,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_imposto_acumulado_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_imposto_acumulado_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_imposto_acumulado.LostFocus
         If txt_imposto_acumulado.Text <> "" Then
             ' CDbl parses with the current culture, so "1,5" reads as one and a half only where
             ' comma is the decimal separator.
@@ -61,7 +61,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_comissao_montador_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_comissao_montador_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_comissao_montador.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -72,7 +72,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same blank-to-zero and two-decimal rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_comissao_montador_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_comissao_montador_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao_montador.LostFocus
         If txt_comissao_montador.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_comissao_montador.Text)
             txt_comissao_montador.Text = Recebe_Valor.ToString("#0.00")
@@ -81,11 +81,11 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub bt_ferramentas_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bt_ferramentas_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_ferramentas.Click
         frm_acesso.Atualizar_Tabelas()
     End Sub
 
-    Private Sub txt_valor_acrescimo_nota_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_valor_acrescimo_nota_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor_acrescimo_nota.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -96,7 +96,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_valor_acrescimo_nota_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_valor_acrescimo_nota_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_acrescimo_nota.LostFocus
         If txt_valor_acrescimo_nota.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_valor_acrescimo_nota.Text)
             txt_valor_acrescimo_nota.Text = Recebe_Valor.ToString("#0.00")
@@ -105,7 +105,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_media_consumo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_media_consumo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_media_consumo.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -113,7 +113,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_valor_combustivel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_valor_combustivel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor_combustivel.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -121,7 +121,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_aditivo_consumo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_aditivo_consumo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_aditivo_consumo.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -129,7 +129,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_medida_dc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_medida_dc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_medida_dc.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -137,7 +137,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_medida_fc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_medida_fc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_medida_fc.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -148,7 +148,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_media_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_media_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_media_consumo.LostFocus
         If txt_media_consumo.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_media_consumo.Text)
             txt_media_consumo.Text = Recebe_Valor.ToString("#0.00")
@@ -160,7 +160,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_valor_combustivel_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_valor_combustivel_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_combustivel.LostFocus
         If txt_valor_combustivel.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_valor_combustivel.Text)
             txt_valor_combustivel.Text = Recebe_Valor.ToString("#0.00")
@@ -172,7 +172,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_aditivo_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_aditivo_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_aditivo_consumo.LostFocus
         If txt_aditivo_consumo.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_aditivo_consumo.Text)
             txt_aditivo_consumo.Text = Recebe_Valor.ToString("#0.00")
@@ -184,7 +184,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_medida_dc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_medida_dc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_medida_dc.LostFocus
         If txt_medida_dc.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_medida_dc.Text)
             txt_medida_dc.Text = Recebe_Valor.ToString("#0.00")
@@ -196,7 +196,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_medida_fc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_medida_fc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_medida_fc.LostFocus
         If txt_medida_fc.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_medida_fc.Text)
             txt_medida_fc.Text = Recebe_Valor.ToString("#0.00")
@@ -205,7 +205,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub bt_excluir_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bt_excluir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_excluir.Click
         vPesquisa0 = MsgBox("Deseja realmente excluir TODOS os feriados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exclusão")
         If vPesquisa0 = vbNo Then Exit Sub
         ' With no WHERE clause, every holiday row in the table is removed, not only the rows
@@ -215,7 +215,7 @@ Partial Public Class frm_cad_empresa
         Carregar_Feriados()
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Rotina_Salvar_Feriados()
     End Sub
 
@@ -223,7 +223,7 @@ Partial Public Class frm_cad_empresa
 
     End Sub
 
-    Private Sub txt_taxa_juros_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_taxa_juros_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_taxa_juros.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
@@ -234,7 +234,7 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Same rule as txt_imposto_acumulado_LostFocus.
     ''' </summary>
-    Private Sub txt_taxa_juros_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_taxa_juros_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_taxa_juros.LostFocus
         If txt_taxa_juros.Text <> "" Then
             Dim Recebe_Valor As Double = CDbl(txt_taxa_juros.Text)
             txt_taxa_juros.Text = Recebe_Valor.ToString("#0.00")
@@ -243,7 +243,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub txt_empresa_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txt_empresa_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_empresa.TextChanged
 
     End Sub
 

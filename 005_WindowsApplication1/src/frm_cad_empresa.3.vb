@@ -149,7 +149,7 @@ Partial Public Class frm_cad_empresa
         cmb_uf.DataSource = a
     End Sub
 
-    Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
 
@@ -752,7 +752,7 @@ Partial Public Class frm_cad_empresa
 
     End Sub
 
-    Private Sub frm_cad_empresa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_empresa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' F2 saves but leaves the form open. Only Escape closes it.
         If e.KeyCode = Keys.F2 Then
             Call Rotina_Salvar()
@@ -762,7 +762,7 @@ Partial Public Class frm_cad_empresa
 
     End Sub
 
-    Private Sub frm_cad_empresa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_empresa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' Marking Enter handled stops the default key handling, such as the beep, and the TAB
             ' below moves to the next control in tab order.
@@ -771,7 +771,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub frm_cad_empresa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_empresa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call limpar_form()
         Call Carregar_Estado()
         Call Carregar_Pais()

@@ -298,59 +298,58 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     ''' <summary>
-    ''' Same keystroke filter as the discount fields. This handler has no Handles clause, so it runs
-    ''' only if wired up elsewhere.
+    ''' Same keystroke filter as the discount fields.
     ''' </summary>
-    Private Sub txt_conferencia_medida_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_conferencia_medida_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_conferencia_medida.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
         If C = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_liberacao_financeira_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_liberacao_financeira_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_liberacao_financeira.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
         If C = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_revisao_projeto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_revisao_projeto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_revisao_projeto.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
         If C = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_implantacao_pedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_implantacao_pedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_implantacao_pedido.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
         If C = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_chegada_mercadoria_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_chegada_mercadoria_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_chegada_mercadoria.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
         If C = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_programacao_entrega_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_programacao_entrega_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_programacao_entrega.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
         If C = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_programacao_montagem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_programacao_montagem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_programacao_montagem.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
         If C = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_percentual_vale_funcionario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_percentual_vale_funcionario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_percentual_vale_funcionario.KeyPress
         Dim C As Short
         C = Microsoft.VisualBasic.Asc(e.KeyChar)
         C = SoNumeros(C)
@@ -360,7 +359,7 @@ Partial Public Class frm_cad_empresa
     ''' Same two-decimal normalisation as the discount fields, including the "0,00" default when the
     ''' box is empty.
     ''' </summary>
-    Private Sub txt_percentual_vale_funcionario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_percentual_vale_funcionario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_percentual_vale_funcionario.LostFocus
         If Not txt_percentual_vale_funcionario.Text = "" Then
             Dim valor As Double = CDbl(Me.txt_percentual_vale_funcionario.Text)
             txt_percentual_vale_funcionario.Text = valor.ToString("#0.00")
@@ -373,7 +372,7 @@ Partial Public Class frm_cad_empresa
     ''' Pads the company code to three digits before the lookup. For example, "7" becomes "007",
     ''' while "1234" is left unchanged. An empty box skips the lookup.
     ''' </summary>
-    Private Sub txt_empresa_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_empresa_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_empresa.LostFocus
         If Not txt_empresa.Text = "" Then
             txt_empresa.Text = txt_empresa.Text.PadLeft(3, "0"c)
             Pesquisar_Empresa()

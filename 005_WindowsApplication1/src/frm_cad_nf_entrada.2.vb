@@ -3,7 +3,7 @@ Partial Public Class frm_cad_nf_entrada
     Inherits System.Windows.Forms.Form
 
     ' CONTROLAR TECLAS DO FORMULÁRIO
-    Private Sub frm_cad_nf_entrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_nf_entrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Windows.Forms.Keys.F2 Then 'CHAMADA DA TELA DE SALVAR DADOS
             Rotina_Salvar()
         ElseIf e.KeyCode = Windows.Forms.Keys.F4 Then
@@ -41,7 +41,7 @@ Partial Public Class frm_cad_nf_entrada
     End Sub
 
 
-    Private Sub frm_cad_nf_entrada_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_nf_entrada_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next control, as Tab does. Handled stops the key from reaching the
         ' focused control.
         If e.KeyChar = Convert.ToChar(13) Then
@@ -51,7 +51,7 @@ Partial Public Class frm_cad_nf_entrada
     End Sub
 
     ' CARREGAMENTO DO FORMULÁRIO
-    Private Sub frm_cad_nf_entrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_nf_entrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Cleared on every load so a value from an earlier use of the form is not carried over.
         vMercadoriaRecebida = ""

@@ -21,7 +21,7 @@ Partial Public Class frm_cad_nf_entrada
         Return vComando
     End Function
 
-    Private Sub dbg_item_venda_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dbg_item_venda_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_item_venda.CellContentDoubleClick
         vPesquisa0 = dbg_item_venda(0, dbg_item_venda.CurrentRow.Index).Value
         txt_id_interno_venda.Text = vPesquisa0
     End Sub
@@ -569,7 +569,7 @@ Partial Public Class frm_cad_nf_entrada
         Carregar_Produto()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         frm_cad_vendas_pesq.Show()
     End Sub
 

@@ -2,7 +2,7 @@ Imports ADODB
 Partial Public Class frm_cad_ordem_compra
     Inherits System.Windows.Forms.Form
 
-   Private Sub frm_cad_ordem_compra_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+   Private Sub frm_cad_ordem_compra_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
     If e.KeyCode = Keys.F2 Then
       Rotina_Salvar()
@@ -23,7 +23,7 @@ Partial Public Class frm_cad_ordem_compra
     End If
 
   End Sub
-  Private Sub frm_cad_ordem_compra_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+  Private Sub frm_cad_ordem_compra_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
     ' Enter is swallowed and replaced by Tab, so pressing Enter moves focus to the next control
     ' instead of reaching the focused one.
     If e.KeyChar = Convert.ToChar(Keys.Enter) Then
@@ -31,7 +31,7 @@ Partial Public Class frm_cad_ordem_compra
       SendKeys.Send("{TAB}")
     End If
   End Sub
-  Private Sub frm_cad_ordem_compra_Load(sender As System.Object, e As System.EventArgs)
+  Private Sub frm_cad_ordem_compra_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
     ' Each loader appends to its list without clearing it first, so calling them again would
     ' duplicate every entry.
     Carregar_Fornecedor()

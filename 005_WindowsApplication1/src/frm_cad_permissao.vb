@@ -9,7 +9,7 @@ Partial Public Class frm_cad_permissao
     ''' F2 saves, F5 clears every rights checkbox and Esc closes. The form only sees these keys
     ''' before the focused control when KeyPreview is set.
     ''' </summary>
-    Private Sub frm_cad_permissao_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub frm_cad_permissao_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
             Call Rotina_Salvar()
         ElseIf e.KeyCode = Keys.F5 Then
@@ -19,7 +19,7 @@ Partial Public Class frm_cad_permissao
         End If
     End Sub
 
-    Private Sub frm_cad_permissao_Load(sender As Object, e As EventArgs)
+    Private Sub frm_cad_permissao_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call Carregar_Usuario()
     End Sub
 

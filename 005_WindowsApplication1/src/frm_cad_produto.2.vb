@@ -59,16 +59,16 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs)
+    Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
         frm_pesq_produto.MdiParent = frm_menu
         frm_pesq_produto.Show()
     End Sub
 
-    Private Sub bt_salvar_Click(sender As Object, e As EventArgs)
+    Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
         Rotina_Salvar()
     End Sub
 
-    Private Sub cmb_ccusto_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_ccusto_LostFocus(sender As Object, e As EventArgs) Handles cmb_ccusto.LostFocus
         If cmb_ccusto.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = CursorLocationEnum.adUseClient
@@ -90,7 +90,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub bt_caminho_imagem_Click(sender As Object, e As EventArgs)
+    Private Sub bt_caminho_imagem_Click(sender As Object, e As EventArgs) Handles bt_caminho_imagem.Click
         Dim OD As New OpenFileDialog
         With OD
             .Title = "Abrir como" 'Informamos o título do formulário
@@ -114,12 +114,12 @@ Partial Public Class frm_cad_produto
         txt_descricao.Text = txt_descricao.Text.ToUpper
     End Sub
 
-    Private Sub txt_comissao_marceneiro_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_comissao_marceneiro_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_comissao_marceneiro.KeyPress
         ' The typed key is discarded whenever SoNumeros returns 0 for its character code.
         If SoNumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_comissao_marceneiro_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_comissao_marceneiro_LostFocus(sender As Object, e As EventArgs) Handles txt_comissao_marceneiro.LostFocus
         If txt_comissao_marceneiro.Text <> "" Then
             Dim Switch As Double = CDbl(txt_comissao_marceneiro.Text)
             txt_comissao_marceneiro.Text = Switch.ToString("#0.00")
@@ -131,15 +131,15 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub bt_excluir_Click(sender As Object, e As EventArgs)
+    Private Sub bt_excluir_Click(sender As Object, e As EventArgs) Handles bt_excluir.Click
         Rotina_Excluir()
     End Sub
 
-    Private Sub txt_medida_01_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_medida_01_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_medida_01.KeyPress
         If SoNumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_medida_01_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_medida_01_LostFocus(sender As Object, e As EventArgs) Handles txt_medida_01.LostFocus
         If txt_medida_01.Text <> "" Then
             Dim Switch As Double = CDbl(txt_medida_01.Text)
             txt_medida_01.Text = Switch.ToString("#0.00")
@@ -148,11 +148,11 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub txt_medida_02_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_medida_02_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_medida_02.KeyPress
         If SoNumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_medida_02_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_medida_02_LostFocus(sender As Object, e As EventArgs) Handles txt_medida_02.LostFocus
         If txt_medida_02.Text <> "" Then
             Dim Switch As Double = CDbl(txt_medida_02.Text)
             txt_medida_02.Text = Switch.ToString("#0.00")
@@ -161,7 +161,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub cmb_produto_ref_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_produto_ref_LostFocus(sender As Object, e As EventArgs) Handles cmb_produto_ref.LostFocus
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
         Dim Comando As New ADODB.Command
@@ -183,11 +183,11 @@ Partial Public Class frm_cad_produto
         TB.Close()
     End Sub
 
-    Private Sub txt_quantidade_ref_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_quantidade_ref_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_quantidade_ref.KeyPress
         If SoNumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_quantidade_ref_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_quantidade_ref_LostFocus(sender As Object, e As EventArgs) Handles txt_quantidade_ref.LostFocus
         If txt_quantidade_ref.Text <> "" Then
             Dim Switch As Double = CDbl(txt_quantidade_ref.Text)
             txt_quantidade_ref.Text = Switch.ToString("#0.00")
@@ -196,7 +196,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub cmb_sit_icms_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_sit_icms_LostFocus(sender As Object, e As EventArgs) Handles cmb_sit_icms.LostFocus
         If cmb_sit_icms.Text <> "" Then
             ' The ICMS situation code is taken as the first 3 characters of the chosen item, so
             ' items must begin with that code.
@@ -206,7 +206,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub cmb_descricao_origem_sit_icms_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_descricao_origem_sit_icms_LostFocus(sender As Object, e As EventArgs) Handles cmb_descricao_origem_sit_icms.LostFocus
         If cmb_descricao_origem_sit_icms.Text <> "" Then
             ' The other situation codes are the first 2 characters of the item. An empty combo
             ' clears the code field.
@@ -216,7 +216,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub cmb_sit_ipi_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_sit_ipi_LostFocus(sender As Object, e As EventArgs) Handles cmb_sit_ipi.LostFocus
         If cmb_sit_ipi.Text <> "" Then
             txt_sit_ipi.Text = Mid(cmb_sit_ipi.Text, 1, 2)
         Else
@@ -224,7 +224,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub cmb_sit_PIS_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_sit_PIS_LostFocus(sender As Object, e As EventArgs) Handles cmb_sit_PIS.LostFocus
         If cmb_sit_PIS.Text <> "" Then
             txt_sit_PIS.Text = Mid(cmb_sit_PIS.Text, 1, 2)
         Else
@@ -232,7 +232,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub cmb_sit_cofins_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_sit_cofins_LostFocus(sender As Object, e As EventArgs) Handles cmb_sit_cofins.LostFocus
         If cmb_sit_cofins.Text <> "" Then
             txt_sit_cofins.Text = Mid(cmb_sit_cofins.Text, 1, 2)
         Else
@@ -240,11 +240,11 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub txt_aliquota_ipi_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_aliquota_ipi_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_aliquota_ipi.KeyPress
         If SoNumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_aliquota_ipi_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_aliquota_ipi_LostFocus(sender As Object, e As EventArgs) Handles txt_aliquota_ipi.LostFocus
         If txt_aliquota_ipi.Text <> "" Then
             txt_aliquota_ipi.Text = Format(txt_aliquota_ipi.Text, "#0.00")
         Else
@@ -252,11 +252,11 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub txt_aliq_PIS_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_aliq_PIS_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_aliq_PIS.KeyPress
         If SoNumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_aliq_PIS_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_aliq_PIS_LostFocus(sender As Object, e As EventArgs) Handles txt_aliq_PIS.LostFocus
         If txt_aliq_PIS.Text <> "" Then
             Dim Switch As Double = CDbl(txt_aliq_PIS.Text)
             txt_aliq_PIS.Text = Switch.ToString("#0.00")
@@ -265,11 +265,11 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub txt_aliq_cofins_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_aliq_cofins_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_aliq_cofins.KeyPress
         If SoNumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_aliq_cofins_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_aliq_cofins_LostFocus(sender As Object, e As EventArgs) Handles txt_aliq_cofins.LostFocus
         If txt_aliq_cofins.Text <> "" Then
             Dim Switch As Double = CDbl(txt_aliq_cofins.Text)
             txt_aliq_cofins.Text = Switch.ToString("#0.00")
@@ -278,7 +278,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub txt_aliq_PIS_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txt_aliq_PIS_TextChanged(sender As Object, e As EventArgs) Handles txt_aliq_PIS.TextChanged
 
     End Sub
 
@@ -286,15 +286,15 @@ Partial Public Class frm_cad_produto
 
     End Sub
 
-    Private Sub txt_aliq_cofins_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txt_aliq_cofins_TextChanged(sender As Object, e As EventArgs) Handles txt_aliq_cofins.TextChanged
 
     End Sub
 
-    Private Sub cmb_descricao_origem_sit_icms_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmb_descricao_origem_sit_icms_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_descricao_origem_sit_icms.SelectedIndexChanged
 
     End Sub
 
-    Private Sub cmb_cfop_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmb_cfop_LostFocus(sender As Object, e As EventArgs) Handles cmb_cfop.LostFocus
         If cmb_cfop.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = CursorLocationEnum.adUseClient
@@ -315,7 +315,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub cmb_cfop_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmb_cfop_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_cfop.SelectedIndexChanged
 
     End Sub
 

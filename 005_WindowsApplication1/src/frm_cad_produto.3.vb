@@ -824,7 +824,7 @@ Partial Public Class frm_cad_produto
 
     End Sub
 
-    Private Sub frm_cad_produto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_produto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.F2 Then
             Rotina_Salvar()
@@ -843,7 +843,7 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
 
-    Private Sub frm_cad_produto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_produto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 
         ' Enter acts like Tab to move between fields. Marking the key handled stops the Enter from
         ' reaching the control.
@@ -854,7 +854,7 @@ Partial Public Class frm_cad_produto
 
     End Sub
 
-    Private Sub frm_cad_produto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_produto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Clearing runs first, which also sets the registration date to now and selects the first
         ' tab.

@@ -5,7 +5,7 @@ Partial Public Class frm_cad_usuario
     ''' <summary>
     ''' The form gets these keys before its controls only when KeyPreview is on.
     ''' </summary>
-    Private Sub frm_cad_usuario_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_usuario_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
             Call Rotina_Salvar()
         ElseIf e.KeyCode = Keys.F3 Then
@@ -24,14 +24,14 @@ Partial Public Class frm_cad_usuario
     ''' Enter moves focus like Tab. Setting Handled stops the key from also reaching the focused
     ''' control.
     ''' </summary>
-    Private Sub frm_cad_usuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_usuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         'pular com enter
         If e.KeyChar = Convert.ToChar(13) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If
     End Sub
-    Private Sub frm_cad_usuario_Load(sender As Object, e As EventArgs)
+    Private Sub frm_cad_usuario_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' limpar_form runs before Carregar_Estado, so binding the state list afterwards selects
         ' its first item.
         limpar_form()

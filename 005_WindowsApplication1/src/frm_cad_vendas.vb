@@ -7,7 +7,7 @@ Partial Public Class frm_cad_vendas
     Public WithEvents GroupBox3 As GroupBox
     Public WithEvents GroupBox1 As GroupBox
 
-    Private Sub frm_cad_vendas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_vendas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = 113 Then 'F2
             Rotina_Salvar()
         ElseIf e.KeyCode = 114 Then 'F3
@@ -37,7 +37,7 @@ Partial Public Class frm_cad_vendas
         End If
     End Sub
 
-    Private Sub frm_cad_vendas_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_vendas_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next control like Tab. Marking it handled keeps the key from reaching
         ' the focused control.
         If e.KeyChar = Convert.ToChar(Keys.Return) Then
@@ -46,7 +46,7 @@ Partial Public Class frm_cad_vendas
         End If
     End Sub
 
-    Private Sub frm_cad_vendas_Load(sender As Object, e As System.EventArgs)
+    Private Sub frm_cad_vendas_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         lbl_carregando.Visible = True
 

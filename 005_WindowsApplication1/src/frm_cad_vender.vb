@@ -5,7 +5,7 @@ Partial Public Class frm_cad_vender
     ''' F2 saves only while BT_SALVAR is enabled, so a locked order gets a message instead of a
     ''' save. F3 does nothing unless the status text is exactly "ate".
     ''' </summary>
-    Private Sub frm_cad_vender_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_vender_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
             If BT_SALVAR.Enabled = True Then
                 Rotina_Salvar()
@@ -61,7 +61,7 @@ Partial Public Class frm_cad_vender
         txt_programacao_montagem_real.Text = ""
         txt_data_entrega_real.Text = ""
     End Sub
-    Private Sub frm_cad_vender_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_vender_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter (char 13) is marked handled and sent on as Tab, so Enter moves to the next field
         ' and the form's default key handling never sees it.
         If e.KeyChar = Convert.ToChar(13) Then
@@ -69,7 +69,7 @@ Partial Public Class frm_cad_vender
             SendKeys.Send("{TAB}")
         End If
     End Sub
-    Private Sub frm_cad_vender_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_vender_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DT_DATA_EMISSAO.Value = Now
         Lbl_Nome_Do_Computador.Text = vNomeDoComputador
         ' The lookup lists are filled before Limpar_Form, and the sales settings are read after

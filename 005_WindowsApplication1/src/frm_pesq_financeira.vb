@@ -63,7 +63,7 @@ Public Class frm_pesq_financeira
         Me.Close()
     End Sub
 
-    Private Sub Label1_Click(sender As Object, e As EventArgs)
+    Private Sub Label1_Click(sender As Object, e As EventArgs) Handles Label1.Click
 
     End Sub
 End Class

@@ -310,7 +310,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
     End Sub
 
 
-    Private Sub Button14_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button14_Click(sender As System.Object, e As System.EventArgs) Handles Button14.Click
 
     End Sub
 

@@ -46,7 +46,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         End If
     End Sub
 
-    Private Sub frm_pesq_gerenciamento_venda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_pesq_gerenciamento_venda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         dbg_venda.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
         dbg_notas.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray

@@ -46,7 +46,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         Carregar_Resumo_Anotacao()
     End Sub
 
-    Private Sub Label47_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label47_Click(sender As System.Object, e As System.EventArgs) Handles Label47.Click
         Salvar_Resumo_Entrega()
     End Sub
 
