@@ -133,7 +133,7 @@ Partial Public Class frm_cad_montar_pagamento
     End Sub
 
 
-    Private Sub dg_exibir_funcionarios_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_exibir_funcionarios.CellMouseDoubleClick
+    Private Sub dg_exibir_funcionarios_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         Call Carregar_Obs_Funcionario()
     End Sub
 
