@@ -324,4 +324,14 @@ Partial Public Class frm_cad_astec
         TB.Close()
     End Sub
 
+    Private Sub txt_id_os_LostFocus(sender As Object, e As EventArgs) Handles txt_id_os.LostFocus
+        If txt_id_os.Text <> "" Then Consultar_Ordem_Servico()
+    End Sub
+
+    Private Sub bt_imprimir_Click(sender As Object, e As EventArgs) Handles bt_imprimir.Click
+        vPesquisa1 = txt_id_os.Text
+        frm_rel_assistencia_mostra.MdiParent = frm_menu
+        frm_rel_assistencia_mostra.Show()
+    End Sub
+
 End Class

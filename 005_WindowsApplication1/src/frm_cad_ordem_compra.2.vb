@@ -463,4 +463,17 @@ Partial Public Class frm_cad_ordem_compra
         frm_rel_ordem_compra_mostra.Show()
     End Sub
 
+    Private Sub bt_excluir_Click(sender As Object, e As EventArgs) Handles bt_excluir.Click
+        Call Rotina_Excluir()
+    End Sub
+
+    Private Sub bt_reimprimir_Click(sender As Object, e As EventArgs) Handles bt_reimprimir.Click
+        Call rotina_Reimprimir()
+    End Sub
+
+    Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
+        frm_pesq_ordem_compra.MdiParent = frm_menu
+        frm_pesq_ordem_compra.Show()
+    End Sub
+
 End Class
