@@ -1,18 +1,21 @@
 ''' <summary>
 ''' Answers the modal dialogs that a handler opens while a test runs it: a file dialog gets Arquivo, an
-''' input box gets Texto, a message box its first button (OK or Yes).
+''' input box gets Texto, a message box its first button (OK or Yes); the message boxes' texts are kept in Textos.
 ''' </summary>
 Friend Class Dialogos
     Implements IDisposable
 
     Public Arquivo As String = ""
     Public Texto As String = ""
+    Public ReadOnly Textos As New List(Of String)
     Private WithEvents Relogio As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
 
     Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
         For i As Integer = Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
             Dim f As Windows.Forms.Form = Windows.Forms.Application.OpenForms(i)
             If Not (f.Modal AndAlso f.Visible) Then Continue For
+            Dim mensagem = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If mensagem IsNot Nothing Then Textos.Add(CStr(mensagem.GetValue(f)))
             Dim botao As Windows.Forms.Button = Nothing
             For Each c As Windows.Forms.Control In f.Controls
                 If c.GetType Is GetType(Windows.Forms.ComboBox) AndAlso Not c.Text.Contains("*") Then c.Text = Arquivo

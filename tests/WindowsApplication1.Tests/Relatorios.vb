@@ -5,13 +5,7 @@ Public Class Relatorios
     Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
 
     Public Sub New()
-        MyConex.Driver = "{MySQL ODBC 3.51 Driver}"
-        MyConex.Host = "127.0.0.1"
-        MyConex.User = "root"
-        MyConex.Senha = "root"
-        MyConex.Porta = 40005
-        MyConex.Banco = "commerce"
-        Assert.True(Conexao_Mysql())
+        Assert.True(Conectar())
         vID_EMPRESA = "001"
     End Sub
 

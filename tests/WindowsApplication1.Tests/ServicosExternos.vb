@@ -3,13 +3,7 @@ Public Class ServicosExternos
     Private ReadOnly Pasta As String = If(Environment.GetEnvironmentVariable("SERVIDORES"), "/tmp/servidores")
 
     Public Sub New()
-        MyConex.Driver = "{MySQL ODBC 3.51 Driver}"
-        MyConex.Host = "127.0.0.1"
-        MyConex.User = "root"
-        MyConex.Senha = "root"
-        MyConex.Porta = 40005
-        MyConex.Banco = "commerce"
-        Assert.True(Conexao_Mysql())
+        Assert.True(Conectar())
     End Sub
 
     <Fact>
