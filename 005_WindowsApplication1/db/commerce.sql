@@ -1446,7 +1446,14 @@ create table if not exists rastreio_atendimento (
   id_venda varchar(20) not null default ''
 );
 create table if not exists recibo (
-  id_recibo varchar(20) not null default ''
+  id_recibo varchar(20) not null default '',
+  nome varchar(100) not null default '',
+  valor double not null default 0,
+  valor_extenso varchar(250) not null default '',
+  referente varchar(200) not null default '',
+  cidade varchar(100) not null default '',
+  data_recibo date,
+  id_empresa char(3) not null default ''
 );
 create table if not exists rel_comissao (
   valor_para_comissao double not null default 0,

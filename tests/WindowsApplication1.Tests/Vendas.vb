@@ -1,0 +1,245 @@
+Imports System.Windows.Forms
+
+''' <summary>Sales from the menu's "Vender" (frm_cad_vendas): quote, sale, discounts, cheques, and their search.</summary>
+Public Class Vendas
+    Implements IDisposable
+
+    Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+
+    Public Sub New()
+        Assert.True(Conectar())
+        vUsuario = "ADMIN"
+        Limpar()
+        For Each s In {"insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2V', 'VENDEDOR J2', 'Vendedor')",
+                       "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9902', 'CCUSTO J2')",
+                       "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, limite_cobranca) values ('990201', 'CLIENTE J2', 'Ativo', 'RUA J2', '1', 'CENTRO', 'SAO PAULO', 'SP', 5000)",
+                       "insert into forma_pagamento (id_fp, descricao_fp, movimenta_financeiro) values ('9902', 'FP J2', 'Sim')",
+                       "insert into financeira (codigo, nome) values ('9902', 'FIN J2')",
+                       "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9902', 'CP J2 3X', 'FIN J2', '3', '30', '30', 1)",
+                       "insert into produto (id_produto, descricao, valor_varejo, valor_custo, estoque_b, unidade_medida) values ('990201', 'PRODUTO J2', 100, 0, 10, 'UN')",
+                       "insert into fornecedor (id_fornecedor, razao_social) values ('9902', 'FORNECEDOR J2')",
+                       "update empresa set desconto_01 = 10, desconto_02 = 10, desconto_03 = 10, desconto_04 = 10",
+                       "update empresa set prox_orcamento = '990001' where prox_orcamento = ''",
+                       "update empresa set prox_venda = '990001' where prox_venda = ''"}
+            Conexao.Execute(s)
+        Next
+    End Sub
+
+    Private Sub Limpar()
+        For Each s In {"delete from usuario where id_usuario = 'J2V'", "delete from centro_custo where id_ccusto = '9902'",
+                       "delete from cliente where id_cliente = '990201'", "delete from forma_pagamento where id_fp = '9902'",
+                       "delete from financeira where codigo = '9902'", "delete from condicao_pagamento where id_cp = '9902'",
+                       "delete from produto where id_produto = '990201'", "delete from venda_a where id_cliente = '990201'",
+                       "delete from venda_b where id_cliente = '990201'", "delete from ct_rec where id_cliente = '990201'",
+                       "delete from acompanhamento where id_cliente = '990201'", "delete from kardex where id_produto = '990201'",
+                       "delete from fornecedor where id_fornecedor = '9902'", "delete from cheque_pre_recebido where id_cliente = '990201'",
+                       "delete from promissoria where id_titulo = '990000901'", "delete from recibo where nome = 'CLIENTE J2'"}
+            Conexao.Execute(s)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        vId_Empresa_Menu = ""
+        Limpar()
+    End Sub
+
+    ''' <summary>Types into a box and leaves it, as the user does.</summary>
+    Private Shared Sub Digitar(c As Control, texto As String)
+        c.Focus()
+        c.Text = texto
+        c.FindForm.SelectNextControl(c, True, True, True, True)
+    End Sub
+
+    ''' <summary>A control the form keeps private, by its name.</summary>
+    Private Shared Function Ctl(f As Form, nome As String) As Object
+        Return f.Controls.Find(nome, True)(0)
+    End Function
+
+    Private Function Valor(sql As String) As Object
+        TB = New ADODB.Recordset
+        TB.Open(sql, Conexao, 2, 3)
+        Valor = If(TB.EOF, Nothing, TB.Fields("v").Value)
+        TB.Close()
+    End Function
+
+    ''' <summary>Raises a control's event that only the mouse or keyboard raise, e.g. a grid's double-click.</summary>
+    Private Shared Sub Disparar(c As Object, metodo As String, e As EventArgs)
+        c.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Opens "Vender" from the menu and fills an order of two units of the product.</summary>
+    Private Function Pedido() As frm_cad_vendas
+        Forms.frm_menu.Show()
+        Forms.frm_menu.VenderToolStripMenuItem.PerformClick()
+        Pedido = Forms.frm_cad_vendas
+        Digitar(Pedido.cmb_usuario, "VENDEDOR J2")
+        Digitar(Pedido.cmb_ccusto, "CCUSTO J2")
+        Digitar(Pedido.cmb_cliente, "CLIENTE J2")
+        Digitar(Pedido.cmb_fp, "FP J2")
+        Digitar(Pedido.cmb_financeira, "FIN J2")
+        Digitar(Pedido.cmb_cp, "CP J2 3X")
+        Digitar(Pedido.cmb_produto, "PRODUTO J2")
+        Digitar(Pedido.txt_quantidade, "2")
+        Pedido.bt_adicionar_produto.PerformClick()
+        Assert.Equal("200,00", Pedido.txt_total.Text)
+    End Function
+
+    ''' <summary>A quote: its line changed through the grid, saved, found by the search screen.</summary>
+    <Fact>
+    Public Sub Orcamento_Altera_O_Item_Grava_E_A_Pesquisa_Acha()
+        Using d As New Dialogos
+            Dim f = Pedido()
+            Dim orc As String = f.txt_id_orcamento.Text
+            f.dbg_produto.CurrentCell = f.dbg_produto.Rows(0).Cells(1)
+            Disparar(f.dbg_produto, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(1, 0))
+            Digitar(f.txt_quantidade, "3")
+            f.bt_adicionar_produto.PerformClick()
+            Assert.Equal("300,00", f.txt_total.Text)
+            f.opt_orcamento.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            Assert.Equal(300.0, Valor("select total_geral v from venda_a where orc_val = 'orc' and id_orcamento = '" & orc & "'"))
+            Assert.Equal(3.0, Valor("select sum(quantidade) v from venda_b where id_orcamento = '" & orc & "'"))
+            f.bt_pesquisar.PerformClick()
+            Dim p = Forms.frm_cad_vendas_pesq
+            p.cmb_procurar_por.Text = "Orçamento"
+            p.txt_pesquisa.Text = orc
+            p.bt_pesquisar.PerformClick()
+            Assert.Equal("990201-CLIENTE J2", p.dbg_pesquisa.Rows(0).Cells(2).Value)
+            p.Close()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A sale: numbered, its instalments in receivables, its stock taken; the search finds it; excluding it returns it to a quote and the stock.</summary>
+    <Fact>
+    Public Sub Venda_Grava_Titulos_E_Estoque_E_A_Exclusao_Devolve()
+        Dim venda As String
+        Using d As New Dialogos
+            Dim f = Pedido()
+            Dim orc As String = f.txt_id_orcamento.Text
+            f.opt_venda.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            venda = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
+            Assert.Equal(3, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 66.67"))
+            Assert.Equal(8.0, Valor("select estoque_b v from produto where id_produto = '990201'"))
+            f.bt_pesquisar.PerformClick()
+            Dim p = Forms.frm_cad_vendas_pesq
+            p.cmb_procurar_por.Text = "Venda"
+            p.txt_pesquisa.Text = venda
+            p.bt_pesquisar.PerformClick()
+            Assert.Equal("990201-CLIENTE J2", p.dbg_pesquisa.Rows(0).Cells(2).Value)
+            p.Close()
+            f.Close()
+            Forms.frm_menu.ExcluirVendaToolStripMenuItem.PerformClick()
+            Dim x = Forms.frm_cad_excluir_venda
+            x.txt_usuario.Text = "ADMIN"
+            x.txt_senha.Text = "admin"
+            x.bt_ok.PerformClick()
+            Digitar(x.txt_id_venda, venda)
+            Assert.Equal("200,00", x.txt_total.Text)
+            x.txt_motivo.Text = "DESISTIU"
+            x.bt_excluir.PerformClick()
+            x.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal("orc", Valor("select orc_val v from venda_a where id_venda = '" & venda & "'"))
+        Assert.Equal(0, Valor("select count(*) v from ct_rec where id_cliente = '990201'"))
+        Assert.Equal(10.0, Valor("select estoque_b v from produto where id_produto = '990201'"))
+    End Sub
+
+    ''' <summary>A sale of the menu's company (as the agenda's sales screen writes it) with two open instalments; "Vender" opened with its number typed in the sale box.</summary>
+    Private Function Venda_Da_Empresa() As frm_cad_vendas
+        vId_Empresa_Menu = "992"
+        vRazao_Empresa_Menu = "EMPRESA J2"
+        Conexao.Execute("insert into venda_a (id_venda, id_orcamento, id_empresa, orc_val, id_cliente, razao_social, total_geral) values ('990000901', '990000901', '992', 'ven', '990201', 'CLIENTE J2', 300)")
+        For i = 1 To 2
+            Conexao.Execute("insert into ct_rec (id_titulo, id_parcela, id_empresa, id_cliente, razao_social, status, valor_principal, valor_total, data_vencimento) values ('990000901', '00" & i & "', '992', '990201', 'CLIENTE J2', 'Aberto', 150, 150, '2031-0" & i & "-10')")
+        Next
+        Forms.frm_menu.Show()
+        Forms.frm_menu.VenderToolStripMenuItem.PerformClick()
+        Venda_Da_Empresa = Forms.frm_cad_vendas
+        Digitar(Venda_Da_Empresa.txt_id_venda_pesq, "990000901")
+    End Function
+
+    ''' <summary>The commission discounts of a sale: one above the company's limit is refused with the program's message, the rest saved.</summary>
+    <Fact>
+    Public Sub Descontos_Acima_Do_Limite_Recusados_E_Os_Demais_Gravados()
+        Using d As New Dialogos
+            Dim f = Venda_Da_Empresa()
+            f.Button7.PerformClick()
+            Dim x = Forms.frm_cad_descontos_venda
+            Digitar(x.txt_desconto_01, "15")
+            x.bt_salvar_descontos.PerformClick()
+            Assert.Contains("Valor do desconto 01 não permitido.", d.Textos)
+            Digitar(x.txt_desconto_01, "5")
+            Digitar(x.txt_desconto_05, "2,5")
+            x.bt_salvar_descontos.PerformClick()
+            Assert.False(x.Visible)
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal("5/2.50", Valor("select concat(desconto_01, '/', desconto_05) v from venda_a where id_venda = '990000901'"))
+    End Sub
+
+    ''' <summary>Cheques for a sale's instalments: numbered from the first cheque, saved; a cheque found by account and number, its supplier changed.</summary>
+    <Fact>
+    Public Sub Cheques_Da_Venda_Gravados_Achados_E_Alterados()
+        Using d As New Dialogos
+            Dim f = Venda_Da_Empresa()
+            f.Button9.PerformClick()
+            Dim c = Forms.frm_cad_cheques_venda
+            Digitar(c.txt_id_venda, "990000901")
+            Assert.Equal("002", c.dbg_cheque.Rows(1).Cells(1).Value)
+            c.txt_banco.Text = "341"
+            c.txt_agencia.Text = "0001"
+            c.txt_conta_corrente.Text = "J2-99"
+            Digitar(c.txt_cheque_inicial, "100")
+            Digitar(c.txt_cheque_final, "101")
+            c.Button22.PerformClick()
+            c.Close()
+            Assert.Equal("000100,000101", Valor("select group_concat(cheque_numero order by pre_para) v from cheque_pre_recebido where conta_corrente = 'J2-99' and valor_cheque = 150"))
+            f.Button9.PerformClick()
+            c = Forms.frm_cad_cheques_venda
+            c.txt_conta_corrente.Text = "J2-99"
+            Digitar(c.txt_cheque_inicial, "101")
+            Assert.Equal("150,00", c.txt_valor.Text)
+            Digitar(c.cmb_nome_fornecedor, "FORNECEDOR J2")
+            c.Button3.PerformClick()
+            c.Close()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal("9902", Valor("select id_fornecedor v from cheque_pre_recebido where conta_corrente = 'J2-99' and cheque_numero = '000101'"))
+    End Sub
+
+    ''' <summary>Promissory notes for a sale's open instalments and a receipt: written for the report with the amounts spelt out; a receipt with no payer is refused.</summary>
+    <Fact>
+    Public Sub Promissorias_E_Recibo_Para_Impressao()
+        Using d As New Dialogos
+            Dim f = Venda_Da_Empresa()
+            f.bt_promissoria.PerformClick()
+            Dim p = Forms.frm_cad_promissoria
+            Digitar(p.txt_id_titulo, "990000901")
+            Assert.Equal("CLIENTE J2", p.lbl_emitente.Text)
+            p.bt_gerar.PerformClick()
+            Assert.True(Forms.frm_rel_promissoria_mostra.Visible)
+            Forms.frm_rel_promissoria_mostra.Close()
+            p.Close()
+            Assert.Equal(2, Valor("select count(*) v from promissoria where id_titulo = '990000901' and valor_recebido = 150 and a_quantia_recebido like 'Cento e Cinquenta Reais%'"))
+            f.Button8.PerformClick()
+            Dim r = Forms.frm_cad_recibo
+            r.txt_valor.Text = "150"
+            r.bt_gerar.PerformClick()
+            Assert.Contains("Informe de quem foi recebido.", d.Textos)
+            r.txt_nome.Text = "CLIENTE J2"
+            r.bt_gerar.PerformClick()
+            Assert.True(Forms.frm_rel_recibo.Visible)
+            Forms.frm_rel_recibo.Close()
+            r.Close()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.StartsWith("Cento e Cinquenta Reais", Valor("select valor_extenso v from recibo where nome = 'CLIENTE J2' and valor = 150"))
+    End Sub
+End Class
