@@ -906,9 +906,9 @@ Erro:
 
     Private Sub bt_baixar_Click(sender As Object, e As EventArgs) Handles bt_baixar.Click
         Rotina_Baixar()
-        ' When vBandeira is set, the form closes after settling and the agenda list is filtered
-        ' again.
-        If vBandeira Then
+        ' When the agenda opened this form (vBandeira "True"), the form closes after settling and
+        ' the agenda list is filtered again. Otherwise vBandeira holds the company's brand.
+        If vBandeira = "True" Then
             vBandeira = False
             Me.Close()
             frm_agenda_financeiro.Rotina_Filtrar()

@@ -1,0 +1,148 @@
+Imports System.Windows.Forms
+
+''' <summary>Payables: the bill screen (one bill or a series), settling many bills, the financial agenda and the searches.</summary>
+Partial Public Class Financeiro
+
+    ''' <summary>Opens the payables screen from the menu and types a bill's key; leaving the supplier's name loads a saved bill.</summary>
+    Private Function Titulo_A_Pagar(parcela As String) As WindowsApplication1.frm_cad_ct_pagar
+        Forms.frm_menu.ManutençãoDeContasÀPagarToolStripMenuItem.PerformClick()
+        Dim f = Forms.frm_cad_ct_pagar
+        Digitar(f.txt_id_titulo, "J3010")
+        Digitar(f.txt_id_parcela, parcela)
+        Digitar(f.txt_id_fornecedor, "J3F001")
+        Disparar(f.cmb_razao_social, "LostFocus")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Contas_A_Pagar_Grava_Acha_Altera_E_Exclui()
+        Using d As New Dialogos
+            Dim f = Titulo_A_Pagar("1")
+            Assert.Equal("FORNECEDOR J3", f.cmb_razao_social.Text)
+            Digitar(f.txt_valor_principal, "250")
+            Digitar(f.cmb_id_custo, "CENTRO J3")
+            Digitar(f.cmb_id_fp, "FORMA J3")
+            Digitar(f.cmb_descricao_historico_conta, "DESPESA J3")
+            f.bt_salvar.PerformClick()
+            Assert.Equal(250.0, Valor("valor_total", "ct_pag where id_titulo = '0000J3010' and id_parcela = '001' and id_fornecedor = 'J3F001' and status = 'Aberto' and id_empresa = '903' and id_historico_conta = 'J3HD' and d_c = 'D'"))
+
+            f = Titulo_A_Pagar("1")
+            Assert.Equal("250,00", f.txt_valor_total.Text)
+            Assert.Equal("CENTRO J3", f.cmb_id_custo.Text)
+            Digitar(f.txt_valor_desconto, "10")
+            f.bt_salvar.PerformClick()
+            Assert.Equal(240.0, Valor("valor_total", "ct_pag where id_titulo = '0000J3010'"))
+
+            Titulo_A_Pagar("1").bt_excluir.PerformClick()
+            Assert.Null(Valor("1", "ct_pag where id_titulo = '0000J3010'"))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Contas_A_Pagar_Baixa_E_Estorno()
+        Titulo("ct_pag", "0000J3010", "001", "2031-07-10", 70)
+        Using d As New Dialogos
+            Dim f = Titulo_A_Pagar("1")
+            f.dt_data_pagamento.Value = #7/11/2031#
+            f.bt_baixar.PerformClick()
+            Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3010' and data_pagamento = '2031-07-11'"))
+            f = Titulo_A_Pagar("1")
+            Assert.False(f.bt_baixar.Enabled)
+            f.bt_extorno.PerformClick()
+            Assert.Equal("Aberto", Valor("status", "ct_pag where id_titulo = '0000J3010'"))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Lancar_Varios_Titulos_A_Pagar()
+        Using d As New Dialogos
+            Forms.frm_menu.LançarVáriosTítulosToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_cad_ct_pagar
+            Digitar(f.txt_id_titulo, "J3011")
+            Digitar(f.txt_id_parcela, "1")
+            Digitar(f.txt_parcela_2, "3")
+            Assert.True(f.pnl_informacao.Visible)
+            Digitar(f.txt_dias_calculo, "30")
+            Digitar(f.txt_id_fornecedor, "J3F001")
+            Digitar(f.txt_valor_principal, "100")
+            Digitar(f.cmb_id_custo, "CENTRO J3")
+            Digitar(f.cmb_id_fp, "FORMA J3")
+            f.dt_data_vencimento.Value = #7/10/2031#
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Títulos lançados. Confira.", d.Textos)
+            TB = New ADODB.Recordset
+            TB.Open("select id_parcela, data_vencimento from ct_pag where id_titulo = '0000J3011' and valor_total = 100 order by id_parcela", Conexao, 2, 3)
+            Dim parcelas As New List(Of String)
+            Do Until TB.EOF
+                parcelas.Add(TB.Fields("id_parcela").Value & " " & Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy"))
+                TB.MoveNext()
+            Loop
+            Assert.Equal({"001 10/07/2031", "002 09/08/2031", "003 08/09/2031"}, parcelas)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Baixa_De_Varios_Titulos_A_Pagar_Debita_A_Conta()
+        Titulo("ct_pag", "0000J3012", "001", "2031-07-10", 300)
+        Titulo("ct_pag", "0000J3012", "002", "2031-08-10", 300)
+        Forms.frm_menu.BaixaDeVáriosTítulosContasAPagarToolStripMenuItem.PerformClick()
+        Dim f = Forms.frm_cad_baixa_varios_titulos_cp
+        f.dt_data_inicial.Value = #7/1/2031#
+        f.dt_data_final.Value = #8/31/2031#
+        Digitar(f.txt_cliente_inicial, "J3F001")
+        Digitar(f.txt_cliente_final, "J3F001")
+        Digitar(f.cmb_conta_corrente, "J3CONTA")
+        f.dt_data_pagamento.Value = #7/15/2031#
+        f.bt_pesquisar.PerformClick()
+        Assert.Equal({"001", "002"}, Coluna(f.dbg_cp, 1))
+        Clicar(f.dbg_cp, "CellContentClick", 7, 0)
+        Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3012' and id_parcela = '001' and data_pagamento = '2031-07-15'"))
+        Assert.Equal(700.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+        Assert.Equal(700.0, Valor("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 300 and nome_titular = 'TITULAR J3'"))
+        Assert.Equal({"002"}, Coluna(f.dbg_cp, 1))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Pesquisa_Titulos_Do_Fornecedor()
+        Titulo("ct_pag", "0000J3013", "001", "2020-07-10", 15)
+        Titulo("ct_pag", "0000J3013", "002", "2031-07-10", 25)
+        Using d As New Dialogos
+            Forms.frm_menu.PesquisaTitulosDoFornecedorToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_pesq_conta_fornecedor
+            Digitar(f.cmb_razao_social, "FORNECEDOR J3")
+            f.cmb_status.Text = "Aberto"
+            f.bt_pesquisar.PerformClick()
+            Assert.Equal({"001", "002"}, Coluna(f.dbg_pesquisa, 2))
+            Assert.Equal({"2", "40,00", "1", "15,00"}, {f.txt_quantidade_titulos_aberto.Text, f.txt_valor_titulos_aberto.Text, f.txt_quantidade_titulos_vencidos.Text, f.txt_valor_titulos_vencidos.Text})
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Agenda_Financeira_Baixa_O_Titulo_Pelo_Contas_A_Pagar()
+        Titulo("ct_pag", "0000J3014", "001", "2031-07-10", 90)
+        Using d As New Dialogos
+            Dim a = Forms.frm_agenda_financeiro
+            a.MdiParent = Forms.frm_menu
+            a.Show()
+            a.Dt_Data_Inicial.Value = #7/9/2031#
+            a.Dt_Data_Final.Value = #7/11/2031#
+            a.Button1.PerformClick()
+            Dim linha As Integer = Array.IndexOf(Coluna(a.dbg_agenda, 0), "0000J3014")
+            Assert.Equal("90,00", a.dbg_agenda(3, linha).Value)
+            Clicar(a.dbg_agenda, "CellContentDoubleClick", 0, linha)
+            Dim f = Forms.frm_cad_ct_pagar
+            Digitar(f.txt_id_fornecedor, f.txt_id_fornecedor.Text)
+            Disparar(f.cmb_razao_social, "LostFocus")
+            Assert.Equal("90,00", f.txt_valor_total.Text)
+            f.bt_baixar.PerformClick()
+            Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3014'"))
+            Assert.DoesNotContain("0000J3014", Coluna(a.dbg_agenda, 0))
+            a.Close()
+        End Using
+    End Sub
+End Class
