@@ -98,7 +98,7 @@ create table if not exists atendimento (
   id_arquiteto char(6) not null default '',
   ligar_em date,
   data_apresentacao date,
-  perspectiva_investimento varchar(100) not null default '',
+  perspectiva_investimento double not null default 0,
   id_captador char(10) not null default '',
   celular_01 char(15) not null default '',
   e_mail varchar(100) not null default '',

@@ -280,11 +280,21 @@ Public Class frm_cad_atendimento_pesq
     Private Sub dbg_atendimento_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_atendimento.CellMouseDoubleClick
         On Error Resume Next
         vPesquisa0 = dbg_atendimento.Item(0, Me.dbg_atendimento.CurrentRow.Index).Value
-        frm_cad_vender.TXT_ID_ATENDIMENTO.Text = vPesquisa0
+        If vNome_Formulario = "frm_cad_atendimento" Then
+            frm_cad_atendimento.txt_id_atendimento.Text = vPesquisa0
+            Me.Close()
+            frm_cad_atendimento.txt_id_atendimento.Focus()
+        ElseIf vNome_Formulario = "frm_cad_vendas" Then
+            frm_cad_vendas.txt_atendimento.Text = vPesquisa0
+            Me.Close()
+            frm_cad_vendas.txt_atendimento.Focus()
+        Else
+            frm_cad_vender.TXT_ID_ATENDIMENTO.Text = vPesquisa0
 
-        ' This form closes first, and then focus goes to the id field on the sales form.
-        Me.Close()
-        frm_cad_vender.TXT_ID_ATENDIMENTO.Focus()
+            ' This form closes first, and then focus goes to the id field on the sales form.
+            Me.Close()
+            frm_cad_vender.TXT_ID_ATENDIMENTO.Focus()
+        End If
         vNome_Formulario = ""
     End Sub
     Private Sub bt_pesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_pesquisar.Click
