@@ -32,12 +32,11 @@ Public Class frm_cad_liberacao_financeira
             ' The date goes in as literal text in yyyy-MM-dd form, so it does not depend on
             ' regional settings.
             sql = "update acompanhamento set liberacao_financeira_real = '" & Format(Now, "yyyy-MM-dd") & "' where id_venda = ? and id_empresa = ?"
-            ' The company id comes only from Pesquisar_Empresa, after the company combo loses
-            ' focus.
-            Criar_Comando(sql, txt_id_venda.Text, TXT_ID_EMPRESA.Text).Execute()
+            ' The company is the one chosen in the menu; this form's own company boxes are hidden.
+            Criar_Comando(sql, txt_id_venda.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
 
             sql = "update venda_a set cheque_pre_recebido = 'Sim' where id_venda = ?  and id_empresa = ?"
-            Criar_Comando(sql, txt_id_venda.Text, TXT_ID_EMPRESA.Text).Execute()
+            Criar_Comando(sql, txt_id_venda.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
 
             Call Limpar_Form_Liberacao_Financeira()
         Else

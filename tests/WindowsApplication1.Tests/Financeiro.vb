@@ -50,10 +50,11 @@ Partial Public Class Financeiro
         c.GetType.GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(c, {args})
     End Sub
 
-    ''' <summary>Types a text into a box and leaves it.</summary>
+    ''' <summary>Types a text into a box and leaves it with Tab.</summary>
     Private Shared Sub Digitar(c As Control, texto As String)
+        c.Focus()
         c.Text = texto
-        Disparar(c, "LostFocus")
+        c.FindForm.SelectNextControl(c, True, True, True, True)
     End Sub
 
     ''' <summary>Clicks a grid's cell (its CellClick, CellContentClick, CellDoubleClick ... event).</summary>

@@ -85,7 +85,6 @@ Partial Public Class Financeiro
             Digitar(f.txt_id_venda, "J3V1")
             Assert.Equal("J3C001 - CLIENTE J3", f.txt_cliente.Text)
             Assert.Equal("1500,00", f.txt_valor.Text)
-            Digitar(f.CMB_RAZAO_EMPRESA, "EMPRESA J3")
             f.bt_salvar.PerformClick()
             Assert.Equal("Sim", Valor("cheque_pre_recebido", "venda_a where id_venda = '00000J3V1'"))
             Assert.Equal(Today, Valor("liberacao_financeira_real", "acompanhamento where id_venda = '00000J3V1'"))
