@@ -83,7 +83,7 @@ Partial Public Class frm_cad_astec
         txt_data_emissao_venda.Text = TB.Fields("data_emissao_venda").Value
     End Sub
 
-    Private Sub Carregar_Grid_OS()
+    Private Sub Carregar_Grid_OS(Optional ByVal vFiltro As ADODB.Command = Nothing)
         dbg_pesq_os.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
         ' These widths cover columns 0 to 6. Cells(7) is filled below, so the grid needs at least
         ' eight columns.
@@ -98,7 +98,12 @@ Partial Public Class frm_cad_astec
         dbg_pesq_os.Rows.Clear()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from ordem_servico order by id_ordem", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' The search button hands in its filtered command; the tab shows every order.
+        If vFiltro Is Nothing Then
+            TB.Open("Select * from ordem_servico order by id_ordem", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Else
+            TB.Open(vFiltro, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        End If
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF

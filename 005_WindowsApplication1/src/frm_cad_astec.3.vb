@@ -131,6 +131,64 @@ Partial Public Class frm_cad_astec
             Limpar_Form_Os()
         End If
     End Sub
+    ''' <summary>
+    ''' A new order takes its number from empresa.prox_os of the menu's company; the order on the
+    ''' screen is then written, and stays on the screen for printing.
+    ''' </summary>
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
+        If Me.txt_cliente_os.Text = "" Then
+            MsgBox("Informe o cliente.", MsgBoxStyle.Information, "Informação.")
+            Me.cmb_cliente_os.Focus()
+            Exit Sub
+        End If
+        If Me.txt_id_os.Text = "" Then
+            TB = New ADODB.Recordset
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Comando_Sql("Select * from empresa where id_empresa = ?", frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            If TB.RecordCount > 0 Then Me.txt_id_os.Text = "" & TB.Fields("prox_os").Value
+            TB.Close()
+            If Me.txt_id_os.Text = "" Then Me.txt_id_os.Text = "1"
+            Comando_Sql("update empresa set prox_os = ? where id_empresa = ?", CInt(Me.txt_id_os.Text) + 1, frm_menu.TXT_ID_EMPRESA.Text).Execute()
+            Me.txt_id_os.Text = Me.txt_id_os.Text.PadLeft(9, "0")
+            Comando_Sql("insert into ordem_servico (id_ordem, id_empresa, razao_social_empresa, mercadoria_entregue) values (?, ?, ?, 'N')", Me.txt_id_os.Text, frm_menu.TXT_ID_EMPRESA.Text, frm_menu.CMB_RAZAO_EMPRESA.Text).Execute()
+        End If
+        Dim vTipo As String = If(Me.opt_regulagem.Checked, "Regulagem", If(Me.opt_marcenaria.Checked, "Marcenaria", If(Me.opt_acessorio.Checked, "Acessório", If(Me.opt_fabrica.Checked, "Fábrica", ""))))
+        sql = "update ordem_servico set prioridade_os = ?, modelo_os = ?, id_usuario = ?, id_cliente = ?, razao_social = ?, data_emissao = ?, endereco = ?, numero = ?, bairro = ?, cidade = ?, complemento = ?, uf = ?, telefone_1 = ?, telefone_2 = ?, produto = ?, garantia = ?, defeito = ?, valor = ?, id_venda = ?, status = ?, solicitado_por = ?, data_agendamento = ?, observacao = ?, ligar_antes = ?, preferencia_dia = ?, preferencia_hora = ?, montador = ?, endereco_entrega = ?, data_emissao_venda = ?, tipo_finalizacao = ? where id_ordem = ?"
+        Comando_Sql(sql, Me.cmb_prioridade.Text, Me.cmb_modelo_os.Text, Me.txt_usuario_os.Text, Me.txt_cliente_os.Text, Me.cmb_cliente_os.Text, Format(Me.dt_data_emissao_os.Value, "yyyy-MM-dd"), Me.txt_endereco_os.Text, Me.txt_numero_os.Text, Me.txt_bairro_os.Text, Me.txt_cidade_os.Text, Me.txt_complemento.Text, Me.cmb_uf_os.Text, Me.txt_telefone_1_os.Text, Me.txt_telefone_2_os.Text, Me.txt_produto_os.Text,
+            Me.cmb_assistencia_na_garantia.Text, Me.txt_defeito_os.Text, Replace(CDbl(Me.txt_valor_os.Text), ",", "."), Me.txt_id_venda_os.Text, Me.cmb_status_os.Text, Me.txt_solicitado_por_os.Text, Format(Me.dt_data_agendamento_os.Value, "yyyy-MM-dd"), Me.txt_observacao_os.Text, Me.cmb_ligar_antes_os.Text, Me.cmb_preferencia_dia_os.Text, Me.cmb_preferencia_hora_os.Text,
+            Me.cmb_montador.Text, Me.txt_endereco_entrega.Text, If(IsDate(Me.txt_data_emissao_venda.Text), Format(CDate(Me.txt_data_emissao_venda.Text), "yyyy-MM-dd"), ""), vTipo, Me.txt_id_os.Text).Execute()
+    End Sub
+
+    Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
+        If Me.txt_id_os.Text <> "" Then
+            If MsgBox("Deseja realmente excluir?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exclusão") = MsgBoxResult.Yes Then
+                Comando_Sql("delete from ordem_servico where id_ordem = ?", Me.txt_id_os.Text).Execute()
+                Limpar_Form_Os()
+            End If
+        Else
+            MsgBox("Informe o codigo da ordem de serviço.", MsgBoxStyle.Information, "Informação.")
+            Me.txt_id_os.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The search tab's filters: status (Todos for any), client names from the first to the last
+    ''' (to the end when the last is empty) and emission dates.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim vValores As New List(Of Object) From {Format(Me.dt_data_inicial.Value, "yyyy-MM-dd"), Format(Me.dt_data_final.Value, "yyyy-MM-dd"), Me.txt_nome_inicial.Text}
+        sql = "Select * from ordem_servico where data_emissao >= ? and data_emissao <= ? and razao_social >= ?"
+        If Me.txt_nome_final.Text <> "" Then
+            sql = sql & " and razao_social <= ?"
+            vValores.Add(Me.txt_nome_final.Text)
+        End If
+        If Me.cmb_tipo_pesquisa.Text <> "" And Me.cmb_tipo_pesquisa.Text <> "Todos" Then
+            sql = sql & " and status = ?"
+            vValores.Add(Me.cmb_tipo_pesquisa.Text)
+        End If
+        Carregar_Grid_OS(Comando_Sql(sql & " order by id_ordem", vValores.ToArray))
+    End Sub
+
     Private Sub grp_ordens_montagem_Selected(sender As System.Object, e As System.Windows.Forms.TabControlEventArgs) Handles grp_ordens_montagem.Selected
         ' Tab 1 reloads its grid each time it is selected, so it reflects changes made on the
         ' other tab.

@@ -15,8 +15,8 @@ Public Class Atendimento
     End Sub
 
     Private Sub Limpar()
-        For Each s In {"usuario where id_usuario = 'J2A'", "cliente where id_cliente = '990202'", "historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')",
-                       "rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')", "atendimento where id_usuario = 'J2A'"}
+        For Each s In {"usuario where id_usuario = 'J2A'", "cliente where id_cliente = '990202'", "historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')", "historico_atendimento where id_atendimento = '990299'",
+                       "rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')", "atendimento where id_usuario = 'J2A'", "ordem_servico where id_cliente = '990202'"}
             Conexao.Execute("delete from " & s)
         Next
     End Sub
@@ -88,5 +88,79 @@ Public Class Atendimento
             Forms.frm_menu.Close()
             Assert.Equal("Perdido", Valor("select status v from atendimento where id_atendimento = '" & id & "'"))
         End Using
+    End Sub
+
+    ''' <summary>A visit's history: a call-back not after today is refused, a later one saved with its comment; the kitchen checklist opens for printing.</summary>
+    <Fact>
+    Public Sub Historico_Do_Atendimento_E_Checklist()
+        Conexao.Execute("insert into atendimento (id_atendimento, id_usuario, nome_cliente, status) values ('990299', 'J2A', 'CLIENTE ATENDIDO J2', 'Aberto')")
+        Conexao.Execute("insert into historico_atendimento (id_atendimento, data_lancamento, comentario) values ('990299', '2031-01-02', 'Início atendimento.')")
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.AtendimentoToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_cad_atendimento
+            Digitar(f.txt_id_atendimento, "990299")
+            f.bt_acompanhamento.PerformClick()
+            Dim h = Forms.frm_pesq_hist_atendimento
+            Assert.Equal("Início atendimento.", h.dtg_historico.Rows(0).Cells(1).Value)
+            h.rtb_comentario.Text = "LIGAR PARA MARCAR MEDICAO"
+            h.dt_ligar_novamente_em.Value = Today
+            h.bt_salvar.PerformClick()
+            Assert.Contains("Informe uma data posterior a de hoje para incluir", d.Textos)
+            h.dt_ligar_novamente_em.Value = Today.AddDays(3)
+            h.bt_salvar.PerformClick()
+            Assert.False(h.Visible)
+            f.opt_cozinha.Checked = True
+            f.bt_icl.PerformClick()
+            Assert.True(Forms.frm_cad_atendimento_checklist_cozinha.Visible)
+            Forms.frm_cad_atendimento_checklist_cozinha.Close()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal(Today.AddDays(3), Valor("select ligar_em v from atendimento where id_atendimento = '990299'"))
+        Assert.Equal("ADMIN", Valor("select id_usuario v from historico_atendimento where comentario = 'LIGAR PARA MARCAR MEDICAO' and id_atendimento = '990299'"))
+    End Sub
+
+    ''' <summary>A technical-assistance order from the menu: refused without a client, numbered from the menu company's counter and saved; found by the search tab, loaded, changed and deleted.</summary>
+    <Fact>
+    Public Sub Assistencia_Tecnica_Grava_Acha_Altera_E_Exclui()
+        vId_Empresa_Menu = "992"
+        Conexao.Execute("insert into empresa (id_empresa, razao_social, prox_os) values ('992', 'EMPRESA J2', '990001')")
+        Try
+            Using d As New Dialogos
+                Forms.frm_menu.Show()
+                Forms.frm_menu.ConfigurarVendaToolStripMenuItem.PerformClick()
+                Dim f = Forms.frm_cad_astec
+                f.Button13.PerformClick()
+                Assert.Contains("Informe o cliente.", d.Textos)
+                Digitar(f.cmb_cliente_os, "CLIENTE ATENDIDO J2")
+                f.cmb_status_os.Text = "Aberto"
+                f.txt_defeito_os.Text = "PORTA DESALINHADA"
+                f.Button13.PerformClick()
+                Assert.Equal("000990001", f.txt_id_os.Text)
+                Assert.Equal("990202/PORTA DESALINHADA/992", Valor("select concat(id_cliente, '/', defeito, '/', id_empresa) v from ordem_servico where id_ordem = '000990001'"))
+                f.Button15.PerformClick()
+                f.grp_ordens_montagem.SelectedIndex = 1
+                f.txt_nome_inicial.Text = "CLIENTE ATENDIDO J2"
+                f.dt_data_inicial.Value = Today
+                f.dt_data_final.Value = Today
+                f.cmb_tipo_pesquisa.Text = "Aberto"
+                f.Button1.PerformClick()
+                Assert.Equal("000990001", f.dbg_pesq_os.Rows(0).Cells(0).Value)
+                f.dbg_pesq_os.CurrentCell = f.dbg_pesq_os.Rows(0).Cells(0)
+                Disparar(f.dbg_pesq_os, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+                Assert.Equal("PORTA DESALINHADA", f.txt_defeito_os.Text)
+                f.cmb_status_os.Text = "Terminado"
+                f.Button13.PerformClick()
+                Assert.Equal("Terminado", Valor("select status v from ordem_servico where id_ordem = '000990001'"))
+                f.Button16.PerformClick()
+                f.Close()
+                Forms.frm_menu.Close()
+            End Using
+            Assert.Equal(0, Valor("select count(*) v from ordem_servico where id_cliente = '990202'"))
+        Finally
+            vId_Empresa_Menu = ""
+            Conexao.Execute("delete from empresa where id_empresa = '992'")
+        End Try
     End Sub
 End Class
