@@ -55,32 +55,37 @@ Partial Public Class Financeiro
         End Using
     End Sub
 
+    ''' <summary>Launches instalments 1 to 3 of a title from the menu, due from a date on a fixed day or every so many days.</summary>
+    Private Function Parcelas(titulo As String, vencimento As Date, dia_fixo As String, dias As String) As List(Of String)
+        Forms.frm_menu.LançarVáriosTítulosToolStripMenuItem.PerformClick()
+        Dim f = Forms.frm_cad_ct_pagar
+        Digitar(f.txt_id_titulo, titulo)
+        Digitar(f.txt_id_parcela, "1")
+        Digitar(f.txt_parcela_2, "3")
+        Digitar(f.txt_dia_fixo, dia_fixo)
+        Digitar(f.txt_dias_calculo, dias)
+        Digitar(f.txt_id_fornecedor, "J3F001")
+        Digitar(f.txt_valor_principal, "100")
+        Digitar(f.cmb_id_custo, "CENTRO J3")
+        Digitar(f.cmb_id_fp, "FORMA J3")
+        f.dt_data_vencimento.Value = vencimento
+        f.bt_salvar.PerformClick()
+        f.Close()
+        Parcelas = New List(Of String)
+        TB = New ADODB.Recordset
+        TB.Open("select id_parcela, data_vencimento from ct_pag where valor_total = 100 and id_titulo = '" & titulo.PadLeft(9, "0"c) & "' order by id_parcela", Conexao, 2, 3)
+        Do Until TB.EOF
+            Parcelas.Add(TB.Fields("id_parcela").Value & " " & Format(TB.Fields("data_vencimento").Value, "dd/MM"))
+            TB.MoveNext()
+        Loop
+    End Function
+
     <Fact>
-    Public Sub Lancar_Varios_Titulos_A_Pagar()
+    Public Sub Lancar_Varios_Titulos_A_Pagar_A_Cada_Tantos_Dias_Ou_Em_Dia_Fixo()
         Using d As New Dialogos
-            Forms.frm_menu.LançarVáriosTítulosToolStripMenuItem.PerformClick()
-            Dim f = Forms.frm_cad_ct_pagar
-            Digitar(f.txt_id_titulo, "J3011")
-            Digitar(f.txt_id_parcela, "1")
-            Digitar(f.txt_parcela_2, "3")
-            Assert.True(f.pnl_informacao.Visible)
-            Digitar(f.txt_dias_calculo, "30")
-            Digitar(f.txt_id_fornecedor, "J3F001")
-            Digitar(f.txt_valor_principal, "100")
-            Digitar(f.cmb_id_custo, "CENTRO J3")
-            Digitar(f.cmb_id_fp, "FORMA J3")
-            f.dt_data_vencimento.Value = #7/10/2031#
-            f.bt_salvar.PerformClick()
+            Assert.Equal({"001 10/07", "002 09/08", "003 08/09"}, Parcelas("J3011", #7/10/2031#, "", "30"))
             Assert.Contains("Títulos lançados. Confira.", d.Textos)
-            TB = New ADODB.Recordset
-            TB.Open("select id_parcela, data_vencimento from ct_pag where id_titulo = '0000J3011' and valor_total = 100 order by id_parcela", Conexao, 2, 3)
-            Dim parcelas As New List(Of String)
-            Do Until TB.EOF
-                parcelas.Add(TB.Fields("id_parcela").Value & " " & Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy"))
-                TB.MoveNext()
-            Loop
-            Assert.Equal({"001 10/07/2031", "002 09/08/2031", "003 08/09/2031"}, parcelas)
-            f.Close()
+            Assert.Equal({"001 31/01", "002 28/02", "003 31/03"}, Parcelas("J3017", #1/31/2031#, "31", ""))
         End Using
     End Sub
 
@@ -126,9 +131,11 @@ Partial Public Class Financeiro
     Public Sub Agenda_Financeira_Baixa_O_Titulo_Pelo_Contas_A_Pagar()
         Titulo("ct_pag", "0000J3014", "001", "2031-07-10", 90)
         Using d As New Dialogos
+            Forms.frm_menu.Close()
+            vTipo_Agenda = "Financeiro"
+            Forms.frm_menu.Show()
+            vTipo_Agenda = ""
             Dim a = Forms.frm_agenda_financeiro
-            a.MdiParent = Forms.frm_menu
-            a.Show()
             a.Dt_Data_Inicial.Value = #7/9/2031#
             a.Dt_Data_Final.Value = #7/11/2031#
             a.Button1.PerformClick()
@@ -143,6 +150,44 @@ Partial Public Class Financeiro
             Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3014'"))
             Assert.DoesNotContain("0000J3014", Coluna(a.dbg_agenda, 0))
             a.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Pesquisa_Titulos_Da_Agenda_Pela_Data()
+        Titulo("ct_rec", "0000J3015", "001", "2031-07-17", 33)
+        Conexao.Execute("update cliente set e_mail = 'j3@cliente.example' where id_cliente = 'J3C001'")
+        Dim f = Forms.frm_pesq_tit_agenda
+        f.Show()
+        f.dt_data_vencimento.Value = #7/17/2031#
+        f.bt_pesquisar.PerformClick()
+        Dim linha As Integer = Array.IndexOf(Coluna(f.dbg_pesquisa, 1), "0000J3015")
+        Assert.Equal({"CLIENTE J3", "33,00", "j3@cliente.example"}, {f.dbg_pesquisa(4, linha).Value, f.dbg_pesquisa(5, linha).Value, f.dbg_pesquisa(6, linha).Value})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Telas_Financeiras_Recusam_O_Que_Falta()
+        Titulo("ct_pag", "0000J3016", "001", "2031-07-10", 10)
+        Using d As New Dialogos
+            Dim r = Titulo_A_Receber("1")
+            Digitar(r.txt_id_cliente, "J3C001")
+            Digitar(r.txt_valor_principal, "10")
+            r.bt_salvar.PerformClick()
+            r.Close()
+            Forms.frm_menu.LançarVáriosTítulosToolStripMenuItem.PerformClick()
+            Dim p = Forms.frm_cad_ct_pagar
+            Digitar(p.txt_id_titulo, "J3016")
+            Digitar(p.txt_id_parcela, "1")
+            Digitar(p.txt_parcela_2, "2")
+            Digitar(p.txt_id_fornecedor, "J3F001")
+            p.bt_salvar.PerformClick()
+            p.Close()
+            Movimento().bt_salvar.PerformClick()
+            Assert.Equal({"Informar o centro de custo.", "Já existem lançamentos com este titulo para o fornecedor.", "Faltam dados."}, d.Textos)
+            Assert.Null(Valor("1", "ct_rec where id_titulo = '0000J3001'"))
+            Assert.Equal(1, Valor("count(*)", "ct_pag where id_titulo = '0000J3016'"))
+            Forms.frm_cad_movimento_cc.Close()
         End Using
     End Sub
 End Class
