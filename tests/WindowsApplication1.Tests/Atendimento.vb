@@ -1,48 +1,18 @@
 Imports System.Windows.Forms
 
-''' <summary>Customer service from the menu's "Atendimento" (frm_cad_atendimento), its search, history and checklists.</summary>
+''' <summary>Customer service from the menu's "Atendimento" (frm_cad_atendimento), its search, history and checklists; technical assistance.</summary>
 Public Class Atendimento
-    Implements IDisposable
-
-    Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+    Inherits VendasTela
 
     Public Sub New()
-        Assert.True(Conectar())
-        vUsuario = "ADMIN"
-        Limpar()
-        Conexao.Execute("insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2A', 'ATENDENTE J2', 'Vendedor')")
-        Conexao.Execute("insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, telefone_1, e_mail) values ('990202', 'CLIENTE ATENDIDO J2', 'Ativo', 'RUA J2', '7', 'CENTRO', '1133334444', 'j2@teste.example')")
+        MyBase.New({"delete from usuario where id_usuario = 'J2A'", "delete from cliente where id_cliente = '990202'",
+                     "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')",
+                     "delete from historico_atendimento where id_atendimento = '990299'",
+                     "delete from rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')",
+                     "delete from atendimento where id_usuario = 'J2A'", "delete from ordem_servico where id_cliente = '990202'", "delete from empresa where id_empresa = '992'"},
+                   "insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2A', 'ATENDENTE J2', 'Vendedor')",
+                   "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, telefone_1, e_mail) values ('990202', 'CLIENTE ATENDIDO J2', 'Ativo', 'RUA J2', '7', 'CENTRO', '1133334444', 'j2@teste.example')")
     End Sub
-
-    Private Sub Limpar()
-        For Each s In {"usuario where id_usuario = 'J2A'", "cliente where id_cliente = '990202'", "historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')", "historico_atendimento where id_atendimento = '990299'",
-                       "rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_usuario = 'J2A')", "atendimento where id_usuario = 'J2A'", "ordem_servico where id_cliente = '990202'"}
-            Conexao.Execute("delete from " & s)
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Limpar()
-    End Sub
-
-    ''' <summary>Types into a box and leaves it, as the user does.</summary>
-    Private Shared Sub Digitar(c As Control, texto As String)
-        c.Focus()
-        c.Text = texto
-        c.FindForm.SelectNextControl(c, True, True, True, True)
-    End Sub
-
-    ''' <summary>Raises a control's event that only the mouse raises, e.g. a grid's double-click.</summary>
-    Private Shared Sub Disparar(c As Object, metodo As String, e As EventArgs)
-        c.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
-    End Sub
-
-    Private Function Valor(sql As String) As Object
-        TB = New ADODB.Recordset
-        TB.Open(sql, Conexao, 2, 3)
-        Valor = If(TB.EOF, Nothing, TB.Fields("v").Value)
-        TB.Close()
-    End Function
 
     ''' <summary>A visit: refused without the e-mail, saved with its history; found by the search screen and loaded back, changed, then marked lost.</summary>
     <Fact>
@@ -126,41 +96,36 @@ Public Class Atendimento
     Public Sub Assistencia_Tecnica_Grava_Acha_Altera_E_Exclui()
         vId_Empresa_Menu = "992"
         Conexao.Execute("insert into empresa (id_empresa, razao_social, prox_os) values ('992', 'EMPRESA J2', '990001')")
-        Try
-            Using d As New Dialogos
-                Forms.frm_menu.Show()
-                Forms.frm_menu.ConfigurarVendaToolStripMenuItem.PerformClick()
-                Dim f = Forms.frm_cad_astec
-                f.Button13.PerformClick()
-                Assert.Contains("Informe o cliente.", d.Textos)
-                Digitar(f.cmb_cliente_os, "CLIENTE ATENDIDO J2")
-                f.cmb_status_os.Text = "Aberto"
-                f.txt_defeito_os.Text = "PORTA DESALINHADA"
-                f.Button13.PerformClick()
-                Assert.Equal("000990001", f.txt_id_os.Text)
-                Assert.Equal("990202/PORTA DESALINHADA/992", Valor("select concat(id_cliente, '/', defeito, '/', id_empresa) v from ordem_servico where id_ordem = '000990001'"))
-                f.Button15.PerformClick()
-                f.grp_ordens_montagem.SelectedIndex = 1
-                f.txt_nome_inicial.Text = "CLIENTE ATENDIDO J2"
-                f.dt_data_inicial.Value = Today
-                f.dt_data_final.Value = Today
-                f.cmb_tipo_pesquisa.Text = "Aberto"
-                f.Button1.PerformClick()
-                Assert.Equal("000990001", f.dbg_pesq_os.Rows(0).Cells(0).Value)
-                f.dbg_pesq_os.CurrentCell = f.dbg_pesq_os.Rows(0).Cells(0)
-                Disparar(f.dbg_pesq_os, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
-                Assert.Equal("PORTA DESALINHADA", f.txt_defeito_os.Text)
-                f.cmb_status_os.Text = "Terminado"
-                f.Button13.PerformClick()
-                Assert.Equal("Terminado", Valor("select status v from ordem_servico where id_ordem = '000990001'"))
-                f.Button16.PerformClick()
-                f.Close()
-                Forms.frm_menu.Close()
-            End Using
-            Assert.Equal(0, Valor("select count(*) v from ordem_servico where id_cliente = '990202'"))
-        Finally
-            vId_Empresa_Menu = ""
-            Conexao.Execute("delete from empresa where id_empresa = '992'")
-        End Try
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.ConfigurarVendaToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_cad_astec
+            f.Button13.PerformClick()
+            Assert.Contains("Informe o cliente.", d.Textos)
+            Digitar(f.cmb_cliente_os, "CLIENTE ATENDIDO J2")
+            f.cmb_status_os.Text = "Aberto"
+            f.txt_defeito_os.Text = "PORTA DESALINHADA"
+            f.Button13.PerformClick()
+            Assert.Equal("000990001", f.txt_id_os.Text)
+            Assert.Equal("990202/PORTA DESALINHADA/992", Valor("select concat(id_cliente, '/', defeito, '/', id_empresa) v from ordem_servico where id_ordem = '000990001'"))
+            f.Button15.PerformClick()
+            f.grp_ordens_montagem.SelectedIndex = 1
+            f.txt_nome_inicial.Text = "CLIENTE ATENDIDO J2"
+            f.dt_data_inicial.Value = Today
+            f.dt_data_final.Value = Today
+            f.cmb_tipo_pesquisa.Text = "Aberto"
+            f.Button1.PerformClick()
+            Assert.Equal("000990001", f.dbg_pesq_os.Rows(0).Cells(0).Value)
+            f.dbg_pesq_os.CurrentCell = f.dbg_pesq_os.Rows(0).Cells(0)
+            Disparar(f.dbg_pesq_os, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+            Assert.Equal("PORTA DESALINHADA", f.txt_defeito_os.Text)
+            f.cmb_status_os.Text = "Terminado"
+            f.Button13.PerformClick()
+            Assert.Equal("Terminado", Valor("select status v from ordem_servico where id_ordem = '000990001'"))
+            f.Button16.PerformClick()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal(0, Valor("select count(*) v from ordem_servico where id_cliente = '990202'"))
     End Sub
 End Class

@@ -1,70 +1,78 @@
 Imports System.Windows.Forms
 
-''' <summary>Sales from the menu's "Vender" (frm_cad_vendas): quote, sale, discounts, cheques, and their search.</summary>
-Public Class Vendas
+''' <summary>What the sales and service tests share: the connection, their rows put in and taken out again, typing as the user does, one value read back.</summary>
+Public MustInherit Class VendasTela
     Implements IDisposable
 
-    Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+    Friend ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+    Private ReadOnly Limpeza() As String
 
-    Public Sub New()
+    Protected Sub New(limpeza() As String, ParamArray dados() As String)
         Assert.True(Conectar())
         vUsuario = "ADMIN"
-        Limpar()
-        For Each s In {"insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2V', 'VENDEDOR J2', 'Vendedor')",
-                       "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9902', 'CCUSTO J2')",
-                       "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, limite_cobranca) values ('990201', 'CLIENTE J2', 'Ativo', 'RUA J2', '1', 'CENTRO', 'SAO PAULO', 'SP', 5000)",
-                       "insert into forma_pagamento (id_fp, descricao_fp, movimenta_financeiro) values ('9902', 'FP J2', 'Sim')",
-                       "insert into financeira (codigo, nome) values ('9902', 'FIN J2')",
-                       "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9902', 'CP J2 3X', 'FIN J2', '3', '30', '30', 1)",
-                       "insert into produto (id_produto, descricao, valor_varejo, valor_custo, estoque_b, unidade_medida) values ('990201', 'PRODUTO J2', 100, 0, 10, 'UN')",
-                       "insert into fornecedor (id_fornecedor, razao_social) values ('9902', 'FORNECEDOR J2')",
-                       "update empresa set desconto_01 = 10, desconto_02 = 10, desconto_03 = 10, desconto_04 = 10",
-                       "update empresa set prox_orcamento = '990001' where prox_orcamento = ''",
-                       "update empresa set prox_venda = '990001' where prox_venda = ''"}
-            Conexao.Execute(s)
-        Next
-    End Sub
-
-    Private Sub Limpar()
-        For Each s In {"delete from usuario where id_usuario = 'J2V'", "delete from centro_custo where id_ccusto = '9902'",
-                       "delete from cliente where id_cliente = '990201'", "delete from forma_pagamento where id_fp = '9902'",
-                       "delete from financeira where codigo = '9902'", "delete from condicao_pagamento where id_cp = '9902'",
-                       "delete from produto where id_produto = '990201'", "delete from venda_a where id_cliente = '990201'",
-                       "delete from venda_b where id_cliente = '990201'", "delete from ct_rec where id_cliente = '990201'",
-                       "delete from acompanhamento where id_cliente = '990201'", "delete from kardex where id_produto = '990201'",
-                       "delete from fornecedor where id_fornecedor = '9902'", "delete from cheque_pre_recebido where id_cliente = '990201'",
-                       "delete from promissoria where id_titulo = '990000901'", "delete from recibo where nome = 'CLIENTE J2'"}
+        Me.Limpeza = limpeza
+        For Each s In limpeza.Concat(dados)
             Conexao.Execute(s)
         Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         vId_Empresa_Menu = ""
-        Limpar()
+        For Each s In Limpeza
+            Conexao.Execute(s)
+        Next
     End Sub
 
     ''' <summary>Types into a box and leaves it, as the user does.</summary>
-    Private Shared Sub Digitar(c As Control, texto As String)
+    Protected Shared Sub Digitar(c As Control, texto As String)
         c.Focus()
         c.Text = texto
         c.FindForm.SelectNextControl(c, True, True, True, True)
     End Sub
 
     ''' <summary>A control the form keeps private, by its name.</summary>
-    Private Shared Function Ctl(f As Form, nome As String) As Object
+    Protected Shared Function Ctl(f As Form, nome As String) As Object
         Return f.Controls.Find(nome, True)(0)
     End Function
 
-    Private Function Valor(sql As String) As Object
+    ''' <summary>Raises a control's event that only the mouse raises, e.g. a grid's double-click.</summary>
+    Protected Shared Sub Disparar(c As Object, metodo As String, e As EventArgs)
+        c.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Column v of the query's first row.</summary>
+    Protected Shared Function Valor(sql As String) As Object
         TB = New ADODB.Recordset
         TB.Open(sql, Conexao, 2, 3)
         Valor = If(TB.EOF, Nothing, TB.Fields("v").Value)
         TB.Close()
     End Function
+End Class
 
-    ''' <summary>Raises a control's event that only the mouse or keyboard raise, e.g. a grid's double-click.</summary>
-    Private Shared Sub Disparar(c As Object, metodo As String, e As EventArgs)
-        c.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+''' <summary>Sales from the menu's "Vender" (frm_cad_vendas): quote, sale, discounts, cheques, and their search.</summary>
+Public Class Vendas
+    Inherits VendasTela
+
+    Public Sub New()
+        MyBase.New({"delete from usuario where id_usuario = 'J2V'", "delete from centro_custo where id_ccusto = '9902'",
+                     "delete from cliente where id_cliente = '990201'", "delete from forma_pagamento where id_fp = '9902'",
+                     "delete from financeira where codigo = '9902'", "delete from condicao_pagamento where id_cp = '9902'",
+                     "delete from produto where id_produto = '990201'", "delete from venda_a where id_cliente = '990201'",
+                     "delete from venda_b where id_cliente = '990201'", "delete from ct_rec where id_cliente = '990201'",
+                     "delete from acompanhamento where id_cliente = '990201'", "delete from kardex where id_produto = '990201'",
+                     "delete from fornecedor where id_fornecedor = '9902'", "delete from cheque_pre_recebido where id_cliente = '990201'",
+                     "delete from promissoria where id_titulo = '990000901'", "delete from recibo where nome = 'CLIENTE J2'"},
+                   "insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2V', 'VENDEDOR J2', 'Vendedor')",
+                   "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9902', 'CCUSTO J2')",
+                   "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, limite_cobranca) values ('990201', 'CLIENTE J2', 'Ativo', 'RUA J2', '1', 'CENTRO', 'SAO PAULO', 'SP', 5000)",
+                   "insert into forma_pagamento (id_fp, descricao_fp, movimenta_financeiro) values ('9902', 'FP J2', 'Sim')",
+                   "insert into financeira (codigo, nome) values ('9902', 'FIN J2')",
+                   "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9902', 'CP J2 3X', 'FIN J2', '3', '30', '30', 1)",
+                   "insert into produto (id_produto, descricao, valor_varejo, valor_custo, estoque_b, unidade_medida) values ('990201', 'PRODUTO J2', 100, 0, 10, 'UN')",
+                   "insert into fornecedor (id_fornecedor, razao_social) values ('9902', 'FORNECEDOR J2')",
+                   "update empresa set desconto_01 = 10, desconto_02 = 10, desconto_03 = 10, desconto_04 = 10",
+                   "update empresa set prox_orcamento = '990001' where prox_orcamento = ''",
+                   "update empresa set prox_venda = '990001' where prox_venda = ''")
     End Sub
 
     ''' <summary>Opens "Vender" from the menu and fills an order of two units of the product.</summary>
