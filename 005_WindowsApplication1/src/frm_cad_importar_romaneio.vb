@@ -7,8 +7,9 @@ Imports System.IO
 ''' </summary>
 Public Class frm_cad_importar_romaneio
 
-    Dim cn As New OleDb.OleDbConnection
-    Dim cm As New OleDb.OleDbCommand
+    ' Never used, so not made: Mono has no OleDb provider.
+    Dim cn As OleDb.OleDbConnection
+    Dim cm As OleDb.OleDbCommand
     Dim rd As OleDb.OleDbDataReader
     Dim adp As OleDb.OleDbDataAdapter
     Dim dt As New DataTable

@@ -1524,7 +1524,6 @@ Partial Class frm_cad_nf_entrada
         '
         'cmb_deposito
         '
-        Me.cmb_deposito.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb_deposito.FormattingEnabled = True
         Me.cmb_deposito.Location = New System.Drawing.Point(111, 344)
         Me.cmb_deposito.Name = "cmb_deposito"

@@ -1,0 +1,204 @@
+Imports System.Windows.Forms
+
+''' <summary>What the purchase and stock tests share: the menu open as after the login, a control's event raised as the user raises it, rows written and read back.</summary>
+Public MustInherit Class ComprasEstoque
+    Implements IDisposable
+    Friend Shared ReadOnly Telas As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+
+    ''' <summary>The menu is closed after each test (its tool-strip combo must not be left to the finalizer).</summary>
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        For Each m In Application.OpenForms.OfType(Of frm_menu).ToList
+            m.Close()
+        Next
+        Limpa_Produto_E_Venda()
+    End Sub
+
+    Protected Shared Sub Pelo_Menu(Optional item As Func(Of frm_menu, ToolStripItem) = Nothing)
+        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
+        vUsuario = "ADMIN"
+        Telas.frm_menu.Show()
+        Telas.frm_menu.TXT_ID_EMPRESA.Text = "001"
+        If item IsNot Nothing Then item(Telas.frm_menu).PerformClick()
+    End Sub
+
+    Protected Shared Sub Dispara(c As Object, nome As String, Optional e As EventArgs = Nothing)
+        c.GetType.GetMethod("On" & nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    Protected Shared Sub Deixa(c As Control, Optional texto As String = Nothing)
+        If texto IsNot Nothing Then c.Text = texto
+        Dispara(c, "LostFocus")
+    End Sub
+
+    ''' <summary>The user double-clicks the grid's first row.</summary>
+    Protected Shared Sub Duplo(g As DataGridView, Optional evento As String = "CellContentDoubleClick")
+        g.CurrentCell = g(0, 0)
+        Dispara(g, evento, New DataGridViewCellEventArgs(0, 0))
+    End Sub
+
+    Protected Shared Sub Executa(ParamArray sqls() As String)
+        For Each s In sqls
+            Conexao.Execute(s)
+        Next
+    End Sub
+
+    ''' <summary>The first row's value of campo in "select campo from de".</summary>
+    Protected Shared Function Valor(campo As String, de As String) As Object
+        Dim r As New ADODB.Recordset
+        r.Open("select " & campo & " as v from " & de, Conexao, 2, 3)
+        Valor = If(r.EOF, Nothing, r.Fields("v").Value)
+        r.Close()
+    End Function
+
+    ''' <summary>Product 994401 (stock 10 + 5) and supplier J4F1, and the sale J44000001 with one item.</summary>
+    Protected Shared Function Produto_E_Venda() As Integer
+        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
+        Limpa_Produto_E_Venda()
+        Executa("insert into produto (id_produto, descricao, unidade_medida, estoque_a, estoque_b, valor_custo, valor_varejo, codigo_barras, codigo_produto_fornecedor) values ('994401', 'PRODUTO J4', 'UN', 10, 5, 2, 7.5, '7890000994401', 'CJ4')",
+                "insert into fornecedor (id_fornecedor, razao_social, nome_fantasia, cnpj) values ('J4F1', 'FORNECEDOR J4', 'FORN J4', '11222333000181')",
+                "insert into venda_a (id_venda, id_cliente, razao_social, data_venda, id_empresa) values ('J44000001', 'J4C', 'CLIENTE J4', '2024-05-10', '001')",
+                "insert into venda_b (id_venda, descricao_produto, quantidade, numero_pedido_fornecedor, orc_val, produto_planejado, id_empresa) values ('J44000001', 'ARMARIO J4', 2, 'PJ4', 'ven', 'Nao', '001')")
+        Return CInt(Valor("id_interno", "venda_b where id_venda = 'J44000001'"))
+    End Function
+
+    Protected Shared Sub Limpa_Produto_E_Venda()
+        Executa("delete from produto where id_produto = '994401'", "delete from kardex where id_produto = '994401'",
+                "delete from fornecedor where id_fornecedor = 'J4F1'", "delete from venda_a where id_venda = 'J44000001'",
+                "delete from venda_b where id_venda = 'J44000001'", "delete from deposito where descricao_deposito like 'DEP J4%'")
+    End Sub
+End Class
+
+''' <summary>Stock: lançamento avulso, perca de produto and its search, depósitos, etiquetas and the romaneio import, against MariaDB.</summary>
+Public Class Estoque
+    Inherits ComprasEstoque
+
+    <Fact>
+    Public Sub Lancamento_Avulso_Muda_O_Estoque_E_Grava_O_Kardex()
+        Produto_E_Venda()
+        Pelo_Menu(Function(m) m.LançamentoAvulsoDeEstoqueToolStripMenuItem)
+        Dim f = Telas.frm_cad_lcto_avulso_estoque
+        Deixa(f.txt_id_produto, "994401")
+        Assert.Equal("PRODUTO J4", f.lbl_produto.Text)
+        Assert.Equal("15,00", f.lbl_estoque.Text)
+        f.opt_saida.Checked = True
+        f.txt_quantidade.Text = "3"
+        f.txt_documento.Text = "DOC J4"
+        Using d As New Dialogos
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Informe o motivo do lançamento.", d.Textos)
+        End Using
+        f.txt_motivo.Text = "CONTAGEM"
+        f.bt_salvar.PerformClick()
+        Assert.Equal(2.0, CDbl(Valor("estoque_b", "produto where id_produto = '994401'")))
+        Assert.Equal(12.0, CDbl(Valor("estoque_atual", "kardex where id_produto = '994401' and tipo_movimento = 'AVULSO-S' and id_documento = 'DOC J4'")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Perca_De_Produto_Grava_E_A_Pesquisa_Acha()
+        Produto_E_Venda()
+        Executa("delete from perca_produto where id_produto = '994401'")
+        Pelo_Menu(Function(m) m.PercaDeProdutoToolStripMenuItem)
+        Dim f = Telas.frm_cad_perca_produto
+        Deixa(f.txt_id_venda, "J44000001")
+        Assert.Equal("J4C - CLIENTE J4", f.lbl_cliente.Text)
+        Deixa(f.cmb_produto, "PRODUTO J4")
+        Assert.Equal("994401", f.txt_id_produto.Text)
+        Deixa(f.txt_quantidade, "2")
+        f.txt_motivo.Text = "QUEBROU"
+        Deixa(f.cmb_usuario, "ADMINISTRADOR")
+        f.bt_salvar.PerformClick()
+        Assert.Equal(2.0, CDbl(Valor("quantidade", "perca_produto where id_produto = '994401' and id_venda = 'J44000001' and motivo = 'QUEBROU' and id_usuario = 'ADMIN'")))
+        Assert.Equal(13.0, CDbl(Valor("estoque_atual", "kardex where id_produto = '994401' and tipo_movimento = 'PERCPROD'")))
+        f.bt_pesquisar.PerformClick()
+        Dim p = Telas.frm_pesq_perca_produto
+        Deixa(p.txt_pesquisa, "PRODUTO J4")
+        Assert.Equal("QUEBROU", p.dbg_perca(5, 0).Value)
+        p.Close()
+        f.Close()
+        Executa("delete from perca_produto where id_produto = '994401'")
+    End Sub
+
+    <Fact>
+    Public Sub Depositos_Cadastrados_Na_Nota_Informados_Alterados_E_Ajustados_No_Item_Da_Venda()
+        Dim item = Produto_E_Venda()
+        Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
+        Dim n = Telas.frm_cad_nf_entrada
+        n.tab_controle.SelectedTab = n.TabPage2
+        Deixa(n.cmb_deposito, "DEP J4 A")
+        Deixa(n.cmb_deposito, "DEP J4 B")
+        Dim i = Telas.frm_cad_informar_deposito
+        i.Show()
+        Deixa(i.txt_id_interno_produto, CStr(item))
+        Assert.Equal("J44000001", i.txt_id_venda.Text)
+        i.cmb_deposito.Text = "DEP J4 A"
+        i.bt_salvar.PerformClick()
+        Assert.Equal("DEP J4 A", Valor("id_deposito", "venda_b where id_venda = 'J44000001'"))
+        i.cmb_deposito.Text = "DEP J4 A"
+        Using d As New Dialogos
+            i.Button1.PerformClick()
+            Assert.Contains("Impossível excluir. Existem produtos lançados neste local de estocagem.", d.Textos)
+        End Using
+        i.Close()
+        vPesquisa0 = CStr(item)
+        Dim a = Telas.frm_cad_alterar_deposito
+        a.txt_id_interno.Text = vPesquisa0
+        a.pesquisar_id_interno()
+        a.Show()
+        Assert.Equal("ARMARIO J4", a.txt_descricao_produto.Text)
+        a.opt_total.Checked = True
+        a.cmb_deposito.Text = "DEP J4 B"
+        a.bt_salvar.PerformClick()
+        Assert.Equal("DEP J4 B", Valor("id_deposito", "venda_b where id_venda = 'J44000001'"))
+        Dim j = Telas.frm_cad_ajuste_deposito
+        j.Show()
+        Deixa(j.txt_id_venda, "J44000001")
+        Assert.Equal("CLIENTE J4", j.txt_nome_cliente.Text)
+        j.cmb_deposito.Text = "DEP J4 A"
+        j.bt_salvar.PerformClick()
+        Assert.Equal("DEP J4 A", Valor("id_deposito", "venda_b where id_venda = 'J44000001'"))
+        j.Close()
+        n.cmb_deposito.Text = "DEP J4 B"
+        Using New Dialogos
+            n.Button3.PerformClick()
+        End Using
+        Assert.Null(Valor("1", "deposito where descricao_deposito = 'DEP J4 B'"))
+        n.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Etiquetas_Do_Produto_Enchem_A_Tabela_Do_Relatorio()
+        Produto_E_Venda()
+        Pelo_Menu(Function(m) m.ListaDeEtiquetaToolStripMenuItem)
+        Dim f = Telas.frm_rel_etiqueta_produto
+        Deixa(f.cmb_produto, "PRODUTO J4")
+        Assert.Equal("*7890000994401*", f.txt_barras.Text)
+        f.txt_quantidade.Text = "3"
+        f.Button2.PerformClick()
+        f.opt_modelo_01.Checked = True
+        f.Button1.PerformClick()
+        Assert.Equal(3, CInt(Valor("count(*)", "etiqueta_produto where id_codigo = '994401' and descricao = 'PRODUTO J4' and valor_venda = 7.5")))
+        Telas.frm_rel_etiq_prod_6080.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Romaneio_Importado_Do_Arquivo_Liga_O_Volume_A_Venda()
+        Produto_E_Venda()
+        Executa("delete from ped_romaneio where fornecedor = 'Kless' and romaneio = 'PJ4'")
+        Dim arquivo = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(arquivo, "PJ4;1;2;7890000000441;4;5;6;7;PORTA J4" & vbCrLf & "PJ4;1;2;7890000000442;4;5;6;7;GAVETA J4" & vbCrLf)
+        Pelo_Menu()
+        Dim f = Telas.frm_cad_importar_romaneio
+        f.Show()
+        f.cmb_fornecedor.Text = "Kless"
+        Using d As New Dialogos With {.Arquivo = arquivo}
+            f.bt_procurar.PerformClick()
+        End Using
+        f.bt_carregar.PerformClick()
+        f.bt_salvar.PerformClick()
+        Assert.Equal(2, CInt(Valor("count(*)", "ped_romaneio where romaneio = 'PJ4' and pedido = 'J44000001' and cliente = 'CLIENTE J4' and fornecedor = 'Kless'")))
+        Assert.Equal("GAVETA J4", Valor("descricao", "ped_romaneio where chave_unica = 'PJ4Kless7890000000442'"))
+        Executa("delete from ped_romaneio where fornecedor = 'Kless' and romaneio = 'PJ4'")
+    End Sub
+End Class
