@@ -804,7 +804,7 @@ create table if not exists montagem (
   id_empresa char(3) not null default '',
   pago_comissao char(3) not null default '',
   perc_comissao double(8,2) not null default 0,
-  id_interno varchar(20) not null default '',
+  id_interno int not null auto_increment primary key,
   endereco_entrega char(150) not null default '',
   equipe varchar(100) not null default '',
   outros char(3) not null default '',

@@ -1,0 +1,94 @@
+Imports System.Windows.Forms
+
+''' <summary>After the sale: assembly control and its closing, the delivery receipt.</summary>
+Public Class VendasEntrega
+    Inherits VendasTela
+
+    Private ReadOnly Item As String
+
+    Public Sub New()
+        MyBase.New({"delete from usuario where id_usuario = 'J2M'", "delete from equipe_montagem where id_equipe = 'J2M'",
+                     "delete from empresa where id_empresa = '992'", "delete from venda_a where id_cliente = '990203'",
+                     "delete from venda_b where id_cliente = '990203'", "delete from montagem where id_venda = '990000903'",
+                     "delete from acompanhamento where id_venda = '990000903'"},
+                   "insert into usuario (id_usuario, nome, cargo_ocupacao, comissao) values ('J2M', 'MONTADOR J2', 'Montador', 5)",
+                   "insert into equipe_montagem (id_equipe, id_usuario) values ('J2M', 'J2M')",
+                   "insert into empresa (id_empresa, razao_social, prox_montagem) values ('992', 'EMPRESA J2', '990001')",
+                   "insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral) values ('990000903', '992', 'ven', '990203', 'CLIENTE MONTAGEM J2', 1200)",
+                   "insert into venda_b (id_venda, id_cliente, descricao_produto, quantidade, valor_total, valor_deflacionado, produto_planejado, servico_terminado) values ('990000903', '990203', 'COZINHA J2', 1, 1000, 800, 'Sim', 'Nao'), ('990000903', '990203', 'MESA J2', 1, 200, 200, 'Nao', 'Nao')",
+                   "insert into acompanhamento (id_venda, id_empresa) values ('990000903', '992')")
+        vId_Empresa_Menu = "992"
+        Item = Valor("select id_interno v from venda_b where descricao_produto = 'COZINHA J2' and id_cliente = '990203'").ToString
+    End Sub
+
+    ''' <summary>The assembly of a planned item: refused without the sale, saved with the company's number; found, changed; closed with the assembler's commission, which ends the sale's service; then deleted.</summary>
+    <Fact>
+    Public Sub Montagem_Grava_Acha_Altera_Baixa_E_Exclui()
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.ControleDeMontagemToolStripMenuItem.PerformClick()
+            Dim c = Forms.frm_cad_controle_montagem
+            c.bt_salvar.PerformClick()
+            Assert.Contains("Informe a venda.", d.Textos)
+            Digitar(c.txt_id_venda, "990000903")
+            Assert.Equal("CLIENTE MONTAGEM J2", c.lbl_cliente.Text)
+            Digitar(c.txt_item, Item)
+            Assert.Equal("COZINHA J2", c.txt_ambiente.Text)
+            c.cmb_equipe.Text = "J2M"
+            c.bt_salvar.PerformClick()
+            Assert.Equal(800.0, Valor("select valor_liquido v from montagem where id_montagem = '000990001' and item = '" & Item & "'"))
+            For Each acao In {"alterar", "excluir"}
+                c.bt_pesquisar.PerformClick()
+                Dim p = Forms.frm_pesq_montagem
+                p.cmb_pesquisa.Text = "id venda"
+                p.txt_pesquisa.Text = "990000903"
+                p.bt_pesquisar.PerformClick()
+                p.dbg_montagem.CurrentCell = p.dbg_montagem.Rows(0).Cells(0)
+                Disparar(p.dbg_montagem, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+                Assert.Equal("000990001", c.txt_id_montagem.Text)
+                If acao = "excluir" Then Exit For
+                c.txt_ambiente.Text = "COZINHA PLANEJADA J2"
+                c.bt_salvar.PerformClick()
+                Assert.Equal("COZINHA PLANEJADA J2", Valor("select ambiente v from montagem where id_montagem = '000990001'"))
+
+                Dim b As New frm_baixa_montagem
+                b.Show()
+                Digitar(b.txt_id_montagem, "990001")
+                Assert.Equal(Item, b.txt_id_interno.Text)
+                Digitar(b.cmb_equipe_1, "J2M")
+                Assert.Equal("40,00", b.txt_valor_comissao.Text)
+                b.dt_termino_montagem.Checked = True
+                b.bt_baixar.PerformClick()
+                b.Close()
+                Assert.Equal(40.0, Valor("select comissao v from montagem where id_montagem = '000990001'"))
+                Assert.Equal("Sim", Valor("select servico_terminado v from venda_a where id_venda = '990000903'"))
+            Next
+            c.bt_excluir.PerformClick()
+            c.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal(0, Valor("select count(*) v from montagem where id_venda = '990000903'"))
+    End Sub
+
+    ''' <summary>The delivery receipt of a sale: the items marked delivered are written so, an unplanned one ends its service, the real delivery date goes to the follow-up.</summary>
+    <Fact>
+    Public Sub Recibo_De_Entrega_Marca_Os_Itens_Entregues()
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.ReciboDeEntregaDeMercadoriaToolStripMenuItem.PerformClick()
+            Dim r = Forms.frm_rel_recibo_entrega
+            Digitar(r.txt_id_venda, "990000903")
+            Dim mesa = r.dbg_produtos.Rows.Cast(Of DataGridViewRow).First(Function(l) "MESA J2".Equals(l.Cells("descricao").Value))
+            mesa.Cells("entregue").Value = "S"
+            r.opt_pela_venda.Checked = True
+            r.dt_data_entrega.Value = #3/5/2031#
+            r.bt_gerar.PerformClick()
+            Assert.True(Forms.frm_rel_recibo_entrega_venda_mostra.Visible)
+            Forms.frm_rel_recibo_entrega_venda_mostra.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal("S/Sim", Valor("select concat(mercadoria_entregue, '/', servico_terminado) v from venda_b where descricao_produto = 'MESA J2' and id_cliente = '990203'"))
+        Assert.Equal("Nao", Valor("select servico_terminado v from venda_b where id_interno = " & Item))
+        Assert.Equal(#3/5/2031#, Valor("select programacao_entrega_real v from acompanhamento where id_venda = '990000903'"))
+    End Sub
+End Class
