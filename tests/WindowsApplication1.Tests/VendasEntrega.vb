@@ -10,13 +10,13 @@ Public Class VendasEntrega
         MyBase.New({"delete from usuario where id_usuario = 'J2M'", "delete from equipe_montagem where id_equipe = 'J2M'",
                      "delete from empresa where id_empresa = '992'", "delete from venda_a where id_cliente = '990203'",
                      "delete from venda_b where id_cliente = '990203'", "delete from montagem where id_venda = '990000903'",
-                     "delete from acompanhamento where id_venda = '990000903'"},
+                     "delete from acompanhamento where id_venda = '990000903'", "delete from pos_venda where id_venda = '990000903'"},
                    "insert into usuario (id_usuario, nome, cargo_ocupacao, comissao) values ('J2M', 'MONTADOR J2', 'Montador', 5)",
                    "insert into equipe_montagem (id_equipe, id_usuario) values ('J2M', 'J2M')",
-                   "insert into empresa (id_empresa, razao_social, prox_montagem) values ('992', 'EMPRESA J2', '990001')",
+                   "insert into empresa (id_empresa, razao_social, prox_montagem, prox_pos_venda) values ('992', 'EMPRESA J2', '990001', '990001')",
                    "insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral) values ('990000903', '992', 'ven', '990203', 'CLIENTE MONTAGEM J2', 1200)",
                    "insert into venda_b (id_venda, id_cliente, descricao_produto, quantidade, valor_total, valor_deflacionado, produto_planejado, servico_terminado) values ('990000903', '990203', 'COZINHA J2', 1, 1000, 800, 'Sim', 'Nao'), ('990000903', '990203', 'MESA J2', 1, 200, 200, 'Nao', 'Nao')",
-                   "insert into acompanhamento (id_venda, id_empresa) values ('990000903', '992')")
+                   "insert into acompanhamento (id_venda, id_empresa, data_lancamento, id_cliente, nome_cliente, programacao_entrega_prev) values ('990000903', '992', '2031-03-01', '990203', 'CLIENTE MONTAGEM J2', '2031-03-10')")
         vId_Empresa_Menu = "992"
         Item = Valor("select id_interno v from venda_b where descricao_produto = 'COZINHA J2' and id_cliente = '990203'").ToString
     End Sub
@@ -90,5 +90,53 @@ Public Class VendasEntrega
         Assert.Equal("S/Sim", Valor("select concat(mercadoria_entregue, '/', servico_terminado) v from venda_b where descricao_produto = 'MESA J2' and id_cliente = '990203'"))
         Assert.Equal("Nao", Valor("select servico_terminado v from venda_b where id_interno = " & Item))
         Assert.Equal(#3/5/2031#, Valor("select programacao_entrega_real v from acompanhamento where id_venda = '990000903'"))
+    End Sub
+
+    ''' <summary>The after-sale survey: refused without a sale; a finished sale found by its search, answered and numbered, the sale marked surveyed; typed again it comes back and is changed.</summary>
+    <Fact>
+    Public Sub Pos_Venda_Grava_Acha_E_Altera()
+        Conexao.Execute("update venda_a set servico_terminado = 'Sim', pos_venda = 'Nao' where id_venda = '990000903'")
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.PósVendaToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_cad_pos_venda
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Informe a venda.", d.Textos)
+            f.bt_pesquisar.PerformClick()
+            Dim p = Forms.frm_pesq_pos_fazer
+            p.cmb_montagem_terminada.Text = "Sim"
+            p.cmb_pos_venda_efetuada.Text = "Nao"
+            p.bt_filtrar.PerformClick()
+            Dim linha = p.dbg_pos_venda.Rows.Cast(Of DataGridViewRow).First(Function(l) "990000903".Equals(l.Cells(0).Value)).Index
+            p.dbg_pos_venda.CurrentCell = p.dbg_pos_venda.Rows(linha).Cells(0)
+            Disparar(p.dbg_pos_venda, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, linha))
+            Assert.Equal("CLIENTE MONTAGEM J2", f.lbl_cliente.Text)
+            f.cmb_ficou_satisfeito.Text = "Sim"
+            f.txt_ficou_pendencia.Text = "PUXADOR"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("000990001/Sim", Valor("select concat(id_pos, '/', cmb_ficou_satisfeito) v from pos_venda where id_venda = '990000903'"))
+            Assert.Equal("Sim", Valor("select pos_venda v from venda_a where id_venda = '990000903'"))
+            Digitar(f.txt_id_venda, "990000903")
+            Assert.Equal("PUXADOR", f.txt_ficou_pendencia.Text)
+            f.txt_ficou_pendencia.Text = ""
+            f.bt_salvar.PerformClick()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal("1/", Valor("select concat(count(*), '/', max(txt_ficou_pendencia)) v from pos_venda where id_venda = '990000903'"))
+    End Sub
+
+    ''' <summary>The sale follow-up search lists the sale's planned dates for the period.</summary>
+    <Fact>
+    Public Sub Acompanhamento_Da_Venda_Lista_As_Datas()
+        Forms.frm_menu.Show()
+        Forms.frm_menu.acompanhamentodevenda.PerformClick()
+        Dim a = Forms.frm_pesq_acompanhamento_venda
+        a.dt_data_inicial.Value = #3/1/2031#
+        a.dt_data_final.Value = #3/31/2031#
+        a.bt_filtrar.PerformClick()
+        Dim linha = a.dbg_acompanhamento.Rows.Cast(Of DataGridViewRow).First(Function(l) "990000903".Equals(l.Cells(0).Value))
+        Assert.Equal({"990203-CLIENTE MONTAGEM J2", "10/03/2031"}, {linha.Cells(2).Value, linha.Cells(14).Value})
+        Forms.frm_menu.Close()
     End Sub
 End Class
