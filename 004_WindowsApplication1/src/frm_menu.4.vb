@@ -285,8 +285,8 @@ Partial Public Class frm_menu
 
     Private Sub LançarVáriosTítulosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LançarVáriosTítulosToolStripMenuItem.Click
 
-        frm_cad_varios_ct_pagar.MdiParent = Me
-        frm_cad_varios_ct_pagar.Show()
+        frm_cad_ct_pagar.MdiParent = Me
+        frm_cad_ct_pagar.Show()
     End Sub
 
     Private Sub BaixaDeVáriosTítulosContasAPagarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BaixaDeVáriosTítulosContasAPagarToolStripMenuItem.Click
@@ -499,8 +499,8 @@ Partial Public Class frm_menu
 
     Private Sub RelaçãoDeMaioresClientesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RelaçãoDeMaioresClientesToolStripMenuItem.Click
 
-        frm_rel_maiores_clientes.MdiParent = Me
-        frm_rel_maiores_clientes.Show()
+        frm_rel_maiores_clientes_mostra.MdiParent = Me
+        frm_rel_maiores_clientes_mostra.Show()
 
 
     End Sub
