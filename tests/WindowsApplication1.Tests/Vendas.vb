@@ -61,7 +61,8 @@ Public Class Vendas
                      "delete from venda_b where id_cliente = '990201'", "delete from ct_rec where id_cliente = '990201'",
                      "delete from acompanhamento where id_cliente = '990201'", "delete from kardex where id_produto = '990201'",
                      "delete from fornecedor where id_fornecedor = '9902'", "delete from cheque_pre_recebido where id_cliente = '990201'",
-                     "delete from promissoria where id_titulo = '990000901'", "delete from recibo where nome = 'CLIENTE J2'"},
+                     "delete from promissoria where id_titulo = '990000901'", "delete from recibo where nome = 'CLIENTE J2'",
+                     "delete from casamento_a where id_cliente = '990201'", "delete from casamento_b where id_cliente = '990201'"},
                    "insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2V', 'VENDEDOR J2', 'Vendedor')",
                    "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9902', 'CCUSTO J2')",
                    "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, limite_cobranca) values ('990201', 'CLIENTE J2', 'Ativo', 'RUA J2', '1', 'CENTRO', 'SAO PAULO', 'SP', 5000)",
@@ -249,5 +250,45 @@ Public Class Vendas
             Forms.frm_menu.Close()
         End Using
         Assert.StartsWith("Cento e Cinquenta Reais", Valor("select valor_extenso v from recibo where nome = 'CLIENTE J2' and valor = 150"))
+    End Sub
+
+    ''' <summary>A wedding list: the groom and a product put on it, saved and shown for printing; found by the search screen, loaded by its number, its date changed, then deleted.</summary>
+    <Fact>
+    Public Sub Lista_De_Casamento_Grava_Acha_Altera_E_Exclui()
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.ListaDeCasamentoToolStripMenuItem.PerformClick()
+            Dim l = Forms.frm_cad_lista_casamento
+            l.bt_salvar.PerformClick()
+            Digitar(l.cmb_nome_noivo, "CLIENTE J2")
+            l.txt_nome_noiva.Text = "NOIVA J2"
+            Digitar(l.Cmb_Produto, "PRODUTO J2")
+            Digitar(l.Txt_Quantidade, "2")
+            l.Button1.PerformClick()
+            l.bt_salvar.PerformClick()
+            Assert.True(Forms.frm_rel_lista_casamento_mostra.Visible)
+            Forms.frm_rel_lista_casamento_mostra.Close()
+            Dim id As String = Valor("select id_casamento v from casamento_a where id_cliente = '990201'")
+            Assert.Equal("2/200.00", Valor("select concat(quantidade, '/', valor_total) v from casamento_b where id_casamento = '" & id & "'"))
+            Forms.frm_pesq_casamento.Show()
+            Forms.frm_pesq_casamento.cmb_pesquisa.Text = "Noiva"
+            Forms.frm_pesq_casamento.txt_pesquisa.Text = "NOIVA J2"
+            Forms.frm_pesq_casamento.Button1.PerformClick()
+            Assert.Equal(id, Forms.frm_pesq_casamento.dbg_casamentos.Rows(0).Cells(0).Value)
+            Forms.frm_pesq_casamento.Close()
+            Digitar(l.txt_id_lista, id)
+            Assert.Equal("NOIVA J2", l.txt_nome_noiva.Text)
+            l.bt_alterar.PerformClick()
+            l.dt_data_casamento.Value = #6/14/2031#
+            l.bt_alterar.PerformClick()
+            Forms.frm_rel_lista_casamento_mostra.Close()
+            Assert.Equal(#6/14/2031#, Valor("select data_casamento v from casamento_a where id_casamento = '" & id & "'"))
+            Assert.Equal(1, Valor("select count(*) v from casamento_b where id_casamento = '" & id & "'"))
+            Digitar(l.txt_id_lista, id)
+            l.bt_excluir.PerformClick()
+            l.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal(0, Valor("select count(*) v from casamento_a where id_cliente = '990201'"))
     End Sub
 End Class
