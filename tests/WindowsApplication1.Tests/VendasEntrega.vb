@@ -10,11 +10,13 @@ Public Class VendasEntrega
         MyBase.New({"delete from usuario where id_usuario = 'J2M'", "delete from equipe_montagem where id_equipe = 'J2M'",
                      "delete from empresa where id_empresa = '992'", "delete from venda_a where id_cliente = '990203'",
                      "delete from venda_b where id_cliente = '990203'", "delete from montagem where id_venda = '990000903'",
-                     "delete from acompanhamento where id_venda = '990000903'", "delete from pos_venda where id_venda = '990000903'"},
+                     "delete from acompanhamento where id_venda = '990000903'", "delete from pos_venda where id_venda = '990000903'",
+                     "delete from produto where id_produto = '990203'", "delete from kardex where id_produto = '990203'", "delete from custo_adicional_venda where id_venda = '990000903'"},
                    "insert into usuario (id_usuario, nome, cargo_ocupacao, comissao) values ('J2M', 'MONTADOR J2', 'Montador', 5)",
                    "insert into equipe_montagem (id_equipe, id_usuario) values ('J2M', 'J2M')",
                    "insert into empresa (id_empresa, razao_social, prox_montagem, prox_pos_venda) values ('992', 'EMPRESA J2', '990001', '990001')",
-                   "insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral) values ('990000903', '992', 'ven', '990203', 'CLIENTE MONTAGEM J2', 1200)",
+                   "insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda) values ('990000903', '992', 'ven', '990203', 'CLIENTE MONTAGEM J2', 1200, '2031-03-01')",
+                   "insert into produto (id_produto, descricao, valor_custo, estoque_b, unidade_medida) values ('990203', 'FERRAGEM J2', 50, 10, 'UN')",
                    "insert into venda_b (id_venda, id_cliente, descricao_produto, quantidade, valor_total, valor_deflacionado, produto_planejado, servico_terminado) values ('990000903', '990203', 'COZINHA J2', 1, 1000, 800, 'Sim', 'Nao'), ('990000903', '990203', 'MESA J2', 1, 200, 200, 'Nao', 'Nao')",
                    "insert into acompanhamento (id_venda, id_empresa, data_lancamento, id_cliente, nome_cliente, programacao_entrega_prev) values ('990000903', '992', '2031-03-01', '990203', 'CLIENTE MONTAGEM J2', '2031-03-10')")
         vId_Empresa_Menu = "992"
@@ -126,9 +128,9 @@ Public Class VendasEntrega
         Assert.Equal("1/", Valor("select concat(count(*), '/', max(txt_ficou_pendencia)) v from pos_venda where id_venda = '990000903'"))
     End Sub
 
-    ''' <summary>The sale follow-up search lists the sale's planned dates for the period.</summary>
+    ''' <summary>The sale follow-up search lists the sale's planned dates for the period; the day's sales search lists the sale of the menu's company.</summary>
     <Fact>
-    Public Sub Acompanhamento_Da_Venda_Lista_As_Datas()
+    Public Sub Pesquisas_De_Acompanhamento_E_Venda_Do_Dia_Acham_A_Venda()
         Forms.frm_menu.Show()
         Forms.frm_menu.acompanhamentodevenda.PerformClick()
         Dim a = Forms.frm_pesq_acompanhamento_venda
@@ -137,6 +139,40 @@ Public Class VendasEntrega
         a.bt_filtrar.PerformClick()
         Dim linha = a.dbg_acompanhamento.Rows.Cast(Of DataGridViewRow).First(Function(l) "990000903".Equals(l.Cells(0).Value))
         Assert.Equal({"990203-CLIENTE MONTAGEM J2", "10/03/2031"}, {linha.Cells(2).Value, linha.Cells(14).Value})
+        Forms.frm_menu.PesquisaVendaDoDiaToolStripMenuItem.PerformClick()
+        Dim v = Forms.frm_pesq_venda_dia
+        v.dt_data_inicial.Value = #3/1/2031#
+        v.dt_data_final.Value = #3/1/2031#
+        v.bt_pesquisar.PerformClick()
+        Assert.Equal({"990000903", "1200,00"}, {v.dbg_apuracao.Rows(0).Cells(1).Value, v.dbg_apuracao.Rows(0).Cells(6).Value})
         Forms.frm_menu.Close()
+    End Sub
+
+    ''' <summary>An added cost on a sale's item, the product's cost times its quantity: saved with the product taken from stock, found when the sale is typed again, deleted with the stock returned.</summary>
+    <Fact>
+    Public Sub Custo_Adicional_Grava_Acha_E_Exclui()
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.CustoAdicionalToolStripMenuItem.PerformClick()
+            Dim c = Forms.frm_cad_custo_adicional_venda
+            Digitar(c.txt_id_venda, "990000903")
+            Assert.Equal("1200,00", c.txt_valor_venda.Text)
+            c.txt_id_interno.Text = Item
+            c.txt_referente.Text = "FERRAGEM EXTRA"
+            Digitar(c.cmb_descricao, "FERRAGEM J2")
+            Digitar(c.txt_quantidade, "1")
+            c.bt_salvar.PerformClick()
+            Assert.Equal(9.0, Valor("select estoque_b v from produto where id_produto = '990203'"))
+            Assert.Equal(50.0, Valor("select valor_custo v from venda_b where id_interno = " & Item))
+            Digitar(c.txt_id_venda, "990000903")
+            Assert.Equal("50,00", c.txt_custo_anterior.Text)
+            c.txt_id_interno.Text = Item
+            c.dbg_custo_adicional.CurrentCell = c.dbg_custo_adicional.Rows(0).Cells(0)
+            Disparar(c.dbg_custo_adicional, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+            c.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal(0, Valor("select count(*) v from custo_adicional_venda where id_venda = '990000903'"))
+        Assert.Equal(10.0, Valor("select estoque_b v from produto where id_produto = '990203'"))
     End Sub
 End Class
