@@ -50,8 +50,9 @@ Partial Public Class Financeiro
         c.GetType.GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(c, {args})
     End Sub
 
-    ''' <summary>Types a text into a box and leaves it with Tab.</summary>
+    ''' <summary>Types a text into a box and leaves it with Tab (after the window events of the last dialog).</summary>
     Private Shared Sub Digitar(c As Control, texto As String)
+        Application.DoEvents()
         c.Focus()
         c.Text = texto
         c.FindForm.SelectNextControl(c, True, True, True, True)

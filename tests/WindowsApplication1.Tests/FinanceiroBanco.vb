@@ -10,8 +10,9 @@ Partial Public Class Financeiro
     End Function
 
     <Fact>
-    Public Sub Lancamento_Em_Conta_Corrente_Paga_O_Titulo()
+    Public Sub Lancamento_Em_Conta_Corrente_Paga_E_Recebe_O_Titulo()
         Titulo("ct_pag", "0000J3020", "001", "2031-07-10", 120)
+        Titulo("ct_rec", "0000J3020", "001", "2031-07-10", 45)
         Using d As New Dialogos
             Dim f = Movimento()
             Assert.Equal({"TITULAR J3", "1000,00"}, {f.lbl_titular.Text, f.txt_saldo.Text})
@@ -21,11 +22,20 @@ Partial Public Class Financeiro
             Digitar(f.txt_id_parcela, "1")
             Digitar(f.txt_id_fornecedor, "J3F001")
             Assert.Equal({"120,00", "D", "CENTRO J3"}, {f.txt_valor_movimento.Text, f.lbl_dc.Text, f.cmb_descricao_ccusto.Text})
-            Disparar(f.txt_complemento, "LostFocus")
+            Digitar(f.txt_complemento, "")
             f.bt_salvar.PerformClick()
             Assert.Equal(880.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
             Assert.Equal(880.0, Valor("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 120 and complemento = 'DESPESA J3 - CONTA J3'"))
             Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3020' and data_pagamento = '2031-07-10'"))
+
+            Digitar(f.cmb_conta_corrente, "J3CONTA")
+            Digitar(f.txt_id_titulo, "J3020")
+            Digitar(f.txt_id_parcela, "1")
+            Digitar(f.txt_id_fornecedor, "")
+            Assert.Equal({"45,00", "C"}, {f.txt_valor_movimento.Text, f.lbl_dc.Text})
+            f.bt_salvar.PerformClick()
+            Assert.Equal(925.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+            Assert.Equal("Pago", Valor("status", "ct_rec where id_titulo = '0000J3020'"))
             f.Close()
         End Using
     End Sub
