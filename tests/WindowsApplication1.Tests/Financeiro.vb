@@ -44,12 +44,6 @@ Partial Public Class Financeiro
         Limpar()
     End Sub
 
-    ''' <summary>Raises a control's protected On&lt;evento&gt; (LostFocus, CellClick ...) as the user's action does.</summary>
-    Private Shared Sub Disparar(c As Object, evento As String, Optional args As EventArgs = Nothing)
-        If args Is Nothing Then args = EventArgs.Empty
-        c.GetType.GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(c, {args})
-    End Sub
-
     ''' <summary>Types a text into a box and leaves it with Tab (after the window events of the last dialog).</summary>
     Private Shared Sub Digitar(c As Control, texto As String)
         Application.DoEvents()
@@ -58,10 +52,11 @@ Partial Public Class Financeiro
         c.FindForm.SelectNextControl(c, True, True, True, True)
     End Sub
 
-    ''' <summary>Clicks a grid's cell (its CellClick, CellContentClick, CellDoubleClick ... event).</summary>
+    ''' <summary>Clicks a grid's cell: raises its protected On&lt;evento&gt; (CellClick, CellContentClick, CellDoubleClick ...).</summary>
     Private Shared Sub Clicar(g As DataGridView, evento As String, coluna As Integer, linha As Integer)
         g.CurrentCell = g(coluna, linha)
-        Disparar(g, evento, New DataGridViewCellEventArgs(coluna, linha))
+        Dim e As New DataGridViewCellEventArgs(coluna, linha)
+        GetType(DataGridView).GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(g, {e})
     End Sub
 
     ''' <summary>The texts of a grid's column, one per row (not the new-row line).</summary>

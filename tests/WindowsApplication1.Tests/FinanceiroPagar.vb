@@ -10,7 +10,7 @@ Partial Public Class Financeiro
         Digitar(f.txt_id_titulo, "J3010")
         Digitar(f.txt_id_parcela, parcela)
         Digitar(f.txt_id_fornecedor, "J3F001")
-        Disparar(f.cmb_razao_social, "LostFocus")
+        Digitar(f.cmb_razao_social, f.cmb_razao_social.Text)
         Return f
     End Function
 
@@ -144,7 +144,7 @@ Partial Public Class Financeiro
             Clicar(a.dbg_agenda, "CellContentDoubleClick", 0, linha)
             Dim f = Forms.frm_cad_ct_pagar
             Digitar(f.txt_id_fornecedor, f.txt_id_fornecedor.Text)
-            Disparar(f.cmb_razao_social, "LostFocus")
+            Digitar(f.cmb_razao_social, f.cmb_razao_social.Text)
             Assert.Equal("90,00", f.txt_valor_total.Text)
             f.bt_baixar.PerformClick()
             Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3014'"))

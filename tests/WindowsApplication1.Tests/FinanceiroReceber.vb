@@ -110,7 +110,7 @@ Partial Public Class Financeiro
         Assert.Equal("000000J31", p.dbg_permuta(0, 0).Value)
         Clicar(p.dbg_permuta, "CellDoubleClick", 1, 0)
         Assert.Equal("000000J31", f.txt_id_permuta.Text)
-        Disparar(f.txt_id_permuta, "LostFocus")
+        Digitar(f.txt_id_permuta, f.txt_id_permuta.Text)
         Assert.Equal("TROCA J3", f.txt_descricao.Text)
         f.txt_descricao.Text = "TROCA J3 ALTERADA"
         f.bt_salvar.PerformClick()
