@@ -665,6 +665,10 @@ Partial Class frm_pesq_gerenciamento_venda
         Me.Panel1.Controls.Add(Me.bt_direcional)
         Me.Panel1.Controls.Add(Me.Button14)
         Me.Panel1.Controls.Add(Me.bt_sair)
+        ' Shown by cmb_filtro_LostFocus when their filter is chosen.
+        Me.cmb_fornecedor.Visible = False
+        Me.cmb_forma_pagamento.Visible = False
+        Me.cmb_descricao_vendedor.Visible = False
         Me.cmb_filtro.Items.AddRange(New Object() {"", "Nome", "Deposito", "Vendedor", "Forma Pagamento", "Fornecedor", "N.Ped.Fabrica"})
         Me.InitializeComponentPart2()
         Me.InitializeComponentPart3()
