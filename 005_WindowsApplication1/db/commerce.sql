@@ -1710,6 +1710,13 @@ create table if not exists usuario (
   hora_trabalhada varchar(100) not null default ''
 );
 create table if not exists vale_funcionario (
+  id_interno int not null auto_increment primary key,
+  id_usuario varchar(20) not null default '',
+  valor double not null default 0,
+  data_vale date,
+  observacao text,
+  id_empresa char(3) not null default '',
+  razao_social_empresa varchar(100) not null default '',
   data_para_desconto date,
   nome varchar(100) not null default '',
   vale_descontado varchar(100) not null default ''
