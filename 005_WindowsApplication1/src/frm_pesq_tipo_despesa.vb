@@ -42,7 +42,7 @@ Public Class frm_pesq_tipo_despesa
         ' Column 0 holds id_interno, and its value becomes the code on the registration form.
         vPesquisa0 = dbg_pesquisa.Item(0, dbg_pesquisa.CurrentRow.Index).Value
         frm_cad_tipo_despesa.txt_id_interno.Text = vPesquisa0
-        frm_cad_transportadora.txt_codigo.Focus()
+        frm_cad_tipo_despesa.txt_id_interno.Focus()
         Me.Close()
     End Sub
 End Class
