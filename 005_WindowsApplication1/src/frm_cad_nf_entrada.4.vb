@@ -167,8 +167,8 @@ Partial Public Class frm_cad_nf_entrada
     End Sub
 
     ''' <summary>
-    ''' Builds a text command whose values bind, in order, to its "?" placeholders. Every value goes
-    ''' through CStr and is sent as varchar, so callers pass numbers already formatted. The size is
+    ''' Builds a text command whose values bind, in order, to its "?" placeholders. Every value is
+    ''' sent as varchar text (Nothing as ""), so callers pass numbers already formatted. The size is
     ''' at least 1, so an empty string still gets a valid parameter length.
     ''' </summary>
     Private Function Criar_Comando(ByVal texto As String, ByVal ParamArray valores() As Object) As ADODB.Command
@@ -177,7 +177,7 @@ Partial Public Class frm_cad_nf_entrada
         comando.CommandType = ADODB.CommandTypeEnum.adCmdText
         comando.CommandText = texto
         For Each valor As Object In valores
-            Dim textoValor As String = CStr(valor)
+            Dim textoValor As String = "" & valor
             comando.Parameters.Append(comando.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(textoValor)), textoValor))
         Next
         Return comando

@@ -67,6 +67,7 @@ Partial Public Class frm_cad_nf_entrada
 
             If chk_financeiro.Checked = True Then
                 Dim rows As Integer = dbg_vencimentos.RowCount - 1
+                vContador = 1
 
                 For i = 0 To rows
                     On Error Resume Next
@@ -108,9 +109,9 @@ Partial Public Class frm_cad_nf_entrada
                         TBPesq.MoveFirst()
 
                         sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento, " &
-                              "descricao_movimento,valor) values ('" & TB.Fields("id_produto").Value & "','" & TB.Fields("descricao").Value & "','" & TB.Fields("unidade_medida").Value & "','" & Replace(TB.Fields("quantidade").Value, ",", ".") & "', " &
-                              "'" & Replace(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, ",", ".") & "','" & Replace(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value + CDbl(TB.Fields("quantidade").Value), ",", ".") & "', " &
-                              "'" & Format(Now, "yyyy/MM/dd") & "','" & txt_n_nota_fiscal.Text & "','" & "NFENTR" & "','" & "NF entrada" & "','" & Replace(TB.Fields("valor_custo").Value, ",", ".") & "')"
+                              "descricao_movimento,valor) values ('" & TB.Fields("id_produto").Value & "','" & TBPesq.Fields("descricao").Value & "','" & TB.Fields("unidade_medida").Value & "','" & Replace(TB.Fields("quantidade").Value, ",", ".") & "', " &
+                              "'" & Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value, ",", ".") & "','" & Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value + CDbl(TB.Fields("quantidade").Value), ",", ".") & "', " &
+                              "'" & Format(Now, "yyyy/MM/dd") & "','" & txt_n_nota_fiscal.Text & "','" & "NFENTR" & "','" & "NF entrada" & "','" & Replace(TBPesq.Fields("valor_custo").Value, ",", ".") & "')"
                         Conexao.Execute(sql)
 
                     End If

@@ -57,7 +57,7 @@ Public MustInherit Class ComprasEstoque
         Executa("insert into produto (id_produto, descricao, unidade_medida, estoque_a, estoque_b, valor_custo, valor_varejo, codigo_barras, codigo_produto_fornecedor) values ('994401', 'PRODUTO J4', 'UN', 10, 5, 2, 7.5, '7890000994401', 'CJ4')",
                 "insert into fornecedor (id_fornecedor, razao_social, nome_fantasia, cnpj) values ('J4F1', 'FORNECEDOR J4', 'FORN J4', '11222333000181')",
                 "insert into venda_a (id_venda, id_cliente, razao_social, data_venda, id_empresa) values ('J44000001', 'J4C', 'CLIENTE J4', '2024-05-10', '001')",
-                "insert into venda_b (id_venda, descricao_produto, quantidade, numero_pedido_fornecedor, orc_val, produto_planejado, id_empresa) values ('J44000001', 'ARMARIO J4', 2, 'PJ4', 'ven', 'Nao', '001')")
+                "insert into venda_b (id_venda, data_venda, descricao_produto, quantidade, numero_pedido_fornecedor, orc_val, produto_planejado, id_empresa) values ('J44000001', '2024-05-10', 'ARMARIO J4', 2, 'PJ4', 'ven', 'Nao', '001')")
         Return CInt(Valor("id_interno", "venda_b where id_venda = 'J44000001'"))
     End Function
 

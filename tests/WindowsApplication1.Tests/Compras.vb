@@ -1,0 +1,173 @@
+Imports System.Windows.Forms
+
+''' <summary>Purchases: nota fiscal de entrada (typed, imported from the NF-e XML, deleted), requisição de compra and the agenda de compras, against MariaDB.</summary>
+Public Class Compras
+    Inherits ComprasEstoque
+
+    Public Sub New()
+        Produto_E_Venda()
+        Executa("insert into forma_pagamento (id_fp, descricao_fp) values ('J4', 'FP J4')",
+                "insert into condicao_pagamento (id_cp, descricao_cp, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp) values ('J4', 'CP J4', '1', '0', '30')",
+                "insert into usuario (id_usuario, nome, funcionario_ativo) values ('J4U', 'COMPRADOR J4', 'Sim')")
+    End Sub
+
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
+        Executa("delete from forma_pagamento where id_fp = 'J4'", "delete from condicao_pagamento where id_cp = 'J4'", "delete from usuario where id_usuario = 'J4U'",
+                "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'", "delete from ct_pag where id_fornecedor = 'J4F1'",
+                "delete from requisicao_compra_a where id_fornecedor = 'J4F1'", "delete from requisicao_compra_b where id_fornecedor = 'J4F1'", "delete from anotacao where id_venda = 'J44000001'")
+    End Sub
+
+    <Fact>
+    Public Sub Nota_Fiscal_De_Entrada_Grava_Acha_E_Exclui()
+        Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
+        Dim f = Telas.frm_cad_nf_entrada
+        f.tab_controle.SelectedTab = f.TabPage1
+        Deixa(f.txt_n_nota_fiscal, "4401")
+        Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
+        Deixa(f.txt_cod_prod, "994401")
+        Deixa(f.txt_quantidade, "4")
+        Deixa(f.txt_vlr_unitario, "2,5")
+        f.Button1.PerformClick()
+        Assert.Equal("10,00", f.txt_valor_total_nota.Text)
+        Deixa(f.cmb_forma_pagto, "FP J4")
+        Deixa(f.cmb_condicao_pagamento, "CP J4")
+        f.chk_financeiro.Checked = True
+        f.cmb_alimentar_custo.Text = "Nao"
+        Using d As New Dialogos
+            vCodEmpresaNF = "001"
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Valor da quantidade de volume não pode ser zerada. Informe.", d.Textos)
+        End Using
+        f.txt_quantidade_transportadora.Text = "1"
+        vCodEmpresaNF = "001"
+        f.bt_salvar.PerformClick()
+        Assert.Equal(10.0, CDbl(Valor("valor_total_nota", "nf_compra_a where id_fornecedor = 'J4F1' and numero_nf = '000004401' and id_empresa = '001'")))
+        Assert.Equal(10.0, CDbl(Valor("valor_total", "ct_pag where id_fornecedor = 'J4F1' and id_titulo = '000004401' and id_parcela = '001' and status = 'Aberto'")))
+        Assert.Equal(4.0, CDbl(Valor("ultima_qtde_comprada", "produto where id_produto = '994401'")))
+        Assert.Equal("PRODUTO J4", Valor("descricao", "kardex where id_produto = '994401' and tipo_movimento = 'NFENTR' and quantidade = 4"))
+        Dim estoque = CDbl(Valor("estoque_b", "produto where id_produto = '994401'"))
+        Deixa(f.txt_n_nota_fiscal, "4401")
+        Using New Dialogos
+            Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
+        End Using
+        Assert.Equal("10,00", f.txt_valor_total_nota.Text)
+        Assert.Equal("994401", f.dbg_produtos(0, 0).Value)
+        Assert.False(f.bt_salvar.Enabled)
+        f.bt_excluir.PerformClick()
+        Dim x = Telas.frm_cad_excluir_nf_entrada
+        Deixa(x.cmb_fornecedor, "FORNECEDOR J4")
+        Deixa(x.txt_n_nota, "4401")
+        x.bt_excluir.PerformClick()
+        Assert.Null(Valor("1", "nf_compra_a where id_fornecedor = 'J4F1'"))
+        Assert.Null(Valor("1", "nf_compra_b where id_fornecedor = 'J4F1'"))
+        Assert.Null(Valor("1", "ct_pag where id_fornecedor = 'J4F1'"))
+        Assert.Equal(estoque - 4, CDbl(Valor("estoque_b", "produto where id_produto = '994401'")))
+        Assert.NotNull(Valor("1", "kardex where id_produto = '994401' and tipo_movimento = 'EXNFENTR'"))
+        x.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Xml_Da_NFe_Importado_Preenche_A_Nota_E_Grava_Os_Itens()
+        Dim arquivo = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(arquivo, "<?xml version=""1.0"" encoding=""UTF-8""?><nfeProc versao=""3.10"" xmlns=""http://www.portalfiscal.inf.br/nfe""><NFe><infNFe Id=""NFe35240511222333000181550010000044021000044020"" versao=""3.10"">" &
+            "<ide><cUF>35</cUF><nNF>4402</nNF><dhEmi>2024-05-10T10:00:00-03:00</dhEmi></ide><emit><CNPJ>11222333000181</CNPJ><xNome>FORNECEDOR J4</xNome><enderEmit><xMun>SAO PAULO</xMun></enderEmit></emit>" &
+            "<dest><CNPJ>99888777000166</CNPJ><enderDest><xMun>SAO PAULO</xMun></enderDest></dest>" &
+            "<det nItem=""1""><prod><cProd>CJ4</cProd><xProd>PRODUTO J4</xProd><NCM>94036000</NCM><uCom>UN</uCom><qCom>3.0000</qCom><vUnCom>2.5000</vUnCom><vProd>7.50</vProd></prod></det>" &
+            "<det nItem=""2""><prod><cProd>OUTRO</cProd><xProd>PECA SEM CADASTRO</xProd><NCM>94036000</NCM><uCom>UN</uCom><qCom>1.0000</qCom><vUnCom>4.0000</vUnCom><vProd>4.00</vProd></prod></det>" &
+            "<transp><vol><qVol>2</qVol><esp>CAIXA</esp><pesoL>1.000</pesoL><pesoB>1.200</pesoB></vol></transp></infNFe></NFe></nfeProc>")
+        Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
+        Dim f = Telas.frm_cad_nf_entrada
+        f.tab_controle.SelectedTab = f.TabPage4
+        Using New Dialogos With {.Arquivo = arquivo}
+            f.bt_arquivo_xml.PerformClick()
+        End Using
+        f.cmb_versao_nota.Text = "3.1A"
+        f.bt_importar.PerformClick()
+        Assert.Equal("000004402", f.txt_n_nota_fiscal.Text)
+        Assert.Equal("J4F1", f.txt_fornecedor.Text)
+        Assert.Equal("2", f.txt_quantidade_transportadora.Text)
+        Assert.Equal("CAIXA", f.txt_especie_transportadora.Text)
+        Assert.Equal("11,50", f.txt_valor_total_nota.Text)
+        Assert.Equal(3.0, CDbl(Valor("quantidade", "nf_compra_b where id_fornecedor = 'J4F1' and numero_nf = '000004402' and id_produto = '994401' and valor_total = 7.5 and ncm_sh = '94036000'")))
+        Assert.NotNull(Valor("1", "nf_compra_b where id_fornecedor = 'J4F1' and numero_nf = '000004402' and id_produto = '000000' and descricao_produto = 'PECA SEM CADASTRO'"))
+        Assert.True(f.bt_salvar.Enabled)
+        f.Close()
+        IO.File.Delete(arquivo)
+    End Sub
+
+    <Fact>
+    Public Sub Requisicao_De_Compra_Grava_Acha_Altera_E_Exclui()
+        Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
+        Pelo_Menu()
+        Dim f = Telas.frm_cad_requisicao_compra
+        f.MdiParent = Telas.frm_menu
+        f.Show()
+        Deixa(f.txt_nome_usuario, "COMPRADOR J4")
+        Assert.Equal("J4U", f.txt_id_usuario.Text)
+        Deixa(f.cmb_causador, "COMPRADOR J4")
+        Deixa(f.txt_id_venda, "J44000001")
+        Assert.Equal("ARMARIO J4", f.dbg_ambientes(1, 0).Value)
+        Deixa(f.cmb_nome_fornecedor, "FORN J4")
+        Deixa(f.cmb_nome_produto, "PRODUTO J4")
+        Deixa(f.txt_quantidade, "2")
+        f.txt_id_ambiente.Text = CStr(item)
+        f.bt_adiciona_item.PerformClick()
+        f.bt_salvar.PerformClick()
+        Telas.frm_rel_requisicao_compra_mostra.Close()
+        Dim codigo As String = Valor("cod_requisicao", "requisicao_compra_a where id_fornecedor = 'J4F1' and id_usuario = 'J4U' and id_venda = 'J44000001'")
+        Assert.Equal(2.0, CDbl(Valor("quantidade", "requisicao_compra_b where cod_requisicao = '" & codigo & "' and id_produto = '994401' and id_ambiente = '" & item & "'")))
+        f.BeginInvoke(Sub()
+                          Dim p = Telas.frm_pesq_requisicao_compra
+                          For Each r As DataGridViewRow In p.dbg_requisicoes.Rows
+                              If r.Cells(0).Value = codigo Then p.dbg_requisicoes.CurrentCell = r.Cells(0)
+                          Next
+                          Dispara(p.dbg_requisicoes, "CellDoubleClick", New DataGridViewCellEventArgs(0, p.dbg_requisicoes.CurrentRow.Index))
+                      End Sub)
+        Using d As New Dialogos
+            f.bt_pesquisar.PerformClick()
+            Assert.Equal({"Informe o nome do usuário"}, d.Textos)
+        End Using
+        Assert.Equal(codigo, f.txt_cod_requisicao.Text)
+        Assert.Equal("PRODUTO J4", f.dbg_produto(1, 0).Value)
+        f.dt_data_maxima.Value = #7/15/2031#
+        Using d As New Dialogos
+            f.bt_salvar.PerformClick()
+            Assert.Equal({"Informe seu código de usuario."}, d.Textos)
+        End Using
+        Deixa(f.txt_nome_usuario, "COMPRADOR J4")
+        f.bt_salvar.PerformClick()
+        Telas.frm_rel_requisicao_compra_mostra.Close()
+        Assert.Equal(#7/15/2031#, CDate(Valor("data_maxima", "requisicao_compra_a where cod_requisicao = '" & codigo & "'")))
+        Assert.Equal(1, CInt(Valor("count(*)", "requisicao_compra_b where cod_requisicao = '" & codigo & "'")))
+        f.txt_cod_requisicao.Text = codigo
+        f.bt_excluir.PerformClick()
+        Assert.Null(Valor("1", "requisicao_compra_a where cod_requisicao = '" & codigo & "'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Agenda_De_Compras_Lista_O_Que_Falta_Comprar_E_Marca_O_Comprado()
+        Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
+        Executa("update venda_b set numero_pedido_fornecedor = '' where id_venda = 'J44000001'",
+                "insert into requisicao_compra_b (cod_requisicao, id_produto, descricao, quantidade, id_venda, id_ambiente, produto_comprado, id_fornecedor, nome_fornecedor) values ('J4R', '994401', 'PRODUTO J4', 2, 'J44000001', '" & item & "', 'Não', 'J4F1', 'FORN J4')")
+        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
+        vTipo_Agenda = "Compras"
+        Pelo_Menu()
+        vTipo_Agenda = ""
+        Dim f = Telas.frm_agenda_compra
+        Assert.True(f.Visible)
+        Assert.Contains(f.dbg_produto_planejado.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value = "J44000001")
+        f.TabControl1.SelectedTab = f.TabPage3
+        Dim linha = f.dbg_requisicao.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value = "J4R")
+        f.dbg_requisicao.CurrentCell = linha.Cells(0)
+        Dispara(f.dbg_requisicao, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, linha.Index))
+        f.bt_produto_comprado.PerformClick()
+        Assert.Equal("Sim", Valor("produto_comprado", "requisicao_compra_b where cod_requisicao = 'J4R'"))
+        Assert.Equal("Sim", Valor("produto_comprado", "venda_b where id_venda = 'J44000001'"))
+        Assert.Equal("Produto comprado.", Valor("anotacao", "anotacao where id_venda = 'J44000001' and id_usuario = 'ADMIN'"))
+        Assert.DoesNotContain(f.dbg_requisicao.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(1).Value = "J4R")
+        f.Close()
+    End Sub
+End Class
