@@ -1,0 +1,42 @@
+Imports System.Windows.Forms
+
+''' <summary>What the registration tests share: the menu open as after the login, a control's event raised as the user raises it, a search screen's row chosen, one value read back.</summary>
+Friend Module Cadastros
+    Friend ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+
+    ''' <summary>The menu (open, as after the login as ADMIN) has one of its items clicked.</summary>
+    Sub Menu(item As Func(Of frm_menu, ToolStripItem))
+        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
+        vUsuario = "ADMIN"
+        Forms.frm_menu.Show()
+        item(Forms.frm_menu).PerformClick()
+    End Sub
+
+    ''' <summary>Raises the control's event (its protected On... method), as the user's action does.</summary>
+    Sub Evento(c As Object, nome As String, Optional e As EventArgs = Nothing)
+        c.GetType.GetMethod("On" & nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>The user leaves the box: Tab when it has the focus, else its LostFocus raised.</summary>
+    Sub Sair(c As Control)
+        If c.Focused Then
+            c.FindForm.SelectNextControl(c, True, True, True, True)
+        Else
+            Evento(c, "LostFocus")
+        End If
+    End Sub
+
+    ''' <summary>In a search screen's grid: the cell that shows texto is chosen and double-clicked.</summary>
+    Sub Escolher(grade As DataGridView, texto As String, Optional nome As String = "CellMouseDoubleClick")
+        Dim c As DataGridViewCell = grade.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).First(Function(x) CStr(x.Value) = texto)
+        grade.CurrentCell = c
+        Evento(grade, nome, If(nome.Contains("Mouse"), New DataGridViewCellMouseEventArgs(c.ColumnIndex, c.RowIndex, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), New DataGridViewCellEventArgs(c.ColumnIndex, c.RowIndex)))
+    End Sub
+
+    ''' <summary>The column of the first row that "select campo from onde" finds; Nothing when none.</summary>
+    Function Ler(campo As String, onde As String) As Object
+        Dim r As New ADODB.Recordset
+        r.Open("select " & campo & " from " & onde, Conexao)
+        Return If(r.EOF, Nothing, r.Fields(campo).Value)
+    End Function
+End Module

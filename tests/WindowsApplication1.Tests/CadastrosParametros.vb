@@ -1,0 +1,213 @@
+Imports System.Windows.Forms
+
+''' <summary>Parâmetros menu: each registration saves, is found through its search screen, changes and deletes its row.</summary>
+Public Class CadastrosParametros
+    <Fact>
+    Public Sub Centro_De_Custo()
+        Menu(Function(m) m.CentroDeCustoToolStripMenuItem)
+        Conexao.Execute("delete from centro_custo where id_ccusto = '000987'")
+        Dim f = Forms.frm_cad_ccusto
+        f.txt_codigo.Text = "987"
+        Sair(f.txt_codigo)
+        f.txt_descricao.Text = "CCUSTO J1"
+        f.txt_perc_comissao.Text = "2,5"
+        Sair(f.txt_perc_comissao)
+        f.bt_salvar.PerformClick()
+        Assert.Equal(2.5, CDbl(Ler("comissao_ccusto", "centro_custo where id_ccusto = '000987'")))
+        Dim p = Forms.frm_pesq_ccusto
+        p.Show()
+        p.txt_pesquisa.Text = "CCUSTO J1"
+        Sair(p.txt_pesquisa)
+        Escolher(p.dbg_ccusto, "000987")
+        Sair(f.txt_codigo)
+        Assert.Equal("CCUSTO J1", f.txt_descricao.Text)
+        f.txt_descricao.Text = "CCUSTO J1 B"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("CCUSTO J1 B", Ler("descricao_ccusto", "centro_custo where id_ccusto = '000987'"))
+        f.txt_codigo.Text = "000987"
+        Using New Dialogos
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "centro_custo where id_ccusto = '000987'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Forma_De_Pagamento()
+        Menu(Function(m) m.FormaDePagamentoToolStripMenuItem)
+        Conexao.Execute("delete from forma_pagamento where id_fp = '000987'")
+        Dim f = Forms.frm_cad_fp
+        f.txt_codigo_forma_pagamento.Text = "987"
+        Sair(f.txt_codigo_forma_pagamento)
+        f.txt_descricao_forma_pagamento.Text = "fp j1"
+        Sair(f.txt_descricao_forma_pagamento)
+        f.cmb_lancar_financeiro.Text = "Sim"
+        f.txt_taxa_mensal.Text = "1,50"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("FP J1", Ler("descricao_fp", "forma_pagamento where id_fp = '000987' and taxa_mensal = 1.5"))
+        Dim p = Forms.frm_pesq_fp
+        p.Show()
+        p.txt_pesquisa_fp.Text = "FP J1"
+        Sair(p.txt_pesquisa_fp)
+        Escolher(p.dbg_fp, "000987")
+        Sair(f.txt_codigo_forma_pagamento)
+        Assert.Equal("Sim", f.cmb_lancar_financeiro.Text)
+        f.txt_descricao_forma_pagamento.Text = "FP J1 B"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("FP J1 B", Ler("descricao_fp", "forma_pagamento where id_fp = '000987'"))
+        f.txt_codigo_forma_pagamento.Text = "000987"
+        Using New Dialogos
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "forma_pagamento where id_fp = '000987'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Condicao_De_Pagamento()
+        Menu(Function(m) m.CondiçãoDePagamentoToolStripMenuItem)
+        Conexao.Execute("delete from condicao_pagamento where id_cp = '000987'")
+        Dim f = Forms.frm_cad_cp
+        f.txt_codigo.Text = "987"
+        Sair(f.txt_codigo)
+        f.txt_descricao.Text = "CP J1"
+        f.txt_qtde_parcela.Text = "3"
+        f.txt_intervalo.Text = "30"
+        f.txt_coeficiente.Text = "0,35"
+        f.bt_salvar.PerformClick()
+        Assert.Equal(0.35, Ler("coeficiente_cp", "condicao_pagamento where id_cp = '000987' and quantidade_parcela_cp = '3'"))
+        Dim p = Forms.frm_pesq_cp
+        p.Show()
+        Escolher(p.dbg_cp, "000987")
+        Sair(f.txt_codigo)
+        Assert.Equal("30", f.txt_intervalo.Text)
+        f.txt_excecao.Text = "X"
+        Using d As New Dialogos
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Informe S para Sim ou N para não", d.Textos)
+            f.txt_excecao.Text = "S"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("S", Ler("excecao", "condicao_pagamento where id_cp = '000987'"))
+            f.txt_codigo.Text = "000987"
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "condicao_pagamento where id_cp = '000987'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Observacao_Da_NFe()
+        Menu(Function(m) m.ObservaçõesNFeToolStripMenuItem)
+        Conexao.Execute("delete from observacao where id_observacao = '000987'")
+        Dim f = Forms.frm_cad_observacao
+        f.txt_codigo.Text = "987"
+        Sair(f.txt_codigo)
+        f.txt_descricao.Text = "OBS J1"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("OBS J1", Ler("descricao_observacao", "observacao where id_observacao = '000987'"))
+        Dim p = Forms.frm_pesq_observacao
+        p.Show()
+        Escolher(p.dbg_obs, "000987")
+        Sair(f.txt_codigo)
+        Assert.Equal("OBS J1", f.txt_descricao.Text)
+        f.txt_descricao.Text = "OBS J1 B"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("OBS J1 B", Ler("descricao_observacao", "observacao where id_observacao = '000987'"))
+        f.txt_codigo.Text = "000987"
+        Using New Dialogos
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "observacao where id_observacao = '000987'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Cfop()
+        Menu(Function(m) m.CFOPToolStripMenuItem)
+        Conexao.Execute("delete from cfop where id_cfop = '5987'")
+        Dim f = Forms.frm_cad_cfop
+        f.txt_codigo.Text = "5987"
+        Sair(f.txt_codigo)
+        f.txt_descricao.Text = "CFOP J1"
+        Using d As New Dialogos
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Informe se a C.F.O.P. tem financeiro.", d.Textos)
+        End Using
+        f.txt_financeiro.Text = "S"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("CFOP J1", Ler("descricao_cfop", "cfop where id_cfop = '5987'"))
+        Dim p = Forms.frm_pesq_cfop
+        p.Show()
+        Escolher(p.dbg_cfop, "5987")
+        Sair(f.txt_codigo)
+        Assert.Equal("S", f.txt_financeiro.Text)
+        f.txt_financeiro.Text = "N"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("N", Ler("financeiro_cfop", "cfop where id_cfop = '5987'"))
+        f.txt_codigo.Text = "5987"
+        Using New Dialogos
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "cfop where id_cfop = '5987'"))
+        f.Close()
+    End Sub
+
+    ''' <summary>A new carrier (no code typed) takes the number after the last one.</summary>
+    <Fact>
+    Public Sub Transportadora()
+        Menu(Function(m) m.TransportadoraToolStripMenuItem)
+        Conexao.Execute("delete from transportadora where razao_social_transportadora like 'TRANSP J1%'")
+        Dim ultimo As Double = Val(Ler("max(id_transportadora)", "transportadora").ToString)
+        Dim f = Forms.frm_cad_transportadora
+        f.txt_razao_social.Text = "TRANSP J1"
+        f.txt_cidade.Text = "SANTOS"
+        f.bt_salvar.PerformClick()
+        Dim codigo As String = Ler("id_transportadora", "transportadora where razao_social_transportadora = 'TRANSP J1'")
+        Assert.Equal(CStr(ultimo + 1).PadLeft(6, "0"c), codigo)
+        Dim p = Forms.frm_pesq_transp
+        p.Show()
+        p.txt_pesquisa.Text = "TRANSP J1"
+        Sair(p.txt_pesquisa)
+        Escolher(p.dbg_transp, "TRANSP J1")
+        Sair(f.txt_codigo)
+        Assert.Equal("SANTOS", f.txt_cidade.Text)
+        f.txt_razao_social.Text = "TRANSP J1 B"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("TRANSP J1 B", Ler("razao_social_transportadora", "transportadora where id_transportadora = '" & codigo & "'"))
+        f.txt_codigo.Text = codigo
+        Using New Dialogos
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "transportadora where id_transportadora = '" & codigo & "'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Carro()
+        Menu(Function(m) m.CarrosToolStripMenuItem)
+        Conexao.Execute("delete from carro where placa = 'JJJ0987'")
+        Dim f = Forms.frm_cad_carro
+        f.txt_placa.Text = "JJJ0987"
+        Sair(f.txt_placa)
+        f.txt_modelo.Text = "CARRO J1"
+        f.txt_km_rodado.Text = "1200"
+        f.bt_salvar.PerformClick()
+        Assert.Equal(1200.0, Ler("km", "carro where placa = 'JJJ0987'"))
+        Dim p = Forms.frm_pesq_carro
+        p.Show()
+        Assert.Contains(p.dbg_carro.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "CARRO J1")
+        p.Close()
+        f.txt_placa.Text = "JJJ0987"
+        Sair(f.txt_placa)
+        Assert.Equal("1200", f.txt_km_rodado.Text)
+        f.txt_km_rodado.Text = "1500"
+        f.bt_salvar.PerformClick()
+        Assert.Equal(1500.0, Ler("km", "carro where placa = 'JJJ0987'"))
+        f.txt_placa.Text = "JJJ0987"
+        Using New Dialogos
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "carro where placa = 'JJJ0987'"))
+        f.Close()
+    End Sub
+End Class
