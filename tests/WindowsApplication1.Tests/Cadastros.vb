@@ -30,7 +30,11 @@ Friend Module Cadastros
     Sub Escolher(grade As DataGridView, texto As String, Optional nome As String = "CellMouseDoubleClick")
         Dim c As DataGridViewCell = grade.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).First(Function(x) CStr(x.Value) = texto)
         grade.CurrentCell = c
-        Evento(grade, nome, If(nome.Contains("Mouse"), New DataGridViewCellMouseEventArgs(c.ColumnIndex, c.RowIndex, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), New DataGridViewCellEventArgs(c.ColumnIndex, c.RowIndex)))
+        Try
+            Evento(grade, nome, If(nome.Contains("Mouse"), New DataGridViewCellMouseEventArgs(c.ColumnIndex, c.RowIndex, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), New DataGridViewCellEventArgs(c.ColumnIndex, c.RowIndex)))
+        Catch ex As Reflection.TargetInvocationException When grade.IsDisposed
+            ' Mono's grid reads the mouse position after a DoubleClick handler has closed its screen.
+        End Try
     End Sub
 
     ''' <summary>The column of the first row that "select campo from onde" finds; Nothing when none.</summary>

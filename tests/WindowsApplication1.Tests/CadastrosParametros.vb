@@ -210,4 +210,122 @@ Public Class CadastrosParametros
         Assert.Null(Ler("1", "carro where placa = 'JJJ0987'"))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub Arquiteto()
+        Menu(Function(m) m.ArquitetoToolStripMenuItem)
+        Conexao.Execute("delete from arquiteto where nome like 'ARQUITETO J1%'")
+        Dim f = Forms.frm_cad_arquiteto
+        Using New Dialogos
+            f.txt_nome.Text = "ARQUITETO J1"
+            f.cmb_tipo_comissao.Text = "RT5"
+            Sair(f.cmb_tipo_comissao)
+            f.bt_salvar.PerformClick()
+            Dim codigo As String = Ler("id_arquiteto", "arquiteto where nome = 'ARQUITETO J1' and comissao = 5")
+            Dim p = Forms.frm_pesq_arquiteto
+            p.Show()
+            p.cmb_pesquisa.Text = "Nome"
+            p.txt_pesquisa.Text = "ARQUITETO J1"
+            p.bt_pesquisa.PerformClick()
+            Escolher(p.dg_pesquisa, codigo, "CellContentDoubleClick")
+            Sair(f.txt_codigo)
+            Assert.Equal("RT5", f.cmb_tipo_comissao.Text)
+            f.txt_nome.Text = "ARQUITETO J1 B"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("ARQUITETO J1 B", Ler("nome", "arquiteto where id_arquiteto = '" & codigo & "'"))
+            f.txt_codigo.Text = codigo
+            f.bt_excluir.PerformClick()
+            Assert.Null(Ler("1", "arquiteto where id_arquiteto = '" & codigo & "'"))
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Financeira()
+        Menu(Function(m) m.FinanceiraToolStripMenuItem)
+        Conexao.Execute("delete from financeira where codigo = '00987'")
+        Dim f = Forms.frm_cad_financeira
+        Using New Dialogos
+            f.txt_codigo.Text = "987"
+            Sair(f.txt_codigo)
+            f.txt_nome.Text = "FINANCEIRA J1"
+            f.txt_taxa.Text = "2,4"
+            Sair(f.txt_taxa)
+            f.bt_salvar.PerformClick()
+            Assert.Equal(2.4, CDbl(Ler("taxa", "financeira where codigo = '00987'")))
+            Dim p = Forms.frm_pesq_financeira
+            p.Show()
+            Escolher(p.dbg_financeira, "00987", "DoubleClick")
+            Sair(f.txt_codigo)
+            Assert.Equal("FINANCEIRA J1", f.txt_nome.Text)
+            f.txt_nome.Text = "FINANCEIRA J1 B"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("FINANCEIRA J1 B", Ler("nome", "financeira where codigo = '00987'"))
+            f.txt_codigo.Text = "00987"
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "financeira where codigo = '00987'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Condominio()
+        Menu(Function(m) m.CadastroDeCondominioToolStripMenuItem)
+        Conexao.Execute("delete from condominio where nome_condominio like 'CONDOMINIO J1%'")
+        Dim f = Forms.frm_cad_condominio
+        Using d As New Dialogos
+            f.txt_condominio.Text = "CONDOMINIO J1"
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Preencha o camo de descrição.", d.Textos)
+            f.rtb_descricao.Text = "TORRE A"
+            f.bt_salvar.PerformClick()
+            Dim codigo As String = Ler("ind_codigo", "condominio where nome_condominio = 'CONDOMINIO J1'")
+            Dim p = Forms.frm_pesq_cad_condominio
+            p.Show()
+            p.cmb_condominio.Text = "CONDOMINIO J1"
+            Sair(p.cmb_condominio)
+            Assert.Equal({"TORRE A", codigo}, {p.dg_descricao(0, 0).Value, p.dg_descricao(2, 0).Value})
+            p.Close()
+            f.txt_id_condominio.Text = codigo
+            Sair(f.txt_id_condominio)
+            Assert.Equal("TORRE A", f.rtb_descricao.Text)
+            f.rtb_descricao.Text = "TORRE B"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("TORRE B", Ler("descricao", "condominio where ind_codigo = '" & codigo & "'"))
+            f.txt_id_condominio.Text = codigo
+            f.bt_excluir.PerformClick()
+            Assert.Null(Ler("1", "condominio where ind_codigo = '" & codigo & "'"))
+        End Using
+        f.Close()
+    End Sub
+
+    ''' <summary>The company: saved (the form closes), found again by its code, changed; the NF-e entry's company search lists it.</summary>
+    <Fact>
+    Public Sub Empresa()
+        Using New Dialogos
+            Menu(Function(m) m.EmpresaToolStripMenuItem1)
+            Conexao.Execute("delete from empresa where id_empresa = '987'")
+            Dim f = Forms.frm_cad_empresa
+            f.txt_empresa.Text = "987"
+            Sair(f.txt_empresa)
+            f.txt_razao_social.Text = "EMPRESA J1"
+            f.txt_cnpj.Text = "11222333000181"
+            f.bt_salvar.PerformClick()
+            Assert.False(f.Visible)
+            Assert.Equal("11222333000181", Ler("cnpj", "empresa where id_empresa = '987' and razao_social = 'EMPRESA J1'"))
+            Menu(Function(m) m.EmpresaToolStripMenuItem1)
+            f = Forms.frm_cad_empresa
+            f.txt_empresa.Text = "987"
+            Sair(f.txt_empresa)
+            Assert.Equal("EMPRESA J1", f.txt_razao_social.Text)
+            f.txt_razao_social.Text = "EMPRESA J1 B"
+            f.bt_salvar.PerformClick()
+        End Using
+        Assert.Equal("EMPRESA J1 B", Ler("razao_social", "empresa where id_empresa = '987'"))
+        Dim p = Forms.frm_pesq_empresa
+        p.Show()
+        Escolher(p.dbg_empresa, "EMPRESA J1 B", "CellContentDoubleClick")
+        Assert.Equal("987", vCodEmpresaNF)
+        Conexao.Execute("delete from empresa where id_empresa = '987'")
+    End Sub
 End Class
