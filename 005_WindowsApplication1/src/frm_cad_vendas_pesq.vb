@@ -217,8 +217,14 @@ Public Class frm_cad_vendas_pesq
                             Me.Close()
                         Else
                             vPesquisa0 = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
-                            frm_cad_vender.TXT_ID_VENDA.Text = vPesquisa0
-                            frm_cad_vender.TXT_ID_VENDA.Focus()
+                            If vPesquisa0 = "" Then
+                                ' A quote has no sale number: its quote number (column 0) goes to the quote box.
+                                frm_cad_vender.TXT_ID_ORCAMENTO.Text = dbg_pesquisa.Item(0, dbg_pesquisa.CurrentRow.Index).Value
+                                frm_cad_vender.TXT_ID_ORCAMENTO.Focus()
+                            Else
+                                frm_cad_vender.TXT_ID_VENDA.Text = vPesquisa0
+                                frm_cad_vender.TXT_ID_VENDA.Focus()
+                            End If
                             Me.Close()
                         End If  ' End verifica nome do formulário
                     End If

@@ -4,27 +4,6 @@ Partial Public Class frm_cad_vender
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds a command whose "?" placeholders are bound strictly by position, so the values must
-    ''' come in the same order and number as the placeholders. Every value is sent as a varchar
-    ''' input parameter.
-    ''' </summary>
-    Private Function Criar_Comando(ByVal vSql As String, ByVal ParamArray vValores() As String) As ADODB.Command
-
-        Dim Comando As New ADODB.Command
-        Comando.ActiveConnection = Conexao
-        Comando.CommandText = vSql
-
-        For Each vValor As String In vValores
-            ' The declared size is at least 1, so an empty string still gets a nonzero varchar
-            ' size. A value of "abc" gets size 3, and "" gets size 1.
-            Comando.Parameters.Append(Comando.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vValor)), vValor))
-        Next
-
-        Return Comando
-
-    End Function
-
-    ''' <summary>
     ''' Marks an attendance as lost. It needs both a loss option and a reason, and returns early
     ''' without clearing the form if either is blank.
     ''' </summary>

@@ -197,7 +197,8 @@ Partial Public Class frm_cad_vender
     Private Sub Carregar_Grid_Produtos_do_BD()
         ' The grid is cleared first so a reload replaces rows rather than appending them.
         DBG_PRODUTOS.Rows.Clear()
-        TBPesq = New ADODB.Recordset
+        ' Its own recordset: each added row enters the grid, and the grid's CellEnter reuses the shared TBPesq.
+        Dim TBPesq As New ADODB.Recordset
         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim cmdPesq As New ADODB.Command
         cmdPesq.ActiveConnection = Conexao

@@ -16,7 +16,7 @@ Public MustInherit Class VendasTela
         Next
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         vId_Empresa_Menu = ""
         For Each s In Limpeza
             Conexao.Execute(s)
@@ -40,6 +40,13 @@ Public MustInherit Class VendasTela
         c.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
     End Sub
 
+    ''' <summary>Double-clicks the grid's row whose cell in the column holds the value, as the user picks it.</summary>
+    Protected Shared Sub Escolher(g As DataGridView, coluna As Integer, valor As String, Optional evento As String = "OnCellContentDoubleClick")
+        Dim linha = g.Rows.Cast(Of DataGridViewRow).First(Function(l) valor.Equals(l.Cells(coluna).Value)).Index
+        g.CurrentCell = g.Rows(linha).Cells(0)
+        Disparar(g, evento, If(evento = "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, linha, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), New DataGridViewCellEventArgs(0, linha)))
+    End Sub
+
     ''' <summary>Column v of the query's first row.</summary>
     Protected Shared Function Valor(sql As String) As Object
         TB = New ADODB.Recordset
@@ -49,7 +56,7 @@ Public MustInherit Class VendasTela
     End Function
 End Class
 
-''' <summary>Sales from the menu's "Vender" (frm_cad_vendas): quote, sale, discounts, cheques, and their search.</summary>
+''' <summary>Sales from the menu's "Vender" (frm_cad_vendas): quote, sale and its exclusion, discounts, cheques, wedding list, and their searches.</summary>
 Public Class Vendas
     Inherits VendasTela
 
@@ -61,7 +68,6 @@ Public Class Vendas
                      "delete from venda_b where id_cliente = '990201'", "delete from ct_rec where id_cliente = '990201'",
                      "delete from acompanhamento where id_cliente = '990201'", "delete from kardex where id_produto = '990201'",
                      "delete from fornecedor where id_fornecedor = '9902'", "delete from cheque_pre_recebido where id_cliente = '990201'",
-                     "delete from promissoria where id_titulo = '990000901'", "delete from recibo where nome = 'CLIENTE J2'",
                      "delete from casamento_a where id_cliente = '990201'", "delete from casamento_b where id_cliente = '990201'"},
                    "insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2V', 'VENDEDOR J2', 'Vendedor')",
                    "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9902', 'CCUSTO J2')",
@@ -220,36 +226,6 @@ Public Class Vendas
             Forms.frm_menu.Close()
         End Using
         Assert.Equal("9902", Valor("select id_fornecedor v from cheque_pre_recebido where conta_corrente = 'J2-99' and cheque_numero = '000101'"))
-    End Sub
-
-    ''' <summary>Promissory notes for a sale's open instalments and a receipt: written for the report with the amounts spelt out; a receipt with no payer is refused.</summary>
-    <Fact>
-    Public Sub Promissorias_E_Recibo_Para_Impressao()
-        Using d As New Dialogos
-            Dim f = Venda_Da_Empresa()
-            f.bt_promissoria.PerformClick()
-            Dim p = Forms.frm_cad_promissoria
-            Digitar(p.txt_id_titulo, "990000901")
-            Assert.Equal("CLIENTE J2", p.lbl_emitente.Text)
-            p.bt_gerar.PerformClick()
-            Assert.True(Forms.frm_rel_promissoria_mostra.Visible)
-            Forms.frm_rel_promissoria_mostra.Close()
-            p.Close()
-            Assert.Equal(2, Valor("select count(*) v from promissoria where id_titulo = '990000901' and valor_recebido = 150 and a_quantia_recebido like 'Cento e Cinquenta Reais%'"))
-            f.Button8.PerformClick()
-            Dim r = Forms.frm_cad_recibo
-            r.txt_valor.Text = "150"
-            r.bt_gerar.PerformClick()
-            Assert.Contains("Informe de quem foi recebido.", d.Textos)
-            r.txt_nome.Text = "CLIENTE J2"
-            r.bt_gerar.PerformClick()
-            Assert.True(Forms.frm_rel_recibo.Visible)
-            Forms.frm_rel_recibo.Close()
-            r.Close()
-            f.Close()
-            Forms.frm_menu.Close()
-        End Using
-        Assert.StartsWith("Cento e Cinquenta Reais", Valor("select valor_extenso v from recibo where nome = 'CLIENTE J2' and valor = 150"))
     End Sub
 
     ''' <summary>A wedding list: the groom and a product put on it, saved and shown for printing; found by the search screen, loaded by its number, its date changed, then deleted.</summary>

@@ -109,9 +109,7 @@ Public Class VendasEntrega
             p.cmb_montagem_terminada.Text = "Sim"
             p.cmb_pos_venda_efetuada.Text = "Nao"
             p.bt_filtrar.PerformClick()
-            Dim linha = p.dbg_pos_venda.Rows.Cast(Of DataGridViewRow).First(Function(l) "990000903".Equals(l.Cells(0).Value)).Index
-            p.dbg_pos_venda.CurrentCell = p.dbg_pos_venda.Rows(linha).Cells(0)
-            Disparar(p.dbg_pos_venda, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, linha))
+            Escolher(p.dbg_pos_venda, 0, "990000903")
             Assert.Equal("CLIENTE MONTAGEM J2", f.lbl_cliente.Text)
             f.cmb_ficou_satisfeito.Text = "Sim"
             f.txt_ficou_pendencia.Text = "PUXADOR"

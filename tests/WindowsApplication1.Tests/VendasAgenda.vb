@@ -1,0 +1,89 @@
+Imports System.Windows.Forms
+
+''' <summary>The sales agenda that opens at login for a salesperson, and its sales screen (frm_cad_vender).</summary>
+Public Class VendasAgenda
+    Inherits VendasTela
+
+    Private ReadOnly Empresa001 As Boolean
+
+    Public Sub New()
+        MyBase.New({"delete from usuario where id_usuario = 'J2G'", "delete from empresa where id_empresa = '992'", "delete from cliente where id_cliente = '990204'",
+                     "delete from produto where id_produto = '990204'", "delete from familia where id_familia = '9902'", "delete from centro_custo where id_ccusto = '9903'", "delete from forma_pagamento where id_fp = '9903'",
+                     "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento = '990390'",
+                     "delete from atendimento where id_atendimento = '990390'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
+                     "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'"},
+                   "insert into usuario (id_usuario, nome, senha, acesso_sistema, carregar_gerenciamento, cargo, cargo_ocupacao, funcionario_ativo, id_empresa_acesso, nome_empresa_acesso) values ('J2G', 'VENDEDORA J2', 'j2', 'Sim', 'Venda', 'Vendedor', 'Gerente', 'Sim', '992', 'EMPRESA J2')",
+                   "insert into empresa (id_empresa, razao_social, prox_orcamento, prox_venda) values ('992', 'EMPRESA J2', '990001', '990001')",
+                   "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, telefone_1, e_mail) values ('990204', 'CLIENTE AGENDA J2', 'Ativo', 'RUA J2', '9', 'CENTRO', 'SAO PAULO', 'SP', '1133335555', 'agenda@teste.example')",
+                   "insert into familia (id_familia, descricao_familia) values ('9902', 'FAMILIA J2')",
+                   "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9903', 'CCUSTO AGENDA J2')",
+                   "insert into produto (id_produto, descricao, valor_varejo, valor_custo, estoque_b, unidade_medida, familia, produto_planejado) values ('990204', 'ARMARIO J2', 1000, 0, 5, 'UN', '9902', 'Nao')",
+                   "insert into forma_pagamento (id_fp, descricao_fp, movimenta_financeiro) values ('9903', 'FP AGENDA J2', 'Sim')",
+                   "insert into financeira (codigo, nome) values ('9903', 'FIN AGENDA J2')",
+                   "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9903', 'CP AGENDA J2 2X', 'FIN AGENDA J2', '2', '30', '30', 1)",
+                   "insert into atendimento (id_atendimento, id_usuario, nome_vendedor, id_cliente, nome_cliente, status, data_emissao, data_medicao, data_apresentacao, id_empresa, razao_social_empresa, descricao) values ('990390', 'J2G', 'VENDEDORA J2', '990204', 'CLIENTE AGENDA J2', 'Aberto', curdate(), curdate(), curdate(), '992', 'EMPRESA J2', 'COZINHA')")
+        Empresa001 = Valor("select count(*) v from empresa where id_empresa = '001'") = 0
+        If Empresa001 Then Conexao.Execute("insert into empresa (id_empresa, razao_social) values ('001', 'EMPRESA 001 J2')")
+    End Sub
+
+    ''' <summary>
+    ''' The sales screen reads its settings from company 001: one is made for the test when the database has none.
+    ''' The salesperson's login leaves her agenda and her own-rows-only searches set: they are undone.
+    ''' </summary>
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
+        vTipo_Agenda = ""
+        vAtend_Venda = ""
+        vUsuario = "ADMIN"
+        If Empresa001 Then Conexao.Execute("delete from empresa where id_empresa = '001' and razao_social = 'EMPRESA 001 J2'")
+    End Sub
+
+    ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments, and the sale found again by the sales search.</summary>
+    <Fact>
+    Public Sub Agenda_Abre_O_Atendimento_E_Vender_Grava_Orcamento_E_Venda()
+        IO.Directory.CreateDirectory("c:/WinNet")
+        IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
+        Using d As New Dialogos
+            Dim a = Forms.frm_acesso
+            a.Show()
+            a.txt_usuario.Text = "J2G"
+            a.txt_senha.Text = "j2"
+            a.bt_ok.PerformClick()
+            Dim ag = Forms.frm_agenda
+            Assert.True(ag.Visible)
+            Escolher(ag.dbg_agenda, 0, "990390")
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            Assert.Equal("CLIENTE AGENDA J2", v.CMB_NOME_CLIENTE.Text)
+            v.CMB_STATUS.Text = "orc"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            v.BT_SALVAR.PerformClick()
+            Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'orc' and id_cliente = '990204' and id_empresa = '992' and total_geral = 1000")
+            v.bt_pesq_orcamento.PerformClick()
+            Escolher(Forms.frm_cad_vendas_pesq.dbg_pesquisa, 0, orc, "OnCellMouseDoubleClick")
+            v.SelectNextControl(v.TXT_ID_ORCAMENTO, True, True, True, True)
+            Assert.Equal({"1000,00", "ARMARIO J2"}, {v.TXT_TOTAL_GERAL.Text, v.DBG_PRODUTOS.Rows(0).Cells(1).Value})
+
+            v.CMB_STATUS.Text = "ven"
+            v.CMB_NOME_CCUSTO.SelectedItem = "CCUSTO AGENDA J2"
+            v.CMB_NOME_FORMA_PAGAMENTO.SelectedItem = "FP AGENDA J2"
+            Digitar(v.CMB_NOME_FINANCEIRA, "FIN AGENDA J2")
+            Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 2X")
+            Ctl(v, "cmb_emitir_boleto").Text = "Nao"
+            v.TXT_ENDERECO_ENTREGA.Text = "RUA J2, 9 - CENTRO"
+            v.BT_SALVAR.PerformClick()
+            Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
+            Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 500"))
+            v.bt_pesq_venda.PerformClick()
+            Escolher(Forms.frm_cad_vendas_pesq.dbg_pesquisa, 1, venda, "OnCellMouseDoubleClick")
+            v.SelectNextControl(v.TXT_ID_VENDA, True, True, True, True)
+            Assert.Equal({"CLIENTE AGENDA J2", "1000,00"}, {v.CMB_NOME_CLIENTE.Text, v.TXT_TOTAL_GERAL.Text})
+            v.Close()
+            ag.Close()
+            Forms.frm_menu.Close()
+            a.Close()
+        End Using
+    End Sub
+End Class
