@@ -42,7 +42,7 @@ Public MustInherit Class VendasTela
 
     ''' <summary>Double-clicks the grid's row whose cell in the column holds the value, as the user picks it.</summary>
     Protected Shared Sub Escolher(g As DataGridView, coluna As Integer, valor As String, Optional evento As String = "OnCellContentDoubleClick")
-        Dim linha = g.Rows.Cast(Of DataGridViewRow).First(Function(l) valor.Equals(l.Cells(coluna).Value)).Index
+        Dim linha = g.Rows.Cast(Of DataGridViewRow).First(Function(l) valor = l.Cells(coluna).Value & "").Index
         g.CurrentCell = g.Rows(linha).Cells(0)
         Disparar(g, evento, If(evento = "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, linha, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), New DataGridViewCellEventArgs(0, linha)))
     End Sub

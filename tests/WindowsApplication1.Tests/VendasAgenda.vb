@@ -11,7 +11,8 @@ Public Class VendasAgenda
                      "delete from produto where id_produto = '990204'", "delete from familia where id_familia = '9902'", "delete from centro_custo where id_ccusto = '9903'", "delete from forma_pagamento where id_fp = '9903'",
                      "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento = '990390'",
                      "delete from atendimento where id_atendimento = '990390'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
-                     "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'"},
+                     "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'",
+                     "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'"},
                    "insert into usuario (id_usuario, nome, senha, acesso_sistema, carregar_gerenciamento, cargo, cargo_ocupacao, funcionario_ativo, id_empresa_acesso, nome_empresa_acesso) values ('J2G', 'VENDEDORA J2', 'j2', 'Sim', 'Venda', 'Vendedor', 'Gerente', 'Sim', '992', 'EMPRESA J2')",
                    "insert into empresa (id_empresa, razao_social, prox_orcamento, prox_venda) values ('992', 'EMPRESA J2', '990001', '990001')",
                    "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, telefone_1, e_mail) values ('990204', 'CLIENTE AGENDA J2', 'Ativo', 'RUA J2', '9', 'CENTRO', 'SAO PAULO', 'SP', '1133335555', 'agenda@teste.example')",
@@ -84,6 +85,33 @@ Public Class VendasAgenda
             ag.Close()
             Forms.frm_menu.Close()
             a.Close()
+        End Using
+    End Sub
+
+    ''' <summary>The management screen that the menu opens for an administrative user: a sale found by its number, its contract marked done; a note saved to the pending ones and resolved.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Marca_O_Contrato_E_Resolve_A_Anotacao()
+        Conexao.Execute("insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda, contrato_ok) values ('990000904', '992', 'ven', '990204', 'CLIENTE AGENDA J2', 500, curdate(), 'Nao')")
+        vTipo_Agenda = "Administrativo"
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Dim g = Forms.frm_pesq_gerenciamento_venda
+            g.txt_venda_inicial.Text = "990000904"
+            g.txt_venda_final.Text = "990000904"
+            g.btn_pesquisar.PerformClick()
+            Escolher(g.dbg_venda, 0, "990000904", "OnCellContentClick")
+            g.bt_contrato_ok.PerformClick()
+            Assert.Equal("Sim", Valor("select contrato_ok v from venda_a where id_venda = '990000904'"))
+            g.TabControl1.SelectedTab = g.TabPage9
+            g.txt_descricao_observacao.Text = "LIGAR PARA O CLIENTE J2"
+            g.bt_salvar_anotacao.PerformClick()
+            Dim id As String = Valor("select id_interno v from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2' and resolvido = 'Nao'").ToString
+            Escolher(g.dbg_anotacao, 4, id, "OnCellContentClick")
+            g.bt_excluir_anotacao.PerformClick()
+            Assert.DoesNotContain(g.dbg_anotacao.Rows.Cast(Of DataGridViewRow), Function(l) id = l.Cells(4).Value & "")
+            Assert.Equal("Sim", Valor("select resolvido v from anotacao where id_interno = " & id))
+            g.Close()
+            Forms.frm_menu.Close()
         End Using
     End Sub
 End Class
