@@ -6,6 +6,7 @@ Public Class Compras
 
     Public Sub New()
         Produto_E_Venda()
+        Limpa()
         Executa("insert into forma_pagamento (id_fp, descricao_fp) values ('J4', 'FP J4')",
                 "insert into condicao_pagamento (id_cp, descricao_cp, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp) values ('J4', 'CP J4', '1', '0', '30')",
                 "insert into usuario (id_usuario, nome, funcionario_ativo) values ('J4U', 'COMPRADOR J4', 'Sim')")
@@ -13,9 +14,14 @@ Public Class Compras
 
     Public Overrides Sub Dispose()
         MyBase.Dispose()
+        Limpa()
+    End Sub
+
+    Private Shared Sub Limpa()
         Executa("delete from forma_pagamento where id_fp = 'J4'", "delete from condicao_pagamento where id_cp = 'J4'", "delete from usuario where id_usuario = 'J4U'",
                 "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'", "delete from ct_pag where id_fornecedor = 'J4F1'",
-                "delete from requisicao_compra_a where id_fornecedor = 'J4F1'", "delete from requisicao_compra_b where id_fornecedor = 'J4F1'", "delete from anotacao where id_venda = 'J44000001'")
+                "delete from requisicao_compra_a where id_fornecedor = 'J4F1'", "delete from requisicao_compra_b where id_fornecedor = 'J4F1'", "delete from anotacao where id_venda = 'J44000001'",
+                "delete from ordem_compra_a where id_fornecedor = 'J4F1'", "delete from ordem_compra_b where id_ordem_compra = '000994401'")
     End Sub
 
     <Fact>
@@ -169,5 +175,52 @@ Public Class Compras
         Assert.Equal("Produto comprado.", Valor("anotacao", "anotacao where id_venda = 'J44000001' and id_usuario = 'ADMIN'"))
         Assert.DoesNotContain(f.dbg_requisicao.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(1).Value = "J4R")
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Ordem_De_Compra_Grava_Acha_Altera_Reimprime_E_Exclui()
+        Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
+        Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
+        vAutonumeracao_OC = "Nao"
+        Dim f = Telas.frm_cad_ordem_compra
+        Using d As New Dialogos
+            Deixa(f.txt_id_ordem_compra, "994401")
+            Assert.Equal({"Ordem de compra não encontrada. Será feita uma inclusão."}, d.Textos)
+        End Using
+        Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
+        f.txt_id_venda.Text = "J44000001"
+        f.txt_id_interno_venda.Text = CStr(item)
+        Deixa(f.cmb_descricao_produto, "PRODUTO J4")
+        Deixa(f.txt_quantidade_unitario, "3")
+        Deixa(f.txt_valor_unitario, "2,5")
+        f.bt_adicionar_produto.PerformClick()
+        Using d As New Dialogos
+            f.bt_salvar.PerformClick()
+            Assert.Equal({"Ordem de compra gravada."}, d.Textos)
+        End Using
+        Assert.Equal(7.5, CDbl(Valor("valor_total", "ordem_compra_a where id_ordem_compra = '000994401' and id_empresa = '001' and id_fornecedor = 'J4F1'")))
+        Assert.Equal(3.0, CDbl(Valor("quantidade", "ordem_compra_b where id_ordem_compra = '000994401' and id_produto = '994401'")))
+        Assert.Equal(7.5, CDbl(Valor("custo_promob", "venda_b where id_venda = 'J44000001'")))
+        ' Leaving the empty order number (for the search, the menu) gets the program's message.
+        Using New Dialogos
+            f.bt_pesquisar.PerformClick()
+            Dim p = Telas.frm_pesq_ordem_compra
+            p.cmb_fornecedor.Text = "FORNECEDOR J4"
+            p.bt_pesquisar.PerformClick()
+            Duplo(p.dbg_oc)
+            Assert.Equal("FORNECEDOR J4", f.cmb_fornecedor.Text)
+            Assert.Equal("PRODUTO J4", f.dbg_produto(2, 0).Value)
+            f.txt_contato.Text = "CONTATO J4"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("CONTATO J4", Valor("contato", "ordem_compra_a where id_ordem_compra = '000994401'"))
+            Pelo_Menu(Function(m) m.ReimprimirOrdemDeCompraToolStripMenuItem)
+            Deixa(Telas.frm_rel_reimprimir_ordem_compra.txt_id_ordem_compra, "994401")
+            Telas.frm_rel_reimprimir_ordem_compra.bt_gerar.PerformClick()
+            Assert.Contains("{ordem_compra_a1.id_ordem_compra} = '000994401'", CObj(Telas.frm_rel_ordem_compra_mostra.Controls.Find("relatorio", True)(0)).ReportSource.ToString)
+            Deixa(f.txt_id_ordem_compra, "994401")
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Valor("1", "ordem_compra_a where id_ordem_compra = '000994401'"))
+        Assert.Null(Valor("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
     End Sub
 End Class

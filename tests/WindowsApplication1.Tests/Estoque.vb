@@ -5,11 +5,13 @@ Public MustInherit Class ComprasEstoque
     Implements IDisposable
     Friend Shared ReadOnly Telas As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
 
-    ''' <summary>The menu is closed after each test (its tool-strip combo must not be left to the finalizer).</summary>
+    ''' <summary>The menu is closed after each test (its tool-strip combo must not be left to the finalizer); a field left then may answer with a message.</summary>
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
-        For Each m In Application.OpenForms.OfType(Of frm_menu).ToList
-            m.Close()
-        Next
+        Using New Dialogos
+            For Each m In Application.OpenForms.OfType(Of frm_menu).ToList
+                m.Close()
+            Next
+        End Using
         Limpa_Produto_E_Venda()
     End Sub
 
