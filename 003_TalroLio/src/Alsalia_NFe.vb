@@ -294,13 +294,15 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
         End Set
     End Property
 
+    ' The folders are kept as full paths: Mono finds a file under a relative Windows path such as
+    ' c:\Renvavo\... only once the path is made absolute.
     Private _LocalEnviado As String
     Public Property LocalEnviado() As String Implements NFEletronica.LocalEnviado
         Get
             Return _LocalEnviado
         End Get
         Set(ByVal valor As String)
-            _LocalEnviado = valor
+            _LocalEnviado = IO.Path.GetFullPath(valor)
         End Set
     End Property
 
@@ -310,7 +312,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
             Return _LocalRetorno
         End Get
         Set(ByVal valor As String)
-            _LocalRetorno = valor
+            _LocalRetorno = IO.Path.GetFullPath(valor)
         End Set
     End Property
 
@@ -320,7 +322,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
             Return _LocalCancela
         End Get
         Set(ByVal valor As String)
-            _LocalCancela = valor
+            _LocalCancela = IO.Path.GetFullPath(valor)
         End Set
     End Property
 
@@ -330,7 +332,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
             Return _LocalEsquema
         End Get
         Set(ByVal valor As String)
-            _LocalEsquema = valor
+            _LocalEsquema = IO.Path.GetFullPath(valor)
         End Set
     End Property
 
@@ -350,7 +352,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
             Return _LocalAutoriza
         End Get
         Set(ByVal valor As String)
-            _LocalAutoriza = valor
+            _LocalAutoriza = IO.Path.GetFullPath(valor)
         End Set
     End Property
 

@@ -116,10 +116,13 @@ Public Class Class_Nfe_XML
         x.WriteEndElement()
     End Sub
 
-    ''' <summary>Name and value pairs, each an element; quotes are taken out of the text and an empty value leaves its element out.</summary>
+    ''' <summary>
+    ''' Name and value pairs, each an element. Quotes and accents are taken out of the text (SyroVo writes
+    ''' the signed note in the system's code page); an empty value leaves its element out.
+    ''' </summary>
     Private Sub Campos(ByVal ParamArray pares() As Object)
         For i As Integer = 0 To pares.Length - 1 Step 2
-            Dim v As String = Trim(Replace(CStr(pares(i + 1)), Chr(34), ""))
+            Dim v As String = Trim(Replace(retiraAcentos(CStr(pares(i + 1)) & ""), Chr(34), ""))
             If v <> "" Then x.WriteElementString(pares(i), v)
         Next
     End Sub

@@ -681,9 +681,10 @@ Module Mdl_NFe
             k = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("nfe")
         End If
 
-        ' For a numeric field, <> Nothing means <> 0, so an unset model of 0 is written as "1" and
-        ' any other value as its own digits. IIf evaluates both arguments before it chooses one.
-        k.SetValue("Modelo", CStr(IIf(NFE.IDE.mode <> Nothing, NFE.IDE.mode, 1)))
+        ' For a numeric field, <> Nothing means <> 0, so an unset model of 0 is written as the NF-e
+        ' model "55" and any other value as its own digits. IIf evaluates both arguments before it
+        ' chooses one.
+        k.SetValue("Modelo", CStr(IIf(NFE.IDE.mode <> Nothing, NFE.IDE.mode, 55)))
         ' Serie is a Byte, so it ranges from 0 to 255. Series 0 is written as "1" and series 3 as
         ' "3".
         k.SetValue("Serie", CStr(IIf(NFE.IDE.Serie <> Nothing, NFE.IDE.Serie, 1)))

@@ -58,7 +58,7 @@ Partial Public Class frm_cad_nfe
             TALROLIO_NFE.LocalEnviado = "c:\Renvavo\nfe_saida\log\"
             TALROLIO_NFE.LocalAutoriza = "c:\Renvavo\nfe_saida\xmldestinatario\"
             TALROLIO_NFE.LocalEsquema = "c:\Renvavo\nfe_saida\esquema2\"
-            TALROLIO_NFE.LocalRetorno = "c:\renvavo\nfe_saida\log\"
+            TALROLIO_NFE.LocalRetorno = "c:\Renvavo\nfe_saida\log\"
 
             TALROLIO_NFE.Certificado = My.Settings.Certificado_Nome
             TALROLIO_NFE.CertificadoSelecionar()

@@ -1,0 +1,68 @@
+Imports System.IO
+Imports System.Security.Cryptography.X509Certificates
+
+''' <summary>
+''' What the program's install leaves for its NF-e screens: a certificate made with openssl in Mono's "My"
+''' store (its CA trusted) named in the NF-e settings, a SEFAZ stand-in of its own (fresh data, since the
+''' test screen always sends note 1) in the SEFAZ setting, the program's NF-e setup run, the schemas the
+''' build copies also in the program's folder, and TalroLio's c:\Renvavo folders.
+''' </summary>
+Public Class NfeAmbiente
+    Implements IDisposable
+
+    Private ReadOnly Sefaz As Process
+    Private Const Certificado As String = "set -e; cd $(mktemp -d)
+openssl req -x509 -newkey rsa:2048 -nodes -keyout ca.key -out ca.pem -days 30 -subj '/CN=AC PROGRAMA' -addext basicConstraints=critical,CA:TRUE -addext keyUsage=critical,keyCertSign 2>/dev/null
+openssl req -newkey rsa:2048 -nodes -keyout c.key -out c.csr -subj '/CN=EMPRESA PROGRAMA:11222333000181' 2>/dev/null
+printf 'keyUsage=critical,digitalSignature\nextendedKeyUsage=clientAuth\n' > ext
+openssl x509 -req -in c.csr -CA ca.pem -CAkey ca.key -CAcreateserial -days 30 -extfile ext -out c.cer 2>/dev/null
+openssl pkcs12 -export -in c.cer -inkey c.key -out c.pfx -passout pass:1234 -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1
+certmgr -add -c My c.cer >/dev/null; certmgr -importKey -c -p 1234 My c.pfx >/dev/null
+t=~/.config/.mono/new-certs/Trust; mkdir -p $t; cp ca.pem $t/$(openssl x509 -in ca.pem -noout -subject_hash).0"
+
+    Public Sub New()
+        Dim cert As X509Certificate2 = Nothing
+        ' One certificate of this name in the store (TalroLio takes the first of the name); certmgr now and
+        ' then stores a key that Mono's store does not join to its certificate: make another.
+        Do While cert Is Nothing OrElse Not cert.HasPrivateKey
+            Dim loja As New X509Store("My", StoreLocation.CurrentUser)
+            loja.Open(OpenFlags.ReadWrite)
+            loja.RemoveRange(loja.Certificates.Find(X509FindType.FindBySubjectName, "EMPRESA PROGRAMA", False))
+            loja.Close()
+            Dim sh As Process = Process.Start(New ProcessStartInfo("bash") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+            sh.StandardInput.Write(Certificado)
+            sh.StandardInput.Close()
+            sh.StandardOutput.ReadToEnd()
+            loja.Open(OpenFlags.ReadOnly)
+            cert = loja.Certificates.Find(X509FindType.FindBySubjectName, "EMPRESA PROGRAMA", False)(0)
+            loja.Close()
+        Loop
+        Dim dados As String = Path.Combine(Path.GetTempPath(), "sefaz-programa")
+        If Directory.Exists(dados) Then Directory.Delete(dados, True)
+        Dim raiz As String = Directory.GetCurrentDirectory()
+        Do Until Directory.Exists(Path.Combine(raiz, "stubs")) : raiz = Path.GetDirectoryName(raiz) : Loop
+        Sefaz = Process.Start(New ProcessStartInfo("mono", Path.Combine(raiz, "stubs/Sefaz/bin/Debug/Sefaz.exe") & " 40109 " & dados) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Sefaz.StandardOutput.ReadLine()
+
+        Dim cfg As WindowsApplication1.My.MySettings = WindowsApplication1.My.MySettings.Default
+        cfg("Servidor_SEFAZ") = "http://127.0.0.1:40109/"
+        cfg("Certificado_Serie") = cert.SerialNumber
+        cfg("Certificado_Nome") = cert.Subject
+        If Directory.Exists(Windows.Forms.Application.StartupPath & "/nfe") Then Directory.Delete(Windows.Forms.Application.StartupPath & "/nfe", True)
+        Nfe_Config_Ambientes_v2()
+        For Each d In {Windows.Forms.Application.StartupPath & "/nfe/arquivos/enviado", "c:/Renvavo/nfe_saida/log", "c:/Renvavo/nfe_saida/xmldestinatario"}
+            Directory.CreateDirectory(d)
+        Next
+        For Each d In {Windows.Forms.Application.StartupPath & "/nfe/schemas/", "c:/Renvavo/nfe_saida/esquema2/"}
+            Directory.CreateDirectory(d)
+            For Each xsd In Directory.GetFiles("nfe/schemas")
+                File.Copy(xsd, d & Path.GetFileName(xsd), True)
+            Next
+        Next
+        vCGC_EMITENTE = "11222333000181"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sefaz.Kill()
+    End Sub
+End Class

@@ -1,0 +1,216 @@
+Imports System.IO
+Imports System.Windows.Forms
+
+''' <summary>
+''' The program's NF-e screens against the SEFAZ stand-in: the test screen (Frm_Nfe), the assistance screen,
+''' the inutilization screen and the settings screen on SyroVo; the NF-e form and the cancel screen on TalroLio.
+''' </summary>
+Public Class NfeTestes
+    Implements IClassFixture(Of NfeAmbiente)
+
+    Private ReadOnly Arquivos As String = Application.StartupPath & "/nfe/arquivos/"
+
+    ''' <summary>The test screen keeps most of its buttons hidden: shown, they click as the user would.</summary>
+    Private Shared Sub Clicar(b As Button)
+        b.Show()
+        b.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Configuracao_Aponta_Os_Servicos_Para_O_Servidor_Da_Configuracao()
+        Using d As New Dialogos, r As New Frm_RegWin
+            r.Show()
+            r.Btn_Grava.PerformClick()
+            r.Button1.PerformClick()
+            Assert.Contains("SWS :http://127.0.0.1:40109/nfestatusservico2.asmx", r.lbl_Reg.Text)
+            Assert.Equal("http://127.0.0.1:40109/", New TalroLio.Alsalia_Funcao().Registro("Servidor", , "NFe"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Status_Do_Servico()
+        Using d As New Dialogos, f As New Frm_Nfe
+            f.Show()
+            f.Btn_Nfe_status.PerformClick()
+            Assert.Equal({"107", "Serviço em Operação"}, f.Txt_Retorno.Lines.Take(2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Chave_De_Acesso_Normal_E_Contingencia()
+        Using d As New Dialogos, f As New Frm_Nfe
+            f.Show()
+            Clicar(f.Btn_GerarChave)
+            Assert.Equal("35110811222333000181550010000047551681116224", f.Txt_Retorno.Text)
+            Clicar(f.Button1)
+            Assert.Equal("355112223330001810000000015252211312", f.Txt_Retorno.Text)
+        End Using
+    End Sub
+
+    ''' <summary>The test screen's note: generated, signed, validated, put in a lot, sent, its receipt read, joined to its protocol; then cancelled on the assistance screen.</summary>
+    <Fact>
+    Public Sub Nota_Da_Tela_De_Teste_Autorizada_Distribuida_E_Cancelada()
+        Dim chave As String, recibo() As String
+        Using d As New Dialogos With {.Texto = "7"}, f As New Frm_Nfe
+            f.Show()
+            Clicar(f.Btn_GerarXML)
+            chave = NFE.IDE.numero_nfe_gerado
+            d.Arquivo = Arquivos & "NFe" & chave & ".xml"
+            Clicar(f.BTN_Assinar)
+            d.Arquivo = Arquivos & "assinado/NFe" & chave & "-assinado.xml"
+            Clicar(f.Btn_Validar)
+            Assert.Equal("True", f.Txt_Retorno.Text)
+            Clicar(f.Btn_GerarLoteNFE)
+            d.Arquivo = f.Txt_Retorno.Text
+            Clicar(f.Btn_Enviar)
+            Dim envio() As String = f.Txt_Retorno.Text.Split("#"c)
+            Assert.Equal("103", envio(0))
+            f.Txt_Recibo.Text = envio(2)
+            Clicar(f.Btn_Nfe_ConsulProc)
+            recibo = f.Txt_Retorno.Lines
+            Assert.Equal({"100", chave}, {recibo(0), recibo(2)})
+            File.Copy(Arquivos & "assinado/NFe" & chave & "-assinado.xml", Arquivos & "enviado/NFE" & chave & ".xml", True)
+            f.Txt_Chave.Text = chave
+            Clicar(f.Btn_Protocolar)
+            Assert.EndsWith(chave & "-procNFe.xml", f.Txt_Retorno.Text)
+        End Using
+        Using d As New Dialogos, a As New frm_cad_assistencia_nfe
+            a.Show()
+            a.txt_chave.Text = chave
+            a.txt_protocolo.Text = recibo(5)
+            a.txt_motivo.Text = "Cancelamento por erro de digitação"
+            a.bt_cancelar_nfe.PerformClick()
+            Assert.StartsWith("101" & vbNewLine, a.txt_retorno.Text)
+        End Using
+    End Sub
+
+    ''' <summary>The screen asks for its own sample key, whose check digit is wrong.</summary>
+    <Fact>
+    Public Sub Consulta_Por_Chave()
+        Using d As New Dialogos, f As New Frm_Nfe
+            f.Show()
+            f.Btn_Nfe_ConsulNfe.PerformClick()
+            Assert.Equal("236", f.Txt_Retorno.Lines(0))
+        End Using
+    End Sub
+
+    ''' <summary>The assistance screen's boxes pad the numbers to nine digits when left, as the user leaves them.</summary>
+    <Fact>
+    Public Sub Inutilizacao_Nas_Duas_Telas()
+        Using d As New Dialogos, i As New Frm_NFe_Inuti
+            i.Show()
+            i.Txt_Nf1.Text = "20"
+            i.Txt_Nf2.Text = "21"
+            i.BTN_NfeInut.PerformClick()
+            Assert.StartsWith("102" & vbNewLine, i.Txt_Retorno.Text)
+        End Using
+        Using d As New Dialogos, a As New frm_cad_assistencia_nfe
+            a.Show()
+            a.txt_Nf1.Text = "000000030"
+            a.Txt_NF2.Text = "000000031"
+            a.txt_motivo.Text = "Numeração pulada por falha do sistema"
+            a.bt_inutilizar.PerformClick()
+            Assert.StartsWith("102" & vbNewLine, a.txt_retorno.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Consulta_Cadastro()
+        Using d As New Dialogos, f As New Frm_Nfe
+            f.Show()
+            f.Btn_Nfe_ConsCadastro.PerformClick()
+            Assert.Equal("11222333000181", f.Txt_Retorno.Lines(1))
+        End Using
+    End Sub
+
+    ''' <summary>The screen shows the DANFE in its preview window (the hidden Preview box starts checked).</summary>
+    <Fact>
+    Public Sub Danfe_Na_Visualizacao()
+        Dim titulo As String = Nothing
+        Using f As New Frm_Nfe, t As New Timer With {.Interval = 100, .Enabled = True}
+            f.Show()
+            Clicar(f.Btn_GerarXML)
+            Dim chave As String = NFE.IDE.numero_nfe_gerado
+            AddHandler t.Tick, Sub()
+                                   For Each w As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If w.GetType.Name = "Nfe_ImprimirDanfeRetrato" Then
+                                           titulo = w.Text
+                                           w.Close()
+                                       ElseIf w.Modal Then
+                                           w.Controls.OfType(Of ComboBox).First(Function(c) Not c.Text.Contains("*")).Text = Arquivos & "NFe" & chave & ".xml"
+                                           w.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                       End If
+                                   Next
+                               End Sub
+            f.Btn_Ler_XML.PerformClick()
+            Assert.Equal("DANFE " & chave, titulo)
+        End Using
+    End Sub
+
+    ''' <summary>Company 079 chosen in the menu, with what the NF-e form reads of its issuer; its NF-e numbers go on from prox_nfe.</summary>
+    Private Shared Sub Empresa(prox_nfe As String)
+        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
+        Conexao.Execute("delete from empresa where id_empresa = '079'")
+        Conexao.Execute("insert into empresa (id_empresa, cnpj, razao_social, nome_fantasia, ie, endereco, numero, bairro, cep, uf, cidade, telefone_1, codigo_uf, cod_mod_dcto_fiscal, serie, codigo_municipio, crt, prox_nfe, prox_lote) " &
+                        "values ('079', '11222333000181', 'EMPRESA NFE', 'NFE', '111111111111', 'RUA A', '1', 'CENTRO', '01001000', 'SP', 'SAO PAULO', '1133334444', '35', '55', '1', '3550308', '3', '" & prox_nfe & "', '1')")
+        WindowsApplication1.My.MyProject.Forms.frm_menu.TXT_ID_EMPRESA.Text = "079"
+    End Sub
+
+    ''' <summary>A sale's note emitted from the NF-e form through TalroLio, its key and protocol saved with it; then cancelled on the cancel screen.</summary>
+    <Fact>
+    Public Sub Nota_Da_Venda_Emitida_No_Formulario_E_Cancelada()
+        Empresa("5")
+        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from venda_a where id_venda = '000007901'", "delete from venda_b where id_venda = '000007901'",
+                "delete from cliente where id_cliente = '079001'", "delete from produto where id_produto = '079001'",
+                "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais, e_mail_nfe) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL', 'c@exemplo.com')",
+                "insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007901', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')",
+                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007901', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10)",
+                "insert into produto (id_produto, ncm, id_cfop, origem_sit_icms, sit_icms, sit_pis, sit_cofins) values ('079001', '84713012', '5.102', '0', '00', '07', '07')"}
+            Conexao.Execute(sql)
+        Next
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_id_venda.Text = "7901"
+            f.bt_adicionar.PerformClick()
+            f.cmb_cfop.Text = "5.102"
+            f.txt_cfop.Text = "VENDA"
+            f.bt_gerar.PerformClick()
+            f.cmb_tipo_emissao.Text = "1 - Saida"
+            f.cmb_frete_por_conta.Text = "9 - Sem Frete"
+            f.cmb_tipo_pagamento.Text = "0 - À Vista"
+            f.txt_quantidade.Text = "1"
+            f.txt_peso_bruto.Text = "1"
+            f.txt_peso_liquido.Text = "1"
+            f.bt_salvar.PerformClick()
+        End Using
+        TB = New ADODB.Recordset
+        TB.Open("select chave_acesso, protocolo from nf_saida_a where id_empresa = '079' and numero_nf = '000000005'", Conexao)
+        Dim chave As String = TB.Fields("chave_acesso").Value, protocolo As String = TB.Fields("protocolo").Value
+        TB.Close()
+        Assert.Matches("^35[0-9]{4}11222333000181550010000000051[0-9]{9}$", chave)
+        Assert.StartsWith("100#", New SyroVo.NFe().NfeConsultaNFE(chave))
+
+        Using d As New Dialogos, c As New Frm_Nfe_Cancel
+            c.Show()
+            c.Txt_Chave.Text = chave
+            c.Txt_Protocolo.Text = protocolo
+            c.Txt_Motivo.Text = "Cancelamento por erro de digitacao"
+            c.txt_cnpj_cliente.Text = "11222333000181"
+            c.txt_nr_nfe.Text = "5"
+            c.Btn_NfeCancel.PerformClick()
+        End Using
+        Assert.StartsWith("101#", New SyroVo.NFe().NfeConsultaNFE(chave))
+    End Sub
+
+    <Fact>
+    Public Sub Inutilizacao_No_Formulario_Da_Nota()
+        Empresa("50")
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_canc_nr_nfe.Text = "000000040"
+            f.txt_canc_motivo_nf.Text = "Numeracao pulada por falha do sistema"
+            f.bt_inutilizar.PerformClick()
+            Assert.Contains("Inutilização de número homologado", d.Textos)
+        End Using
+    End Sub
+End Class
