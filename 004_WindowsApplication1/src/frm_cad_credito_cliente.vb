@@ -101,7 +101,7 @@ Public Class frm_cad_credito_cliente
 
     Private Sub Gravar_BD()
         vPesquisa0 = ""
-        vPesquisa0 = "C" & Format(Now, "ddmmyyyy")
+        vPesquisa0 = "C" & Format(Now, "ddMMyyyy")
 
         sql = "insert into ct_rec(id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_juros,valor_multa,valor_desconto, valor_total,data_vencimento,id_fp,id_banco,id_ccusto,observacao,data_lancamento,boleto_emitido,duplicata_emitida,status) values ('" & _
                 vPesquisa0 & "','" & _

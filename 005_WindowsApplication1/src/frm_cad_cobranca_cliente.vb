@@ -108,7 +108,7 @@ Erro_Gravar:
         TB.Close()
     End Sub
 
-    Sub Efetuar_Consulta()
+    Sub Efetuar_Consulta() Handles cmb_id_cliente.LostFocus
 
         If cmb_id_cliente.Text <> "" Then
             TB = New ADODB.Recordset

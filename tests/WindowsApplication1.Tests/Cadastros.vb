@@ -4,12 +4,19 @@ Imports System.Windows.Forms
 Friend Module Cadastros
     Friend ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
 
-    ''' <summary>The menu (open, as after the login as ADMIN) has one of its items clicked.</summary>
-    Sub Menu(item As Func(Of frm_menu, ToolStripItem))
-        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
-        vUsuario = "ADMIN"
-        Forms.frm_menu.Show()
-        item(Forms.frm_menu).PerformClick()
+    ''' <summary>The menu, opened by logging in as ADMIN through frm_acesso as the user does (once), has one of its items clicked.</summary>
+    Sub Menu(Optional item As Func(Of frm_menu, ToolStripItem) = Nothing)
+        If Not Forms.frm_menu.Visible Then
+            IO.Directory.CreateDirectory("c:/WinNet")
+            IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
+            Using New Dialogos
+                Forms.frm_acesso.Show()
+                Forms.frm_acesso.txt_usuario.Text = "ADMIN"
+                Forms.frm_acesso.txt_senha.Text = "admin"
+                Forms.frm_acesso.bt_ok.PerformClick()
+            End Using
+        End If
+        item?.Invoke(Forms.frm_menu).PerformClick()
     End Sub
 
     ''' <summary>Raises the control's event (its protected On... method), as the user's action does.</summary>

@@ -1,0 +1,161 @@
+Imports System.Windows.Forms
+
+''' <summary>Stock registrations (Controle de Estoque menu): save, find through the search screen, change, delete.</summary>
+Public Class CadastrosEstoque
+    <Fact>
+    Public Sub Unidade_De_Medida()
+        Menu(Function(m) m.UnidadeDeMedidaToolStripMenuItem)
+        Conexao.Execute("delete from um where id_um = 'J1'")
+        Dim f = Forms.frm_cad_um
+        Using New Dialogos
+            f.txt_codigo.Text = "J1"
+            Sair(f.txt_codigo)
+            f.txt_descricao.Text = "caixa j1"
+            Sair(f.txt_descricao)
+            f.bt_salvar.PerformClick()
+            Assert.Equal("CAIXA J1", Ler("descricao_um", "um where id_um = 'J1'"))
+            Dim p = Forms.frm_pesq_um
+            p.Show()
+            Escolher(p.dbg_um, "J1")
+            Sair(f.txt_codigo)
+            Assert.Equal("CAIXA J1", f.txt_descricao.Text)
+            f.txt_descricao.Text = "PACOTE J1"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("PACOTE J1", Ler("descricao_um", "um where id_um = 'J1'"))
+            f.txt_codigo.Text = "J1"
+            f.bt_excluir.PerformClick()
+        End Using
+        Assert.Null(Ler("1", "um where id_um = 'J1'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Familia()
+        Menu(Function(m) m.FamíliaDeProdutosToolStripMenuItem)
+        Conexao.Execute("delete from familia where descricao_familia like 'FAMILIA J1%'")
+        vNome_Formulario = ""
+        Dim f = Forms.frm_cad_familia
+        Using New Dialogos
+            f.txt_descricao.Text = "familia j1"
+            Sair(f.txt_descricao)
+            f.bt_salvar.PerformClick()
+            Dim codigo As String = Ler("id_familia", "familia where descricao_familia = 'FAMILIA J1'")
+            Dim p = Forms.frm_pesq_familia
+            p.Show()
+            Escolher(p.dbg_familia, codigo)
+            Sair(f.txt_codigo)
+            Assert.Equal("FAMILIA J1", f.txt_descricao.Text)
+            f.txt_descricao.Text = "FAMILIA J1 B"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("FAMILIA J1 B", Ler("descricao_familia", "familia where id_familia = '" & codigo & "'"))
+            f.txt_codigo.Text = codigo
+            f.bt_excluir.PerformClick()
+            Assert.Null(Ler("1", "familia where id_familia = '" & codigo & "'"))
+        End Using
+        f.Close()
+    End Sub
+
+    ''' <summary>No menu item opens the subfamily screen: it is shown as the menu shows its screens.</summary>
+    <Fact>
+    Public Sub Subfamilia()
+        Menu()
+        Conexao.Execute("delete from subfamilia where descricao_subfamilia like 'SUBFAMILIA J1%'")
+        Dim f = Forms.frm_cad_subfamilia
+        f.MdiParent = Forms.frm_menu
+        f.Show()
+        Using New Dialogos
+            f.txt_descricao.Text = "SUBFAMILIA J1"
+            f.bt_salvar.PerformClick()
+            Dim codigo As String = Ler("id_subfamilia", "subfamilia where descricao_subfamilia = 'SUBFAMILIA J1'")
+            Dim p = Forms.frm_pesq_subfamilia
+            p.Show()
+            Escolher(p.dbg_subfamilia, codigo)
+            Sair(f.txt_codigo)
+            Assert.Equal("SUBFAMILIA J1", f.txt_descricao.Text)
+            f.txt_descricao.Text = "SUBFAMILIA J1 B"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("SUBFAMILIA J1 B", Ler("descricao_subfamilia", "subfamilia where id_subfamilia = '" & codigo & "'"))
+            f.txt_codigo.Text = codigo
+            f.bt_excluir.PerformClick()
+            Assert.Null(Ler("1", "subfamilia where id_subfamilia = '" & codigo & "'"))
+        End Using
+        f.Close()
+    End Sub
+
+    ''' <summary>A new product takes the next code and opens its kardex with the initial stock.</summary>
+    <Fact>
+    Public Sub Produto()
+        Menu(Function(m) m.ProdutosToolStripMenuItem)
+        Conexao.Execute("delete from kardex where descricao like 'PRODUTO J1%'")
+        Conexao.Execute("delete from produto where descricao like 'PRODUTO J1%'")
+        Dim f = Forms.frm_cad_produto
+        Using New Dialogos
+            f.txt_descricao.Text = "produto j1"
+            Sair(f.txt_descricao)
+            f.txt_valor_varejo.Text = "12,50"
+            Sair(f.txt_valor_varejo)
+            f.txt_estoque_a.Text = "3"
+            f.bt_salvar.PerformClick()
+            Dim codigo As String = Ler("id_produto", "produto where descricao = 'PRODUTO J1' and valor_varejo = 12.5")
+            Assert.Equal(3.0, CDbl(Ler("estoque_atual", "kardex where id_produto = '" & codigo & "' and tipo_movimento = 'INICIO'")))
+            Dim p = Forms.frm_pesq_produto
+            p.Show()
+            p.txt_pesquisa.Text = "PRODUTO J1"
+            Sair(p.txt_pesquisa)
+            Escolher(p.dbg_produto, codigo)
+            Sair(f.txt_codigo)
+            Assert.Equal("12,50", f.txt_valor_varejo.Text)
+            f.txt_valor_varejo.Text = "15,00"
+            f.bt_salvar.PerformClick()
+            Assert.Equal(15.0, CDbl(Ler("valor_varejo", "produto where id_produto = '" & codigo & "'")))
+            f.txt_codigo.Text = codigo
+            f.bt_excluir.PerformClick()
+            Assert.Null(Ler("1", "produto where id_produto = '" & codigo & "'"))
+        End Using
+        Conexao.Execute("delete from kardex where descricao like 'PRODUTO J1%'")
+        f.Close()
+    End Sub
+
+    ''' <summary>An RMA of a product to its supplier: opened, found by serial number, noted, resolved (then it can no longer be changed).</summary>
+    <Fact>
+    Public Sub Rma()
+        Menu(Function(m) m.RMAToolStripMenuItem)
+        Conexao.Execute("delete from rma where sn = 'SNJ1'")
+        Conexao.Execute("delete from produto where id_produto = 'J10987'")
+        Conexao.Execute("delete from fornecedor where id_fornecedor = 'J10987'")
+        Conexao.Execute("insert into produto (id_produto, descricao) values ('J10987', 'PRODUTO RMA J1')")
+        Conexao.Execute("insert into fornecedor (id_fornecedor, razao_social) values ('J10987', 'FORNECEDOR RMA J1')")
+        Dim f = Forms.frm_cad_rma
+        Using New Dialogos
+            f.cmb_produto.Text = "PRODUTO RMA J1"
+            Sair(f.cmb_produto)
+            f.cmb_fornecedor.Text = "FORNECEDOR RMA J1"
+            Sair(f.cmb_fornecedor)
+            f.txt_sn.Text = "SNJ1"
+            f.txt_defeito.Text = "NAO LIGA"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("Aberto", Ler("status", "rma where sn = 'SNJ1' and id_produto = 'J10987' and id_fornecedor = 'J10987'"))
+            Dim p = Forms.frm_pesq_rma
+            p.Show()
+            p.cmb_pesquisa.Text = "SN"
+            p.txt_pesquisa.Text = "SNJ1"
+            Sair(p.txt_pesquisa)
+            Escolher(p.dbg_pesquisa, "SNJ1", "CellContentDoubleClick")
+            Assert.Equal("NAO LIGA", f.txt_defeito.Text)
+            f.txt_observacao.Text = "ENVIADO"
+            f.bt_salvar.PerformClick()
+            Assert.Equal("ENVIADO", Ler("observacao", "rma where sn = 'SNJ1'"))
+            f.txt_id.Text = Ler("id_interno", "rma where sn = 'SNJ1'").ToString
+            f.Atualizar_Form_RMA()
+            f.bt_excluir.PerformClick()
+            Assert.Equal("Resolvido", Ler("status", "rma where sn = 'SNJ1'"))
+            f.txt_id.Text = Ler("id_interno", "rma where sn = 'SNJ1'").ToString
+            f.Atualizar_Form_RMA()
+            Assert.False(f.bt_salvar.Enabled)
+        End Using
+        Conexao.Execute("delete from rma where sn = 'SNJ1'")
+        Conexao.Execute("delete from produto where id_produto = 'J10987'")
+        Conexao.Execute("delete from fornecedor where id_fornecedor = 'J10987'")
+        f.Close()
+    End Sub
+End Class
