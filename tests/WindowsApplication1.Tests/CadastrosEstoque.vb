@@ -121,10 +121,10 @@ Public Class CadastrosEstoque
     Public Sub Rma()
         Menu(Function(m) m.RMAToolStripMenuItem)
         Conexao.Execute("delete from rma where sn = 'SNJ1'")
-        Conexao.Execute("delete from produto where id_produto = 'J10987'")
-        Conexao.Execute("delete from fornecedor where id_fornecedor = 'J10987'")
-        Conexao.Execute("insert into produto (id_produto, descricao) values ('J10987', 'PRODUTO RMA J1')")
-        Conexao.Execute("insert into fornecedor (id_fornecedor, razao_social) values ('J10987', 'FORNECEDOR RMA J1')")
+        Conexao.Execute("delete from produto where id_produto = '909870'")
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909870'")
+        Conexao.Execute("insert into produto (id_produto, descricao) values ('909870', 'PRODUTO RMA J1')")
+        Conexao.Execute("insert into fornecedor (id_fornecedor, razao_social) values ('909870', 'FORNECEDOR RMA J1')")
         Dim f = Forms.frm_cad_rma
         Using New Dialogos
             f.cmb_produto.Text = "PRODUTO RMA J1"
@@ -134,7 +134,7 @@ Public Class CadastrosEstoque
             f.txt_sn.Text = "SNJ1"
             f.txt_defeito.Text = "NAO LIGA"
             f.bt_salvar.PerformClick()
-            Assert.Equal("Aberto", Ler("status", "rma where sn = 'SNJ1' and id_produto = 'J10987' and id_fornecedor = 'J10987'"))
+            Assert.Equal("Aberto", Ler("status", "rma where sn = 'SNJ1' and id_produto = '909870' and id_fornecedor = '909870'"))
             Dim p = Forms.frm_pesq_rma
             p.Show()
             p.cmb_pesquisa.Text = "SN"
@@ -154,8 +154,8 @@ Public Class CadastrosEstoque
             Assert.False(f.bt_salvar.Enabled)
         End Using
         Conexao.Execute("delete from rma where sn = 'SNJ1'")
-        Conexao.Execute("delete from produto where id_produto = 'J10987'")
-        Conexao.Execute("delete from fornecedor where id_fornecedor = 'J10987'")
+        Conexao.Execute("delete from produto where id_produto = '909870'")
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909870'")
         f.Close()
     End Sub
 End Class
