@@ -320,6 +320,8 @@ Public Class frm_cad_importar_romaneio
         For i = 0 To contador
 
             On Error Resume Next
+            ' The grid's blank entry row at the bottom is no line of the file.
+            If dbg_itens.Rows(i).IsNewRow Then Continue For
             ' The duplicate key joins column 1, the supplier name and column 9, e.g. "500" & "K1"
             ' & "7891" gives "500K17891".
             Dim vChave As String = dbg_itens.Rows(i).Cells(1).Value & cmb_fornecedor.Text & dbg_itens.Rows(i).Cells(9).Value
@@ -428,6 +430,7 @@ Public Class frm_cad_importar_romaneio
         For i = 0 To contador
 
             On Error Resume Next
+            If dbg_itens.Rows(i).IsNewRow Then Continue For
 
             'inseri dados na tabela tbl_ncm
             sql = "insert into tbl_ncm (descricao,ncm,imposto_federal,imposto_estadual,imposto_municipal,imposto_importados ) values (?, ?, ?, ?, ?, ?)"
@@ -448,6 +451,7 @@ Public Class frm_cad_importar_romaneio
         For i = 0 To contador
 
             On Error Resume Next
+            If dbg_itens.Rows(i).IsNewRow Then Continue For
 
             ' Kless and Marel keys join column 0, the supplier name and column 3, the EAN column.
             Dim vChave As String = dbg_itens.Rows(i).Cells(0).Value & cmb_fornecedor.Text & dbg_itens.Rows(i).Cells(3).Value
@@ -495,6 +499,7 @@ Public Class frm_cad_importar_romaneio
         For i = 0 To contador
 
             On Error Resume Next
+            If dbg_itens.Rows(i).IsNewRow Then Continue For
 
             ' MyHome uses the same key columns as K1 (1 and 9). Unlike K1, it also stores
             ' chave_unica and skips rows with no matching sale.

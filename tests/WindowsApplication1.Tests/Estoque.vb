@@ -187,7 +187,7 @@ Public Class Estoque
     <Fact>
     Public Sub Romaneio_Importado_Do_Arquivo_Liga_O_Volume_A_Venda()
         Produto_E_Venda()
-        Executa("delete from ped_romaneio where fornecedor = 'Kless' and romaneio = 'PJ4'")
+        Executa("delete from ped_romaneio where pedido = 'J44000001'", "insert into venda_b (id_venda, descricao_produto) values ('J44000001', 'TAMPO J4')")
         Dim arquivo = IO.Path.GetTempFileName()
         IO.File.WriteAllText(arquivo, "PJ4;1;2;7890000000441;4;5;6;7;PORTA J4" & vbCrLf & "PJ4;1;2;7890000000442;4;5;6;7;GAVETA J4" & vbCrLf)
         Pelo_Menu()
@@ -200,7 +200,8 @@ Public Class Estoque
         f.bt_carregar.PerformClick()
         f.bt_salvar.PerformClick()
         Assert.Equal(2, CInt(Valor("count(*)", "ped_romaneio where romaneio = 'PJ4' and pedido = 'J44000001' and cliente = 'CLIENTE J4' and fornecedor = 'Kless'")))
+        Assert.Null(Valor("1", "ped_romaneio where chave_unica = 'Kless'"))
         Assert.Equal("GAVETA J4", Valor("descricao", "ped_romaneio where chave_unica = 'PJ4Kless7890000000442'"))
-        Executa("delete from ped_romaneio where fornecedor = 'Kless' and romaneio = 'PJ4'")
+        Executa("delete from ped_romaneio where pedido = 'J44000001'")
     End Sub
 End Class
