@@ -74,15 +74,20 @@ Public Class Compras
         f.Close()
     End Sub
 
-    <Fact>
-    Public Sub Xml_Da_NFe_Importado_Preenche_A_Nota_E_Grava_Os_Itens()
-        Dim arquivo = IO.Path.GetTempFileName()
-        IO.File.WriteAllText(arquivo, "<?xml version=""1.0"" encoding=""UTF-8""?><nfeProc versao=""3.10"" xmlns=""http://www.portalfiscal.inf.br/nfe""><NFe><infNFe Id=""NFe35240511222333000181550010000044021000044020"" versao=""3.10"">" &
-            "<ide><cUF>35</cUF><nNF>4402</nNF><dhEmi>2024-05-10T10:00:00-03:00</dhEmi></ide><emit><CNPJ>11222333000181</CNPJ><xNome>FORNECEDOR J4</xNome><enderEmit><xMun>SAO PAULO</xMun></enderEmit></emit>" &
+    ''' <summary>An NF-e 3.10 (procNFe) of supplier cnpj, number 4402, with a registered and an unknown product.</summary>
+    Private Shared Function Xml_Da_NFe(cnpj As String) As String
+        Xml_Da_NFe = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(Xml_Da_NFe, "<?xml version=""1.0"" encoding=""UTF-8""?><nfeProc versao=""3.10"" xmlns=""http://www.portalfiscal.inf.br/nfe""><NFe><infNFe Id=""NFe35240511222333000181550010000044021000044020"" versao=""3.10"">" &
+            "<ide><cUF>35</cUF><nNF>4402</nNF><dhEmi>2024-05-10T10:00:00-03:00</dhEmi></ide><emit><CNPJ>" & cnpj & "</CNPJ><xNome>FORNECEDOR J4</xNome><enderEmit><xMun>SAO PAULO</xMun></enderEmit></emit>" &
             "<dest><CNPJ>99888777000166</CNPJ><enderDest><xMun>SAO PAULO</xMun></enderDest></dest>" &
             "<det nItem=""1""><prod><cProd>CJ4</cProd><xProd>PRODUTO J4</xProd><NCM>94036000</NCM><uCom>UN</uCom><qCom>3.0000</qCom><vUnCom>2.5000</vUnCom><vProd>7.50</vProd></prod></det>" &
             "<det nItem=""2""><prod><cProd>OUTRO</cProd><xProd>PECA SEM CADASTRO</xProd><NCM>94036000</NCM><uCom>UN</uCom><qCom>1.0000</qCom><vUnCom>4.0000</vUnCom><vProd>4.00</vProd></prod></det>" &
             "<transp><vol><qVol>2</qVol><esp>CAIXA</esp><pesoL>1.000</pesoL><pesoB>1.200</pesoB></vol></transp></infNFe></NFe></nfeProc>")
+    End Function
+
+    <Fact>
+    Public Sub Xml_Da_NFe_Importado_Preenche_A_Nota_E_Grava_Os_Itens()
+        Dim arquivo = Xml_Da_NFe("11222333000181")
         Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
         Dim f = Telas.frm_cad_nf_entrada
         f.tab_controle.SelectedTab = f.TabPage4
@@ -101,6 +106,26 @@ Public Class Compras
         Assert.True(f.bt_salvar.Enabled)
         f.Close()
         IO.File.Delete(arquivo)
+    End Sub
+
+    <Fact>
+    Public Sub Xml_De_Fornecedor_Sem_Cadastro_Ou_De_Nota_Ja_Lancada_E_Recusado()
+        Executa("insert into nf_compra_a (id_fornecedor, numero_nf) values ('J4F1', '000004402')")
+        Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
+        Dim f = Telas.frm_cad_nf_entrada
+        f.tab_controle.SelectedTab = f.TabPage4
+        f.cmb_versao_nota.Text = "3.1A"
+        Using d As New Dialogos
+            f.txt_arquivo_xml.Text = Xml_Da_NFe("99000111000199")
+            f.bt_importar.PerformClick()
+            Assert.Equal({"Fornecedor não cadastrado. Cadastre-o"}, d.Textos)
+            f.txt_arquivo_xml.Text = Xml_Da_NFe("11222333000181")
+            f.bt_importar.PerformClick()
+            Assert.Contains("Nota fiscal já lançada.", d.Textos)
+        End Using
+        Assert.False(f.bt_salvar.Enabled)
+        Assert.Null(Valor("1", "nf_compra_b where id_fornecedor = 'J4F1'"))
+        f.Close()
     End Sub
 
     <Fact>
