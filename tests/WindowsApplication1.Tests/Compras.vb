@@ -179,7 +179,7 @@ Public Class Compras
     End Sub
 
     <Fact>
-    Public Sub Agenda_De_Compras_Lista_O_Que_Falta_Comprar_E_Marca_O_Comprado()
+    Public Sub Agenda_De_Compras_Marca_O_Comprado_E_Grava_O_Retorno_Da_Venda()
         Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
         Executa("update venda_b set numero_pedido_fornecedor = '' where id_venda = 'J44000001'",
                 "insert into requisicao_compra_b (cod_requisicao, id_produto, descricao, quantidade, id_venda, id_ambiente, produto_comprado, id_fornecedor, nome_fornecedor) values ('J4R', '994401', 'PRODUTO J4', 2, 'J44000001', '" & item & "', 'Não', 'J4F1', 'FORN J4')")
@@ -199,6 +199,16 @@ Public Class Compras
         Assert.Equal("Sim", Valor("produto_comprado", "venda_b where id_venda = 'J44000001'"))
         Assert.Equal("Produto comprado.", Valor("anotacao", "anotacao where id_venda = 'J44000001' and id_usuario = 'ADMIN'"))
         Assert.DoesNotContain(f.dbg_requisicao.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(1).Value = "J4R")
+        f.TabControl1.SelectedTab = f.TabPage5
+        f.dt_data_venda.Value = #5/10/2024#
+        f.Button4.PerformClick()
+        linha = f.dbg_vendas.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value = "J44000001")
+        f.dbg_vendas.CurrentCell = linha.Cells(0)
+        Dispara(f.dbg_vendas, "CellContentClick", New DataGridViewCellEventArgs(0, linha.Index))
+        Dispara(f.dbg_vendas, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, linha.Index))
+        Telas.frm_agenda_compra_fb.txt_feedback.Text = "CLIENTE SATISFEITO"
+        Telas.frm_agenda_compra_fb.bt_salvar.PerformClick()
+        Assert.Equal("CLIENTE SATISFEITO", Valor("feedback", "venda_a where id_venda = 'J44000001'"))
         f.Close()
     End Sub
 
