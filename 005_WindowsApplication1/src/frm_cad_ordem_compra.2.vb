@@ -476,4 +476,25 @@ Partial Public Class frm_cad_ordem_compra
         frm_pesq_ordem_compra.Show()
     End Sub
 
+    ''' <summary>
+    ''' A double-click on a line's "excluir" cell removes that item from the order.
+    ''' </summary>
+    Private Sub dbg_produto_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produto.CellContentDoubleClick
+        If e.RowIndex < 0 OrElse dbg_produto.Columns(e.ColumnIndex).Name <> "excluir" Then Exit Sub
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = Conexao
+        cmd.CommandText = "delete from ordem_compra_b where id_interno = " & Parametro(cmd, dbg_produto.Rows(e.RowIndex).Cells(0).Value)
+        cmd.Execute()
+        Call Carregar_Grid_Ordem_Compra()
+    End Sub
+
+    ''' <summary>
+    ''' The freight is added to the order's total, as the items are.
+    ''' </summary>
+    Private Sub txt_valor_frete_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_frete.LostFocus
+        If txt_valor_frete.Text = "" Then txt_valor_frete.Text = "0,00"
+        txt_valor_frete.Text = CDbl(txt_valor_frete.Text).ToString("#0.00")
+        txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00").ToString()
+    End Sub
+
 End Class
