@@ -114,7 +114,7 @@ Public Class frm_cad_comissao_variavel
 
     Private Sub Rotina_Excluir()
         If txt_id.Text <> "" Then
-            Conexao.Execute("delete from comissao_variavel where id = '" & CInt(txt_id.Text) & "'")
+            Conexao.Execute("delete from comissao_variavel where id_codigo = '" & CInt(txt_id.Text) & "'")
         Else
             MsgBox("Escolha um registro para excluir", MsgBoxStyle.MsgBoxHelp, "Erro.")
         End If

@@ -328,4 +328,34 @@ Public Class CadastrosParametros
         Assert.Equal("987", vCodEmpresaNF)
         Conexao.Execute("delete from empresa where id_empresa = '987'")
     End Sub
+
+    ''' <summary>The company's progressive commission bands, opened from the company screen, saved, found, changed and deleted.</summary>
+    <Fact>
+    Public Sub Comissao_Variavel()
+        Menu(Function(m) m.EmpresaToolStripMenuItem1)
+        Conexao.Execute("delete from comissao_variavel where id_empresa = '987'")
+        Dim e = Forms.frm_cad_empresa
+        e.txt_empresa.Text = "987"
+        e.cmb_sistema_comissao.Text = "Progressiva"
+        Sair(e.cmb_sistema_comissao)
+        Dim f = Forms.frm_cad_comissao_variavel
+        Assert.True(f.Visible)
+        f.txt_valor_inicial.Text = "0"
+        f.txt_valor_final.Text = "1000"
+        f.txt_percentual.Text = "2,5"
+        f.bt_salvar.PerformClick()
+        Dim codigo As String = Ler("id_codigo", "comissao_variavel where id_empresa = '987' and valor_final = 1000 and percentual = 2.5").ToString
+        Dim p = Forms.frm_pesq_comissao_variavel
+        p.Show()
+        Escolher(p.dbg_pesquisa, codigo, "CellContentDoubleClick")
+        Assert.Equal("1000,00", f.txt_valor_final.Text)
+        f.txt_percentual.Text = "3"
+        f.bt_salvar.PerformClick()
+        Assert.Equal(3.0, CDbl(Ler("percentual", "comissao_variavel where id_codigo = " & codigo)))
+        f.txt_id.Text = codigo
+        f.bt_excluir.PerformClick()
+        Assert.Null(Ler("1", "comissao_variavel where id_codigo = " & codigo))
+        f.Close()
+        e.Close()
+    End Sub
 End Class
