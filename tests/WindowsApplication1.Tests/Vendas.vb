@@ -10,6 +10,8 @@ Public MustInherit Class VendasTela
     Protected Sub New(limpeza() As String, ParamArray dados() As String)
         Assert.True(Conectar())
         vUsuario = "ADMIN"
+        vAtend_Venda = ""
+        vTipo_Agenda = ""
         Me.Limpeza = limpeza
         For Each s In limpeza.Concat(dados)
             Conexao.Execute(s)
