@@ -51,3 +51,12 @@ Friend Module Cadastros
         Return If(r.EOF, Nothing, r.Fields(campo).Value)
     End Function
 End Module
+
+''' <summary>Each registration test ends with the menu closed, as the user leaves the program.</summary>
+Public MustInherit Class Tela
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Forms.frm_menu.Close()
+    End Sub
+End Class

@@ -2,6 +2,8 @@ Imports System.Windows.Forms
 
 ''' <summary>Contas à Receber menu: the client registration and the screens that work on a client (status, credit, collections, search).</summary>
 Public Class CadastrosClientes
+    Inherits Tela
+
     ''' <summary>A client of these tests, put straight in the table: code 909870, CPF 90987000000.</summary>
     Private Shared Sub Cliente_De_Teste()
         Menu()

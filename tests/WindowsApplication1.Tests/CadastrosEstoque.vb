@@ -2,6 +2,8 @@ Imports System.Windows.Forms
 
 ''' <summary>Stock registrations (Controle de Estoque menu): save, find through the search screen, change, delete.</summary>
 Public Class CadastrosEstoque
+    Inherits Tela
+
     <Fact>
     Public Sub Unidade_De_Medida()
         Menu(Function(m) m.UnidadeDeMedidaToolStripMenuItem)

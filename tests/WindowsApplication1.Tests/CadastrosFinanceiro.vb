@@ -2,6 +2,8 @@ Imports System.Windows.Forms
 
 ''' <summary>Suppliers (Contas a Pagar menu) and the banking registrations (Controle Bancário menu).</summary>
 Public Class CadastrosFinanceiro
+    Inherits Tela
+
     ''' <summary>A new supplier under the code typed; both search screens find it.</summary>
     <Fact>
     Public Sub Fornecedor()

@@ -2,6 +2,8 @@ Imports System.Windows.Forms
 
 ''' <summary>Parâmetros menu: each registration saves, is found through its search screen, changes and deletes its row.</summary>
 Public Class CadastrosParametros
+    Inherits Tela
+
     <Fact>
     Public Sub Centro_De_Custo()
         Menu(Function(m) m.CentroDeCustoToolStripMenuItem)

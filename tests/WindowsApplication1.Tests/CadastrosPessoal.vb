@@ -2,6 +2,8 @@ Imports System.Windows.Forms
 
 ''' <summary>Departamento Pessoal: users and their permissions, absences, overtime, trips (saída) and the time card.</summary>
 Public Class CadastrosPessoal
+    Inherits Tela
+
     ''' <summary>An active employee of these tests, put straight in the table: code 909870.</summary>
     Private Shared Sub Funcionario_De_Teste(ParamArray tabelas() As String)
         Menu()
