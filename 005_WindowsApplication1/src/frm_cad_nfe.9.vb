@@ -36,6 +36,7 @@ Partial Public Class frm_cad_nfe
         TALROLIO_NFE.LocalRetorno = "c:\Renvavo\nfe_saida\log\"
 
         TALROLIO_NFE.Certificado = My.Settings.Certificado_Nome
+        Call New TalroLio.Alsalia_Funcao().Registro("Servidor", My.Settings.Servidor_SEFAZ, "NFe")
         TALROLIO_NFE.CertificadoSelecionar()
         TALROLIO_NFE.ConsultarServico()
         '#################################################################################
