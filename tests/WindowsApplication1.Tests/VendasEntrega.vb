@@ -15,7 +15,7 @@ Public Class VendasEntrega
                    "insert into usuario (id_usuario, nome, cargo_ocupacao, comissao) values ('J2M', 'MONTADOR J2', 'Montador', 5)",
                    "insert into equipe_montagem (id_equipe, id_usuario) values ('J2M', 'J2M')",
                    "insert into empresa (id_empresa, razao_social, prox_montagem, prox_pos_venda) values ('992', 'EMPRESA J2', '990001', '990001')",
-                   "insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda) values ('990000903', '992', 'ven', '990203', 'CLIENTE MONTAGEM J2', 1200, '2031-03-01')",
+                   "insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda, id_usuario) values ('990000903', '992', 'ven', '990203', 'CLIENTE MONTAGEM J2', 1200, '2031-03-01', 'J2M')",
                    "insert into produto (id_produto, descricao, valor_custo, estoque_b, unidade_medida) values ('990203', 'FERRAGEM J2', 50, 10, 'UN')",
                    "insert into venda_b (id_venda, id_cliente, descricao_produto, quantidade, valor_total, valor_deflacionado, produto_planejado, servico_terminado) values ('990000903', '990203', 'COZINHA J2', 1, 1000, 800, 'Sim', 'Nao'), ('990000903', '990203', 'MESA J2', 1, 200, 200, 'Nao', 'Nao')",
                    "insert into acompanhamento (id_venda, id_empresa, data_lancamento, id_cliente, nome_cliente, programacao_entrega_prev) values ('990000903', '992', '2031-03-01', '990203', 'CLIENTE MONTAGEM J2', '2031-03-10')")
@@ -126,9 +126,9 @@ Public Class VendasEntrega
         Assert.Equal("1/", Valor("select concat(count(*), '/', max(txt_ficou_pendencia)) v from pos_venda where id_venda = '990000903'"))
     End Sub
 
-    ''' <summary>The sale follow-up search lists the sale's planned dates for the period; the day's sales search lists the sale of the menu's company.</summary>
+    ''' <summary>The sale follow-up search lists the sale's planned dates for the period; the day's sales search lists the sale of the menu's company; the sales comparison counts it for its salesperson's range only.</summary>
     <Fact>
-    Public Sub Pesquisas_De_Acompanhamento_E_Venda_Do_Dia_Acham_A_Venda()
+    Public Sub Pesquisas_De_Acompanhamento_Venda_Do_Dia_E_Comparativo_Acham_A_Venda()
         Forms.frm_menu.Show()
         Forms.frm_menu.acompanhamentodevenda.PerformClick()
         Dim a = Forms.frm_pesq_acompanhamento_venda
@@ -143,6 +143,14 @@ Public Class VendasEntrega
         v.dt_data_final.Value = #3/1/2031#
         v.bt_pesquisar.PerformClick()
         Assert.Equal({"990000903", "1200,00"}, {v.dbg_apuracao.Rows(0).Cells(1).Value, v.dbg_apuracao.Rows(0).Cells(6).Value})
+        Forms.frm_menu.PesquisToolStripMenuItem.PerformClick()
+        Dim c = Forms.frm_pesq_comparativo_venda
+        For Each dt In {c.dt_data_inicial_p1, c.dt_data_final_p1, c.dt_data_inicial_p2, c.dt_data_final_p2}
+            dt.Value = #3/1/2031#
+        Next
+        c.txt_vendedor_inicial_p2.Text = "J2N"
+        c.bt_pesquisar.PerformClick()
+        Assert.Equal({"1200,00", "0,00"}, {c.txt_total_p1.Text, c.txt_total_p2.Text})
         Forms.frm_menu.Close()
     End Sub
 
