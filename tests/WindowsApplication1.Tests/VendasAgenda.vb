@@ -9,8 +9,8 @@ Public Class VendasAgenda
     Public Sub New()
         MyBase.New({"delete from usuario where id_usuario = 'J2G'", "delete from empresa where id_empresa = '992'", "delete from cliente where id_cliente = '990204'",
                      "delete from produto where id_produto = '990204'", "delete from familia where id_familia = '9902'", "delete from centro_custo where id_ccusto = '9903'", "delete from forma_pagamento where id_fp = '9903'",
-                     "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento = '990390'",
-                     "delete from atendimento where id_atendimento = '990390'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
+                     "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
+                     "delete from atendimento where id_atendimento = '990390' or id_cliente = '990204'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
                      "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'",
                      "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'"},
                    "insert into usuario (id_usuario, nome, senha, acesso_sistema, carregar_gerenciamento, cargo, cargo_ocupacao, funcionario_ativo, id_empresa_acesso, nome_empresa_acesso) values ('J2G', 'VENDEDORA J2', 'j2', 'Sim', 'Venda', 'Vendedor', 'Gerente', 'Sim', '992', 'EMPRESA J2')",
@@ -39,17 +39,21 @@ Public Class VendasAgenda
         If Empresa001 Then Conexao.Execute("delete from empresa where id_empresa = '001' and razao_social = 'EMPRESA 001 J2'")
     End Sub
 
+    ''' <summary>The salesperson logs in (the sales screen reconnects through the login's host).</summary>
+    Private Sub Entrar()
+        IO.Directory.CreateDirectory("c:/WinNet")
+        IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
+        Forms.frm_acesso.Show()
+        Forms.frm_acesso.txt_usuario.Text = "J2G"
+        Forms.frm_acesso.txt_senha.Text = "j2"
+        Forms.frm_acesso.bt_ok.PerformClick()
+    End Sub
+
     ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments, and the sale found again by the sales search.</summary>
     <Fact>
     Public Sub Agenda_Abre_O_Atendimento_E_Vender_Grava_Orcamento_E_Venda()
-        IO.Directory.CreateDirectory("c:/WinNet")
-        IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
         Using d As New Dialogos
-            Dim a = Forms.frm_acesso
-            a.Show()
-            a.txt_usuario.Text = "J2G"
-            a.txt_senha.Text = "j2"
-            a.bt_ok.PerformClick()
+            Entrar()
             Dim ag = Forms.frm_agenda
             Assert.True(ag.Visible)
             Escolher(ag.dbg_agenda, 0, "990390")
@@ -84,7 +88,7 @@ Public Class VendasAgenda
             v.Close()
             ag.Close()
             Forms.frm_menu.Close()
-            a.Close()
+            Forms.frm_acesso.Close()
         End Using
     End Sub
 
@@ -112,6 +116,35 @@ Public Class VendasAgenda
             Assert.Equal("Sim", Valor("select resolvido v from anotacao where id_interno = " & id))
             g.Close()
             Forms.frm_menu.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A new visit registered on the sales screen for the salesperson chosen by name, then marked lost with its reason.</summary>
+    <Fact>
+    Public Sub Vender_Registra_Atendimento_E_O_Marca_Perdido()
+        Using d As New Dialogos
+            Entrar()
+            Forms.frm_agenda.Close()
+            Dim v = Forms.frm_cad_vender
+            v.MdiParent = Forms.frm_menu
+            v.Show()
+            v.CMB_STATUS.Text = "ate"
+            Digitar(v.CMB_NOME_VENDEDOR, "VENDEDORA J2")
+            Assert.Equal("J2G", v.TXT_ID_VENDEDOR.Text)
+            Digitar(v.CMB_NOME_CLIENTE, "CLIENTE AGENDA J2")
+            v.TXT_AMBIENTES.Text = "DORMITORIO"
+            v.BT_SALVAR.PerformClick()
+            Dim id As String = Valor("select id_atendimento v from atendimento where id_cliente = '990204' and descricao = 'DORMITORIO' and id_usuario = 'J2G' and status = 'Aberto'")
+            Forms.frm_cad_atendimento_mostra.Close()
+            Digitar(v.TXT_ID_ATENDIMENTO, id)
+            Assert.Equal("CLIENTE AGENDA J2", v.CMB_NOME_CLIENTE.Text)
+            v.cmb_perdido.Text = "PRECO"
+            v.TXT_PERDIDO.Text = "ACHOU CARO"
+            v.BT_CADASTRAR_PERDIDO.PerformClick()
+            v.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+            Assert.Equal("Perdido/ACHOU CARO", Valor("select concat(status, '/', motivo_fechamento) v from atendimento where id_atendimento = '" & id & "'"))
         End Using
     End Sub
 End Class
