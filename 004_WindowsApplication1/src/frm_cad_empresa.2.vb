@@ -141,7 +141,7 @@ Partial Public Class frm_cad_empresa
         cmb_uf.DataSource = a
     End Sub
 
-    Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
 

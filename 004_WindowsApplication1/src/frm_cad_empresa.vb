@@ -7,69 +7,9 @@ Imports System.Data.OleDb
 Partial Public Class frm_cad_empresa
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label62 As System.Windows.Forms.Label
-    Friend WithEvents cmb_uteis_corridos As System.Windows.Forms.ComboBox
-    Friend WithEvents txt_somar_dias_entrega As System.Windows.Forms.TextBox
-    Friend WithEvents Label63 As System.Windows.Forms.Label
-    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents grp_sms As System.Windows.Forms.GroupBox
-    Friend WithEvents cmb_venda_cliente_sms As System.Windows.Forms.ComboBox
-    Friend WithEvents Label70 As System.Windows.Forms.Label
-    Friend WithEvents cmb_venda_sms As System.Windows.Forms.ComboBox
-    Friend WithEvents Label69 As System.Windows.Forms.Label
-    Friend WithEvents txt_quantidade_sms As System.Windows.Forms.TextBox
-    Friend WithEvents Label68 As System.Windows.Forms.Label
-    Friend WithEvents cmb_usar_sms As System.Windows.Forms.ComboBox
-    Friend WithEvents Label67 As System.Windows.Forms.Label
-    Friend WithEvents txt_destino_2_sms As System.Windows.Forms.TextBox
-    Friend WithEvents Label66 As System.Windows.Forms.Label
-    Friend WithEvents txt_destino_1_sms As System.Windows.Forms.TextBox
-    Friend WithEvents Label65 As System.Windows.Forms.Label
-    Friend WithEvents txt_identificacao_origem_sms As System.Windows.Forms.TextBox
-    Friend WithEvents Label64 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents bt_enviar_quantidade_sms As System.Windows.Forms.Button
-    Friend WithEvents Label71 As System.Windows.Forms.Label
-    Friend WithEvents cmb_entrega_mercadoria_sms As System.Windows.Forms.ComboBox
-    Friend WithEvents Label73 As System.Windows.Forms.Label
-    Friend WithEvents cmb_termino_montagem_sms As System.Windows.Forms.ComboBox
-    Friend WithEvents Label72 As System.Windows.Forms.Label
-    Friend WithEvents cmb_inicio_montagem_sms As System.Windows.Forms.ComboBox
-    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
-    Friend WithEvents Label80 As System.Windows.Forms.Label
-    Friend WithEvents Label79 As System.Windows.Forms.Label
-    Friend WithEvents Label78 As System.Windows.Forms.Label
-    Friend WithEvents Label77 As System.Windows.Forms.Label
-    Friend WithEvents Label76 As System.Windows.Forms.Label
-    Friend WithEvents Label75 As System.Windows.Forms.Label
-    Friend WithEvents Label74 As System.Windows.Forms.Label
-    Friend WithEvents txt_programacao_montagem As System.Windows.Forms.TextBox
-    Friend WithEvents txt_programacao_entrega As System.Windows.Forms.TextBox
-    Friend WithEvents txt_chegada_mercadoria As System.Windows.Forms.TextBox
-    Friend WithEvents txt_implantacao_pedido As System.Windows.Forms.TextBox
-    Friend WithEvents txt_revisao_projeto As System.Windows.Forms.TextBox
-    Friend WithEvents txt_liberacao_financeira As System.Windows.Forms.TextBox
-    Friend WithEvents txt_conferencia_medida As System.Windows.Forms.TextBox
-    Friend WithEvents cmb_autonumeracao_oc As System.Windows.Forms.ComboBox
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
-    Friend WithEvents txt_percentual_vale_funcionario As System.Windows.Forms.TextBox
-    Friend WithEvents Label81 As System.Windows.Forms.Label
-    Friend WithEvents cmb_modelo_montagem As System.Windows.Forms.ComboBox
-    Friend WithEvents Label82 As System.Windows.Forms.Label
-    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
-    Friend WithEvents cmb_imprimir_no_pdv As System.Windows.Forms.ComboBox
-    Friend WithEvents Label83 As System.Windows.Forms.Label
-    Friend WithEvents cmb_porta As System.Windows.Forms.ComboBox
-    Friend WithEvents Label84 As System.Windows.Forms.Label
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents cmb_na_vez As System.Windows.Forms.ComboBox
-    Friend WithEvents Label85 As System.Windows.Forms.Label
-    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
-    Friend WithEvents txt_contrato As System.Windows.Forms.TextBox
-    Friend WithEvents txt_empresa As System.Windows.Forms.TextBox
 
-    Private Sub frm_cad_empresa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_empresa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' F2 saves but leaves the form open. Only Escape closes it.
         If e.KeyCode = Keys.F2 Then
             Call Rotina_Salvar()
@@ -79,7 +19,7 @@ Partial Public Class frm_cad_empresa
 
     End Sub
 
-    Private Sub frm_cad_empresa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_empresa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' Marking Enter handled stops the default key handling, such as the beep, and the TAB
             ' below moves to the next control in tab order.
@@ -88,7 +28,7 @@ Partial Public Class frm_cad_empresa
         End If
     End Sub
 
-    Private Sub frm_cad_empresa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_empresa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call limpar_form()
         Call Carregar_Estado()
         Call Carregar_Pais()

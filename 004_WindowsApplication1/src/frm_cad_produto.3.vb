@@ -1,18 +1,6 @@
 Partial Public Class frm_cad_produto
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents cmb_sub_familia As System.Windows.Forms.ComboBox
-    Friend WithEvents txt_sub_familia As System.Windows.Forms.TextBox
-    Friend WithEvents cmb_familia As System.Windows.Forms.ComboBox
-    Friend WithEvents txt_familia As System.Windows.Forms.TextBox
-    Friend WithEvents txt_unidade_medida As System.Windows.Forms.TextBox
-    Friend WithEvents cmb_unidade_medida As System.Windows.Forms.ComboBox
-    Friend WithEvents txt_mais_outros As System.Windows.Forms.TextBox
-    Friend WithEvents txt_mais_frete As System.Windows.Forms.TextBox
-    Friend WithEvents txt_mais_ipi As System.Windows.Forms.TextBox
-    Friend WithEvents txt_desconto_c As System.Windows.Forms.TextBox
-    Friend WithEvents txt_desconto_b As System.Windows.Forms.TextBox
-    Friend WithEvents txt_desconto_a As System.Windows.Forms.TextBox
 
     Private Sub txt_estoque_minimo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_estoque_minimo.KeyPress
         ' A zero from SoNumeros marks the key as rejected, and setting Handled keeps that

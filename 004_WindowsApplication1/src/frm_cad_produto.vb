@@ -1,29 +1,9 @@
 Partial Class frm_cad_produto
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label55 As System.Windows.Forms.Label
-    Friend WithEvents cmb_ccusto As System.Windows.Forms.ComboBox
-    Friend WithEvents txt_ccusto As System.Windows.Forms.TextBox
-    Friend WithEvents Label56 As System.Windows.Forms.Label
-    Friend WithEvents bt_caminho_imagem As System.Windows.Forms.Button
-    Friend WithEvents txt_caminho_imagem As System.Windows.Forms.TextBox
-    Friend WithEvents Label57 As System.Windows.Forms.Label
-    Friend WithEvents pct_caminho_imagem As System.Windows.Forms.PictureBox
-    Friend WithEvents txt_comissao_marceneiro As System.Windows.Forms.TextBox
-    Friend WithEvents Label58 As System.Windows.Forms.Label
-    Friend WithEvents Label60 As System.Windows.Forms.Label
-    Friend WithEvents txt_medida_02 As System.Windows.Forms.TextBox
-    Friend WithEvents txt_medida_01 As System.Windows.Forms.TextBox
-    Friend WithEvents Label59 As System.Windows.Forms.Label
-    Friend WithEvents txt_quantidade_ref As System.Windows.Forms.TextBox
-    Friend WithEvents cmb_produto_ref As System.Windows.Forms.ComboBox
-    Friend WithEvents txt_produto_ref As System.Windows.Forms.TextBox
-    Friend WithEvents Label61 As System.Windows.Forms.Label
-    Friend WithEvents txt_garantia As System.Windows.Forms.TextBox
-    Friend WithEvents Label62 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
 
-    Private Sub frm_cad_produto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_cad_produto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.F2 Then
             Rotina_Salvar()
@@ -43,7 +23,7 @@ Partial Class frm_cad_produto
     End Sub
 
 
-    Private Sub frm_cad_produto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frm_cad_produto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 
         ' Enter acts like Tab to move between fields. Marking the key handled stops the Enter from
         ' reaching the control.
@@ -54,7 +34,7 @@ Partial Class frm_cad_produto
 
     End Sub
 
-    Private Sub frm_cad_produto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_cad_produto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Clearing runs first, which also sets the registration date to now and selects the first
         ' tab.
