@@ -24,7 +24,7 @@ Partial Public Class frm_cad_vender
                 ' From here to the end of the procedure, a failing field read skips only that
                 ' statement, so a null or missing column leaves the target unchanged.
                 On Error Resume Next
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If TB.Fields("id_usuario").Value <> "" Then
                     TXT_ID_VENDEDOR.Text = TB.Fields("id_usuario").Value
                 End If
 
@@ -39,8 +39,8 @@ Partial Public Class frm_cad_vender
                 If TB.Fields("id_empresa_acesso").Value <> "" Then
                     frm_menu.TXT_ID_EMPRESA.Text = TB.Fields("id_empresa_acesso").Value
                 End If
-                If TB.Fields("nome_empresa_custo").Value <> "" Then
-                    frm_menu.CMB_RAZAO_EMPRESA.Text = TB.Fields("nome_empresa_custo").Value
+                If TB.Fields("nome_empresa_acesso").Value <> "" Then
+                    frm_menu.CMB_RAZAO_EMPRESA.Text = TB.Fields("nome_empresa_acesso").Value
                 End If
                 'Identificação para jogar o captador manualmente quando for feita a primeira venda
 
