@@ -1,5 +1,7 @@
 ''' <summary>mod_abrir_mysql: the program's connection to MariaDB through the ADODB stand-in.</summary>
 Public Class AbrirMysql
+    Inherits Tela
+
     <Fact>
     Public Sub Conecta_E_Le_A_Empresa()
         Assert.True(Conectar())

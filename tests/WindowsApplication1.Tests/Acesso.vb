@@ -1,11 +1,9 @@
 ''' <summary>frm_acesso, the start: the login through its own handlers opens frm_menu; a wrong password is refused.</summary>
 Public Class Acesso
-    Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+    Inherits Tela
 
     <Fact>
     Public Sub Login_Abre_O_Menu_E_Senha_Errada_E_Recusada()
-        IO.Directory.CreateDirectory("c:/WinNet")
-        IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
         Using d As New Dialogos
             Dim f = Forms.frm_acesso
             f.Show()

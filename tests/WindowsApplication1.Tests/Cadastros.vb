@@ -7,8 +7,7 @@ Friend Module Cadastros
     ''' <summary>The menu, opened by logging in as ADMIN through frm_acesso as the user does (once), has one of its items clicked.</summary>
     Sub Menu(Optional item As Func(Of frm_menu, ToolStripItem) = Nothing)
         If Not Forms.frm_menu.Visible Then
-            IO.Directory.CreateDirectory("c:/WinNet")
-            IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
+            Conexao.Close()
             Using New Dialogos
                 Forms.frm_acesso.Show()
                 Forms.frm_acesso.txt_usuario.Text = "ADMIN"
@@ -52,11 +51,51 @@ Friend Module Cadastros
     End Function
 End Module
 
-''' <summary>Each registration test ends with the menu closed, as the user leaves the program.</summary>
+''' <summary>
+''' Every test starts as the program starts: the login's host list (c:\WinNet\empresa.txt, written once: the
+''' login leaves it open) on this machine, no screen open (default instances neither), the modules' plain
+''' values as at start, one connection to the test server. A message box that none of the test's own
+''' Dialogos expects is answered (no hang) and fails the test. An exception in a handler is written out as
+''' Mono does, but without Mono's Application.Exit, which closed every screen and whose WM_QUIT ended the next dialog at once.
+''' </summary>
 Public MustInherit Class Tela
     Implements IDisposable
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Forms.frm_menu.Close()
+    Private Shared Inicio As Dictionary(Of Reflection.FieldInfo, Object)
+    Private ReadOnly Reserva As Dialogos
+
+    Protected Sub New()
+        If Inicio Is Nothing Then
+            IO.Directory.CreateDirectory("c:/WinNet")
+            IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
+            AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine(e.Exception)
+            Inicio = (From t In GetType(frm_menu).Assembly.GetTypes Where t.IsDefined(GetType(CompilerServices.StandardModuleAttribute), False)
+                      From c In t.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+                      Where c.FieldType.IsValueType OrElse c.FieldType Is GetType(String) Select c).ToDictionary(Function(c) c, Function(c) c.GetValue(Nothing))
+        End If
+        Fechar()
+        For Each c In Inicio
+            c.Key.SetValue(Nothing, c.Value)
+        Next
+        Assert.True(Conectar())
+        Reserva = New Dialogos
+    End Sub
+
+    ''' <summary>Every screen the program or the test opened is disposed, answering what it asks.</summary>
+    Private Shared Sub Fechar()
+        Using New Dialogos
+            For Each c In GetType(WindowsApplication1.My.MyProject.MyForms).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                TryCast(c.GetValue(Forms), Form)?.Dispose()
+            Next
+            For Each f In Application.OpenForms.Cast(Of Form).ToList
+                f.Dispose()
+            Next
+        End Using
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Reserva.Dispose()
+        Fechar()
+        Assert.Empty(Reserva.Textos)
     End Sub
 End Class

@@ -27,7 +27,7 @@ Public Class Compras
     <Fact>
     Public Sub Nota_Fiscal_De_Entrada_Grava_Acha_E_Exclui()
         Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
-        Dim f = Telas.frm_cad_nf_entrada
+        Dim f = Forms.frm_cad_nf_entrada
         f.tab_controle.SelectedTab = f.TabPage1
         Deixa(f.txt_n_nota_fiscal, "4401")
         Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
@@ -61,7 +61,7 @@ Public Class Compras
         Assert.Equal("994401", f.dbg_produtos(0, 0).Value)
         Assert.False(f.bt_salvar.Enabled)
         f.bt_excluir.PerformClick()
-        Dim x = Telas.frm_cad_excluir_nf_entrada
+        Dim x = Forms.frm_cad_excluir_nf_entrada
         Deixa(x.cmb_fornecedor, "FORNECEDOR J4")
         Deixa(x.txt_n_nota, "4401")
         x.bt_excluir.PerformClick()
@@ -89,7 +89,7 @@ Public Class Compras
     Public Sub Xml_Da_NFe_Importado_Preenche_A_Nota_E_Grava_Os_Itens()
         Dim arquivo = Xml_Da_NFe("11222333000181")
         Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
-        Dim f = Telas.frm_cad_nf_entrada
+        Dim f = Forms.frm_cad_nf_entrada
         f.tab_controle.SelectedTab = f.TabPage4
         Using New Dialogos With {.Arquivo = arquivo}
             f.bt_arquivo_xml.PerformClick()
@@ -112,7 +112,7 @@ Public Class Compras
     Public Sub Xml_De_Fornecedor_Sem_Cadastro_Ou_De_Nota_Ja_Lancada_E_Recusado()
         Executa("insert into nf_compra_a (id_fornecedor, numero_nf) values ('J4F1', '000004402')")
         Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
-        Dim f = Telas.frm_cad_nf_entrada
+        Dim f = Forms.frm_cad_nf_entrada
         f.tab_controle.SelectedTab = f.TabPage4
         f.cmb_versao_nota.Text = "3.1A"
         Using d As New Dialogos
@@ -132,8 +132,8 @@ Public Class Compras
     Public Sub Requisicao_De_Compra_Grava_Acha_Altera_E_Exclui()
         Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
         Pelo_Menu()
-        Dim f = Telas.frm_cad_requisicao_compra
-        f.MdiParent = Telas.frm_menu
+        Dim f = Forms.frm_cad_requisicao_compra
+        f.MdiParent = Forms.frm_menu
         f.Show()
         Deixa(f.txt_nome_usuario, "COMPRADOR J4")
         Assert.Equal("J4U", f.txt_id_usuario.Text)
@@ -146,11 +146,11 @@ Public Class Compras
         f.txt_id_ambiente.Text = CStr(item)
         f.bt_adiciona_item.PerformClick()
         f.bt_salvar.PerformClick()
-        Telas.frm_rel_requisicao_compra_mostra.Close()
+        Forms.frm_rel_requisicao_compra_mostra.Close()
         Dim codigo As String = Valor("cod_requisicao", "requisicao_compra_a where id_fornecedor = 'J4F1' and id_usuario = 'J4U' and id_venda = 'J44000001'")
         Assert.Equal(2.0, CDbl(Valor("quantidade", "requisicao_compra_b where cod_requisicao = '" & codigo & "' and id_produto = '994401' and id_ambiente = '" & item & "'")))
         f.BeginInvoke(Sub()
-                          Dim p = Telas.frm_pesq_requisicao_compra
+                          Dim p = Forms.frm_pesq_requisicao_compra
                           For Each r As DataGridViewRow In p.dbg_requisicoes.Rows
                               If r.Cells(0).Value = codigo Then p.dbg_requisicoes.CurrentCell = r.Cells(0)
                           Next
@@ -169,7 +169,7 @@ Public Class Compras
         End Using
         Deixa(f.txt_nome_usuario, "COMPRADOR J4")
         f.bt_salvar.PerformClick()
-        Telas.frm_rel_requisicao_compra_mostra.Close()
+        Forms.frm_rel_requisicao_compra_mostra.Close()
         Assert.Equal(#7/15/2031#, CDate(Valor("data_maxima", "requisicao_compra_a where cod_requisicao = '" & codigo & "'")))
         Assert.Equal(1, CInt(Valor("count(*)", "requisicao_compra_b where cod_requisicao = '" & codigo & "'")))
         f.txt_cod_requisicao.Text = codigo
@@ -183,11 +183,10 @@ Public Class Compras
         Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
         Executa("update venda_b set numero_pedido_fornecedor = '' where id_venda = 'J44000001'",
                 "insert into requisicao_compra_b (cod_requisicao, id_produto, descricao, quantidade, id_venda, id_ambiente, produto_comprado, id_fornecedor, nome_fornecedor) values ('J4R', '994401', 'PRODUTO J4', 2, 'J44000001', '" & item & "', 'Não', 'J4F1', 'FORN J4')")
-        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
         vTipo_Agenda = "Compras"
         Pelo_Menu()
         vTipo_Agenda = ""
-        Dim f = Telas.frm_agenda_compra
+        Dim f = Forms.frm_agenda_compra
         Assert.True(f.Visible)
         Assert.Contains(f.dbg_produto_planejado.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value = "J44000001")
         f.TabControl1.SelectedTab = f.TabPage3
@@ -206,8 +205,8 @@ Public Class Compras
         f.dbg_vendas.CurrentCell = linha.Cells(0)
         Dispara(f.dbg_vendas, "CellContentClick", New DataGridViewCellEventArgs(0, linha.Index))
         Dispara(f.dbg_vendas, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, linha.Index))
-        Telas.frm_agenda_compra_fb.txt_feedback.Text = "CLIENTE SATISFEITO"
-        Telas.frm_agenda_compra_fb.bt_salvar.PerformClick()
+        Forms.frm_agenda_compra_fb.txt_feedback.Text = "CLIENTE SATISFEITO"
+        Forms.frm_agenda_compra_fb.bt_salvar.PerformClick()
         Assert.Equal("CLIENTE SATISFEITO", Valor("feedback", "venda_a where id_venda = 'J44000001'"))
         f.Close()
     End Sub
@@ -217,7 +216,7 @@ Public Class Compras
         Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
         Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
         vAutonumeracao_OC = "Nao"
-        Dim f = Telas.frm_cad_ordem_compra
+        Dim f = Forms.frm_cad_ordem_compra
         Using d As New Dialogos
             Deixa(f.txt_id_ordem_compra, "994401")
             Assert.Equal({"Ordem de compra não encontrada. Será feita uma inclusão."}, d.Textos)
@@ -239,7 +238,7 @@ Public Class Compras
         ' Leaving the empty order number (for the search, the menu) gets the program's message.
         Using New Dialogos
             f.bt_pesquisar.PerformClick()
-            Dim p = Telas.frm_pesq_ordem_compra
+            Dim p = Forms.frm_pesq_ordem_compra
             p.cmb_fornecedor.Text = "FORNECEDOR J4"
             p.bt_pesquisar.PerformClick()
             Duplo(p.dbg_oc)
@@ -253,9 +252,9 @@ Public Class Compras
             f.bt_salvar.PerformClick()
             Assert.Equal(5.0, CDbl(Valor("valor_total", "ordem_compra_a where id_ordem_compra = '000994401' and contato = 'CONTATO J4' and total_frete = 5")))
             Pelo_Menu(Function(m) m.ReimprimirOrdemDeCompraToolStripMenuItem)
-            Deixa(Telas.frm_rel_reimprimir_ordem_compra.txt_id_ordem_compra, "994401")
-            Telas.frm_rel_reimprimir_ordem_compra.bt_gerar.PerformClick()
-            Assert.Contains("{ordem_compra_a1.id_ordem_compra} = '000994401'", CObj(Telas.frm_rel_ordem_compra_mostra.Controls.Find("relatorio", True)(0)).ReportSource.ToString)
+            Deixa(Forms.frm_rel_reimprimir_ordem_compra.txt_id_ordem_compra, "994401")
+            Forms.frm_rel_reimprimir_ordem_compra.bt_gerar.PerformClick()
+            Assert.Contains("{ordem_compra_a1.id_ordem_compra} = '000994401'", CObj(Forms.frm_rel_ordem_compra_mostra.Controls.Find("relatorio", True)(0)).ReportSource.ToString)
             Deixa(f.txt_id_ordem_compra, "994401")
             f.bt_excluir.PerformClick()
         End Using

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Answers the modal dialogs that a handler opens while a test runs it: a file dialog gets Arquivo, an
-''' input box gets Texto, a message box its first button (OK or Yes); the message boxes' texts are kept in Textos.
+''' input box gets Texto, a message box its first button (OK or Yes), a window without buttons is left alone; the message boxes' texts are kept in Textos.
+''' Only the latest one still open answers, so a test's own is not raced by the one its base class keeps.
 ''' </summary>
 Friend Class Dialogos
     Implements IDisposable
@@ -8,9 +9,15 @@ Friend Class Dialogos
     Public Arquivo As String = ""
     Public Texto As String = ""
     Public ReadOnly Textos As New List(Of String)
+    Private Shared ReadOnly Abertos As New List(Of Dialogos)
     Private WithEvents Relogio As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
 
+    Public Sub New()
+        Abertos.Add(Me)
+    End Sub
+
     Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
+        If Abertos.Last IsNot Me Then Return
         For i As Integer = Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
             Dim f As Windows.Forms.Form = Windows.Forms.Application.OpenForms(i)
             If Not (f.Modal AndAlso f.Visible) Then Continue For
@@ -22,12 +29,14 @@ Friend Class Dialogos
                 If TypeOf c Is Windows.Forms.TextBox Then c.Text = Texto
                 If TypeOf c Is Windows.Forms.Button AndAlso c.Visible AndAlso (botao Is Nothing OrElse c.Text = "Save" OrElse c.Text = "Open") Then botao = CType(c, Windows.Forms.Button)
             Next
+            If botao Is Nothing Then Continue For
             f.BeginInvoke(New Windows.Forms.MethodInvoker(AddressOf botao.PerformClick))
             Exit For
         Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Abertos.Remove(Me)
         Relogio.Dispose()
     End Sub
 End Class

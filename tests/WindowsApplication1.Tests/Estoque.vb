@@ -2,25 +2,18 @@ Imports System.Windows.Forms
 
 ''' <summary>What the purchase and stock tests share: the menu open as after the login, a control's event raised as the user raises it, rows written and read back.</summary>
 Public MustInherit Class ComprasEstoque
-    Implements IDisposable
-    Friend Shared ReadOnly Telas As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+    Inherits Tela
 
-    ''' <summary>The menu is closed after each test (its tool-strip combo must not be left to the finalizer); a field left then may answer with a message.</summary>
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
-        Using New Dialogos
-            For Each m In Application.OpenForms.OfType(Of frm_menu).ToList
-                m.Close()
-            Next
-        End Using
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         Limpa_Produto_E_Venda()
     End Sub
 
     Protected Shared Sub Pelo_Menu(Optional item As Func(Of frm_menu, ToolStripItem) = Nothing)
-        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
         vUsuario = "ADMIN"
-        Telas.frm_menu.Show()
-        Telas.frm_menu.TXT_ID_EMPRESA.Text = "001"
-        If item IsNot Nothing Then item(Telas.frm_menu).PerformClick()
+        Forms.frm_menu.Show()
+        Forms.frm_menu.TXT_ID_EMPRESA.Text = "001"
+        If item IsNot Nothing Then item(Forms.frm_menu).PerformClick()
     End Sub
 
     Protected Shared Sub Dispara(c As Object, nome As String, Optional e As EventArgs = Nothing)
@@ -54,7 +47,6 @@ Public MustInherit Class ComprasEstoque
 
     ''' <summary>Product 994401 (stock 10 + 5) and supplier J4F1, and the sale J44000001 with one item.</summary>
     Protected Shared Function Produto_E_Venda() As Integer
-        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
         Limpa_Produto_E_Venda()
         Executa("insert into produto (id_produto, descricao, unidade_medida, estoque_a, estoque_b, valor_custo, valor_varejo, codigo_barras, codigo_produto_fornecedor) values ('994401', 'PRODUTO J4', 'UN', 10, 5, 2, 7.5, '7890000994401', 'CJ4')",
                 "insert into fornecedor (id_fornecedor, razao_social, nome_fantasia, cnpj) values ('J4F1', 'FORNECEDOR J4', 'FORN J4', '11222333000181')",
@@ -78,7 +70,7 @@ Public Class Estoque
     Public Sub Lancamento_Avulso_Muda_O_Estoque_E_Grava_O_Kardex()
         Produto_E_Venda()
         Pelo_Menu(Function(m) m.LançamentoAvulsoDeEstoqueToolStripMenuItem)
-        Dim f = Telas.frm_cad_lcto_avulso_estoque
+        Dim f = Forms.frm_cad_lcto_avulso_estoque
         Deixa(f.txt_id_produto, "994401")
         Assert.Equal("PRODUTO J4", f.lbl_produto.Text)
         Assert.Equal("15,00", f.lbl_estoque.Text)
@@ -101,7 +93,7 @@ Public Class Estoque
         Produto_E_Venda()
         Executa("delete from perca_produto where id_produto = '994401'")
         Pelo_Menu(Function(m) m.PercaDeProdutoToolStripMenuItem)
-        Dim f = Telas.frm_cad_perca_produto
+        Dim f = Forms.frm_cad_perca_produto
         Deixa(f.txt_id_venda, "J44000001")
         Assert.Equal("J4C - CLIENTE J4", f.lbl_cliente.Text)
         Deixa(f.cmb_produto, "PRODUTO J4")
@@ -113,7 +105,7 @@ Public Class Estoque
         Assert.Equal(2.0, CDbl(Valor("quantidade", "perca_produto where id_produto = '994401' and id_venda = 'J44000001' and motivo = 'QUEBROU' and id_usuario = 'ADMIN'")))
         Assert.Equal(13.0, CDbl(Valor("estoque_atual", "kardex where id_produto = '994401' and tipo_movimento = 'PERCPROD'")))
         f.bt_pesquisar.PerformClick()
-        Dim p = Telas.frm_pesq_perca_produto
+        Dim p = Forms.frm_pesq_perca_produto
         Deixa(p.txt_pesquisa, "PRODUTO J4")
         Assert.Equal("QUEBROU", p.dbg_perca(5, 0).Value)
         p.Close()
@@ -125,11 +117,11 @@ Public Class Estoque
     Public Sub Depositos_Cadastrados_Na_Nota_Informados_Alterados_E_Ajustados_No_Item_Da_Venda()
         Dim item = Produto_E_Venda()
         Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
-        Dim n = Telas.frm_cad_nf_entrada
+        Dim n = Forms.frm_cad_nf_entrada
         n.tab_controle.SelectedTab = n.TabPage2
         Deixa(n.cmb_deposito, "DEP J4 A")
         Deixa(n.cmb_deposito, "DEP J4 B")
-        Dim i = Telas.frm_cad_informar_deposito
+        Dim i = Forms.frm_cad_informar_deposito
         i.Show()
         Deixa(i.txt_id_interno_produto, CStr(item))
         Assert.Equal("J44000001", i.txt_id_venda.Text)
@@ -143,7 +135,7 @@ Public Class Estoque
         End Using
         i.Close()
         vPesquisa0 = CStr(item)
-        Dim a = Telas.frm_cad_alterar_deposito
+        Dim a = Forms.frm_cad_alterar_deposito
         a.txt_id_interno.Text = vPesquisa0
         a.pesquisar_id_interno()
         a.Show()
@@ -152,7 +144,7 @@ Public Class Estoque
         a.cmb_deposito.Text = "DEP J4 B"
         a.bt_salvar.PerformClick()
         Assert.Equal("DEP J4 B", Valor("id_deposito", "venda_b where id_venda = 'J44000001'"))
-        Dim j = Telas.frm_cad_ajuste_deposito
+        Dim j = Forms.frm_cad_ajuste_deposito
         j.Show()
         Deixa(j.txt_id_venda, "J44000001")
         Assert.Equal("CLIENTE J4", j.txt_nome_cliente.Text)
@@ -172,7 +164,7 @@ Public Class Estoque
     Public Sub Etiquetas_Do_Produto_Enchem_A_Tabela_Do_Relatorio()
         Produto_E_Venda()
         Pelo_Menu(Function(m) m.ListaDeEtiquetaToolStripMenuItem)
-        Dim f = Telas.frm_rel_etiqueta_produto
+        Dim f = Forms.frm_rel_etiqueta_produto
         Deixa(f.cmb_produto, "PRODUTO J4")
         Assert.Equal("*7890000994401*", f.txt_barras.Text)
         f.txt_quantidade.Text = "3"
@@ -180,7 +172,7 @@ Public Class Estoque
         f.opt_modelo_01.Checked = True
         f.Button1.PerformClick()
         Assert.Equal(3, CInt(Valor("count(*)", "etiqueta_produto where id_codigo = '994401' and descricao = 'PRODUTO J4' and valor_venda = 7.5")))
-        Telas.frm_rel_etiq_prod_6080.Close()
+        Forms.frm_rel_etiq_prod_6080.Close()
         f.Close()
     End Sub
 
@@ -191,7 +183,7 @@ Public Class Estoque
         Dim arquivo = IO.Path.GetTempFileName()
         IO.File.WriteAllText(arquivo, "PJ4;1;2;7890000000441;4;5;6;7;PORTA J4" & vbCrLf & "PJ4;1;2;7890000000442;4;5;6;7;GAVETA J4" & vbCrLf)
         Pelo_Menu()
-        Dim f = Telas.frm_cad_importar_romaneio
+        Dim f = Forms.frm_cad_importar_romaneio
         f.Show()
         f.cmb_fornecedor.Text = "Kless"
         Using d As New Dialogos With {.Arquivo = arquivo}

@@ -5,11 +5,9 @@ Imports System.Windows.Forms
 ''' account. Its own company, client, supplier, cost centre, payment method, bank, account and history.
 ''' </summary>
 Partial Public Class Financeiro
-    Implements IDisposable
+    Inherits Tela
 
-    Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
     Public Sub New()
-        Assert.True(Conectar())
         vUsuario = "ADMIN"
         Limpar()
         For Each s In {"empresa (id_empresa, razao_social) values ('903', 'EMPRESA J3')",
@@ -39,8 +37,8 @@ Partial Public Class Financeiro
         Next
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Forms.frm_menu.Close()
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         Limpar()
     End Sub
 

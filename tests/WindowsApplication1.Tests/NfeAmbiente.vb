@@ -4,8 +4,8 @@ Imports System.Security.Cryptography.X509Certificates
 ''' <summary>
 ''' What the program's install leaves for its NF-e screens: a certificate made with openssl in Mono's "My"
 ''' store (its CA trusted) named in the NF-e settings, a SEFAZ stand-in of its own (fresh data, since the
-''' test screen always sends note 1) in the SEFAZ setting, the program's NF-e setup run, the schemas the
-''' build copies also in the program's folder, and TalroLio's c:\Renvavo folders.
+''' test screen always sends note 1) in the SEFAZ setting, the schemas the build copies
+''' also in the program's folder, and TalroLio's c:\Renvavo folders.
 ''' </summary>
 Public Class NfeAmbiente
     Implements IDisposable
@@ -49,7 +49,6 @@ t=~/.config/.mono/new-certs/Trust; mkdir -p $t; cp ca.pem $t/$(openssl x509 -in 
         cfg("Certificado_Serie") = cert.SerialNumber
         cfg("Certificado_Nome") = cert.Subject
         If Directory.Exists(Windows.Forms.Application.StartupPath & "/nfe") Then Directory.Delete(Windows.Forms.Application.StartupPath & "/nfe", True)
-        Nfe_Config_Ambientes_v2()
         For Each d In {Windows.Forms.Application.StartupPath & "/nfe/arquivos/enviado", "c:/Renvavo/nfe_saida/log", "c:/Renvavo/nfe_saida/xmldestinatario"}
             Directory.CreateDirectory(d)
         Next
@@ -59,7 +58,6 @@ t=~/.config/.mono/new-certs/Trust; mkdir -p $t; cp ca.pem $t/$(openssl x509 -in 
                 File.Copy(xsd, d & Path.GetFileName(xsd), True)
             Next
         Next
-        vCGC_EMITENTE = "11222333000181"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

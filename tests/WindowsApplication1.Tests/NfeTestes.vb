@@ -6,9 +6,16 @@ Imports System.Windows.Forms
 ''' the inutilization screen and the settings screen on SyroVo; the NF-e form and the cancel screen on TalroLio.
 ''' </summary>
 Public Class NfeTestes
+    Inherits Tela
     Implements IClassFixture(Of NfeAmbiente)
 
     Private ReadOnly Arquivos As String = Application.StartupPath & "/nfe/arquivos/"
+
+    ''' <summary>The program's NF-e setup, as run once at its install, and the issuer's CNPJ that the menu reads from the company.</summary>
+    Public Sub New()
+        Nfe_Config_Ambientes_v2()
+        vCGC_EMITENTE = "11222333000181"
+    End Sub
 
     ''' <summary>The test screen keeps most of its buttons hidden: shown, they click as the user would.</summary>
     Private Shared Sub Clicar(b As Button)
@@ -127,20 +134,16 @@ Public Class NfeTestes
     <Fact>
     Public Sub Danfe_Na_Visualizacao()
         Dim titulo As String = Nothing
-        Using f As New Frm_Nfe, t As New Timer With {.Interval = 100, .Enabled = True}
+        Using d As New Dialogos, f As New Frm_Nfe, t As New Timer With {.Interval = 100, .Enabled = True}
             f.Show()
             Clicar(f.Btn_GerarXML)
             Dim chave As String = NFE.IDE.numero_nfe_gerado
+            d.Arquivo = Arquivos & "NFe" & chave & ".xml"
             AddHandler t.Tick, Sub()
-                                   For Each w As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       If w.GetType.Name = "Nfe_ImprimirDanfeRetrato" Then
-                                           titulo = w.Text
-                                           w.Close()
-                                       ElseIf w.Modal Then
-                                           w.Controls.OfType(Of ComboBox).First(Function(c) Not c.Text.Contains("*")).Text = Arquivos & "NFe" & chave & ".xml"
-                                           w.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                                       End If
-                                   Next
+                                   Dim w = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(j) j.GetType.Name = "Nfe_ImprimirDanfeRetrato")
+                                   If w Is Nothing Then Return
+                                   titulo = w.Text
+                                   w.Close()
                                End Sub
             f.Btn_Ler_XML.PerformClick()
             Assert.Equal("DANFE " & chave, titulo)
@@ -149,7 +152,6 @@ Public Class NfeTestes
 
     ''' <summary>Company 079 chosen in the menu, with what the NF-e form reads of its issuer; its NF-e numbers go on from prox_nfe.</summary>
     Private Shared Sub Empresa(prox_nfe As String)
-        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
         Conexao.Execute("delete from empresa where id_empresa = '079'")
         Conexao.Execute("insert into empresa (id_empresa, cnpj, razao_social, nome_fantasia, ie, endereco, numero, bairro, cep, uf, cidade, telefone_1, codigo_uf, cod_mod_dcto_fiscal, serie, codigo_municipio, crt, prox_nfe, prox_lote) " &
                         "values ('079', '11222333000181', 'EMPRESA NFE', 'NFE', '111111111111', 'RUA A', '1', 'CENTRO', '01001000', 'SP', 'SAO PAULO', '1133334444', '35', '55', '1', '3550308', '3', '" & prox_nfe & "', '1')")

@@ -2,10 +2,9 @@ Imports CrystalDecisions.Windows.Forms
 
 ''' <summary>Report screens: filter form to viewer, report buttons, staging tables and PDF export, against MariaDB.</summary>
 Public Class Relatorios
-    Private ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+    Inherits Tela
 
     Public Sub New()
-        Assert.True(Conectar())
         vID_EMPRESA = "001"
     End Sub
 

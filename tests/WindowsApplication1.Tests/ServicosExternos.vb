@@ -1,10 +1,8 @@
 ''' <summary>Backup and restore, SMS, e-mail and image upload, against MariaDB and the servers of stubs/servidores.</summary>
 Public Class ServicosExternos
-    Private ReadOnly Pasta As String = If(Environment.GetEnvironmentVariable("SERVIDORES"), "/tmp/servidores")
+    Inherits Tela
 
-    Public Sub New()
-        Assert.True(Conectar())
-    End Sub
+    Private ReadOnly Pasta As String = If(Environment.GetEnvironmentVariable("SERVIDORES"), "/tmp/servidores")
 
     <Fact>
     Public Sub Backup_Grava_O_Banco_E_Restauracao_O_Devolve()

@@ -3,6 +3,8 @@ Imports CrystalDecisions.Windows.Forms
 
 ''' <summary>The screens the program opened and no folder held, and the four without InitializeComponent: each opens from where the program opens it and does its work on MariaDB.</summary>
 Public Class Telas
+    Inherits Tela
+
     ''' <summary>The report and selection formula that the viewer form shows; the viewer is then closed.</summary>
     Private Shared Function Visor(f As Form) As String
         f.Show()
@@ -13,62 +15,12 @@ Public Class Telas
 
     ''' <summary>Connected, with company 077 chosen in the menu as after the login.</summary>
     Private Shared Sub Empresa()
-        If Conexao Is Nothing OrElse Conexao.State <> 1 Then Assert.True(Conectar())
         Conexao.Execute("delete from empresa where id_empresa = '077'")
         Conexao.Execute("insert into empresa (id_empresa, razao_social, prox_montagem, prox_pos_venda, prox_recibo) values ('077', 'EMPRESA T7', '41', '5', '9')")
         vId_Empresa_Menu = "077"
         vRazao_Empresa_Menu = "EMPRESA T7"
         Forms.frm_menu.TXT_ID_EMPRESA.Text = "077"
         Forms.frm_menu.CMB_RAZAO_EMPRESA.Text = "EMPRESA T7"
-    End Sub
-
-    <Fact>
-    Public Sub Transportadora_Grava_E_Acha()
-        Menu(Function(m) m.TransportadoraToolStripMenuItem)
-        Conexao.Execute("delete from transportadora where razao_social_transportadora = 'TRANSP T7'")
-        Dim f = Forms.frm_cad_transportadora
-        f.txt_razao_social.Text = "TRANSP T7"
-        f.txt_cidade.Text = "CAMPINAS"
-        f.bt_salvar.PerformClick()
-        f.txt_codigo.Text = Ler("id_transportadora", "transportadora where razao_social_transportadora = 'TRANSP T7'")
-        Sair(f.txt_codigo)
-        Assert.Equal("CAMPINAS", f.txt_cidade.Text)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub Fornecedor_Grava_E_Acha_Pela_Pesquisa()
-        Menu(Function(m) m.CadastroManutençãoDeFornecedorToolStripMenuItem)
-        Conexao.Execute("delete from fornecedor where razao_social = 'FORN T7'")
-        Dim f = Forms.frm_cad_forn
-        f.txt_razao_social.Text = "FORN T7"
-        f.txt_vendedor.Text = "JOSE"
-        f.bt_salvar.PerformClick()
-        Dim p = Forms.frm_pesq_forn
-        p.Show()
-        p.txt_pesquisa.Text = "FORN T7"
-        Sair(p.txt_pesquisa)
-        Escolher(p.dbg_fornecedor, "FORN T7")
-        Sair(f.txt_codigo)
-        Assert.Equal("JOSE", f.txt_vendedor.Text)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub Pos_Venda_Grava_A_Pesquisa_E_Marca_A_Venda()
-        Empresa()
-        Conexao.Execute("delete from pos_venda where id_venda = '000007701'")
-        Conexao.Execute("delete from venda_a where id_venda = '000007701'")
-        Conexao.Execute("insert into venda_a (id_venda, razao_social, pos_venda) values ('000007701', 'CLIENTE T7', 'Nao')")
-        Menu(Function(m) m.PósVendaToolStripMenuItem)
-        Dim f = Forms.frm_cad_pos_venda
-        f.txt_id_venda.Text = "7701"
-        Sair(f.txt_id_venda)
-        f.cmb_ficou_satisfeito.Text = "Sim"
-        f.bt_salvar.PerformClick()
-        Assert.Equal("Sim", Ler("cmb_ficou_satisfeito", "pos_venda where id_venda = '000007701' and razao_social = 'CLIENTE T7'"))
-        Assert.Equal("Sim", Ler("pos_venda", "venda_a where id_venda = '000007701'"))
-        f.Close()
     End Sub
 
     <Fact>
@@ -106,40 +58,6 @@ Public Class Telas
     End Sub
 
     <Fact>
-    Public Sub Lancamento_Avulso_Muda_O_Estoque_E_Anota_No_Kardex()
-        Empresa()
-        Conexao.Execute("delete from produto where id_produto = '077001'")
-        Conexao.Execute("delete from kardex where id_produto = '077001'")
-        Conexao.Execute("insert into produto (id_produto, descricao, unidade_medida, estoque_a, estoque_b, valor_custo) values ('077001', 'PRODUTO T7', 'UN', 1, 5, 2)")
-        Menu(Function(m) m.LançamentoAvulsoDeEstoqueToolStripMenuItem)
-        Dim f = Forms.frm_cad_lcto_avulso_estoque
-        f.txt_id_produto.Text = "077001"
-        Sair(f.txt_id_produto)
-        f.opt_saida.Checked = True
-        f.txt_quantidade.Text = "2"
-        f.txt_motivo.Text = "QUEBRA"
-        f.bt_salvar.PerformClick()
-        Assert.Equal(3.0, CDbl(Ler("estoque_b", "produto where id_produto = '077001'")))
-        Assert.Equal(4.0, CDbl(Ler("estoque_atual", "kardex where id_produto = '077001' and tipo_movimento = 'AVULSO-S'")))
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub Valores_A_Receber_Lista_Os_Titulos_Abertos_Do_Periodo()
-        Empresa()
-        Conexao.Execute("delete from ct_rec where id_titulo like 'T7%'")
-        Conexao.Execute("insert into ct_rec (id_titulo, id_parcela, id_empresa, status, data_vencimento, valor_total, razao_social) values ('T7A', '001', '077', 'Aberto', '2031-09-05', 10.5, 'C T7'), ('T7B', '001', '077', 'Pago', '2031-09-06', 99, 'C T7')")
-        Menu(Function(m) m.ValoresÀReceberToolStripMenuItem)
-        Dim f = Forms.frm_pesq_valor_receber
-        f.dt_data_inicial.Value = #9/1/2031#
-        f.dt_data_final.Value = #9/30/2031#
-        f.bt_pesquisar.PerformClick()
-        Assert.Equal(1, f.dbg_titulos.Rows.Count)
-        Assert.Equal("10,50", f.lbl_total.Text)
-        f.Close()
-    End Sub
-
-    <Fact>
     Public Sub Relacao_De_Vendas_Abre_O_Relatorio_Do_Agrupamento()
         Menu(Function(m) m.RelaçãoDeVendasToolStripMenuItem)
         Dim f = Forms.frm_rel_vendas
@@ -169,10 +87,6 @@ Public Class Telas
         Forms.frm_rel_vales_excluidos.dt_data_final.Value = #2/4/2031#
         Forms.frm_rel_vales_excluidos.bt_gerar.PerformClick()
         Assert.Contains("{vendas_excluidas1.data_venda} <= date(2031,02,04)", Visor(Forms.frm_rel_vales_excluidos_mostra))
-        Menu(Function(m) m.ReimprimirOrdemDeCompraToolStripMenuItem)
-        Forms.frm_rel_reimprimir_ordem_compra.txt_id_ordem_compra.Text = "123"
-        Forms.frm_rel_reimprimir_ordem_compra.bt_gerar.PerformClick()
-        Assert.Contains("{ordem_compra_a1.id_ordem_compra} = '000000123'", Visor(Forms.frm_rel_ordem_compra_mostra))
         Menu(Function(m) m.ListaDeProdutosCompradosToolStripMenuItem)
         Forms.frm_rel_produtos_comprados.cmb_fornecedor_final.Text = "ZZ"
         Forms.frm_rel_produtos_comprados.bt_gerar.PerformClick()
@@ -187,7 +101,7 @@ Public Class Telas
         Forms.frm_rel_saida_funcionario.cmb_status.Text = "Sim"
         Forms.frm_rel_saida_funcionario.bt_gerar.PerformClick()
         Assert.Contains("{saida_funcionario1.pago} = 'Sim'", Visor(Forms.frm_rel_saida_funcionario_mostra))
-        For Each f As Form In {Forms.frm_rel_limite_credito, Forms.frm_rel_entregas_agendadas, Forms.frm_rel_vales_excluidos, Forms.frm_rel_reimprimir_ordem_compra, Forms.frm_rel_produtos_comprados, Forms.frm_rel_nfe_saida, Forms.frm_rel_saida_funcionario}
+        For Each f As Form In {Forms.frm_rel_limite_credito, Forms.frm_rel_entregas_agendadas, Forms.frm_rel_vales_excluidos, Forms.frm_rel_produtos_comprados, Forms.frm_rel_nfe_saida, Forms.frm_rel_saida_funcionario}
             f.Close()
         Next
     End Sub
@@ -204,48 +118,6 @@ Public Class Telas
         End Using
         Menu(Function(m) m.RelaçãoDeMaioresClientesToolStripMenuItem)
         Assert.Contains("rpt_maiores_clientes.rpt", Visor(Forms.frm_rel_maiores_clientes_mostra))
-    End Sub
-
-    <Fact>
-    Public Sub Nfe_Preenche_Cliente_E_Produtos_Da_Venda()
-        Empresa()
-        Conexao.Execute("delete from cliente where id_cliente = '077002'")
-        Conexao.Execute("delete from venda_a where id_venda = '000007702'")
-        Conexao.Execute("delete from venda_b where id_venda = '000007702'")
-        Conexao.Execute("insert into cliente (id_cliente, razao_social, cnpj, endereco, bairro, cep, cidade, telefone_1, uf, ie_rg, codigo_municipio, numero, pais, e_mail_nfe) values ('077002', 'CLIENTE NFE T7', '11222333000181', 'RUA A', 'CENTRO', '01000000', 'SAO PAULO', '1133334444', 'SP', 'ISENTO', '3550308', '10', 'BRASIL', 't7@exemplo.com')")
-        Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007702', '077002', 'CLIENTE NFE T7', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')")
-        Conexao.Execute("insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007702', '077001', 'PRODUTO T7', 'UN', 2, 5, 10)")
-        Using New Dialogos
-            Menu(Function(m) m.NotaFiscalDeSaídaEletrônicaToolStripMenuItem)
-        End Using
-        Dim f = Forms.frm_cad_nfe
-        f.txt_id_venda.Text = "7702"
-        Using New Dialogos
-            f.bt_adicionar.PerformClick()
-        End Using
-        Assert.Equal("CLIENTE NFE T7", f.txt_cliente.Text)
-        Assert.Equal("11222333000181", f.txt_cnpj_dados_cliente.Text)
-        Assert.Equal("PRODUTO T7", f.dbg_produto_nf.Rows(0).Cells("descricao_poduto").Value)
-        Assert.Equal("10,00", f.dbg_produto_nf.Rows(0).Cells("Vlrtotal").Value)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub Ordem_De_Compra_Adiciona_O_Produto_Na_Grade()
-        Empresa()
-        Conexao.Execute("delete from ordem_compra_b where id_produto = '077001' and id_ordem_compra = '000000000'")
-        Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
-        Dim f = Forms.frm_cad_ordem_compra
-        f.txt_id_fornecedor.Text = "000001"
-        f.txt_id_produto.Text = "077001"
-        f.cmb_descricao_produto.Text = "PRODUTO T7"
-        f.txt_quantidade_unitario.Text = "3"
-        f.txt_valor_unitario.Text = "2"
-        f.txt_valor_total_unitario.Text = "6"
-        f.txt_id_interno_venda.Text = "1"
-        f.bt_adicionar_produto.PerformClick()
-        Assert.Equal("PRODUTO T7", f.dbg_produto.Rows(0).Cells("descricao_produto").Value)
-        f.Close()
     End Sub
 
     <Fact>
@@ -267,25 +139,6 @@ Public Class Telas
         Escolher(p.dbg_cliente, "CLIENTE GER T7", "CellDoubleClick")
         f.btn_pesquisar.PerformClick()
         Assert.Equal("000007703", f.dbg_venda.Rows(0).Cells("IdVenda").Value)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub Controle_De_Montagem_Numera_E_Grava()
-        Empresa()
-        Conexao.Execute("delete from montagem where id_venda = '000007701'")
-        Conexao.Execute("delete from venda_a where id_venda = '000007701'")
-        Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social) values ('000007701', '077002', 'CLIENTE T7')")
-        Dim f = Forms.frm_cad_controle_montagem
-        f.Show()
-        f.txt_id_venda.Text = "7701"
-        Sair(f.txt_id_venda)
-        f.cmb_equipe.Text = "EQ1"
-        f.bt_salvar.PerformClick()
-        Assert.Equal("EQ1", Ler("id_equipe", "montagem where id_venda = '000007701' and id_montagem = '000000041' and nome_cliente = 'CLIENTE T7'"))
-        vPesquisa0 = Ler("id_interno", "montagem where id_venda = '000007701'")
-        f.Rotina_Pesquisa_Montagem()
-        Assert.Equal("000000041", f.txt_id_montagem.Text)
         f.Close()
     End Sub
 
@@ -313,19 +166,10 @@ Public Class Telas
     End Sub
 
     <Fact>
-    Public Sub Pesquisas_Devolvem_A_Escolha_A_Tela_Que_As_Abriu()
+    Public Sub Pesquisa_De_Produto_Devolve_A_Escolha_A_Venda()
         Empresa()
-        Conexao.Execute("delete from permuta where id_permuta = '000077005'")
-        Conexao.Execute("insert into permuta (id_permuta, razao_social, descricao) values ('000077005', 'CLIENTE PERMUTA T7', 'TROCA T7')")
-        Forms.frm_cad_permuta.Show()
-        Forms.frm_cad_permuta.bt_pesquisar.PerformClick()
-        Dim p = Forms.frm_pesq_permuta
-        p.txt_pesquisa.Text = "CLIENTE PERMUTA T7"
-        Sair(p.txt_pesquisa)
-        Escolher(p.dbg_permuta, "000077005", "CellDoubleClick")
-        Sair(Forms.frm_cad_permuta.txt_id_permuta)
-        Assert.Equal("TROCA T7", Forms.frm_cad_permuta.txt_descricao.Text)
-        Forms.frm_cad_permuta.Close()
+        Conexao.Execute("delete from produto where id_produto = '077001'")
+        Conexao.Execute("insert into produto (id_produto, descricao) values ('077001', 'PRODUTO T7')")
         Dim v = Forms.frm_pesq_produto_venda
         v.Show()
         v.txt_pesquisa.Text = "PRODUTO T7"

@@ -2,24 +2,20 @@ Imports System.Windows.Forms
 
 ''' <summary>What the sales and service tests share: the connection, their rows put in and taken out again, typing as the user does, one value read back.</summary>
 Public MustInherit Class VendasTela
-    Implements IDisposable
+    Inherits Tela
 
-    Friend ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
     Private ReadOnly Limpeza() As String
 
     Protected Sub New(limpeza() As String, ParamArray dados() As String)
-        Assert.True(Conectar())
         vUsuario = "ADMIN"
-        vAtend_Venda = ""
-        vTipo_Agenda = ""
         Me.Limpeza = limpeza
         For Each s In limpeza.Concat(dados)
             Conexao.Execute(s)
         Next
     End Sub
 
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
-        vId_Empresa_Menu = ""
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         For Each s In Limpeza
             Conexao.Execute(s)
         Next

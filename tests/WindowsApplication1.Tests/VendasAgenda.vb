@@ -27,22 +27,14 @@ Public Class VendasAgenda
         If Empresa001 Then Conexao.Execute("insert into empresa (id_empresa, razao_social) values ('001', 'EMPRESA 001 J2')")
     End Sub
 
-    ''' <summary>
-    ''' The sales screen reads its settings from company 001: one is made for the test when the database has none.
-    ''' The salesperson's login leaves her agenda and her own-rows-only searches set: they are undone.
-    ''' </summary>
+    ''' <summary>The sales screen reads its settings from company 001: one is made for the test when the database has none.</summary>
     Public Overrides Sub Dispose()
         MyBase.Dispose()
-        vTipo_Agenda = ""
-        vAtend_Venda = ""
-        vUsuario = "ADMIN"
         If Empresa001 Then Conexao.Execute("delete from empresa where id_empresa = '001' and razao_social = 'EMPRESA 001 J2'")
     End Sub
 
     ''' <summary>The salesperson logs in (the sales screen reconnects through the login's host).</summary>
     Private Sub Entrar()
-        IO.Directory.CreateDirectory("c:/WinNet")
-        IO.File.WriteAllText("c:/WinNet/empresa.txt", "127.0.0.1")
         Forms.frm_acesso.Show()
         Forms.frm_acesso.txt_usuario.Text = "J2G"
         Forms.frm_acesso.txt_senha.Text = "j2"
