@@ -43,7 +43,7 @@ Public Class Atendimento
             p.bt_pesquisar.PerformClick()
             Assert.Equal(id, p.dbg_atendimento.Rows(0).Cells(0).Value)
             p.dbg_atendimento.CurrentCell = p.dbg_atendimento.Rows(0).Cells(0)
-            Disparar(p.dbg_atendimento, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Evento(p.dbg_atendimento, "CellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
             f.SelectNextControl(f.txt_id_atendimento, True, True, True, True)
             Assert.Equal("COZINHA", f.txt_descricao_ambiente.Text)
             f.txt_descricao_ambiente.Text = "COZINHA E DORMITORIO"
@@ -117,7 +117,7 @@ Public Class Atendimento
             f.Button1.PerformClick()
             Assert.Equal("000990001", f.dbg_pesq_os.Rows(0).Cells(0).Value)
             f.dbg_pesq_os.CurrentCell = f.dbg_pesq_os.Rows(0).Cells(0)
-            Disparar(f.dbg_pesq_os, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+            Evento(f.dbg_pesq_os, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
             Assert.Equal("PORTA DESALINHADA", f.txt_defeito_os.Text)
             f.cmb_status_os.Text = "Terminado"
             f.Button13.PerformClick()

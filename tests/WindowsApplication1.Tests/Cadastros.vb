@@ -23,6 +23,14 @@ Friend Module Cadastros
         c.GetType.GetMethod("On" & nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>Types a text into a box and leaves it with Tab (after the window events of the last dialog).</summary>
+    Sub Digitar(c As Control, texto As String)
+        Application.DoEvents()
+        c.Focus()
+        c.Text = texto
+        c.FindForm.SelectNextControl(c, True, True, True, True)
+    End Sub
+
     ''' <summary>The user leaves the box: Tab when it has the focus, else its LostFocus raised.</summary>
     Sub Sair(c As Control)
         If c.Focused Then

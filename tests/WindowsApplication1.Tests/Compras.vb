@@ -48,11 +48,11 @@ Public Class Compras
         f.txt_quantidade_transportadora.Text = "1"
         vCodEmpresaNF = "001"
         f.bt_salvar.PerformClick()
-        Assert.Equal(10.0, CDbl(Valor("valor_total_nota", "nf_compra_a where id_fornecedor = 'J4F1' and numero_nf = '000004401' and id_empresa = '001'")))
-        Assert.Equal(10.0, CDbl(Valor("valor_total", "ct_pag where id_fornecedor = 'J4F1' and id_titulo = '000004401' and id_parcela = '001' and status = 'Aberto'")))
-        Assert.Equal(4.0, CDbl(Valor("ultima_qtde_comprada", "produto where id_produto = '994401'")))
-        Assert.Equal("PRODUTO J4", Valor("descricao", "kardex where id_produto = '994401' and tipo_movimento = 'NFENTR' and quantidade = 4"))
-        Dim estoque = CDbl(Valor("estoque_b", "produto where id_produto = '994401'"))
+        Assert.Equal(10.0, CDbl(Ler("valor_total_nota", "nf_compra_a where id_fornecedor = 'J4F1' and numero_nf = '000004401' and id_empresa = '001'")))
+        Assert.Equal(10.0, CDbl(Ler("valor_total", "ct_pag where id_fornecedor = 'J4F1' and id_titulo = '000004401' and id_parcela = '001' and status = 'Aberto'")))
+        Assert.Equal(4.0, CDbl(Ler("ultima_qtde_comprada", "produto where id_produto = '994401'")))
+        Assert.Equal("PRODUTO J4", Ler("descricao", "kardex where id_produto = '994401' and tipo_movimento = 'NFENTR' and quantidade = 4"))
+        Dim estoque = CDbl(Ler("estoque_b", "produto where id_produto = '994401'"))
         Deixa(f.txt_n_nota_fiscal, "4401")
         Using New Dialogos
             Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
@@ -65,11 +65,11 @@ Public Class Compras
         Deixa(x.cmb_fornecedor, "FORNECEDOR J4")
         Deixa(x.txt_n_nota, "4401")
         x.bt_excluir.PerformClick()
-        Assert.Null(Valor("1", "nf_compra_a where id_fornecedor = 'J4F1'"))
-        Assert.Null(Valor("1", "nf_compra_b where id_fornecedor = 'J4F1'"))
-        Assert.Null(Valor("1", "ct_pag where id_fornecedor = 'J4F1'"))
-        Assert.Equal(estoque - 4, CDbl(Valor("estoque_b", "produto where id_produto = '994401'")))
-        Assert.NotNull(Valor("1", "kardex where id_produto = '994401' and tipo_movimento = 'EXNFENTR'"))
+        Assert.Null(Ler("1", "nf_compra_a where id_fornecedor = 'J4F1'"))
+        Assert.Null(Ler("1", "nf_compra_b where id_fornecedor = 'J4F1'"))
+        Assert.Null(Ler("1", "ct_pag where id_fornecedor = 'J4F1'"))
+        Assert.Equal(estoque - 4, CDbl(Ler("estoque_b", "produto where id_produto = '994401'")))
+        Assert.NotNull(Ler("1", "kardex where id_produto = '994401' and tipo_movimento = 'EXNFENTR'"))
         x.Close()
         f.Close()
     End Sub
@@ -101,8 +101,8 @@ Public Class Compras
         Assert.Equal("2", f.txt_quantidade_transportadora.Text)
         Assert.Equal("CAIXA", f.txt_especie_transportadora.Text)
         Assert.Equal("11,50", f.txt_valor_total_nota.Text)
-        Assert.Equal(3.0, CDbl(Valor("quantidade", "nf_compra_b where id_fornecedor = 'J4F1' and numero_nf = '000004402' and id_produto = '994401' and valor_total = 7.5 and ncm_sh = '94036000'")))
-        Assert.NotNull(Valor("1", "nf_compra_b where id_fornecedor = 'J4F1' and numero_nf = '000004402' and id_produto = '000000' and descricao_produto = 'PECA SEM CADASTRO'"))
+        Assert.Equal(3.0, CDbl(Ler("quantidade", "nf_compra_b where id_fornecedor = 'J4F1' and numero_nf = '000004402' and id_produto = '994401' and valor_total = 7.5 and ncm_sh = '94036000'")))
+        Assert.NotNull(Ler("1", "nf_compra_b where id_fornecedor = 'J4F1' and numero_nf = '000004402' and id_produto = '000000' and descricao_produto = 'PECA SEM CADASTRO'"))
         Assert.True(f.bt_salvar.Enabled)
         f.Close()
         IO.File.Delete(arquivo)
@@ -124,13 +124,13 @@ Public Class Compras
             Assert.Contains("Nota fiscal já lançada.", d.Textos)
         End Using
         Assert.False(f.bt_salvar.Enabled)
-        Assert.Null(Valor("1", "nf_compra_b where id_fornecedor = 'J4F1'"))
+        Assert.Null(Ler("1", "nf_compra_b where id_fornecedor = 'J4F1'"))
         f.Close()
     End Sub
 
     <Fact>
     Public Sub Requisicao_De_Compra_Grava_Acha_Altera_E_Exclui()
-        Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
+        Dim item = Ler("id_interno", "venda_b where id_venda = 'J44000001'")
         Pelo_Menu()
         Dim f = Forms.frm_cad_requisicao_compra
         f.MdiParent = Forms.frm_menu
@@ -147,14 +147,14 @@ Public Class Compras
         f.bt_adiciona_item.PerformClick()
         f.bt_salvar.PerformClick()
         Forms.frm_rel_requisicao_compra_mostra.Close()
-        Dim codigo As String = Valor("cod_requisicao", "requisicao_compra_a where id_fornecedor = 'J4F1' and id_usuario = 'J4U' and id_venda = 'J44000001'")
-        Assert.Equal(2.0, CDbl(Valor("quantidade", "requisicao_compra_b where cod_requisicao = '" & codigo & "' and id_produto = '994401' and id_ambiente = '" & item & "'")))
+        Dim codigo As String = Ler("cod_requisicao", "requisicao_compra_a where id_fornecedor = 'J4F1' and id_usuario = 'J4U' and id_venda = 'J44000001'")
+        Assert.Equal(2.0, CDbl(Ler("quantidade", "requisicao_compra_b where cod_requisicao = '" & codigo & "' and id_produto = '994401' and id_ambiente = '" & item & "'")))
         f.BeginInvoke(Sub()
                           Dim p = Forms.frm_pesq_requisicao_compra
                           For Each r As DataGridViewRow In p.dbg_requisicoes.Rows
                               If r.Cells(0).Value = codigo Then p.dbg_requisicoes.CurrentCell = r.Cells(0)
                           Next
-                          Dispara(p.dbg_requisicoes, "CellDoubleClick", New DataGridViewCellEventArgs(0, p.dbg_requisicoes.CurrentRow.Index))
+                          Evento(p.dbg_requisicoes, "CellDoubleClick", New DataGridViewCellEventArgs(0, p.dbg_requisicoes.CurrentRow.Index))
                       End Sub)
         Using d As New Dialogos
             f.bt_pesquisar.PerformClick()
@@ -170,17 +170,17 @@ Public Class Compras
         Deixa(f.txt_nome_usuario, "COMPRADOR J4")
         f.bt_salvar.PerformClick()
         Forms.frm_rel_requisicao_compra_mostra.Close()
-        Assert.Equal(#7/15/2031#, CDate(Valor("data_maxima", "requisicao_compra_a where cod_requisicao = '" & codigo & "'")))
-        Assert.Equal(1, CInt(Valor("count(*)", "requisicao_compra_b where cod_requisicao = '" & codigo & "'")))
+        Assert.Equal(#7/15/2031#, CDate(Ler("data_maxima", "requisicao_compra_a where cod_requisicao = '" & codigo & "'")))
+        Assert.Equal(1, CInt(Ler("count(*)", "requisicao_compra_b where cod_requisicao = '" & codigo & "'")))
         f.txt_cod_requisicao.Text = codigo
         f.bt_excluir.PerformClick()
-        Assert.Null(Valor("1", "requisicao_compra_a where cod_requisicao = '" & codigo & "'"))
+        Assert.Null(Ler("1", "requisicao_compra_a where cod_requisicao = '" & codigo & "'"))
         f.Close()
     End Sub
 
     <Fact>
     Public Sub Agenda_De_Compras_Marca_O_Comprado_E_Grava_O_Retorno_Da_Venda()
-        Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
+        Dim item = Ler("id_interno", "venda_b where id_venda = 'J44000001'")
         Executa("update venda_b set numero_pedido_fornecedor = '' where id_venda = 'J44000001'",
                 "insert into requisicao_compra_b (cod_requisicao, id_produto, descricao, quantidade, id_venda, id_ambiente, produto_comprado, id_fornecedor, nome_fornecedor) values ('J4R', '994401', 'PRODUTO J4', 2, 'J44000001', '" & item & "', 'Não', 'J4F1', 'FORN J4')")
         vTipo_Agenda = "Compras"
@@ -192,28 +192,28 @@ Public Class Compras
         f.TabControl1.SelectedTab = f.TabPage3
         Dim linha = f.dbg_requisicao.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value = "J4R")
         f.dbg_requisicao.CurrentCell = linha.Cells(0)
-        Dispara(f.dbg_requisicao, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, linha.Index))
+        Evento(f.dbg_requisicao, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, linha.Index))
         f.bt_produto_comprado.PerformClick()
-        Assert.Equal("Sim", Valor("produto_comprado", "requisicao_compra_b where cod_requisicao = 'J4R'"))
-        Assert.Equal("Sim", Valor("produto_comprado", "venda_b where id_venda = 'J44000001'"))
-        Assert.Equal("Produto comprado.", Valor("anotacao", "anotacao where id_venda = 'J44000001' and id_usuario = 'ADMIN'"))
+        Assert.Equal("Sim", Ler("produto_comprado", "requisicao_compra_b where cod_requisicao = 'J4R'"))
+        Assert.Equal("Sim", Ler("produto_comprado", "venda_b where id_venda = 'J44000001'"))
+        Assert.Equal("Produto comprado.", Ler("anotacao", "anotacao where id_venda = 'J44000001' and id_usuario = 'ADMIN'"))
         Assert.DoesNotContain(f.dbg_requisicao.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(1).Value = "J4R")
         f.TabControl1.SelectedTab = f.TabPage5
         f.dt_data_venda.Value = #5/10/2024#
         f.Button4.PerformClick()
         linha = f.dbg_vendas.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value = "J44000001")
         f.dbg_vendas.CurrentCell = linha.Cells(0)
-        Dispara(f.dbg_vendas, "CellContentClick", New DataGridViewCellEventArgs(0, linha.Index))
-        Dispara(f.dbg_vendas, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, linha.Index))
+        Evento(f.dbg_vendas, "CellContentClick", New DataGridViewCellEventArgs(0, linha.Index))
+        Evento(f.dbg_vendas, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, linha.Index))
         Forms.frm_agenda_compra_fb.txt_feedback.Text = "CLIENTE SATISFEITO"
         Forms.frm_agenda_compra_fb.bt_salvar.PerformClick()
-        Assert.Equal("CLIENTE SATISFEITO", Valor("feedback", "venda_a where id_venda = 'J44000001'"))
+        Assert.Equal("CLIENTE SATISFEITO", Ler("feedback", "venda_a where id_venda = 'J44000001'"))
         f.Close()
     End Sub
 
     <Fact>
     Public Sub Ordem_De_Compra_Grava_Acha_Altera_Reimprime_E_Exclui()
-        Dim item = Valor("id_interno", "venda_b where id_venda = 'J44000001'")
+        Dim item = Ler("id_interno", "venda_b where id_venda = 'J44000001'")
         Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
         vAutonumeracao_OC = "Nao"
         Dim f = Forms.frm_cad_ordem_compra
@@ -232,9 +232,9 @@ Public Class Compras
             f.bt_salvar.PerformClick()
             Assert.Equal({"Ordem de compra gravada."}, d.Textos)
         End Using
-        Assert.Equal(7.5, CDbl(Valor("valor_total", "ordem_compra_a where id_ordem_compra = '000994401' and id_empresa = '001' and id_fornecedor = 'J4F1'")))
-        Assert.Equal(3.0, CDbl(Valor("quantidade", "ordem_compra_b where id_ordem_compra = '000994401' and id_produto = '994401'")))
-        Assert.Equal(7.5, CDbl(Valor("custo_promob", "venda_b where id_venda = 'J44000001'")))
+        Assert.Equal(7.5, CDbl(Ler("valor_total", "ordem_compra_a where id_ordem_compra = '000994401' and id_empresa = '001' and id_fornecedor = 'J4F1'")))
+        Assert.Equal(3.0, CDbl(Ler("quantidade", "ordem_compra_b where id_ordem_compra = '000994401' and id_produto = '994401'")))
+        Assert.Equal(7.5, CDbl(Ler("custo_promob", "venda_b where id_venda = 'J44000001'")))
         ' Leaving the empty order number (for the search, the menu) gets the program's message.
         Using New Dialogos
             f.bt_pesquisar.PerformClick()
@@ -244,13 +244,13 @@ Public Class Compras
             Duplo(p.dbg_oc)
             Assert.Equal("FORNECEDOR J4", f.cmb_fornecedor.Text)
             Assert.Equal("PRODUTO J4", f.dbg_produto(2, 0).Value)
-            Dispara(f.dbg_produto, "CellContentDoubleClick", New DataGridViewCellEventArgs(11, 0))
-            Assert.Null(Valor("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
+            Evento(f.dbg_produto, "CellContentDoubleClick", New DataGridViewCellEventArgs(11, 0))
+            Assert.Null(Ler("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
             Assert.Equal(0, f.dbg_produto.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
             Deixa(f.txt_valor_frete, "5")
             f.txt_contato.Text = "CONTATO J4"
             f.bt_salvar.PerformClick()
-            Assert.Equal(5.0, CDbl(Valor("valor_total", "ordem_compra_a where id_ordem_compra = '000994401' and contato = 'CONTATO J4' and total_frete = 5")))
+            Assert.Equal(5.0, CDbl(Ler("valor_total", "ordem_compra_a where id_ordem_compra = '000994401' and contato = 'CONTATO J4' and total_frete = 5")))
             Pelo_Menu(Function(m) m.ReimprimirOrdemDeCompraToolStripMenuItem)
             Deixa(Forms.frm_rel_reimprimir_ordem_compra.txt_id_ordem_compra, "994401")
             Forms.frm_rel_reimprimir_ordem_compra.bt_gerar.PerformClick()
@@ -258,7 +258,7 @@ Public Class Compras
             Deixa(f.txt_id_ordem_compra, "994401")
             f.bt_excluir.PerformClick()
         End Using
-        Assert.Null(Valor("1", "ordem_compra_a where id_ordem_compra = '000994401'"))
-        Assert.Null(Valor("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
+        Assert.Null(Ler("1", "ordem_compra_a where id_ordem_compra = '000994401'"))
+        Assert.Null(Ler("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
     End Sub
 End Class

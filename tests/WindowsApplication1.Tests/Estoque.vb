@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-''' <summary>What the purchase and stock tests share: the menu open as after the login, a control's event raised as the user raises it, rows written and read back.</summary>
+''' <summary>What the purchase and stock tests share: the menu open as after the login, rows written.</summary>
 Public MustInherit Class ComprasEstoque
     Inherits Tela
 
@@ -16,19 +16,15 @@ Public MustInherit Class ComprasEstoque
         If item IsNot Nothing Then item(Forms.frm_menu).PerformClick()
     End Sub
 
-    Protected Shared Sub Dispara(c As Object, nome As String, Optional e As EventArgs = Nothing)
-        c.GetType.GetMethod("On" & nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
-    End Sub
-
     Protected Shared Sub Deixa(c As Control, Optional texto As String = Nothing)
         If texto IsNot Nothing Then c.Text = texto
-        Dispara(c, "LostFocus")
+        Evento(c, "LostFocus")
     End Sub
 
     ''' <summary>The user double-clicks the grid's first row.</summary>
     Protected Shared Sub Duplo(g As DataGridView, Optional evento As String = "CellContentDoubleClick")
         g.CurrentCell = g(0, 0)
-        Dispara(g, evento, New DataGridViewCellEventArgs(0, 0))
+        Cadastros.Evento(g, evento, New DataGridViewCellEventArgs(0, 0))
     End Sub
 
     Protected Shared Sub Executa(ParamArray sqls() As String)
@@ -37,14 +33,6 @@ Public MustInherit Class ComprasEstoque
         Next
     End Sub
 
-    ''' <summary>The first row's value of campo in "select campo from de".</summary>
-    Protected Shared Function Valor(campo As String, de As String) As Object
-        Dim r As New ADODB.Recordset
-        r.Open("select " & campo & " as v from " & de, Conexao, 2, 3)
-        Valor = If(r.EOF, Nothing, r.Fields("v").Value)
-        r.Close()
-    End Function
-
     ''' <summary>Product 994401 (stock 10 + 5) and supplier J4F1, and the sale J44000001 with one item.</summary>
     Protected Shared Function Produto_E_Venda() As Integer
         Limpa_Produto_E_Venda()
@@ -52,7 +40,7 @@ Public MustInherit Class ComprasEstoque
                 "insert into fornecedor (id_fornecedor, razao_social, nome_fantasia, cnpj) values ('J4F1', 'FORNECEDOR J4', 'FORN J4', '11222333000181')",
                 "insert into venda_a (id_venda, id_cliente, razao_social, data_venda, id_empresa) values ('J44000001', 'J4C', 'CLIENTE J4', '2024-05-10', '001')",
                 "insert into venda_b (id_venda, data_venda, descricao_produto, quantidade, numero_pedido_fornecedor, orc_val, produto_planejado, id_empresa) values ('J44000001', '2024-05-10', 'ARMARIO J4', 2, 'PJ4', 'ven', 'Nao', '001')")
-        Return CInt(Valor("id_interno", "venda_b where id_venda = 'J44000001'"))
+        Return CInt(Ler("id_interno", "venda_b where id_venda = 'J44000001'"))
     End Function
 
     Protected Shared Sub Limpa_Produto_E_Venda()
@@ -83,8 +71,8 @@ Public Class Estoque
         End Using
         f.txt_motivo.Text = "CONTAGEM"
         f.bt_salvar.PerformClick()
-        Assert.Equal(2.0, CDbl(Valor("estoque_b", "produto where id_produto = '994401'")))
-        Assert.Equal(12.0, CDbl(Valor("estoque_atual", "kardex where id_produto = '994401' and tipo_movimento = 'AVULSO-S' and id_documento = 'DOC J4'")))
+        Assert.Equal(2.0, CDbl(Ler("estoque_b", "produto where id_produto = '994401'")))
+        Assert.Equal(12.0, CDbl(Ler("estoque_atual", "kardex where id_produto = '994401' and tipo_movimento = 'AVULSO-S' and id_documento = 'DOC J4'")))
         f.Close()
     End Sub
 
@@ -102,8 +90,8 @@ Public Class Estoque
         f.txt_motivo.Text = "QUEBROU"
         Deixa(f.cmb_usuario, "ADMINISTRADOR")
         f.bt_salvar.PerformClick()
-        Assert.Equal(2.0, CDbl(Valor("quantidade", "perca_produto where id_produto = '994401' and id_venda = 'J44000001' and motivo = 'QUEBROU' and id_usuario = 'ADMIN'")))
-        Assert.Equal(13.0, CDbl(Valor("estoque_atual", "kardex where id_produto = '994401' and tipo_movimento = 'PERCPROD'")))
+        Assert.Equal(2.0, CDbl(Ler("quantidade", "perca_produto where id_produto = '994401' and id_venda = 'J44000001' and motivo = 'QUEBROU' and id_usuario = 'ADMIN'")))
+        Assert.Equal(13.0, CDbl(Ler("estoque_atual", "kardex where id_produto = '994401' and tipo_movimento = 'PERCPROD'")))
         f.bt_pesquisar.PerformClick()
         Dim p = Forms.frm_pesq_perca_produto
         Deixa(p.txt_pesquisa, "PRODUTO J4")
@@ -127,7 +115,7 @@ Public Class Estoque
         Assert.Equal("J44000001", i.txt_id_venda.Text)
         i.cmb_deposito.Text = "DEP J4 A"
         i.bt_salvar.PerformClick()
-        Assert.Equal("DEP J4 A", Valor("id_deposito", "venda_b where id_venda = 'J44000001'"))
+        Assert.Equal("DEP J4 A", Ler("id_deposito", "venda_b where id_venda = 'J44000001'"))
         i.cmb_deposito.Text = "DEP J4 A"
         Using d As New Dialogos
             i.Button1.PerformClick()
@@ -143,20 +131,20 @@ Public Class Estoque
         a.opt_total.Checked = True
         a.cmb_deposito.Text = "DEP J4 B"
         a.bt_salvar.PerformClick()
-        Assert.Equal("DEP J4 B", Valor("id_deposito", "venda_b where id_venda = 'J44000001'"))
+        Assert.Equal("DEP J4 B", Ler("id_deposito", "venda_b where id_venda = 'J44000001'"))
         Dim j = Forms.frm_cad_ajuste_deposito
         j.Show()
         Deixa(j.txt_id_venda, "J44000001")
         Assert.Equal("CLIENTE J4", j.txt_nome_cliente.Text)
         j.cmb_deposito.Text = "DEP J4 A"
         j.bt_salvar.PerformClick()
-        Assert.Equal("DEP J4 A", Valor("id_deposito", "venda_b where id_venda = 'J44000001'"))
+        Assert.Equal("DEP J4 A", Ler("id_deposito", "venda_b where id_venda = 'J44000001'"))
         j.Close()
         n.cmb_deposito.Text = "DEP J4 B"
         Using New Dialogos
             n.Button3.PerformClick()
         End Using
-        Assert.Null(Valor("1", "deposito where descricao_deposito = 'DEP J4 B'"))
+        Assert.Null(Ler("1", "deposito where descricao_deposito = 'DEP J4 B'"))
         n.Close()
     End Sub
 
@@ -171,7 +159,7 @@ Public Class Estoque
         f.Button2.PerformClick()
         f.opt_modelo_01.Checked = True
         f.Button1.PerformClick()
-        Assert.Equal(3, CInt(Valor("count(*)", "etiqueta_produto where id_codigo = '994401' and descricao = 'PRODUTO J4' and valor_venda = 7.5")))
+        Assert.Equal(3, CInt(Ler("count(*)", "etiqueta_produto where id_codigo = '994401' and descricao = 'PRODUTO J4' and valor_venda = 7.5")))
         Forms.frm_rel_etiq_prod_6080.Close()
         f.Close()
     End Sub
@@ -191,9 +179,9 @@ Public Class Estoque
         End Using
         f.bt_carregar.PerformClick()
         f.bt_salvar.PerformClick()
-        Assert.Equal(2, CInt(Valor("count(*)", "ped_romaneio where romaneio = 'PJ4' and pedido = 'J44000001' and cliente = 'CLIENTE J4' and fornecedor = 'Kless'")))
-        Assert.Null(Valor("1", "ped_romaneio where chave_unica = 'Kless'"))
-        Assert.Equal("GAVETA J4", Valor("descricao", "ped_romaneio where chave_unica = 'PJ4Kless7890000000442'"))
+        Assert.Equal(2, CInt(Ler("count(*)", "ped_romaneio where romaneio = 'PJ4' and pedido = 'J44000001' and cliente = 'CLIENTE J4' and fornecedor = 'Kless'")))
+        Assert.Null(Ler("1", "ped_romaneio where chave_unica = 'Kless'"))
+        Assert.Equal("GAVETA J4", Ler("descricao", "ped_romaneio where chave_unica = 'PJ4Kless7890000000442'"))
         Executa("delete from ped_romaneio where pedido = 'J44000001'")
     End Sub
 End Class

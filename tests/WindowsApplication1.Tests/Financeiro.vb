@@ -42,19 +42,10 @@ Partial Public Class Financeiro
         Limpar()
     End Sub
 
-    ''' <summary>Types a text into a box and leaves it with Tab (after the window events of the last dialog).</summary>
-    Private Shared Sub Digitar(c As Control, texto As String)
-        Application.DoEvents()
-        c.Focus()
-        c.Text = texto
-        c.FindForm.SelectNextControl(c, True, True, True, True)
-    End Sub
-
     ''' <summary>Clicks a grid's cell: raises its protected On&lt;evento&gt; (CellClick, CellContentClick, CellDoubleClick ...).</summary>
     Private Shared Sub Clicar(g As DataGridView, evento As String, coluna As Integer, linha As Integer)
         g.CurrentCell = g(coluna, linha)
-        Dim e As New DataGridViewCellEventArgs(coluna, linha)
-        GetType(DataGridView).GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(g, {e})
+        Cadastros.Evento(g, evento, New DataGridViewCellEventArgs(coluna, linha))
     End Sub
 
     ''' <summary>The texts of a grid's column, one per row (not the new-row line).</summary>
@@ -71,12 +62,4 @@ Partial Public Class Financeiro
                         If(rec, "'J3C001', 'CLIENTE J3'", "'J3F001', 'FORNECEDOR J3'") & ", " & Str(total) & ", " & Str(total) & ", '" & vencimento & "', '" &
                         vencimento & "', 'Aberto', '903', 'J3CC', " & If(rec, "'J3HC', 'RECEITA J3', 'C'", "'J3HD', 'DESPESA J3', 'D'") & ", 'J3K', 'CONTA J3', 'Sim', '" & permuta & "')")
     End Sub
-
-    ''' <summary>A column of the first row that "select coluna from resto" gives, or Nothing.</summary>
-    Private Shared Function Valor(coluna As String, resto As String) As Object
-        TB = New ADODB.Recordset
-        TB.Open("select " & coluna & " from " & resto, Conexao, 2, 3)
-        If TB.EOF Then Return Nothing
-        Return TB.Fields(coluna).Value
-    End Function
 End Class

@@ -24,9 +24,9 @@ Partial Public Class Financeiro
             Assert.Equal({"120,00", "D", "CENTRO J3"}, {f.txt_valor_movimento.Text, f.lbl_dc.Text, f.cmb_descricao_ccusto.Text})
             Digitar(f.txt_complemento, "")
             f.bt_salvar.PerformClick()
-            Assert.Equal(880.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
-            Assert.Equal(880.0, Valor("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 120 and complemento = 'DESPESA J3 - CONTA J3'"))
-            Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3020' and data_pagamento = '2031-07-10'"))
+            Assert.Equal(880.0, Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+            Assert.Equal(880.0, Ler("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 120 and complemento = 'DESPESA J3 - CONTA J3'"))
+            Assert.Equal("Pago", Ler("status", "ct_pag where id_titulo = '0000J3020' and data_pagamento = '2031-07-10'"))
 
             Digitar(f.cmb_conta_corrente, "J3CONTA")
             Digitar(f.txt_id_titulo, "J3020")
@@ -34,8 +34,8 @@ Partial Public Class Financeiro
             Digitar(f.txt_id_fornecedor, "")
             Assert.Equal({"45,00", "C"}, {f.txt_valor_movimento.Text, f.lbl_dc.Text})
             f.bt_salvar.PerformClick()
-            Assert.Equal(925.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
-            Assert.Equal("Pago", Valor("status", "ct_rec where id_titulo = '0000J3020'"))
+            Assert.Equal(925.0, Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+            Assert.Equal("Pago", Ler("status", "ct_rec where id_titulo = '0000J3020'"))
             f.Close()
         End Using
     End Sub
@@ -56,9 +56,9 @@ Partial Public Class Financeiro
             Next
             Assert.Equal({"250,00", "50,00"}, {f.txt_soma_titulos.Text, f.txt_diferenca.Text})
             f.bt_baixar.PerformClick()
-            Assert.Equal(2, Valor("count(*)", "ct_pag where id_titulo = '0000J3021' and status = 'Pago'"))
-            Assert.Equal(750.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
-            Assert.Equal(750.0, Valor("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and id_parcela = '002' and saldo_anterior = 900"))
+            Assert.Equal(2, Ler("count(*)", "ct_pag where id_titulo = '0000J3021' and status = 'Pago'"))
+            Assert.Equal(750.0, Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+            Assert.Equal(750.0, Ler("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and id_parcela = '002' and saldo_anterior = 900"))
             m.Close()
         End Using
     End Sub
@@ -73,7 +73,7 @@ Partial Public Class Financeiro
                 Digitar(f.cmb_conta_corrente, "J3CONTA")
                 Digitar(f.txt_id_titulo, "J3CH1")
                 f.bt_salvar.PerformClick()
-                Assert.Equal("Sim", Valor("cheque_compensado", "movimento_conta_corrente where numero_cheque = '0000J3CH1'"))
+                Assert.Equal("Sim", Ler("cheque_compensado", "movimento_conta_corrente where numero_cheque = '0000J3CH1'"))
             Next
             Assert.Equal({"Este cheque já foi compensado."}, d.Textos)
             Forms.frm_cad_cheque_compesado.Close()
@@ -114,7 +114,7 @@ Partial Public Class Financeiro
             Clicar(f.dbg_movimento_cc, "CellContentDoubleClick", 0, 1)
             f.bt_excluir.PerformClick()
             Assert.Equal({"1100,00", "1090,00"}, Coluna(f.dbg_movimento_cc, 6))
-            Assert.Equal(1090.0, Valor("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 10"))
+            Assert.Equal(1090.0, Ler("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 10"))
             f.Close()
         End Using
     End Sub

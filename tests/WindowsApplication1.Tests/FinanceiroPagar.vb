@@ -24,17 +24,17 @@ Partial Public Class Financeiro
             Digitar(f.cmb_id_fp, "FORMA J3")
             Digitar(f.cmb_descricao_historico_conta, "DESPESA J3")
             f.bt_salvar.PerformClick()
-            Assert.Equal(250.0, Valor("valor_total", "ct_pag where id_titulo = '0000J3010' and id_parcela = '001' and id_fornecedor = 'J3F001' and status = 'Aberto' and id_empresa = '903' and id_historico_conta = 'J3HD' and d_c = 'D'"))
+            Assert.Equal(250.0, Ler("valor_total", "ct_pag where id_titulo = '0000J3010' and id_parcela = '001' and id_fornecedor = 'J3F001' and status = 'Aberto' and id_empresa = '903' and id_historico_conta = 'J3HD' and d_c = 'D'"))
 
             f = Titulo_A_Pagar("1")
             Assert.Equal("250,00", f.txt_valor_total.Text)
             Assert.Equal("CENTRO J3", f.cmb_id_custo.Text)
             Digitar(f.txt_valor_desconto, "10")
             f.bt_salvar.PerformClick()
-            Assert.Equal(240.0, Valor("valor_total", "ct_pag where id_titulo = '0000J3010'"))
+            Assert.Equal(240.0, Ler("valor_total", "ct_pag where id_titulo = '0000J3010'"))
 
             Titulo_A_Pagar("1").bt_excluir.PerformClick()
-            Assert.Null(Valor("1", "ct_pag where id_titulo = '0000J3010'"))
+            Assert.Null(Ler("1", "ct_pag where id_titulo = '0000J3010'"))
             f.Close()
         End Using
     End Sub
@@ -46,11 +46,11 @@ Partial Public Class Financeiro
             Dim f = Titulo_A_Pagar("1")
             f.dt_data_pagamento.Value = #7/11/2031#
             f.bt_baixar.PerformClick()
-            Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3010' and data_pagamento = '2031-07-11'"))
+            Assert.Equal("Pago", Ler("status", "ct_pag where id_titulo = '0000J3010' and data_pagamento = '2031-07-11'"))
             f = Titulo_A_Pagar("1")
             Assert.False(f.bt_baixar.Enabled)
             f.bt_extorno.PerformClick()
-            Assert.Equal("Aberto", Valor("status", "ct_pag where id_titulo = '0000J3010'"))
+            Assert.Equal("Aberto", Ler("status", "ct_pag where id_titulo = '0000J3010'"))
             f.Close()
         End Using
     End Sub
@@ -104,9 +104,9 @@ Partial Public Class Financeiro
         f.bt_pesquisar.PerformClick()
         Assert.Equal({"001", "002"}, Coluna(f.dbg_cp, 1))
         Clicar(f.dbg_cp, "CellContentClick", 7, 0)
-        Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3012' and id_parcela = '001' and data_pagamento = '2031-07-15'"))
-        Assert.Equal(700.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
-        Assert.Equal(700.0, Valor("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 300 and nome_titular = 'TITULAR J3'"))
+        Assert.Equal("Pago", Ler("status", "ct_pag where id_titulo = '0000J3012' and id_parcela = '001' and data_pagamento = '2031-07-15'"))
+        Assert.Equal(700.0, Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+        Assert.Equal(700.0, Ler("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 300 and nome_titular = 'TITULAR J3'"))
         Assert.Equal({"002"}, Coluna(f.dbg_cp, 1))
         f.Close()
     End Sub
@@ -147,7 +147,7 @@ Partial Public Class Financeiro
             Digitar(f.cmb_razao_social, f.cmb_razao_social.Text)
             Assert.Equal("90,00", f.txt_valor_total.Text)
             f.bt_baixar.PerformClick()
-            Assert.Equal("Pago", Valor("status", "ct_pag where id_titulo = '0000J3014'"))
+            Assert.Equal("Pago", Ler("status", "ct_pag where id_titulo = '0000J3014'"))
             Assert.DoesNotContain("0000J3014", Coluna(a.dbg_agenda, 0))
             a.Close()
         End Using
@@ -185,8 +185,8 @@ Partial Public Class Financeiro
             p.Close()
             Movimento().bt_salvar.PerformClick()
             Assert.Equal({"Informar o centro de custo.", "Já existem lançamentos com este titulo para o fornecedor.", "Faltam dados."}, d.Textos)
-            Assert.Null(Valor("1", "ct_rec where id_titulo = '0000J3001'"))
-            Assert.Equal(1, Valor("count(*)", "ct_pag where id_titulo = '0000J3016'"))
+            Assert.Null(Ler("1", "ct_rec where id_titulo = '0000J3001'"))
+            Assert.Equal(1, Ler("count(*)", "ct_pag where id_titulo = '0000J3016'"))
             Forms.frm_cad_movimento_cc.Close()
         End Using
     End Sub

@@ -23,7 +23,7 @@ Partial Public Class Financeiro
             Digitar(f.cmb_id_fp, "FORMA J3")
             f.bt_salvar.PerformClick()
             Assert.Equal("", f.txt_id_titulo.Text)
-            Assert.Equal(100.5, Valor("valor_total", "ct_rec where id_titulo = '0000J3001' and id_parcela = '001' and status = 'Aberto' and id_ccusto = 'J3CC' and id_fp = 'J3FP' and id_empresa = '903'"))
+            Assert.Equal(100.5, Ler("valor_total", "ct_rec where id_titulo = '0000J3001' and id_parcela = '001' and status = 'Aberto' and id_ccusto = 'J3CC' and id_fp = 'J3FP' and id_empresa = '903'"))
 
             f = Titulo_A_Receber("1")
             Assert.Equal("CLIENTE J3", f.cmb_razao_social.Text)
@@ -31,11 +31,11 @@ Partial Public Class Financeiro
             Digitar(f.txt_valor_juros, "2")
             Assert.Equal("102,50", f.txt_valor_total.Text)
             f.bt_salvar.PerformClick()
-            Assert.Equal(102.5, Valor("valor_total", "ct_rec where id_titulo = '0000J3001'"))
+            Assert.Equal(102.5, Ler("valor_total", "ct_rec where id_titulo = '0000J3001'"))
 
             Titulo_A_Receber("1").bt_excluir.PerformClick()
             Assert.Contains("Deseja realmente excluir?", d.Textos)
-            Assert.Null(Valor("1", "ct_rec where id_titulo = '0000J3001'"))
+            Assert.Null(Ler("1", "ct_rec where id_titulo = '0000J3001'"))
             f.Close()
         End Using
     End Sub
@@ -47,11 +47,11 @@ Partial Public Class Financeiro
             Dim f = Titulo_A_Receber("1")
             f.dt_data_pagamento.Value = #7/12/2031#
             f.bt_baixar.PerformClick()
-            Assert.Equal("Pago", Valor("status", "ct_rec where id_titulo = '0000J3001' and data_pagamento = '2031-07-12'"))
+            Assert.Equal("Pago", Ler("status", "ct_rec where id_titulo = '0000J3001' and data_pagamento = '2031-07-12'"))
             f = Titulo_A_Receber("1")
             Assert.False(f.bt_baixar.Enabled)
             f.bt_extorno.PerformClick()
-            Assert.Equal("Aberto", Valor("status", "ct_rec where id_titulo = '0000J3001'"))
+            Assert.Equal("Aberto", Ler("status", "ct_rec where id_titulo = '0000J3001'"))
             f.Close()
         End Using
     End Sub
@@ -70,7 +70,7 @@ Partial Public Class Financeiro
         f.bt_pesquisar.PerformClick()
         Assert.Equal({"001", "002"}, Coluna(f.dbg_cp, 1))
         Clicar(f.dbg_cp, "CellClick", 7, 0)
-        Assert.Equal("Pago", Valor("status", "ct_rec where id_titulo = '0000J3002' and id_parcela = '001' and data_pagamento = '2031-07-15'"))
+        Assert.Equal("Pago", Ler("status", "ct_rec where id_titulo = '0000J3002' and id_parcela = '001' and data_pagamento = '2031-07-15'"))
         Assert.Equal({"002"}, Coluna(f.dbg_cp, 1))
         f.Close()
     End Sub
@@ -86,8 +86,8 @@ Partial Public Class Financeiro
             Assert.Equal("J3C001 - CLIENTE J3", f.txt_cliente.Text)
             Assert.Equal("1500,00", f.txt_valor.Text)
             f.bt_salvar.PerformClick()
-            Assert.Equal("Sim", Valor("cheque_pre_recebido", "venda_a where id_venda = '00000J3V1'"))
-            Assert.Equal(Today, Valor("liberacao_financeira_real", "acompanhamento where id_venda = '00000J3V1'"))
+            Assert.Equal("Sim", Ler("cheque_pre_recebido", "venda_a where id_venda = '00000J3V1'"))
+            Assert.Equal(Today, Ler("liberacao_financeira_real", "acompanhamento where id_venda = '00000J3V1'"))
             Digitar(f.txt_id_venda, "J3V1")
             Assert.Contains("Liberação financeira já efetuada.", d.Textos)
             f.Close()
@@ -102,7 +102,7 @@ Partial Public Class Financeiro
         Digitar(f.cmb_razao_social, "CLIENTE J3")
         f.txt_descricao.Text = "TROCA J3"
         f.bt_salvar.PerformClick()
-        Assert.Equal("J3C001", Valor("id_cliente", "permuta where id_permuta = '000000J31' and descricao = 'TROCA J3'"))
+        Assert.Equal("J3C001", Ler("id_cliente", "permuta where id_permuta = '000000J31' and descricao = 'TROCA J3'"))
 
         f.bt_pesquisar.PerformClick()
         Dim p = Forms.frm_pesq_permuta
@@ -114,11 +114,11 @@ Partial Public Class Financeiro
         Assert.Equal("TROCA J3", f.txt_descricao.Text)
         f.txt_descricao.Text = "TROCA J3 ALTERADA"
         f.bt_salvar.PerformClick()
-        Assert.Equal("TROCA J3 ALTERADA", Valor("descricao", "permuta where id_permuta = '000000J31'"))
+        Assert.Equal("TROCA J3 ALTERADA", Ler("descricao", "permuta where id_permuta = '000000J31'"))
 
         Digitar(f.txt_id_permuta, "J31")
         f.bt_excluir.PerformClick()
-        Assert.Null(Valor("1", "permuta where id_permuta = '000000J31'"))
+        Assert.Null(Ler("1", "permuta where id_permuta = '000000J31'"))
         f.Close()
     End Sub
 
@@ -132,13 +132,13 @@ Partial Public Class Financeiro
             Dim f = Forms.frm_cad_permuta
             Digitar(f.txt_id_permuta, "J32")
             f.bt_baixar.PerformClick()
-            Assert.Equal("Pago", Valor("status", "ct_rec where id_permuta = '000000J32'"))
-            Assert.Equal("Pago", Valor("status", "ct_pag where id_permuta = '000000J32'"))
+            Assert.Equal("Pago", Ler("status", "ct_rec where id_permuta = '000000J32'"))
+            Assert.Equal("Pago", Ler("status", "ct_pag where id_permuta = '000000J32'"))
             Assert.True(f.Painel1.Visible)
             f.cmb_conta_corrente.Text = "J3CONTA"
             f.bt_ok.PerformClick()
-            Assert.Equal(1170.0, Valor("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
-            Assert.Equal(1170.0, Valor("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 30 and saldo_anterior = 1200"))
+            Assert.Equal(1170.0, Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+            Assert.Equal(1170.0, Ler("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 30 and saldo_anterior = 1200"))
             f.Close()
         End Using
     End Sub

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-''' <summary>What the sales and service tests share: the connection, their rows put in and taken out again, typing as the user does, one value read back.</summary>
+''' <summary>What the sales and service tests share: their rows put in and taken out again, a grid's row picked, one value read back.</summary>
 Public MustInherit Class VendasTela
     Inherits Tela
 
@@ -21,28 +21,16 @@ Public MustInherit Class VendasTela
         Next
     End Sub
 
-    ''' <summary>Types into a box and leaves it, as the user does.</summary>
-    Protected Shared Sub Digitar(c As Control, texto As String)
-        c.Focus()
-        c.Text = texto
-        c.FindForm.SelectNextControl(c, True, True, True, True)
-    End Sub
-
     ''' <summary>A control the form keeps private, by its name.</summary>
     Protected Shared Function Ctl(f As Form, nome As String) As Object
         Return f.Controls.Find(nome, True)(0)
     End Function
 
-    ''' <summary>Raises a control's event that only the mouse raises, e.g. a grid's double-click.</summary>
-    Protected Shared Sub Disparar(c As Object, metodo As String, e As EventArgs)
-        c.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
-    End Sub
-
     ''' <summary>Double-clicks the grid's row whose cell in the column holds the value, as the user picks it.</summary>
-    Protected Shared Sub Escolher(g As DataGridView, coluna As Integer, valor As String, Optional evento As String = "OnCellContentDoubleClick")
+    Protected Shared Sub Escolher(g As DataGridView, coluna As Integer, valor As String, Optional evento As String = "CellContentDoubleClick")
         Dim linha = g.Rows.Cast(Of DataGridViewRow).First(Function(l) valor = l.Cells(coluna).Value & "").Index
         g.CurrentCell = g.Rows(linha).Cells(0)
-        Disparar(g, evento, If(evento = "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, linha, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), New DataGridViewCellEventArgs(0, linha)))
+        Cadastros.Evento(g, evento, If(evento = "CellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, linha, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), New DataGridViewCellEventArgs(0, linha)))
     End Sub
 
     ''' <summary>Column v of the query's first row.</summary>
@@ -104,7 +92,7 @@ Public Class Vendas
             Dim f = Pedido()
             Dim orc As String = f.txt_id_orcamento.Text
             f.dbg_produto.CurrentCell = f.dbg_produto.Rows(0).Cells(1)
-            Disparar(f.dbg_produto, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(1, 0))
+            Evento(f.dbg_produto, "CellContentDoubleClick", New DataGridViewCellEventArgs(1, 0))
             Digitar(f.txt_quantidade, "3")
             f.bt_adicionar_produto.PerformClick()
             Assert.Equal("300,00", f.txt_total.Text)

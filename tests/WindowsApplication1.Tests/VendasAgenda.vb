@@ -59,7 +59,7 @@ Public Class VendasAgenda
             v.BT_SALVAR.PerformClick()
             Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'orc' and id_cliente = '990204' and id_empresa = '992' and total_geral = 1000")
             v.bt_pesq_orcamento.PerformClick()
-            Escolher(Forms.frm_cad_vendas_pesq.dbg_pesquisa, 0, orc, "OnCellMouseDoubleClick")
+            Escolher(Forms.frm_cad_vendas_pesq.dbg_pesquisa, 0, orc, "CellMouseDoubleClick")
             v.SelectNextControl(v.TXT_ID_ORCAMENTO, True, True, True, True)
             Assert.Equal({"1000,00", "ARMARIO J2"}, {v.TXT_TOTAL_GERAL.Text, v.DBG_PRODUTOS.Rows(0).Cells(1).Value})
 
@@ -74,7 +74,7 @@ Public Class VendasAgenda
             Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
             Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 500"))
             v.bt_pesq_venda.PerformClick()
-            Escolher(Forms.frm_cad_vendas_pesq.dbg_pesquisa, 1, venda, "OnCellMouseDoubleClick")
+            Escolher(Forms.frm_cad_vendas_pesq.dbg_pesquisa, 1, venda, "CellMouseDoubleClick")
             v.SelectNextControl(v.TXT_ID_VENDA, True, True, True, True)
             Assert.Equal({"CLIENTE AGENDA J2", "1000,00"}, {v.CMB_NOME_CLIENTE.Text, v.TXT_TOTAL_GERAL.Text})
             v.Close()
@@ -95,14 +95,14 @@ Public Class VendasAgenda
             g.txt_venda_inicial.Text = "990000904"
             g.txt_venda_final.Text = "990000904"
             g.btn_pesquisar.PerformClick()
-            Escolher(g.dbg_venda, 0, "990000904", "OnCellContentClick")
+            Escolher(g.dbg_venda, 0, "990000904", "CellContentClick")
             g.bt_contrato_ok.PerformClick()
             Assert.Equal("Sim", Valor("select contrato_ok v from venda_a where id_venda = '990000904'"))
             g.TabControl1.SelectedTab = g.TabPage9
             g.txt_descricao_observacao.Text = "LIGAR PARA O CLIENTE J2"
             g.bt_salvar_anotacao.PerformClick()
             Dim id As String = Valor("select id_interno v from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2' and resolvido = 'Nao'").ToString
-            Escolher(g.dbg_anotacao, 4, id, "OnCellContentClick")
+            Escolher(g.dbg_anotacao, 4, id, "CellContentClick")
             g.bt_excluir_anotacao.PerformClick()
             Assert.DoesNotContain(g.dbg_anotacao.Rows.Cast(Of DataGridViewRow), Function(l) id = l.Cells(4).Value & "")
             Assert.Equal("Sim", Valor("select resolvido v from anotacao where id_interno = " & id))

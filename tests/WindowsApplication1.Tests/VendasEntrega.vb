@@ -46,7 +46,7 @@ Public Class VendasEntrega
                 p.txt_pesquisa.Text = "990000903"
                 p.bt_pesquisar.PerformClick()
                 p.dbg_montagem.CurrentCell = p.dbg_montagem.Rows(0).Cells(0)
-                Disparar(p.dbg_montagem, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+                Evento(p.dbg_montagem, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
                 Assert.Equal("000990001", c.txt_id_montagem.Text)
                 If acao = "excluir" Then Exit For
                 c.txt_ambiente.Text = "COZINHA PLANEJADA J2"
@@ -174,7 +174,7 @@ Public Class VendasEntrega
             Assert.Equal("50,00", c.txt_custo_anterior.Text)
             c.txt_id_interno.Text = Item
             c.dbg_custo_adicional.CurrentCell = c.dbg_custo_adicional.Rows(0).Cells(0)
-            Disparar(c.dbg_custo_adicional, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+            Evento(c.dbg_custo_adicional, "CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
             c.Close()
             Forms.frm_menu.Close()
         End Using
