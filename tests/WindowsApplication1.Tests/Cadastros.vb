@@ -1,10 +1,10 @@
 Imports System.Windows.Forms
 
-''' <summary>What the registration tests share: the menu open as after the login, a control's event raised as the user raises it, a search screen's row chosen, one value read back.</summary>
+''' <summary>What the tests share: the menu open as after the login, a control's event raised and a box typed in as the user does, a search screen's row chosen, one value read back.</summary>
 Friend Module Cadastros
     Friend ReadOnly Forms As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
 
-    ''' <summary>The menu, opened by logging in as ADMIN through frm_acesso as the user does (once), has one of its items clicked.</summary>
+    ''' <summary>The menu, opened by logging in as ADMIN through frm_acesso as the user does (when it is not open), has one of its items clicked.</summary>
     Sub Menu(Optional item As Func(Of frm_menu, ToolStripItem) = Nothing)
         If Not Forms.frm_menu.Visible Then
             Conexao.Close()
@@ -89,7 +89,10 @@ Public MustInherit Class Tela
         Reserva = New Dialogos
     End Sub
 
-    ''' <summary>Every screen the program or the test opened is disposed, answering what it asks.</summary>
+    ''' <summary>
+    ''' Every screen the program or the test opened is disposed, answering what it asks; their fonts are
+    ''' finalized here, not on the finalizer thread while a test draws (libgdiplus's fonts are not thread-safe).
+    ''' </summary>
     Private Shared Sub Fechar()
         Using New Dialogos
             For Each c In GetType(WindowsApplication1.My.MyProject.MyForms).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -99,6 +102,8 @@ Public MustInherit Class Tela
                 f.Dispose()
             Next
         End Using
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose

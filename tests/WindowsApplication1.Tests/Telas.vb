@@ -13,7 +13,7 @@ Public Class Telas
         f.Close()
     End Function
 
-    ''' <summary>Connected, with company 077 chosen in the menu as after the login.</summary>
+    ''' <summary>Company 077 chosen in the menu as after the login.</summary>
     Private Shared Sub Empresa()
         Conexao.Execute("delete from empresa where id_empresa = '077'")
         Conexao.Execute("insert into empresa (id_empresa, razao_social, prox_montagem, prox_pos_venda, prox_recibo) values ('077', 'EMPRESA T7', '41', '5', '9')")
