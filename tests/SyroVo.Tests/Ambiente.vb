@@ -16,16 +16,6 @@ Public Class Ambiente
     ''' <summary>Closes the message boxes the library shows on failure, so that a broken job fails its test instead of waiting for a click.</summary>
     Private ReadOnly Vigia As New Threading.Timer(AddressOf Fechar, Nothing, 3000, 3000)
 
-    Private Const Certificado As String = "set -e; cd $(mktemp -d)
-openssl req -x509 -newkey rsa:2048 -nodes -keyout ca.key -out ca.pem -days 30 -subj '/CN=AC TESTE' -addext basicConstraints=critical,CA:TRUE -addext keyUsage=critical,keyCertSign 2>/dev/null
-openssl req -newkey rsa:2048 -nodes -keyout c.key -out c.csr -subj '/CN=EMPRESA TESTE:11222333000181' 2>/dev/null
-printf 'keyUsage=critical,digitalSignature\nextendedKeyUsage=clientAuth\n' > ext
-openssl x509 -req -in c.csr -CA ca.pem -CAkey ca.key -CAcreateserial -days 30 -extfile ext -out c.cer 2>/dev/null
-openssl pkcs12 -export -in c.cer -inkey c.key -out c.pfx -passout pass:1234 -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1
-certmgr -add -c My c.cer >/dev/null; certmgr -importKey -c -p 1234 My c.pfx >/dev/null
-t=~/.config/.mono/new-certs/Trust; mkdir -p $t; cp ca.pem $t/$(openssl x509 -in ca.pem -noout -subject_hash).0
-pwd"
-
     Public Sub New()
         If Environment.GetEnvironmentVariable("MONO_IOMAP") <> "all" Then Throw New InvalidOperationException("SyroVo writes Windows paths: run the tests with MONO_IOMAP=all (tests/run)")
         If Directory.Exists(Pasta) Then Directory.Delete(Pasta, True)
@@ -37,12 +27,12 @@ pwd"
             File.Copy(xsd, Path.Combine(Pasta, "nfe/schemas", Path.GetFileName(xsd)))
         Next
 
+        Dim raiz As String = bin
+        Do Until Directory.Exists(Path.Combine(raiz, "stubs")) : raiz = Path.GetDirectoryName(raiz) : Loop
         ' certmgr now and then stores a key that Mono's store does not join to its certificate: make another.
         Dim serie As String = ""
         For i As Integer = 1 To 5
-            Dim sh As Process = Process.Start(New ProcessStartInfo("bash") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
-            sh.StandardInput.Write(Certificado)
-            sh.StandardInput.Close()
+            Dim sh As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(raiz, "tests/certificado") & """ TESTE") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim dirCert As String = sh.StandardOutput.ReadToEnd.Trim
             sh.WaitForExit()
             serie = New X509Certificate2(Path.Combine(dirCert, "c.cer")).SerialNumber
@@ -66,8 +56,6 @@ pwd"
         r.Close()
 
         If Not Escutando() Then
-            Dim raiz As String = bin
-            Do Until Directory.Exists(Path.Combine(raiz, "stubs")) : raiz = Path.GetDirectoryName(raiz) : Loop
             Sefaz = Process.Start(New ProcessStartInfo("mono", Path.Combine(raiz, "stubs/Sefaz/bin/Debug/Sefaz.exe") & " 40100") With {.UseShellExecute = False})
             For i As Integer = 1 To 100
                 If Escutando() Then Exit For

@@ -11,16 +11,10 @@ Public Class NfeAmbiente
     Implements IDisposable
 
     Private ReadOnly Sefaz As Process
-    Private Const Certificado As String = "set -e; cd $(mktemp -d)
-openssl req -x509 -newkey rsa:2048 -nodes -keyout ca.key -out ca.pem -days 30 -subj '/CN=AC PROGRAMA' -addext basicConstraints=critical,CA:TRUE -addext keyUsage=critical,keyCertSign 2>/dev/null
-openssl req -newkey rsa:2048 -nodes -keyout c.key -out c.csr -subj '/CN=EMPRESA PROGRAMA:11222333000181' 2>/dev/null
-printf 'keyUsage=critical,digitalSignature\nextendedKeyUsage=clientAuth\n' > ext
-openssl x509 -req -in c.csr -CA ca.pem -CAkey ca.key -CAcreateserial -days 30 -extfile ext -out c.cer 2>/dev/null
-openssl pkcs12 -export -in c.cer -inkey c.key -out c.pfx -passout pass:1234 -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1
-certmgr -add -c My c.cer >/dev/null; certmgr -importKey -c -p 1234 My c.pfx >/dev/null
-t=~/.config/.mono/new-certs/Trust; mkdir -p $t; cp ca.pem $t/$(openssl x509 -in ca.pem -noout -subject_hash).0"
 
     Public Sub New()
+        Dim raiz As String = Directory.GetCurrentDirectory()
+        Do Until Directory.Exists(Path.Combine(raiz, "stubs")) : raiz = Path.GetDirectoryName(raiz) : Loop
         Dim cert As X509Certificate2 = Nothing
         ' One certificate of this name in the store (TalroLio takes the first of the name); certmgr now and
         ' then stores a key that Mono's store does not join to its certificate: make another.
@@ -29,9 +23,7 @@ t=~/.config/.mono/new-certs/Trust; mkdir -p $t; cp ca.pem $t/$(openssl x509 -in 
             loja.Open(OpenFlags.ReadWrite)
             loja.RemoveRange(loja.Certificates.Find(X509FindType.FindBySubjectName, "EMPRESA PROGRAMA", False))
             loja.Close()
-            Dim sh As Process = Process.Start(New ProcessStartInfo("bash") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
-            sh.StandardInput.Write(Certificado)
-            sh.StandardInput.Close()
+            Dim sh As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(raiz, "tests/certificado") & """ PROGRAMA") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             sh.StandardOutput.ReadToEnd()
             loja.Open(OpenFlags.ReadOnly)
             cert = loja.Certificates.Find(X509FindType.FindBySubjectName, "EMPRESA PROGRAMA", False)(0)
@@ -39,8 +31,6 @@ t=~/.config/.mono/new-certs/Trust; mkdir -p $t; cp ca.pem $t/$(openssl x509 -in 
         Loop
         Dim dados As String = Path.Combine(Path.GetTempPath(), "sefaz-programa")
         If Directory.Exists(dados) Then Directory.Delete(dados, True)
-        Dim raiz As String = Directory.GetCurrentDirectory()
-        Do Until Directory.Exists(Path.Combine(raiz, "stubs")) : raiz = Path.GetDirectoryName(raiz) : Loop
         Sefaz = Process.Start(New ProcessStartInfo("mono", Path.Combine(raiz, "stubs/Sefaz/bin/Debug/Sefaz.exe") & " 40109 " & dados) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Sefaz.StandardOutput.ReadLine()
 

@@ -1,7 +1,9 @@
 using System;
 using System.Diagnostics;
 using System.IO;
+using System.Linq;
 using System.Net.Sockets;
+using System.Security.Cryptography.X509Certificates;
 using System.Threading;
 using Microsoft.Win32;
 
@@ -32,12 +34,21 @@ openssl x509 -in c.pem -noout -serial | cut -d= -f2";
             foreach (string d in new[] { "SIGNED", "BAK", "XML/SIGNED", "XML/BAK", "inu" }) Directory.CreateDirectory(Path.Combine(Pasta, d));
             Environment.SetEnvironmentVariable("NFEDEL_LOG", Path.Combine(Pasta, "nfedel.log"));
 
-            Process sh = Process.Start(new ProcessStartInfo("bash") { UseShellExecute = false, RedirectStandardInput = true, RedirectStandardOutput = true });
-            sh.StandardInput.Write(Certificado);
-            sh.StandardInput.Close();
-            Serie = sh.StandardOutput.ReadToEnd().Trim();
-            sh.WaitForExit();
-            if (sh.ExitCode != 0) throw new InvalidOperationException("certificado de teste não criado");
+            // certmgr now and then stores a key that Mono's store does not join to its certificate: make another.
+            for (int i = 0; i < 5; i++)
+            {
+                Process sh = Process.Start(new ProcessStartInfo("bash") { UseShellExecute = false, RedirectStandardInput = true, RedirectStandardOutput = true });
+                sh.StandardInput.Write(Certificado);
+                sh.StandardInput.Close();
+                Serie = sh.StandardOutput.ReadToEnd().Trim();
+                sh.WaitForExit();
+                if (sh.ExitCode != 0) throw new InvalidOperationException("certificado de teste não criado");
+                X509Store loja = new X509Store("My", StoreLocation.CurrentUser);
+                loja.Open(OpenFlags.ReadOnly);
+                bool comChave = loja.Certificates.Find(X509FindType.FindBySerialNumber, Serie, false).Cast<X509Certificate2>().Any(c => c.HasPrivateKey);
+                loja.Close();
+                if (comChave) break;
+            }
 
             string[][] chaves = {
                 new[] { @"SOFTWARE\nfecsharp", "TipoAssinatura", Serie, "PathSchema", Pasta, "OrgaoGerador", "", "PathErro", Pasta },
