@@ -520,6 +520,23 @@ Public Class Alsalia_Sintegra
         End Try
     End Function
     Function Registro_90(Optional ByVal CNPJ As String = "", Optional ByVal Inscricao As String = "", Optional ByVal Tipo50 As String = "", Optional ByVal Tipo54 As String = "", Optional ByVal Tipo60 As String = "", Optional ByVal Tipo75 As String = "", Optional ByVal Tipo88 As String = "", Optional ByVal TotalRegistroArquivo As String = "") As Boolean Implements TalroLioSintegra.Registro_90
+        Try
+            Me.TextoSintegra = "90"
+            Me.TextoSintegra = Me.TextoSintegra & Me.ZeroEsquerda(Me.LpNumero(CNPJ), 14)
+            Me.TextoSintegra = Me.TextoSintegra & Me.ZeroEsquerda(Me.LpNumero(Inscricao), 14)
+            ' One pair of type (2) and count (8) for each type the file holds, then 99 with the
+            ' file's total. Six pairs fit before position 126, which holds the number of 90 lines.
+            Dim Tipos() As String = {"50", "54", "60", "75", "88"}
+            Dim Totais() As String = {Tipo50, Tipo54, Tipo60, Tipo75, Tipo88}
+            For i As Integer = 0 To 4
+                If Val(Me.LpNumero(Totais(i))) > 0 Then Me.TextoSintegra = Me.TextoSintegra & Tipos(i) & Me.ZeroEsquerda(Me.LpNumero(Totais(i)), 8)
+            Next
+            Me.TextoSintegra = Me.TextoSintegra & "99" & Me.ZeroEsquerda(Me.LpNumero(TotalRegistroArquivo), 8)
+            Me.TextoSintegra = Me.Direita(Me.TextoSintegra, 125) & "1"
+            Me.GravaArquivo(Me.ArquivoSintegra, Me.TextoSintegra)
+        Catch objException As Exception
+            MsgBox("Erro no sistema Função Registro 90: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
+        End Try
     End Function
     ''' <summary>
     ''' Builds a new file holding the whole NFe report followed by the ECF report's lines, minus its

@@ -46,6 +46,19 @@ Public Class ArquivosTestes
         Assert.EndsWith("2024010120240131331", l(0))
     End Sub
 
+    ''' <summary>Record 90 closes the file: the count of each type written, then 99 with every line, itself included.</summary>
+    <Fact>
+    Public Sub Sintegra_Encerrado_Pelo_Registro_90()
+        Dim s As New Global.TalroLio.Alsalia_Sintegra With {.ArquivoSintegra = Ambiente.Pasta & "sintegra-90.txt"}
+        s.Registro_10("11222333000181", "111111111111", "EMPRESA TESTE", "SAO PAULO", "SP", "1133334444", "01/01/2024", "31/01/2024", "3", "3", "1")
+        s.Registro_50("99888777000100", "ISENTO", "10/01/2024", "SP", "55", "1", "123", "5102", "P", 100, 100, 18, 0, 0, 18, "N")
+        s.Registro_50("99888777000100", "ISENTO", "11/01/2024", "SP", "55", "1", "124", "5102", "P", 50, 50, 9, 0, 0, 18, "N")
+        s.Registro_90("11222333000181", "111111111111", "2", "", "", "", "", "4")
+        Dim l() As String = File.ReadAllLines(s.ArquivoSintegra)
+        Assert.Equal({"10", "50", "50", "90"}, l.Select(Function(x) x.Substring(0, 2)))
+        Assert.Equal("90" & "11222333000181" & "00111111111111" & "50" & "00000002" & "99" & "00000004" & Space(75) & "1", l.Last)
+    End Sub
+
     ''' <summary>The product table of the PAF, then its MD5 and the EAD line signed with a new key pair.</summary>
     <Fact>
     Public Sub PAF_Tabela_De_Produtos_Assinada()
