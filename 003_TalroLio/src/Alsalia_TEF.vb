@@ -866,12 +866,12 @@ Imports System.Runtime.InteropServices
 
             ' Limpa 
             If File.Exists(Resposta & "INTPOS.001") Then File.Delete(Resposta & "INTPOS.001")
-            If File.Exists(Resposta & "INTPOS.Bak") Then File.Delete(Resposta & "INTPOS.Bak")
+            If File.Exists(Resposta & "INTPOS.BAK") Then File.Delete(Resposta & "INTPOS.BAK")
             If File.Exists(Resposta & "ATIVO.001") Then File.Delete(Resposta & "ATIVO.001")
             If File.Exists(Resposta & "INTPOS.STS") Then File.Delete(Resposta & "INTPOS.STS")
             If File.Exists(Resposta & "IMPRIME.TXT") Then File.Delete(Resposta & "IMPRIME.TXT")
             If File.Exists(Requisicao & "INTPOS.001") Then File.Delete(Requisicao & "INTPOS.001")
-            If File.Exists(Requisicao & "INTPOS.Bak") Then File.Delete(Requisicao & "INTPOS.Bak")
+            If File.Exists(Requisicao & "INTPOS.BAK") Then File.Delete(Requisicao & "INTPOS.BAK")
             If File.Exists(Requisicao & "INTPOS.STS") Then File.Delete(Requisicao & "INTPOS.STS")
             If File.Exists(Requisicao & "IMPRIME.TXT") Then File.Delete(Requisicao & "IMPRIME.TXT")
         Catch exp As Exception

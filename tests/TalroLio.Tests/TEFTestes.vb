@@ -5,7 +5,7 @@
 Public Class TEFTestes
     Implements IClassFixture(Of Ambiente)
 
-    Private ReadOnly Pedidos As New List(Of String)
+    Private ReadOnly Pedidos As New List(Of String), Ids As New List(Of String)
 
     ''' <summary>Answers each INTPOS.001 request: a CRT with an approved payment, every request with INTPOS.STS.</summary>
     Private Sub Gerenciador(req As String, resp As String)
@@ -18,6 +18,7 @@ Public Class TEFTestes
             Dim cmd As String = l(0).Substring(10), id As String = l.First(Function(x) x.StartsWith("001-000")).Substring(10)
             SyncLock Pedidos
                 Pedidos.Add(cmd)
+                Ids.Add(id)
             End SyncLock
             If cmd = "CRT" Then File.WriteAllLines(resp & "INTPOS.001", {"000-000 = CRT", "001-000 = " & id, "002-000 = 123", "003-000 = 1000", "009-000 = 0", "010-000 = REDE", "012-000 = 9876", "027-000 = FIN", "029-001 = ""COMPROVANTE""", "999-999 = 0"})
             File.WriteAllText(resp & "INTPOS.STS", "999-999 = 0")
@@ -39,5 +40,23 @@ Public Class TEFTestes
         t.TEFConfirma()
         Assert.Equal({"ATV", "CRT", "CNF"}, Pedidos)
         Assert.Equal({"Bematech_FI_AbreComprovanteNaoFiscalVinculado", "Bematech_FI_UsaComprovanteNaoFiscalVinculado", "Bematech_FI_FechaComprovanteNaoFiscalVinculado"}, Ambiente.Chamadas().Where(Function(n) n.Contains("Vinculado")))
+    End Sub
+
+    ''' <summary>Two payments in a row: each confirmation carries its own payment's id.</summary>
+    <Fact>
+    Public Sub Dois_Pagamentos_Seguidos()
+        Dim d As String = Ambiente.Pasta & "tef2/"
+        Directory.CreateDirectory(d & "req")
+        Directory.CreateDirectory(d & "resp")
+        Dim g As New Threading.Thread(Sub() Gerenciador(d & "req/", d & "resp/")) With {.IsBackground = True}
+        g.Start()
+        Dim t As New Global.TalroLio.Alsalia_TEF With {.Impressora = "BEMATECH", .Requisicao = d & "req/", .Resposta = d & "resp/", .TEFVia = 1}
+        For i As Integer = 1 To 2
+            Assert.True(t.TEFTransacao("CRT", "10,00", "123"))
+            t.TEFConfirma()
+        Next
+        Assert.Equal({"ATV", "CRT", "CNF", "ATV", "CRT", "CNF"}, Pedidos)
+        Assert.Equal({Ids(1), Ids(4)}, {Ids(2), Ids(5)})
+        Assert.NotEqual(Ids(1), Ids(4))
     End Sub
 End Class
