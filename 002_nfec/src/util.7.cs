@@ -95,7 +95,7 @@ namespace nfec
             arquivoErro.WriteLine("Coluna: " + e.Exception.LinePosition.ToString());
             arquivoErro.WriteLine("Linha: " + e.Exception.LineNumber.ToString());
             arquivoErro.Close();
-            regDiretorio.Close();
+            // regDiretorio stays open: under Mono closing it also closes the caller's key on the same path.
         }
         #endregion
 

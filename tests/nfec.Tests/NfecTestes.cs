@@ -1,7 +1,11 @@
 using System;
+using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using System.Security.Cryptography.X509Certificates;
 using System.Security.Cryptography.Xml;
+using System.Threading;
+using System.Windows.Forms;
 using System.Xml;
 using Microsoft.Win32;
 using Xunit;
@@ -68,6 +72,37 @@ namespace nfec.Tests
                 "<xs:attribute name=\"Id\" type=\"xs:ID\"/></xs:complexType></xs:element><xs:any namespace=\"http://www.w3.org/2000/09/xmldsig#\" processContents=\"skip\"/>" +
                 "</xs:sequence><xs:attribute name=\"versao\"/></xs:complexType></xs:element></xs:schema>");
             Assert.True(NF.ValidarArquivoXML(P + @"\SIGNED\canc.xml", "canc.xsd"));
+        }
+
+        [Fact]
+        public void Validacao_De_Arquivo_Invalido()
+        {
+            File.WriteAllText(P + "/inval.xsd", "<xs:schema xmlns:xs=\"http://www.w3.org/2001/XMLSchema\" targetNamespace=\"urn:t\" elementFormDefault=\"qualified\">" +
+                "<xs:element name=\"a\"><xs:complexType><xs:sequence><xs:element name=\"b\"/></xs:sequence></xs:complexType></xs:element></xs:schema>");
+            File.WriteAllText(P + "/inval.xml", "<a xmlns=\"urn:t\"><c/></a>");
+            // Whoever sits at the screen reads the window the library shows and closes it.
+            List<string> janelas = new List<string>();
+            new Thread(() =>
+            {
+                while (janelas.Count == 0)
+                {
+                    Thread.Sleep(100);
+                    try
+                    {
+                        foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Visible && f.Tag == null).ToArray())
+                        {
+                            f.Tag = "lida";
+                            f.BeginInvoke(new Action(() => { janelas.Add(f is frmMsg m ? m.txtMsg.Text : f.GetType().Name); f.DialogResult = DialogResult.Cancel; }));
+                        }
+                    }
+                    catch (InvalidOperationException) { }
+                }
+            }) { IsBackground = true }.Start();
+            Assert.False(NF.ValidarArquivoXML(P + @"\inval.xml", "inval.xsd"));
+            Assert.Single(janelas);
+            Assert.StartsWith("Erro: ", janelas[0]);
+            Assert.Contains("Linha: 1", janelas[0]);
+            Assert.False(File.Exists(P + "/ValidaArq.txt"));
         }
 
         [Fact]
