@@ -260,8 +260,10 @@ Partial Public Class frm_cad_ordem_compra
                     End If
 
                     ' The sale item this line came from is assigned the chosen supplier.
-                    sql = "update venda_b set id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "', razao_social = '" & Texto_Sql(cmb_fornecedor.Text) & "' where id_interno = '" & CInt(txt_id_interno_venda.Text) & "'"
-                    Conexao.Execute(sql)
+                    If txt_id_interno_venda.Text <> "" Then
+                        sql = "update venda_b set id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "', razao_social = '" & Texto_Sql(cmb_fornecedor.Text) & "' where id_interno = '" & CInt(txt_id_interno_venda.Text) & "'"
+                        Conexao.Execute(sql)
+                    End If
 
 
                     Call Limpar_Form_B()
@@ -396,14 +398,17 @@ Partial Public Class frm_cad_ordem_compra
             sql = "update ordem_compra_b set quantidade = '" & Replace(QTD, ",", ".") & "', valor_unitario = '" & Replace(VLRUNIT, ",", ".") & "',valor_total = '" & Replace(VLRTOTAL, ",", ".") & "',total_ipi = '" & Replace(VLRIPI, ",", ".") & "', numero_pedido_fornecedor = '" & Texto_Sql(dbg_produto.Rows(x).Cells(10).Value) & "' where id_interno = '" & CInt(dbg_produto.Rows(x).Cells(0).Value) & "'"
             Conexao.Execute(sql)
 
-            ' The sale item's cost is set to the line total without IPI.
-            sql = "update venda_b set custo_promob = '" & Replace(VLRTOTAL, ",", ".") & "', numero_pedido_fornecedor = '" & Texto_Sql(dbg_produto.Rows(x).Cells(10).Value) & "' where id_interno = '" & CInt(dbg_produto.Rows(x).Cells(9).Value) & "'"
-            Conexao.Execute(sql)
+            ' A line with no sale item has no sale item or requisition line to mark.
+            If dbg_produto.Rows(x).Cells(9).Value <> "" Then
+                ' The sale item's cost is set to the line total without IPI.
+                sql = "update venda_b set custo_promob = '" & Replace(VLRTOTAL, ",", ".") & "', numero_pedido_fornecedor = '" & Texto_Sql(dbg_produto.Rows(x).Cells(10).Value) & "' where id_interno = '" & CInt(dbg_produto.Rows(x).Cells(9).Value) & "'"
+                Conexao.Execute(sql)
 
-            ' The requisition line is matched by id_ambiente against the sale item id from column
-            ' 9.
-            sql = "update requisicao_compra_b set produto_comprado = 'Sim' where id_ambiente = '" & Texto_Sql(dbg_produto.Rows(x).Cells(9).Value) & "'"
-            Conexao.Execute(sql)
+                ' The requisition line is matched by id_ambiente against the sale item id from column
+                ' 9.
+                sql = "update requisicao_compra_b set produto_comprado = 'Sim' where id_ambiente = '" & Texto_Sql(dbg_produto.Rows(x).Cells(9).Value) & "'"
+                Conexao.Execute(sql)
+            End If
 
 
         Next
@@ -495,6 +500,117 @@ Partial Public Class frm_cad_ordem_compra
         If txt_valor_frete.Text = "" Then txt_valor_frete.Text = "0,00"
         txt_valor_frete.Text = CDbl(txt_valor_frete.Text).ToString("#0.00")
         txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00").ToString()
+    End Sub
+
+    ''' <summary>
+    ''' Every sum of the order follows its items' cells when the user moves on in the grid; the freight
+    ''' typed stays.
+    ''' </summary>
+    Private Sub dbg_produto_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produto.CellEnter
+        Dim vFrete As String = txt_valor_frete.Text
+        Call Somar_Itens()
+        txt_valor_frete.Text = vFrete
+    End Sub
+
+    ''' <summary>
+    ''' The total follows the freight as it is typed; leaving the box writes the freight out.
+    ''' </summary>
+    Private Sub txt_valor_frete_TextChanged(sender As Object, e As EventArgs) Handles txt_valor_frete.TextChanged
+        If IsNumeric(txt_valor_frete.Text) Then txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00").ToString()
+    End Sub
+
+    ''' <summary>
+    ''' The sale search (frm_cad_vendas_pesq) hands the sale chosen back to txt_id_venda.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        vNome_Formulario = "frm_cad_ordem_compra"
+        frm_cad_vendas_pesq.MdiParent = frm_menu
+        frm_cad_vendas_pesq.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The requisition search (frm_pesq_requisicao_compra) hands the requisition chosen back to
+    ''' txt_requisicao_compra.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        vNome_Formulario = "frm_cad_ordem_compra"
+        frm_pesq_requisicao_compra.MdiParent = frm_menu
+        frm_pesq_requisicao_compra.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Sales are kept as nine digits and requisitions as six, so "123" is sale "000000123".
+    ''' </summary>
+    Private Sub txt_id_venda_LostFocus(sender As Object, e As EventArgs) Handles txt_id_venda.LostFocus
+        If txt_id_venda.Text <> "" Then txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0")
+    End Sub
+
+    Private Sub txt_requisicao_compra_LostFocus(sender As Object, e As EventArgs) Handles txt_requisicao_compra.LostFocus
+        If txt_requisicao_compra.Text <> "" Then txt_requisicao_compra.Text = txt_requisicao_compra.Text.PadLeft(6, "0")
+    End Sub
+
+    ''' <summary>
+    ''' However a sale or a requisition gets into its box (typed, chosen in its search, loaded with the
+    ''' order), its items are listed: the sale's in dbg_ambientes (id interno venda), the requisition's in
+    ''' dbg_requisicao (id requisicao).
+    ''' </summary>
+    Private Sub txt_id_venda_TextChanged(sender As Object, e As EventArgs) Handles txt_id_venda.TextChanged
+        Listar_Itens(dbg_ambientes, "venda_b where id_venda = ", txt_id_venda.Text, "id_interno", "descricao_produto")
+    End Sub
+
+    Private Sub txt_requisicao_compra_TextChanged(sender As Object, e As EventArgs) Handles txt_requisicao_compra.TextChanged
+        Listar_Itens(dbg_requisicao, "requisicao_compra_b where cod_requisicao = ", txt_requisicao_compra.Text, "id_interno", "quantidade", "descricao")
+    End Sub
+
+    ''' <summary>
+    ''' One row a record of "Select * from " & onde & valor, one cell a field named; none for an empty box.
+    ''' Its own recordset: the order's load fills these boxes while it reads the shared TB.
+    ''' </summary>
+    Private Sub Listar_Itens(ByVal grade As DataGridView, ByVal onde As String, ByVal valor As String, ByVal ParamArray campos() As String)
+        grade.Rows.Clear()
+        If valor = "" Then Exit Sub
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = Conexao
+        cmd.CommandText = "Select * from " & onde & Parametro(cmd, valor)
+        Dim TBPesq As New ADODB.Recordset
+        TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TBPesq.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Do While Not TBPesq.EOF
+            grade.Rows.Add(Array.ConvertAll(campos, Function(c) TBPesq.Fields(c).Value))
+            TBPesq.MoveNext()
+        Loop
+        TBPesq.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The requisition's item with this id becomes the item to add: its product (with the product's
+    ''' unit, price and IPI), its quantity and the sale item it was asked for.
+    ''' </summary>
+    Private Sub txt_id_requisicao_LostFocus(sender As Object, e As EventArgs) Handles txt_id_requisicao.LostFocus, txt_id_requisicao.TextChanged
+        If txt_id_requisicao.Text = "" Then Exit Sub
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = Conexao
+        cmd.CommandText = "Select * from requisicao_compra_b where id_interno = " & Parametro(cmd, txt_id_requisicao.Text) & " and cod_requisicao = " & Parametro(cmd, txt_requisicao_compra.Text)
+        Dim TBPesq As New ADODB.Recordset
+        TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TBPesq.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If TBPesq.RecordCount > 0 Then
+            cmb_descricao_produto.Text = TBPesq.Fields("descricao").Value
+            txt_quantidade_unitario.Text = Format(TBPesq.Fields("quantidade").Value, "#0.00")
+            txt_id_interno_venda.Text = TBPesq.Fields("id_ambiente").Value
+            cmb_descricao_produto_LostFocus(cmb_descricao_produto, EventArgs.Empty)
+        End If
+        TBPesq.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The supplier's order number is its items' too: the grid's cells follow the box, and saving writes
+    ''' them to the order's items and their sale items.
+    ''' </summary>
+    Private Sub txt_numero_pedido_fornecedor_LostFocus(sender As Object, e As EventArgs) Handles txt_numero_pedido_fornecedor.LostFocus, txt_numero_pedido_fornecedor.TextChanged
+        For i = 0 To dbg_produto.RowCount - 1
+            dbg_produto.Rows(i).Cells("NPedForn").Value = txt_numero_pedido_fornecedor.Text
+        Next
     End Sub
 
 End Class

@@ -398,14 +398,14 @@ Partial Class frm_cad_ordem_compra
         Me.Button1.Location = New System.Drawing.Point(547, 894)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(250, 23)
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "pesquisar venda"
         Me.Panel2.Location = New System.Drawing.Point(947, 894)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(250, 20)
         Me.Button2.Location = New System.Drawing.Point(147, 921)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(250, 23)
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "pesquisar requisicao"
         Me.Label30.AutoSize = True
         Me.Label30.Location = New System.Drawing.Point(412, 924)
         Me.Label30.Name = "Label30"

@@ -231,6 +231,21 @@ Partial Public Class frm_cad_ordem_compra
       TB.Close()
     End If
   End Sub
+  Private Sub cmb_ccusto_LostFocus(sender As Object, e As EventArgs) Handles cmb_ccusto.LostFocus
+    If cmb_ccusto.Text <> "" Then
+      TB = New Recordset
+      TB.CursorLocation = CursorLocationEnum.adUseClient
+      Dim Cmd As New Command
+      Cmd.ActiveConnection = Conexao
+      Cmd.CommandText = "Select * from centro_custo where descricao_ccusto = ?"
+      Cmd.Parameters.Append(Cmd.CreateParameter("descricao_ccusto", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(cmb_ccusto.Text), cmb_ccusto.Text))
+      TB.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+      If TB.RecordCount > 0 Then
+        txt_id_ccusto.Text = TB.Fields("id_ccusto").Value
+      End If
+      TB.Close()
+    End If
+  End Sub
 
   Private Sub txt_quantidade_unitario_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_quantidade_unitario.KeyPress
     ' A result of 0 from SoNumeros marks the key as rejected, and setting Handled drops the

@@ -59,8 +59,7 @@ Public Class frm_pesq_requisicao_compra
             ' Column 0 holds the requisition code.
             vPesquisa0 = dbg_requisicoes.Item(0, dbg_requisicoes.CurrentRow.Index).Value
             frm_cad_ordem_compra.txt_requisicao_compra.Text = vPesquisa0
-            frm_cad_requisicao_compra.txt_cod_requisicao.Focus()
-            frm_cad_requisicao_compra.Consultar_Requisição()
+            frm_cad_ordem_compra.txt_requisicao_compra.Focus()
 
             Me.Close()
 
