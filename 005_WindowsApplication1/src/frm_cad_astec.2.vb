@@ -143,7 +143,7 @@ Partial Public Class frm_cad_astec
         Next
     End Sub
 
-    Private Sub dbg_pesq_os_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_pesq_os.CellContentDoubleClick
+    Private Sub dbg_pesq_os_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_pesq_os.CellContentDoubleClick, dbg_pesq_os.CellContentClick
         ' Column 0 holds id_ordem, and it is read from the current row.
         vPesquisa0 = dbg_pesq_os.Item(0, dbg_pesq_os.CurrentRow.Index).Value
         grp_ordens_montagem.SelectedTab = TabPage1
@@ -329,7 +329,7 @@ Partial Public Class frm_cad_astec
         TB.Close()
     End Sub
 
-    Private Sub txt_id_os_LostFocus(sender As Object, e As EventArgs) Handles txt_id_os.LostFocus
+    Private Sub txt_id_os_LostFocus(sender As Object, e As EventArgs) Handles txt_id_os.LostFocus, txt_id_os.TextChanged
         If txt_id_os.Text <> "" Then Consultar_Ordem_Servico()
     End Sub
 

@@ -288,6 +288,10 @@ Public Class frm_cad_atendimento_pesq
             frm_cad_vendas.txt_atendimento.Text = vPesquisa0
             Me.Close()
             frm_cad_vendas.txt_atendimento.Focus()
+        ElseIf vNome_Formulario = "frm_cad_cliente" Then
+            ' The client screen takes the service call through vPesquisa0.
+            frm_cad_cliente.Importar_Cliente_Atendimento()
+            Me.Close()
         Else
             frm_cad_vender.TXT_ID_ATENDIMENTO.Text = vPesquisa0
 

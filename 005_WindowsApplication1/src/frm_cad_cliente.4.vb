@@ -319,6 +319,15 @@ L0:
 
     End Sub
     ''' <summary>
+    ''' The service call chosen in the search (frm_cad_atendimento_pesq) fills this client through
+    ''' Importar_Cliente_Atendimento.
+    ''' </summary>
+    Private Sub bt_importar_Click(sender As Object, e As EventArgs) Handles bt_importar.Click
+        vNome_Formulario = "frm_cad_cliente"
+        frm_cad_atendimento_pesq.MdiParent = frm_menu
+        frm_cad_atendimento_pesq.Show()
+    End Sub
+    ''' <summary>
     ''' The caller must put the service-call id in vPesquisa0 before calling. Only the first
     ''' matching row is used. With no match, the form is left as it was.
     ''' </summary>
