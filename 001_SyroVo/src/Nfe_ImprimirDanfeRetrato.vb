@@ -101,10 +101,11 @@ Public Class Nfe_ImprimirDanfeRetrato
     End Sub
 
     Private Sub Documento_PrintPage(sender As Object, e As PrintPageEventArgs) Handles Documento.PrintPage
-        ' Drawn in points (the page bounds come in hundredths of an inch), the one unit in which
-        ' Mono's printing places text and lines alike.
+        ' Drawn in points (the page bounds come in hundredths of an inch). Mono places text by the
+        ' world transform alone, whatever the page unit: the printer's page is in points, the preview's
+        ' in hundredths of an inch, which the world transform scales to points.
         g = e.Graphics
-        g.PageUnit = GraphicsUnit.Point
+        If Documento.PrintController.IsPreview Then g.ScaleTransform(100 / 72, 100 / 72) Else g.PageUnit = GraphicsUnit.Point
         Dim esq As Single = e.MarginBounds.Left * 0.36F
         Dim larg As Single = e.PageBounds.Width * 0.72F - 2 * esq
         y = e.MarginBounds.Top * 0.36F
