@@ -117,4 +117,66 @@ Public Class NFeTestes
             Threading.Thread.Sleep(200)
         Loop
     End Sub
+
+    ''' <summary>
+    ''' The DANFE as Frm_Nfe shows it, in the preview window. Its page, drawn again through a preview controller
+    ''' as Mono's preview draws it, keeps every label and value inside the boxes' frame, and the key, both parties
+    ''' and the total each put ink on it.
+    ''' </summary>
+    <Fact>
+    Public Sub Danfe_Visualizada_Com_Os_Dados_Nos_Quadros()
+        Dim chave As String = NovaNFe()
+        Dim tela As SyroVo.Nfe_ImprimirDanfeRetrato = Nothing
+        Using t As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, Sub()
+                                   tela = If(tela, Windows.Forms.Application.OpenForms.OfType(Of SyroVo.Nfe_ImprimirDanfeRetrato).FirstOrDefault)
+                                   tela?.Close()
+                               End Sub
+            NF.Danfe(Arquivos & "NFe" & chave & ".xml", True)
+        End Using
+        Dim doc As Drawing.Printing.PrintDocument = tela.Controls.OfType(Of Windows.Forms.PrintPreviewControl).Single.Document
+        Dim pagina(,) As Boolean = Previa(doc)
+        Dim w As Integer = pagina.GetLength(0), h As Integer = pagina.GetLength(1)
+        ' The frame: from the first to the last column and row that carry a long line.
+        Dim colunas = Enumerable.Range(0, w).Where(Function(x) Traco(h, Function(y) pagina(x, y)) > 60).ToList
+        Dim linhas = Enumerable.Range(0, h).Where(Function(y) Traco(w, Function(x) pagina(x, y)) > 100).ToList
+        Dim quadro = Drawing.Rectangle.FromLTRB(colunas.Min, linhas.Min, colunas.Max + 1, linhas.Max + 1)
+        For x As Integer = 0 To w - 1
+            For y As Integer = 0 To h - 1
+                If pagina(x, y) Then Assert.True(quadro.Contains(x, y), $"tinta em {x},{y}, fora de {quadro}")
+            Next
+        Next
+        For Each apagar As Action In {Sub() tela.Dados_Nfe.CHAVEACESSO_NFE = "", Sub() tela.Identificacao_Emitente.NOME = "",
+                                      Sub() tela.Identificacao_Destinatario.NOME = "", Sub() tela.Valores_Nota.VALOR_TOTAL_NOTA = ""}
+            apagar()
+            Dim sem(,) As Boolean = Previa(doc)
+            Assert.False(sem.Cast(Of Boolean).SequenceEqual(pagina.Cast(Of Boolean)))
+            pagina = sem
+        Next
+    End Sub
+
+    ''' <summary>The page that Mono's preview makes of the document, as its dark (True) and light pixels.</summary>
+    Private Shared Function Previa(doc As Drawing.Printing.PrintDocument) As Boolean(,)
+        Dim controle As New Drawing.Printing.PreviewPrintController
+        doc.PrintController = controle
+        doc.Print()
+        Dim imagem As Drawing.Bitmap = controle.GetPreviewPageInfo()(0).Image
+        Dim tinta(imagem.Width - 1, imagem.Height - 1) As Boolean
+        For x As Integer = 0 To imagem.Width - 1
+            For y As Integer = 0 To imagem.Height - 1
+                tinta(x, y) = imagem.GetPixel(x, y).R < 128
+            Next
+        Next
+        Return tinta
+    End Function
+
+    ''' <summary>The longest run of dark pixels among the n that tinta gives.</summary>
+    Private Shared Function Traco(n As Integer, tinta As Func(Of Integer, Boolean)) As Integer
+        Dim atual, maior As Integer
+        For i As Integer = 0 To n - 1
+            atual = If(tinta(i), atual + 1, 0)
+            maior = Math.Max(maior, atual)
+        Next
+        Return maior
+    End Function
 End Class
