@@ -109,7 +109,8 @@ Public Class NFeTestes
     <Fact>
     Public Sub Danfe_Impressa_Na_Impressora_PDF()
         Dim chave As String = NovaNFe()
-        Dim saida As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        ' cups-pdf writes in the user's home as the system knows it (the tests run with a HOME of their own).
+        Dim saida As String = Path.Combine(File.ReadLines("/etc/passwd").Select(Function(l) l.Split(":"c)).First(Function(u) u(0) = Environment.UserName)(5), "PDF")
         Dim inicio As Date = Now.AddSeconds(-1), limite As Date = Now.AddSeconds(30)
         NF.Danfe(Arquivos & "NFe" & chave & ".xml", False, "PDF")
         Do Until Directory.Exists(saida) AndAlso Directory.GetFiles(saida, "*.pdf").Any(Function(f) File.GetLastWriteTime(f) >= inicio)

@@ -85,7 +85,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("xxxx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("11222333")>  _
         Public ReadOnly Property Certificado_Serie() As String
             Get
                 Return CType(Me("Certificado_Serie"),String)
@@ -94,7 +94,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("CN=EMPRESA ERP:11222333000181")>  _
         Public ReadOnly Property Certificado_Nome() As String
             Get
                 Return CType(Me("Certificado_Nome"),String)
