@@ -1,0 +1,95 @@
+Imports System.Windows.Forms
+
+''' <summary>
+''' What the start mends under Mono, through the user's real mouse (xdotool on the tests' X display) and the
+''' message loop: a double-click on a search grid's row reaches its CellContentDoubleClick, and an exception
+''' that a handler leaves shows the exception dialog while the program goes on.
+''' </summary>
+Public Class Eventos
+    Inherits ComprasEstoque
+
+    Private ReadOnly Filtro As New Inicio.Duplo_Clique
+
+    Public Sub New()
+        Application.AddMessageFilter(Filtro)
+        AddHandler Application.ThreadException, AddressOf Inicio.Erro
+        Produto_E_Venda()
+        Limpa()
+        Executa("insert into empresa (id_empresa, razao_social) values ('121', 'EMPRESA 121'), ('122', 'EMPRESA 122')",
+                "insert into usuario (id_usuario, nome, funcionario_ativo) values ('121', 'FUNCIONARIO 121', 'Sim')",
+                "insert into forma_pagamento (id_fp, descricao_fp) values ('E12', 'FP E12')", "insert into condicao_pagamento (id_cp, descricao_cp) values ('E12', 'CP E12')")
+    End Sub
+
+    Public Overrides Sub Dispose()
+        Application.RemoveMessageFilter(Filtro)
+        RemoveHandler Application.ThreadException, AddressOf Inicio.Erro
+        MyBase.Dispose()
+        Limpa()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Executa("delete from empresa where id_empresa in ('121', '122')", "delete from usuario where id_usuario = '121'", "delete from forma_pagamento where id_fp = 'E12'",
+                "delete from condicao_pagamento where id_cp = 'E12'", "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'")
+    End Sub
+
+    ''' <summary>The menu and its screen at the screen's corner; xdotool clicks the control's point (cliques times); the message loop runs until feito.</summary>
+    Private Shared Sub Clicar(c As Control, p As Drawing.Point, cliques As Integer, feito As Func(Of Boolean))
+        Forms.frm_menu.Location = Drawing.Point.Empty
+        c.FindForm.Location = Drawing.Point.Empty
+        Application.DoEvents()
+        Dim tela = c.PointToScreen(p)
+        Process.Start("xdotool", $"mousemove --sync {tela.X} {tela.Y} click --repeat {cliques} --delay 80 1").WaitForExit()
+        Dim fim = Now.AddSeconds(10)
+        Do Until feito() OrElse Now > fim
+            Application.DoEvents()
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub Duplo_Clique_Na_Empresa_A_Devolve_A_Nota_De_Entrada()
+        Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
+        Dim f = Forms.frm_cad_nf_entrada
+        f.tab_controle.SelectedTab = f.TabPage1
+        Deixa(f.txt_n_nota_fiscal, "4412")
+        Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
+        Deixa(f.txt_cod_prod, "994401")
+        Deixa(f.txt_quantidade, "1")
+        Deixa(f.txt_vlr_unitario, "3")
+        f.Button1.PerformClick()
+        Deixa(f.cmb_forma_pagto, "FP E12")
+        Deixa(f.cmb_condicao_pagamento, "CP E12")
+        f.txt_quantidade_transportadora.Text = "1"
+        f.cmb_alimentar_custo.Text = "Nao"
+        f.bt_salvar.PerformClick()
+        Dim p = Forms.frm_pesq_empresa
+        Dim linha = p.dbg_empresa.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "122").Index
+        Dim celula = p.dbg_empresa.GetCellDisplayRectangle(1, linha, False)
+        Clicar(p.dbg_empresa, New Drawing.Point(celula.X + 10, celula.Y + celula.Height \ 2), 2, Function() p.IsDisposed)
+        Assert.True(p.IsDisposed)
+        f.bt_salvar.PerformClick()
+        Assert.Equal(3.0, CDbl(Ler("valor_total_nota", "nf_compra_a where id_fornecedor = 'J4F1' and numero_nf = '000004412' and id_empresa = '122'")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Erro_Num_Clique_Mostra_O_Dialogo_E_O_Programa_Segue()
+        Pelo_Menu(Function(m) m.LançamentoDeHorasExtrasToolStripMenuItem)
+        Dim f = Forms.frm_cad_horas_extras
+        f.cmb_mes.Text = "Abril"
+        f.cmb_ano.Text = "2024"
+        f.cmb_nome_usuario.Text = "FUNCIONARIO 121"
+        Dim mensagem As String = Nothing
+        Using relogio As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler relogio.Tick, Sub()
+                                         For Each d In Application.OpenForms.OfType(Of ThreadExceptionDialog).Where(Function(x) x.Visible).ToList
+                                             mensagem = String.Join("|", d.Controls.OfType(Of Label).Select(Function(l) l.Text))
+                                             d.DialogResult = DialogResult.Ignore
+                                         Next
+                                     End Sub
+            Clicar(f.btn_salvar, New Drawing.Point(10, 10), 1, Function() mensagem IsNot Nothing)
+        End Using
+        Assert.Contains("Conversion from string """" to type 'Double' is not valid.", mensagem)
+        Assert.True(f.Visible AndAlso Forms.frm_menu.Visible)
+        f.Close()
+    End Sub
+End Class
