@@ -19,7 +19,7 @@ Friend Module Inicio
         End Using
     End Sub
 
-    ''' <summary>Mono's grid never raises CellContentDoubleClick: a grid that gets a double-click raises it after its CellMouseDoubleClick, which Mono raises on a cell only.</summary>
+    ''' <summary>Mono's grid never raises CellContentDoubleClick: a grid that gets a double-click (WM_LBUTTONDBLCLK) raises it once, right after its own CellMouseDoubleClick, which Mono raises on a cell only (not on a header or the empty area).</summary>
     Friend Class Duplo_Clique
         Implements IMessageFilter
 
