@@ -54,7 +54,7 @@ Public Class Vendas
                      "delete from venda_b where id_cliente = '990201'", "delete from ct_rec where id_cliente = '990201'",
                      "delete from acompanhamento where id_cliente = '990201'", "delete from kardex where id_produto = '990201'",
                      "delete from fornecedor where id_fornecedor = '9902'", "delete from cheque_pre_recebido where id_cliente = '990201'",
-                     "delete from casamento_a where id_cliente = '990201'", "delete from casamento_b where id_cliente = '990201'"},
+                     "delete from casamento_a where id_cliente = '990201'", "delete from casamento_b where id_cliente = '990201'", "delete from empresa where id_empresa = '992'"},
                    "insert into usuario (id_usuario, nome, cargo_ocupacao) values ('J2V', 'VENDEDOR J2', 'Vendedor')",
                    "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9902', 'CCUSTO J2')",
                    "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, limite_cobranca) values ('990201', 'CLIENTE J2', 'Ativo', 'RUA J2', '1', 'CENTRO', 'SAO PAULO', 'SP', 5000)",
@@ -63,6 +63,7 @@ Public Class Vendas
                    "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9902', 'CP J2 3X', 'FIN J2', '3', '30', '30', 1)",
                    "insert into produto (id_produto, descricao, valor_varejo, valor_custo, estoque_b, unidade_medida) values ('990201', 'PRODUTO J2', 100, 0, 10, 'UN')",
                    "insert into fornecedor (id_fornecedor, razao_social) values ('9902', 'FORNECEDOR J2')",
+                   "insert into empresa (id_empresa, razao_social) values ('992', 'EMPRESA J2')",
                    "update empresa set desconto_01 = 10, desconto_02 = 10, desconto_03 = 10, desconto_04 = 10",
                    "update empresa set prox_orcamento = '990001' where prox_orcamento = ''",
                    "update empresa set prox_venda = '990001' where prox_venda = ''")
