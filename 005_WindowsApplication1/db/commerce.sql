@@ -529,7 +529,7 @@ create table if not exists empresa (
   prox_nfe varchar(100) not null default '',
   quantidade_sms double(8,2) not null default 0,
   cnpj varchar(100) not null default '',
-  modelo_venda char(9) not null default '',
+  modelo_venda char(10) not null default '',
   cidade varchar(100) not null default '',
   crt varchar(100) not null default '',
   mensagem_limite_cliente char(3) not null default '',
@@ -669,7 +669,7 @@ create table if not exists familia (
   frete double not null default 0,
   icms double not null default 0,
   ipi double not null default 0,
-  outros varchar(100) not null default ''
+  outros double not null default 0
 );
 create table if not exists feriado (
   data_feriado date,
@@ -1069,7 +1069,7 @@ create table if not exists ordem_compra_a (
   numero_nf varchar(100) not null default '',
   cod_requisicao varchar(20) not null default '',
   contato varchar(100) not null default '',
-  frete double not null default 0,
+  frete varchar(100) not null default '',
   id_cp varchar(20) not null default '',
   id_fp varchar(20) not null default '',
   id_venda varchar(20) not null default '',
@@ -1107,7 +1107,7 @@ create table if not exists ordem_servico (
   id_venda varchar(20) not null default '',
   razao_social varchar(100) not null default '',
   id_usuario varchar(20) not null default '',
-  ultimo_contato varchar(100) not null default '',
+  ultimo_contato date,
   defeito text not null default '',
   modelo_os char(20) not null default '',
   mercadoria_entregue varchar(100) not null default '',
@@ -1611,7 +1611,7 @@ create table if not exists usuario (
   id_usuario varchar(20) not null default '',
   cargo varchar(100) not null default '',
   funcionario_ativo varchar(100) not null default '',
-  cargo_ocupacao char(10) not null default '',
+  cargo_ocupacao char(12) not null default '',
   comissao double not null default 0,
   na_vez char(3) not null default '',
   senha varchar(100) not null default '',
@@ -1744,7 +1744,7 @@ create table if not exists venda_a (
   id_fp varchar(20) not null default '',
   id_atendimento varchar(20) not null default '',
   valor_entrada double not null default 0,
-  corrigir_valor varchar(100) not null default '',
+  corrigir_valor double not null default 0,
   id_ccusto varchar(20) not null default '',
   id_condominio char(6) not null default '',
   novo_valor double not null default 0,
@@ -1928,6 +1928,15 @@ create table if not exists vendas_excluidas (
   razao_social varchar(100) not null default '',
   total double not null default 0
 );
+
+-- A database made before these columns took the type above is brought to it.
+alter table ordem_compra_a modify frete varchar(100) not null default '';
+alter table familia modify outros double not null default 0;
+alter table venda_a modify corrigir_valor double not null default 0;
+alter table ordem_servico modify ultimo_contato date;
+update ordem_servico set ultimo_contato = null where ultimo_contato = 0;
+alter table usuario modify cargo_ocupacao char(12) not null default '';
+alter table empresa modify modelo_venda char(10) not null default '';
 
 -- The login lets in only a user found in usuario; this first one is added only while usuario is empty.
 -- Everything else starts empty: the menu opens frm_cad_empresa while empresa has no row, and a user with
