@@ -158,6 +158,7 @@ create table if not exists atendimento (
   hora_saida_carro varchar(100) not null default '',
   hora_retorno_carro varchar(100) not null default ''
 );
+-- bacen's rows, the IBGE municipalities (name, UF, code), come from bacen.tsv: start loads them while it is empty.
 create table if not exists bacen (
   municipio varchar(100) not null default '',
   uf varchar(100) not null default '',
@@ -1939,7 +1940,7 @@ alter table usuario modify cargo_ocupacao char(12) not null default '';
 alter table empresa modify modelo_venda char(10) not null default '';
 
 -- The login lets in only a user found in usuario; this first one is added only while usuario is empty.
--- Everything else starts empty: the menu opens frm_cad_empresa while empresa has no row, and a user with
+-- Everything else but bacen starts empty: the menu opens frm_cad_empresa while empresa has no row, and a user with
 -- no permissao row keeps every menu entry.
 insert into usuario (id_usuario, senha, nome, acesso_sistema)
   select 'ADMIN', 'admin', 'ADMINISTRADOR', 'Sim' from dual where not exists (select 1 from usuario);

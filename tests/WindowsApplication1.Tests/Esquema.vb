@@ -1,4 +1,4 @@
-''' <summary>The schema's columns keep what the screens write and read.</summary>
+''' <summary>The schema's columns keep what the screens write and read, and bacen holds the IBGE municipalities.</summary>
 Public Class Esquema
     Inherits Tela
 
@@ -40,5 +40,19 @@ Public Class Esquema
         Assert.Equal("2,50", f.txt_mais_outros.Text)
         f.Close()
         Conexao.Execute("delete from familia where id_familia = 'E41'")
+    End Sub
+
+    ''' <summary>A city typed on the client screen, in capitals without accents, gets its IBGE code.</summary>
+    <Fact>
+    Public Sub Cidade_Do_Cliente_Tem_Codigo_Do_Municipio()
+        Menu(Function(m) m.CadastroManutençãoDeClienteToolStripMenuItem)
+        Dim f = Forms.frm_cad_cliente
+        f.cmb_uf.Text = "SP"
+        Sair(f.cmb_uf)
+        Assert.Equal(645, f.cmb_cidade.Items.Count)
+        f.cmb_cidade.Text = "SAO PAULO"
+        Sair(f.cmb_cidade)
+        Assert.Equal("3550308", f.txt_cod_municipio.Text)
+        f.Close()
     End Sub
 End Class
