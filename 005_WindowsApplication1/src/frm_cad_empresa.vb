@@ -166,7 +166,7 @@ Partial Public Class frm_cad_empresa
     ''' The first click only shows the password panel. The second click compares the password. A
     ''' wrong password leaves the panel open and the groups still disabled, with no message.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_desbloquear.Click
         If Not grp_senha.Visible Then
             grp_senha.Visible = True
             txt_senha.Focus()
