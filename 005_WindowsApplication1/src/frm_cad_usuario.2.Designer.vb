@@ -1020,7 +1020,7 @@ Partial Class frm_cad_usuario
         Me.cmb_acesso_sistema.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb_acesso_sistema.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmb_acesso_sistema.FormattingEnabled = True
-        Me.cmb_acesso_sistema.Items.AddRange(New Object() {"Sim" & Global.Microsoft.VisualBasic.ChrW(9), "Não"})
+        Me.cmb_acesso_sistema.Items.AddRange(New Object() {"Sim", "Não"})
         Me.cmb_acesso_sistema.Location = New System.Drawing.Point(174, 6)
         Me.cmb_acesso_sistema.MaxLength = 3
         Me.cmb_acesso_sistema.Name = "cmb_acesso_sistema"
