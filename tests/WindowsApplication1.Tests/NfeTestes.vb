@@ -190,6 +190,7 @@ Public Class NfeTestes
         Dim chave As String = TB.Fields("chave_acesso").Value, protocolo As String = TB.Fields("protocolo").Value
         TB.Close()
         Assert.Matches("^35[0-9]{4}11222333000181550010000000051[0-9]{9}$", chave)
+        Assert.Contains("<xPais>Brasil</xPais><fone>1133335555</fone></enderDest>", File.ReadAllText("c:/Renvavo/nfe_saida/log/" & chave & "-nfe.XML"))
         Assert.StartsWith("100#", New SyroVo.NFe().NfeConsultaNFE(chave))
 
         Using d As New Dialogos, c As New Frm_Nfe_Cancel
