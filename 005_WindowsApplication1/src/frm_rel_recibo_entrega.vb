@@ -131,8 +131,10 @@ Public Class frm_rel_recibo_entrega
                         End If
 
                     Next
+                    Call procurando_celular_cliente()
                     frm_rel_recibo_entrega_venda_mostra.Show()
                 ElseIf opt_pela_compra.Checked = True Then
+                    Call procurando_celular_cliente()
                     frm_rel_recibo_entrega_compra_mostra.Show()
                 End If
 
