@@ -186,8 +186,6 @@ Partial Public Class frm_pesq_gerenciamento_venda
         TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "' and numero_nf_fornecedor <> '" & "" & "'", Conexao, adOpenDynamic, adLockOptimistic)
         celula.Cells(42).Value = TBPesq.RecordCount
 
-        dbg_venda.Rows.Add(celula)
-
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "' and servico_terminado = '" & "Sim" & "'", Conexao, adOpenDynamic, adLockOptimistic)

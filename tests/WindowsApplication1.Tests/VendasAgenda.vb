@@ -95,6 +95,7 @@ Public Class VendasAgenda
             g.txt_venda_inicial.Text = "990000904"
             g.txt_venda_final.Text = "990000904"
             g.btn_pesquisar.PerformClick()
+            Assert.Equal(1, g.dbg_venda.Rows.Cast(Of DataGridViewRow).Count(Function(l) "990000904" = l.Cells(0).Value & ""))
             Escolher(g.dbg_venda, 0, "990000904", "CellContentClick")
             g.bt_contrato_ok.PerformClick()
             Assert.Equal("Sim", Valor("select contrato_ok v from venda_a where id_venda = '990000904'"))
