@@ -25,14 +25,19 @@ Public Class TEFTestes
         Loop
     End Sub
 
-    <Fact>
-    Public Sub Pagamento_Com_Cartao_Confirmado()
-        Dim d As String = Ambiente.Pasta & "tef/"
+    ''' <summary>The TEF of a BEMATECH printer, with the test's manager answering in the folder's req/ and resp/.</summary>
+    Private Function TEF(pasta As String) As Global.TalroLio.Alsalia_TEF
+        Dim d As String = Ambiente.Pasta & pasta
         Directory.CreateDirectory(d & "req")
         Directory.CreateDirectory(d & "resp")
         Dim g As New Threading.Thread(Sub() Gerenciador(d & "req/", d & "resp/")) With {.IsBackground = True}
         g.Start()
-        Dim t As New Global.TalroLio.Alsalia_TEF With {.Impressora = "BEMATECH", .Requisicao = d & "req/", .Resposta = d & "resp/", .TEFVia = 1}
+        Return New Global.TalroLio.Alsalia_TEF With {.Impressora = "BEMATECH", .Requisicao = d & "req/", .Resposta = d & "resp/", .TEFVia = 1}
+    End Function
+
+    <Fact>
+    Public Sub Pagamento_Com_Cartao_Confirmado()
+        Dim t = TEF("tef/")
         Ambiente.Chamadas()
         Assert.True(t.TEFTransacao("CRT", "10,00", "123"))
         Assert.Equal({"9876", "REDE", "1000"}, {t.TEFNsu, t.TEFRede, t.TEFValor})
@@ -45,12 +50,7 @@ Public Class TEFTestes
     ''' <summary>Two payments in a row: each confirmation carries its own payment's id.</summary>
     <Fact>
     Public Sub Dois_Pagamentos_Seguidos()
-        Dim d As String = Ambiente.Pasta & "tef2/"
-        Directory.CreateDirectory(d & "req")
-        Directory.CreateDirectory(d & "resp")
-        Dim g As New Threading.Thread(Sub() Gerenciador(d & "req/", d & "resp/")) With {.IsBackground = True}
-        g.Start()
-        Dim t As New Global.TalroLio.Alsalia_TEF With {.Impressora = "BEMATECH", .Requisicao = d & "req/", .Resposta = d & "resp/", .TEFVia = 1}
+        Dim t = TEF("tef2/")
         For i As Integer = 1 To 2
             Assert.True(t.TEFTransacao("CRT", "10,00", "123"))
             t.TEFConfirma()
