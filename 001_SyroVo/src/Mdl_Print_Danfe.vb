@@ -112,7 +112,8 @@ Module Mdl_Print_Danfe
       Prd.DCodigoProd = Item.cProd
       Prd.DDescricao = Item.xProd
       Prd.DNCM = Item.cdNCM
-      Prd.DCST = Item.uTrib
+      ' The CST column is the goods' origin followed by the ICMS CST, e.g. "0" and "00" -> "000".
+      Prd.DCST = Item.IdOrig & Item.Icms_CST
       Prd.DCFOP = Item.CFOP
       Prd.DUNID = Item.uCOM
       ' Decimal.Parse uses the current culture and throws on a non-numeric quantity, which aborts

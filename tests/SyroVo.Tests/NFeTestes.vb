@@ -122,7 +122,7 @@ Public Class NFeTestes
     ''' <summary>
     ''' The DANFE as Frm_Nfe shows it, in the preview window. Its page, drawn again through a preview controller
     ''' as Mono's preview draws it, keeps every label and value inside the boxes' frame, and the key, both parties
-    ''' and the total each put ink on it.
+    ''' and the total each put ink on it; the item's CST column holds its origin and ICMS CST.
     ''' </summary>
     <Fact>
     Public Sub Danfe_Visualizada_Com_Os_Dados_Nos_Quadros()
@@ -135,6 +135,7 @@ Public Class NFeTestes
                                End Sub
             NF.Danfe(Arquivos & "NFe" & chave & ".xml", True)
         End Using
+        Assert.Equal("000", tela.AddProdutosDanfe(0).DCST)
         Dim doc As Drawing.Printing.PrintDocument = tela.Controls.OfType(Of Windows.Forms.PrintPreviewControl).Single.Document
         Dim pagina(,) As Boolean = Previa(doc)
         Dim w As Integer = pagina.GetLength(0), h As Integer = pagina.GetLength(1)
