@@ -9,7 +9,7 @@ Public Class VendasAgenda
     Public Sub New()
         MyBase.New({"delete from usuario where id_usuario = 'J2G'", "delete from empresa where id_empresa = '992'", "delete from cliente where id_cliente = '990204'",
                      "delete from produto where id_produto = '990204'", "delete from familia where id_familia = '9902'", "delete from centro_custo where id_ccusto = '9903'", "delete from forma_pagamento where id_fp = '9903'",
-                     "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
+                     "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')", "delete from rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
                      "delete from atendimento where id_atendimento = '990390' or id_cliente = '990204'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
                      "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'",
                      "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'"},
@@ -81,6 +81,46 @@ Public Class VendasAgenda
             ag.Close()
             Forms.frm_menu.Close()
             Forms.frm_acesso.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A visit saved in Atendimento for the menu's company shows on the salesperson's agenda, opens the sales screen and, sold there, ends closed.</summary>
+    <Fact>
+    Public Sub Atendimento_Vendido_Pela_Agenda_Fica_Fechado()
+        Using d As New Dialogos
+            Entrar()
+            Forms.frm_menu.AtendimentoToolStripMenuItem.PerformClick()
+            Dim a = Forms.frm_cad_atendimento
+            Digitar(a.cmb_usuario, "VENDEDORA J2")
+            Digitar(a.cmb_nome_cliente, "CLIENTE AGENDA J2")
+            a.cmb_como_conheceu.Text = "Outdoor"
+            a.txt_descricao_ambiente.Text = "SALA"
+            Digitar(a.cmb_perspectiva, "5000")
+            a.txt_celular_01.Text = "11999990000"
+            a.bt_salvar.PerformClick()
+            Forms.frm_cad_atendimento_mostra.Close()
+            a.Close()
+            Dim id As String = Valor("select id_atendimento v from atendimento where id_cliente = '990204' and descricao = 'SALA'")
+            Forms.frm_agenda.Button1.PerformClick()
+            Escolher(Forms.frm_agenda.dbg_agenda, 0, id)
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            v.CMB_STATUS.Text = "ven"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            v.CMB_NOME_CCUSTO.SelectedItem = "CCUSTO AGENDA J2"
+            v.CMB_NOME_FORMA_PAGAMENTO.SelectedItem = "FP AGENDA J2"
+            Digitar(v.CMB_NOME_FINANCEIRA, "FIN AGENDA J2")
+            Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 2X")
+            Ctl(v, "cmb_emitir_boleto").Text = "Nao"
+            v.TXT_ENDERECO_ENTREGA.Text = "RUA J2, 9 - CENTRO"
+            v.BT_SALVAR.PerformClick()
+            v.Close()
+            Forms.frm_agenda.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+            Assert.Equal("Fechado", Valor("select status v from atendimento where id_atendimento = '" & id & "'"))
         End Using
     End Sub
 
