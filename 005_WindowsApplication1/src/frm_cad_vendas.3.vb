@@ -91,12 +91,12 @@ Partial Public Class frm_cad_vendas
                  "(id_orcamento,codigo_barras_produto,descricao_produto,codigo_um," & _
                  "valor_fixo,valor_custo,margem_atacado,margem_varejo,quantidade, valor_final," & _
                  "codigo_produto,valor_total,orc_val,id_venda,peso_unitario_bruto,peso_unitario_liquido,peso_total_bruto,peso_total_liquido, " & _
-                 "id_ccusto,valor_custo_total,id_familia,id_subfamilia,id_cliente,data_venda,complemento,numero_nf,perc_comissao,id_usuario,caminho_imagem,mercadoria_entregue) " & _
+                 "id_ccusto,valor_custo_total,id_familia,id_subfamilia,id_cliente,data_venda,complemento,numero_nf,perc_comissao,id_usuario,caminho_imagem,mercadoria_entregue,id_empresa) " & _
                  "values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, " & _
                             "'orc', " & _
                             "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, " & _
                             "'00000NFNE', " & _
-                            "'0.00', ?, ?, 'Nao')"
+                            "'0.00', ?, ?, 'Nao', ?)"
         Else
 
 
@@ -108,16 +108,16 @@ Partial Public Class frm_cad_vendas
                  "(id_orcamento,codigo_barras_produto,descricao_produto,codigo_um," & _
                  "valor_fixo,valor_custo,margem_atacado,margem_varejo,quantidade, valor_final," & _
                  "codigo_produto,valor_total,orc_val,id_venda,peso_unitario_bruto,peso_unitario_liquido,peso_total_bruto,peso_total_liquido, " & _
-                 "id_ccusto,valor_custo_total,id_familia,id_subfamilia,id_cliente,data_venda,complemento,numero_nf,perc_comissao,id_usuario,caminho_imagem) " & _
+                 "id_ccusto,valor_custo_total,id_familia,id_subfamilia,id_cliente,data_venda,complemento,numero_nf,perc_comissao,id_usuario,caminho_imagem,id_empresa) " & _
                  "values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, " & _
                             "'orc', " & _
                             "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, " & _
                             "'00000NFNE', " & _
-                            "'0.00', ?, ?)"
+                            "'0.00', ?, ?, ?)"
         End If
 
         ' Order must match the ? placeholders one for one: 12 values, then the literal 'orc', 12
-        ' more, then the literals '00000NFNE' and '0.00', then user and image path, for 26 in all.
+        ' more, then the literals '00000NFNE' and '0.00', then user, image path and the menu's company, for 27 in all.
         Dim valores As String() = {txt_id_orcamento.Text, _
                             txt_codigo_barras.Text, _
                             cmb_produto.Text, _
@@ -143,7 +143,8 @@ Partial Public Class frm_cad_vendas
                             Format(dt_data_emissao.Value, "yyyy-MM-dd"), _
                             txt_descricao_produto.Text, _
                             txt_usuario.Text, _
-                            txt_caminho_imagem.Text}
+                            txt_caminho_imagem.Text, _
+                            frm_menu.TXT_ID_EMPRESA.Text}
 
         Debug.Print(sql)
         Criar_Comando(sql, valores).Execute()

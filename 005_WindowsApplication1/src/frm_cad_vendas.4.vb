@@ -13,7 +13,7 @@ Partial Public Class frm_cad_vendas
                "acrescimo_cp,intervalo_cp,coeficiente_cp, primeira_parcela_cp,id_fp,descricao_fp,endereco_entrega,id_transportadora,razao_social_transportadora,id_usuario,nome_usuario,autenticado,numero_nf,total_geral, " &
                "comissao,observacao,desconto_geral,subtotal,orc_val,id_ccusto,descricao_ccusto,valor_custo,data_entrega,valor_recebido,valor_troco,corrigir_valor,corrigir_data, " &
                "novo_valor,valor_juros,valor_entrada,dados_financeiros,valor_frete,codigo_municipio,cheque_pre_recebido,rel_cheque_recebido,servico_terminado,pos_venda, " &
-                "id_atendimento,desconto_01,desconto_02,desconto_03,desconto_04,desconto_05,id_arquiteto,id_condominio,nome_condominio,id_usuario_2,nome_usuario_2,id_usuario_3,nome_usuario_3,id_captador,nome_captador,tipo_despesa) values ('" &
+                "id_atendimento,desconto_01,desconto_02,desconto_03,desconto_04,desconto_05,id_arquiteto,id_condominio,nome_condominio,id_usuario_2,nome_usuario_2,id_usuario_3,nome_usuario_3,id_captador,nome_captador,tipo_despesa,id_empresa) values ('" &
                txt_id_orcamento.Text & "','" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "','" & txt_cliente.Text & "','" & cmb_cliente.Text &
                "','" & txt_id_cp.Text & "', '" & cmb_cp.Text & "','" & txt_quantidade_parcela.Text & "','0.00','" & txt_intervalo_cp.Text &
                "','" & Replace(txt_indice_financeiro.Text, ",", ".") & "','" & txt_primeira_parcela.Text &
@@ -25,7 +25,7 @@ Partial Public Class frm_cad_vendas
                "','00','" & Replace(txt_valor_final_financiado.Text, ",", ".") & "','0.00','0.00','" & "" & "','0.00','" &
                "', 'Nao','Nao','Nao','Nao','" & txt_atendimento.Text & "','0.00','0.00','0.00','0.00','0.00','" & txt_id_arquiteto.Text &
                "','" & txt_id_condominio.Text & "','" & txt_nome_condominio.Text & "','" & txt_usuario_2.Text & "','" & cmb_usuario_2.Text &
-               "','" & txt_usuario_3.Text & "','" & cmb_usuario_3.Text & "','" & txt_captador.Text & "','" & cmb_captador.Text & "','" & vTipo_Despesa & "')"
+               "','" & txt_usuario_3.Text & "','" & cmb_usuario_3.Text & "','" & txt_captador.Text & "','" & cmb_captador.Text & "','" & vTipo_Despesa & "','" & frm_menu.TXT_ID_EMPRESA.Text & "')"
                 Debug.Print(sql)
                 Conexao.Execute(sql)
                 Carregar_Grid_Produtos()
@@ -262,11 +262,11 @@ Partial Public Class frm_cad_vendas
             vChegada_Mercadoria_str = Now.AddDays(vConferencia_Medida_Prev + vLiberacao_Financeira_Prev + vRevisao_Projeto_Prev + vImplantacao_Pedido_Prev + vChegada_Mercadoria_Prev)
             vProgramacao_Entrega_str = Now.AddDays(vConferencia_Medida_Prev + vLiberacao_Financeira_Prev + vRevisao_Projeto_Prev + vImplantacao_Pedido_Prev + vChegada_Mercadoria_Prev + vProgramacao_Entrega_Prev)
             vProgramacao_Montagem_str = Now.AddDays(vConferencia_Medida_Prev + vLiberacao_Financeira_Prev + vRevisao_Projeto_Prev + vImplantacao_Pedido_Prev + vChegada_Mercadoria_Prev + vProgramacao_Entrega_Prev + vProgramacao_Montagem_Prev)
-            sql = "insert into acompanhamento(id_venda,data_lancamento,id_cliente,nome_cliente,entrega_inicial_prev,conferencia_medida_prev,liberacao_financeira_prev,revisao_projeto_prev,implantacao_pedido_prev,chegada_mercadoria_prev,programacao_entrega_prev, programacao_montagem_prev,id_venda_b,observacao) values ('" &
+            sql = "insert into acompanhamento(id_venda,data_lancamento,id_cliente,nome_cliente,entrega_inicial_prev,conferencia_medida_prev,liberacao_financeira_prev,revisao_projeto_prev,implantacao_pedido_prev,chegada_mercadoria_prev,programacao_entrega_prev, programacao_montagem_prev,id_venda_b,observacao,id_empresa) values ('" &
                     txt_id_venda.Text & "', '" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "','" & txt_cliente.Text & "', '" & cmb_cliente.Text & "','" & Format(dt_entregar_em.Value, "yyyy-MM-dd") &
                     "', '" & Format(CDate(vConferencia_Medida_str), "yyyy-MM-dd") & "','" & Format(CDate(vLiberacao_Financeira_str), "yyyy-MM-dd") & "','" & Format(CDate(vRevisao_Projeto_str), "yyyy-MM-dd") &
                     "','" & Format(CDate(vImplantacao_Pedido_str), "yyyy-MM-dd") & "', '" & Format(CDate(vChegada_Mercadoria_str), "yyyy-MM-dd") & "','" & Format(CDate(vProgramacao_Entrega_str), "yyyy-MM-dd") &
-                    "','" & Format(CDate(vProgramacao_Montagem_str), "yyyy-MM-dd") & "','" & "" & "','" & "" & "')"
+                    "','" & Format(CDate(vProgramacao_Montagem_str), "yyyy-MM-dd") & "','" & "" & "','" & "" & "','" & frm_menu.TXT_ID_EMPRESA.Text & "')"
             Conexao.Execute(sql)
             TB = New ADODB.Recordset
             With TB
@@ -279,13 +279,13 @@ Partial Public Class frm_cad_vendas
                "observacao,desconto_geral,subtotal,orc_val,id_venda,id_ccusto,descricao_ccusto,valor_custo,data_entrega,valor_recebido,valor_troco,corrigir_valor,corrigir_data, " &
                "novo_valor,valor_juros,valor_entrada,dados_financeiros,valor_frete,cheque_pre_recebido,rel_cheque_recebido,servico_terminado,pos_venda, " &
                "id_atendimento,impresso_anexo_um,desconto_01,desconto_02,desconto_03,desconto_04,mercadoria_entregue,id_arquiteto,id_condominio,nome_condominio,id_historico_conta,descricao_historico, " &
-               "d_c,id_conta_contabil,descricao_conta_contabil,lancar_balancete,id_usuario_2,nome_usuario_2,id_usuario_3,nome_usuario_3,id_captador,nome_captador,tipo_despesa) values ('" &
+               "d_c,id_conta_contabil,descricao_conta_contabil,lancar_balancete,id_usuario_2,nome_usuario_2,id_usuario_3,nome_usuario_3,id_captador,nome_captador,tipo_despesa,id_empresa) values ('" &
                txt_id_orcamento.Text & "','" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "','" & txt_cliente.Text & "','" & cmb_cliente.Text &
                "','" & txt_id_cp.Text & "', '" & cmb_cp.Text & "','" & CInt(txt_quantidade_parcela.Text) & "','0.00','" & CInt(txt_intervalo_cp.Text) &
                "','" & Replace(txt_indice_financeiro.Text, ",", ".") & "','" & Replace(txt_primeira_parcela.Text, ",", ".") & "','" & txt_id_fp.Text & "','" & cmb_fp.Text & "','" & txt_endereco_entrega.Text &
                "','" & txt_usuario.Text & "', '" & cmb_usuario.Text & "','Nao','00000NFNE','" & Replace(txt_total.Text, ",", ".") & "','" & txt_observacao.Text & "','" & Replace(txt_desconto.Text, ",", ".") & "','" & Replace(txt_sub_total.Text, ",", ".") & "','ven','" & txt_id_venda.Text & "','" & txt_ccusto.Text & "','" & cmb_ccusto.Text &
                "','" & Replace(vValor_Custo, ",", ".") & "','" & Format(dt_entregar_em.Value, "yyyy-MM-dd") & "', '0.00','0.00','" & Replace(txt_valor_parcela.Text, ",", ".") & "','00','" & Replace(txt_valor_final_financiado.Text, ",", ".") & "','" & Replace((txt_valor_final_financiado.Text - txt_total.Text), ",", ".") & "','" & Replace(txt_valor_entrada.Text, ",", ".") & "', '" & vDados_Parcelamento & "','0.00','Nao','Nao','Nao','Nao','" & txt_atendimento.Text & "','Nao','0.00','0.00','0.00','0.00','Nao','" & txt_id_arquiteto.Text & "','" & txt_id_condominio.Text & "','" & txt_nome_condominio.Text & "', '" &
-               vId_Historico_Conta & "','" & vDescricao_Historico & "','" & vD_C & "','" & vId_Conta_Contabil & "','" & vDescricao_Conta_Contabil & "','" & vLancar_Balancete & "','" & txt_usuario_2.Text & "','" & cmb_usuario_2.Text & "','" & txt_usuario_3.Text & "','" & cmb_usuario_3.Text & "','" & txt_captador.Text & "','" & cmb_captador.Text & "','" & vTipo_Despesa & "')"
+               vId_Historico_Conta & "','" & vDescricao_Historico & "','" & vD_C & "','" & vId_Conta_Contabil & "','" & vDescricao_Conta_Contabil & "','" & vLancar_Balancete & "','" & txt_usuario_2.Text & "','" & cmb_usuario_2.Text & "','" & txt_usuario_3.Text & "','" & cmb_usuario_3.Text & "','" & txt_captador.Text & "','" & cmb_captador.Text & "','" & vTipo_Despesa & "','" & frm_menu.TXT_ID_EMPRESA.Text & "')"
                 Debug.Print(sql)
                 Conexao.Execute(sql)
                 '----------------------------------Inserindo produtos na tabela venda---------------

@@ -158,21 +158,45 @@ Public Class NfeTestes
         WindowsApplication1.My.MyProject.Forms.frm_menu.TXT_ID_EMPRESA.Text = "079"
     End Sub
 
-    ''' <summary>A sale's note emitted from the NF-e form through TalroLio, its key and protocol saved with it; then cancelled on the cancel screen.</summary>
+    ''' <summary>A sale made in "Vender" of the menu's company, its note emitted from the NF-e form through TalroLio, its key and protocol saved with it and its number with the sale; then cancelled on the cancel screen.</summary>
     <Fact>
     Public Sub Nota_Da_Venda_Emitida_No_Formulario_E_Cancelada()
         Empresa("5")
-        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from venda_a where id_venda = '000007901'", "delete from venda_b where id_venda = '000007901'",
+        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from venda_a where id_cliente = '079001'", "delete from venda_b where id_cliente = '079001'", "delete from ct_rec where id_cliente = '079001'",
+                "delete from usuario where id_usuario = 'N79'", "delete from centro_custo where id_ccusto = '0791'", "delete from forma_pagamento where id_fp = '0791'", "delete from financeira where codigo = '0791'", "delete from condicao_pagamento where id_cp = '0791'",
                 "delete from cliente where id_cliente = '079001'", "delete from produto where id_produto = '079001'",
-                "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais, e_mail_nfe) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL', 'c@exemplo.com')",
-                "insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007901', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')",
-                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007901', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10)",
-                "insert into produto (id_produto, ncm, id_cfop, origem_sit_icms, sit_icms, sit_pis, sit_cofins) values ('079001', '84713012', '5.102', '0', '00', '07', '07')"}
+                "insert into cliente (id_cliente, status_cliente, limite_cobranca, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais, e_mail_nfe) values ('079001', 'Ativo', 5000, 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL', 'c@exemplo.com')",
+                "insert into usuario (id_usuario, nome) values ('N79', 'VENDEDOR NFE')", "insert into centro_custo (id_ccusto, descricao_ccusto) values ('0791', 'CCUSTO NFE')",
+                "insert into forma_pagamento (id_fp, descricao_fp) values ('0791', 'DINHEIRO NFE')", "insert into financeira (codigo, nome) values ('0791', 'FIN NFE')",
+                "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('0791', 'A VISTA NFE', 'FIN NFE', '1', '30', '30', 1)",
+                "update empresa set prox_orcamento = '790001', prox_venda = '790001' where id_empresa = '079' or prox_venda = ''",
+                "insert into produto (id_produto, descricao, valor_varejo, unidade_medida, estoque_b, ncm, id_cfop, origem_sit_icms, sit_icms, sit_pis, sit_cofins) values ('079001', 'PRODUTO NFE', 5, 'UN', 10, '84713012', '5.102', '0', '00', '07', '07')"}
             Conexao.Execute(sql)
         Next
+        vId_Empresa_Menu = "079"
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.VenderToolStripMenuItem.PerformClick()
+            Dim v = Forms.frm_cad_vendas
+            Digitar(v.cmb_usuario, "VENDEDOR NFE")
+            Digitar(v.cmb_ccusto, "CCUSTO NFE")
+            Digitar(v.cmb_cliente, "CLIENTE NFE")
+            Digitar(v.cmb_fp, "DINHEIRO NFE")
+            Digitar(v.cmb_financeira, "FIN NFE")
+            Digitar(v.cmb_cp, "A VISTA NFE")
+            Digitar(v.cmb_produto, "PRODUTO NFE")
+            Digitar(v.txt_quantidade, "2")
+            v.bt_adicionar_produto.PerformClick()
+            v.opt_venda.Checked = True
+            CType(v.Controls.Find("bt_salvar", True)(0), Button).PerformClick()
+        End Using
+        TB = New ADODB.Recordset
+        TB.Open("select id_venda from venda_a where id_cliente = '079001'", Conexao)
+        Dim venda As String = TB.Fields("id_venda").Value
+        TB.Close()
         Using d As New Dialogos, f As New frm_cad_nfe
             f.Show()
-            f.txt_id_venda.Text = "7901"
+            f.txt_id_venda.Text = venda
             f.bt_adicionar.PerformClick()
             f.cmb_cfop.Text = "5.102"
             f.txt_cfop.Text = "VENDA"
@@ -186,12 +210,13 @@ Public Class NfeTestes
             f.bt_salvar.PerformClick()
         End Using
         TB = New ADODB.Recordset
-        TB.Open("select chave_acesso, protocolo from nf_saida_a where id_empresa = '079' and numero_nf = '000000005'", Conexao)
-        Dim chave As String = TB.Fields("chave_acesso").Value, protocolo As String = TB.Fields("protocolo").Value
+        TB.Open("select chave_acesso, protocolo, (select numero_nf from venda_a where id_venda = '" & venda & "') nf_venda from nf_saida_a where id_empresa = '079' and numero_nf = '000000005'", Conexao)
+        Dim chave As String = TB.Fields("chave_acesso").Value, protocolo As String = TB.Fields("protocolo").Value, nf_venda As String = TB.Fields("nf_venda").Value
         TB.Close()
         Assert.Matches("^35[0-9]{4}11222333000181550010000000051[0-9]{9}$", chave)
         Assert.Contains("<xPais>Brasil</xPais><fone>1133335555</fone></enderDest>", File.ReadAllText("c:/Renvavo/nfe_saida/log/" & chave & "-nfe.XML"))
         Assert.StartsWith("100#", New SyroVo.NFe().NfeConsultaNFE(chave))
+        Assert.Equal("000000005", nf_venda)
 
         Using d As New Dialogos, c As New Frm_Nfe_Cancel
             c.Show()
