@@ -8,24 +8,26 @@ Partial Public Class frm_cad_produto
         ' but it is sent to the database as yyyy-MM-dd.
         Me.txt_data_cadastro.Value = Format(CDate(Date.Now.ToShortDateString), "dd/MM/yyyy")
 
-        ' The 50 placeholders are bound by position, so this column list and the arguments passed
+        ' The 63 placeholders are bound by position, so this column list and the arguments passed
         ' to Executar_Comando must keep the same order and count. Moving or adding a column means
         ' changing both lists. id_produto is taken from the code field, not generated here.
         sql = "insert into produto(id_produto,descricao,codigo_barras,ncm,unidade_medida,produto_ativo,familia,sub_familia,valor_base, " & _
         "desconto_a,desconto_b,desconto_c,mais_ipi,mais_icms,mais_frete,mais_outros,valor_custo,perc_atacado,perc_varejo,valor_atacado, " & _
         "valor_varejo,estoque_minimo,estoque_maximo,data_cadastro,peso_bruto,peso_liquido,classificacao_ipi,aliquota_ipi,classificacao_fiscal, " & _
         "sit_icms,aliquota_icms,iva,red_icms,fornecedor,localizacao,caracteristica,comissao,codigo_produto_fornecedor,id_ccusto,descricao_ccusto,caminho_imagem,estoque_a,estoque_b,comissao_marceneiro, " & _
-        "medida_01,medida_02,id_produto_ref,descricao_produto_ref,quantidade_ref,garantia) values (" & _
+        "medida_01,medida_02,id_produto_ref,descricao_produto_ref,quantidade_ref,garantia,produto_planejado,origem_sit_icms,origem_sit_icms_descricao, " & _
+        "sit_ipi,sit_ipi_descricao,sit_pis,sit_pis_descricao,aliquota_pis,sit_cofins,sit_cofins_descricao,aliquota_cofins,id_cfop,descricao_cfop) values (" & _
         "?,?,?,?,?,?,?,?,?,?," & _
         "?,?,?,?,?,?,?,?,?,?," & _
         "?,?,?,?,?,?,?,?,?,?," & _
         "?,?,?,?,?,?,?,?,?,?," & _
-        "?,?,?,?,?,?,?,?,?,?)"
+        "?,?,?,?,?,?,?,?,?,?," & _
+        "?,?,?,?,?,?,?,?,?,?,?,?,?)"
         ' Only the statement with its placeholders is printed, never the bound values.
         Debug.Print(sql)
         ' Decimal fields are typed with a comma but sent as text, so each comma becomes a dot
-        ' before the database reads it. For example, "12,50" is sent as "12.50". Only the first
-        ' three characters of the ICMS situation combo are stored.
+        ' before the database reads it. For example, "12,50" is sent as "12.50". Only the code at the
+        ' start of the ICMS situation combo is stored: "00 - Trib. Integralmente" is stored as "00".
         Executar_Comando(sql, _
         Me.txt_codigo.Text, _
         Me.txt_descricao.Text, _
@@ -56,7 +58,7 @@ Partial Public Class frm_cad_produto
         Me.txt_classificacao_ipi.Text, _
         Replace(Me.txt_aliquota_ipi.Text, ",", "."), _
         Me.txt_classificacao_fiscal.Text, _
-        Mid(Me.cmb_sit_icms.Text, 1, 3), _
+        Trim(Mid(Me.cmb_sit_icms.Text, 1, 3)), _
         Replace(Me.txt_aliquota_icms.Text, ",", "."), _
         Replace(Me.txt_iva.Text, ",", "."), _
         Replace(Me.txt_red_icms.Text, ",", "."), _
@@ -76,13 +78,19 @@ Partial Public Class frm_cad_produto
         Me.txt_produto_ref.Text, _
         Me.cmb_produto_ref.Text, _
         Replace(Me.txt_quantidade_ref.Text, ",", "."), _
-        Me.txt_garantia.Text)
+        Me.txt_garantia.Text, _
+        Me.cmb_produto_planejado.Text, _
+        Me.txt_descricao_origem_sit_icms.Text, Me.cmb_descricao_origem_sit_icms.Text, _
+        Me.txt_sit_ipi.Text, Me.cmb_sit_ipi.Text, _
+        Me.txt_sit_PIS.Text, Me.cmb_sit_PIS.Text, Replace(Me.txt_aliq_PIS.Text, ",", "."), _
+        Me.txt_sit_cofins.Text, Me.cmb_sit_cofins.Text, Replace(Me.txt_aliq_cofins.Text, ",", "."), _
+        Me.txt_cfop.Text, Me.cmb_cfop.Text)
 
     End Sub
 
     ''' <summary>
     ''' Binding works by position as in Gravar_BD, but this statement has its own column order:
-    ''' comissao_marceneiro follows comissao, and caminho_imagem comes near the end. The 49th value,
+    ''' comissao_marceneiro follows comissao, and caminho_imagem comes near the end. The 62nd value,
     ''' the code field, fills the where clause and must stay last.
     ''' </summary>
     Private Sub Alterar_BD()
@@ -133,7 +141,12 @@ Partial Public Class frm_cad_produto
         "descricao_produto_ref = ?, " & _
         "quantidade_ref = ?, " & _
         "caminho_imagem = ?, " & _
-        "garantia = ? " & _
+        "garantia = ?, " & _
+        "produto_planejado = ?, origem_sit_icms = ?, origem_sit_icms_descricao = ?, " & _
+        "sit_ipi = ?, sit_ipi_descricao = ?, " & _
+        "sit_pis = ?, sit_pis_descricao = ?, aliquota_pis = ?, " & _
+        "sit_cofins = ?, sit_cofins_descricao = ?, aliquota_cofins = ?, " & _
+        "id_cfop = ?, descricao_cfop = ? " & _
         " where id_produto = ?"
 
         Debug.Print(sql)
@@ -167,7 +180,7 @@ Partial Public Class frm_cad_produto
         Me.txt_classificacao_ipi.Text, _
         Replace(Me.txt_aliquota_ipi.Text, ",", "."), _
         Replace(Me.txt_classificacao_fiscal.Text, ",", "."), _
-        Mid(Me.cmb_sit_icms.Text, 1, 3), _
+        Trim(Mid(Me.cmb_sit_icms.Text, 1, 3)), _
         Replace(Me.txt_aliquota_icms.Text, ",", "."), _
         Replace(Me.txt_iva.Text, ",", "."), _
         Replace(Me.txt_red_icms.Text, ",", "."), _
@@ -188,6 +201,12 @@ Partial Public Class frm_cad_produto
         Replace(Me.txt_quantidade_ref.Text, ",", "."), _
         Me.txt_caminho_imagem.Text.ToString, _
         Me.txt_garantia.Text, _
+        Me.cmb_produto_planejado.Text, _
+        Me.txt_descricao_origem_sit_icms.Text, Me.cmb_descricao_origem_sit_icms.Text, _
+        Me.txt_sit_ipi.Text, Me.cmb_sit_ipi.Text, _
+        Me.txt_sit_PIS.Text, Me.cmb_sit_PIS.Text, Replace(Me.txt_aliq_PIS.Text, ",", "."), _
+        Me.txt_sit_cofins.Text, Me.cmb_sit_cofins.Text, Replace(Me.txt_aliq_cofins.Text, ",", "."), _
+        Me.txt_cfop.Text, Me.cmb_cfop.Text, _
         Me.txt_codigo.Text)
     End Sub
 

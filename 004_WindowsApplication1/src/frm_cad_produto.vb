@@ -274,6 +274,8 @@ Partial Class frm_cad_produto
         txt_classificacao_ipi.Text = ""
         txt_classificacao_fiscal.Text = ""
         txt_aliquota_ipi.Text = "0,00"
+        txt_aliq_PIS.Text = "0,00"
+        txt_aliq_cofins.Text = "0,00"
         txt_aliquota_icms.Text = "0,00"
         txt_iva.Text = "0,00"
         txt_red_icms.Text = "0,00"

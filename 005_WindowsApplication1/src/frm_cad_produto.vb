@@ -116,14 +116,10 @@ Partial Public Class frm_cad_produto
         txt_quantidade_ref.Text = Format(TB.Fields("quantidade_ref").Value, "##0.0000").ToString
         txt_garantia.Text = TB.Fields("garantia").Value
         cmb_produto_planejado.Text = TB.Fields("produto_planejado").Value
-        txt_descricao_origem_sit_icms.Text = TB.Fields("sit_icms_descricao").Value
+        txt_descricao_origem_sit_icms.Text = TB.Fields("origem_sit_icms").Value
         cmb_descricao_origem_sit_icms.Text = TB.Fields("origem_sit_icms_descricao").Value
         txt_sit_ipi.Text = TB.Fields("sit_ipi").Value
         cmb_sit_ipi.Text = TB.Fields("sit_ipi_descricao").Value
-        ' These two run after the classificacao_fiscal and classificacao_ipi lines above, so these
-        ' columns win whenever they can be read.
-        txt_classificacao_fiscal.Text = TB.Fields("classe_enquadramento").Value
-        txt_classificacao_ipi.Text = TB.Fields("codigo_enquadramento").Value
         txt_sit_PIS.Text = TB.Fields("sit_pis").Value
         cmb_sit_PIS.Text = TB.Fields("sit_pis_descricao").Value
         txt_aliq_PIS.Text = Format(TB.Fields("aliquota_pis").Value, "##0.00")

@@ -205,6 +205,54 @@ Public Class NfeTestes
         Assert.StartsWith("101#", New SyroVo.NFe().NfeConsultaNFE(chave))
     End Sub
 
+    ''' <summary>A product saved on its screen with its taxes (the empty combos typed as codes) loads back with them, and its sale's NF-e carries them.</summary>
+    <Fact>
+    Public Sub Impostos_Do_Produto_Salvos_Na_Tela_Vao_Para_A_Nota()
+        Empresa("6")
+        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from venda_a where id_venda = '000007902'", "delete from venda_b where id_venda = '000007902'",
+                "delete from cliente where id_cliente = '079001'", "delete from produto where descricao = 'PRODUTO NFE J2'", "delete from cfop where id_cfop = '5.102'",
+                "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL')",
+                "insert into cfop (id_cfop, descricao_cfop) values ('5.102', 'VENDA J2')"}
+            Conexao.Execute(sql)
+        Next
+        Dim codigo As String
+        Using d As New Dialogos, p As New frm_cad_produto
+            p.Show()
+            p.txt_descricao.Text = "PRODUTO NFE J2"
+            p.txt_ncm.Text = "84713012"
+            p.TabControl1.SelectedTab = p.TabPage2
+            Digitar(p.cmb_descricao_origem_sit_icms, "0")
+            Digitar(p.cmb_sit_icms, "00 - Trib. Integralmente")
+            Digitar(p.cmb_sit_PIS, "07")
+            Digitar(p.cmb_sit_cofins, "07")
+            Digitar(p.cmb_cfop, "VENDA J2")
+            p.bt_salvar.PerformClick()
+            codigo = Ler("id_produto", "produto where descricao = 'PRODUTO NFE J2'")
+            p.txt_codigo.Text = codigo
+            Sair(p.txt_codigo)
+            Assert.Equal({"0", "00", "07", "07", "5.102"}, {p.txt_descricao_origem_sit_icms.Text, p.cmb_sit_icms.Text, p.txt_sit_PIS.Text, p.txt_sit_cofins.Text, p.txt_cfop.Text})
+        End Using
+        Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007902', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')")
+        Conexao.Execute("insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007902', '" & codigo & "', 'PRODUTO NFE J2', 'UN', 2, 5, 10)")
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_id_venda.Text = "7902"
+            f.bt_adicionar.PerformClick()
+            f.cmb_cfop.Text = "5.102"
+            f.txt_cfop.Text = "VENDA"
+            f.bt_gerar.PerformClick()
+            f.cmb_tipo_emissao.Text = "1 - Saida"
+            f.cmb_frete_por_conta.Text = "9 - Sem Frete"
+            f.cmb_tipo_pagamento.Text = "0 - À Vista"
+            f.txt_quantidade.Text = "1"
+            f.txt_peso_bruto.Text = "1"
+            f.txt_peso_liquido.Text = "1"
+            f.bt_salvar.PerformClick()
+        End Using
+        Assert.Matches("<CFOP>5102</CFOP>.*<ICMS><ICMS00><orig>0</orig><CST>00</CST>.*</ICMS><PIS><PISNT><CST>07</CST></PISNT></PIS><COFINS><COFINSNT><CST>07</CST>",
+                       File.ReadAllText("c:/Renvavo/nfe_saida/log/" & Ler("chave_acesso", "nf_saida_a where id_empresa = '079' and numero_nf = '000000006'") & "-nfe.XML"))
+    End Sub
+
     <Fact>
     Public Sub Inutilizacao_No_Formulario_Da_Nota()
         Empresa("50")
