@@ -19,21 +19,30 @@ Friend Module Inicio
         End Using
     End Sub
 
-    ''' <summary>Mono's grid never raises CellContentDoubleClick: a grid that gets a double-click (WM_LBUTTONDBLCLK) raises it once, right after its own CellMouseDoubleClick, which Mono raises on a cell only (not on a header or the empty area).</summary>
+    ''' <summary>Mono's grid never raises CellContentDoubleClick: a double-click on a grid's cell raises it as the second click goes down, before Mono handles that click and the grid's own double-click events, where the point is on the cell's content (as .NET: not on an empty cell or the new row).</summary>
     Friend Class Duplo_Clique
         Implements IMessageFilter
+        Private Clique As Date ' when a grid last got a single click
 
         Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
-            Dim grade = If(m.Msg = &H203, TryCast(Control.FromHandle(m.HWnd), DataGridView), Nothing)
-            If grade IsNot Nothing Then
-                RemoveHandler grade.CellMouseDoubleClick, AddressOf Conteudo
-                AddHandler grade.CellMouseDoubleClick, AddressOf Conteudo
-            End If
+            If m.Msg <> &H201 AndAlso m.Msg <> &H203 Then Return False
+            Dim c = Control.FromHandle(m.HWnd)
+            Dim grade = If(TryCast(c, DataGridView), TryCast(c, IDataGridViewEditingControl)?.EditingControlDataGridView)
+            ' A double-click (WM_LBUTTONDBLCLK); Mono opens the current cell's editor on the first click, so there the second one comes to the editor as a click (WM_LBUTTONDOWN).
+            Dim duplo = m.Msg = &H203 OrElse (TypeOf c Is IDataGridViewEditingControl AndAlso (Now - Clique).TotalMilliseconds < SystemInformation.DoubleClickTime)
+            Clique = If(TypeOf c Is DataGridView AndAlso Not duplo, Now, Date.MinValue)
+            If grade Is Nothing OrElse Not duplo Then Return False
+            Dim p = grade.PointToClient(c.PointToScreen(New Drawing.Point(m.LParam.ToInt32 And &HFFFF, m.LParam.ToInt32 >> 16)))
+            Dim h = grade.HitTest(p.X, p.Y)
+            If h.Type <> DataGridViewHitTestType.Cell Then Return False
+            Dim celula = grade(h.ColumnIndex, h.RowIndex).GetContentBounds(h.RowIndex)
+            celula.Offset(grade.GetCellDisplayRectangle(h.ColumnIndex, h.RowIndex, False).Location)
+            Try
+                If celula.Contains(p) Then CType([Delegate].CreateDelegate(GetType(Action(Of DataGridViewCellEventArgs)), grade, "OnCellContentDoubleClick"), Action(Of DataGridViewCellEventArgs))(New DataGridViewCellEventArgs(h.ColumnIndex, h.RowIndex))
+            Catch ex As Exception ' as from a handler: the exception dialog
+                Application.OnThreadException(ex)
+            End Try
             Return False
         End Function
-
-        Private Shared Sub Conteudo(sender As Object, e As DataGridViewCellMouseEventArgs)
-            CType([Delegate].CreateDelegate(GetType(Action(Of DataGridViewCellEventArgs)), sender, "OnCellContentDoubleClick"), Action(Of DataGridViewCellEventArgs))(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
-        End Sub
     End Class
 End Module

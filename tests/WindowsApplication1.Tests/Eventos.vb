@@ -17,7 +17,8 @@ Public Class Eventos
         Limpa()
         Executa("insert into empresa (id_empresa, razao_social) values ('121', 'EMPRESA 121'), ('122', 'EMPRESA 122')",
                 "insert into usuario (id_usuario, nome, funcionario_ativo) values ('121', 'FUNCIONARIO 121', 'Sim')",
-                "insert into forma_pagamento (id_fp, descricao_fp) values ('E12', 'FP E12')", "insert into condicao_pagamento (id_cp, descricao_cp) values ('E12', 'CP E12')")
+                "insert into forma_pagamento (id_fp, descricao_fp) values ('E12', 'FP E12')", "insert into condicao_pagamento (id_cp, descricao_cp) values ('E12', 'CP E12')",
+                "insert into arquiteto (id_arquiteto, nome) values ('992001', 'ARQUITETO E20')")
     End Sub
 
     Public Overrides Sub Dispose()
@@ -29,18 +30,19 @@ Public Class Eventos
 
     Private Shared Sub Limpa()
         Executa("delete from empresa where id_empresa in ('121', '122')", "delete from usuario where id_usuario = '121'", "delete from forma_pagamento where id_fp = 'E12'",
-                "delete from condicao_pagamento where id_cp = 'E12'", "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'")
+                "delete from condicao_pagamento where id_cp = 'E12'", "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'",
+                "delete from arquiteto where id_arquiteto = '992001'")
     End Sub
 
-    ''' <summary>The menu and its screen at the screen's corner; xdotool clicks the control's point (cliques times); the message loop runs until feito.</summary>
-    Private Shared Sub Clicar(c As Control, p As Drawing.Point, cliques As Integer, feito As Func(Of Boolean))
+    ''' <summary>The menu and its screen at the screen's corner; xdotool clicks the control's point (cliques times, espera ms apart) while the message loop runs, until xdotool is done and feito.</summary>
+    Private Shared Sub Clicar(c As Control, p As Drawing.Point, cliques As Integer, feito As Func(Of Boolean), Optional espera As Integer = 80)
         Forms.frm_menu.Location = Drawing.Point.Empty
         c.FindForm.Location = Drawing.Point.Empty
         Application.DoEvents()
         Dim tela = c.PointToScreen(p)
-        Process.Start("xdotool", $"mousemove --sync {tela.X} {tela.Y} click --repeat {cliques} --delay 80 1").WaitForExit()
+        Dim xdotool = Process.Start("xdotool", $"mousemove --sync {tela.X} {tela.Y} click --repeat {cliques} --delay {espera} 1")
         Dim fim = Now.AddSeconds(10)
-        Do Until feito() OrElse Now > fim
+        Do Until xdotool.HasExited AndAlso feito() OrElse Now > fim
             Application.DoEvents()
         Loop
     End Sub
@@ -69,6 +71,43 @@ Public Class Eventos
         f.bt_salvar.PerformClick()
         Assert.Equal(3.0, CDbl(Ler("valor_total_nota", "nf_compra_a where id_fornecedor = 'J4F1' and numero_nf = '000004412' and id_empresa = '122'")))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Duplo_Clique_Escolhe_Uma_Vez_No_Conteudo_Da_Celula()
+        Dim erros As New List(Of Exception)
+        Dim anota As Threading.ThreadExceptionEventHandler = Sub(s, e) erros.Add(e.Exception)
+        RemoveHandler Application.ThreadException, AddressOf Inicio.Erro
+        AddHandler Application.ThreadException, anota
+        ' The product search picks on its own CellMouseDoubleClick and closes itself.
+        Pelo_Menu(Function(m) m.ProdutosToolStripMenuItem)
+        Forms.frm_cad_produto.bt_pesquisar.PerformClick()
+        Dim p = Forms.frm_pesq_produto
+        Deixa(p.txt_pesquisa, "PRODUTO J4")
+        Dim celula = p.dbg_produto.GetCellDisplayRectangle(2, 0, False)
+        Clicar(p.dbg_produto, New Drawing.Point(celula.X + 10, celula.Y + celula.Height \ 2), 2, Function() p.IsDisposed)
+        Assert.Equal("994401", Forms.frm_cad_produto.txt_codigo.Text)
+        ' The architect's search: its blank new row picks nothing; after a search, its current first cell picks.
+        Pelo_Menu(Function(m) m.ArquitetoToolStripMenuItem)
+        Forms.frm_cad_arquiteto.bt_pesquisar.PerformClick()
+        Dim a = Forms.frm_pesq_arquiteto
+        a.cmb_pesquisa.Text = "Codigo"
+        a.txt_pesquisa.Text = "992001"
+        a.bt_pesquisa.PerformClick()
+        Dim duplos = 0
+        AddHandler a.dg_pesquisa.CellMouseDoubleClick, Sub() duplos += 1
+        celula = a.dg_pesquisa.GetCellDisplayRectangle(1, a.dg_pesquisa.NewRowIndex, False)
+        Clicar(a.dg_pesquisa, New Drawing.Point(celula.X + 10, celula.Y + celula.Height \ 2), 2, Function() duplos = 1)
+        Assert.False(a.IsDisposed)
+        a.bt_pesquisa.PerformClick()
+        ' The first click opens the current cell's editor, the second comes to it.
+        celula = a.dg_pesquisa.GetCellDisplayRectangle(0, 0, False)
+        Clicar(a.dg_pesquisa, New Drawing.Point(celula.X + 10, celula.Y + celula.Height \ 2), 2, Function() a.IsDisposed, 300)
+        Assert.Equal("992001", Forms.frm_cad_arquiteto.txt_codigo.Text)
+        RemoveHandler Application.ThreadException, anota
+        Assert.Empty(erros)
+        Forms.frm_cad_arquiteto.Close()
+        Forms.frm_cad_produto.Close()
     End Sub
 
     <Fact>
