@@ -246,7 +246,7 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_aliquota_ipi_LostFocus(sender As Object, e As EventArgs) Handles txt_aliquota_ipi.LostFocus
         If txt_aliquota_ipi.Text <> "" Then
-            txt_aliquota_ipi.Text = Format(txt_aliquota_ipi.Text, "#0.00")
+            txt_aliquota_ipi.Text = Format(CDbl(txt_aliquota_ipi.Text), "#0.00")
         Else
             txt_aliquota_ipi.Text = "0,00"
         End If

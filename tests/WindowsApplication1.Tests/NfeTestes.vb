@@ -251,11 +251,12 @@ Public Class NfeTestes
             Digitar(p.cmb_sit_PIS, "07")
             Digitar(p.cmb_sit_cofins, "07")
             Digitar(p.cmb_cfop, "VENDA J2")
+            Digitar(p.txt_aliquota_ipi, "10")
             p.bt_salvar.PerformClick()
             codigo = Ler("id_produto", "produto where descricao = 'PRODUTO NFE J2'")
             p.txt_codigo.Text = codigo
             Sair(p.txt_codigo)
-            Assert.Equal({"0", "00", "07", "07", "5.102"}, {p.txt_descricao_origem_sit_icms.Text, p.cmb_sit_icms.Text, p.txt_sit_PIS.Text, p.txt_sit_cofins.Text, p.txt_cfop.Text})
+            Assert.Equal({"0", "00", "07", "07", "5.102", "10,00"}, {p.txt_descricao_origem_sit_icms.Text, p.cmb_sit_icms.Text, p.txt_sit_PIS.Text, p.txt_sit_cofins.Text, p.txt_cfop.Text, p.txt_aliquota_ipi.Text})
         End Using
         Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007902', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')")
         Conexao.Execute("insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007902', '" & codigo & "', 'PRODUTO NFE J2', 'UN', 2, 5, 10)")
