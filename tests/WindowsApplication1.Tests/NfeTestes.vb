@@ -158,6 +158,25 @@ Public Class NfeTestes
         WindowsApplication1.My.MyProject.Forms.frm_menu.TXT_ID_EMPRESA.Text = "079"
     End Sub
 
+    ''' <summary>The sale brought into the NF-e form (CFOP 5.102, no freight, cash), its note generated and saved (sent to the stand-in, which authorizes it).</summary>
+    Private Shared Sub Emitir(venda As String)
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_id_venda.Text = venda
+            f.bt_adicionar.PerformClick()
+            f.cmb_cfop.Text = "5.102"
+            f.txt_cfop.Text = "VENDA"
+            f.bt_gerar.PerformClick()
+            f.cmb_tipo_emissao.Text = "1 - Saida"
+            f.cmb_frete_por_conta.Text = "9 - Sem Frete"
+            f.cmb_tipo_pagamento.Text = "0 - À Vista"
+            f.txt_quantidade.Text = "1"
+            f.txt_peso_bruto.Text = "1"
+            f.txt_peso_liquido.Text = "1"
+            f.bt_salvar.PerformClick()
+        End Using
+    End Sub
+
     ''' <summary>A sale made in "Vender" of the menu's company, its note emitted from the NF-e form through TalroLio, its key and protocol saved with it and its number with the sale; then cancelled on the cancel screen.</summary>
     <Fact>
     Public Sub Nota_Da_Venda_Emitida_No_Formulario_E_Cancelada()
@@ -194,21 +213,7 @@ Public Class NfeTestes
         TB.Open("select id_venda from venda_a where id_cliente = '079001'", Conexao)
         Dim venda As String = TB.Fields("id_venda").Value
         TB.Close()
-        Using d As New Dialogos, f As New frm_cad_nfe
-            f.Show()
-            f.txt_id_venda.Text = venda
-            f.bt_adicionar.PerformClick()
-            f.cmb_cfop.Text = "5.102"
-            f.txt_cfop.Text = "VENDA"
-            f.bt_gerar.PerformClick()
-            f.cmb_tipo_emissao.Text = "1 - Saida"
-            f.cmb_frete_por_conta.Text = "9 - Sem Frete"
-            f.cmb_tipo_pagamento.Text = "0 - À Vista"
-            f.txt_quantidade.Text = "1"
-            f.txt_peso_bruto.Text = "1"
-            f.txt_peso_liquido.Text = "1"
-            f.bt_salvar.PerformClick()
-        End Using
+        Emitir(venda)
         TB = New ADODB.Recordset
         TB.Open("select chave_acesso, protocolo, (select numero_nf from venda_a where id_venda = '" & venda & "') nf_venda from nf_saida_a where id_empresa = '079' and numero_nf = '000000005'", Conexao)
         Dim chave As String = TB.Fields("chave_acesso").Value, protocolo As String = TB.Fields("protocolo").Value, nf_venda As String = TB.Fields("nf_venda").Value
@@ -260,21 +265,7 @@ Public Class NfeTestes
         End Using
         Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007902', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')")
         Conexao.Execute("insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007902', '" & codigo & "', 'PRODUTO NFE J2', 'UN', 2, 5, 10)")
-        Using d As New Dialogos, f As New frm_cad_nfe
-            f.Show()
-            f.txt_id_venda.Text = "7902"
-            f.bt_adicionar.PerformClick()
-            f.cmb_cfop.Text = "5.102"
-            f.txt_cfop.Text = "VENDA"
-            f.bt_gerar.PerformClick()
-            f.cmb_tipo_emissao.Text = "1 - Saida"
-            f.cmb_frete_por_conta.Text = "9 - Sem Frete"
-            f.cmb_tipo_pagamento.Text = "0 - À Vista"
-            f.txt_quantidade.Text = "1"
-            f.txt_peso_bruto.Text = "1"
-            f.txt_peso_liquido.Text = "1"
-            f.bt_salvar.PerformClick()
-        End Using
+        Emitir("7902")
         Assert.Matches("<CFOP>5102</CFOP>.*<ICMS><ICMS00><orig>0</orig><CST>00</CST>.*</ICMS><PIS><PISNT><CST>07</CST></PISNT></PIS><COFINS><COFINSNT><CST>07</CST>",
                        File.ReadAllText("c:/Renvavo/nfe_saida/log/" & Ler("chave_acesso", "nf_saida_a where id_empresa = '079' and numero_nf = '000000006'") & "-nfe.XML"))
     End Sub

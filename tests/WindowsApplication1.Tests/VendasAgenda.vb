@@ -64,13 +64,7 @@ Public Class VendasAgenda
             Assert.Equal({"1000,00", "ARMARIO J2"}, {v.TXT_TOTAL_GERAL.Text, v.DBG_PRODUTOS.Rows(0).Cells(1).Value})
 
             v.CMB_STATUS.Text = "ven"
-            v.CMB_NOME_CCUSTO.SelectedItem = "CCUSTO AGENDA J2"
-            v.CMB_NOME_FORMA_PAGAMENTO.SelectedItem = "FP AGENDA J2"
-            Digitar(v.CMB_NOME_FINANCEIRA, "FIN AGENDA J2")
-            Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 2X")
-            Ctl(v, "cmb_emitir_boleto").Text = "Nao"
-            v.TXT_ENDERECO_ENTREGA.Text = "RUA J2, 9 - CENTRO"
-            v.BT_SALVAR.PerformClick()
+            Salvar_Venda(v)
             Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
             Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 500"))
             v.bt_pesq_venda.PerformClick()
@@ -82,6 +76,17 @@ Public Class VendasAgenda
             Forms.frm_menu.Close()
             Forms.frm_acesso.Close()
         End Using
+    End Sub
+
+    ''' <summary>The sales screen's sale saved with the cost centre, payment, finance company, two instalments without boleto and the delivery address.</summary>
+    Private Shared Sub Salvar_Venda(v As frm_cad_vender)
+        v.CMB_NOME_CCUSTO.SelectedItem = "CCUSTO AGENDA J2"
+        v.CMB_NOME_FORMA_PAGAMENTO.SelectedItem = "FP AGENDA J2"
+        Digitar(v.CMB_NOME_FINANCEIRA, "FIN AGENDA J2")
+        Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 2X")
+        Ctl(v, "cmb_emitir_boleto").Text = "Nao"
+        v.TXT_ENDERECO_ENTREGA.Text = "RUA J2, 9 - CENTRO"
+        v.BT_SALVAR.PerformClick()
     End Sub
 
     ''' <summary>A visit saved in Atendimento for the menu's company shows on the salesperson's agenda, opens the sales screen and, sold there, ends closed.</summary>
@@ -109,13 +114,7 @@ Public Class VendasAgenda
             Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
             Digitar(v.TXT_QUANTIDADE, "1")
             v.BT_CADASTRAR_PRODUTO.PerformClick()
-            v.CMB_NOME_CCUSTO.SelectedItem = "CCUSTO AGENDA J2"
-            v.CMB_NOME_FORMA_PAGAMENTO.SelectedItem = "FP AGENDA J2"
-            Digitar(v.CMB_NOME_FINANCEIRA, "FIN AGENDA J2")
-            Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 2X")
-            Ctl(v, "cmb_emitir_boleto").Text = "Nao"
-            v.TXT_ENDERECO_ENTREGA.Text = "RUA J2, 9 - CENTRO"
-            v.BT_SALVAR.PerformClick()
+            Salvar_Venda(v)
             v.Close()
             Forms.frm_agenda.Close()
             Forms.frm_menu.Close()
