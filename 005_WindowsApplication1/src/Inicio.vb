@@ -19,7 +19,7 @@ Friend Module Inicio
         End Using
     End Sub
 
-    ''' <summary>Mono's grid never raises CellContentDoubleClick: a double-click on a grid's cell raises it as the second click goes down, before Mono handles that click and the grid's own double-click events, where the point is on the cell's content (as .NET: not on an empty cell or the new row).</summary>
+    ''' <summary>Mono's grid never raises CellContentDoubleClick: a double-click on a grid's cell raises it as the second click goes down, before Mono handles that click and the grid's own double-click events, where the point is on the cell's content (as .NET: not on an empty cell or the new row). On the current cell, whose editor takes the second click, it also raises CellDoubleClick and CellMouseDoubleClick, which Mono leaves out there.</summary>
     Friend Class Duplo_Clique
         Implements IMessageFilter
         Private Clique As Date ' when a grid last got a single click
@@ -35,14 +35,25 @@ Friend Module Inicio
             Dim p = grade.PointToClient(c.PointToScreen(New Drawing.Point(m.LParam.ToInt32 And &HFFFF, m.LParam.ToInt32 >> 16)))
             Dim h = grade.HitTest(p.X, p.Y)
             If h.Type <> DataGridViewHitTestType.Cell Then Return False
+            Dim r = grade.GetCellDisplayRectangle(h.ColumnIndex, h.RowIndex, False)
             Dim celula = grade(h.ColumnIndex, h.RowIndex).GetContentBounds(h.RowIndex)
-            celula.Offset(grade.GetCellDisplayRectangle(h.ColumnIndex, h.RowIndex, False).Location)
+            celula.Offset(r.Location)
             Try
-                If celula.Contains(p) Then CType([Delegate].CreateDelegate(GetType(Action(Of DataGridViewCellEventArgs)), grade, "OnCellContentDoubleClick"), Action(Of DataGridViewCellEventArgs))(New DataGridViewCellEventArgs(h.ColumnIndex, h.RowIndex))
+                If celula.Contains(p) Then Levantar(grade, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(h.ColumnIndex, h.RowIndex))
+                ' Where the second click came to the editor, Mono raises none of the grid's double-click events either.
+                If m.Msg = &H201 Then
+                    Levantar(grade, "OnCellDoubleClick", New DataGridViewCellEventArgs(h.ColumnIndex, h.RowIndex))
+                    Levantar(grade, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(h.ColumnIndex, h.RowIndex, p.X - r.X, p.Y - r.Y, New MouseEventArgs(MouseButtons.Left, 2, p.X, p.Y, 0)))
+                End If
             Catch ex As Exception ' as from a handler: the exception dialog
                 Application.OnThreadException(ex)
             End Try
             Return False
         End Function
+
+        ''' <summary>The grid's protected On&lt;event&gt;, which runs its handlers, unless a handler before it closed the grid's form.</summary>
+        Private Shared Sub Levantar(Of T)(grade As DataGridView, evento As String, e As T)
+            If Not grade.IsDisposed Then CType([Delegate].CreateDelegate(GetType(Action(Of T)), grade, evento), Action(Of T))(e)
+        End Sub
     End Class
 End Module

@@ -87,6 +87,13 @@ Public Class Eventos
         Dim celula = p.dbg_produto.GetCellDisplayRectangle(2, 0, False)
         Clicar(p.dbg_produto, New Drawing.Point(celula.X + 10, celula.Y + celula.Height \ 2), 2, Function() p.IsDisposed)
         Assert.Equal("994401", Forms.frm_cad_produto.txt_codigo.Text)
+        ' On its current first cell, the second click comes to the editor: the pick all the same.
+        Forms.frm_cad_produto.bt_pesquisar.PerformClick()
+        p = Forms.frm_pesq_produto
+        Deixa(p.txt_pesquisa, "PRODUTO J4")
+        celula = p.dbg_produto.GetCellDisplayRectangle(0, 0, False)
+        Clicar(p.dbg_produto, New Drawing.Point(celula.X + 10, celula.Y + celula.Height \ 2), 2, Function() p.IsDisposed, 300)
+        Assert.True(p.IsDisposed)
         ' The architect's search: its blank new row picks nothing; after a search, its current first cell picks.
         Pelo_Menu(Function(m) m.ArquitetoToolStripMenuItem)
         Forms.frm_cad_arquiteto.bt_pesquisar.PerformClick()
