@@ -21,6 +21,7 @@ Partial Public Class frm_cad_vendas
     End Sub
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
 
+        vNome_Formulario = "frm_cad_vendas"
         frm_cad_vendas_pesq.MdiParent = frm_menu
         frm_cad_vendas_pesq.Show()
         vPesquisa0 = ""

@@ -12,6 +12,7 @@ Partial Public Class frm_cad_vendas
             Rotina_Salvar()
         ElseIf e.KeyCode = 114 Then 'F3
             ' Shows the shared form instance as a child window of the main menu.
+            vNome_Formulario = "frm_cad_vendas"
             frm_cad_vendas_pesq.MdiParent = frm_menu
             frm_cad_vendas_pesq.Show()
         ElseIf e.KeyCode = 116 Then 'F5

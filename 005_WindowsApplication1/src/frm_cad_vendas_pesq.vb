@@ -181,8 +181,8 @@ Public Class frm_cad_vendas_pesq
         dbg_pesquisa.Rows.Add(linha)
     End Sub
     ''' <summary>
-    ''' Column 1 holds the sale number. vNome_Formulario decides which form receives it, and any
-    ''' unlisted name falls through to frm_cad_vender.
+    ''' Column 1 holds the sale number. vNome_Formulario decides which form receives it (frm_cad_vendas
+    ''' gets the quote number, column 0), and any unlisted name falls through to frm_cad_vender.
     ''' </summary>
     Private Sub dbg_pesquisa_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_pesquisa.CellMouseDoubleClick
 
@@ -214,6 +214,11 @@ Public Class frm_cad_vendas_pesq
                         If vNome_Formulario = "frm_agenda" Then
                             vPesquisa0 = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
                             frm_agenda.Txt_Id_Venda.Text = vPesquisa0
+                            Me.Close()
+                        ElseIf vNome_Formulario = "frm_cad_vendas" Then
+                            ' The quote number (column 0) loads the quote, or its sale, in the Vender screen.
+                            frm_cad_vendas.txt_id_orcamento.Text = dbg_pesquisa.Item(0, dbg_pesquisa.CurrentRow.Index).Value
+                            frm_cad_vendas.Atualizar_Form_Venda()
                             Me.Close()
                         Else
                             vPesquisa0 = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value

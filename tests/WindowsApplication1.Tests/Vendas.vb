@@ -86,9 +86,9 @@ Public Class Vendas
         Assert.Equal("200,00", Pedido.txt_total.Text)
     End Function
 
-    ''' <summary>A quote: its line changed through the grid, saved, found by the search screen.</summary>
+    ''' <summary>A quote: its line changed through the grid, saved, found by the search screen, picked there into the screen and saved as the sale.</summary>
     <Fact>
-    Public Sub Orcamento_Altera_O_Item_Grava_E_A_Pesquisa_Acha()
+    Public Sub Orcamento_Altera_O_Item_Grava_E_A_Pesquisa_O_Reabre_Para_A_Venda()
         Using d As New Dialogos
             Dim f = Pedido()
             Dim orc As String = f.txt_id_orcamento.Text
@@ -107,7 +107,11 @@ Public Class Vendas
             p.txt_pesquisa.Text = orc
             p.bt_pesquisar.PerformClick()
             Assert.Equal("990201-CLIENTE J2", p.dbg_pesquisa.Rows(0).Cells(2).Value)
-            p.Close()
+            Escolher(p.dbg_pesquisa, 0, orc, "CellMouseDoubleClick")
+            Assert.Equal({"CLIENTE J2", "PRODUTO J2", "300,00"}, {f.cmb_cliente.Text, f.dbg_produto.Rows(0).Cells(3).Value, f.txt_total.Text})
+            f.opt_venda.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            Assert.Equal(1, Valor("select count(*) v from venda_a where orc_val = 'ven' and id_venda <> '' and id_orcamento = '" & orc & "'"))
             f.Close()
             Forms.frm_menu.Close()
         End Using
