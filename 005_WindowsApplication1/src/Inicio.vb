@@ -4,10 +4,11 @@ Friend Module Inicio
         Application.EnableVisualStyles()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
         AddHandler My.Forms.frm_menu.FormClosed, Sub() Application.Exit()
-        ' Under Mono, as under .NET for Windows: a grid's CellContentDoubleClick, and the exception dialog.
+        ' Under Mono, as under .NET for Windows: a grid's CellContentDoubleClick, the exception dialog, and the screen that a closed one goes back to.
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
             Application.AddMessageFilter(New Duplo_Clique)
             AddHandler Application.ThreadException, AddressOf Erro
+            AddHandler My.Forms.frm_menu.MdiChildActivate, AddressOf Ativada
         End If
         Application.Run(My.Forms.frm_acesso)
     End Sub
@@ -17,6 +18,36 @@ Friend Module Inicio
         Using d As New ThreadExceptionDialog(e.Exception)
             d.ShowDialog()
         End Using
+    End Sub
+
+    ''' <summary>The menu's screens, the last active last. Where one is maximized, Mono hands the menu to the first screen opened when the active one closes (a search after its pick), where Windows goes back to the screen that was active before it.</summary>
+    Private ReadOnly Ordem As New List(Of Form)
+    Private Fechando As Form ' the active screen while it closes: the activations that Mono makes then are passed over
+
+    Sub Ativada(sender As Object, e As EventArgs)
+        Dim tela = My.Forms.frm_menu.ActiveMdiChild
+        If tela Is Nothing OrElse Fechando IsNot Nothing Then Return
+        If Not Ordem.Contains(tela) Then
+            AddHandler tela.FormClosing, Sub(s As Object, a As FormClosingEventArgs) If Not a.Cancel AndAlso tela Is Ordem.Last Then Fechando = tela
+            AddHandler tela.Disposed, AddressOf Fechada
+        End If
+        Ordem.Remove(tela)
+        Ordem.Add(tela)
+    End Sub
+
+    ''' <summary>Once the closed screen is gone and Mono has done, the one that was active before it is activated again.</summary>
+    Private Sub Fechada(sender As Object, e As EventArgs)
+        Ordem.Remove(CType(sender, Form))
+        If sender IsNot Fechando Then Return
+        Fechando = Nothing
+        If Ordem.Count = 0 Then Return
+        Dim anterior = Ordem.Last
+        Dim ativar As EventHandler = Nothing
+        ativar = Sub()
+                     RemoveHandler Application.Idle, ativar
+                     If Not anterior.IsDisposed Then anterior.Activate()
+                 End Sub
+        AddHandler Application.Idle, ativar
     End Sub
 
     ''' <summary>Mono's grid never raises CellContentDoubleClick: a double-click on a grid's cell raises it as the second click goes down, before Mono handles that click and the grid's own double-click events, where the point is on the cell's content (as .NET: not on an empty cell or the new row). On the current cell, whose editor takes the second click, it also raises CellDoubleClick and CellMouseDoubleClick, which Mono leaves out there.</summary>

@@ -104,6 +104,8 @@ Partial Public Class frm_agenda
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         vNome_Formulario = "frm_agenda"
         frm_cad_vendas_pesq.ShowDialog()
+        ' Mono can't make a form that was shown as a dialog an MDI child later: the next caller gets a new one.
+        frm_cad_vendas_pesq.Dispose()
     End Sub
 
     ''' <summary>

@@ -57,6 +57,7 @@ Public Class frm_agenda_compra
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        vNome_Formulario = "frm_agenda_compra"
         frm_cad_vendas_pesq.MdiParent = frm_menu
         frm_cad_vendas_pesq.Show()
     End Sub

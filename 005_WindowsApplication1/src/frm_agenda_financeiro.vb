@@ -116,7 +116,10 @@ Public Class frm_agenda_financeiro
     End Sub
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        vNome_Formulario = "frm_agenda_financeiro"
         frm_cad_vendas_pesq.ShowDialog()
+        ' Mono can't make a form that was shown as a dialog an MDI child later: the next caller gets a new one.
+        frm_cad_vendas_pesq.Dispose()
     End Sub
 
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click

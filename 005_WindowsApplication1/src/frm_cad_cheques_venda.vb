@@ -1,5 +1,6 @@
 Public Class frm_cad_cheques_venda
     Private Sub bt_pesquisar_venda_Click(sender As System.Object, e As System.EventArgs) Handles bt_pesquisar_venda.Click
+        vNome_Formulario = "frm_cad_cheques_venda"
         frm_cad_vendas_pesq.MdiParent = frm_menu
         frm_cad_vendas_pesq.Show()
     End Sub

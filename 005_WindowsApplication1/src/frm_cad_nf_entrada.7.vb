@@ -570,6 +570,7 @@ Partial Public Class frm_cad_nf_entrada
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        vNome_Formulario = "frm_cad_nf_entrada"
         frm_cad_vendas_pesq.Show()
     End Sub
 

@@ -291,6 +291,7 @@ Public Class frm_cad_saida_funcionario
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        vNome_Formulario = "frm_cad_saida_funcionario"
         frm_cad_vendas_pesq.MdiParent = frm_menu
         frm_cad_vendas_pesq.Show()
     End Sub

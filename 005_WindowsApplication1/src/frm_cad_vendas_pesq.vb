@@ -182,7 +182,7 @@ Public Class frm_cad_vendas_pesq
     End Sub
     ''' <summary>
     ''' Column 1 holds the sale number. vNome_Formulario decides which form receives it (frm_cad_vendas
-    ''' gets the quote number, column 0), and any unlisted name falls through to frm_cad_vender.
+    ''' gets the quote number, column 0), and any unlisted name (frm_cad_vender's is frm_vender) falls through to frm_cad_vender.
     ''' </summary>
     Private Sub dbg_pesquisa_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_pesquisa.CellMouseDoubleClick
 
@@ -220,6 +220,30 @@ Public Class frm_cad_vendas_pesq
                             frm_cad_vendas.txt_id_orcamento.Text = dbg_pesquisa.Item(0, dbg_pesquisa.CurrentRow.Index).Value
                             frm_cad_vendas.Atualizar_Form_Venda()
                             Me.Close()
+                        ElseIf vNome_Formulario = "frm_rel_recibo_entrega" Then
+                            frm_rel_recibo_entrega.txt_id_venda.Text = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
+                            Me.Close()
+                            frm_rel_recibo_entrega.txt_id_venda.Focus()
+                        ElseIf vNome_Formulario = "frm_cad_cheques_venda" Then
+                            frm_cad_cheques_venda.txt_id_venda.Text = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
+                            Me.Close()
+                            frm_cad_cheques_venda.txt_id_venda.Focus()
+                        ElseIf vNome_Formulario = "frm_agenda_financeiro" Then
+                            frm_agenda_financeiro.txt_id_venda.Text = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
+                            Me.Close()
+                            frm_agenda_financeiro.txt_id_venda.Focus()
+                        ElseIf vNome_Formulario = "frm_agenda_compra" Then
+                            frm_agenda_compra.txt_id_venda.Text = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
+                            Me.Close()
+                            frm_agenda_compra.txt_id_venda.Focus()
+                        ElseIf vNome_Formulario = "frm_cad_saida_funcionario" Then
+                            frm_cad_saida_funcionario.txt_id_venda.Text = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
+                            Me.Close()
+                            frm_cad_saida_funcionario.txt_id_venda.Focus()
+                        ElseIf vNome_Formulario = "frm_cad_nf_entrada" Then
+                            frm_cad_nf_entrada.txt_id_venda_loja.Text = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
+                            Me.Close()
+                            frm_cad_nf_entrada.txt_id_venda_loja.Focus()
                         Else
                             vPesquisa0 = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
                             If vPesquisa0 = "" Then

@@ -149,6 +149,7 @@ Partial Public Class frm_cad_vender
     End Sub
 
     Private Sub bt_pesq_venda_Click(sender As Object, e As EventArgs) Handles bt_pesq_venda.Click
+        vNome_Formulario = "frm_vender"
         frm_cad_vendas_pesq.MdiParent = frm_menu
         frm_cad_vendas_pesq.Show()
         frm_cad_vendas_pesq.Carregar_Grid_vendas()
@@ -156,6 +157,7 @@ Partial Public Class frm_cad_vender
     End Sub
 
     Private Sub bt_pesq_orcamento_Click(sender As Object, e As EventArgs) Handles bt_pesq_orcamento.Click
+        vNome_Formulario = "frm_vender"
         frm_cad_vendas_pesq.MdiParent = frm_menu
         frm_cad_vendas_pesq.Show()
         frm_cad_vendas_pesq.Carregar_Grid_Orçamentos()

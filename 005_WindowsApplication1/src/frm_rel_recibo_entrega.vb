@@ -247,6 +247,7 @@ Public Class frm_rel_recibo_entrega
     End Sub
 
     Private Sub bt_pesquisa_venda_Click(sender As Object, e As EventArgs) Handles bt_pesquisa_venda.Click
+        vNome_Formulario = "frm_rel_recibo_entrega"
         frm_cad_vendas_pesq.MdiParent = frm_menu
         frm_cad_vendas_pesq.Show()
     End Sub

@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' What the start mends under Mono, through the user's real mouse (xdotool on the tests' X display) and the
-''' message loop: a double-click on a search grid's row reaches its CellContentDoubleClick, and an exception
-''' that a handler leaves shows the exception dialog while the program goes on.
+''' message loop: a double-click on a search grid's row reaches its CellContentDoubleClick, an exception
+''' that a handler leaves shows the exception dialog while the program goes on, and a closed search hands the menu back to its screen.
 ''' </summary>
 Public Class Eventos
     Inherits ComprasEstoque
@@ -115,6 +115,29 @@ Public Class Eventos
         Assert.Empty(erros)
         Forms.frm_cad_arquiteto.Close()
         Forms.frm_cad_produto.Close()
+    End Sub
+
+    ''' <summary>With a maximized screen opened first, the menu goes back to the screen whose search has picked, not to the first screen.</summary>
+    <Fact>
+    Public Sub Fechada_A_Pesquisa_O_Menu_Volta_A_Tela_Que_A_Abriu()
+        AddHandler Forms.frm_menu.MdiChildActivate, AddressOf Inicio.Ativada
+        Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
+        Pelo_Menu(Function(m) m.ReciboDeEntregaDeMercadoriaToolStripMenuItem)
+        Dim r = Forms.frm_rel_recibo_entrega
+        r.bt_pesquisa_venda.PerformClick()
+        Dim p = Forms.frm_cad_vendas_pesq
+        p.cmb_procurar_por.Text = "Venda"
+        p.txt_pesquisa.Text = "J44000001"
+        p.bt_pesquisar.PerformClick()
+        Escolher(p.dbg_pesquisa, "J44000001")
+        Dim fim = Now.AddSeconds(3)
+        Do Until Forms.frm_menu.ActiveMdiChild Is r OrElse Now > fim ' as the program's message loop: its messages, then Idle
+            Application.DoEvents()
+            Application.RaiseIdle(EventArgs.Empty)
+        Loop
+        RemoveHandler Forms.frm_menu.MdiChildActivate, AddressOf Inicio.Ativada
+        Assert.Same(r, Forms.frm_menu.ActiveMdiChild)
+        Assert.Equal("J44000001", r.txt_id_venda.Text)
     End Sub
 
     <Fact>

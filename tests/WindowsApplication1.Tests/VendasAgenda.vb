@@ -41,7 +41,7 @@ Public Class VendasAgenda
         Forms.frm_acesso.bt_ok.PerformClick()
     End Sub
 
-    ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments, and the sale found again by the sales search.</summary>
+    ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments; the sale found by the agenda's search (a dialog), then again by the sales screen's.</summary>
     <Fact>
     Public Sub Agenda_Abre_O_Atendimento_E_Vender_Grava_Orcamento_E_Venda()
         Using d As New Dialogos
@@ -67,6 +67,15 @@ Public Class VendasAgenda
             Salvar_Venda(v)
             Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
             Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 500"))
+            ag.BeginInvoke(New MethodInvoker(Sub()
+                                                 Dim p = Forms.frm_cad_vendas_pesq
+                                                 p.cmb_procurar_por.Text = "Venda"
+                                                 p.txt_pesquisa.Text = venda
+                                                 p.bt_pesquisar.PerformClick()
+                                                 Escolher(p.dbg_pesquisa, 1, venda, "CellMouseDoubleClick")
+                                             End Sub))
+            ag.Button3.PerformClick()
+            Assert.Equal(venda, ag.Txt_Id_Venda.Text)
             v.bt_pesq_venda.PerformClick()
             Escolher(Forms.frm_cad_vendas_pesq.dbg_pesquisa, 1, venda, "CellMouseDoubleClick")
             v.SelectNextControl(v.TXT_ID_VENDA, True, True, True, True)
