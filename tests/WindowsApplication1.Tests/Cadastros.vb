@@ -51,6 +51,15 @@ Friend Module Cadastros
         End Try
     End Sub
 
+    ''' <summary>In the sales search: the sale found by its number, and picked.</summary>
+    Sub Escolher_Venda(numero As String)
+        Dim p = Forms.frm_cad_vendas_pesq
+        p.cmb_procurar_por.Text = "Venda"
+        p.txt_pesquisa.Text = numero
+        p.bt_pesquisar.PerformClick()
+        Escolher(p.dbg_pesquisa, numero)
+    End Sub
+
     ''' <summary>The column of the first row that "select campo from onde" finds; Nothing when none.</summary>
     Function Ler(campo As String, onde As String) As Object
         Dim r As New ADODB.Recordset

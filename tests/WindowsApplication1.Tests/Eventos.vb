@@ -117,19 +117,15 @@ Public Class Eventos
         Forms.frm_cad_produto.Close()
     End Sub
 
-    ''' <summary>With a maximized screen opened first, the menu goes back to the screen whose search has picked, not to the first screen.</summary>
+    ''' <summary>The delivery receipt's sale search hands the sale picked to the receipt's box; with a maximized screen opened first, the menu goes back to the receipt, not to the first screen.</summary>
     <Fact>
-    Public Sub Fechada_A_Pesquisa_O_Menu_Volta_A_Tela_Que_A_Abriu()
+    Public Sub Pesquisa_De_Venda_Preenche_O_Recibo_E_O_Menu_Volta_A_Ele()
         AddHandler Forms.frm_menu.MdiChildActivate, AddressOf Inicio.Ativada
         Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
         Pelo_Menu(Function(m) m.ReciboDeEntregaDeMercadoriaToolStripMenuItem)
         Dim r = Forms.frm_rel_recibo_entrega
         r.bt_pesquisa_venda.PerformClick()
-        Dim p = Forms.frm_cad_vendas_pesq
-        p.cmb_procurar_por.Text = "Venda"
-        p.txt_pesquisa.Text = "J44000001"
-        p.bt_pesquisar.PerformClick()
-        Escolher(p.dbg_pesquisa, "J44000001")
+        Escolher_Venda("J44000001")
         Dim fim = Now.AddSeconds(3)
         Do Until Forms.frm_menu.ActiveMdiChild Is r OrElse Now > fim ' as the program's message loop: its messages, then Idle
             Application.DoEvents()

@@ -52,11 +52,7 @@ Public Class TelasEventos
         Assert.Equal("991501", f.txt_requisicao_compra.Text)
         Assert.Equal(item, CStr(f.dbg_requisicao(0, 0).Value))
         f.Button1.PerformClick()
-        Dim p = Forms.frm_cad_vendas_pesq
-        p.cmb_procurar_por.Text = "Venda"
-        p.txt_pesquisa.Text = "991500001"
-        p.bt_pesquisar.PerformClick()
-        Escolher(p.dbg_pesquisa, "991500001")
+        Escolher_Venda("991500001")
         Assert.Equal("991500001", f.txt_id_venda.Text)
         Assert.Equal("ARMARIO J15", f.dbg_ambientes(1, 0).Value)
         f.cmb_ccusto.Text = "CCUSTO J15"

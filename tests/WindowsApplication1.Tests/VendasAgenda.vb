@@ -67,13 +67,7 @@ Public Class VendasAgenda
             Salvar_Venda(v)
             Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
             Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 500"))
-            ag.BeginInvoke(New MethodInvoker(Sub()
-                                                 Dim p = Forms.frm_cad_vendas_pesq
-                                                 p.cmb_procurar_por.Text = "Venda"
-                                                 p.txt_pesquisa.Text = venda
-                                                 p.bt_pesquisar.PerformClick()
-                                                 Escolher(p.dbg_pesquisa, 1, venda, "CellMouseDoubleClick")
-                                             End Sub))
+            ag.BeginInvoke(New MethodInvoker(Sub() Escolher_Venda(venda)))
             ag.Button3.PerformClick()
             Assert.Equal(venda, ag.Txt_Id_Venda.Text)
             v.bt_pesq_venda.PerformClick()

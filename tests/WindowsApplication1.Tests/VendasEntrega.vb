@@ -72,20 +72,14 @@ Public Class VendasEntrega
         Assert.Equal(0, Valor("select count(*) v from montagem where id_venda = '990000903'"))
     End Sub
 
-    ''' <summary>The delivery receipt of a sale picked in the sales search: the items marked delivered are written so, an unplanned one ends its service, the real delivery date goes to the follow-up.</summary>
+    ''' <summary>The delivery receipt of a sale: the items marked delivered are written so, an unplanned one ends its service, the real delivery date goes to the follow-up.</summary>
     <Fact>
     Public Sub Recibo_De_Entrega_Marca_Os_Itens_Entregues()
         Using d As New Dialogos
             Forms.frm_menu.Show()
             Forms.frm_menu.ReciboDeEntregaDeMercadoriaToolStripMenuItem.PerformClick()
             Dim r = Forms.frm_rel_recibo_entrega
-            r.bt_pesquisa_venda.PerformClick()
-            Dim p = Forms.frm_cad_vendas_pesq
-            p.cmb_procurar_por.Text = "Venda"
-            p.txt_pesquisa.Text = "990000903"
-            p.bt_pesquisar.PerformClick()
-            Escolher(p.dbg_pesquisa, 1, "990000903", "CellMouseDoubleClick")
-            Sair(r.txt_id_venda)
+            Digitar(r.txt_id_venda, "990000903")
             Dim mesa = r.dbg_produtos.Rows.Cast(Of DataGridViewRow).First(Function(l) "MESA J2".Equals(l.Cells("descricao").Value))
             mesa.Cells("entregue").Value = "S"
             r.opt_pela_venda.Checked = True
