@@ -51,6 +51,23 @@ Friend Module Cadastros
         End Try
     End Sub
 
+    ''' <summary>"Vender" opened from the menu, an order filled in: salesperson, cost centre, client, payment, finance company, condition, then the product and its quantity, added.</summary>
+    Function Pedido_Em_Vender(usuario As String, ccusto As String, cliente As String, fp As String, financeira As String, cp As String, produto As String, quantidade As String) As frm_cad_vendas
+        Forms.frm_menu.Show()
+        Forms.frm_menu.VenderToolStripMenuItem.PerformClick()
+        Dim v = Forms.frm_cad_vendas
+        Digitar(v.cmb_usuario, usuario)
+        Digitar(v.cmb_ccusto, ccusto)
+        Digitar(v.cmb_cliente, cliente)
+        Digitar(v.cmb_fp, fp)
+        Digitar(v.cmb_financeira, financeira)
+        Digitar(v.cmb_cp, cp)
+        Digitar(v.cmb_produto, produto)
+        Digitar(v.txt_quantidade, quantidade)
+        v.bt_adicionar_produto.PerformClick()
+        Return v
+    End Function
+
     ''' <summary>In the sales search: the sale found by its number, and picked.</summary>
     Sub Escolher_Venda(numero As String)
         Dim p = Forms.frm_cad_vendas_pesq

@@ -194,18 +194,7 @@ Public Class NfeTestes
         Next
         vId_Empresa_Menu = "079"
         Using d As New Dialogos
-            Forms.frm_menu.Show()
-            Forms.frm_menu.VenderToolStripMenuItem.PerformClick()
-            Dim v = Forms.frm_cad_vendas
-            Digitar(v.cmb_usuario, "VENDEDOR NFE")
-            Digitar(v.cmb_ccusto, "CCUSTO NFE")
-            Digitar(v.cmb_cliente, "CLIENTE NFE")
-            Digitar(v.cmb_fp, "DINHEIRO NFE")
-            Digitar(v.cmb_financeira, "FIN NFE")
-            Digitar(v.cmb_cp, "A VISTA NFE")
-            Digitar(v.cmb_produto, "PRODUTO NFE")
-            Digitar(v.txt_quantidade, "2")
-            v.bt_adicionar_produto.PerformClick()
+            Dim v = Pedido_Em_Vender("VENDEDOR NFE", "CCUSTO NFE", "CLIENTE NFE", "DINHEIRO NFE", "FIN NFE", "A VISTA NFE", "PRODUTO NFE", "2")
             v.opt_venda.Checked = True
             CType(v.Controls.Find("bt_salvar", True)(0), Button).PerformClick()
         End Using

@@ -71,18 +71,7 @@ Public Class Vendas
 
     ''' <summary>Opens "Vender" from the menu and fills an order of two units of the product.</summary>
     Private Function Pedido() As frm_cad_vendas
-        Forms.frm_menu.Show()
-        Forms.frm_menu.VenderToolStripMenuItem.PerformClick()
-        Pedido = Forms.frm_cad_vendas
-        Digitar(Pedido.cmb_usuario, "VENDEDOR J2")
-        Digitar(Pedido.cmb_ccusto, "CCUSTO J2")
-        Digitar(Pedido.cmb_cliente, "CLIENTE J2")
-        Digitar(Pedido.cmb_fp, "FP J2")
-        Digitar(Pedido.cmb_financeira, "FIN J2")
-        Digitar(Pedido.cmb_cp, "CP J2 3X")
-        Digitar(Pedido.cmb_produto, "PRODUTO J2")
-        Digitar(Pedido.txt_quantidade, "2")
-        Pedido.bt_adicionar_produto.PerformClick()
+        Pedido = Pedido_Em_Vender("VENDEDOR J2", "CCUSTO J2", "CLIENTE J2", "FP J2", "FIN J2", "CP J2 3X", "PRODUTO J2", "2")
         Assert.Equal("200,00", Pedido.txt_total.Text)
     End Function
 
