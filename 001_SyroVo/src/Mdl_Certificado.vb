@@ -53,12 +53,15 @@ Module Mdl_Certificado
                     ' A serial number that matches no valid signing certificate is cleared, so the
                     ' next pass of the loop opens the selection dialog instead of failing.
                     CerSerie = ""
+                    store.Close()
                 End If
             Loop While (True)
             store.Close()
             Return CertSelecionado
         Catch ex As Exception
             Throw New Exception(ex.Message())
+        Finally
+            If store IsNot Nothing Then store.Close()
         End Try
 
     End Function
@@ -101,6 +104,8 @@ Module Mdl_Certificado
             Return CertSelecionado
         Catch ex As Exception
             Throw New Exception(ex.Message())
+        Finally
+            If store IsNot Nothing Then store.Close()
         End Try
 
     End Function
@@ -145,6 +150,8 @@ Module Mdl_Certificado
             ElseIf TotalTags > 1 Then
                 ResultadoCout = 5
                 resultadoProcesso = "A tag de assinatura " & RefUri.Trim & " não é unica"
+                MsgBox(resultadoProcesso, MsgBoxStyle.OkOnly)
+                Return False
             End If
 
             'Cria o objeto SignedXml baseado em um elemento XML
@@ -201,7 +208,7 @@ Module Mdl_Certificado
 
             ' An existing signed copy with the same name is overwritten.
             xmlSave = New FileStream(arquivoAssinado, FileMode.Create)
-            escreveArquivo = New StreamWriter(xmlSave, System.Text.Encoding.Default)
+            escreveArquivo = New StreamWriter(xmlSave, New System.Text.UTF8Encoding(False))
             escreveArquivo.WriteLine(tempoXML.OuterXml)
             escreveArquivo.Close()
             Return True
