@@ -160,7 +160,7 @@ Module Mdl_NFe
             ' the same file name.
             pathNFeT = PathPrincipal & "\nfe\retornos\" & ID & "-ret-Cad.xml"
 
-            arquivo = New FileStream(pathNFeT, FileMode.OpenOrCreate)
+            arquivo = New FileStream(pathNFeT, FileMode.Create)
             salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
             salvando.WriteLine(retorno.OuterXml)
             salvando.Close()
@@ -276,8 +276,8 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\lotes\\")
 
-            arquivo = New FileStream(pathNFeT, FileMode.OpenOrCreate)
-            salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
+            arquivo = New FileStream(pathNFeT, FileMode.Create)
+            salvando = New StreamWriter(arquivo, New System.Text.UTF8Encoding(False))
             salvando.WriteLine(xml.OuterXml)
             salvando.Close()
 
@@ -295,6 +295,9 @@ Module Mdl_NFe
     End Function
 
     Public Function NFeGerar_Lote_old(ByVal IDLOTE As Integer, ByVal pathNFe As String) As String
+
+        Dim GArquivoTEMP As StreamWriter = Nothing
+        Dim SR As IO.StreamReader = Nothing
 
         Try
 
@@ -316,7 +319,7 @@ Module Mdl_NFe
             strTempXML.Append("<enviNFe xmlns=""http://www.portalfiscal.inf.br/nfe"" versao=""2.00"">")
             strTempXML.Append("<idLote>" & String.Format("{0:D12}", IDLOTE) & "</idLote>")
 
-            Dim GArquivoTEMP As New StreamWriter(strPathFile)
+            GArquivoTEMP = New StreamWriter(strPathFile)
 
             '************* Acumulando os pedidos ************
             noTempFile = pathNFe.Split(Convert.ToChar(";"))
@@ -327,7 +330,7 @@ Module Mdl_NFe
                     If (Not File.Exists(noTempFile(j))) Then
                         MsgBox("Arquivo NF-e Inexistente" & noTempFile(j), MsgBoxStyle.OkOnly, "NF-e")
                     Else
-                        Dim SR As New IO.StreamReader(noTempFile(j))
+                        SR = New IO.StreamReader(noTempFile(j))
                         While Not SR.EndOfStream
                             ' Every line loses its first 38 characters, the length of <?xml
                             ' version="1.0" encoding="UTF-8"?>. So each input file must be a
@@ -357,7 +360,8 @@ Module Mdl_NFe
             Return "Falha ao gerar Lote" & String.Format("{0:D12}", IDLOTE)
 
         Finally
-
+            If SR IsNot Nothing Then SR.Close()
+            If GArquivoTEMP IsNot Nothing Then GArquivoTEMP.Close()
         End Try
 
 
@@ -408,10 +412,11 @@ Module Mdl_NFe
 
             nomArqRec = idLote + "-rec.xml"
 
-            ' nfe\retornos must already exist, as this method does not create it.
+            ' The reply is saved in nfe\retornos, which is created when missing.
+            Directory.CreateDirectory(PathPrincipal & "\nfe\retornos\")
             pathRetRec = PathPrincipal & "\nfe\retornos\" & nomArqRec
 
-            arquivo = New FileStream(pathRetRec, FileMode.OpenOrCreate)
+            arquivo = New FileStream(pathRetRec, FileMode.Create)
             salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
             salvando.WriteLine(retEnvLote.OuterXml)
             salvando.Close()
@@ -420,9 +425,10 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\lotes\transmitidos\")
 
-            ' This runs after the batch was sent and its reply saved. File.Move throws if the
-            ' target exists, and the method then returns the exception message for a batch that
-            ' already has a reply file.
+            ' This runs after the batch was sent and its reply saved. An earlier copy with the
+            ' same name is deleted first so File.Move cannot fail on an existing target.
+            If File.Exists(PathPrincipal & "\nfe\lotes\transmitidos\" & nomeArq & "-nRec" & idLote & ".xml") Then _
+                File.Delete(PathPrincipal & "\nfe\lotes\transmitidos\" & nomeArq & "-nRec" & idLote & ".xml")
             File.Move(pathXML, PathPrincipal & "\nfe\lotes\transmitidos\" _
                       & nomeArq & "-nRec" & idLote & ".xml")
 
@@ -484,7 +490,7 @@ Module Mdl_NFe
 
             Dim pathRetProc As String = PathPrincipal & "\nfe\retornos\" & nomeArqPro & "-pro-rec.xml"
 
-            arquivo = New FileStream(pathRetProc, FileMode.OpenOrCreate)
+            arquivo = New FileStream(pathRetProc, FileMode.Create)
             salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
             salvando.WriteLine(retConsRecibo.OuterXml)
             salvando.Close()
@@ -520,6 +526,7 @@ Module Mdl_NFe
 
             Dim Versao As String
 
+            lcprotocolo = Nothing
             Reg = Registry.CurrentUser.OpenSubKey("nfe", True)
             UrlConsultaProtocolo = Reg.GetValue("NfeConsultaProtocolo").ToString
 
@@ -556,13 +563,13 @@ Module Mdl_NFe
 
             Dim pathRetProc As String = PathPrincipal & "\nfe\retornos\" & nomeArqPro & "-pro-rec.xml"
 
-            arquivo = New FileStream(pathRetProc, FileMode.OpenOrCreate)
+            arquivo = New FileStream(pathRetProc, FileMode.Create)
             salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
             salvando.WriteLine(retConsProtocolo.OuterXml)
             salvando.Close()
 
-            ' This is set only after the reply file is written, so a failed consultation leaves
-            ' the previous value in place.
+            ' This is set only after the reply file is written. It is cleared at the start, so a
+            ' failed consultation leaves it empty.
             lcprotocolo = pathRetProc
 
             Return vretConsReciNFe.cStat1 & "#" & vretConsReciNFe.xMotivo1 & "#" & vretConsReciNFe.dhRecbto & "#" & vretConsReciNFe.nProt
@@ -626,7 +633,7 @@ Module Mdl_NFe
             ' expected at nfe\arquivos\assinado\<chaveUnica>-ped-inu-assinado.xml.
             arqINux = PathPrincipal & "\nfe\arquivos\" & chaveUnica & "-ped-inu.xml"
 
-            arquivo = New FileStream(arqINux, FileMode.OpenOrCreate)
+            arquivo = New FileStream(arqINux, FileMode.Create)
             salvIUx = New StreamWriter(arquivo, System.Text.Encoding.Default)
 
             Try
@@ -663,8 +670,9 @@ Module Mdl_NFe
                         doc.XmlResolver = Nothing
                         doc.Load(pathNFE)
                         retInuNfe = Sefaz_NfeInutilizacao(cUF, doc, url, objCertificado)
+                        Directory.CreateDirectory(PathPrincipal & "\nfe\retornos\")
                         pathRetInut = PathPrincipal & "\nfe\retornos\" & chaveUnica & "-Inut.xml"
-                        arquivoInu = New FileStream(pathRetInut, FileMode.OpenOrCreate)
+                        arquivoInu = New FileStream(pathRetInut, FileMode.Create)
                         salvando = New StreamWriter(arquivoInu, System.Text.Encoding.Default)
                         salvando.WriteLine(retInuNfe.OuterXml)
                         salvando.Close()
@@ -787,7 +795,7 @@ Module Mdl_NFe
 
             'Cria arquivo(Incialmente nao assinado e completo)
             CaminhoCan = PathPrincipal & "\\nfe\\arquivos\\" & "canc-" & NumProtocolo & "-" & NumChave & ".xml"
-            arquivo = New FileStream(CaminhoCan, FileMode.OpenOrCreate)
+            arquivo = New FileStream(CaminhoCan, FileMode.Create)
             salvarCan = New StreamWriter(arquivo, System.Text.Encoding.Default)
             salvarCan.WriteLine("<?xml version=""1.0"" encoding=""UTF-8""?>")
             salvarCan.WriteLine("<cancNFe xmlns=""http://www.portalfiscal.inf.br/nfe"" versao=""2.00"">")
@@ -814,8 +822,9 @@ Module Mdl_NFe
 
             Dim pathRetCA As String
 
+            Directory.CreateDirectory(PathPrincipal & "\nfe\retornos\")
             pathRetCA = PathPrincipal & "\nfe\retornos\" & NumChave & "-can.xml"
-            arquivoCan = New FileStream(pathRetCA, FileMode.OpenOrCreate)
+            arquivoCan = New FileStream(pathRetCA, FileMode.Create)
             salvando = New StreamWriter(arquivoCan, System.Text.Encoding.Default)
             salvando.WriteLine(retCanNfe.OuterXml)
             salvando.Close()
@@ -864,6 +873,8 @@ Module Mdl_NFe
 
             Return Nothing
 
+        Finally
+            If store IsNot Nothing Then store.Close()
         End Try
 
     End Function
@@ -903,6 +914,8 @@ Module Mdl_NFe
         Catch ex As Exception
             MsgBox(ex.Message)
             Return Nothing
+        Finally
+            store.Close()
         End Try
 
     End Function
@@ -941,6 +954,8 @@ Module Mdl_NFe
         Catch ex As Exception
             MsgBox(ex.Message)
             Return Nothing
+        Finally
+            store.Close()
         End Try
 
     End Function
@@ -1018,7 +1033,7 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\CCE\retornos\")
 
-            arquivo = New FileStream(nomArqRec, FileMode.OpenOrCreate)
+            arquivo = New FileStream(nomArqRec, FileMode.Create)
 
             salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
 
@@ -1113,7 +1128,7 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\CCE\retornos\")
 
-            arquivo = New FileStream(nomArqRec, FileMode.OpenOrCreate)
+            arquivo = New FileStream(nomArqRec, FileMode.Create)
 
             salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
 
@@ -1204,7 +1219,7 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\CCE\retornos\")
 
-            arquivo = New FileStream(nomArqRec, FileMode.OpenOrCreate)
+            arquivo = New FileStream(nomArqRec, FileMode.Create)
 
             salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
 
@@ -1241,6 +1256,7 @@ Module Mdl_NFe
         ' 000000000000042.
         lccabec = lccabec & "<idLote>" & intNumeroLote.ToString("000000000000000") & "</idLote>"
         lccabec = lccabec & "<evento versao=""1.00"" xmlns=""http://www.portalfiscal.inf.br/nfe"">"
+        lccabec = lccabec & "</evento>"
         lccabec = lccabec & "</envEvento>"
         Return lccabec
 
@@ -1287,8 +1303,8 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\CCE\lotes\")
 
-            arquivo = New FileStream(pathNFeT, FileMode.OpenOrCreate)
-            salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
+            arquivo = New FileStream(pathNFeT, FileMode.Create)
+            salvando = New StreamWriter(arquivo, New System.Text.UTF8Encoding(False))
             salvando.WriteLine(xml.OuterXml)
             salvando.Close()
 
@@ -1360,8 +1376,8 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\Evento\lotes\")
 
-            arquivo = New FileStream(pathNFeT, FileMode.OpenOrCreate)
-            salvando = New StreamWriter(arquivo, System.Text.Encoding.Default)
+            arquivo = New FileStream(pathNFeT, FileMode.Create)
+            salvando = New StreamWriter(arquivo, New System.Text.UTF8Encoding(False))
             salvando.WriteLine(xml.OuterXml)
             salvando.Close()
 
