@@ -56,6 +56,7 @@ Module Mdl_Protocolo
       ' returned.
       Dim positionReg As RegistryKey = Registry.CurrentUser.OpenSubKey("nfe", True)
       Dim rootPath As String = positionReg.GetValue("PathPrincipal")
+      positionReg.Close()
 
       System.IO.Directory.CreateDirectory(rootPath & "\nfe\Arquivos\procNFE\")
 
@@ -65,13 +66,12 @@ Module Mdl_Protocolo
 
       Dim nomeArquivo As String = rootPath & "\nfe\Arquivos\procNFE\" & arquivoProc & "-procNFe.xml"
 
-      ' OpenOrCreate writes from offset 0 without truncating, so an existing longer file keeps its
-      ' trailing bytes.
-      Dim fs As FileStream = New FileStream(nomeArquivo, FileMode.OpenOrCreate)
+      ' Create truncates an existing file, so no trailing bytes from an older, longer file remain.
+      Dim fs As FileStream = New FileStream(nomeArquivo, FileMode.Create)
 
 
 
-      Dim r As StreamWriter = New StreamWriter(fs, System.Text.Encoding.Default)
+      Dim r As StreamWriter = New StreamWriter(fs, New UTF8Encoding(False))
       r.WriteLine(xmlDocumentNfeProc.OuterXml)
       ' Closing the writer also closes fs.
       r.Close()
@@ -139,7 +139,7 @@ Module Mdl_Protocolo
 
     Dim xmlDeclaration _
         As XmlDeclaration _
-        = xmlDocumentNfeProc.CreateXmlDeclaration("1.0", "UTF-8", "null")
+        = xmlDocumentNfeProc.CreateXmlDeclaration("1.0", "UTF-8", "")
 
     Dim xmlRoot As XmlElement = xmlDocumentNfeProc.DocumentElement
     xmlDocumentNfeProc.InsertBefore(xmlDeclaration, xmlRoot)
@@ -333,6 +333,7 @@ Module Mdl_Protocolo
       Dim rootPath As String
       Dim positionReg As RegistryKey = Registry.CurrentUser.OpenSubKey("nfe", True)
       rootPath = positionReg.GetValue("PathPrincipal")
+      positionReg.Close()
 
       System.IO.Directory.CreateDirectory(rootPath & "\nfe\CCE\Arquivos\procCCE\")
 
@@ -342,9 +343,9 @@ Module Mdl_Protocolo
 
       Dim nomeArquivo As String = rootPath & "\nfe\CCE\Arquivos\procCCE\" & arquivoProc & "-ProcEventoNFe.xml"
 
-      Dim fs As FileStream = New FileStream(nomeArquivo, FileMode.OpenOrCreate)
+      Dim fs As FileStream = New FileStream(nomeArquivo, FileMode.Create)
 
-      Dim r As StreamWriter = New StreamWriter(fs, System.Text.Encoding.Default)
+      Dim r As StreamWriter = New StreamWriter(fs, New UTF8Encoding(False))
       r.WriteLine(xmlDocumentNfeProc.OuterXml)
       r.Close()
       Return nomeArquivo
