@@ -64,6 +64,7 @@ Module Mdl_SCAN
     nfeCabecMsg.versaoDados = "2.00"
     nfeCabecMsg.cUF = cUF
 
+    cabecalhoSOAP.nfeCabecMsgValue = nfeCabecMsg
 
     '' -> Endereco de servico do webservice
     ''======================================
