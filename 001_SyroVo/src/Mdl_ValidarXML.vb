@@ -25,7 +25,9 @@ Module Mdl_ValidarXML
             xmls.ValidationType = ValidationType.Schema
 
             ' Determina qual é o xsd a ser utilizado na validação
-            xmls.Schemas.Add("http://www.portalfiscal.inf.br/nfe", XmlReader.Create(pathSchema))
+            Using schemaReader As XmlReader = XmlReader.Create(pathSchema)
+                xmls.Schemas.Add("http://www.portalfiscal.inf.br/nfe", schemaReader)
+            End Using
             ' Efetua a leitura do texto em XML
             Using xmlr As XmlReader = XmlReader.Create(pathXML, xmls)
                 ' Este laço irá percorer todo o xml para que a validação possa ocorrer
@@ -73,6 +75,7 @@ Module Mdl_ValidarXML
         Dim CaminhoPrincipal As String
         Dim Arquivo As String
         CaminhoPrincipal = regNFe.GetValue("PathPrincipal")
+        regNFe.Close()
 
         Arquivo = System.IO.Path.GetFileNameWithoutExtension(pathXML)
         System.IO.Directory.CreateDirectory(CaminhoPrincipal + "\nfe\Erros\")
