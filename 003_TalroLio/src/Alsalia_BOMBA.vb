@@ -340,7 +340,7 @@ Public Class Alsalia_BOMBA
                         ElseIf DecQDE = 3 Then
                             Bico = Mid(LerEncerrante, 2, 2)
                             Litro = Mid(LerEncerrante, 4, 5) & "," & Mid(LerEncerrante, 9, 3)
-                            Total = Mid(LerEncerrante, 11, 4) & "," & Mid(LerEncerrante, 8, 3)
+                            Total = Mid(LerEncerrante, 12, 5) & "," & Mid(LerEncerrante, 17, 3)
                         End If
                     End If
                 End If
@@ -393,7 +393,7 @@ Public Class Alsalia_BOMBA
                         ElseIf DecQDE = 3 Then
                             Bico = Mid(LerEncerrante, 2, 2)
                             Litro = Mid(LerEncerrante, 4, 5) & "," & Mid(LerEncerrante, 9, 3)
-                            Total = Mid(LerEncerrante, 11, 4) & "," & Mid(LerEncerrante, 8, 3)
+                            Total = Mid(LerEncerrante, 12, 5) & "," & Mid(LerEncerrante, 17, 3)
                         End If
                     End If
                 End If
@@ -562,7 +562,7 @@ Public Class Alsalia_BOMBA
                         Encerrante = Mid(LerVenda, 47, 6) & "," & Mid(LerVenda, 53, 2)
                     ElseIf DecQDE = 3 Then
                         Litro = Mid(LerVenda, 31, 5) & "," & Mid(LerVenda, 36, 3)
-                        Encerrante = Mid(LerVenda, 47, 5) & "," & Mid(LerVenda, 51, 3)
+                        Encerrante = Mid(LerVenda, 47, 5) & "," & Mid(LerVenda, 52, 3)
                     End If
                     Bico = Mid(LerVenda, 11, 2)
                     ' Day, month and two-digit year come from positions 19-24, and the time with
@@ -689,7 +689,7 @@ Public Class Alsalia_BOMBA
                     End If
                 ElseIf Tipo = "I" Then
 
-                    Comando = "(&M" & Bico & "H" & Microsoft.VisualBasic.Right(ConvertDecHex(VerAscii("&M" & Bico & "H")), 2) & ")"
+                    Comando = "(&M" & Bico & "I" & Microsoft.VisualBasic.Right(ConvertDecHex(VerAscii("&M" & Bico & "I")), 2) & ")"
                     Retorno = VB_SendReceiveText(Comando, 2500)
 
                     If Not Comando = "(M" & Bico & ")" Then
