@@ -346,8 +346,7 @@ Partial Public Class Alsalia_ECF
             Elgin_NumeroIntervencoes(CRO)
             Elgin_NumeroOperacoesNaoFiscais(GNF)
             Elgin_ContadorRelatoriosGerenciaisMFD(GRG)
-            ' GRG is passed through LpNumero only in this branch. For other printers it keeps what
-            ' the library returned.
+            ' GRG is passed through LpNumero here and again with the other counters below.
             GRG = LpNumero(Trim(GRG))
             Elgin_NumeroReducoes(CRZ)
 
@@ -360,6 +359,7 @@ Partial Public Class Alsalia_ECF
         'cro
         CRO = LpNumero(Trim(CRO))
         GNF = LpNumero(Trim(GNF))
+        GRG = LpNumero(Trim(GRG))
         CRZ = LpNumero(Trim(CRZ))
 
 
