@@ -31,8 +31,8 @@ Partial Public Class Alsalia_ECF
             Mensagem = Mensagem & "MD5: " & Configurar("Paf", "Md5", "", False)
         End If
 
-        If Trim(Configurar("Cupom", "Imposto", "", False)) <> "0" Then
-            ' Only an Imposto of exactly "0" skips this line. With SubTotal 200 and Imposto 7.5 it
+        If Trim(Configurar("Cupom", "Imposto", "", False)) <> "0" AndAlso Trim(Configurar("Cupom", "Imposto", "", False)) <> "" Then
+            ' An Imposto of "0" or blank skips this line. With SubTotal 200 and Imposto 7.5 it
             ' prints 15.00 followed by "= 7.5%".
             Mensagem = Mensagem & vbNewLine & "LEI TRANSPARENCIA IMPOSTOS R$ " & Format((SubTotal * (Configurar("Cupom", "Imposto", "", False) / 100)), "##,##0.00") & " = " & Configurar("Cupom", "Imposto", "", False) & "%"
         End If
@@ -162,7 +162,7 @@ Partial Public Class Alsalia_ECF
             Mensagem = Mensagem & "MD5: " & Configurar("Paf", "Md5", "", False)
         End If
 
-        If Trim(Configurar("Cupom", "Imposto", "", False)) <> "0" Then
+        If Trim(Configurar("Cupom", "Imposto", "", False)) <> "0" AndAlso Trim(Configurar("Cupom", "Imposto", "", False)) <> "" Then
             Mensagem = Mensagem & vbNewLine & "LEI TRANSPARENCIA IMPOSTOS R$ " & Format((SubTotal * (Configurar("Cupom", "Imposto", "", False) / 100)), "##,##0.00") & " = " & Configurar("Cupom", "Imposto", "", False) & "%"
         End If
 
