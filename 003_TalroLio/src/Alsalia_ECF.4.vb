@@ -95,6 +95,11 @@ Partial Public Class Alsalia_ECF
                 iRetorno = DataRegis_PagaCupom(CanalSerial, "1", "DINHEIRO", "", Valor)
                 If iRetorno = 0 Then
                     iRetorno = DataRegis_EncerraDocumento(CanalSerial, "", "")
+                    If iRetorno = 0 Then
+                        Enviar_Sangria = True
+                    Else
+                        Call RetornoErro()
+                    End If
                 Else
                     Call RetornoErro()
                 End If
@@ -209,14 +214,15 @@ Partial Public Class Alsalia_ECF
         ElseIf Impressora = "DATAREGIS" Then
 
             ' The result is first set to True and then replaced by the outcome of the payment
-            ' step. The return code of the closing call does not change it.
+            ' step and of the closing call.
             iRetorno = DataRegis_EmiteItemNaoFiscal(CanalSerial, "01", "", Valor)
             If iRetorno = 0 Then
                 Enviar_Suprimento = True
                 iRetorno = DataRegis_PagaCupom(CanalSerial, CodPagamento, Forma, "", Valor)
                 If iRetorno = 0 Then
                     iRetorno = DataRegis_EncerraDocumento(CanalSerial, "", "")
-                    Enviar_Suprimento = True
+                    Enviar_Suprimento = (iRetorno = 0)
+                    If iRetorno <> 0 Then Call RetornoErro()
                 Else
                     Enviar_Suprimento = False
                     Call RetornoErro()
@@ -321,8 +327,8 @@ Partial Public Class Alsalia_ECF
             ' empty string raises InvalidCastException here as well.
             Valor_Desconto_Acrescimo = LpNumero(Format(CDbl(Valor_Desconto_Acrescimo), "##,##0.00"))
 
-            ' For EPSON, nothing is sent when the amount is zero or less, and the result stays at
-            ' its default of False.
+            ' For EPSON, nothing is sent when the amount is zero or less; a zero amount returns
+            ' True and a negative one keeps the default of False.
             If CDbl(Valor_Desconto_Acrescimo) > 0 Then
 
                 iRetorno = EPSON_Fiscal_Desconto_Acrescimo_Subtotal(Valor_Desconto_Acrescimo, 2, True, False)
@@ -333,12 +339,14 @@ Partial Public Class Alsalia_ECF
                     Call RetornoErro()
                 End If
 
+            ElseIf CDbl(Valor_Desconto_Acrescimo) = 0 Then
+                Enviar_Total = True
             End If
 
         ElseIf Impressora = "DATAREGIS" Then
 
             ' The same rule applies to DATAREGIS: with a zero amount no command is sent and the
-            ' method returns False.
+            ' method returns True.
             If CDbl(Valor_Desconto_Acrescimo) > 0 Then
 
                 ' DATAREGIS receives a discount as a negative surcharge, so "D" with "5" becomes
@@ -356,6 +364,8 @@ Partial Public Class Alsalia_ECF
                     Call RetornoErro()
                 End If
 
+            ElseIf CDbl(Valor_Desconto_Acrescimo) = 0 Then
+                Enviar_Total = True
             End If
 
         ElseIf Impressora = "SWEDA" Then
@@ -767,6 +777,12 @@ Partial Public Class Alsalia_ECF
                 iRetorno = ECF_AcionaGaveta()
             ElseIf Impressora = "ELGIN" Then
                 iRetorno = Elgin_AcionaGaveta()
+            End If
+
+            If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
+                Gaveta = (iRetorno = 0)
+            Else
+                Gaveta = (iRetorno = 1)
             End If
 
         End If
