@@ -27,6 +27,12 @@ Partial Public Class Alsalia_ECF
                 iRetorno = Elgin_AcionaGaveta()
             End If
 
+            If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
+                Abrir_Gaveta = (iRetorno = 0)
+            Else
+                Abrir_Gaveta = (iRetorno = 1)
+            End If
+
         End If
     End Function
 
@@ -71,6 +77,12 @@ Partial Public Class Alsalia_ECF
 
         End If
 
+        If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
+            Guilhotina = (iRetorno = 0)
+        Else
+            Guilhotina = (iRetorno = 1)
+        End If
+
     End Function
     ''' <summary>
     ''' Nothing is sent unless TemGuilhotina is True, so a call without the argument does no cut.
@@ -110,6 +122,12 @@ Partial Public Class Alsalia_ECF
 
             End If
 
+            If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
+                Enviar_Guilhotina = (iRetorno = 0)
+            Else
+                Enviar_Guilhotina = (iRetorno = 1)
+            End If
+
         End If
     End Function
 
@@ -142,9 +160,8 @@ Partial Public Class Alsalia_ECF
 
         ElseIf Impressora = "DATAREGIS" Then
 
-            ' DATAREGIS does not assign iRetorno here, so it keeps the value from the previous
-            ' driver call.
-            DataRegis_AcertaHorarioVerao(CanalSerial, "")
+            ' DATAREGIS stores its driver result in iRetorno like the other brands.
+            iRetorno = DataRegis_AcertaHorarioVerao(CanalSerial, "")
 
         ElseIf Impressora = "SWEDA" Then
 
@@ -155,6 +172,8 @@ Partial Public Class Alsalia_ECF
             iRetorno = Elgin_ProgramaHorarioVerao()
 
         End If
+
+        HorarioVerao = iRetorno
 
     End Function
     ''' <summary>
