@@ -58,9 +58,12 @@ Partial Public Class Alsalia_ECF
                 iRetorno = Bematech_FI_DownloadMFD("C:\DOWNLOAD.MFD", "1", LpNumero(Inicio), LpNumero(Final), "1")
                 If iRetorno = 1 Then
                     iRetorno = BemaGeraRegistrosTipoE("C:\DOWNLOAD.MFD", Registro("Local", , "PAF") + "Retorno.TXT", LpNumero(Inicio), LpNumero(Final), "", "", "", "2", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                    ' True is set once the download succeeds, whatever BemaGeraRegistrosTipoE
-                    ' returns.
-                    Ver_ArquivoMFD = True
+                    ' True is set only when BemaGeraRegistrosTipoE also succeeds.
+                    If iRetorno = 1 Then
+                        Ver_ArquivoMFD = True
+                    Else
+                        RetornoErro()
+                    End If
                 Else
                     RetornoErro()
                 End If
@@ -80,14 +83,15 @@ Partial Public Class Alsalia_ECF
                 iRetorno = Elgin_DownloadMFD("C:\DOWNLOAD.MFD", "1", LpNumero(Inicio), LpNumero(Final), "1")
                 If Not iRetorno = 1 Then
                     RetornoErro()
+                Else
+                    ' Unlike the download, the conversion receives Inicio and Final unchanged, not through
+                    ' LpNumero. It runs only after a successful download.
+                    iRetorno = RFD_ConvertedaMFDData(Inicio, Final)
+                    If Not iRetorno = 1 Then RetornoErro() Else Ver_ArquivoMFD = True
                 End If
             Else
                 MsgBox("Relatorio gerado apenas por Data.", MsgBoxStyle.Information, "TalroLio")
             End If
-            ' Unlike the download, the conversion receives Inicio and Final unchanged, not through
-            ' LpNumero. It runs after both the download and the by-counter message.
-            iRetorno = RFD_ConvertedaMFDData(Inicio, Final)
-            If Not iRetorno = 1 Then RetornoErro()
         End If
     End Function
 
@@ -286,8 +290,8 @@ Partial Public Class Alsalia_ECF
             If Estado >= 32 Then Estado -= 32
             If Estado >= 16 Then Estado -= 16
             If Estado >= 8 Then Estado -= 8
-            ' The line only ever sets False, and the bits below 4 are stripped without effect.
-            If Estado >= 4 Then Estado -= 4 : Status_Gerencial = False
+            ' The 4 bit marks an open report, and the bits below 4 are stripped without effect.
+            If Estado >= 4 Then Estado -= 4 : Status_Gerencial = True
             If Estado >= 2 Then Estado -= 2
             If Estado >= 1 Then Estado -= 1
         ElseIf Impressora = "EPSON" Then
