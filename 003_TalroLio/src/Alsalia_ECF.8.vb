@@ -153,11 +153,11 @@ Partial Public Class Alsalia_ECF
 
         ElseIf Impressora = "EPSON" Then
 
-            If iRetorno <> 1 Then Call RetornoErro()
+            If iRetorno <> 0 Then Call RetornoErro()
 
         ElseIf Impressora = "DATAREGIS" Then
 
-            If iRetorno <> 1 Then Call RetornoErro()
+            If iRetorno <> 0 Then Call RetornoErro()
 
         ElseIf Impressora = "SWEDA" Then
 
@@ -383,12 +383,13 @@ Partial Public Class Alsalia_ECF
                     ST1 = ST1 - 128
                 End If
 
-                ' Every flag sets Papel, so its final value comes from the lowest bit that is set.
-                ' ST1 = 192 with ST2 = 0 ends with Papel True and no message. ST1 = 194 ends with
-                ' Papel False.
+                ' Every flag sets Papel, except that low paper sets it True only when end of paper
+                ' was not found, so its final value comes from the lowest bit that is set.
+                ' ST1 = 192 with ST2 = 0 ends with Papel False and the message shown. ST1 = 194
+                ' ends with Papel False.
                 If ST1 >= 64 Then
+                    If Erro1 = "" Then Papel = True
                     Erro1 = Erro1 & "Pouco Papel" & vbCr
-                    Papel = True
                     ST1 = ST1 - 64
                 End If
 
@@ -525,8 +526,8 @@ Partial Public Class Alsalia_ECF
                 End If
 
                 If ST1 >= 64 Then
+                    If Erro1 = "" Then Papel = True
                     Erro1 = Erro1 & "Pouco Papel" & vbCr
-                    Papel = True
                     ST1 = ST1 - 64
                 End If
 
