@@ -177,7 +177,7 @@ Partial Public Class Alsalia_ECF
         Me.Texto_Gerencial("D1-ECF HABILITADO")
         Me.Texto_Gerencial("SERIE: " & Serie)
 
-        Me.Fechar_Gerencial()
+        Return Me.Fechar_Gerencial()
 
     End Function
 End Class
