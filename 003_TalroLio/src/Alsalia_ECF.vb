@@ -327,7 +327,7 @@ Partial Public Class Alsalia_ECF
         If Impressora = "DARUMA32" Then
             iRetorno = Daruma_FI_RetornoAliquotas(Consultar_Aliquota)
             If iRetorno = 1 Then
-                Consultar_Aliquota = True
+                Return Consultar_Aliquota
             Else
                 Consultar_Aliquota = False
                 Call RetornoDaruma()
@@ -337,7 +337,7 @@ Partial Public Class Alsalia_ECF
         ElseIf Impressora = "BEMATECH" Then
             iRetorno = Bematech_FI_RetornoAliquotas(Consultar_Aliquota)
             If iRetorno = 1 Then
-                Consultar_Aliquota = True
+                Return Consultar_Aliquota
             Else
                 Consultar_Aliquota = False
                 Call RetornoErro()
@@ -346,7 +346,7 @@ Partial Public Class Alsalia_ECF
             Consultar_Aliquota = Space(553)
             iRetorno = EPSON_Obter_Tabela_Aliquotas(Consultar_Aliquota)
             If iRetorno = 0 Then
-                Consultar_Aliquota = True
+                Return Consultar_Aliquota
             Else
                 Consultar_Aliquota = False
                 Call RetornoEpson()
@@ -355,7 +355,7 @@ Partial Public Class Alsalia_ECF
         ElseIf Impressora = "SWEDA" Then
             iRetorno = ECF_RetornoAliquotas(Consultar_Aliquota)
             If iRetorno = 1 Then
-                Consultar_Aliquota = True
+                Return Consultar_Aliquota
             Else
                 Consultar_Aliquota = False
                 Call RetornoErro()
@@ -363,7 +363,7 @@ Partial Public Class Alsalia_ECF
         ElseIf Impressora = "ELGIN" Then
             iRetorno = Elgin_RetornoAliquotas(Consultar_Aliquota)
             If iRetorno = 1 Then
-                Consultar_Aliquota = True
+                Return Consultar_Aliquota
             Else
                 Consultar_Aliquota = False
                 Call RetornoErro()
