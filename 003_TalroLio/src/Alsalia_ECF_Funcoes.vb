@@ -5,8 +5,8 @@ Partial Public Class Alsalia_ECF
 #Region "METODOS"
 
     ''' <summary>
-    ''' Returns the printer clock as "date time" text for the brand in Impressora; an unknown brand
-    ''' or any exception gives String.Empty.
+    ''' Returns the printer clock as "date time" text for the brand in Impressora; an unknown brand,
+    ''' a failed printer call (all but DATAREGIS) or any exception gives String.Empty.
     ''' </summary>
     Public Function Consultar_DtHrECF() As String Implements TalroLioECF.Consultar_DtHrECF
         Dim retorno As String
@@ -19,6 +19,9 @@ Partial Public Class Alsalia_ECF
 
             If Impressora = "DARUMA32" Then
                 iRetorno = Daruma_FI_DataHoraImpressora(Data, Hora)
+                If iRetorno <> 1 Then
+                    Return String.Empty
+                End If
                 If Hora <> "" Then
                     ' Splits six digits into pairs, e.g. "123456" becomes "12:34:56"; a shorter
                     ' value yields shorter or empty pieces from Mid rather than an error.
@@ -34,6 +37,7 @@ Partial Public Class Alsalia_ECF
 
             If Impressora = "DARUMA" Then
                 iRetorno = rDataHoraImpressora_ECF_Daruma(Data, Hora)
+                If iRetorno <> 1 Then Return String.Empty
                 If Hora <> "" Then
                     Hora = Mid(Hora, 1, 2) + ":" + Mid(Hora, 3, 2) + ":" + Mid(Hora, 5, 2)
                 End If
@@ -46,6 +50,7 @@ Partial Public Class Alsalia_ECF
 
             If Impressora = "BEMATECH" Then
                 iRetorno = Bematech_FI_DataHoraImpressora(Data, Hora)
+                If iRetorno <> 1 Then Return String.Empty
                 If Hora <> "" Then
                     Hora = Mid(Hora, 1, 2) + ":" + Mid(Hora, 3, 2) + ":" + Mid(Hora, 5, 2)
                 End If
@@ -61,6 +66,7 @@ Partial Public Class Alsalia_ECF
                 ' time in 9-14.
                 Str_Informacao = Space(15)
                 iRetorno = EPSON_Obter_Hora_Relogio(Str_Informacao)
+                If iRetorno <> 0 Then Return String.Empty
                 ' There is no empty check here, so a blank buffer still comes back with its "/"
                 ' and ":" separators.
                 Data = Mid(Str_Informacao, 1, 2) + "/" + Mid(Str_Informacao, 3, 2) + "/" + Mid(Str_Informacao, 5, 4)
@@ -83,6 +89,7 @@ Partial Public Class Alsalia_ECF
 
             If Impressora = "SWEDA" Then
                 iRetorno = ECF_DataHoraImpressora(Data, Hora)
+                If iRetorno <> 1 Then Return String.Empty
                 If Hora <> "" Then
                     Hora = Mid(Hora, 1, 2) + ":" + Mid(Hora, 3, 2) + ":" + Mid(Hora, 5, 2)
                 End If
@@ -95,6 +102,7 @@ Partial Public Class Alsalia_ECF
 
             If Impressora = "ELGIN" Then
                 iRetorno = Elgin_DataHoraImpressora(Data, Hora)
+                If iRetorno <> 1 Then Return String.Empty
                 If Hora <> "" Then
                     Hora = Mid(Hora, 1, 2) + ":" + Mid(Hora, 3, 2) + ":" + Mid(Hora, 5, 2)
                 End If
