@@ -211,7 +211,7 @@ Public Class Alsalia_Funcao
                 Case 1000000 To 1999999
                     Dezena = Valor Mod 1000000
                     If Dezena = 0 Then
-                        Return "Um Milhão"
+                        Return "Um Milhão "
                     ElseIf Dezena <= 100 Then
                         Return LerInteiro(Valor \ 1000000) & "Milhão e " & LerInteiro(Valor Mod 1000000)
                     Else
@@ -221,7 +221,7 @@ Public Class Alsalia_Funcao
                 Case 2000000 To 999999999 'Até 999 milhões
                     Invertido = Valor Mod 1000000
                     If Invertido = 0 Then
-                        Return LerInteiro(Valor \ 1000000) & " Milhões"
+                        Return LerInteiro(Valor \ 1000000) & "Milhões "
                     ElseIf Invertido <= 100 Then
                         Return LerInteiro(Valor \ 1000000) & "Milhões e " & LerInteiro(Valor Mod 1000000)
                     Else
@@ -231,7 +231,7 @@ Public Class Alsalia_Funcao
                 Case 1000000000 To 1999999999
                     Divisor = Valor Mod 1000000000
                     If Divisor = 0 Then
-                        Return "Um Bilhão"
+                        Return "Um Bilhão "
                     ElseIf Divisor <= 100 Then
                         Return LerInteiro(Valor \ 1000000000) & "Bilhão e " & LerInteiro(Valor Mod 1000000000)
                     Else
@@ -241,7 +241,7 @@ Public Class Alsalia_Funcao
                 Case Else
                     Resto = Valor Mod 1000000000
                     If Resto = 0 Then
-                        Return LerInteiro(Valor \ 1000000000) & " Bilhões"
+                        Return LerInteiro(Valor \ 1000000000) & "Bilhões "
                     ElseIf Resto <= 100 Then
                         Return LerInteiro(Valor \ 1000000000) & "Bilhões e " & LerInteiro(Valor Mod 1000000000)
                     Else
@@ -327,7 +327,7 @@ Public Class Alsalia_Funcao
             MailSMTP.Timeout = Tempo
 
             If Autenticacao Then
-                MailSMTP.UseDefaultCredentials = True
+                MailSMTP.Credentials = New NetworkCredential(Usuario, Senha)
             Else
                 MailSMTP.Credentials = New NetworkCredential(Usuario, Senha)
             End If
@@ -342,11 +342,15 @@ Public Class Alsalia_Funcao
 
             Try
                 MailSMTP.Send(MSG)  'Envia a mensagem
+                Email = True
                 MsgBox("E-Mail enviado com sucesso !!", MsgBoxStyle.Information, "Sucesso !!")
                 LstArquivo.Clear()
             Catch ex As Exception
                 MsgBox("Erro no sistema número: " & Err.Number & vbCr & vbCr & "Descrição: " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
                 LstArquivo.Clear()
+            Finally
+                MSG.Dispose()
+                MailSMTP.Dispose()
             End Try
 
         Catch ex As Exception
@@ -559,6 +563,8 @@ Public Class Alsalia_Funcao
         Dim Stream As Stream = WRes.GetResponseStream()
         Dim sr As New StreamReader(Stream)
         sIP = sr.ReadToEnd()
+        sr.Close()
+        WRes.Close()
         Return sIP
     End Function
 
@@ -813,9 +819,7 @@ Public Class Alsalia_Funcao
             If Asc(iAlfa(Indice)) >= 65 And Asc(iAlfa(Indice)) <= 90 Then
                 If Asc(iAlfa(Indice)) = 90 Or Asc(iAlfa(Indice)) = 122 Then
                     If Asc(iAlfa(Indice)) = 90 Then
-                        If Aux = 1 Then Exit For
-                        iAlfa(Indice + 1) = "A"
-                        Exit For
+                        iAlfa(Indice) = "A"
                     End If
                 Else
                     iAlfa(Indice) = Chr(Asc(iAlfa(Indice)) + 1)
@@ -1190,7 +1194,7 @@ Public Class Alsalia_Funcao
         Dim abre As ColorDialog = New ColorDialog()
         If abre.ShowDialog() = DialogResult.OK Then
             Try
-                Dialogo_Cor = Str(abre.Color)
+                Dialogo_Cor = Str(abre.Color.ToArgb())
             Catch ex As Exception
                 Dialogo_Cor = String.Empty
                 MsgBox("Não foi possivel ler o disco de origem.", MsgBoxStyle.Critical, "TalroLio")
@@ -1406,7 +1410,7 @@ Public Class Alsalia_Funcao
             End If
         Catch ex As Exception
             GerarCODE128C = String.Empty
-            MsgBox("Erro no sistema: " & Err.Number & " - " & Err.Description, "TalroLio")
+            MsgBox("Erro no sistema: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
 
     End Function
