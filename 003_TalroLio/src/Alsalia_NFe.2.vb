@@ -19,6 +19,7 @@ Partial Public Class Alsalia_NFe
     ''' Tipo changes nothing. The writer-based branches also write the file immediately.
     ''' </summary>
     Public Function XMLGerar(ByVal Tipo As String) As String Implements NFEletronica.XMLGerar
+        Dim w As XmlWriter = Nothing
         Try
             XMLGerar = String.Empty
             Dim Container As XmlWriterSettings
@@ -26,7 +27,6 @@ Partial Public Class Alsalia_NFe
             Dim Timezn As TimeZone
             Dim tm As TimeSpan
             Dim Id As String = ""
-            Dim w As XmlWriter = Nothing
 
             Container = New XmlWriterSettings
             Container.Indent = True
@@ -269,10 +269,16 @@ Partial Public Class Alsalia_NFe
             End Select
 
         Catch ex As Exception
-            ' On failure the result is an empty string and a message box is shown; Enviado and
+            ' On failure the result is the error text and a message box is shown; Enviado and
             ' NomeArquivo may already hold values from before the failure.
-            XMLGerar = String.Empty
+            XMLGerar = "Erro no processo Gerar XML nº.: " & CStr(Err.Number) & " - " & Err.Description
             MsgBox("Erro no processo Gerar XML nº.: " & CStr(Err.Number) & " - " & Err.Description, MsgBoxStyle.Information, "TalroLio")
+            If w IsNot Nothing Then
+                Try
+                    w.Close()
+                Catch
+                End Try
+            End If
         End Try
     End Function
     ''' <summary>
@@ -293,6 +299,7 @@ Partial Public Class Alsalia_NFe
         End Try
     End Function
     Public Function Ler_XMLRetorno(ByVal Arquivo As String) As Boolean Implements NFEletronica.Ler_XMLRetorno
+        Dim reader As XmlTextReader = Nothing
         Try
             Ler_XMLRetorno = False
             ' Opening for ReadWrite fails while another process still holds the reply file, which
@@ -303,7 +310,7 @@ Partial Public Class Alsalia_NFe
             End Using
             ' Every matching element overwrites its field, so when a tag repeats, the last
             ' occurrence in the file is the one kept.
-            Dim reader As New XmlTextReader(Arquivo)
+            reader = New XmlTextReader(Arquivo)
             While reader.Read()
                 If reader.NodeType = XmlNodeType.Element Then
                     If reader.Name = "cStat" Then
@@ -332,8 +339,10 @@ Partial Public Class Alsalia_NFe
             End While
             reader.Close()
             reader = Nothing
+            Ler_XMLRetorno = True
         Catch ex As Exception
             MsgBox("Erro no processo Ler XML Retorno nº.: " & CStr(Err.Number) & " - " & Err.Description, MsgBoxStyle.Information, "TalroLio")
+            If reader IsNot Nothing Then reader.Close()
         End Try
     End Function
     ''' <summary>
@@ -410,10 +419,10 @@ Partial Public Class Alsalia_NFe
                             End If
                             Dim NomeArquivo As String
 
-                            ' This local name hides the class field. It is built from the NFeChave
-                            ' field, not from the chNFe read from this protocol, so the file
-                            ' deleted below is the one for the current NFeChave.
-                            NomeArquivo = LocalEnviado & NFeChave & "-nfe.xml"
+                            ' This local name hides the class field. It is built from the chNFe
+                            ' read from this protocol, so the file deleted below is the one for
+                            ' that invoice.
+                            NomeArquivo = LocalEnviado & elenrec.GetElementsByTagName("chNFe")(0).InnerText & "-nfe.xml"
 
                             Select Case cStat
                                 Case "100" ' NF-e autorizada

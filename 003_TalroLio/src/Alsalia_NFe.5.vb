@@ -59,7 +59,7 @@ Partial Public Class Alsalia_NFe
             SERVICEraiz.Timeout = 100000
             SERVICEraiz.ClientCertificates.Add(oCertificado)
             SERVICEraiz.SoapVersion = System.Web.Services.Protocols.SoapProtocolVersion.Soap12
-            XMLGerar("NFeConsultaCAD")
+            If XMLGerar("NFeConsultaCAD") <> "" Then Exit Function
 
             Retorno = SERVICEraiz.consultaCadastro2(Enviado)
 
