@@ -91,7 +91,7 @@ Partial Public Class Alsalia_NFe
     Function XMLStringToStream(StringXML As String) As MemoryStream Implements NFEletronica.XMLStringToStream
         Try
             Dim dataReturn(StringXML.Length - 1) As Byte ' transforma a lista em array de dados
-            Dim Converter As New System.Text.ASCIIEncoding
+            Dim Converter As New System.Text.UTF8Encoding
 
             dataReturn = Converter.GetBytes(StringXML) ' converte
             XMLStringToStream = New MemoryStream(dataReturn) ' gera a memoria
@@ -309,6 +309,7 @@ Partial Public Class Alsalia_NFe
 
                         reader.Close()
                     Catch ex As Exception
+                        reader.Close()
                         sRetorno = "Arquivo XML: " + RotaXML + vbNewLine
                         sRetorno += "Arquivo Esquema: " + RotaEsquema + ArquivoEsquema + vbCr + vbCr
                         sRetorno += If((ex.InnerException Is Nothing), ex.Message, ex.InnerException.Message)
@@ -347,8 +348,8 @@ Partial Public Class Alsalia_NFe
                 MsgBox("Você não selecionou nenhum arquivo para monta o Lote da NFe.", MsgBoxStyle.Critical, "TalroLio")
                 Return False
             End If
-            ' Built from day, month, minute and second of the current time.
-            NFeLote = ZeroEsquerda(Format(DateTime.Now, "dMmmss"), 15) 'gera um lote de numero sequencial e incremental de acordo com a data atual do sistema
+            ' Built from year, month, day, hour, minute and second of the current time.
+            NFeLote = ZeroEsquerda(Format(DateTime.Now, "yyyyMMddHHmmss"), 15) 'gera um lote de numero sequencial e incremental de acordo com a data atual do sistema
             'Inicia o texto de envio
             NFeTexto = "<?xml version=""1.0"" encoding=""utf-8""?><enviNFe xmlns=""http://www.portalfiscal.inf.br/nfe""  versao=""2.00""><idLote>" & NFeLote & "</idLote>"
 
@@ -426,6 +427,7 @@ Partial Public Class Alsalia_NFe
             Next
         Catch ex As Exception
             MsgBox("Erro no processo Criar XML Distinto da NFe nº.: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Information, "TalroLio")
+            Return "Erro no processo Criar XML Distinto da NFe nº.: " & Err.Number & " - " & Err.Description
         End Try
         Return 1
     End Function
@@ -478,6 +480,7 @@ Partial Public Class Alsalia_NFe
         Try
             'Adiciona o arquivo da lista para geração do lote
             LstArquivo.Add(ArquivoXML)
+            Return True
         Catch ex As Exception
             Throw ex
         End Try
@@ -523,7 +526,7 @@ Partial Public Class Alsalia_NFe
                 Status.SoapVersion = SoapProtocolVersion.Soap12
 
                 'faz chamada para gerar XML
-                XMLGerar("NfeStatusServico")
+                If XMLGerar("NfeStatusServico") <> "" Then Return Retornar
                 'realiza consulta
                 Retorno = Status.nfeStatusServicoNF2(Enviado)
                 'transforma em texto
@@ -583,7 +586,7 @@ Partial Public Class Alsalia_NFe
             Consulta.SoapVersion = SoapProtocolVersion.Soap12
 
             'Gera arquivo Enviado
-            XMLGerar("NfeConsultaNota")
+            If XMLGerar("NfeConsultaNota") <> "" Then Return Retornar
 
             'Realiza a consulta retornando um objeto
             Retorno = Consulta.nfeConsultaNF2(Enviado)
