@@ -58,7 +58,7 @@ Partial Public Class Alsalia_NFe
             ' These services are called with SOAP 1.2.
             Servico.SoapVersion = Web.Services.Protocols.SoapProtocolVersion.Soap12
 
-            XMLGerar("NfeRetRecepcao")
+            If XMLGerar("NfeRetRecepcao") <> "" Then Exit Function
 
             Retorno = Servico.nfeRetRecepcao2(Enviado)
 
@@ -76,9 +76,9 @@ Partial Public Class Alsalia_NFe
 
         Catch
             ' A bare Catch reports the failure through the legacy Err object.
+            ConsultarRecibo = ""
             MsgBox("Erro no sistema nº.: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Information, "TalroLio")
         End Try
-        ConsultarRecibo = ""
     End Function
     ''' <summary>
     ''' Builds a batch from the files in LstArquivo, sends it and saves the reply as
@@ -160,17 +160,14 @@ Partial Public Class Alsalia_NFe
                 End If
             End If
 
-            XMLGerar("NfeEvento")
+            If XMLGerar("NfeEvento") <> "" Then Exit Function
             XMLAssinar(NomeArquivo, NomeArquivo)
 
 
-            ' The "dMmmss" format gives day, month, minutes and seconds with no hour or year. For
-            ' example, 5 March at 14:07:09 gives "530709", so the same value comes back an hour
-            ' later. Its length also varies from 6 to 8 digits before ZeroEsquerda brings it to
-            ' 15.
+            ' The batch number is built from year, month, day, hour, minute and second.
             NFeTexto = "<?xml version=""1.0"" encoding=""utf-8""?>" & _
                 "<envEvento versao=""1.00"" xmlns=""http://www.portalfiscal.inf.br/nfe"">" & _
-                "<idLote>" & ZeroEsquerda(Format(Date.Now, "dMmmss"), 15) & "</idLote>"
+                "<idLote>" & ZeroEsquerda(Format(Date.Now, "yyyyMMddHHmmss"), 15) & "</idLote>"
 
             ' The envelope is built after signing, and the signed evento element is copied through
             ' OuterXml unchanged. Changing that element after signing would invalidate its XML
@@ -254,12 +251,12 @@ Partial Public Class Alsalia_NFe
                 End If
             End If
 
-            XMLGerar("NfeCancelamento")
+            If XMLGerar("NfeCancelamento") <> "" Then Exit Function
             XMLAssinar(NomeArquivo, NomeArquivo)
 
             NFeTexto = "<?xml version=""1.0"" encoding=""utf-8""?>" & _
             "<envEvento versao=""1.00"" xmlns=""http://www.portalfiscal.inf.br/nfe"">" & _
-            "<idLote>" & ZeroEsquerda(Format(Date.Now, "dMmmss"), 15) & "</idLote>"
+            "<idLote>" & ZeroEsquerda(Format(Date.Now, "yyyyMMddHHmmss"), 15) & "</idLote>"
 
             XMLDoc.Load(NomeArquivo)
             Dim nListCanc As XmlNodeList = XMLDoc.GetElementsByTagName("evento")
@@ -303,6 +300,7 @@ Partial Public Class Alsalia_NFe
             XMLGravar(NFeTexto)
 
             Ler_XMLRetorno(NomeArquivo)
+            NFeCancelar = NFeMotivo
 
         Catch Ex As Exception
             NFeCancelar = String.Empty
@@ -329,12 +327,12 @@ Partial Public Class Alsalia_NFe
                 End If
             End If
 
-            XMLGerar("NfeManifesto")
+            If XMLGerar("NfeManifesto") <> "" Then Exit Function
             XMLAssinar(NomeArquivo, NomeArquivo)
 
             NFeTexto = "<?xml version=""1.0"" encoding=""utf-8""?>" & _
             "<envEvento versao=""1.00"" xmlns=""http://www.portalfiscal.inf.br/nfe"">" & _
-            "<idLote>" & ZeroEsquerda(Format(Date.Now, "dMmmss"), 15) & "</idLote>"
+            "<idLote>" & ZeroEsquerda(Format(Date.Now, "yyyyMMddHHmmss"), 15) & "</idLote>"
 
             XMLDoc.Load(NomeArquivo)
             Dim nListMani As XmlNodeList = XMLDoc.GetElementsByTagName("evento")
@@ -406,7 +404,7 @@ Partial Public Class Alsalia_NFe
                 End If
             End If
 
-            XMLGerar("NfeInutilizacao")
+            If XMLGerar("NfeInutilizacao") <> "" Then Exit Function
             XMLAssinar(NomeArquivo, NomeArquivo)
 
             If Not XMLValidar(NomeArquivo, LocalEsquema) Then
@@ -476,7 +474,7 @@ Partial Public Class Alsalia_NFe
                 End If
             End If
 
-            XMLGerar("NfeDownload")
+            If XMLGerar("NfeDownload") <> "" Then Exit Function
 
             If Not XMLValidar(NomeArquivo, LocalEsquema) Then
                 MsgBox("Erro na pré validação do XML de Download.", MsgBoxStyle.Critical, "TalroLio")
@@ -526,6 +524,7 @@ Partial Public Class Alsalia_NFe
     ''' </summary>
     Public Function Ler_ConsultaCadastro(ByVal Arquivo As String) As Boolean
         Dim Ret As Boolean
+        Dim Xml As XmlTextReader = Nothing
         Try
             ' Opening the file for ReadWrite and closing it at once checks that it can be opened;
             ' if another process still holds it without sharing, this throws, the Catch shows the
@@ -535,7 +534,7 @@ Partial Public Class Alsalia_NFe
                 Threading.Thread.Sleep(100)
             End Using
 
-            Dim Xml As New XmlTextReader(Arquivo)
+            Xml = New XmlTextReader(Arquivo)
             ' With XmlResolver set to Nothing, the reader does not fetch any external resource the
             ' saved reply refers to.
             Xml.XmlResolver = Nothing
@@ -589,6 +588,7 @@ Partial Public Class Alsalia_NFe
 
         Catch Ex As Exception
             MsgBox("Erro no processo Ler XML Retorno nº.: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Information, "TalroLio")
+            If Xml IsNot Nothing Then Xml.Close()
             Ret = False
         End Try
 
