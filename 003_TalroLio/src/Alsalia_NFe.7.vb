@@ -99,7 +99,7 @@ Partial Public Class Alsalia_NFe
             lo_Consulta.SoapVersion = SoapProtocolVersion.Soap12
 
             ' Builds Enviado, which the next call sends.
-            Me.XMLGerar("NfeConsultaNota")
+            If Me.XMLGerar("NfeConsultaNota") <> "" Then Exit Function
             Retorno = lo_Consulta.nfeConsultaNF2(Enviado)
 
             TextoRetorno = Retorno.OuterXml
@@ -186,6 +186,8 @@ Partial Public Class Alsalia_NFe
                 nElement = CType(nNode, XmlElement)
                 NFeProtocolo = nElement.GetElementsByTagName("nProt")(0).InnerText
             Next
+
+            XML_Entrada = True
 
         Catch ex As Exception
             XML_Entrada = False
