@@ -713,6 +713,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
 
 				'Pesquiso pelo SubjectDistinguishedName  
 				oCertSelecionados = oCertificados.Find(System.Security.Cryptography.X509Certificates.X509FindType.FindBySubjectDistinguishedName, Certificado, False)
+				oStoreLocal.Close()
 				NumCertEncontrados = oCertSelecionados.Count()
 
 				'Se não encontrou nenhum certificado  
@@ -761,7 +762,8 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
                 Dim oCertificadosComPrivateKey As System.Security.Cryptography.X509Certificates.X509Certificate2Collection = oCertificadosTodos.Find(System.Security.Cryptography.X509Certificates.X509FindType.FindByTimeValid, DateTime.Now, False)
                 ' Only certificates whose key usage includes DigitalSignature are offered in the
                 ' dialog.
-                Dim oCertificadosValidosPorData As System.Security.Cryptography.X509Certificates.X509Certificate2Collection = oCertificadosTodos.Find(System.Security.Cryptography.X509Certificates.X509FindType.FindByKeyUsage, System.Security.Cryptography.X509Certificates.X509KeyUsageFlags.DigitalSignature, False)
+                Dim oCertificadosValidosPorData As System.Security.Cryptography.X509Certificates.X509Certificate2Collection = oCertificadosComPrivateKey.Find(System.Security.Cryptography.X509Certificates.X509FindType.FindByKeyUsage, System.Security.Cryptography.X509Certificates.X509KeyUsageFlags.DigitalSignature, False)
+                oStore.Close()
 
                 'Exibo os certificados para o usuário selecionar  
                 Dim CertificadoSelecionados As System.Security.Cryptography.X509Certificates.X509Certificate2Collection = System.Security.Cryptography.X509Certificates.X509Certificate2UI.SelectFromCollection(oCertificadosValidosPorData, "Certificado(s) Digital(is) disponível(is)", "Selecione o certificado digital para uso no aplicativo", System.Security.Cryptography.X509Certificates.X509SelectionFlag.SingleSelection)
@@ -915,6 +917,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
 
         Catch ex As Exception
             TipoArquivoXML = False
+            If oAuxiliarXML IsNot Nothing Then oAuxiliarXML.Close()
             MsgBox("Erro no processo Tipo Arquivo XML nº.: " & Err.Number & " - " & Err.Description & "", MsgBoxStyle.Information, "TalroLio")
         End Try
 
@@ -930,6 +933,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
         Dim doc As System.Xml.XmlDocument
         Dim oAssinado As System.Security.Cryptography.Xml.SignedXml
         Dim X509 As System.Security.Cryptography.X509Certificates.X509Certificate2
+        Dim oAuxiliarXML As Xml.XmlTextReader = Nothing
 
         XMLAssinar = False
 
@@ -964,7 +968,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
             End Using
 
             ' verifica se o arquivo já está assinado 
-            Dim oAuxiliarXML As Xml.XmlTextReader = New Xml.XmlTextReader(ArquivoXML)
+            oAuxiliarXML = New Xml.XmlTextReader(ArquivoXML)
 
 			'Leio o arquivo XML procurando a tag de assinatura
 			While (oAuxiliarXML.Read())
@@ -1021,12 +1025,15 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
             Dim oStore As New System.Security.Cryptography.X509Certificates.X509Store("My", System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
             oStore.Open(System.Security.Cryptography.X509Certificates.OpenFlags.OpenExistingOnly)
             Dim oCertCol As System.Security.Cryptography.X509Certificates.X509Certificate2Collection = oStore.Certificates
-            ' Signing always takes the certificate from the CurrentUser MY store, found by the
-            ' distinguished name in Certificado, and not from oCertificado. A certificate chosen
-            ' through CaminhoCertificado therefore has to be installed in that store too, or this
-            ' search finds nothing and code 2 is set. With validOnly False, expired matches are
-            ' also returned, and the first match is used.
+            ' Signing uses oCertificado when its Subject equals Certificado. Otherwise the
+            ' certificate is taken from the CurrentUser MY store, found by the distinguished name
+            ' in Certificado. With validOnly False, expired matches are also returned, and the
+            ' first match is used.
             Dim CertFind As System.Security.Cryptography.X509Certificates.X509Certificate2Collection = oCertCol.Find(System.Security.Cryptography.X509Certificates.X509FindType.FindBySubjectDistinguishedName, Certificado, False)
+            If X509 IsNot Nothing AndAlso X509.Subject = Certificado Then
+                CertFind = New System.Security.Cryptography.X509Certificates.X509Certificate2Collection(X509)
+            End If
+            oStore.Close()
 
             If CertFind.Count = 0 Then
                 MsgBox("O software detectou problemas com o certificado digital. Código do Erro: 2", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TalroLio")
@@ -1163,6 +1170,7 @@ Partial Public Class Alsalia_NFe : Inherits Alsalia_Funcao : Implements NFEletro
 		Catch ex As Exception
 			' The result stays False, as set at the top of the function.
 			MsgBox("Erro no processo XMLAssinar nº.: " & Err.Number & " - " & Err.Description & "", MsgBoxStyle.Information, "TalroLio")
+			If oAuxiliarXML IsNot Nothing Then oAuxiliarXML.Close()
 		End Try
 
     End Function
