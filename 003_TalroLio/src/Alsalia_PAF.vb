@@ -143,6 +143,7 @@ Public Class Alsalia_PAF
             ChavePublica = Space(256)
             ChavePrivada = Space(256)
             Retorno = MdlBematech.genkkey(ChavePublica, ChavePrivada)
+            Gerar_Chave = (Retorno = 1)
         Catch ex As Exception
             MsgBox("Erro no sistema Função Gerar Chave Publica e Privada: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -429,6 +430,7 @@ Public Class Alsalia_PAF
                 StrArquivo = Documentos(Index) ' Armazena no objeto StrArquivo o Arquivo do objeto Documentos
                 If File.Exists(StrArquivo) Then ' Verifica se o arquvio existe
                     StrAbrir = New StreamReader(StrArquivo, System.Text.Encoding.UTF7) ' Cria uma nova instancia na StreamReader
+                    Try
                     ' Only the first line of each file is read, and its first ten characters must
                     ' be a date CDate accepts. An empty file, a shorter first line or an
                     ' unparseable date raises an error that ends the whole scan in the Catch, and
@@ -448,7 +450,9 @@ Public Class Alsalia_PAF
                             Exit While
                         End If
                     End While
+                    Finally
                     StrAbrir.Close() ' Fecha o arquivo aberto
+                    End Try
                 End If
             Next
             StrAbrir = Nothing ' Encerra Objeto StrAbrir
@@ -481,6 +485,7 @@ Public Class Alsalia_PAF
 
             For Index = 0 To Documentos.Length - 1 ' Abre o Loop de acordo com a quantidade de arquivos no objeto Documentos
                 StrAbrir = New StreamReader(Documentos(Index), System.Text.Encoding.UTF7) ' Cria uma nova instancia na StreamReader
+                Try
                 StrLinha = StrAbrir.ReadLine.Substring(0, 10) ' Ler a primeira linha eniciando no primeiro caracter e retornando ate o decimo caracter
                 ' Runs once per file. The reader is closed and the loop left on the first pass,
                 ' whatever the date.
@@ -493,6 +498,9 @@ Public Class Alsalia_PAF
                     StrAbrir.Close() ' Fecha o arquivo aberto
                     Exit While
                 End While
+                Finally
+                StrAbrir.Close() ' Fecha o arquivo aberto
+                End Try
             Next
             StrAbrir = Nothing
             Documentos = Nothing
@@ -526,12 +534,16 @@ Public Class Alsalia_PAF
 
             For Index = 0 To Documentos.Length - 1 ' Abre o Loop de acordo com a quantidade de arquivos no objeto Documentos
                 StrAbrir = New StreamReader(Documentos(Index), System.Text.Encoding.UTF7)
+                Try
                 StrLinha = StrAbrir.ReadLine.Substring(0, 10)
                 While StrLinha IsNot Nothing
                     PreVendaAtual = PreVendaAtual & Right(Documentos(Index), 10)
                     StrAbrir.Close()
                     Exit While
                 End While
+                Finally
+                StrAbrir.Close()
+                End Try
             Next
             StrAbrir = Nothing ' Encerra Objeto StrAbrir
             Documentos = Nothing ' Encerra Objeto Documentos
