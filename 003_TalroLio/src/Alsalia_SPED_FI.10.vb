@@ -829,6 +829,7 @@ Partial Public Class Alsalia_SPED_FI
             ' control jumps to the Catch and nothing is written, while Texto and Conta9900 keep
             ' the partial values they had reached.
             GravaArquivo(Arquivo, Texto)
+            Return True
         Catch erro As Exception
             ' Visual Basic fills Err.Number and Err.Description from the caught exception. The
             ' error is shown to the user and not rethrown, so the caller receives no exception.
