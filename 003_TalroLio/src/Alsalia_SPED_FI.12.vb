@@ -47,7 +47,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & ECF_FAB & "|"
 
             'DT_DOC
-            Texto = Texto & Format(DT_DOC, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
 
             'CRO
             Texto = Texto & CRO & "|"
@@ -71,8 +71,9 @@ Partial Public Class Alsalia_SPED_FI
             If VL_BC_PIS.Length > 0 Then
                 ' "0.00" rounds to two decimals with no thousands separator. It uses the current
                 ' culture's decimal mark, as CDbl does when reading. Example: "1234,567" under a
-                ' comma-decimal culture becomes "1234,57". Rates and quantities get the same two
-                ' decimals, so 1.6525 becomes 1.65.
+                ' comma-decimal culture becomes "1234,57". Rates get the same two decimals, so 1.6525
+                ' becomes 1.65, except the per-unit rates, which keep up to four, and the quantities,
+                ' which keep up to three.
                 Texto = Texto & Format(CDbl(VL_BC_PIS), "0.00") & "|"
             Else
                 ' An empty value still writes its separator, so the field stays in its column as a
@@ -89,14 +90,14 @@ Partial Public Class Alsalia_SPED_FI
 
             'QUANT_BC_PIS
             If QUANT_BC_PIS.Length > 0 Then
-                Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
+                Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00#") & "|"
             Else
                 Texto = Texto & "|"
             End If
 
             'ALIQ_PIS_QUANT
             If AliquotaPIS_QUANT.Length > 0 Then
-                Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+                Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.00##") & "|"
             Else
                 Texto = Texto & "|"
             End If
@@ -127,14 +128,14 @@ Partial Public Class Alsalia_SPED_FI
 
             'QUANT_BC_COFINS
             If QUANT_BC_COFINS.Length > 0 Then
-                Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+                Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.00#") & "|"
             Else
                 Texto = Texto & "|"
             End If
 
             'ALIQ_COFINS_QUANT
             If AliquotaCOFINS_QUANT.Length > 0 Then
-                Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+                Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.00##") & "|"
             Else
                 Texto = Texto & "|"
             End If
@@ -157,6 +158,8 @@ Partial Public Class Alsalia_SPED_FI
             ' The counter goes up only after GravaArquivo returns. A line that failed to build or
             ' write is therefore never counted, and D990 matches the lines actually in the file.
             ContaD350 += 1
+
+            Registro_D350 = True
 
         Catch ex As Exception
 
@@ -189,6 +192,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD359 += 1
+            Registro_D359 = True
 
         Catch ex As Exception
 
@@ -253,10 +257,10 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & NUM_DOC & "|"
 
             'DT_DOC
-            Texto = Texto & Format(DT_DOC, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
 
             'DT_A_P
-            Texto = Texto & Format(DT_A_P, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_A_P), Format(CDate(DT_A_P), "ddMMyyyy"), DT_A_P) & "|"
 
             'VL_DOC
             Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
@@ -328,6 +332,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD500 += 1
+            Registro_D500 = True
 
         Catch ex As Exception
 
@@ -388,6 +393,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD501 += 1
+            Registro_D501 = True
 
         Catch ex As Exception
 
@@ -448,6 +454,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD505 += 1
+            Registro_D505 = True
 
         Catch ex As Exception
 
@@ -475,6 +482,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD509 += 1
+            Registro_D509 = True
 
         Catch ex As Exception
 
@@ -529,10 +537,10 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & QTD_CONS & "|"
 
             'DT_DOC_INI 
-            Texto = Texto & Format(DT_DOC_INI, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_DOC_INI), Format(CDate(DT_DOC_INI), "ddMMyyyy"), DT_DOC_INI) & "|"
 
             'DT_DOC_FIN
-            Texto = Texto & Format(DT_DOC_FIN, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_DOC_FIN), Format(CDate(DT_DOC_FIN), "ddMMyyyy"), DT_DOC_FIN) & "|"
 
             'VL_DOC
             Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
@@ -599,6 +607,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD600 += 1
+            Registro_D600 = True
 
         Catch ex As Exception
 
@@ -667,6 +676,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD601 += 1
+            Registro_D601 = True
 
         Catch ex As Exception
 
@@ -734,6 +744,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD605 += 1
+            Registro_D605 = True
 
         Catch ex As Exception
 
@@ -761,6 +772,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaD609 += 1
+            Registro_D609 = True
 
         Catch ex As Exception
 
@@ -789,11 +801,12 @@ Partial Public Class Alsalia_SPED_FI
 
             ' Unlike the other records, a failed write here still leaves ContaD990 raised.
             GravaArquivo(Arquivo, Texto)
+            Registro_D990 = True
 
         Catch ex As Exception
 
-            ' The error is shown and swallowed, so the caller is not told that the closing line is
-            ' missing.
+            ' The error is shown and swallowed; the caller learns that the closing line is missing
+            ' only from the False result.
             MsgBox("Erro no sistema Função Registro D990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 
         End Try
