@@ -55,7 +55,6 @@ Partial Class Alsalia_SPED_FI
                                   Optional ByVal ValorRecolhido As String = "0,00") As Boolean Implements SPED_FI.Registro_E110
         Try
             Texto = "|E110|"
-            ContaE110 = ContaE110 + 1
             ' The "0.00" format uses the current culture's decimal separator and no grouping.
             ' Under a comma-decimal culture, "1500" becomes "1500,00" and "7,6" becomes "7,60".
             Texto = Texto & Format(CDbl(TotalDebito), "0.00") & "|"
@@ -73,6 +72,7 @@ Partial Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(SaldoTransportar), "0.00") & "|"
             Texto = Texto & Format(CDbl(ValorRecolhido), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
+            ContaE110 = ContaE110 + 1
         Catch objException As Exception
             MsgBox("Erro no sistema Função Registro E110: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -156,7 +156,7 @@ Partial Class Alsalia_SPED_FI
             Texto = Texto & IND_OPER & "|"
             Texto = Texto & COD_PART & "|"
             Texto = Texto & COD_ITEM & "|"
-            Texto = Texto & Format(DT_OPER, "ddMMyyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             ' An empty value still emits the separator, so the later fields keep their positions.
             ' Any other text must parse with CDbl, or the whole line is skipped.
             If VL_OPER.Length > 0 Then
@@ -347,7 +347,7 @@ Partial Class Alsalia_SPED_FI
             Texto = Texto & IND_ORIG_CRED.ToString.PadLeft(2, "0"c) & "|"
             ' Here IND_UTIL_BEM_IMOB is padded to two digits as well, which F120 does not do.
             Texto = Texto & IND_UTIL_BEM_IMOB.ToString.PadLeft(2, "0"c) & "|"
-            Texto = Texto & Format(MES_OPER_AQUIS, "MMyyyy") & "|"
+            Texto = Texto & If(IsDate(MES_OPER_AQUIS), Format(CDate(MES_OPER_AQUIS), "MMyyyy"), MES_OPER_AQUIS) & "|"
             ' VL_OPER_AQUIS, PARC_OPER_NAO_BC_CRED, VL_BC_CRED, VL_BC_PIS, VL_PIS and VL_BC_COFINS
             ' are converted with no empty check, so each one must be numeric for the line to be
             ' written.
