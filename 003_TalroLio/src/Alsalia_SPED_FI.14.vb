@@ -39,9 +39,9 @@ Optional ByVal INF_COMP As String = "") As Boolean Implements SPED_FI.Registro_F
             Texto = Texto & NUM_CONT & "|"
             Texto = Texto & CPF_CNPJ_ADQU & "|"
 
-            ' DT_OPER is a String, so its text must already be in a form Format can treat as a
+            ' DT_OPER is a String, so its text must already be in a form CDate can read as a
             ' date.
-            Texto = Texto & Format(DT_OPER, "ddMMyyyy") & "|"
+            Texto = Texto & Format(CDate(DT_OPER), "ddMMyyyy") & "|"
 
             ' These three amounts have no empty check, so an empty or non-numeric value makes CDbl
             ' throw and the whole record is dropped. CDbl and Format both use the current culture:
@@ -105,6 +105,7 @@ Optional ByVal INF_COMP As String = "") As Boolean Implements SPED_FI.Registro_F
             ' still matches the lines actually written.
             GravaArquivo(Arquivo, Texto)
             ContaF200 += 1
+            Return True
 
         Catch ex As Exception
             ' The VB runtime fills Err.Number and Err.Description from the caught exception.
@@ -171,6 +172,7 @@ Optional ByVal VL_CRED_COFINS_DESC As String = "", Optional ByVal VL_CRED_COFINS
 
             GravaArquivo(Arquivo, Texto)
             ContaF205 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F205: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -231,6 +233,7 @@ Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_CRED_COFINS_UTIL
 
             GravaArquivo(Arquivo, Texto)
             ContaF210 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F210: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -243,7 +246,7 @@ Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_CRED_COFINS_UTIL
 #Region "Registro F211 - Processos Referenciados - Custos Incorridos das Atividades Imobiliárias"
     ''' <summary>
     ''' Writes one F211 line. Both values are copied as given. IND_PROC is not zero-padded here,
-    ''' while F509 and F519 pad it.
+    ''' as in F509 and F519.
     ''' </summary>
     Public Function Registro_F211(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_FI.Registro_F211
 
@@ -259,6 +262,7 @@ Optional ByVal AliquotaCOFINS As String = "", Optional ByVal VL_CRED_COFINS_UTIL
 
             GravaArquivo(Arquivo, Texto)
             ContaF211 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F211: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -322,6 +326,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             GravaArquivo(Arquivo, Texto)
             ContaF500 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F500: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -333,7 +338,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
 #Region "Registro F509 - Processos Referenciados - Demais Receitas e Créditos"
     ''' <summary>
-    ''' Writes one F509 line. IND_PROC is padded to two characters, so "1" becomes "01".
+    ''' Writes one F509 line. IND_PROC is copied as given, as in F211.
     ''' </summary>
     Public Function Registro_F509(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_FI.Registro_F509
 
@@ -344,11 +349,12 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             Texto = Texto & NUM_PROC & "|"
 
-            Texto = Texto & IND_PROC.ToString.PadLeft(2, "0") & "|"
+            Texto = Texto & IND_PROC & "|"
 
 
             GravaArquivo(Arquivo, Texto)
             ContaF509 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F509: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -379,11 +385,10 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             Texto = Texto & Format(CDbl(VL_DESC_PIS), "0.00") & "|"
 
-            ' Quantities and per-unit rates also get exactly two decimals: 12.5 is written as
-            ' 12.50, and any finer decimals are lost.
-            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
+            ' Quantities get three decimals (12.5 is written as 12.500) and per-unit rates four.
+            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
 
-            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
 
             Texto = Texto & Format(CDbl(VL_PIS), "0.00") & "|"
 
@@ -391,9 +396,9 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             Texto = Texto & Format(CDbl(VL_DESC_COFINS), "0.00") & "|"
 
-            Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
 
-            Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+            Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
 
 
             Texto = Texto & Format(CDbl(VL_COFINS), "0.00") & "|"
@@ -406,6 +411,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             GravaArquivo(Arquivo, Texto)
             ContaF510 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F510: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -429,11 +435,12 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             Texto = Texto & NUM_PROC & "|"
 
-            Texto = Texto & IND_PROC.ToString.PadLeft(2, "0") & "|"
+            Texto = Texto & IND_PROC & "|"
 
 
             GravaArquivo(Arquivo, Texto)
             ContaF519 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F519: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -467,6 +474,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             GravaArquivo(Arquivo, Texto)
             ContaF525 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F525: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -536,6 +544,7 @@ Optional ByVal CFOP As String = "", Optional ByVal COD_CTA As String = "", Optio
 
             GravaArquivo(Arquivo, Texto)
             ContaF550 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F550: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
