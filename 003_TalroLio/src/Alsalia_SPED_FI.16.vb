@@ -79,8 +79,8 @@ Partial Public Class Alsalia_SPED_FI
             Else
                 Texto = Texto & "|"
             End If
-            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
-            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
+            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
             Texto = Texto & Format(CDbl(VL_CONT_APUR), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_AJUS_ACRES), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_AJUS_REDUC), "0.00") & "|"
@@ -136,7 +136,7 @@ Partial Public Class Alsalia_SPED_FI
             ' shift every later position.
             Texto = Texto & NUM_DOC & "|"
             Texto = Texto & DESCR_AJ & "|"
-            Texto = Texto & Format(DT_REF, "ddMMyyyy") & "|"
+            Texto = Texto & If(DT_REF.Length <> 0, Format(CDate(DT_REF), "ddMMyyyy"), "") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM220 = ContaM220 + 1
         Catch ex As Exception
@@ -189,8 +189,8 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & NAT_CRED_DESC.ToString.PadLeft(2, "0"c) & "|"
             Texto = Texto & Format(CDbl(VL_CRED_DESC_DIFER), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_CONT_DIFER_ANT), "0.00") & "|"
-            Texto = Texto & Format(PER_APUR, "MMyyyy") & "|"
-            Texto = Texto & Format(DT_RECEB, "ddMMyyyy") & "|"
+            Texto = Texto & If(PER_APUR.Length <> 0, Format(CDate(PER_APUR), "MMyyyy"), "") & "|"
+            Texto = Texto & If(DT_RECEB.Length <> 0, Format(CDate(DT_RECEB), "ddMMyyyy"), "") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM300 = ContaM300 + 1
         Catch ex As Exception
@@ -293,8 +293,8 @@ Partial Public Class Alsalia_SPED_FI
             Else
                 Texto = Texto & "|"
             End If
-            Texto = Texto & Format(CDbl(DESC_COMPL), "0.00") & "|"
-            Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
+            Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
             Texto = Texto & Format(CDbl(VL_CRED), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_AJUS_ACRES), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_AJUS_REDUC), "0.00") & "|"
@@ -325,13 +325,14 @@ Partial Public Class Alsalia_SPED_FI
                                   Optional ByVal DESC_CRED As String = "") As Boolean Implements SPED_FI.Registro_M505
         Try
             Texto = "|M505|"
+            Texto = Texto & NAT_BC_CRED & "|"
             Texto = Texto & CstCOFINS.ToString.PadLeft(2, "0"c) & "|"
             Texto = Texto & Format(CDbl(VL_BC_COFINS_TOT), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_COFINS_CUM), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_COFINS_NC), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_COFINS), "0.00") & "|"
-            Texto = Texto & Format(CDbl(QUANT_BC_COFINS_TOT), "0.00") & "|"
-            Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_COFINS_TOT), "0.000") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
             Texto = Texto & DESC_CRED & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM505 = ContaM505 + 1
@@ -357,7 +358,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & COD_AJ.ToString.PadLeft(2, "0"c) & "|"
             Texto = Texto & NUM_DOC & "|"
             Texto = Texto & DESCR_AJ & "|"
-            Texto = Texto & Format(DT_REF, "ddMMyyyy") & "|"
+            Texto = Texto & If(DT_REF.Length <> 0, Format(CDate(DT_REF), "ddMMyyyy"), "") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM510 = ContaM510 + 1
         Catch ex As Exception
