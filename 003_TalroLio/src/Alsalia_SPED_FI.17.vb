@@ -53,6 +53,7 @@ Partial Public Class Alsalia_SPED_FI
             ' The counter moves only after the line is written, so a record that failed formatting
             ' or writing is left out of the M990 total.
             ContaM600 += 1
+            Return True
 
         Catch ex As Exception
             ' The error is shown and not rethrown, so the caller goes on to the next record and
@@ -83,9 +84,9 @@ Partial Public Class Alsalia_SPED_FI
             'ALIQ_COFINS
             If AliquotaCOFINS.Length <> 0 Then Texto = Texto & Format(CDbl(AliquotaCOFINS), "0.00") & "|" Else Texto = Texto & "|"
             'QUANT_BC_COFINS
-            Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
             'ALIQ_COFINS_QUANT
-            Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+            Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
             'VL_CONT_APUR
             Texto = Texto & Format(CDbl(VL_CONT_APUR), "0.00") & "|"
             'VL_AJUS_ACRES
@@ -103,6 +104,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaM610 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M610: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -135,6 +137,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaM611 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M611: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -163,12 +166,13 @@ Partial Public Class Alsalia_SPED_FI
             'DESCR_AJ
             Texto = Texto & DESCR_AJ & "|"
             'DT_REF
-            Texto = Texto & Format(DT_REF, "ddMMyyyy") & "|"
+            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
 
             'Grava Arquivo
             GravaArquivo(Arquivo, Texto)
 
             ContaM620 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M620: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -204,6 +208,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaM630 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M630: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -232,14 +237,15 @@ Partial Public Class Alsalia_SPED_FI
             'VL_CONT_DIFER_ANT
             Texto = Texto & Format(CDbl(VL_CONT_DIFER_ANT), "0.00") & "|"
             'PER_APUR
-            Texto = Texto & Format(PER_APUR, "MMyyyy") & "|"
+            Texto = Texto & If(IsDate(PER_APUR), Format(CDate(PER_APUR), "MMyyyy"), PER_APUR) & "|"
             'DT_RECEB
-            Texto = Texto & Format(DT_RECEB, "ddMMyyyy") & "|"
+            Texto = Texto & If(IsDate(DT_RECEB), Format(CDate(DT_RECEB), "ddMMyyyy"), DT_RECEB) & "|"
 
             'grava arquivo
             GravaArquivo(Arquivo, Texto)
 
             ContaM700 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M700: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -270,6 +276,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaM800 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M880: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -300,6 +307,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
 
             ContaM810 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M810: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -326,6 +334,7 @@ Partial Public Class Alsalia_SPED_FI
 
             'Grava Arquivo
             GravaArquivo(Arquivo, Texto)
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
