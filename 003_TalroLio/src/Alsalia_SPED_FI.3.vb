@@ -210,6 +210,8 @@ Partial Public Class Alsalia_SPED_FI
             '*** SOMAR O REGISTRO ***
             Conta0001 = Conta0001 + 1
 
+            Return True
+
         Catch en As Exception
             ' Inside a Visual Basic Catch block, Err holds the caught exception, so this shows
             ' its number and text. The error is not rethrown. The caller goes on to the next
@@ -319,7 +321,7 @@ Partial Public Class Alsalia_SPED_FI
     Public Function Registro_0150(Optional ByVal Codigo As String = "", Optional ByVal Nome As String = "", Optional ByVal CodPais As String = "", Optional ByVal CNPJ As String = "", Optional ByVal CPF As String = "", Optional ByVal IE As String = "", Optional ByVal CodMunicipio As String = "", Optional ByVal Suframa As String = "", Optional ByVal Endereco As String = "", Optional ByVal Numero As String = "", Optional ByVal Complemento As String = "", Optional ByVal Bairro As String = "") As Boolean Implements SPED_FI.Registro_0150
 
         ' As in 0100, these warnings never stop the record from being written. The country
-        ' check fires only for an empty code, because IsNumeric of an empty string is False.
+        ' check fires for an empty or non-numeric code.
         Try
             '*** VERIFICAR NOME DO RESPONSAVEL ***
             If Nome = String.Empty Then
@@ -332,7 +334,7 @@ Partial Public Class Alsalia_SPED_FI
                 MsgBox("Erro CAMPO CNPJ / CPF DO PARTICIPANTE...!!!" & vbCr & vbCr & "Você deverá informar o campo corretamente.", vbOKOnly + vbCritical, "TalroLio")
             End If
             '*** VERIFICAR PAIS ***
-            If CodPais = String.Empty And IsNumeric(CodPais) = False Then
+            If CodPais = String.Empty Or IsNumeric(CodPais) = False Then
                 '*** CAMPO OBRIGATORIO ***
                 MsgBox("Erro CAMPO CÓDIGO DO PAÍS...!!!" & vbCr & vbCr & "Você deverá informar o campo corretamente.", vbOKOnly + vbCritical, "TalroLio")
             End If
@@ -442,11 +444,14 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Mid(ExTipi, 1, 3) & "|"
             Texto = Texto & LpNumero(CodGenero) & "|"
             Texto = Texto & LpNumero(CodServico) & "|"
-            ' CDbl throws on the empty default, so the whole 0200 line is skipped and not
-            ' counted unless a number is passed. The value is written with two decimals, for
-            ' example 18 becomes 18.00. Both parsing and the decimal separator follow the
-            ' current culture, so Brazilian settings give 18,00.
-            Texto = Texto & Format(CDbl(AliquotaICMS), "0.00") & "|"
+            ' The empty default writes an empty field. Otherwise the value is written with two
+            ' decimals, for example 18 becomes 18.00. Both parsing and the decimal separator
+            ' follow the current culture, so Brazilian settings give 18,00.
+            If AliquotaICMS = String.Empty Then
+                Texto = Texto & "|"
+            Else
+                Texto = Texto & Format(CDbl(AliquotaICMS), "0.00") & "|"
+            End If
             GravaArquivo(Arquivo, Texto)
 
             '*** SOMAR O REGISTRO ***
