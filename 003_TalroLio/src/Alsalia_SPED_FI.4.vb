@@ -298,11 +298,12 @@ Partial Public Class Alsalia_SPED_FI
             ' The 9-character cap applies to what LpNumero returns, not to Nota itself.
             Texto = Texto & Mid(LpNumero(Nota), 1, 9) & "|"
             Texto = Texto & Mid(NFeChave, 1, 44) & "|"
-            ' CDate throws on the empty default. A C100 without emission and exit dates is
+            ' CDate throws on the empty default. A C100 without an emission date is
             ' therefore never written: the message box appears and ContaC100 stays as it was.
+            ' An empty exit date is written as an empty field.
             ' ddMMyyyy gives the zero-padded 8-digit form.
             Texto = Texto & Format(CDate(DtEmissao), "ddMMyyyy") & "|"
-            Texto = Texto & Format(CDate(DtSaida), "ddMMyyyy") & "|"
+            Texto = Texto & If(DtSaida = "", "", Format(CDate(DtSaida), "ddMMyyyy")) & "|"
             ' CDbl and Format both follow the current culture. Under a comma-decimal culture such
             ' as pt-BR, "1.234,5" parses to 1234.5 and is written as "1234,50". Non-numeric text
             ' throws and drops the whole record.
@@ -330,6 +331,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(TotalCOFINSst), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC100 += 1
+            Return True
 
 
         Catch ex As Exception
@@ -701,6 +703,8 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Descricao & "|"
             Texto = Texto & Numero & "|"
             Texto = Texto & QdeParcela & "|"
+            Texto = Texto & Total & "|"
+            GravaArquivo(Arquivo, Texto)
             ContaC140 += 1
 
         Catch ex As Exception
@@ -722,6 +726,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Parcela & "|"
             Texto = Texto & Vencimento & "|"
             Texto = Texto & Valor & "|"
+            GravaArquivo(Arquivo, Texto)
             ContaC141 += 1
 
         Catch ex As Exception
