@@ -15,7 +15,8 @@ Partial Public Class Alsalia_SPED_FI
             Texto &= Volume & "|"
             Texto &= PesoBruto & "|"
             Texto &= PesoLiquido & "|"
-
+            Texto &= Uf & "|"
+            GravaArquivo(Arquivo, Texto)
             ContaC160 = (ContaC160 + 1)
         Catch ex As Exception
             ' Inside Catch, Err is filled from the caught exception, so Err.Number and
@@ -43,7 +44,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto &= Motorista & "|"
             Texto &= Cpf & "|"
             Texto &= Uf & "|"
-
+            GravaArquivo(Arquivo, Texto)
             ContaC165 = (ContaC165 + 1)
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C165: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -103,7 +104,11 @@ Partial Public Class Alsalia_SPED_FI
             Else
                 Texto &= "|"
             End If
-            Texto &= "0,0000" & "|"
+            If RealPIS <> "" Then
+                Texto &= Format(CDbl(RealPIS), "0.0000") & "|"
+            Else
+                Texto &= "0,0000" & "|"
+            End If
             Texto &= Format(CDbl(ValorPIS), "0.00") & "|"
             Texto &= Mid(CstCOFINS, 1, 2) & "|"
             Texto &= Format(CDbl(BaseCOFINS), "0.00") & "|"
@@ -119,7 +124,11 @@ Partial Public Class Alsalia_SPED_FI
             Else
                 Texto &= "|"
             End If
-            Texto &= "0,0000" & "|"
+            If RealCOFINS <> "" Then
+                Texto &= Format(CDbl(RealCOFINS), "0.0000") & "|"
+            Else
+                Texto &= "0,0000" & "|"
+            End If
             Texto &= Format(CDbl(ValorCOFINS), "0.00") & "|"
             Texto &= CodConta & "|"
             GravaArquivo(Arquivo, Texto)
@@ -157,7 +166,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto &= BaseISSQN & "|"
             Texto &= AliquotaISSQN & "|"
             Texto &= ValorISSQN & "|"
-
+            GravaArquivo(Arquivo, Texto)
             ContaC172 = (ContaC172 + 1)
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C171: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -219,7 +228,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto &= Qde & "|"
             Texto &= Valor & "|"
             Texto &= BaseST & "|"
-
+            GravaArquivo(Arquivo, Texto)
             ContaC176 = (ContaC176 + 1)
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C176: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
