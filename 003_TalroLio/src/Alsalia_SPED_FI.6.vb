@@ -27,6 +27,7 @@ Partial Public Class Alsalia_SPED_FI
             ' leaves ContaC321 equal to the number of C321 lines actually written, and this order
             ' must be kept.
             ContaC321 = ContaC321 + 1
+            Return True
         Catch ex As Exception
             ' Err.Number and Err.Description describe the exception caught just above. The message
             ' box is modal, so processing waits until the user closes it, and then the caller
@@ -57,6 +58,7 @@ Partial Public Class Alsalia_SPED_FI
             GravaArquivo(Arquivo, Texto)
             ' The count is kept only for lines that reached GravaArquivo without an exception.
             ContaC350 = ContaC350 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C350: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -78,6 +80,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Desconto & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC370 = ContaC370 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C370: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -101,6 +104,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Observacao & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC390 = ContaC390 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C390: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -115,7 +119,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = "|C400|"
             ' Mid keeps only the first two characters, so "ABCDEF" becomes "AB". Values of two
             ' characters or fewer are written unchanged.
-            Texto = Texto & Mid(Modelo, 1, 2) & "|"
+            Texto = Texto & Mid(Codigo, 1, 2) & "|"
             ' This is the same truncation with a limit of 20 characters. A longer value is cut
             ' without any message.
             Texto = Texto & Mid(Modelo, 1, 20) & "|"
@@ -123,6 +127,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & LpNumero(Caixa) & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC400 = ContaC400 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C400: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -152,6 +157,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(VendaBruta), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC405 = ContaC405 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C405: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -167,6 +173,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(ValorCOFINS), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC410 = ContaC410 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C410: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -183,6 +190,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Descricao & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC420 = ContaC420 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C420: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -203,6 +211,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & ValorCOFINS & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC425 = ContaC425 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C425: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -227,6 +236,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Nome & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC460 = ContaC460 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C460: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -252,6 +262,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & ValorCOFINS & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC470 = ContaC470 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C470: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -274,6 +285,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Observacao & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC490 = ContaC490 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C490: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -303,6 +315,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & ValorST & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC495 = ContaC495 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C495: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -335,6 +348,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Observacao & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC590 = ContaC590 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C590: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -369,6 +383,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & ValorCOFINS & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC600 = ContaC600 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C600: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -384,6 +399,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Documento & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC601 = ContaC601 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C601: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -413,6 +429,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & CodConta & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC610 = ContaC610 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C610: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -437,6 +454,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Observacao & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC690 = ContaC690 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C690: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -465,6 +483,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Observacao & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC790 = ContaC790 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C790: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
