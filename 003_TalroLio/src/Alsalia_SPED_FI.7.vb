@@ -79,7 +79,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = "|C860|"
             Texto = Texto & Modelo & "|"
             Texto = Texto & SerieSAT & "|"
-            Texto = Texto & Format(DtEmissao, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DtEmissao), Format(CDate(DtEmissao), "ddMMyyyy"), DtEmissao) & "|"
             Texto = Texto & Inicio & "|"
             Texto = Texto & Fim & "|"
 
@@ -289,7 +289,7 @@ Partial Public Class Alsalia_SPED_FI
             End If
 
         Catch ex As Exception
-            TextoECF = ""
+            TextoECF = False
         End Try
 
     End Function
@@ -349,10 +349,16 @@ Partial Public Class Alsalia_SPED_FI
                             Continue Do
                         End If
 
+                        '425.01
+                        If Mid(Texto, 1, 6) = "|C425|" Then
+                            ContaC425 = ContaC425 + 1
+                            GravaArquivo(Arquivo, Texto)
+                            Continue Do
+                        End If
+
                         '460.01 do outro SPED
                         If Mid(Texto, 1, 6) = "|C460|" Then
-                            ' C460 is copied here whatever the profile, unlike TextoECF. C425
-                            ' lines have no check in this loop, so they are not copied.
+                            ' C460 is copied here whatever the profile, unlike TextoECF.
                             ContaC460 = ContaC460 + 1
                             GravaArquivo(Arquivo, Texto)
                             Continue Do
@@ -379,7 +385,7 @@ Partial Public Class Alsalia_SPED_FI
             End If
 
         Catch ex As Exception
-            UnirSPED = ""
+            UnirSPED = False
         End Try
 
     End Function
@@ -502,7 +508,7 @@ Partial Public Class Alsalia_SPED_FI
             '04 ..
             Texto = Texto & IND_NAT_ACAO & "|"
             '05 ..
-            Texto = Texto & Format(DT_DEC_ADM, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_DEC_ADM), Format(CDate(DT_DEC_ADM), "ddMMyyyy"), DT_DEC_ADM) & "|"
 
             GravaArquivo(Arquivo, Texto)
 
@@ -697,7 +703,7 @@ Partial Public Class Alsalia_SPED_FI
             '08 
             Texto = Texto & NUM_DOC & "|"
             '09 
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             '10 
             Texto = Texto & CHV_NFE & "|"
             '11 
