@@ -48,7 +48,7 @@ Partial Public Class Alsalia_SPED_FI
                 Texto = Texto & "|"
             End If
             If DT_RECOL.Length > 0 Then
-                Texto = Texto & Format(DT_RECOL, "ddMMyyy") & "|"
+                Texto = Texto & If(IsDate(DT_RECOL), Format(CDate(DT_RECOL), "ddMMyyyy"), DT_RECOL) & "|"
             Else
                 Texto = Texto & "|"
             End If
@@ -57,11 +57,13 @@ Partial Public Class Alsalia_SPED_FI
             ' lines written of that type.
             GravaArquivo(Arquivo, Texto)
             Conta1200 += 1
+            Return True
         Catch ex As Exception
             ' Style 16 shows a critical, modal box and stops the run until it is closed. The
-            ' exception is not thrown again, so the caller carries on with the next record and is
-            ' not told that this line is missing.
+            ' exception is not thrown again; the caller learns that this line is missing from the
+            ' False result.
             MsgBox("Erro no sistema Função Registro 1200: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            Return False
         End Try
     End Function
 
@@ -84,7 +86,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & CNPJ & "|"
             Texto = Texto & CstPIS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             Texto = Texto & Format(CDbl(VL_OPER), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_PIS), "0.00") & "|"
             ' Only the rate is optional in this record. VL_OPER, VL_BC_PIS and VL_PIS must hold
@@ -99,6 +101,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & DESC_COMPL & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1210 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1210: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -120,6 +123,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(VL_CRED), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1220 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1220: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -147,6 +151,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(SLD_RET), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1300 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1300: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -232,6 +237,7 @@ Partial Public Class Alsalia_SPED_FI
             End If
             GravaArquivo(Arquivo, Texto)
             Conta1500 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1500: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -269,7 +275,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & SER & "|"
             Texto = Texto & SUB_SER & "|"
             Texto = Texto & NUM_DOC & "|"
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             Texto = Texto & CHV_NFE & "|"
             Texto = Texto & Format(CDbl(VL_OPER), "0.00") & "|"
             Texto = Texto & CFOP & "|"
@@ -291,6 +297,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & CNPJ & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1501 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1501: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -309,6 +316,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(VL_CRED_COFINS_EXP), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1502 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1502: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -349,12 +357,13 @@ Partial Public Class Alsalia_SPED_FI
                 Texto = Texto & "|"
             End If
             If DT_RECOL.Length > 0 Then
-                Texto = Texto & Format(DT_RECOL, "ddMMYYY") & "|"
+                Texto = Texto & If(IsDate(DT_RECOL), Format(CDate(DT_RECOL), "ddMMyyyy"), DT_RECOL) & "|"
             Else
                 Texto = Texto & "|"
             End If
             GravaArquivo(Arquivo, Texto)
             Conta1600 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1600: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -380,7 +389,7 @@ Partial Public Class Alsalia_SPED_FI
             ' Written as passed, with no zero padding, so the caller must supply both digits.
             Texto = Texto & CstCOFINS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             Texto = Texto & Format(CDbl(VL_OPER), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_COFINS), "0.00") & "|"
             Texto = Texto & Format(CDbl(AliquotaCOFINS), "0.00") & "|"
@@ -389,6 +398,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & DESC_COMPL & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1610 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1610: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -410,6 +420,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(VL_CRED), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1620 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1620: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -437,6 +448,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Format(CDbl(SLD_RET), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1700 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1700: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
@@ -468,10 +480,11 @@ Partial Public Class Alsalia_SPED_FI
             ' written as "4,13".
             Texto = Texto & Format(CDbl(ALIQ_RET), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_REC_UNI), "0.00") & "|"
-            Texto = Texto & Format(DT_REC_UNI, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_REC_UNI), Format(CDate(DT_REC_UNI), "ddMMyyyy"), DT_REC_UNI) & "|"
             Texto = Texto & COD_REC & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1800 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1800: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
         End Try
