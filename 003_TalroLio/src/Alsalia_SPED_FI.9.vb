@@ -16,6 +16,7 @@ Partial Public Class Alsalia_SPED_FI
             ' The counter is raised only after the write returns, so a failed write is not counted
             ' in the 1990 total.
             Conta1809 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1809: " & Err.Number & " - " & Err.Description, vbCritical + vbOKOnly, "TalroLio")
         End Try
@@ -49,6 +50,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & COD_CTA & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1900 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1900: " & Err.Number & " - " & Err.Description, vbCritical + vbOKOnly, "TalroLio")
         End Try
@@ -68,6 +70,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & Conta1001 + Conta1010 + Conta1020 + Conta1100 + Conta1101 + Conta1102 + Conta1200 + Conta1210 + Conta1220 + Conta1300 + Conta1500 + Conta1501 + Conta1502 + Conta1600 + Conta1610 + Conta1620 + Conta1700 + Conta1800 + Conta1809 + Conta1900 + Conta1990 & "|"
 
             GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1990: " & Err.Number & " - " & Err.Description, vbCritical + vbOKOnly, "TalroLio")
         End Try
@@ -88,6 +91,7 @@ Partial Public Class Alsalia_SPED_FI
             ' the write throws.
             Conta9001 += 1
             GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 9001: " & Err.Number & " - " & Err.Description, vbCritical + vbOKOnly, "TalroLio")
         End Try
