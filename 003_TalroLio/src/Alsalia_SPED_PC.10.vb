@@ -52,6 +52,7 @@ Implements SPED_PC
                         End If
                     Loop
                 End Using
+                UnirSPED = True
             End If
         Catch ex As Exception
             ' Any read or write error ends the merge without a message. Lines already copied stay
@@ -77,6 +78,7 @@ Implements SPED_PC
             ' The counter is bumped only after GravaArquivo returns. A failure while building or
             ' writing the line leaves the count unchanged.
             ContaC400 = ContaC400 + 1
+            Return True
         Catch ex As Exception
             ' The error is shown and not rethrown, so the caller goes on to its next record with
             ' this line missing.
@@ -101,6 +103,7 @@ Implements SPED_PC
             Texto = Texto & Format(CDbl(VendaBruta), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC405 = ContaC405 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C405: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -126,6 +129,7 @@ Implements SPED_PC
             ' The count is bumped only after the line is written, the same rule as the other
             ' writers here.
             ContaC481 = ContaC481 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C481: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -145,6 +149,7 @@ Implements SPED_PC
             Texto = Texto & Mid(Cta, 1, 60) & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC485 = ContaC485 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C485: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -152,10 +157,12 @@ Implements SPED_PC
 
     Public Function Registro_C489(Optional ByVal Processo As String = "", Optional ByVal Origem As String = "1") As Boolean Implements SPED_PC.Registro_C489
         Try
-            Texto = "|C499|"
+            Texto = "|C489|"
             Texto = Texto & Processo & "|"
             Texto = Texto & Origem & "|"
+            GravaArquivo(Arquivo, Texto)
             ContaC489 = ContaC489 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C499: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -172,6 +179,7 @@ Implements SPED_PC
             Texto = Texto & Modelo & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC490 = ContaC490 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C490: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -293,11 +301,12 @@ Implements SPED_PC
             Texto = "|C860|"
             Texto = Texto & Modelo & "|"
             Texto = Texto & SerieSAT & "|"
-            Texto = Texto & Format(DtEmissao, "ddMMyyy") & "|"
+            Texto = Texto & Format(CDate(DtEmissao), "ddMMyyyy") & "|"
             Texto = Texto & DocInicio & "|"
             Texto = Texto & DocFinal & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC860 = ContaC860 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C499: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -308,7 +317,7 @@ Implements SPED_PC
         ' Unlike C400, C405, C481 and C485, this record writes codes and the account without
         ' truncation. Only the numeric fields are formatted.
         Try
-            Texto = Texto & "|C870|"
+            Texto = "|C870|"
             Texto = Texto & Cfop & "|"
             Texto = Texto & Format(CDbl(TotalItem), "0.00") & "|"
             Texto = Texto & CodProduto & "|"
@@ -325,6 +334,7 @@ Implements SPED_PC
             Texto = Texto & Cta & "|"
             GravaArquivo(Arquivo, Texto)
             ContaC870 = ContaC870 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C499: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -333,7 +343,7 @@ Implements SPED_PC
     Public Function Registro_C880(Optional ByVal Cfop As String = "", Optional ByVal TotalItem As String = "", Optional ByVal CodProduto As String = "", Optional ByVal CstPIS As String = "", Optional ByVal BasePIS As String = "", Optional ByVal AliquotaPIS As String = "", Optional ByVal ValorPIS As String = "", Optional ByVal CstCOFINS As String = "", Optional ByVal BaseCOFINS As String = "", Optional ByVal AliquotaCOFINS As String = "", Optional ByVal ValorCOFINS As String = "", Optional ByVal Cta As String = "") As Boolean Implements SPED_PC.Registro_C880
         ' There is no Try here. A CDbl failure on an empty or non-numeric value reaches the caller
         ' instead of showing a message.
-        Texto = Texto & "|C880|"
+        Texto = "|C880|"
         Texto = Texto & CodProduto & "|"
         Texto = Texto & Cfop & "|"
         Texto = Texto & Format(CDbl(TotalItem), "0.00") & "|"
@@ -367,8 +377,9 @@ Implements SPED_PC
             ' example, 1 C001, 1 C010, 1 C400, 2 C405 and 1 C990 give 6. A second call bumps
             ' ContaC990 again and writes a second closing line.
             ContaC990 = ContaC990 + 1
-            Texto = Texto & CStr(ContaC001 + ContaC010 + ContaC100 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC990) & "|"
+            Texto = Texto & CStr(ContaC001 + ContaC010 + ContaC100 + ContaC110 + ContaC111 + ContaC120 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC860 + ContaC870 + ContaC990) & "|"
             GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
