@@ -6,12 +6,13 @@ Partial Public Class Alsalia_SPED_PC
 	Implements SPED_PC
 	' Registro D001
   Public Function Registro_D001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_D001
-    ' Opens the block. Movimento goes into the record exactly as passed, and the record is written
-    ' and counted even when the message box has been shown.
+    ' Opens the block. Movimento goes into the record exactly as passed. When the message box has
+    ' been shown, the record is neither written nor counted.
     Try
       ' Only "0" and "1" get through without a message.
       If Movimento <> "0" And Movimento <> "1" Then
         MsgBox("Erro IND. DE MOVIMENTO BLOCO 0000...!!!" & vbCr & vbCr & "Você deverá informar o campo corretamente.", VB.MsgBoxStyle.Critical, "TalroLio")
+        Return False
       End If
       Me.Texto = "|D001|"
       Me.Texto &= Movimento & "|"
@@ -19,6 +20,7 @@ Partial Public Class Alsalia_SPED_PC
       ' The counter goes up only after GravaArquivo returns normally. A failed write goes to the
       ' Catch, so the count still matches the records written.
       Me.ContaD001 += 1
+      Return True
     Catch e As Exception
       ' Err.Number and Err.Description carry the caught exception. Nothing is rethrown, so the
       ' caller goes on to the next record and this one is neither written nor counted.
@@ -35,6 +37,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= VB.Mid(Me.LpNumero(CNPJ), 1, 14) & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD010 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D010: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -54,10 +57,10 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= SUBSERIE & "|"
       Me.Texto &= NUM_DOC & "|"
       Me.Texto &= CHV_CTE & "|"
-      Me.Texto &= VB.Format(DT_DOC, "ddMMyyyy") & "|"
+      Me.Texto &= If(IsDate(DT_DOC), VB.Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
       ' An empty DT_A_P still writes its pipe, so the columns after it stay aligned.
       If DT_A_P.Length > 0 Then
-        Me.Texto &= VB.Format(DT_A_P, "ddMMyyyy") & "|"
+        Me.Texto &= VB.Format(CDate(DT_A_P), "ddMMyyyy") & "|"
       Else
         Me.Texto &= "|"
       End If
@@ -91,8 +94,11 @@ Partial Public Class Alsalia_SPED_PC
       Else
         Me.Texto &= "|"
       End If
+      Me.Texto &= COD_INF & "|"
+      Me.Texto &= COD_CTA & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD100 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D100: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -127,6 +133,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= COD_CTA & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD101 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D101: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -158,6 +165,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= COD_CTA & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD105 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D105: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -172,6 +180,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= IND_PROC & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD111 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D111: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -189,7 +198,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= NUM_DOC_INI & "|"
       Me.Texto &= NUM_DOC_FIN & "|"
       Me.Texto &= CFOP & "|"
-      Me.Texto &= VB.Format(DT_REF, "ddMMyyy") & "|"
+      Me.Texto &= If(IsDate(DT_REF), VB.Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
       ' An empty VL_DOC throws in CDbl, so nothing is written or counted.
       Me.Texto &= VB.Format(CDbl(VL_DOC), "0.00") & "|"
       If VL_DESC.Length > 0 Then
@@ -199,6 +208,7 @@ Partial Public Class Alsalia_SPED_PC
       End If
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD200 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D200: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -229,6 +239,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= COD_CTA & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD201 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D201: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -258,6 +269,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= COD_CTA & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD205 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D205: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -271,6 +283,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= IND_PROC & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD209 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D209: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -287,7 +300,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= NUM_DOC_INI & "|"
       Me.Texto &= NUM_DOC_FIN & "|"
       Me.Texto &= CFOP & "|"
-      Me.Texto &= VB.Format(DT_REF, "ddMMyyy") & "|"
+      Me.Texto &= If(IsDate(DT_REF), VB.Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
       ' An empty VL_DOC ends the call before anything is written.
       Me.Texto &= VB.Format(CDbl(VL_DOC), "0.00") & "|"
       If VL_DESC.Length > 0 Then
@@ -330,6 +343,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= COD_CTA & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD300 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D300: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
@@ -343,6 +357,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= IND_PROC & "|"
       Call Me.GravaArquivo(Me.Arquivo, Me.Texto)
       Me.ContaD309 += 1
+      Return True
     Catch e As Exception
       MsgBox("Erro no sistema Função Registro D309: " & Err.Number & " - " & Err.Description, VB.MsgBoxStyle.Critical, "TalroLio")
     End Try
