@@ -18,7 +18,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & COD_MOD & "|"
 			Texto = Texto & ECF_MOD & "|"
 			Texto = Texto & ECF_FAB & "|"
-			Texto = Texto & Format(DT_DOC, "ddMMyyy") & "|"
+			Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
 			Texto = Texto & CRO & "|"
 			Texto = Texto & CRZ & "|"
 			Texto = Texto & NUM_COO_FIN & "|"
@@ -41,14 +41,14 @@ Partial Public Class Alsalia_SPED_PC
 			Else
 				Texto = Texto & "|"
 			End If
-			' Quantities are also cut to two decimals, like money amounts.
+			' Quantities keep three decimals and per-unit rates four, unlike money amounts.
 			If QUANT_BC_PIS.Length > 0 Then
-				Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
+				Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
 			Else
 				Texto = Texto & "|"
 			End If
 			If AliquotaPIS_QUANT.Length > 0 Then
-				Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+				Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
 			Else
 				Texto = Texto & "|"
 			End If
@@ -70,12 +70,12 @@ Partial Public Class Alsalia_SPED_PC
 				Texto = Texto & "|"
 			End If
 			If QUANT_BC_COFINS.Length > 0 Then
-				Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+				Texto = Texto & Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
 			Else
 				Texto = Texto & "|"
 			End If
 			If AliquotaCOFINS_QUANT.Length > 0 Then
-				Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+				Texto = Texto & Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
 			Else
 				Texto = Texto & "|"
 			End If
@@ -91,10 +91,10 @@ Partial Public Class Alsalia_SPED_PC
 			' written is neither written nor counted, which keeps the D990 total equal to the
 			' lines actually written.
 			ContaD350 = ContaD350 + 1
+			Registro_D350 = True
 		Catch ex As Exception
 			' Every failure ends here: it shows a message, writes nothing and does not count the
-			' record. The caller is not told through the return value, because the function never
-			' assigns one.
+			' record. The function then returns False, so the caller can see the record is missing.
 			MsgBox("Erro no sistema Função Registro D350: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
 	End Function
@@ -110,6 +110,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & IND_PROC & "|"
 			GravaArquivo(Arquivo, Texto)
 			ContaD359 = ContaD359 + 1
+			Registro_D359 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D359: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -131,8 +132,8 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & SER & "|"
 			Texto = Texto & SUBSERIE & "|"
 			Texto = Texto & NUM_DOC & "|"
-			Texto = Texto & Format(DT_DOC, "ddMMyyy") & "|"
-			Texto = Texto & Format(DT_A_P, "ddMMyyy") & "|"
+			Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
+			Texto = Texto & If(IsDate(DT_A_P), Format(CDate(DT_A_P), "ddMMyyyy"), DT_A_P) & "|"
 			' Required amount, with no length check.
 			Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
 			' Passing Nothing instead of "" throws on .Length, and the record is dropped like any
@@ -183,6 +184,7 @@ Partial Public Class Alsalia_SPED_PC
 			
 			GravaArquivo(Arquivo, Texto)
 			ContaD500 = ContaD500 + 1
+			Registro_D500 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D500: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -217,6 +219,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & COD_CTA & "|"
 			GravaArquivo(Arquivo, Texto)
 			ContaD501 = ContaD501 + 1
+			Registro_D501 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D501: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -251,6 +254,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & COD_CTA & "|"
 			GravaArquivo(Arquivo, Texto)
 			ContaD505 = ContaD505 + 1
+			Registro_D505 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D505: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -268,6 +272,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & IND_PROC & "|"
 			GravaArquivo(Arquivo, Texto)
 			ContaD509 = ContaD509 + 1
+			Registro_D509 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D509: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -287,8 +292,8 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & IND_REC & "|"
 			' QTD_CONS is passed through as text, not reformatted as a number.
 			Texto = Texto & QTD_CONS & "|"
-			Texto = Texto & Format(DT_DOC_INI, "ddMMyyy") & "|"
-			Texto = Texto & Format(DT_DOC_FIN, "ddMMyyy") & "|"
+			Texto = Texto & If(IsDate(DT_DOC_INI), Format(CDate(DT_DOC_INI), "ddMMyyyy"), DT_DOC_INI) & "|"
+			Texto = Texto & If(IsDate(DT_DOC_FIN), Format(CDate(DT_DOC_FIN), "ddMMyyyy"), DT_DOC_FIN) & "|"
 			Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
 			If VL_DESC.Length > 0 Then
 				Texto = Texto & Format(CDbl(VL_DESC), "0.00") & "|"
@@ -335,6 +340,7 @@ Partial Public Class Alsalia_SPED_PC
 			End If
 			GravaArquivo(Arquivo, Texto)
 			ContaD600 = ContaD600 + 1
+			Registro_D600 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D600: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -373,6 +379,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & COD_CTA & "|"
 			GravaArquivo(Arquivo, Texto)
 			ContaD601 = ContaD601 + 1
+			Registro_D601 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D601: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -411,6 +418,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & COD_CTA & "|"
 			GravaArquivo(Arquivo, Texto)
 			ContaD605 = ContaD605 + 1
+			Registro_D605 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D605: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -427,6 +435,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & IND_PROC & "|"
 			GravaArquivo(Arquivo, Texto)
 			ContaD609 = ContaD609 + 1
+			Registro_D609 = True
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D609: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
 		End Try
@@ -448,6 +457,7 @@ Partial Public Class Alsalia_SPED_PC
 			' here, or the total falls short.
 			Texto = Texto & ContaD001 + ContaD010 + ContaD100 + ContaD101 + ContaD105 + ContaD111 + ContaD200 + ContaD201 + ContaD205 + ContaD209 + ContaD300 + ContaD309 + ContaD350 + ContaD359 + ContaD500 + ContaD501 + ContaD505 + ContaD509 + ContaD600 + ContaD601 + ContaD605 + ContaD609 + ContaD990 & "|"
 			GravaArquivo(Arquivo, Texto)
+			Registro_D990 = True
 			
 		Catch ex As Exception
 			MsgBox("Erro no sistema Função Registro D990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
