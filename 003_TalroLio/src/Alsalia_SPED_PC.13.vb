@@ -17,10 +17,10 @@ Partial Public Class Alsalia_SPED_PC
     Public Function Registro_F001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_F001
         Try
 
-            ' This only shows a warning. The line is still written below with whatever Movimento
-            ' holds.
+            ' On an invalid Movimento this shows a warning and returns without writing the line.
             If Movimento <> "0" And Movimento <> "1" Then
                 MsgBox("Erro IND. DE MOVIMENTO BLOCO 0000...!!!" & vbCr & vbCr & "Você deverá informar o campo corretamente.", vbCritical, "TalroLio")
+                Return False
             End If
 
             Texto = "|F001|"
@@ -29,10 +29,11 @@ Partial Public Class Alsalia_SPED_PC
             ' The counter is raised only after GravaArquivo returns, so a failed conversion or
             ' write leaves the count unchanged.
             ContaF001 += 1
+            Return True
 
         Catch ex As Exception
-            ' The error is shown and not rethrown, so the caller goes on to its next record as if
-            ' this one had been written.
+            ' The error is shown and not rethrown. The function then returns False, and a caller
+            ' that does not check it goes on to its next record as if this one had been written.
             MsgBox("Erro no sistema Função Registro F001: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
@@ -50,6 +51,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto &= LpNumero(CNPJ) & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF010 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F010: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -68,7 +70,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto &= IND_OPER & "|"
             Texto &= COD_PART & "|"
             Texto &= COD_ITEM & "|"
-            Texto &= Format(DT_OPER, "ddMMyyyy") & "|"
+            Texto &= If(DT_OPER.Length > 0, Format(CDate(DT_OPER), "ddMMyyyy"), "") & "|"
 
             ' An empty amount still adds its pipe, so the fields after it keep their positions.
             ' Removing an Else branch would shift every later column.
@@ -133,6 +135,7 @@ Partial Public Class Alsalia_SPED_PC
 
             GravaArquivo(Arquivo, Texto)
             ContaF100 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F100: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -152,6 +155,7 @@ Partial Public Class Alsalia_SPED_PC
 
             GravaArquivo(Arquivo, Texto)
             ContaF111 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F111: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -185,10 +189,13 @@ Partial Public Class Alsalia_SPED_PC
             End If
 
             Texto &= CstPIS.ToString().PadLeft(2, "0") & "|"
-            ' VL_BC_PIS, VL_PIS, VL_BC_COFINS and VL_COFINS are converted with no length check. An
-            ' empty value makes CDbl throw, the Catch shows the message, and no F120 line is
-            ' written or counted.
-            Texto &= Format(CDbl(VL_BC_PIS), "0.00") & "|"
+            ' VL_BC_PIS, VL_PIS, VL_BC_COFINS and VL_COFINS may be empty and then leave an empty
+            ' field.
+            If VL_BC_PIS.Length > 0 Then
+                Texto &= Format(CDbl(VL_BC_PIS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
 
             If AliquotaPIS.Length > 0 Then
                 Texto &= Format(CDbl(AliquotaPIS), "0.00") & "|"
@@ -196,9 +203,19 @@ Partial Public Class Alsalia_SPED_PC
                 Texto &= "|"
             End If
 
-            Texto &= Format(CDbl(VL_PIS), "0.00") & "|"
+            If VL_PIS.Length > 0 Then
+                Texto &= Format(CDbl(VL_PIS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
+
             Texto &= CstCOFINS.ToString().PadLeft(2, "0") & "|"
-            Texto &= Format(CDbl(VL_BC_COFINS), "0.00") & "|"
+
+            If VL_BC_COFINS.Length > 0 Then
+                Texto &= Format(CDbl(VL_BC_COFINS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
 
             If AliquotaCOFINS.Length > 0 Then
                 Texto &= Format(CDbl(AliquotaCOFINS), "0.00") & "|"
@@ -206,13 +223,18 @@ Partial Public Class Alsalia_SPED_PC
                 Texto &= "|"
             End If
 
-            Texto &= Format(CDbl(VL_COFINS), "0.00") & "|"
+            If VL_COFINS.Length > 0 Then
+                Texto &= Format(CDbl(VL_COFINS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
             Texto &= COD_CTA & "|"
             Texto &= COD_CCUS & "|"
             Texto &= DESC_BEM_IMOB & "|"
 
             GravaArquivo(Arquivo, Texto)
             ContaF120 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F120: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -221,18 +243,18 @@ Partial Public Class Alsalia_SPED_PC
 
 #Region "Registro F129"
     ''' <summary>
-    ''' Writes an F129 process reference. IND_PROC is padded to two digits, unlike the same field in
-    ''' F111.
+    ''' Writes an F129 process reference. IND_PROC is written as given, like the same field in F111.
     ''' </summary>
     Public Function Registro_F129(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_F129
         Try
 
             Texto = "|F129|"
             Texto &= NUM_PROC & "|"
-            Texto &= IND_PROC.ToString().PadLeft(2, "0") & "|"
+            Texto &= IND_PROC & "|"
 
             GravaArquivo(Arquivo, Texto)
             ContaF129 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F129: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -253,17 +275,35 @@ Partial Public Class Alsalia_SPED_PC
             Texto &= IND_ORIG_CRED.ToString().PadLeft(2, "0") & "|"
             Texto &= IND_UTIL_BEM_IMOB.ToString().PadLeft(2, "0") & "|"
             ' Only the month and year of the acquisition go into this field.
-            Texto &= Format(MES_OPER_AQUIS, "MMyyyy") & "|"
-            ' Every F130 amount except the two rates and VL_COFINS is converted without a guard.
-            ' An empty VL_OPER_AQUIS, PARC_OPER_NAO_BC_CRED, VL_BC_CRED, VL_BC_PIS or VL_PIS stops
-            ' the whole line.
-            Texto &= Format(CDbl(VL_OPER_AQUIS), "0.00") & "|"
-            Texto &= Format(CDbl(PARC_OPER_NAO_BC_CRED), "0.00") & "|"
-            Texto &= Format(CDbl(VL_BC_CRED), "0.00") & "|"
+            Texto &= If(MES_OPER_AQUIS.Length > 0, Format(CDate(MES_OPER_AQUIS), "MMyyyy"), "") & "|"
+            ' Every F130 amount may be empty and then leaves an empty field.
+            If VL_OPER_AQUIS.Length > 0 Then
+                Texto &= Format(CDbl(VL_OPER_AQUIS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
+
+            If PARC_OPER_NAO_BC_CRED.Length > 0 Then
+                Texto &= Format(CDbl(PARC_OPER_NAO_BC_CRED), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
+
+            If VL_BC_CRED.Length > 0 Then
+                Texto &= Format(CDbl(VL_BC_CRED), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
+
             ' IND_NR_PARC is copied without padding.
             Texto &= IND_NR_PARC & "|"
             Texto &= CstPIS.ToString().PadLeft(2, "0") & "|"
-            Texto &= Format(CDbl(VL_BC_PIS), "0.00") & "|"
+
+            If VL_BC_PIS.Length > 0 Then
+                Texto &= Format(CDbl(VL_BC_PIS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
 
             If AliquotaPIS.Length > 0 Then
                 Texto &= Format(CDbl(AliquotaPIS), "0.00") & "|"
@@ -271,9 +311,19 @@ Partial Public Class Alsalia_SPED_PC
                 Texto &= "|"
             End If
 
-            Texto &= Format(CDbl(VL_PIS), "0.00") & "|"
+            If VL_PIS.Length > 0 Then
+                Texto &= Format(CDbl(VL_PIS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
+
             Texto &= CstCOFINS.ToString().PadLeft(2, "0") & "|"
-            Texto &= Format(CDbl(VL_BC_COFINS), "0.00") & "|"
+
+            If VL_BC_COFINS.Length > 0 Then
+                Texto &= Format(CDbl(VL_BC_COFINS), "0.00") & "|"
+            Else
+                Texto &= "|"
+            End If
 
             If AliquotaCOFINS.Length > 0 Then
                 Texto &= Format(CDbl(AliquotaCOFINS), "0.00") & "|"
@@ -293,6 +343,7 @@ Partial Public Class Alsalia_SPED_PC
 
             GravaArquivo(Arquivo, Texto)
             ContaF130 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F130: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -308,10 +359,11 @@ Partial Public Class Alsalia_SPED_PC
 
             Texto = "|F139|"
             Texto &= NUM_PROC & "|"
-            Texto &= IND_PROC.ToString().PadLeft(2, "0") & "|"
+            Texto &= IND_PROC & "|"
 
             GravaArquivo(Arquivo, Texto)
             ContaF139 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F139: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -357,6 +409,7 @@ Partial Public Class Alsalia_SPED_PC
 
             GravaArquivo(Arquivo, Texto)
             ContaF150 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F150: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -381,7 +434,7 @@ Partial Public Class Alsalia_SPED_PC
             ' in F010.
             Texto &= CPF_CNPJ_ADQU & "|"
 
-            Texto &= Format(DT_OPER, "ddMMyyyy") & "|"
+            Texto &= If(DT_OPER.Length > 0, Format(CDate(DT_OPER), "ddMMyyyy"), "") & "|"
             ' VL_TOT_VEND, VL_REC_ACUM and VL_TOT_REC must be filled. The amounts after them may
             ' be empty and then leave an empty field.
             Texto &= Format(CDbl(VL_TOT_VEND), "0.00") & "|"
@@ -439,6 +492,7 @@ Partial Public Class Alsalia_SPED_PC
 
             GravaArquivo(Arquivo, Texto)
             ContaF200 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F200: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
