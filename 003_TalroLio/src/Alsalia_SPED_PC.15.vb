@@ -10,9 +10,10 @@ Partial Public Class Alsalia_SPED_PC
             ' Text fields are written verbatim. A pipe inside a value would add a field and shift
             ' every later one.
             Texto = Texto & NUM_PROC & "|"
-            Texto = Texto & IND_PROC.ToString().PadLeft(2, "0") & "|"
+            Texto = Texto & IND_PROC & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF569 = ContaF569 + 1
+            Return True
         Catch ex As Exception
             ' Inside Catch, Err carries the caught exception's number and description. The error
             ' is only shown and never rethrown, so the caller goes on to the next record.
@@ -29,7 +30,7 @@ Partial Public Class Alsalia_SPED_PC
             ' PadLeft only widens, so "1" becomes "01" and an empty code becomes "00". A code of
             ' three or more characters is written unchanged.
             Texto = Texto & IND_NAT_RET.ToString().PadLeft(2, "0") & "|"
-            Texto = Texto & Format(DT_RET, "ddMMyyyy") & "|"
+            Texto = Texto & If(IsDate(DT_RET), Format(CDate(DT_RET), "ddMMyyyy"), DT_RET) & "|"
             ' CDbl throws on an empty string. An omitted amount argument therefore drops the whole
             ' line through the Catch instead of writing zero.
             Texto = Texto & Format(CDbl(VL_BC_RET), "0.00") & "|"
@@ -44,6 +45,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & IND_DESC & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF600 = ContaF600 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F600: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -64,6 +66,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & INF_COMP & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF700 = ContaF700 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F700: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -76,19 +79,20 @@ Partial Public Class Alsalia_SPED_PC
         Try
             Texto = "|F800|"
             Texto = Texto & IND_NAT_EVEN.ToString().PadLeft(2, "0") & "|"
-            Texto = Texto & Format(DT_EVEN, "ddMMyyyy") & "|"
+            Texto = Texto & If(IsDate(DT_EVEN), Format(CDate(DT_EVEN), "ddMMyyyy"), DT_EVEN) & "|"
             ' Unlike the CNPJ fields of F600 and F700, this one is written exactly as passed, with
             ' no truncation.
             Texto = Texto & CNPJ_SUCED & "|"
             ' The period uses a month-year mask, so it has six characters where the day-month-year
             ' dates have eight.
-            Texto = Texto & Format(PA_CONT_CRED, "MMyyyy") & "|"
+            Texto = Texto & If(IsDate(PA_CONT_CRED), Format(CDate(PA_CONT_CRED), "MMyyyy"), PA_CONT_CRED) & "|"
             Texto = Texto & COD_CRED.ToString().PadLeft(2, "0") & "|"
             Texto = Texto & Format(CDbl(VL_CRED_PIS), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_CRED_COFINS), "0.00") & "|"
             Texto = Texto & Format(CDbl(PER_CRED_CIS), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF800 = ContaF800 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F800: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -107,6 +111,7 @@ Partial Public Class Alsalia_SPED_PC
             ' total will not match the lines in the file.
             Texto = Texto & (ContaF001 + ContaF010 + ContaF100 + ContaF111 + ContaF120 + ContaF129 + ContaF130 + ContaF139 + ContaF150 + ContaF200 + ContaF205 + ContaF210 + ContaF211 + ContaF500 + ContaF509 + ContaF510 + ContaF519 + ContaF525 + ContaF550 + ContaF559 + ContaF560 + ContaF569 + ContaF600 + ContaF700 + ContaF800 + ContaF990) & "|"
             GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -115,15 +120,17 @@ Partial Public Class Alsalia_SPED_PC
     'BLOCO M
     Public Function Registro_M001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_M001
         Try
-            ' The warning does not stop the record. Whatever value was passed is still written and
+            ' On an invalid value the warning is shown and the record is neither written nor
             ' counted.
             If Movimento <> "0" And Movimento <> "1" Then
                 MsgBox("Erro IND. DE MOVIMENTO BLOCO 0000...!!!" & Chr(13) & Chr(13) & "Você deverá informar o campo corretamente.", MsgBoxStyle.Critical, "TalroLio")
+                Return False
             End If
             Texto = "|M001|"
             Texto = Texto & Movimento & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM001 = ContaM001 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M001: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -149,8 +156,8 @@ Partial Public Class Alsalia_SPED_PC
             End If
             ' The quantity base and its rate are always formatted, so they cannot be blank the way
             ' the percentage rate can.
-            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
-            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
+            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
 
             Texto = Texto & Format(CDbl(VL_CRED), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_AJUS_ACRES), "0.00") & "|"
@@ -162,6 +169,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CDbl(SLD_CRED), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM100 = ContaM100 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M100: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -178,11 +186,12 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CDbl(VL_BC_PIS_CUM), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_PIS_NC), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_PIS), "0.00") & "|"
-            Texto = Texto & Format(CDbl(QUANT_BC_PIS_TOT), "0.00") & "|"
-            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_PIS_TOT), "0.000") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
             Texto = Texto & DESC_CRED & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM105 = ContaM105 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M105: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -190,15 +199,16 @@ Partial Public Class Alsalia_SPED_PC
     Public Function Registro_M110(Optional ByVal IND_AJ As String = "", Optional ByVal VL_AJ As String = "", Optional ByVal COD_AJ As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal DESCR_AJ As String = "", Optional ByVal DT_REF As String = "") As Boolean Implements SPED_PC.Registro_M110
         Try
             Texto = "|M110|"
-            ' Unlike M220, the adjustment indicator here is written without zero-padding.
+            ' As in M220, the adjustment indicator here is written without zero-padding.
             Texto = Texto & IND_AJ & "|"
             Texto = Texto & Format(CDbl(VL_AJ), "0.00") & "|"
             Texto = Texto & COD_AJ.ToString().PadLeft(2, "0") & "|"
             Texto = Texto & NUM_DOC & "|"
             Texto = Texto & DESCR_AJ & "|"
-            Texto = Texto & Format(DT_REF, "ddMMyyyy") & "|"
+            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM110 = ContaM110 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M110: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -228,6 +238,7 @@ Partial Public Class Alsalia_SPED_PC
 
             GravaArquivo(Arquivo, Texto)
             ContaM200 = ContaM200 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M200: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -249,8 +260,8 @@ Partial Public Class Alsalia_SPED_PC
             Else
                 Texto = Texto & "|"
             End If
-            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
-            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+            Texto = Texto & Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
+            Texto = Texto & Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
 
             Texto = Texto & Format(CDbl(VL_CONT_APUR), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_AJUS_ACRES), "0.00") & "|"
@@ -261,6 +272,7 @@ Partial Public Class Alsalia_SPED_PC
 
             GravaArquivo(Arquivo, Texto)
             ContaM210 = ContaM210 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M210: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -279,25 +291,27 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CDbl(VL_BC_CONT), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM211 = ContaM211 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M211: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
     ''' <summary>
-    ''' Writes one contribution adjustment line. Both the indicator and the code are padded to two
-    ''' digits and the date uses the day-month-year mask.
+    ''' Writes one contribution adjustment line. The indicator is written as passed, the code is
+    ''' padded to two digits and the date uses the day-month-year mask.
     ''' </summary>
     Public Function Registro_M220(Optional ByVal IND_AJ As String = "", Optional ByVal VL_AJ As String = "", Optional ByVal COD_AJ As String = "", Optional ByVal NUM_DOC As String = "", Optional ByVal DESCR_AJ As String = "", Optional ByVal DT_REF As String = "") As Boolean Implements SPED_PC.Registro_M220
         Try
             Texto = "|M220|"
-            Texto = Texto & IND_AJ.ToString().PadLeft(2, "0") & "|"
+            Texto = Texto & IND_AJ & "|"
             Texto = Texto & Format(CDbl(VL_AJ), "0.00") & "|"
             Texto = Texto & COD_AJ.ToString().PadLeft(2, "0") & "|"
             Texto = Texto & NUM_DOC & "|"
             Texto = Texto & DESCR_AJ & "|"
-            Texto = Texto & Format(DT_REF, "ddMMyyyy") & "|"
+            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM220 = ContaM220 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M220: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
