@@ -34,6 +34,7 @@ Partial Public Class Alsalia_SPED_PC
             ' The count goes up only after GravaArquivo returns without an exception, so a line
             ' that fails on the way is not counted.
             ContaM230 += 1
+            Return True
 
         Catch ex As Exception
             ' Err.Number and Err.Description are filled from the exception just caught, so the
@@ -62,11 +63,12 @@ Partial Public Class Alsalia_SPED_PC
             Me.Texto += NAT_CRED_DESC.ToString.PadLeft(2, "0") & "|"
             Me.Texto += Format(CDbl(VL_CRED_DESC_DIFER), "0.00") & "|"
             Me.Texto += Format(CDbl(VL_CONT_DIFER_ANT), "0.00") & "|"
-            Me.Texto += Format(PER_APUR, "MMyyyy") & "|"
-            Me.Texto += Format(DT_RECEB, "ddMMyyyy") & "|"
+            Me.Texto += If(IsDate(PER_APUR), Format(CDate(PER_APUR), "MMyyyy"), PER_APUR) & "|"
+            Me.Texto += If(IsDate(DT_RECEB), Format(CDate(DT_RECEB), "ddMMyyyy"), DT_RECEB) & "|"
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM300 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M300: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -90,6 +92,7 @@ Partial Public Class Alsalia_SPED_PC
         GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM350 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M350: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -113,6 +116,7 @@ Partial Public Class Alsalia_SPED_PC
         GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM400 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M400: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -133,6 +137,7 @@ Partial Public Class Alsalia_SPED_PC
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM410 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M410: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -161,8 +166,8 @@ Partial Public Class Alsalia_SPED_PC
 			Else
 				Me.Texto += "|"
 			End If
-            Me.Texto += Format(CDbl(DESC_COMPL), "0.00") & "|"
-            Me.Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+            Me.Texto += Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
+            Me.Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
             Me.Texto += Format(CDbl(VL_CRED), "0.00") & "|"
             Me.Texto += Format(CDbl(VL_AJUS_ACRES), "0.00") & "|"
             Me.Texto += Format(CDbl(VL_AJUS_REDUC), "0.00") & "|"
@@ -174,6 +179,7 @@ Partial Public Class Alsalia_SPED_PC
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM500 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M500: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -183,19 +189,21 @@ Partial Public Class Alsalia_SPED_PC
             Optional ByVal VL_BC_COFINS_CUM As String = "", Optional ByVal VL_BC_COFINS_NC As String = "", Optional ByVal VL_BC_COFINS As String = "", _
             Optional ByVal QUANT_BC_COFINS_TOT As String = "", Optional ByVal QUANT_BC_COFINS As String = "", Optional ByVal DESC_CRED As String = "") As Boolean Implements Sped_PC.Registro_M505
         Try
-      		'NAT_BC_CRED 'não implementado
+      		'NAT_BC_CRED
             Me.Texto = "|M505|"
+            Me.Texto += NAT_BC_CRED.ToString.PadLeft(2, "0") & "|"
                 Me.Texto += CstCOFINS.ToString.PadLeft(2, "0") & "|"
             Me.Texto += Format(CDbl(VL_BC_COFINS_TOT), "0.00") & "|"
             Me.Texto += Format(CDbl(VL_BC_COFINS_CUM), "0.00") & "|"
             Me.Texto += Format(CDbl(VL_BC_COFINS_NC), "0.00") & "|"
             Me.Texto += Format(CDbl(VL_BC_COFINS), "0.00") & "|"
-            Me.Texto += Format(CDbl(QUANT_BC_COFINS_TOT), "0.00") & "|"
-            Me.Texto += Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+            Me.Texto += Format(CDbl(QUANT_BC_COFINS_TOT), "0.000") & "|"
+            Me.Texto += Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
             Me.Texto += DESC_CRED & "|"
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM505 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M505: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -215,10 +223,11 @@ Partial Public Class Alsalia_SPED_PC
 			Me.Texto += COD_AJ.ToString.PadLeft(2,"0") & "|"
             Me.Texto += NUM_DOC & "|"
             Me.Texto += DESCR_AJ & "|"
-            Me.Texto += Format(DT_REF,"ddMMyyyy") & "|"
+            Me.Texto += If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM510 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M510: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -251,6 +260,7 @@ Partial Public Class Alsalia_SPED_PC
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM600 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M600: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -282,8 +292,8 @@ Partial Public Class Alsalia_SPED_PC
 			Else
 				Me.Texto += "|"
 			End If
-			Me.Texto += Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
-			Me.Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+			Me.Texto += Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
+			Me.Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
 			Me.Texto += Format(CDbl(VL_CONT_APUR), "0.00") & "|"
 			Me.Texto += Format(CDbl(VL_AJUS_ACRES), "0.00") & "|"
 			Me.Texto += Format(CDbl(VL_AJUS_REDUC), "0.00") & "|"
@@ -293,6 +303,7 @@ Partial Public Class Alsalia_SPED_PC
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM610 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M610: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -315,6 +326,7 @@ Partial Public Class Alsalia_SPED_PC
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM611 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M611: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -333,10 +345,11 @@ Partial Public Class Alsalia_SPED_PC
 			Me.Texto += COD_AJ.ToString.PadLeft(2,"0") & "|"
 			Me.Texto += NUM_DOC & "|"
 			Me.Texto += DESCR_AJ & "|"
-			Me.Texto += Format(DT_REF,"ddMMyyyy") & "|"
+			Me.Texto += If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM620 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M620: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -364,6 +377,7 @@ Partial Public Class Alsalia_SPED_PC
         GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM630 += 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M630: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
