@@ -14,13 +14,15 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto + NAT_CRED_DESC.ToString.PadLeft(2, "0") + "|"
             Texto = Texto + Format(CDbl(VL_CRED_DESC_DIFER), "0.00") + "|"
             Texto = Texto + Format(CDbl(VL_CONT_DIFER_ANT), "0.00") + "|"
-            Texto = Texto + Format((PER_APUR), "MMyyyy") + "|"
-            Texto = Texto + Format((DT_RECEB), "ddMMyyyy") + "|"
+            Texto = Texto + If(IsDate(PER_APUR), Format(CDate(PER_APUR), "MMyyyy"), PER_APUR) + "|"
+            Texto = Texto + If(IsDate(DT_RECEB), Format(CDate(DT_RECEB), "ddMMyyyy"), DT_RECEB) + "|"
             GravaArquivo(Arquivo, Texto)
             ' Counted only after the write succeeds, so the M990 total matches the lines written.
             ContaM700 = ContaM700 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M700: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
+            Return False
         End Try
     End Function
 
@@ -34,6 +36,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto + DESC_COMPL + "|"
             GravaArquivo(Arquivo, Texto)
             ContaM800 = ContaM800 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M880: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -48,6 +51,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto + DESC_COMPL + "|"
             GravaArquivo(Arquivo, Texto)
             ContaM810 = ContaM810 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M810: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -66,6 +70,7 @@ Partial Public Class Alsalia_SPED_PC
             ContaM500 + ContaM505 + ContaM510 + ContaM600 + ContaM610 + ContaM611 + ContaM620 + ContaM630 +
             ContaM700 + ContaM800 + ContaM810 + ContaM990) + "|"
             GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro M990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
