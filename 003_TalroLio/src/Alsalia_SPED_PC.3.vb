@@ -145,6 +145,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|0001|"
             Texto = Texto & Movimento & "|"
             GravaArquivo(Arquivo, Texto) : Conta0001 = Conta0001 + 1
+            Return True
         Catch ex As Exception
             ' If this handler runs, Conta0000 and Conta0001 are unchanged for whichever record was
             ' not written.
@@ -185,6 +186,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(Email, 1, 255) & "|"
             Texto = Texto & LpNumero(CodMunicipio) & "|"
             GravaArquivo(Arquivo, Texto) : Conta0100 = Conta0100 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0100: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -200,6 +202,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Tipo & "|"
             Texto = Texto & Criterio & "|"
             GravaArquivo(Arquivo, Texto) : Conta0110 = Conta0110 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0110: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -218,6 +221,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & RBnCumulativa & "|"
             Texto = Texto & RBTotal & "|"
             GravaArquivo(Arquivo, Texto) : Conta0111 = Conta0111 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0111: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -232,6 +236,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mes & "|"
             Texto = Texto & Informacao & "|"
             GravaArquivo(Arquivo, Texto) : Conta0120 = Conta0120 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0120: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -251,6 +256,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Municipal & "|"
             Texto = Texto & Suframa & "|"
             GravaArquivo(Arquivo, Texto) : Conta0140 = Conta0140 + 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0140: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -269,6 +275,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & ValorRemuneracao & "|"
             Texto = Texto & Informacao & "|"
             GravaArquivo(Arquivo, Texto) : Conta0145 = Conta0145 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0145: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -329,6 +336,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(Complemento, 1, 60) & "|"
             Texto = Texto & Mid(Bairro, 1, 60) & "|"
             GravaArquivo(Arquivo, Texto) : Conta0150 = Conta0150 + 1
+            Return True
 
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0150: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -343,6 +351,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(Unidade, 1, 6) & "|"
             Texto = Texto & Mid(Descricao, 1, 255) & "|"
             GravaArquivo(Arquivo, Texto) : Conta0190 = Conta0190 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0190: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
