@@ -32,10 +32,12 @@ Partial Public Class Alsalia_SPED_PC
             ' being built or written is neither written nor counted, so the 0990 total matches the
             ' lines actually written.
             Conta0200 = Conta0200 + 1
+            Return True
         Catch ex As Exception
             ' Every record method catches its own errors: it shows a message and goes on. The
             ' caller gets no exception, and the file simply lacks that line.
             MsgBox("Erro no sistema Função Registro 0200: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
+            Return False
         End Try
     End Function
 #End Region
@@ -54,6 +56,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & CodigoAnterior & "|"
             GravaArquivo(Arquivo, Texto)
             Conta0205 = Conta0205 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0205: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -69,6 +72,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & CodigoCombustivelANP & "|"
             GravaArquivo(Arquivo, Texto)
             Conta0206 = Conta0206 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0206: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -88,6 +92,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Marca & "|"
             GravaArquivo(Arquivo, Texto)
             Conta0208 = Conta0208 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0208: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -103,6 +108,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Natureza & "|" '  DESCR_NAT
             GravaArquivo(Arquivo, Texto)
             Conta0400 = Conta0400 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0400: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -119,6 +125,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Informacao & "|" 'INF_COMP
             GravaArquivo(Arquivo, Texto)
             Conta0450 = Conta0450 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0450: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -139,6 +146,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & NomeConta & "|" 'NOME_CTA
             GravaArquivo(Arquivo, Texto)
             Conta0500 = Conta0500 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0500: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -155,6 +163,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & NomeCentroCusto & "|" 'CCUS
             GravaArquivo(Arquivo, Texto)
             Conta0600 = Conta0600 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0600: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -179,6 +188,7 @@ Partial Public Class Alsalia_SPED_PC
             ' after this call is not counted.
             Texto = Texto & Conta0000 + Conta0001 + Conta0100 + Conta0110 + Conta0111 + Conta0120 + Conta0140 + Conta0145 + Conta0150 + Conta0190 + Conta0200 + Conta0205 + Conta0206 + Conta0208 + Conta0400 + Conta0450 + Conta0500 + Conta0600 + Conta0990 & "|" '  QTD_LIN_0
             GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 0990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -191,21 +201,22 @@ Partial Public Class Alsalia_SPED_PC
 
 #Region "Funções do Registro 1001 - Abertura"
     ''' <summary>
-    ''' Only "0" or "1" is accepted without a warning. The default is "0".
+    ''' Only "0" or "1" is accepted; any other value shows a warning and writes nothing. The default is "0".
     ''' </summary>
     Public Function Registro_1001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_1001
         Try
-            ' The warning does not stop the method. The line is still written with whatever value
-            ' was passed.
+            ' On an invalid value the warning is shown and the method returns without writing.
             If Movimento <> "0" And Movimento <> "1" Then
                 MsgBox("Erro IND. DE MOVIMENTO BLOCO 0000...!!!" & _
                 vbCr & vbCr & "Você deverá informar o campo corretamente.", _
                 MsgBoxStyle.Critical, "TalroLio")
+                Return False
             End If
             Texto = "|1001|"
             Texto = Texto & Movimento & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1001 = Conta1001 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1001: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -223,9 +234,10 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & DESC_DEC_JUD & "|"
             ' An empty date writes an empty field instead of being formatted. A Nothing argument
             ' fails on .Length and drops the line.
-            If DT_SENT_JUD.Length > 0 Then Texto = Texto & Format(DT_SENT_JUD, "ddMMyyy") & "|" Else Texto = Texto & "|"
+            If DT_SENT_JUD.Length > 0 Then Texto = Texto & Format(CDate(DT_SENT_JUD), "ddMMyyyy") & "|" Else Texto = Texto & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1010 = Conta1010 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1010: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -239,9 +251,10 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & NUM_PROC & "|"
             Texto = Texto & IND_NAT_ACAO & "|"
             ' Unlike 1010 and 1200, this date is formatted with no empty check.
-            Texto = Texto & Format(DT_DEC_ADM, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_DEC_ADM), Format(CDate(DT_DEC_ADM), "ddMMyyyy"), DT_DEC_ADM) & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1020 = Conta1020 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1020: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -278,6 +291,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & SLD_CRED_FIM & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1100 = Conta1100 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1100: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -305,7 +319,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & SUB_SER & "|"
             Texto = Texto & NUM_DOC & "|"
             ' Unlike 1010 and 1200, this date is formatted with no empty check.
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             Texto = Texto & CHV_NFE & "|"
             ' CDbl parses and "0.00" prints using the current culture. Under a culture with a
             ' comma decimal separator, 7.6 is written as "7,60". No thousands separator is ever
@@ -328,6 +342,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(LpNumero(CNPJ), 1, 14) & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1101 = Conta1101 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1101: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -345,6 +360,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & VL_CRED_PIS_EXP & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1102 = Conta1102 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1102: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -368,9 +384,10 @@ Partial Public Class Alsalia_SPED_PC
             If VL_MUL.Length > 0 Then Texto = Texto & Format(CDbl(VL_MUL), "0.00") & "|" Else Texto = Texto & "|" 'VL_MUL
             If VL_JUR.Length > 0 Then Texto = Texto & Format(CDbl(VL_JUR), "0.00") & "|" Else Texto = Texto & "|" 'VL_JUR
             ' An empty date writes an empty field instead of being formatted.
-            If DT_RECOL.Length > 0 Then Texto = Texto & Format(DT_RECOL, "ddMMyyy") & "|" Else Texto = Texto & "|" 'DT_RECOL
+            If DT_RECOL.Length > 0 Then Texto = Texto & Format(CDate(DT_RECOL), "ddMMyyyy") & "|" Else Texto = Texto & "|" 'DT_RECOL
             GravaArquivo(Arquivo, Texto)
             Conta1200 = Conta1200 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 1200: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
