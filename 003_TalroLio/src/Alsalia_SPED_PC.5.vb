@@ -17,7 +17,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(LpNumero(CNPJ), 1, 14) & "|"
             Texto = Texto & CstPIS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             ' CType throws on an empty or non-numeric string, so every amount formatted this way
             ' is required. A blank one jumps to the Catch, no line is written and Conta1210 stays
             ' unchanged. Format "0.00" always gives two decimals, so 7.5 becomes 7.50, using the
@@ -35,6 +35,7 @@ Partial Public Class Alsalia_SPED_PC
             ' The count goes up only after the write call returns, so any error above leaves the
             ' count for this record type unchanged.
             Conta1210 += 1
+            Return True
         Catch ex As Exception
             ' Inside a Catch, Err is filled from the caught exception, so Number and Description
             ' describe it. The exception is not rethrown after the message box.
@@ -50,6 +51,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CType(VL_CRED, Double), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1220 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1220" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -67,6 +69,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CType(SLD_RET, Double), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1300 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1300" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -137,6 +140,7 @@ Partial Public Class Alsalia_SPED_PC
             End If
             GravaArquivo(Arquivo, Texto)
             Conta1500 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1500" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -151,7 +155,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & SER & "|"
             Texto = Texto & SUB_SER & "|"
             Texto = Texto & NUM_DOC & "|"
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             Texto = Texto & CHV_NFE & "|"
             Texto = Texto & Format(CType(VL_OPER, Double), "0.00") & "|"
             Texto = Texto & CFOP & "|"
@@ -172,6 +176,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(LpNumero(CNPJ), 1, 14) & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1501 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1501" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -188,6 +193,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CType(VL_CRED_COFINS_EXP, Double), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1502 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1502" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -216,12 +222,13 @@ Partial Public Class Alsalia_SPED_PC
                 Texto = Texto & "|"
             End If
             If DT_RECOL.Length > 0 Then
-                Texto = Texto & Format(CType(DT_RECOL, String), "ddMMYYY") & "|"
+                Texto = Texto & Format(CDate(DT_RECOL), "ddMMyyyy") & "|"
             Else
                 Texto = Texto & "|"
             End If
             GravaArquivo(Arquivo, Texto)
             Conta1600 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1600" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -233,7 +240,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(LpNumero(CNPJ), 1, 14) & "|"
             Texto = Texto & CstCOFINS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & Format(DT_OPER, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
             Texto = Texto & Format(CType(VL_OPER, Double), "0.00") & "|"
             Texto = Texto & Format(CType(VL_BC_COFINS, Double), "0.00") & "|"
             Texto = Texto & Format(CType(AliquotaCOFINS, Double), "0.00") & "|"
@@ -242,6 +249,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & DESC_COMPL & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1610 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1610" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -256,6 +264,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CType(VL_CRED, Double), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1620 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1620" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -273,6 +282,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CType(SLD_RET, Double), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1700 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1700" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -292,10 +302,11 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CType(BC_RET, Double), "0.00") & "|"
             Texto = Texto & Format(CType(ALIQ_RET, Double), "0.00") & "|"
             Texto = Texto & Format(CType(VL_REC_UNI, Double), "0.00") & "|"
-            Texto = Texto & Format(DT_REC_UNI, "ddMMyyy") & "|"
+            Texto = Texto & If(IsDate(DT_REC_UNI), Format(CDate(DT_REC_UNI), "ddMMyyyy"), DT_REC_UNI) & "|"
             Texto = Texto & COD_REC & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1800 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1800" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -312,6 +323,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & IND_PROC & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1809 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema " & "Função" & " Registro 1809" & ": " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
