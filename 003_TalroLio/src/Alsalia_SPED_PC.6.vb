@@ -58,6 +58,7 @@ Partial Public Class Alsalia_SPED_PC : Inherits Alsalia_Funcao : Implements SPED
 
             ' Counted only after a successful write.
             Conta1900 = Conta1900 + 1
+            Return True
 
         Catch eErro As Exception
             MsgBox("Erro no sistema Função Registro 1900: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -83,6 +84,7 @@ Partial Public Class Alsalia_SPED_PC : Inherits Alsalia_Funcao : Implements SPED
             Texto = Texto & CStr(Conta1001 + Conta1010 + Conta1020 + Conta1100 + Conta1101 + Conta1102 + Conta1200 + Conta1210 + Conta1220 + Conta1300 + Conta1500 + Conta1501 + Conta1502 + Conta1600 + Conta1610 + Conta1620 + Conta1700 + Conta1800 + Conta1809 + Conta1900 + Conta1990) & "|"
 
             GravaArquivo(Arquivo, Texto)
+            Return True
 
         Catch eErro As Exception
             MsgBox("Erro no sistema Função Registro 1990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -103,8 +105,9 @@ Partial Public Class Alsalia_SPED_PC : Inherits Alsalia_Funcao : Implements SPED
             Texto = "|9001|"
             Texto = Texto & (Movimento) & "|"
 
-            Conta9001 = Conta9001 + 1
             GravaArquivo(Arquivo, Texto)
+            Conta9001 = Conta9001 + 1
+            Return True
 
         Catch eErro As Exception
             MsgBox("Erro no sistema Função Registro 9001: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
