@@ -143,6 +143,18 @@ Partial Public Class Alsalia_SPED_PC
                 Conta9900 = Conta9900 + 1
                 Texto = Texto & "|9900|C100|" & ContaC100 & "|" & vbNewLine
             End If
+            If ContaC110 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C110|" & ContaC110 & "|" & vbNewLine
+            End If
+            If ContaC111 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C111|" & ContaC111 & "|" & vbNewLine
+            End If
+            If ContaC120 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C120|" & ContaC120 & "|" & vbNewLine
+            End If
             If ContaC170 > 0 Then
                 Conta9900 = Conta9900 + 1
                 Texto = Texto & "|9900|C170|" & ContaC170 & "|" & vbNewLine
@@ -187,6 +199,14 @@ Partial Public Class Alsalia_SPED_PC
             If ContaC490 > 0 Then
                 Conta9900 = Conta9900 + 1
                 Texto = Texto & "|9900|C490|" & ContaC490 & "|" & vbNewLine
+            End If
+            If ContaC860 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C860|" & ContaC860 & "|" & vbNewLine
+            End If
+            If ContaC870 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C870|" & ContaC870 & "|" & vbNewLine
             End If
 
             If ContaC990 > 0 Then
@@ -662,6 +682,7 @@ Partial Public Class Alsalia_SPED_PC
             ' This is called even when no counter was above zero. In that case Texto is passed on
             ' exactly as it was on entry.
             GravaArquivo(Arquivo, Texto)
+            Registro_9900 = True
         Catch ex As Exception
             ' Any exception raised while building the text or inside GravaArquivo ends up here.
             ' The user sees the error number and description, and the exception is not rethrown.
