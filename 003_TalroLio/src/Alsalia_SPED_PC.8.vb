@@ -11,8 +11,8 @@ Partial Public Class Alsalia_SPED_PC
             ' included, have been written. Any record written afterwards is missing from the
             ' total.
             Conta9999 = Conta0000 + Conta0001 + Conta0100 + Conta0110 + Conta0111 + Conta0120 + Conta0140 + Conta0145 + Conta0150 + Conta0190 + Conta0200 + Conta0205 + Conta0206 + Conta0208 + Conta0400 + Conta0450 + Conta0500 + Conta0600 + Conta0990
-            Conta9999 = Conta9999 + ContaA001 + ContaA010 + ContaA100 + ContaA111 + ContaA120 + ContaA170 + ContaA990
-            Conta9999 = Conta9999 + ContaC001 + ContaC010 + ContaC100 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC990
+            Conta9999 = Conta9999 + ContaA001 + ContaA010 + ContaA100 + ContaA110 + ContaA111 + ContaA120 + ContaA170 + ContaA990
+            Conta9999 = Conta9999 + ContaC001 + ContaC010 + ContaC100 + ContaC110 + ContaC111 + ContaC120 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC860 + ContaC870 + ContaC990
             Conta9999 = Conta9999 + ContaD001 + ContaD010 + ContaD100 + ContaD101 + ContaD105 + ContaD111 + ContaD200 + ContaD201 + ContaD205 + ContaD209 + ContaD300 + ContaD309 + ContaD350 + ContaD359 + ContaD500 + ContaD501 + ContaD505 + ContaD509 + ContaD600 + ContaD601 + ContaD605 + ContaD609 + ContaD990
             Conta9999 = Conta9999 + ContaF001 + ContaF010 + ContaF100 + ContaF111 + ContaF120 + ContaF129 + ContaF130 + ContaF139 + ContaF150 + ContaF200 + ContaF205 + ContaF210 + ContaF211 + ContaF500 + ContaF509 + ContaF510 + ContaF519 + ContaF525 + ContaF550 + ContaF559 + ContaF560 + ContaF569 + ContaF600 + ContaF700 + ContaF800 + ContaF990
             Conta9999 = Conta9999 + ContaM001 + ContaM100 + ContaM105 + ContaM110 + ContaM200 + ContaM210 + ContaM211 + ContaM220 + ContaM230 + ContaM300 + ContaM350 + ContaM400 + ContaM410 + ContaM500 + ContaM505 + ContaM510 + ContaM600 + ContaM610 + ContaM611 + ContaM620 + ContaM630 + ContaM700 + ContaM800 + ContaM810 + ContaM990
@@ -21,6 +21,7 @@ Partial Public Class Alsalia_SPED_PC
             ' The total is written as a bare number between pipes, e.g. |9999|120|.
             Texto = "|9999|" & Conta9999 & "|"
             Me.GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro 9001: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -30,17 +31,19 @@ Partial Public Class Alsalia_SPED_PC
 #Region " A001 "
     Public Function Registro_A001(Optional ByVal Movimento As String = "0") As Boolean Implements SPED_PC.Registro_A001
         Try
-            ' This is only a warning: the record is still written with the given value and
+            ' On an invalid value the warning is shown and the record is neither written nor
             ' counted.
             If Movimento <> "0" And Movimento <> "1" Then
                 MsgBox("Erro IND. DE MOVIMENTO BLOCO 0000...!!!" & vbCr & vbCr & _
                 "Você deverá informar o campo corretamente.", MsgBoxStyle.Critical, "TalroLio")
+                Return False
             End If
             Texto = "|A001|" : Texto = Texto & Movimento & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ' The counter is raised only after GravaArquivo returns, so a line whose write throws
             ' is left out of the block and file totals.
             ContaA001 = ContaA001 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A001: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -56,6 +59,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|A010|" : Texto = Texto & Mid(Me.LpNumero(Cnpj), 1, 14) & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaA010 = ContaA010 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A010: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -95,6 +99,7 @@ Partial Public Class Alsalia_SPED_PC
 
             Me.GravaArquivo(Arquivo, Texto)
             ContaA100 = ContaA100 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A100: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -111,6 +116,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Informacao & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaA110 = ContaA110 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A110: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -124,6 +130,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Processo & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaA111 = ContaA111 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A111: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -143,6 +150,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Local & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaA120 = ContaA120 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A120: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -172,6 +180,7 @@ Partial Public Class Alsalia_SPED_PC
 
             Me.GravaArquivo(Arquivo, Texto)
             ContaA170 = ContaA170 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A170: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -192,6 +201,7 @@ Partial Public Class Alsalia_SPED_PC
             ' 5.
             Texto = Texto & ContaA001 + ContaA010 + ContaA100 + ContaA110 + ContaA111 + ContaA120 + ContaA170 + ContaA990 & "|"
             Me.GravaArquivo(Arquivo, Texto)
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro A990: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -206,6 +216,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Movimento & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC001 = ContaC001 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C001: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -221,6 +232,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Indicador & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC010 = ContaC010 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C010: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -290,6 +302,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CDbl(ValorCOFINSST), "0.00") & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC100 = ContaC100 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C100: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -304,6 +317,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Informacao & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC110 = ContaC110 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C110: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -316,7 +330,8 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|C111|" : Texto = Texto & Processo & "|"
             Texto = Texto & Origem & "|"
             Me.GravaArquivo(Arquivo, Texto)
-            ContaC110 = ContaC110 + 1
+            ContaC111 = ContaC111 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C111: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -336,6 +351,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & NumACDRAW & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC120 = ContaC120 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C120: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
