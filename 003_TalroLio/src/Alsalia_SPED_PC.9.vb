@@ -38,17 +38,19 @@ Partial Public Class Alsalia_SPED_PC
     Optional ByVal ValorCOFINS As String = "",
     Optional ByVal CodContaAnalitica As String = "") As Boolean Implements SPED_PC.Registro_C170
         Try
-            ' This check only warns. The record is still built and written with whatever Movimento
-            ' holds, cut to its first character. An empty string passes the check.
+            ' On an invalid value this check shows the message and returns without writing the
+            ' record. An empty string passes the check.
             If Movimento <> "" And Movimento <> "0" And Movimento <> "1" Then
                 MsgBox("Erro IND. TIPO DE MOVIMENTO DO ITEM BLOCO C170...!!!" & vbCr & vbCr _
                 & "Você deverá informar o campo corretamente.", MsgBoxStyle.Critical, "TalroLio")
+                Return False
             End If
             ' The default "1" passes this check. Like the one above, a failed check shows the
-            ' message but does not stop the write.
+            ' message and the record is not written.
             If IndicaPeriodo <> "" And IndicaPeriodo <> "0" And IndicaPeriodo <> "1" Then
                 MsgBox("Erro IND. DE PERIODO DO ITEM BLOCO C170...!!!" & vbCr & vbCr _
                 & "Você deverá informar o campo corretamente.", MsgBoxStyle.Critical, "TalroLio")
+                Return False
             End If
             ' Texto is rebuilt from the tag on every call, so nothing from a previous record
             ' carries over. Each field is appended followed by a pipe, so the line starts and ends
@@ -130,6 +132,7 @@ Partial Public Class Alsalia_SPED_PC
             ' The counter moves only after GravaArquivo returns, so it counts only lines whose
             ' write did not throw.
             ContaC170 += 1
+            Registro_C170 = True
         Catch
             ' Errors are reported and swallowed here, so the caller is not stopped. Err describes
             ' the exception just caught.
@@ -162,6 +165,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Total & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC180 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C180: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -196,6 +200,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Cta & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC181 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C181: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -229,6 +234,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Cta & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC185 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C185: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -246,6 +252,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Origem & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC188 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C188: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -276,6 +283,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Total & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC190 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C190: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -312,6 +320,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Cta & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC191 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C191: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -348,6 +357,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Cta & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC195 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C195: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -365,6 +375,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Origem & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC198 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C198: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -388,6 +399,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & NumAtoDRAW & "|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC199 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C199: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -407,6 +419,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|C380|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC380 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C380: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -428,6 +441,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|C381|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC381 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C381: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -449,6 +463,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|C385|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC385 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C385: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -468,6 +483,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|C395|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC395 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C395: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
@@ -491,6 +507,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = "|C396|"
             Me.GravaArquivo(Arquivo, Texto)
             ContaC396 += 1
+            Return True
         Catch
             MsgBox("Erro no sistema Função Registro C396: " _
             & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
