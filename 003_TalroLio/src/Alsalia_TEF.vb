@@ -194,6 +194,7 @@ Imports System.Runtime.InteropServices
         Try
 
             TEFTransacao = False
+            Transacao = False
 
             ' Inicializa o Formulário Mensagem
             Frm = New Frm_Mensagem
@@ -295,9 +296,8 @@ Imports System.Runtime.InteropServices
                     System.Windows.Forms.Application.DoEvents()
                 Loop
 
-                ' File.Copy does not overwrite, so an existing backINTPOS.001 makes this throw,
-                ' and the Catch below then ends the transaction.
-                If TEFBackup = True Then File.Copy(Resposta & "INTPOS.001", My.Application.Info.DirectoryPath & "\backINTPOS.001")
+                ' An existing backINTPOS.001 is replaced by the latest reply.
+                If TEFBackup = True Then File.Copy(Resposta & "INTPOS.001", My.Application.Info.DirectoryPath & "\backINTPOS.001", True)
                 System.Windows.Forms.Application.DoEvents()
                 Frm.BringToFront()
                 Tempo(1000)
@@ -373,7 +373,7 @@ Imports System.Runtime.InteropServices
                     File.Copy(Resposta & "INTPOS.001", Resposta & "INTPOS.BAK")
 
                     ' Imprime o comprovante TEF
-                    If LinhaArquivo.ToString.Length > 0 Then
+                    If LinhaImpresso.Length > 0 Then
                         ' The receipt text goes to Resposta as IMPRIME.TXT, which is the file
                         ' TEFImprime checks for. Leaving here keeps the form open for printing and
                         ' confirming.
@@ -646,8 +646,9 @@ Imports System.Runtime.InteropServices
                     ' Solicita o destaque da via da impressão!
                     If CTEF = 1 Then
                         If TEFVia > 1 Then
-                            ' The breaks are appended to the last line already printed, so that
-                            ' line is sent a second time. The result of this print is not checked.
+                            ' Only the line breaks are sent, to feed the paper. The result of this
+                            ' print is not checked.
+                            LinhaArquivo = ""
                             For C As Integer = 0 To TEFLinha
                                 LinhaArquivo = LinhaArquivo & Chr(13) & Chr(10)
                             Next
@@ -735,6 +736,7 @@ Imports System.Runtime.InteropServices
                     System.Windows.Forms.Application.DoEvents()
                     Tempo(1000)
                 Loop
+                TEFConfirma = True
                 Frm.Msg.Text = "Transação TEF concluida com SUCESSO...!!!"
                 Frm.Msg.Refresh()
                 Tempo(TEFTempo)
@@ -845,7 +847,7 @@ Imports System.Runtime.InteropServices
         File.Delete(Resposta & "\INTPOS.STS")
         ' The reply is kept under a per-attempt name: iVezes = 2 gives CANCEL2.001 in Resposta.
         ' INTPOS.001 is then removed for the next request.
-        File.Copy(Resposta & "\INTPOS.001", Resposta & "CANCEL" & iVezes & ".001")
+        File.Copy(Resposta & "\INTPOS.001", Resposta & "CANCEL" & iVezes & ".001", True)
         File.Delete(Resposta & "\INTPOS.001")
     End Function
     ''' <summary>
