@@ -49,6 +49,7 @@
             ' "NFe" followed by the 44-digit key, so the Id attribute is 47 characters long.
             TextoXML.WriteAttributeString("Id", "NFe" & NFeChave)
             TextoXML.WriteAttributeString("versao", Versao)
+            Alsalia_Inicio = True
         Catch ex As Exception
             ' On failure TextoXML may be Nothing or a half-started document, and the function
             ' still returns normally.
@@ -252,6 +253,7 @@
             .WriteElementString("mod", Modelo)
             .WriteElementString("serie", Serie)
             .WriteElementString("nNF", nNF)
+            .WriteEndElement()
             .WriteStartElement("refNFP")
             .WriteElementString("cUF", cUFProdutor)
             .WriteElementString("AAMM", DtEmissaoProdutor)
@@ -761,11 +763,9 @@
                 .WriteElementString("vDescDI", vDescDI.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
             End If
             .WriteEndElement()
-            ' With FimTag True this closes two more open elements: the "DI" above the adi and the
-            ' element enclosing it. Pass False for every adição except the one meant to end the
-            ' import group.
+            ' With FimTag True this closes one more open element: the "DI" above the adi. Pass
+            ' False for every adição except the one meant to end the import group.
             If FimTag Then
-                .WriteEndElement()
                 .WriteEndElement()
             End If
         End With
@@ -786,26 +786,26 @@
         Dim Resultado As Boolean = False
 
         If Trim(TipoOP) = "" Then MsgBox("O campo 'Tipo da operação', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(Chassi) <> "" Then MsgBox("O campo 'Chassi do veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(Cor) <> "" Then MsgBox("O campo 'Cor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(Descricao) <> "" Then MsgBox("O campo 'Descrição da Cor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(Potencia) <> "" Then MsgBox("O campo 'Potência Motor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(CM3) <> "" Then MsgBox("O campo 'CM3 (Potência)', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(PesoLiquido) <> "" Then MsgBox("O campo 'Peso Líquido', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(PesoBruto) <> "" Then MsgBox("O campo 'Peso Bruto', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(Serial) <> "" Then MsgBox("O campo 'Serial (série)', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(TPCombustivel) <> "" Then MsgBox("O campo 'Tipo de combustível', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(NumMotor) <> "" Then MsgBox("O campo 'Número de Motor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(CMKG) <> "" Then MsgBox("O campo 'CMKG', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(Distancia) <> "" Then MsgBox("O campo 'Distância entre eixos', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(AnoModelo) <> "" Then MsgBox("O campo 'Ano Modelo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(AnoFabricacao) <> "" Then MsgBox("O campo 'Ano Fabricacao', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(TpPintura) <> "" Then MsgBox("O campo 'Tipo Pintura', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(TpVeiculo) <> "" Then MsgBox("O campo 'Tipo de Veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(EspVeiculo) <> "" Then MsgBox("O campo 'Espécie de Veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(Vin) <> "" Then MsgBox("O campo 'Condição do VIN', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(CondicaoVeiculo) <> "" Then MsgBox("O campo 'Condição do Veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(CodigoMarca) <> "" Then MsgBox("O campo 'Codigo Marca', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(Chassi) = "" Then MsgBox("O campo 'Chassi do veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(Cor) = "" Then MsgBox("O campo 'Cor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(Descricao) = "" Then MsgBox("O campo 'Descrição da Cor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(Potencia) = "" Then MsgBox("O campo 'Potência Motor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(CM3) = "" Then MsgBox("O campo 'CM3 (Potência)', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(PesoLiquido) = "" Then MsgBox("O campo 'Peso Líquido', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(PesoBruto) = "" Then MsgBox("O campo 'Peso Bruto', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(Serial) = "" Then MsgBox("O campo 'Serial (série)', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(TPCombustivel) = "" Then MsgBox("O campo 'Tipo de combustível', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(NumMotor) = "" Then MsgBox("O campo 'Número de Motor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(CMKG) = "" Then MsgBox("O campo 'CMKG', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(Distancia) = "" Then MsgBox("O campo 'Distância entre eixos', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(AnoModelo) = "" Then MsgBox("O campo 'Ano Modelo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(AnoFabricacao) = "" Then MsgBox("O campo 'Ano Fabricacao', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(TpPintura) = "" Then MsgBox("O campo 'Tipo Pintura', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(TpVeiculo) = "" Then MsgBox("O campo 'Tipo de Veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(EspVeiculo) = "" Then MsgBox("O campo 'Espécie de Veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(Vin) = "" Then MsgBox("O campo 'Condição do VIN', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(CondicaoVeiculo) = "" Then MsgBox("O campo 'Condição do Veículo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(CodigoMarca) = "" Then MsgBox("O campo 'Codigo Marca', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
 
         With TextoXML
             .WriteStartElement("veicProd")
@@ -844,11 +844,11 @@
 
         Dim Resultado As Boolean = False
 
-        If Trim(nLote) <> "" Then MsgBox("O campo 'Número do Lote do medicamento', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(qLote) <> "" Then MsgBox("O campo 'Quantidade de produto no Lote do medicamento', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(dFab) <> "" Then MsgBox("O campo 'Data de fabricação', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(dVal) <> "" Then MsgBox("O campo 'Data de Validade', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(vPMC) <> "" Then MsgBox("O campo 'Preço máximo consumidor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(nLote) = "" Then MsgBox("O campo 'Número do Lote do medicamento', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(qLote) = "" Then MsgBox("O campo 'Quantidade de produto no Lote do medicamento', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(dFab) = "" Then MsgBox("O campo 'Data de fabricação', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(dVal) = "" Then MsgBox("O campo 'Data de Validade', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(vPMC) = "" Then MsgBox("O campo 'Preço máximo consumidor', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
 
         With TextoXML
             .WriteStartElement("med")
@@ -865,10 +865,10 @@
                            Optional ByVal nSerie As String = "", Optional ByVal nCano As String = "", _
                            Optional ByVal descr As String = "") As Boolean Implements NFeXML.Alsalia_Armamento
         Dim Resultado As Boolean = False
-        If Trim(tpArma) <> "" Then MsgBox("O campo 'Indicador do tipo de arma de fogo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(nSerie) <> "" Then MsgBox("O campo 'Número de série da arma', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(nCano) <> "" Then MsgBox("O campo 'Número de série do cano', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
-        If Trim(descr) <> "" Then MsgBox("O campo 'Descrição completa da arma', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(tpArma) = "" Then MsgBox("O campo 'Indicador do tipo de arma de fogo', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(nSerie) = "" Then MsgBox("O campo 'Número de série da arma', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(nCano) = "" Then MsgBox("O campo 'Número de série do cano', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
+        If Trim(descr) = "" Then MsgBox("O campo 'Descrição completa da arma', deverá ser informado de forma correta. ", vbCritical, "TalroLio")
 
         With TextoXML
             .WriteStartElement("arma")
@@ -1121,7 +1121,7 @@
             TextoXML.WriteStartElement("ICMS51")
             TextoXML.WriteElementString("orig", orig) 'Origem da Mercadoria
             TextoXML.WriteElementString("CST", CST)   'CST do produto
-            If modBC > 0.0 Then
+            If modBC <> "" Then
                 TextoXML.WriteElementString("modBC", modBC)
             End If
             If pRedBC > 0.0 Then
@@ -1550,7 +1550,7 @@
         If CNPJProd <> "0" Then
             TextoXML.WriteElementString("CNPJProd", CNPJProd)
         End If
-        If cSelo <> "0" Then
+        If cSelo <> "" And cSelo <> "0" Then
             TextoXML.WriteElementString("cSelo", cSelo)
         End If
         If qSelo <> "0" Then
@@ -1953,31 +1953,32 @@
         If vServ > 0.0 Then
             TextoXML.WriteEndElement() 'ISSQNTOT
         End If
-        If vRetPIS > 0.0 Then
+        Dim TemRetTrib As Boolean = vRetPIS > 0.0 Or vRetCOFINS > 0.0 Or vRetCSLL > 0.0 Or vBCIRRF > 0.0 Or vIRRF > 0.0 Or vBCRetPrev > 0.0 Or vRetPrev > 0.0
+        If TemRetTrib Then
             TextoXML.WriteStartElement("retTrib")
         End If
         If vRetPIS > 0.0 Then
-            TextoXML.WriteElementString("vRetPIS", vRetPIS)
+            TextoXML.WriteElementString("vRetPIS", vRetPIS.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
         End If
         If vRetCOFINS > 0.0 Then
-            TextoXML.WriteElementString("vRetCOFINS", vRetCOFINS)
+            TextoXML.WriteElementString("vRetCOFINS", vRetCOFINS.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
         End If
         If vRetCSLL > 0.0 Then
-            TextoXML.WriteElementString("vRetCSLL", vRetCSLL)
+            TextoXML.WriteElementString("vRetCSLL", vRetCSLL.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
         End If
         If vBCIRRF > 0.0 Then
-            TextoXML.WriteElementString("vBCIRRF", vBCIRRF)
+            TextoXML.WriteElementString("vBCIRRF", vBCIRRF.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
         End If
         If vIRRF > 0.0 Then
-            TextoXML.WriteElementString("vIRRF", vIRRF)
+            TextoXML.WriteElementString("vIRRF", vIRRF.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
         End If
         If vBCRetPrev > 0.0 Then
-            TextoXML.WriteElementString("vBCRetPrev", vBCRetPrev)
+            TextoXML.WriteElementString("vBCRetPrev", vBCRetPrev.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
         End If
         If vRetPrev > 0.0 Then
-            TextoXML.WriteElementString("vRetPrev", vRetPrev)
+            TextoXML.WriteElementString("vRetPrev", vRetPrev.ToString("F2", System.Globalization.CultureInfo.CreateSpecificCulture("en-US")))
         End If
-        If vRetPIS > 0.0 Then
+        If TemRetTrib Then
             TextoXML.WriteEndElement() 'RETTRIB
         End If
         TextoXML.WriteEndElement() 'TOTAL
@@ -2330,8 +2331,9 @@
         Return 0
     End Function
     ''' <summary>
-    ''' Tipo "1", "2" and "3" cut the trimmed Campo to Tamanho characters. Any other Tipo returns an
-    ''' empty string.
+    ''' Tipo "1" formats the trimmed Campo as a number with three decimals, "2" as a yyyy-MM-dd
+    ''' date, and "3" keeps it as text; each result is cut to Tamanho characters. Any other Tipo
+    ''' returns an empty string.
     ''' </summary>
     Public Function Formata(Optional ByVal Campo As String = "", Optional ByVal Tipo As String = "", _
                           Optional ByVal Tamanho As String = "") As String
@@ -2343,13 +2345,13 @@
         Campo = Trim(Campo)
         'Formatação dos números como 1,00 ou 1,50
         If Tipo = "1" Then
-            Campo = String.Format("{0:n3}", Campo)
+            Campo = String.Format("{0:n3}", CDbl(Campo))
             ' CInt requires Tamanho to be numeric text. An empty or non-numeric Tamanho raises
             ' InvalidCastException.
             Resultado = Mid(Campo, 1, CInt(Tamanho))
             'Formatação das datas
         ElseIf Tipo = "2" Then
-            Resultado = String.Format(Campo, "YYYY-MM-DD")
+            Resultado = Format(CDate(Campo), "yyyy-MM-dd")
             Resultado = Mid(Resultado, 1, CInt(Tamanho))
             'Formatação de strings (Palavras)
         ElseIf Tipo = "3" Then
