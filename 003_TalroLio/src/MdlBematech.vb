@@ -70,7 +70,7 @@ Partial Module MdlBematech
             Return "Cheque posicionado." & Chr(13)
         ElseIf StatusCheque = 4 Then
             Return "Aguardando o posicionamento do cheque." & Chr(13)
-        Else : Return True
+        Else : Return ""
         End If
     End Function
 
