@@ -1098,7 +1098,7 @@ Module MdlDataRegis
             Tamanho = Len(Valor1)
             Valor2 = Len("ValorTextoIndicador= ") + 2
             Tamanho1 = Len(Retorno1)
-            Retorno2 = Mid(Retorno1, IndComeco, IndComeco - Tamanho)
+            Retorno2 = Mid(Retorno1, IndComeco, Inicio - IndComeco)
             Retorno3 = Mid(Retorno1, Tamanho + Valor2 + 1, Tamanho1 - (Tamanho + Valor2 + 1))
         End If
         If Ret2 > 0 Then
