@@ -4,8 +4,8 @@ Public Class Frm_NFe_Inuti
     Private Sub BTN_NfeInut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_NfeInut.Click
         Dim resultado As String
         Dim ArrayStr As String()
-        ' Year and reason are fixed; only the number range comes from the screen.
-        resultado = NF.NfeInutilizacao(2011, Txt_Nf1.Text, Txt_Nf2.Text, "teste de inutilização")
+        ' The year is the current one and the reason is fixed; only the number range comes from the screen.
+        resultado = NF.NfeInutilizacao(Date.Today.Year, Txt_Nf1.Text, Txt_Nf2.Text, "teste de inutilização")
         Dim Retorno As String
 
         ArrayStr = resultado.Split("#"c)
