@@ -59,9 +59,9 @@ Public Class Frm_Nfe
     Private Sub Btn_GerarLoteNFE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_GerarLoteNFE.Click
         Dim Lote As Integer
 
-        ' InputBox returns text that is converted to Integer implicitly, so empty or non-numeric
-        ' input throws an InvalidCastException.
-        Lote = InputBox("Numero do Lote", "", "")
+        ' InputBox returns text that is parsed as an Integer; empty or non-numeric input leaves
+        ' the handler without generating a lot.
+        If Not Integer.TryParse(InputBox("Numero do Lote", "", ""), Lote) Then Exit Sub
         Txt_Retorno.Text = NF.NFeGerar_Lote(Lote, Busca_Arquivo)
     End Sub
 
@@ -126,9 +126,9 @@ Public Class Frm_Nfe
 
     Private Sub Ambiente()
 
-        ' OpenSubKey returns Nothing when the "nfe" key does not exist under the current user, and
-        ' the SetValue calls then throw. The True argument opens the key for writing.
-        Dim Reg As RegistryKey = Registry.CurrentUser.OpenSubKey("nfe", True)
+        ' CreateSubKey opens the "nfe" key under the current user for writing, creating it when
+        ' it does not exist.
+        Dim Reg As RegistryKey = Registry.CurrentUser.CreateSubKey("nfe")
 
         ' Each value overwrites the service address stored under its service name.
         Reg.SetValue("NfeCancelamento", "https://hom.nfe.fazenda.gov.br/SCAN/NfeCancelamento2/NfeCancelamento2.asmx")
@@ -137,6 +137,7 @@ Public Class Frm_Nfe
         Reg.SetValue("NfeRecepcao", "https://hom.nfe.fazenda.gov.br/SCAN/NfeRecepcao2/NfeRecepcao2.asmx")
         Reg.SetValue("NfeRetRecepcao", "https://hom.nfe.fazenda.gov.br/SCAN/NfeRetRecepcao2/NfeRetRecepcao2.asmx")
         Reg.SetValue("NfeStatusServico", "https://hom.nfe.fazenda.gov.br/SCAN/NfeStatusServico2/NfeStatusServico2.asmx")
+        Reg.Close()
 
 
     End Sub
