@@ -12,7 +12,7 @@ Public Class Frm_RegWin
         Try
 
             'Abre a chave no caminho especificado
-            Dim subkey As Microsoft.Win32.RegistryKey = CurrentUser.OpenSubKey("nfe", True)
+            Using subkey As Microsoft.Win32.RegistryKey = CurrentUser.OpenSubKey("nfe", True)
 
             'Preenche as variáveis para utilizar em algum outro momento
             Dim txtCNPJ As String = subkey.GetValue("NoSerieCertificado")
@@ -34,6 +34,7 @@ Public Class Frm_RegWin
 
             ' lbl_Reg has AutoSize on, so it grows to fit the four lines.
             Me.lbl_Reg.Text = strTituloNFe.ToString
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -56,6 +57,7 @@ Public Class Frm_RegWin
     ''' </summary>
     Sub Nfe_Config_Ambientes_v2()
 
+        Dim subkey As Microsoft.Win32.RegistryKey = Nothing
         Try
             Dim tpAmb As Int16
             ' This is fixed at 2, so only the homologacao (test) addresses below are written. With
@@ -65,7 +67,7 @@ Public Class Frm_RegWin
             ' the paths below start with "\nfe\".
             Dim PathPrincipal As String = Application.StartupPath
 
-            Dim subkey As Microsoft.Win32.RegistryKey = CurrentUser.OpenSubKey("nfe", True)
+            subkey = CurrentUser.OpenSubKey("nfe", True)
 
             '		            Codigo de Retorno	    |	Retorno da SEFAZ	                                    |	Descrição/Detalhamento
             '		            
@@ -105,6 +107,7 @@ Public Class Frm_RegWin
             '		            302	                    |	Denegada: Irregularidade fiscal do destinatário	        |	Irregularidade fiscal do destinatário
             '		            303	                    |	Denegada: Destinatário não habilitado a operar na UF	| Denegada: Destinatário não habilitado a operar na UF
             '		            
+            If subkey IsNot Nothing Then subkey.Close()
             subkey = CurrentUser.OpenSubKey("nfe", True)
 
             'verifica se existe alguma chave.
@@ -134,7 +137,7 @@ Public Class Frm_RegWin
             subkey.SetValue("PathPrincipal", PathPrincipal)
             subkey.SetValue("TipoDanfe", 1)
             subkey.SetValue("TotalizarCfop", 0)
-            subkey.SetValue("DataPacketFormSeg", PathPrincipal + "\\nfe\\NFeFormSeguranca.xtr")
+            subkey.SetValue("DataPacketFormSeg", PathPrincipal + "\nfe\NFeFormSeguranca.xtr")
 
             ' Both branches must write the same seven value names, so that switching environments
             ' replaces every address. A name left out of one branch would keep the other
@@ -147,7 +150,7 @@ Public Class Frm_RegWin
                 subkey.SetValue("NfeRecepcao", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nferecepcao2.asmx")
                 subkey.SetValue("NfeRetRecepcao", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nferetrecepcao2.asmx")
                 subkey.SetValue("NfeStatusServico", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nfestatusservico2.asmx")
-                subkey.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro.asmx")
+                subkey.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro2.asmx")
 
             Else
 
@@ -165,6 +168,8 @@ Public Class Frm_RegWin
         Catch ex As Exception
             MsgBox(ex.Message)
 
+        Finally
+            If subkey IsNot Nothing Then subkey.Close()
         End Try
     End Sub
 
