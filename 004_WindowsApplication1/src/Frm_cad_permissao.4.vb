@@ -8,14 +8,15 @@ Partial Public Class frm_cad_permissao
     ''' </summary>
     Private Sub Atualizar_Form()
         ' With this, a failing line is skipped and the next one runs. A missing column, a Null
-        ' value or TB having no current row never stops the other boxes from loading. A box whose
-        ' line fails keeps the state it had before the call, which may be a value left from an
+        ' value or TB having no current row never stops the other boxes from loading. All boxes are
+        ' cleared first, so a box whose line fails stays unticked rather than keeping a value from an
         ' earlier load.
+        Call Rotina_Limpar()
         On Error Resume Next
 
         ' The field's Object value is converted to Boolean, so a nonzero number or True ticks the
         ' box and zero or False clears it. Null cannot be converted to Boolean, so a Null column
-        ' skips the line as above rather than clearing the box.
+        ' skips the line as above and leaves the box cleared.
         chk_centro_custo.Checked = IIf(TB.Fields("centro_custo").Value, True, False)
         chk_forma_pagamento.Checked = IIf(TB.Fields("forma_pagamento").Value, True, False)
         chk_condicao_pagamento.Checked = IIf(TB.Fields("condicao_pagamento").Value, True, False)
