@@ -57,6 +57,7 @@ Public Class frm_pesq_ccusto
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_pesquisa_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_pesquisa.LostFocus
@@ -85,6 +86,7 @@ Public Class frm_pesq_ccusto
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -93,7 +95,8 @@ Public Class frm_pesq_ccusto
     End Sub
 
     Private Sub dbg_ccusto_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_ccusto.CellMouseDoubleClick
-        vPesquisa0 = dbg_ccusto.Item(0, dbg_ccusto.CurrentRow.Index).Value
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = dbg_ccusto.Item(0, e.RowIndex).Value
         frm_cad_ccusto.txt_codigo.Text = vPesquisa0
         frm_cad_ccusto.txt_codigo.Focus()
         Me.Close()
