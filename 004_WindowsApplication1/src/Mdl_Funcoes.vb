@@ -25,6 +25,7 @@ Module Mdl_Funcoes
         Resto = qt_necessario - tamanho
 
         If Not Resto <= 0 Then
+            Formata_campo_str = StrDup(Resto, valor_preencher) & Valor
         Else
             ' Keeps the rightmost qt_necessario characters, e.g. 8 and "1234567890" give
             ' "34567890".
