@@ -815,6 +815,7 @@ Module Mdl_NFe
         ' Settings live under the current user's hive, so each Windows user on the machine gets a
         ' separate copy. The key is created when it is missing.
         regKey = Registry.CurrentUser.OpenSubKey("nfe", True)
+        If regKey IsNot Nothing Then regKey.Close()
         regKey = Registry.CurrentUser.OpenSubKey("nfe", True)
         If regKey Is Nothing Then
             regKey = Registry.CurrentUser.CreateSubKey("nfe")
@@ -854,7 +855,7 @@ Module Mdl_NFe
         regKey.SetValue("TipoDanfe", 1)
 
         regKey.SetValue("TotalizarCfop", 0)
-        regKey.SetValue("DataPacketFormSeg", sPath + "\\nfe\\NFeFormSeguranca.xtr")
+        regKey.SetValue("DataPacketFormSeg", sPath + "\nfe\NFeFormSeguranca.xtr")
         ' The web service addresses depend on two things: the environment picks the production or
         ' homologation host, and VerProc picks the service set.
         If NFE.IDE.tpAmb = Type_Ambiente.Producao Then
@@ -882,7 +883,7 @@ Module Mdl_NFe
 
                 regKey.SetValue("NfeRetRecepcao", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nferetrecepcao2.asmx")
                 regKey.SetValue("NfeStatusServico", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nfestatusservico2.asmx")
-                regKey.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro.asmx")
+                regKey.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro2.asmx")
 
 
             End If
@@ -909,6 +910,7 @@ Module Mdl_NFe
 
             End If
         End If
+        regKey.Close()
 
     End Sub
 
