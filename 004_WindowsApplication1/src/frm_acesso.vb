@@ -122,6 +122,7 @@ Public Class frm_acesso
                     Else
                         MsgBox("Usuário não encontrado", MsgBoxStyle.Information, "Informação")
                     End If
+                    .Close()
                 End With
             Else
                 MsgBox("Informe a senha.", MsgBoxStyle.Information, "Informação.")
