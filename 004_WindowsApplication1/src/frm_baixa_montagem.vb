@@ -24,7 +24,10 @@ Public Class frm_baixa_montagem
     End Function
 
     Private Sub Baixar_Montagem()
-        If txt_id_montagem.Text <> "" Then
+        If txt_id_montagem.Text <> "" And txt_id_interno.Text = "" Then
+            txt_id_montagem_LostFocus(txt_id_montagem, System.EventArgs.Empty)
+        End If
+        If txt_id_montagem.Text <> "" And txt_id_interno.Text <> "" Then
 
             ' Decimal commas become dots before storing, and every save sets pago_comissao back to
             ' 'Nao'.
@@ -100,7 +103,7 @@ Public Class frm_baixa_montagem
             TB = New ADODB.Recordset
             With TB
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                .Open("Select * from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
+                .Open("Select * from venda_b where id_interno = '" & CInt(Val(txt_id_interno.Text)) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
                 If .RecordCount > 0 Then
                     txt_valor_bruto.Text = Format(.Fields("valor_total").Value, "##0.00")
                 End If
