@@ -54,7 +54,7 @@ Public Class frm_cad_assistencia_nfe
             txt_chave.Focus()
             Exit Sub
         ElseIf txt_protocolo.Text = "" Then
-            MsgBox("Protocolo não informado.", MsgBoxStyle.MsgBoxHelp, "Informação.")
+            MsgBox("Protocolo não informado.", MsgBoxStyle.Information, "Informação.")
             txt_protocolo.Focus()
             Exit Sub
         End If
@@ -118,7 +118,7 @@ Public Class frm_cad_assistencia_nfe
             Exit Sub
         End If
 
-        Ret = NF.NfeInutilizacao(2012, txt_Nf1.Text, Txt_NF2.Text, txt_motivo.Text)
+        Ret = NF.NfeInutilizacao(Date.Today.Year, txt_Nf1.Text, Txt_NF2.Text, txt_motivo.Text)
 
         Dado = Ret.Split("#")
 
@@ -131,12 +131,12 @@ Public Class frm_cad_assistencia_nfe
 
     Private Sub txt_Nf1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Nf1.LostFocus
         ' Pads the start number to nine digits, e.g. "123" becomes "000000123"; longer text is
-        ' left as is. An empty box also becomes nine zeros, so the empty check in Inutilizar_NFe
-        ' passes once focus has left it.
-        txt_Nf1.Text = txt_Nf1.Text.PadLeft(9, "0")
+        ' left as is. An empty box stays empty, so the empty check in Inutilizar_NFe still
+        ' catches it.
+        If txt_Nf1.Text <> "" Then txt_Nf1.Text = txt_Nf1.Text.PadLeft(9, "0")
     End Sub
 
     Private Sub Txt_NF2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_NF2.LostFocus
-        Txt_NF2.Text = Txt_NF2.Text.PadLeft(9, "0")
+        If Txt_NF2.Text <> "" Then Txt_NF2.Text = Txt_NF2.Text.PadLeft(9, "0")
     End Sub
 End Class
