@@ -31,7 +31,7 @@ Partial Public Class frm_cad_atendimento
                 If TB.Fields("na_vez").Value = "Sim" Then
                     lbl_id_usuario.Text = TB.Fields("id_usuario").Value 'Preenche a label do ID do usuario na vez.
                     lbl_nome_usuario.Text = TB.Fields("nome").Value 'Preenche a label Nome do usuario na vez.
-                    Exit Sub
+                    Exit Do
                 End If
                 TB.MoveNext()
             Loop
@@ -299,10 +299,11 @@ Partial Public Class frm_cad_atendimento
                                             ' id order. With ids 3, 5 and 8 and 5 on turn, 5 is
                                             ' set to 'Nao' and 8 to 'Sim'.
                                             TBPesq.MoveNext()
+                                            If TBPesq.EOF Then TBPesq.MoveFirst()
                                             vPesquisa3 = TBPesq.Fields("id_usuario").Value
                                             sql = "update usuario set na_vez = 'Sim' where id_usuario = ?"
                                             Comando_Sql(sql, vPesquisa3).Execute() 'assim é a que funciona
-                                            Exit Sub
+                                            Exit Do
                                         End If
                                         TBPesq.MoveNext()
                                     Loop
