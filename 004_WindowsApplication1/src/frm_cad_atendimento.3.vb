@@ -1,6 +1,8 @@
 Partial Public Class frm_cad_atendimento
     Inherits System.Windows.Forms.Form
 
+    Private vErroGravacao As Boolean
+
 
     Private Sub txt_km_inicial_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_km_inicial.LostFocus
         ' The check runs only when both distances are filled. Focus returns to the initial
@@ -91,22 +93,31 @@ Final:
                                                 ' saved, and TB is closed before
                                                 ' Gravar_Rastreamento, which reassigns the shared TB
                                                 ' to a new recordset.
+                                                vErroGravacao = False
                                                 Call Criar_Pasta()
                                                 Call Rotina_Gravar()
                                                 TB.Close()
+                                                If vErroGravacao Then
+                                                    txt_id_atendimento.Text = ""
+                                                    Exit Sub
+                                                End If
                                                 Call Gravar_Rastreamento()
                                             Else
                                                 TB = New ADODB.Recordset
                                                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                                                 TB.Open("Select * from atendimento where id_atendimento = '" & Escapar_Sql(txt_id_atendimento.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                                                vErroGravacao = False
                                                 If TB.RecordCount > 0 Then
                                                     ' The update runs only when the typed id already
-                                                    ' exists. Otherwise nothing is written to
-                                                    ' atendimento, but the tracking row is still written
-                                                    ' and the form is cleared.
+                                                    ' exists. Otherwise nothing is written and the
+                                                    ' typed values stay on the form.
                                                     Call Rotina_Alterar()
+                                                Else
+                                                    MsgBox("Registro não encontrado.", vbInformation, "Informação.")
+                                                    vErroGravacao = True
                                                 End If
                                                 TB.Close()
+                                                If vErroGravacao Then Exit Sub
                                                 Call Gravar_Rastreamento()
                                             End If
                                             ' These globals are captured before limpar_form
@@ -190,9 +201,9 @@ Final:
     End Sub
     Private Sub Rotina_Gravar()
 
-        ' Any error jumps to TrataErro and returns silently. If the atendimento insert fails, the
-        ' historico row is skipped, and Rotina_Salvar still goes on to tracking, the pdf path and
-        ' clearing the form.
+        ' Any error jumps to TrataErro, which shows it and flags the failure. If the atendimento
+        ' insert fails, the historico row is skipped, and Rotina_Salvar stops before tracking, the
+        ' pdf path and clearing the form.
         On Error GoTo TrataErro
 
         ' New leads always start with status 'Aberto', which is the only status Rotina_Perda and
@@ -224,6 +235,8 @@ Final:
 
         Exit Sub
 TrataErro:
+        MsgBox(Err.Description, 16, "Erro.")
+        vErroGravacao = True
         Exit Sub
 
     End Sub
@@ -254,6 +267,8 @@ TrataErro:
         Exit Sub
 
 TrataErro:
+        MsgBox(Err.Description, 16, "Erro.")
+        vErroGravacao = True
         Exit Sub
 
     End Sub
