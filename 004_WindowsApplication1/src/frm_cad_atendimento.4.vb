@@ -151,6 +151,7 @@ Partial Public Class frm_cad_atendimento
                     TBPesq.MoveNext()
                 Loop
             End If
+            TBPesq.Close()
 
         End If
     End Sub
@@ -174,11 +175,13 @@ Partial Public Class frm_cad_atendimento
                             vPesquisa3 = TBPesq.Fields("id_usuario").Value
                             sql = "update usuario set na_vez = 'Sim' where id_usuario = ?"
                             criar_comando(sql, vPesquisa3).Execute()
+                            TBPesq.Close()
                             Exit Sub
 
                         Else
                             MsgBox("Senha inválida", MsgBoxStyle.Critical, "Erro")
                             txt_senha.Text = ""
+                            TBPesq.Close()
                             Exit Sub
                         End If
                     End If
