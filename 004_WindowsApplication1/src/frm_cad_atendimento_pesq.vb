@@ -31,7 +31,7 @@ Public Class frm_cad_atendimento_pesq
     dbg_atendimento.Columns(7).Width = 110 ' celular
 
     Carregar_Grid()
-    Carrega_Linha_Pesquisa()
+    If Not TB.EOF Then Carrega_Linha_Pesquisa()
 
   End Sub
 
@@ -45,6 +45,7 @@ Public Class frm_cad_atendimento_pesq
     lbl_qtde_projetos_em_aberto.Text = "0,00"
     lbl_valores_projetos_em_aberto.Text = "0,00"
 
+    If TB IsNot Nothing AndAlso TB.State <> ObjectStateEnum.adStateClosed Then TB.Close()
     TB = New Recordset
     ' 3 is adUseClient. A client cursor gives a real RecordCount, which the > 0 check relies on.
     TB.CursorLocation = 3
@@ -97,7 +98,6 @@ Public Class frm_cad_atendimento_pesq
       vSoma_Total = vSoma_Total + TB.Fields("perspectiva_investimento").Value
       lbl_qtde_projetos_em_aberto.Text = vContador
       lbl_valores_projetos_em_aberto.Text = (Format(vSoma_Total, "##0.00")).ToString
-      lbl_qtde_projetos_em_aberto.Text = CInt(lbl_qtde_projetos_em_aberto.Text) - 1
     End If
 
     dbg_atendimento.Rows.Add(x)
@@ -151,6 +151,7 @@ Public Class frm_cad_atendimento_pesq
       lbl_qtde_projetos_em_aberto.Text = "0,00"
       lbl_valores_projetos_em_aberto.Text = "0,00"
       dbg_atendimento.Rows.Clear()
+      If TB IsNot Nothing AndAlso TB.State <> ObjectStateEnum.adStateClosed Then TB.Close()
       TB = New Recordset
       TB.CursorLocation = 3
       ' Matches every name that sorts at or after the typed text, not only names starting with it,
@@ -183,6 +184,7 @@ Public Class frm_cad_atendimento_pesq
       lbl_qtde_projetos_em_aberto.Text = "0,00"
       lbl_valores_projetos_em_aberto.Text = "0,00"
       dbg_atendimento.Rows.Clear()
+      If TB IsNot Nothing AndAlso TB.State <> ObjectStateEnum.adStateClosed Then TB.Close()
       TB = New Recordset
       TB.CursorLocation = 3
       TB.Open("Select * from atendimento where nome_cliente >= '" & Texto_Sql(txt_pesquisa.Text) & "' and status = '" & Texto_Sql(cmb_status.Text) & "' order by nome_cliente", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -231,7 +233,6 @@ Public Class frm_cad_atendimento_pesq
       vSoma_Total = vSoma_Total + TB.Fields("perspectiva_investimento").Value
       lbl_qtde_projetos_em_aberto.Text = vContador
       lbl_valores_projetos_em_aberto.Text = (Format(vSoma_Total, "##0.00")).ToString
-      lbl_qtde_projetos_em_aberto.Text = CInt(lbl_qtde_projetos_em_aberto.Text) - 1
     End If
 
     dbg_atendimento.Rows.Add(x)
@@ -240,6 +241,7 @@ Public Class frm_cad_atendimento_pesq
 
   Private Sub dbg_atendimento_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_atendimento.CellMouseDoubleClick
     On Error Resume Next
+    If dbg_atendimento.CurrentRow Is Nothing Then Exit Sub
     ' Column 0 holds id_atendimento.
     vPesquisa0 = dbg_atendimento.Item(0, dbg_atendimento.CurrentRow.Index).Value
 
