@@ -26,9 +26,13 @@ Public Class frm_cad_baixa_varios_titulos_cr
         ' An empty customer range falls back to 000000–999999, which covers every six-digit code.
         If txt_cliente_inicial.Text = "" Then
             txt_cliente_inicial.Text = "000000"
+        Else
+            txt_cliente_inicial.Text = txt_cliente_inicial.Text.PadLeft(6, "0")
         End If
         If txt_cliente_final.Text = "" Then
             txt_cliente_final.Text = "999999"
+        Else
+            txt_cliente_final.Text = txt_cliente_final.Text.PadLeft(6, "0")
         End If
         Carregar_Grid()
     End Sub
@@ -70,6 +74,7 @@ Public Class frm_cad_baixa_varios_titulos_cr
         Else
             Rotina_Limpar()
         End If
+        TB.Close()
     End Sub
 
     Private Sub frm_cad_baixa_varios_titulos_cr_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
