@@ -201,11 +201,13 @@ Public Class frm_cad_banco
             If TB.RecordCount > 0 Then
                 Call Atualizar_Form()
             End If
+            TB.Close()
         End If
         On Error GoTo 0
         Exit Sub
 
 Erro:
+        If TB IsNot Nothing AndAlso TB.State = 1 Then TB.Close()
         MsgBox("Dado inválido.", MsgBoxStyle.Critical, "Erro.")
         txt_id_banco.Focus()
 
