@@ -59,13 +59,13 @@ Public Class frm_cad_carro
     End Sub
 
     Private Sub Atualizar_Form()
-        ' Any field that fails to convert is skipped, and its box keeps its earlier text while the
-        ' other fields are still copied.
+        ' A null model or km shows as an empty box. Any other field that fails to convert is
+        ' skipped, and its box keeps its earlier text while the other fields are still copied.
         On Error Resume Next
 
         txt_placa.Text = TB.Fields.Item("placa").Value
-        txt_modelo.Text = TB.Fields.Item("modelo").Value
-        txt_km_rodado.Text = TB.Fields.Item("km").Value
+        txt_modelo.Text = TB.Fields.Item("modelo").Value & ""
+        txt_km_rodado.Text = TB.Fields.Item("km").Value & ""
 
     End Sub
 
