@@ -54,6 +54,7 @@ Public Class frm_cad_ccusto
                 txt_descricao.Text = ""
                 txt_perc_comissao.Text = ""
             End If
+            TB.Close()
         End If
         On Error GoTo 0
         Exit Sub
@@ -67,6 +68,7 @@ Erro:
     End Sub
     Private Sub Rotina_Salvar()
         If txt_codigo.Text <> "" Then
+            txt_codigo.Text = Format(txt_codigo.Text.PadLeft(6, "0"c), "")
             If txt_descricao.Text <> "" Then
                 If txt_perc_comissao.Text = "" Then
                     txt_perc_comissao.Text = "0,00"
