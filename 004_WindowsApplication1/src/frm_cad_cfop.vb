@@ -86,6 +86,7 @@ Public Class frm_cad_cfop
                 txt_descricao.Text = ""
                 txt_financeiro.Text = ""
             End If
+            TB.Close()
         End If
         On Error GoTo 0
         Exit Sub
