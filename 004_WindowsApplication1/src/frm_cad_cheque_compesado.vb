@@ -2,6 +2,7 @@ Public Class frm_cad_cheque_compesado
 
     Private Sub frm_cad_cheque_compesado_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
+            Call txt_id_titulo_LostFocus(txt_id_titulo, System.EventArgs.Empty)
             Call Rotina_Salvar()
         ElseIf e.KeyCode = Keys.F5 Then
             Call limpar_form()
