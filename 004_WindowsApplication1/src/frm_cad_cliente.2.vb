@@ -41,11 +41,11 @@ Partial Public Class frm_cad_cliente
         ' The upper bound is 1, so the array has two elements: a blank entry and "Brasil".
         Dim Lista(1) As String
         Lista(0) = " " : Lista(1) = "Brasil"
-        ' All three combos share this one array as DataSource. Under the form's BindingContext
-        ' they share one CurrencyManager, so choosing a country in one moves the others too.
+        ' Each combo gets its own copy of this array as DataSource, so under the form's
+        ' BindingContext each has its own CurrencyManager and moves independently.
         cmb_pais.DataSource = Lista
-        cmb_pais_cobranca.DataSource = Lista
-        cmb_pais_profissional.DataSource = Lista
+        cmb_pais_cobranca.DataSource = Lista.Clone()
+        cmb_pais_profissional.DataSource = Lista.Clone()
     End Sub
 
     Private Function Comando_Parametro(ByVal sql As String, ByVal valor As String) As ADODB.Command
