@@ -48,13 +48,15 @@ Partial Public Class frm_cad_cliente
         cmb_pais_profissional.DataSource = Lista.Clone()
     End Sub
 
-    Private Function Comando_Parametro(ByVal sql As String, ByVal valor As String) As ADODB.Command
+    Private Function Comando_Parametro(ByVal sql As String, ByVal ParamArray valores() As String) As ADODB.Command
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = Conexao
         cmd.CommandText = sql
-        ' The value goes in as a parameter rather than being joined into the SQL text. Its size is
+        ' Each value goes in as a parameter rather than being joined into the SQL text. Its size is
         ' at least 1, so "" gets size 1 and an 11-digit CPF gets size 11.
-        cmd.Parameters.Append(cmd.CreateParameter("valor", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(valor)), valor))
+        For Each valor As String In valores
+            cmd.Parameters.Append(cmd.CreateParameter("valor", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(valor)), valor))
+        Next
         Return cmd
     End Function
 

@@ -11,11 +11,15 @@ Partial Public Class frm_cad_cliente
     End Function
 
     ''' <summary>
-    ''' Any non-empty text goes through CDbl, so non-numeric text raises here with no handler. Both
+    ''' Non-numeric text is reported and cleared, and any other non-empty text goes through CDbl. Both
     ''' CDbl and "#0.00" follow the current culture. Under a comma-decimal culture, "1234,5" becomes
     ''' "1234,50".
     ''' </summary>
     Private Sub txt_outras_rendas_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_outras_rendas.LostFocus
+        If txt_outras_rendas.Text <> "" AndAlso Not IsNumeric(txt_outras_rendas.Text) Then
+            MsgBox("Dado inválido", vbCritical + vbOKOnly, "Erro.")
+            txt_outras_rendas.Text = ""
+        End If
         If txt_outras_rendas.Text <> "" Then
             Dim IndiceString As Double = CDbl(txt_outras_rendas.Text)
             txt_outras_rendas.Text = IndiceString.ToString("#0.00")
@@ -52,7 +56,7 @@ Partial Public Class frm_cad_cliente
     ''' index 0, so it becomes the selected state when the list is bound.
     ''' </summary>
     Private Sub Carregar_Estado()
-        Dim vetor_estado(24) As String
+        Dim vetor_estado(26) As String
         vetor_estado(0) = "SP"
         vetor_estado(1) = "AC"
         vetor_estado(2) = "AL"
@@ -78,10 +82,12 @@ Partial Public Class frm_cad_cliente
         vetor_estado(22) = "SC"
         vetor_estado(23) = "SE"
         vetor_estado(24) = "TO"
+        vetor_estado(25) = "AP"
+        vetor_estado(26) = "PB"
         cmb_uf.DataSource = vetor_estado
     End Sub
     Private Sub Carregar_Estado_Cobranca()
-        Dim vetor_estado(24) As String
+        Dim vetor_estado(26) As String
         vetor_estado(0) = "SP"
         vetor_estado(1) = "AC"
         vetor_estado(2) = "AL"
@@ -107,11 +113,13 @@ Partial Public Class frm_cad_cliente
         vetor_estado(22) = "SC"
         vetor_estado(23) = "SE"
         vetor_estado(24) = "TO"
+        vetor_estado(25) = "AP"
+        vetor_estado(26) = "PB"
         cmb_uf_cobranca.DataSource = vetor_estado
     End Sub
 
     Private Sub Carregar_Estado_Profissional()
-        Dim vetor_estado(24) As String
+        Dim vetor_estado(26) As String
         vetor_estado(0) = "SP"
         vetor_estado(1) = "AC"
         vetor_estado(2) = "AL"
@@ -137,6 +145,8 @@ Partial Public Class frm_cad_cliente
         vetor_estado(22) = "SC"
         vetor_estado(23) = "SE"
         vetor_estado(24) = "TO"
+        vetor_estado(25) = "AP"
+        vetor_estado(26) = "PB"
         cmb_uf_profissional.DataSource = vetor_estado
     End Sub
 
@@ -223,9 +233,9 @@ Partial Public Class frm_cad_cliente
         If cmb_cidade.Text <> "" Then
             TB = New ADODB.RecordsetClass
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            ' The match is by municipality name alone, not by UF. If several rows share the name,
+            ' The match is by municipality name within the chosen UF. If several rows share the name,
             ' MoveFirst takes the first one's code.
-            TB.Open("Select * from bacen where municipio = '" & Texto_Sql(cmb_cidade.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open(Comando_Parametro("Select * from bacen where municipio = ? and uf = ?", cmb_cidade.Text, cmb_uf.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_cod_municipio.Text = TB.Fields.Item("codigo").Value
@@ -336,12 +346,13 @@ Partial Public Class frm_cad_cliente
             TB.Open("Select * from transportadora where razao_social_transportadora = '" & Texto_Sql(cmb_transportadora.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
-                ' When the lookup fails, the carrier name is cleared but txt_codigo_transportadora
-                ' keeps its previous value.
+                ' When the lookup fails, the carrier name and txt_codigo_transportadora are
+                ' both cleared.
                 txt_codigo_transportadora.Text = TB.Fields.Item("id_transportadora").Value
             Else
                 MsgBox("Registro não encontrado.", vbCritical + vbOKOnly, "Erro.")
                 cmb_transportadora.Text = ""
+                txt_codigo_transportadora.Text = ""
             End If
             TB.Close()
         End If
@@ -401,6 +412,9 @@ Partial Public Class frm_cad_cliente
 ' Any runtime error in the lookup lands here and returns focus to the code field.
 Erros:
 
+        If Not TB Is Nothing AndAlso (TB.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then
+            TB.Close()
+        End If
         MsgBox("Dado inválido", vbCritical + vbOKOnly, "Erro.")
         txt_id_cliente.Focus()
 
