@@ -138,7 +138,8 @@ Partial Public Class frm_cad_cliente
     End Sub
     Private Sub cmb_cliente_relacionado_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_cliente_relacionado.LostFocus
 
-        ' An empty box skips the lookup and leaves the code field unchanged.
+        ' The code field is cleared first. An empty box skips the lookup and leaves it empty.
+        txt_id_cliente_relacionado.Text = ""
         If cmb_cliente_relacionado.Text <> "" Then
 
             Dim cmd As New Command
@@ -153,7 +154,7 @@ Partial Public Class frm_cad_cliente
             If TB.RecordCount > 0 Then
 
                 ' If several customers share this name, the first row's id_cliente is used. If
-                ' none match, the previous code is kept.
+                ' none match, the code field stays empty.
                 txt_id_cliente_relacionado.Text = TB("id_cliente").Value
 
             End If
