@@ -1,5 +1,7 @@
 Public Class frm_cad_cobranca_cliente
 
+    Private gravacao_ok As Boolean
+
     Private Sub frm_cad_cobranca_cliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview is set on the form, so these keys arrive here before the focused control gets
@@ -29,9 +31,9 @@ Public Class frm_cad_cobranca_cliente
 
             If txt_observacao.Text <> "" Then
                 ' Gravar_Bd traps its own errors and returns normally, so the form is cleared here
-                ' whether or not the insert succeeded.
+                ' only when the insert succeeded.
                 Call Gravar_Bd()
-                Call limpar_form()
+                If gravacao_ok Then Call limpar_form()
             Else
 
                 MsgBox("Informe observacao da cobrança.", MsgBoxStyle.Critical, "Erro.")
@@ -43,7 +45,7 @@ Public Class frm_cad_cobranca_cliente
 
         Else
             MsgBox("Informe o código do cliente.", MsgBoxStyle.Critical, "Erro.")
-            txt_codigo.Focus()
+            cmb_id_cliente.Focus()
             Exit Sub
         End If
 
@@ -64,11 +66,14 @@ Public Class frm_cad_cobranca_cliente
 
         On Error GoTo Erro_Gravacao
 
+        gravacao_ok = False
+
         ' Dates are written as yyyy-MM-dd, the form MySQL accepts for date literals. The call date
         ' comes from the system clock (Now.Date), not from dt_hoje.
         sql = "insert into cobranca_cliente (id_cliente,data_cobranca,ligar_em,observacao) values ('" & Texto_Sql(txt_codigo.Text) & "', '" & Format(Now.Date, "yyyy-MM-dd") & "','" & Format(dt_voltar_ligar.Value, "yyyy-MM-dd") & "','" & Texto_Sql(txt_observacao.Text) & "')"
         Debug.Print(sql)
         Conexao.Execute(sql)
+        gravacao_ok = True
 
         Exit Sub
 
@@ -178,6 +183,11 @@ Erro_Gravacao:
 
                 txt_telefones.Text = TB.Fields("telefone_1").Value & " - " & TB.Fields("telefone_2").Value
 
+
+            Else
+
+                txt_codigo.Text = ""
+                txt_telefones.Text = ""
 
             End If
 
@@ -291,14 +301,14 @@ Erro_Gravacao:
 
     End Sub
 
-    Private Sub dbg_cobrancas_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dbg_cobrancas.CellFormatting
+    Private Sub dbg_cobrancas_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dbg_titulos.CellFormatting
 
         Dim coluna As String = dbg_titulos.Columns(e.ColumnIndex).Name
 
-        If coluna = "Vencimento" Then
+        If coluna = "vencimento" Then
 
 
-            If CDate(e.Value.ToString) > Now.Date Then
+            If IsDate(e.Value) AndAlso CDate(e.Value) > Now.Date Then
 
                 dbg_titulos(e.ColumnIndex, e.RowIndex).Style.ForeColor = Color.Red
 
