@@ -1,6 +1,10 @@
 Imports ADODB
 Public Class frm_cad_comissao_variavel
 
+    Private Sub frm_cad_comissao_variavel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.KeyPreview = True
+    End Sub
+
     Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
@@ -104,7 +108,8 @@ Public Class frm_cad_comissao_variavel
     Private Sub Rotina_Excluir()
 
         If txt_id.Text <> "" Then
-            Conexao.Execute("delete from comissao_variavel where id = '" & CInt(txt_id.Text) & "'")
+            Conexao.Execute("delete from comissao_variavel where id_codigo = '" & CInt(txt_id.Text) & "'")
+            Rotina_LImpar()
         Else
             MsgBox("Escolha um registro para excluir", MsgBoxStyle.MsgBoxHelp, "Erro.")
         End If
