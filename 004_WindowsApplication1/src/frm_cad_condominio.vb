@@ -77,6 +77,7 @@ Public Class frm_cad_condominio
         txt_id_condominio.Text = ""
         txt_condominio.Text = ""
         rtb_descricao.Text = ""
+        txt_caminho.Text = ""
         PCT_PLANTA.ImageLocation = ""
     End Sub
 #End Region
@@ -199,15 +200,16 @@ Public Class frm_cad_condominio
 
             Atualizar_Form()
 
-            TB.Close()
-
         End If
+
+        TB.Close()
 
         On Error GoTo 0
 
         Exit Sub
 
 L0:
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         MsgBox("Dado inválido.", MsgBoxStyle.Critical, "Erro.")
         txt_id_condominio.Focus()
 
