@@ -57,7 +57,7 @@ Public Class frm_cad_conta_contabil
         If txt_id_historico_conta.Text = "" Then
             MsgBox("Informe o histórico de conta.", MsgBoxStyle.Information, "Informação.")
 
-            cmb_descricao_historico_conta.Show()
+            cmb_descricao_historico_conta.Focus()
 
             Exit Sub
         End If
@@ -181,6 +181,7 @@ Public Class frm_cad_conta_contabil
 
             Else
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
+                txt_id_historico_conta.Text = ""
 
             End If
 
@@ -217,8 +218,12 @@ Public Class frm_cad_conta_contabil
     ''' Reads the current row of TB, so it must run before the caller closes that recordset.
     ''' </summary>
     Private Sub Atualizar_Form()
-        ' A field that cannot be assigned is skipped, and that control keeps whatever text it
-        ' already had.
+        ' A field that cannot be assigned is skipped, and that control is left empty.
+        txt_descricao_conta_contabil.Text = ""
+        txt_id_historico_conta.Text = ""
+        cmb_descricao_historico_conta.Text = ""
+        cmb_sim_nao.Text = ""
+        cmb_tipo_despesa.Text = ""
         On Error Resume Next
 
         txt_id_conta_contabil.Text = TB.Fields("id_conta_contabil").Value
