@@ -27,9 +27,9 @@ Public Class frm_cad_conta_corrente
         ' can report -1, which would break the "> 0" and "= 0" checks below.
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from conta_corrente", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        cmb_id_conta.Items.Clear()
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            cmb_id_conta.Items.Clear()
             ' The blank first entry lets the user pick "no account" from the list.
             cmb_id_conta.Items.Add("")
             Do While TB.EOF = False
@@ -97,6 +97,7 @@ Public Class frm_cad_conta_corrente
                 ' refuses to save while this box is empty.
                 txt_id_banco.Text = TB.Fields("id_banco").Value
             Else
+                txt_id_banco.Text = ""
                 MsgBox("Pesquisa não encontrada.", 64, "Informação.")
                 cmb_descricao_banco.Focus()
             End If
@@ -225,6 +226,7 @@ Public Class frm_cad_conta_corrente
     Private Sub Rotina_Excluir()
         If cmb_id_conta.Text <> "" Then
             Conexao.Execute("delete from conta_corrente where id_conta = '" & Texto_Sql(cmb_id_conta.Text) & "'")
+            Carregar_Conta_Corrente()
             Rotina_Limpar()
         Else
             MsgBox("Informe qual conta será excluída.", 64, "Informação.")
