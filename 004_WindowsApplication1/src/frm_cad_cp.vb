@@ -148,6 +148,8 @@ Public Class frm_cad_cp
 
             End If
 
+            TB.Close()
+
         End If
 
     End Sub
@@ -184,6 +186,8 @@ Public Class frm_cad_cp
                 TB.MoveFirst()
                 Call Atualizar_Form()
             End If
+
+            TB.Close()
 
         End If
         On Error GoTo 0
@@ -411,6 +415,8 @@ Pot_Err:
 
             Loop
         End If
+
+        TB.Close()
 
     End Sub
 End Class
