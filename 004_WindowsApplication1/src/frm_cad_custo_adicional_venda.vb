@@ -126,6 +126,10 @@ Public Class frm_cad_custo_adicional_venda
             Else
                 MsgBox("Venda não encontrada.", MsgBoxStyle.Information, "Erro.")
                 txt_id_venda.Text = ""
+                txt_id_cliente.Text = ""
+                txt_razao_cliente.Text = ""
+                txt_custo_anterior.Text = "0,00"
+                txt_valor_venda.Text = "0,00"
                 txt_id_venda.Focus()
             End If
             TB.Close()
@@ -226,8 +230,8 @@ Public Class frm_cad_custo_adicional_venda
             Exit Sub
         End If
 
-        ' The cost is written as an absolute value: the sale's cost loaded at lookup plus this
-        ' entry, e.g. 10,00 + 15,00 = 25.00. Clearing the form after saving forces a fresh lookup,
+        ' The sale's cost is raised in the database by this entry, e.g. 10,00 + 15,00 = 25.00.
+        ' Clearing the form after saving forces a fresh lookup,
         ' so the next addition starts from the stored figure.
         vSoma_Total = CDbl(txt_custo_anterior.Text) + CDbl(txt_custo_adicionar.Text)
 
@@ -238,10 +242,10 @@ Public Class frm_cad_custo_adicional_venda
             cmb_descricao.Text, Replace(txt_quantidade.Text, ",", "."), _
             Replace(txt_valor_unitario.Text, ",", ".")).Execute()
 
-        sql = "update venda_a set custo_adicional = ? where id_venda = ?"
+        sql = "update venda_a set custo_adicional = custo_adicional + ? where id_venda = ?"
         ' Replace turns the culture-formatted Double into dot-decimal text, e.g. 25,5 becomes
         ' "25.5".
-        Criar_Comando(sql, Replace(vSoma_Total, ",", "."), txt_id_venda.Text).Execute()
+        Criar_Comando(sql, Replace(CDbl(txt_custo_adicionar.Text), ",", "."), txt_id_venda.Text).Execute()
 
         TB = New ADODB.Recordset
         TB.CursorLocation = 3
