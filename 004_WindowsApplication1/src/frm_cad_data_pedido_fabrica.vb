@@ -101,6 +101,8 @@ Public Class frm_cad_data_pedido_fabrica
                     txt_id_cliente.Text = .Fields("id_cliente").Value
                     txt_razao_cliente.Text = .Fields("razao_social").Value
                 Else
+                    txt_id_cliente.Text = ""
+                    txt_razao_cliente.Text = ""
                     MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
                 End If
                 .Close()
