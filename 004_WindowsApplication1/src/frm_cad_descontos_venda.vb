@@ -12,7 +12,7 @@ Public Class frm_cad_descontos_venda
     End Sub
 
     Private Sub txt_desconto_01_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_01.LostFocus
-        If txt_desconto_01.Text = "" Then
+        If txt_desconto_01.Text = "" OrElse Not IsNumeric(txt_desconto_01.Text) Then
             txt_desconto_01.Text = "0,00"
         Else
             Dim vTemp As Double = txt_desconto_01.Text
@@ -33,7 +33,7 @@ Public Class frm_cad_descontos_venda
     End Sub
 
     Private Sub txt_desconto_02_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_02.LostFocus
-        If txt_desconto_02.Text = "" Then
+        If txt_desconto_02.Text = "" OrElse Not IsNumeric(txt_desconto_02.Text) Then
             txt_desconto_02.Text = "0,00"
         Else
             Dim vTemp As Double = txt_desconto_02.Text
@@ -54,7 +54,7 @@ Public Class frm_cad_descontos_venda
     End Sub
 
     Private Sub txt_desconto_03_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_03.LostFocus
-        If txt_desconto_03.Text = "" Then
+        If txt_desconto_03.Text = "" OrElse Not IsNumeric(txt_desconto_03.Text) Then
             txt_desconto_03.Text = "0,00"
         Else
             Dim vTemp As Double = txt_desconto_03.Text
@@ -75,7 +75,7 @@ Public Class frm_cad_descontos_venda
     End Sub
 
     Private Sub txt_desconto_04_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_04.LostFocus
-        If txt_desconto_04.Text = "" Then
+        If txt_desconto_04.Text = "" OrElse Not IsNumeric(txt_desconto_04.Text) Then
             txt_desconto_04.Text = "0,00"
         Else
             Dim vTemp As Double = txt_desconto_04.Text
@@ -96,7 +96,7 @@ Public Class frm_cad_descontos_venda
     End Sub
 
     Private Sub txt_desconto_05_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_05.LostFocus
-        If txt_desconto_05.Text = "" Then
+        If txt_desconto_05.Text = "" OrElse Not IsNumeric(txt_desconto_05.Text) Then
             txt_desconto_05.Text = "0,00"
         Else
             Dim vTemp As Double = txt_desconto_05.Text
@@ -156,26 +156,32 @@ Public Class frm_cad_descontos_venda
             If CDbl(txt_desconto_01.Text) > TB("desconto_01").Value Then
                 MsgBox("Valor do desconto 01 não permitido.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Informação")
                 txt_desconto_01.Focus()
+                TB.Close()
                 Exit Sub
             End If
 
             If CDbl(txt_desconto_02.Text) > TB("desconto_02").Value Then
                 MsgBox("Valor do desconto 02 não permitido.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Informação")
                 txt_desconto_02.Focus()
+                TB.Close()
                 Exit Sub
             End If
 
             If CDbl(txt_desconto_03.Text) > TB("desconto_03").Value Then
                 MsgBox("Valor do desconto 03 não permitido.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Informação")
                 txt_desconto_03.Focus()
+                TB.Close()
                 Exit Sub
             End If
 
             If CDbl(txt_desconto_04.Text) > TB("desconto_04").Value Then
                 MsgBox("Valor do desconto 04 não permitido.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Informação")
                 txt_desconto_04.Focus()
+                TB.Close()
                 Exit Sub
             End If
+
+            TB.Close()
 
             sql = "update venda_a set desconto_01 = ?, desconto_02 = ?, desconto_03 = ?, desconto_04 = ?, desconto_05 = ? where id_venda = ?"
 
