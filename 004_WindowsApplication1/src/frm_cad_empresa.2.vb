@@ -108,11 +108,11 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     ''' <summary>
-    ''' Binds a fixed list of state abbreviations. Dim a(24) holds 25 entries, indexes 0 to 24. SP
+    ''' Binds a fixed list of state abbreviations. Dim a(26) holds 27 entries, indexes 0 to 26. SP
     ''' comes first, so it is the item shown when the combo is first bound.
     ''' </summary>
     Private Sub Carregar_Estado()
-        Dim a(24) As String
+        Dim a(26) As String
         a(0) = "SP"
         a(1) = "AC"
         a(2) = "AL"
@@ -138,6 +138,8 @@ Partial Public Class frm_cad_empresa
         a(22) = "SC"
         a(23) = "SE"
         a(24) = "TO"
+        a(25) = "AP"
+        a(26) = "PB"
         cmb_uf.DataSource = a
     End Sub
 
@@ -151,6 +153,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub cmb_uf_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_uf.LostFocus
         cmb_cidade.Items.Clear()
+        lbl_codigo_uf.Text = ""
         TB = New ADODB.Recordset
         ' A client-side cursor makes RecordCount hold the real row count. The > 0 test below
         ' depends on this.
@@ -158,8 +161,8 @@ Partial Public Class frm_cad_empresa
         ' Backslashes are doubled before quotes are doubled. In MySQL a backslash escapes the next
         ' character, so a trailing backslash left alone would escape the closing quote.
         TB.Open("Select * from bacen where uf = '" & Replace(Replace(cmb_uf.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        ' The state code is only written inside this loop. If bacen has no rows for the typed
-        ' state, or the text matches none of the branches, lbl_codigo_uf keeps its previous value.
+        ' The state code is cleared above and only written inside this loop. If bacen has no rows
+        ' for the typed state, or the text matches none of the branches, lbl_codigo_uf stays empty.
         If TB.RecordCount > 0 Then
             Do While Not TB.EOF
                 ' Each branch maps the abbreviation to its two-digit numeric code. For example,
@@ -235,9 +238,9 @@ Partial Public Class frm_cad_empresa
         If cmb_cidade.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            ' The match is on the municipality name only, not on the state. If the same name
-            ' exists in several states, the code is taken from whichever row comes first.
-            TB.Open("Select * from bacen where municipio = '" & Replace(Replace(cmb_cidade.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            ' The match is on the municipality name and the selected state, so a name that
+            ' exists in several states gives the code for the chosen state.
+            TB.Open("Select * from bacen where municipio = '" & Replace(Replace(cmb_cidade.Text, "\", "\\"), "'", "''") & "' and uf = '" & Replace(Replace(cmb_uf.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' The code goes both to the label, which Verificar_Preenchimento checks, and to
                 ' txt_codigo_municipio, so the two always agree after a lookup.
