@@ -147,6 +147,7 @@ Public Class frm_cad_equipe
                 txt_id_usuario.Text = TB.Fields("id_usuario").Value
             Else
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação")
+                txt_id_usuario.Text = ""
                 cmb_nome_usuario.Focus()
             End If
 
@@ -198,7 +199,9 @@ Public Class frm_cad_equipe
 
             ' Values follow the column list: team, user id, name.
             Criar_Comando(sql, txt_id_equipe.Text, txt_id_usuario.Text, cmb_nome_usuario.Text).Execute()
+            Dim vEquipe As String = txt_id_equipe.Text
             Call Rotina_Limpar()
+            txt_id_equipe.Text = vEquipe
             Carregar_Grid()
             txt_id_equipe.Focus()
         End If
