@@ -47,6 +47,7 @@ Public Class frm_cad_excluir_nf_entrada
             txt_n_nota.Focus()
             Exit Sub
         End If
+        txt_n_nota.Text = txt_n_nota.Text.PadLeft(9, "0"c)
         ' Each step runs as its own statement in this order, so a failure partway leaves the
         ' earlier deletes in place.
         sql = "delete from ct_pag where id_titulo = '" & Sql_Texto(txt_n_nota.Text) & "' and id_fornecedor = '" & Sql_Texto(txt_id_fornecedor.Text) & "'"
@@ -74,12 +75,13 @@ Public Class frm_cad_excluir_nf_entrada
                     End If
                 End If
 
-                ' From here to the end of this routine, runtime errors are skipped instead of
-                ' raised, including in the final item delete.
+                ' Only while opening the product lookup are runtime errors skipped; later steps
+                ' raise them.
                 On Error Resume Next
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBPesq.Open("Select * from produto where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                On Error GoTo 0
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
                     ' Stock was already reduced above, so the ledger's previous stock adds the
@@ -118,14 +120,17 @@ Public Class frm_cad_excluir_nf_entrada
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from fornecedor where razao_social = '" & Sql_Texto(cmb_fornecedor.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
-                ' The supplier id is set only here. If the name is not found, any previous id
-                ' stays in the box.
+                ' The supplier id is set only here. If the name is not found, the id is
+                ' cleared.
                 txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
             Else
+                txt_id_fornecedor.Text = ""
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
                 cmb_fornecedor.Focus()
             End If
             TB.Close()
+        Else
+            txt_id_fornecedor.Text = ""
         End If
     End Sub
 
