@@ -93,14 +93,19 @@ Public Class frm_cad_falta_funcionario
         TB = New ADODB.Recordset
         With TB
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(Comando("Select id_usuario from usuario where id_usuario = ?", txt_id_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            .Open(Comando("Select id_usuario from usuario where nome = ?", cmb_nome_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If .RecordCount > 0 Then
                 .MoveLast()
                 txt_id_usuario.Text = .Fields("id_usuario").Value()
 
+                ' Saves only when the name matched a user row.
+                Gravar_BD()
+            Else
+                MsgBox("Informe o nome do funcionário", MsgBoxStyle.Information, "Informação")
+                .Close()
+                cmb_nome_usuario.Focus()
+                Exit Sub
             End If
-            ' Saves whether or not the id matched a user row.
-            Gravar_BD()
             .Close()
         End With
 
