@@ -41,7 +41,8 @@ Module mAssinarXML
             docXML.Load(NomeArquivo)
             Dim qtdeTAG As Integer
             ' codret and resultado only feed the message box. With no match, the Item(0)
-            ' access below throws and this text is shown beside the exception.
+            ' access below throws and this text is shown beside the exception; a repeated tag
+            ' shows it alone and returns False.
             qtdeTAG = docXML.GetElementsByTagName(RefUri).Count
             If qtdeTAG = 0 Then
                 codret = 4
@@ -49,6 +50,8 @@ Module mAssinarXML
             ElseIf qtdeTAG > 1 Then
                 codret = 5
                 resultado = "A tag de assinatura " & RefUri.Trim() & " não é unica"
+                MsgBox(resultado)
+                Return False
             End If
 
             'cria o objeto SignedXml com base no objeto XML carregado
@@ -112,9 +115,7 @@ Module mAssinarXML
             Dim oFileStreamAssinatura As FileStream = New FileStream(strCaminhoSalvoAssinatura, FileMode.OpenOrCreate)
 
 
-            ' Encoding.Default is the machine's ANSI code page, so the saved bytes depend on
-            ' the Windows locale.
-            Dim strOuterXml_OBsolet As New StreamWriter(oFileStreamAssinatura, Encoding.Default)
+            Dim strOuterXml_OBsolet As New StreamWriter(oFileStreamAssinatura, New UTF8Encoding(False))
 
             ' WriteLine adds a line break after the root element, outside the signed content.
             strOuterXml_OBsolet.WriteLine(docXMLAssinado.OuterXml)
@@ -394,6 +395,7 @@ Module mAssinarXML
             ' validOnly True returns only certificates that pass chain validation, so an
             ' expired or untrusted one counts as no match.
             coll = store.Certificates.Find(X509FindType.FindBySerialNumber, strNumeroSerialCertificado, True)
+            store.Close()
 
 
 
