@@ -30,7 +30,7 @@ namespace nfec
 
             if (Nome == "")
             {
-                colecao2 = X509Certificate2UI.SelectFromCollection(colecao, "Selecionar Certificado", "xxxxxxx", X509SelectionFlag.SingleSelection);
+                colecao2 = X509Certificate2UI.SelectFromCollection(validos.Find(X509FindType.FindByKeyUsage, X509KeyUsageFlags.DigitalSignature, false), "Selecionar Certificado", "xxxxxxx", X509SelectionFlag.SingleSelection);
 
                 if (colecao2.Count == 0)
                 {
@@ -90,7 +90,7 @@ namespace nfec
 
             if (NroSerie == "")
             {
-                colecao2 = X509Certificate2UI.SelectFromCollection(colecao, "Certificado Digital", "Selecione o Certificado Digital para uso no aplicativo ", X509SelectionFlag.SingleSelection);
+                colecao2 = X509Certificate2UI.SelectFromCollection(validos.Find(X509FindType.FindByKeyUsage, X509KeyUsageFlags.DigitalSignature, false), "Certificado Digital", "Selecione o Certificado Digital para uso no aplicativo ", X509SelectionFlag.SingleSelection);
 
                 if (colecao2.Count == 0)
                 {
