@@ -58,9 +58,10 @@ Public Class Frm_Nfe
     End Sub
 
     Private Sub Btn_GerarLoteNFE_Click(sender As Object, e As EventArgs) Handles Btn_GerarLoteNFE.Click
-        ' InputBox returns a string. Cancel or non-numeric text fails the conversion to Integer
-        ' and raises an exception before any lot is built.
-        Dim nLote As Integer = InputBox("Numero do Lote")
+        ' InputBox returns a string. Cancel or non-numeric text leaves the handler before any lot
+        ' is built.
+        Dim nLote As Integer
+        If Not Integer.TryParse(InputBox("Numero do Lote"), nLote) Then Exit Sub
         Txt_Retorno.Text = NF.NFeGerar_Lote(nLote, Busca_Arquivo())
     End Sub
 
@@ -109,9 +110,8 @@ Public Class Frm_Nfe
 
     Private Sub Ambiente()
         Dim r As RegistryKey
-        ' The HKCU "nfe" key must already exist. OpenSubKey returns Nothing otherwise, and the
-        ' first SetValue then fails.
-        r = Registry.CurrentUser.OpenSubKey("nfe", True)
+        ' CreateSubKey opens the HKCU "nfe" key for writing, creating it when it does not exist.
+        r = Registry.CurrentUser.CreateSubKey("nfe")
 
         ' Points the six service entries at the SCAN homologation endpoints, overwriting whatever
         ' was stored.
@@ -122,6 +122,7 @@ Public Class Frm_Nfe
         r.SetValue("NfeRetRecepcao", "https://hom.nfe.fazenda.gov.br/SCAN/NfeRetRecepcao2/NfeRetRecepcao2.asmx")
         r.SetValue("NfeStatusServico", "https://hom.nfe.fazenda.gov.br/SCAN/NfeStatusServico2/NfeStatusServico2.asmx")
         Nfe_Servidor_Sefaz(r)
+        r.Close()
     End Sub
 
     Private Sub NFe_Scan_Click(sender As Object, e As EventArgs) Handles NFe_Scan.Click
