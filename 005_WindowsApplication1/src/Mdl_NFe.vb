@@ -673,7 +673,6 @@ Module Mdl_NFe
         Dim sPath As String = Application.StartupPath
 
         Dim k As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("nfe", True)
-        k = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("nfe", True)
 
         ' OpenSubKey returns Nothing when HKCU\nfe does not exist yet, so the key is created here.
         ' CreateSubKey returns it already open for writing.
@@ -711,7 +710,7 @@ Module Mdl_NFe
         k.SetValue("PathPrincipal", sPath)
         k.SetValue("TipoDanfe", 1)
         k.SetValue("TotalizarCfop", 0)
-        k.SetValue("DataPacketFormSeg", sPath & "\\nfe\\NFeFormSeguranca.xtr")
+        k.SetValue("DataPacketFormSeg", sPath & "\nfe\NFeFormSeguranca.xtr")
 
 
         If NFE.IDE.tpAmb = Type_Ambiente.Producao Then
@@ -734,7 +733,7 @@ Module Mdl_NFe
                 k.SetValue("NfeRecepcao", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nferecepcao2.asmx")
                 k.SetValue("NfeRetRecepcao", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nferetrecepcao2.asmx")
                 k.SetValue("NfeStatusServico", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nfestatusservico2.asmx")
-                k.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro.asmx")
+                k.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro2.asmx")
 
             End If
 
@@ -760,6 +759,7 @@ Module Mdl_NFe
 
         End If
         Nfe_Servidor_Sefaz(k)
+        k.Close()
 
     End Sub
 
