@@ -20,6 +20,7 @@ Public Class Frm_RegWin
             ' Ambiente is written from a Short, which SetValue stores as text, so CInt parses it
             ' back.
             Dim Ambiente As Int32 = CInt(Key_NFE.GetValue("Ambiente"))
+            Key_NFE.Close()
 
             Dim sb As New System.Text.StringBuilder
 
@@ -53,8 +54,6 @@ Public Class Frm_RegWin
             PATH = Application.StartupPath
 
             Dim Key_NFE As Microsoft.Win32.RegistryKey
-
-            Key_NFE = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("nfe", True)
 
             Key_NFE = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("nfe", True)
 
@@ -108,8 +107,7 @@ Public Class Frm_RegWin
             '///TOTALIZA CFOP NA PARTICIPAÇÃO DOS VALORES POR CFOP
             Key_NFE.SetValue("TotalizarCfop", 0)
 
-            ' Visual Basic has no backslash escapes, so this path holds doubled separators.
-            Key_NFE.SetValue("DataPacketFormSeg", PATH & "\\nfe\\NFeFormSeguranca.xtr")
+            Key_NFE.SetValue("DataPacketFormSeg", PATH & "\nfe\NFeFormSeguranca.xtr")
 
             'Fim - Config
 
@@ -126,7 +124,7 @@ Public Class Frm_RegWin
                 Key_NFE.SetValue("NfeRecepcao", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nferecepcao2.asmx")
                 Key_NFE.SetValue("NfeRetRecepcao", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nferetrecepcao2.asmx")
                 Key_NFE.SetValue("NfeStatusServico", "https://nfe.fazenda.sp.gov.br/nfeweb/services/nfestatusservico2.asmx")
-                Key_NFE.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro.asmx")
+                Key_NFE.SetValue("NfeConsultaNF", "https://nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro2.asmx")
 
             Else
                 Key_NFE.SetValue("NfeRecepcao", "https://homologacao.nfe.fazenda.sp.gov.br/nfeweb/services/nferecepcao2.asmx")
@@ -134,12 +132,12 @@ Public Class Frm_RegWin
                 Key_NFE.SetValue("NfeCancelamento", "https://homologacao.nfe.fazenda.sp.gov.br/nfeweb/services/nfecancelamento2.asmx")
                 Key_NFE.SetValue("NfeInutilizacao", "https://homologacao.nfe.fazenda.sp.gov.br/nfeweb/services/nfeinutilizacao2.asmx")
                 Key_NFE.SetValue("NfeStatusServico", "https://homologacao.nfe.fazenda.sp.gov.br/nfeweb/services/nfestatusservico2.asmx")
-                ' This file name ends in 2, unlike the production one.
                 Key_NFE.SetValue("NfeConsultaNF", "https://homologacao.nfe.fazenda.sp.gov.br/nfeWEB/services/cadconsultacadastro2.asmx")
                 Key_NFE.SetValue("NfeConsultaProtocolo", "https://homologacao.nfe.fazenda.sp.gov.br/nfeweb/services/nfeconsulta2.asmx")
 
             End If
             Nfe_Servidor_Sefaz(Key_NFE)
+            Key_NFE.Close()
 
         Catch tociso As Exception
 
