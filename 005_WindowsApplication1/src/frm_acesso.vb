@@ -114,6 +114,7 @@ Public Class frm_acesso
 				Else
 					MsgBox("Usuário não encontrado", MsgBoxStyle.Information, "Informação")
 				End If
+				TB.Close()
 
 			Else
 				MsgBox("Informe a senha.", MsgBoxStyle.Information, "Informação.")
