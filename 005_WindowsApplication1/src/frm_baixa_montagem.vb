@@ -34,7 +34,10 @@ Public Class frm_baixa_montagem
     End Function
 
     Private Sub Baixar_Montagem()
-        If txt_id_montagem.Text <> "" Then
+        If txt_id_montagem.Text <> "" And txt_id_interno.Text = "" Then
+            txt_id_montagem_LostFocus(txt_id_montagem, System.EventArgs.Empty)
+        End If
+        If txt_id_montagem.Text <> "" And txt_id_interno.Text <> "" Then
 
 
             ' Blank amounts become "0,00" so the comma-to-dot step below always sends a number.
@@ -72,8 +75,7 @@ Public Class frm_baixa_montagem
             sql = "update venda_b set vlr_montador = ?,servico_terminado = 'Sim'" &
                     ", data_montagem_terminada = ?, equipe_montagem = ?" &
                     " where id_interno = ?"
-            ' CInt then CStr drops leading zeros, e.g. "0042" becomes "42". Text that is not an
-            ' integer throws here, after montagem has already been updated.
+            ' CInt then CStr drops leading zeros, e.g. "0042" becomes "42".
             Criar_Comando(sql, Replace(txt_valor_comissao.Text, ",", "."), Format(dt_data_emissao.Value, "yyyy-MM-dd"), cmb_equipe_1.Text, CStr(CInt(txt_id_interno.Text))).Execute()
 
             TB = New ADODB.Recordset
@@ -187,7 +189,7 @@ Public Class frm_baixa_montagem
             If vSistema_Comissao_Montador = "Compra" Then
                 TB = New ADODB.Recordset
                 TB.CursorLocation = CursorLocationEnum.adUseClient
-                TB.Open("Select * from nf_compra_a where id_interno_venda = '" & CInt(txt_id_interno.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                TB.Open("Select * from nf_compra_a where id_interno_venda = '" & CInt(Val(txt_id_interno.Text)) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     txt_valor_bruto.Text = Format(TB.Fields("valor_total_produtos").Value, "##0.00")
                 End If
