@@ -46,7 +46,7 @@ Public Class frm_cad_assistencia_nfe
 
         If txt_protocolo.Text = "" Then
 
-            MsgBox("Protocolo não informado.", MsgBoxStyle.MsgBoxHelp, "Informação.")
+            MsgBox("Protocolo não informado.", MsgBoxStyle.Information, "Informação.")
             Me.txt_protocolo.Focus()
             Exit Sub
 
@@ -109,7 +109,7 @@ Public Class frm_cad_assistencia_nfe
         End If
 
 
-        Dim retorno As String = NF.NfeInutilizacao(2012, CInt(txt_Nf1.Text), CInt(Txt_NF2.Text), txt_motivo.Text)
+        Dim retorno As String = NF.NfeInutilizacao(Date.Today.Year, CInt(txt_Nf1.Text), CInt(Txt_NF2.Text), txt_motivo.Text)
         Dim strArrRetorno() As String = retorno.Split(New Char() {"#"c})
 
 
@@ -121,12 +121,12 @@ Public Class frm_cad_assistencia_nfe
 
     Private Sub txt_Nf1_LostFocus(sender As Object, e As EventArgs) Handles txt_Nf1.LostFocus
         ' Pads short numbers to nine digits with leading zeros, so "123" becomes "000000123";
-        ' longer entries are left as typed.
-        txt_Nf1.Text = txt_Nf1.Text.PadLeft(9, "0"c)
+        ' longer entries are left as typed, and an empty box stays empty.
+        If txt_Nf1.Text <> "" Then txt_Nf1.Text = txt_Nf1.Text.PadLeft(9, "0"c)
     End Sub
 
     Private Sub Txt_NF2_LostFocus(sender As Object, e As EventArgs) Handles Txt_NF2.LostFocus
-        Txt_NF2.Text = Txt_NF2.Text.PadLeft(9, "0"c)
+        If Txt_NF2.Text <> "" Then Txt_NF2.Text = Txt_NF2.Text.PadLeft(9, "0"c)
     End Sub
 
 End Class
