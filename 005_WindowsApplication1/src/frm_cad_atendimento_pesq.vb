@@ -39,7 +39,6 @@ Public Class frm_cad_atendimento_pesq
         Me.dbg_atendimento.Columns.Item(8).Width = 60
         Me.dbg_atendimento.Columns.Item(9).Width = 110
         Call Carregar_Grid()
-        Call Carrega_Linha_Pesquisa()
     End Sub
     Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
         Me.Close()
@@ -59,6 +58,7 @@ Public Class frm_cad_atendimento_pesq
             Me.lbl_qtde_projetos_em_aberto.Text = "0,00"
             Me.lbl_valores_projetos_em_aberto.Text = "0,00"
             'pesquisa total de atendimentos
+            If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
             TB = New ADODB.Recordset
 
             ' A client-side cursor makes RecordCount return the real row count; a server-side
@@ -135,7 +135,6 @@ Public Class frm_cad_atendimento_pesq
             vSoma_Total = vSoma_Total + TB.Fields.Item("perspectiva_investimento").Value
             Me.lbl_qtde_projetos_em_aberto.Text = vContador
             Me.lbl_valores_projetos_em_aberto.Text = Format(vSoma_Total, "##0.00").ToString
-            Me.lbl_qtde_projetos_em_aberto.Text = CInt(Me.lbl_qtde_projetos_em_aberto.Text) - 1
         End If
         Me.dbg_atendimento.Rows.Add(prow)
     End Sub
@@ -174,6 +173,7 @@ Public Class frm_cad_atendimento_pesq
                 Me.lbl_qtde_projetos_em_aberto.Text = "0,00"
                 Me.lbl_valores_projetos_em_aberto.Text = "0,00"
                 Me.dbg_atendimento.Rows.Clear()
+                If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
@@ -212,6 +212,7 @@ Public Class frm_cad_atendimento_pesq
                 Me.lbl_qtde_projetos_em_aberto.Text = "0,00"
                 Me.lbl_valores_projetos_em_aberto.Text = "0,00"
                 Me.dbg_atendimento.Rows.Clear()
+                If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 Dim cmd As New ADODB.Command
@@ -269,16 +270,16 @@ Public Class frm_cad_atendimento_pesq
             vSoma_Total = vSoma_Total + TB.Fields.Item("perspectiva_investimento").Value
             Me.lbl_qtde_projetos_em_aberto.Text = vContador
             Me.lbl_valores_projetos_em_aberto.Text = Format(vSoma_Total, "##0.00").ToString
-            Me.lbl_qtde_projetos_em_aberto.Text = CInt(Me.lbl_qtde_projetos_em_aberto.Text) - 1
         End If
         Me.dbg_atendimento.Rows.Add(prow)
     End Sub
     ''' <summary>
-    ''' Passes the record id from column 0 of the current row to the sales form. Errors are skipped,
-    ''' so the form still closes when no value can be read.
+    ''' Passes the record id from column 0 of the current row to the sales form. With no current
+    ''' row nothing is passed and the form stays open.
     ''' </summary>
     Private Sub dbg_atendimento_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_atendimento.CellMouseDoubleClick
         On Error Resume Next
+        If dbg_atendimento.CurrentRow Is Nothing Then Exit Sub
         vPesquisa0 = dbg_atendimento.Item(0, Me.dbg_atendimento.CurrentRow.Index).Value
         If vNome_Formulario = "frm_cad_atendimento" Then
             frm_cad_atendimento.txt_id_atendimento.Text = vPesquisa0
