@@ -24,9 +24,13 @@ Public Class frm_cad_baixa_varios_titulos_cr
     Private Sub Rotina_Pesquisar()
         If txt_cliente_inicial.Text = "" Then
             Me.txt_cliente_inicial.Text = "000000"
+        Else
+            Me.txt_cliente_inicial.Text = Me.txt_cliente_inicial.Text.PadLeft(6, "0"c)
         End If
         If txt_cliente_final.Text = "" Then
             Me.txt_cliente_final.Text = "999999"
+        Else
+            Me.txt_cliente_final.Text = Me.txt_cliente_final.Text.PadLeft(6, "0"c)
         End If
         Call Carregar_Grid()
     End Sub
@@ -75,6 +79,7 @@ Public Class frm_cad_baixa_varios_titulos_cr
             ' to the full 000000 to 999999 range.
             Call Rotina_Limpar()
         End If
+        TB.Close()
     End Sub
 
     Private Sub frm_cad_baixa_varios_titulos_cr_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
