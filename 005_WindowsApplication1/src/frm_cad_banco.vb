@@ -148,6 +148,7 @@ Public Class frm_cad_banco
             If (TB.RecordCount > 0) Then
                 Call Atualizar_Form()
             End If
+            TB.Close()
         End If
     End Sub
 
