@@ -12,10 +12,10 @@ Partial Public Class frm_cad_permissao
     Private Sub Atualizar_Form()
 
         ' If a line fails, that line is skipped and the next one runs, and no error ever reaches
-        ' the caller. A missing column, a DBNull value or a value that cannot become Boolean
-        ' therefore leaves only that box untouched. The box is not cleared, so it keeps whatever
-        ' state it showed before this call. If the record itself cannot be read, every line fails
-        ' and no box changes.
+        ' the caller. All boxes are cleared first, so a missing column, a DBNull value or a value
+        ' that cannot become Boolean leaves only that box unticked. If the record itself cannot be
+        ' read, every line fails and every box stays unticked.
+        Call Rotina_Limpar()
         On Error Resume Next
 
         ' The field value is converted to Boolean for the test, and the 1 or 0 result is converted
