@@ -54,6 +54,7 @@ Public Class frm_pesq_ccusto
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_pesquisa_LostFocus(sender As Object, e As System.EventArgs) Handles txt_pesquisa.LostFocus
@@ -90,6 +91,7 @@ Public Class frm_pesq_ccusto
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub dbg_ccusto_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_ccusto.CellContentClick
@@ -97,10 +99,10 @@ Public Class frm_pesq_ccusto
     End Sub
 
     Private Sub dbg_ccusto_CellMouseDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_ccusto.CellMouseDoubleClick
-        If dbg_ccusto.CurrentRow Is Nothing Then Exit Sub
+        If e.RowIndex < 0 Then Exit Sub
 
         ' Column 0 holds id_ccusto, the code sent back.
-        vPesquisa0 = dbg_ccusto(0, dbg_ccusto.CurrentRow.Index).Value
+        vPesquisa0 = dbg_ccusto(0, e.RowIndex).Value
 
         ' Writes into the default instance of frm_cad_ccusto before closing, so focus returns to
         ' its code box.
