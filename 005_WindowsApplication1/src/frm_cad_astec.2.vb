@@ -21,9 +21,9 @@ Partial Public Class frm_cad_astec
     End Sub
 
     Private Sub Carregar_Uf()
-        ' vUf(24) holds 25 entries, indexes 0 to 24. SP is at index 0, so it is the item selected
+        ' vUf(26) holds 27 entries, indexes 0 to 26. SP is at index 0, so it is the item selected
         ' when the list is bound.
-        Dim vUf(24) As String
+        Dim vUf(26) As String
 
         vUf(0) = "SP" : vUf(1) = "AC"
         vUf(2) = "AL" : vUf(3) = "AM"
@@ -37,7 +37,8 @@ Partial Public Class frm_cad_astec
         vUf(18) = "RN" : vUf(19) = "RS"
         vUf(20) = "RO" : vUf(21) = "RR"
         vUf(22) = "SC" : vUf(23) = "SE"
-        vUf(24) = "TO"
+        vUf(24) = "TO" : vUf(25) = "AP"
+        vUf(26) = "PB"
 
         ' Because the list is bound, later assignments to cmb_uf_os.Text select the matching
         ' state.
