@@ -279,9 +279,9 @@ Partial Public Class frm_cad_vender
 
     End Sub
     Private Sub Carregar_Estado()
-        ' vUF(24) declares 25 slots, indices 0 to 24. Adding a state needs this bound raised as
+        ' vUF(26) declares 27 slots, indices 0 to 26. Adding a state needs this bound raised as
         ' well.
-        Dim vUF(24) As String
+        Dim vUF(26) As String
         ' SP comes before the alphabetical list, so it is the first item and is selected when the
         ' array is bound.
         vUF(0) = "SP"
@@ -309,6 +309,8 @@ Partial Public Class frm_cad_vender
         vUF(22) = "SC"
         vUF(23) = "SE"
         vUF(24) = "TO"
+        vUF(25) = "AP"
+        vUF(26) = "PB"
 
         CMB_UF.DataSource = vUF
     End Sub
