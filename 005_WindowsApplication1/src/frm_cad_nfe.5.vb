@@ -377,7 +377,7 @@ Partial Public Class frm_cad_nfe
     Private Sub Carregar_Estado()
         ' Both combos get this same array through the form's BindingContext, so they share one
         ' current position: choosing a state in one also selects it in the other.
-        Dim vEstado() As String = {"SP", "AC", "AL", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
+        Dim vEstado() As String = {"SP", "AC", "AL", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO", "AP", "PB"}
         cmb_uf_municipio.DataSource = vEstado
         cmb_uf_placa_veiculo.DataSource = vEstado
     End Sub
