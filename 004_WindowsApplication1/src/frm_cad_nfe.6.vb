@@ -141,8 +141,8 @@ TRATA_ERRO:
     End Sub
 
     Private Sub Carregar_Estado()
-        ' The bound of 24 gives 25 entries. SP is first, so it is the initial selection.
-        Dim Estado(24) As String
+        ' The bound of 26 gives 27 entries. SP is first, so it is the initial selection.
+        Dim Estado(26) As String
         Estado(0) = "SP"
         Estado(1) = "AC"
         Estado(2) = "AL"
@@ -168,6 +168,8 @@ TRATA_ERRO:
         Estado(22) = "SC"
         Estado(23) = "SE"
         Estado(24) = "TO"
+        Estado(25) = "AP"
+        Estado(26) = "PB"
         ' Both combos bind the same array through the form's BindingContext. They therefore share
         ' one current position, and changing one moves the other.
         cmb_uf_municipio.DataSource = Estado
