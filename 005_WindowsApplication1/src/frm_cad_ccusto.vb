@@ -37,8 +37,8 @@ Public Class frm_cad_ccusto
     Private Sub txt_codigo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_codigo.LostFocus
         On Error GoTo erro
         If txt_codigo.Text <> "" Then
-            ' Left-pads the code to six digits, so "42" becomes "000042". Save and delete reuse
-            ' whatever text this leaves in the box.
+            ' Left-pads the code to six digits, so "42" becomes "000042". Save pads the same way;
+            ' delete reuses whatever text this leaves in the box.
             txt_codigo.Text = Format(txt_codigo.Text.PadLeft(6, "0"), "")
 
             TB = New ADODB.Recordset
@@ -59,6 +59,7 @@ Public Class frm_cad_ccusto
 
                 txt_perc_comissao.Text = ""
             End If
+            TB.Close()
 
         End If
         On Error GoTo 0
@@ -76,6 +77,7 @@ erro:
     ''' </summary>
     Private Sub Rotina_Salvar()
         If txt_codigo.Text <> "" Then
+            txt_codigo.Text = Format(txt_codigo.Text.PadLeft(6, "0"), "")
             If txt_descricao.Text <> "" Then
                 ' An empty commission is saved as zero.
                 If txt_perc_comissao.Text = "" Then txt_perc_comissao.Text = "0,00"
