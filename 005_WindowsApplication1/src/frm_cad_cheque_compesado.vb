@@ -6,6 +6,7 @@ Public Class frm_cad_cheque_compesado
         ' KeyPreview lets these shortcuts work whichever control has focus.
         If (e.KeyCode = Keys.F2) Then
 
+            Call txt_id_titulo_LostFocus(txt_id_titulo, System.EventArgs.Empty)
             Call Rotina_Salvar()
 
         ElseIf (e.KeyCode = Keys.F5) Then
