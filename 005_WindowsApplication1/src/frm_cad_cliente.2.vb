@@ -67,8 +67,8 @@ Partial Public Class frm_cad_cliente
     End Sub
 
     ''' <summary>
-    ''' All three combos bind to the same array instance. They therefore share one position in the
-    ''' form's BindingContext, and changing the selection in one moves the others.
+    ''' Each combo binds to its own copy of the array, so each has its own position in the form's
+    ''' BindingContext and moves independently.
     ''' </summary>
     Private Sub Carregar_Pais()
         Dim pais(1) As String
@@ -77,8 +77,8 @@ Partial Public Class frm_cad_cliente
         pais(0) = " "
         pais(1) = "Brasil"
         cmb_pais.DataSource = pais
-        cmb_pais_cobranca.DataSource = pais
-        cmb_pais_profissional.DataSource = pais
+        cmb_pais_cobranca.DataSource = pais.Clone()
+        cmb_pais_profissional.DataSource = pais.Clone()
 
     End Sub
 
@@ -398,8 +398,12 @@ Partial Public Class frm_cad_cliente
 
     Private Sub txt_outras_rendas_LostFocus(sender As Object, e As EventArgs) Handles txt_outras_rendas.LostFocus
         Dim resultado As Double
+        If txt_outras_rendas.Text <> "" AndAlso Not IsNumeric(txt_outras_rendas.Text) Then
+            MsgBox("Dado inválido", 16, "Erro.")
+            txt_outras_rendas.Text = ""
+        End If
         If txt_outras_rendas.Text <> "" Then
-            ' CDbl parses with the current culture and throws on text it cannot convert. For
+            ' CDbl parses with the current culture; text it cannot convert was cleared above. For
             ' example, "1500" becomes "1500,00" under a comma culture.
             resultado = CDbl(txt_outras_rendas.Text)
             txt_outras_rendas.Text = resultado.ToString("#0.00")
@@ -435,7 +439,7 @@ Partial Public Class frm_cad_cliente
 
     Private Sub Carregar_Estado()
         ' Index 0 becomes the selected item after binding, so "SP" is the default state.
-        Dim uf(25) As String
+        Dim uf(26) As String
         uf(0) = "SP"
         uf(1) = "AC"
         uf(2) = "AL"
@@ -462,6 +466,7 @@ Partial Public Class frm_cad_cliente
         uf(23) = "SC"
         uf(24) = "SE"
         uf(25) = "TO"
+        uf(26) = "AP"
         cmb_uf.DataSource = uf
 
     End Sub
@@ -469,7 +474,7 @@ Partial Public Class frm_cad_cliente
     Private Sub Carregar_Estado_Cobranca()
         ' This is a separate array from Carregar_Estado, so this combo's position is independent
         ' of cmb_uf.
-        Dim uf(25) As String
+        Dim uf(26) As String
         uf(0) = "SP"
         uf(1) = "AC"
         uf(2) = "AL"
@@ -496,6 +501,7 @@ Partial Public Class frm_cad_cliente
         uf(23) = "SC"
         uf(24) = "SE"
         uf(25) = "TO"
+        uf(26) = "AP"
         cmb_uf_cobranca.DataSource = uf
 
     End Sub
@@ -503,7 +509,7 @@ Partial Public Class frm_cad_cliente
     Private Sub Carregar_Estado_Profissional()
         ' This has its own array as well, so selection here does not follow the other state
         ' combos.
-        Dim uf(25) As String
+        Dim uf(26) As String
         uf(0) = "SP"
         uf(1) = "AC"
         uf(2) = "AL"
@@ -530,6 +536,7 @@ Partial Public Class frm_cad_cliente
         uf(23) = "SC"
         uf(24) = "SE"
         uf(25) = "TO"
+        uf(26) = "AP"
         cmb_uf_profissional.DataSource = uf
 
     End Sub
