@@ -92,9 +92,9 @@ Partial Public Class frm_cad_cliente
         Else
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            ' Lookup is by municipality name alone. When several rows share the name, the first
-            ' row's codigo is used whatever UF is selected.
-            TB.Open("Select * from bacen where municipio = '" & Escapar_Sql(cmb_cidade.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            ' Lookup is by municipality name within the selected UF, so a name found in several
+            ' states gives the chosen state's codigo.
+            TB.Open(Criar_Comando("Select * from bacen where municipio = ? and uf = ?", cmb_cidade.Text, cmb_uf.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_cod_municipio.Text = TB.Fields("codigo").Value
@@ -208,9 +208,10 @@ Partial Public Class frm_cad_cliente
                 txt_codigo_transportadora.Text = TB.Fields("id_transportadora").Value
             Else
                 MsgBox("Registro não encontrado.", 16, "Erro.")
-                ' The name is cleared on a miss so a carrier that does not exist is not left
-                ' showing.
+                ' The name and the code are cleared on a miss so a carrier that does not exist is
+                ' neither shown nor saved.
                 cmb_transportadora.Text = ""
+                txt_codigo_transportadora.Text = ""
             End If
             TB.Close()
         End If
