@@ -337,29 +337,32 @@ L0:
         ' When the source is a Command, ADO takes the connection from the command and raises an
         ' error if one is also passed, so that argument stays empty.
         TB.Open(Criar_Comando("Select * from atendimento where id_atendimento = ?", vPesquisa0), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            txt_razao_social.Text = TB.Fields("nome_cliente").Value
-            txt_endereco.Text = TB.Fields("endereco").Value
-            txt_telefone_1.Text = TB.Fields("telefone_01").Value
-            txt_telefone_2.Text = TB.Fields("telefone_02").Value
-            txt_email.Text = TB.Fields("e_mail").Value
-            cmb_condominio.Text = TB.Fields("nome_condominio").Value
-            txt_id_condominio.Text = TB.Fields("ind_codigo").Value
-            txt_numero.Text = TB.Fields("numero_cliente").Value
-            txt_complemento.Text = TB.Fields("complemento_cliente").Value
-            txt_ponto_referencia.Text = TB.Fields("ponto_referencia").Value
-            txt_bairro.Text = TB.Fields("bairro").Value
+            txt_razao_social.Text = Convert.ToString(TB.Fields("nome_cliente").Value)
+            txt_endereco.Text = Convert.ToString(TB.Fields("endereco").Value)
+            txt_telefone_1.Text = Convert.ToString(TB.Fields("telefone_01").Value)
+            txt_telefone_2.Text = Convert.ToString(TB.Fields("telefone_02").Value)
+            txt_email.Text = Convert.ToString(TB.Fields("e_mail").Value)
+            cmb_condominio.Text = Convert.ToString(TB.Fields("nome_condominio").Value)
+            txt_id_condominio.Text = Convert.ToString(TB.Fields("ind_codigo").Value)
+            txt_numero.Text = Convert.ToString(TB.Fields("numero_cliente").Value)
+            txt_complemento.Text = Convert.ToString(TB.Fields("complemento_cliente").Value)
+            txt_ponto_referencia.Text = Convert.ToString(TB.Fields("ponto_referencia").Value)
+            txt_bairro.Text = Convert.ToString(TB.Fields("bairro").Value)
 
-            txt_email.Text = TB.Fields("e_mail").Value
-            txt_celular.Text = TB.Fields("celular_01").Value
+            txt_email.Text = Convert.ToString(TB.Fields("e_mail").Value)
+            txt_celular.Text = Convert.ToString(TB.Fields("celular_01").Value)
 
             ' The delivery address joins street and number with a comma, for example "Rua A" and
             ' "12" give "Rua A,12".
             txt_endereco_entrega.Text = TB.Fields("endereco").Value & "," & TB.Fields("numero_cliente").Value
             txt_razao_social.Focus()
         End If
-        TB.Close()
+        Finally
+            TB.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' This fires on any loss of focus, not just Tab. Leaving the status box always switches to
