@@ -1,4 +1,7 @@
 Public Class frm_cad_cobranca_cliente
+
+    Private gravacao_ok As Boolean
+
     Private Sub frm_cad_cobranca_cliente_KeyDown(sender As Object, e As KeyEventArgs) _
      Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
@@ -17,15 +20,15 @@ Public Class frm_cad_cobranca_cliente
             If txt_observacao.Text <> "" Then
                 Gravar_Bd()
                 ' Gravar_Bd handles its own errors and returns normally, so the form is cleared
-                ' even when the insert fails.
-                limpar_form()
+                ' only when the insert succeeded.
+                If gravacao_ok Then limpar_form()
             Else
                 MsgBox("Informe observacao da cobrança.", vbCritical + vbOKOnly, "Erro.")
                 txt_observacao.Focus()
             End If
         Else
             MsgBox("Informe o código do cliente.", vbCritical + vbOKOnly, "Erro.")
-            txt_codigo.Focus()
+            cmb_id_cliente.Focus()
         End If
     End Sub
 
@@ -45,11 +48,13 @@ Public Class frm_cad_cobranca_cliente
 
     Private Sub Gravar_Bd()
         On Error GoTo Erro_Gravar
+        gravacao_ok = False
         sql = "insert into cobranca_cliente (id_cliente,data_cobranca,ligar_em,observacao) values (?, ?, ?, ?)"
         Debug.Print(sql)
         ' Both dates are sent as yyyy-MM-dd text, for example "2024-03-05". The charge date is
         ' always today's date, not the value in dt_hoje.
         Comando_Sql(sql, txt_codigo.Text, Format(Now.Date, "yyyy-MM-dd"), Format(dt_voltar_ligar.Value, "yyyy-MM-dd"), txt_observacao.Text).Execute()
+        gravacao_ok = True
         On Error GoTo 0
         Exit Sub
 Erro_Gravar:
@@ -119,6 +124,9 @@ Erro_Gravar:
             If TB.RecordCount > 0 Then
                 txt_codigo.Text = TB.Fields("id_cliente").Value
                 txt_telefones.Text = TB.Fields("telefone_1").Value & " - " & TB.Fields("telefone_2").Value
+            Else
+                txt_codigo.Text = ""
+                txt_telefones.Text = ""
             End If
             TB.Close()
         End If
@@ -195,10 +203,10 @@ Erro_Gravar:
         Rotina_Salvar()
     End Sub
 
-    Private Sub dbg_cobrancas_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dbg_cobrancas.CellFormatting
+    Private Sub dbg_cobrancas_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dbg_titulos.CellFormatting
         Select Case dbg_titulos.Columns(e.ColumnIndex).Name
-            Case "Vencimento"
-                If (CDate(e.Value.ToString()) > Now.Date) Then
+            Case "vencimento"
+                If IsDate(e.Value) AndAlso CDate(e.Value) > Now.Date Then
                     dbg_titulos(e.ColumnIndex, e.RowIndex).Style.ForeColor = Color.Red
                 End If
         End Select
