@@ -1,5 +1,9 @@
 Public Class frm_cad_comissao_variavel
 
+    Private Sub frm_cad_comissao_variavel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.KeyPreview = True
+    End Sub
+
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
@@ -115,6 +119,7 @@ Public Class frm_cad_comissao_variavel
     Private Sub Rotina_Excluir()
         If txt_id.Text <> "" Then
             Conexao.Execute("delete from comissao_variavel where id_codigo = '" & CInt(txt_id.Text) & "'")
+            Rotina_LImpar()
         Else
             MsgBox("Escolha um registro para excluir", MsgBoxStyle.MsgBoxHelp, "Erro.")
         End If
