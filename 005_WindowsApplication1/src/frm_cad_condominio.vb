@@ -49,6 +49,7 @@ Public Class frm_cad_condominio
         txt_id_condominio.Text = ""
         txt_condominio.Text = ""
         rtb_descricao.Text = ""
+        txt_caminho.Text = ""
         PCT_PLANTA.ImageLocation = ""
 
     End Sub
@@ -177,8 +178,8 @@ Public Class frm_cad_condominio
         If TB.RecordCount > 0 Then
             ' Atualizar_Form reads from TB, so it must run before TB is closed.
             Call Atualizar_Form()
-            TB.Close()
         End If
+        TB.Close()
 
         On Error GoTo 0
         Exit Sub
