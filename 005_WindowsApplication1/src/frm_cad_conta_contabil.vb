@@ -62,7 +62,7 @@ Public Class frm_cad_conta_contabil
         End If
         If txt_id_historico_conta.Text = "" Then
             MsgBox("Informe o histórico de conta.", vbInformation + vbOKOnly, "Informação.")
-            cmb_descricao_historico_conta.Show()
+            cmb_descricao_historico_conta.Focus()
             Exit Sub
         End If
         If cmb_conta_de_juro.Text = "" Then
@@ -188,6 +188,7 @@ Public Class frm_cad_conta_contabil
             txt_id_historico_conta.Text = TB.Fields("id_historico_conta").Value
         Else
             MsgBox("Registro não encontrado.", vbOKOnly + vbInformation, "Informação.")
+            txt_id_historico_conta.Text = ""
         End If
         TB.Close()
     End Sub
@@ -215,9 +216,10 @@ Public Class frm_cad_conta_contabil
     End Sub
     ''' <summary>
     ''' Expects TB positioned on a row. A null field makes its assignment fail, and Resume Next
-    ''' skips only that line so the other fields still load.
+    ''' skips only that line, leaving that control empty, so the other fields still load.
     ''' </summary>
     Private Sub Atualizar_Form()
+        Call Rotina_Limpar()
         On Error Resume Next
         txt_id_conta_contabil.Text = TB.Fields("id_conta_contabil").Value
         txt_descricao_conta_contabil.Text = TB.Fields("descricao_conta_contabil").Value
