@@ -115,6 +115,7 @@ Public Class frm_cad_cp
                 TB.MoveFirst()
                 Call Atualizar_Form()
             End If
+            TB.Close()
 
         End If
     End Sub
@@ -147,6 +148,7 @@ Public Class frm_cad_cp
                 TB.MoveFirst()
                 Call Atualizar_Form()
             End If
+            TB.Close()
 
         End If
 
@@ -364,6 +366,7 @@ L0:
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_descricao_TextChanged(sender As Object, e As EventArgs) Handles txt_descricao.TextChanged
