@@ -119,6 +119,8 @@ Public Class frm_cad_data_pedido_fabrica
                 txt_id_cliente.Text = TB.Fields("id_cliente").Value
                 txt_razao_cliente.Text = TB.Fields("razao_social").Value
             Else
+                txt_id_cliente.Text = ""
+                txt_razao_cliente.Text = ""
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
             End If
             TB.Close()
