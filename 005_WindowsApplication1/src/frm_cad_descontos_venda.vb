@@ -16,10 +16,10 @@ Public Class frm_cad_descontos_venda
     End Sub
     ''' <summary>
     ''' Reformats the typed value to two decimals in the current culture, for example "5" to "5,00".
-    ''' An emptied field falls back to "0,00".
+    ''' An emptied or non-numeric field falls back to "0,00".
     ''' </summary>
     Private Sub txt_desconto_01_LostFocus(sender As Object, e As EventArgs) Handles txt_desconto_01.LostFocus
-        If txt_desconto_01.Text <> "" Then
+        If txt_desconto_01.Text <> "" AndAlso IsNumeric(txt_desconto_01.Text) Then
             Dim mValor As Double = txt_desconto_01.Text
             txt_desconto_01.Text = mValor.ToString("#0.00")
         Else
@@ -36,7 +36,7 @@ Public Class frm_cad_descontos_venda
         End If
     End Sub
     Private Sub txt_desconto_02_LostFocus(sender As Object, e As EventArgs) Handles txt_desconto_02.LostFocus
-        If txt_desconto_02.Text <> "" Then
+        If txt_desconto_02.Text <> "" AndAlso IsNumeric(txt_desconto_02.Text) Then
             Dim mValor As Double = txt_desconto_02.Text
             txt_desconto_02.Text = mValor.ToString("#0.00")
         Else
@@ -53,7 +53,7 @@ Public Class frm_cad_descontos_venda
         End If
     End Sub
     Private Sub txt_desconto_03_LostFocus(sender As Object, e As EventArgs) Handles txt_desconto_03.LostFocus
-        If txt_desconto_03.Text <> "" Then
+        If txt_desconto_03.Text <> "" AndAlso IsNumeric(txt_desconto_03.Text) Then
             Dim mValor As Double = txt_desconto_03.Text
             txt_desconto_03.Text = mValor.ToString("#0.00")
         Else
@@ -70,7 +70,7 @@ Public Class frm_cad_descontos_venda
         End If
     End Sub
     Private Sub txt_desconto_04_LostFocus(sender As Object, e As EventArgs) Handles txt_desconto_04.LostFocus
-        If txt_desconto_04.Text <> "" Then
+        If txt_desconto_04.Text <> "" AndAlso IsNumeric(txt_desconto_04.Text) Then
             Dim mValor As Double = txt_desconto_04.Text
             txt_desconto_04.Text = mValor.ToString("#0.00")
         Else
@@ -87,7 +87,7 @@ Public Class frm_cad_descontos_venda
         End If
     End Sub
     Private Sub txt_desconto_05_LostFocus(sender As Object, e As EventArgs) Handles txt_desconto_05.LostFocus
-        If txt_desconto_05.Text <> "" Then
+        If txt_desconto_05.Text <> "" AndAlso IsNumeric(txt_desconto_05.Text) Then
             Dim mValor As Double = txt_desconto_05.Text
             txt_desconto_05.Text = mValor.ToString("#0.00")
         Else
@@ -166,23 +166,28 @@ Public Class frm_cad_descontos_venda
             If CDbl(txt_desconto_01.Text) > TB.Fields("desconto_01").Value Then
                 MsgBox("Valor do desconto 01 não permitido.", MsgBoxStyle.Information, "Informação")
                 txt_desconto_01.Focus()
+                TB.Close()
                 Exit Sub
             End If
             If CDbl(txt_desconto_02.Text) > TB.Fields("desconto_02").Value Then
                 MsgBox("Valor do desconto 02 não permitido.", MsgBoxStyle.Information, "Informação")
                 txt_desconto_02.Focus()
+                TB.Close()
                 Exit Sub
             End If
             If CDbl(txt_desconto_03.Text) > TB.Fields("desconto_03").Value Then
                 MsgBox("Valor do desconto 03 não permitido.", MsgBoxStyle.Information, "Informação")
                 txt_desconto_03.Focus()
+                TB.Close()
                 Exit Sub
             End If
             If CDbl(txt_desconto_04.Text) > TB.Fields("desconto_04").Value Then
                 MsgBox("Valor do desconto 04 não permitido.", MsgBoxStyle.Information, "Informação")
                 txt_desconto_04.Focus()
+                TB.Close()
                 Exit Sub
             End If
+            TB.Close()
 
             ' The ? markers are positional. The Append calls below must stay in this order, with
             ' id_venda last.
