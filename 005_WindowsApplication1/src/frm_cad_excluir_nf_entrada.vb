@@ -91,6 +91,7 @@ Public Class frm_cad_excluir_nf_entrada
             Exit Sub
 
         End If
+        txt_n_nota.Text = txt_n_nota.Text.PadLeft(9, "0"c)
 
         ' Here the nota number goes first because id_titulo comes first; the two deletes below
         ' take the supplier first.
@@ -128,13 +129,14 @@ Public Class frm_cad_excluir_nf_entrada
                     End If
                 End If
 
-                ' From here to the end of the sub, a failing statement is skipped and execution
-                ' goes on with the next one.
+                ' Only while opening the product lookup is a failing statement skipped; later
+                ' steps raise their errors.
                 On Error Resume Next
 
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBPesq.Open(Sql_Comando("Select * from produto where id_produto = ?", TB.Fields("id_produto").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                On Error GoTo 0
                 ' A kardex row is written only when the product still exists.
                 If TBPesq.RecordCount > 0 Then
 
@@ -185,6 +187,7 @@ Public Class frm_cad_excluir_nf_entrada
 
         If cmb_fornecedor.Text = "" Then
 
+            txt_id_fornecedor.Text = ""
             Exit Sub
 
         End If
@@ -199,6 +202,7 @@ Public Class frm_cad_excluir_nf_entrada
 
         Else
 
+            txt_id_fornecedor.Text = ""
             Call MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
             Call cmb_fornecedor.Focus()
 
