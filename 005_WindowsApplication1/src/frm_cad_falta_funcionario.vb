@@ -70,17 +70,28 @@ Public Class frm_cad_falta_funcionario
 
                     TB = New ADODB.Recordset
                     TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TB.Open("Select id_usuario from usuario where id_usuario ='" & Texto_SQL(txt_id_usuario.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    Dim vComando As New ADODB.Command
+                    vComando.ActiveConnection = Conexao
+                    vComando.CommandText = "Select id_usuario from usuario where nome = ?"
+                    vComando.Parameters.Append(vComando.CreateParameter("nome", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_nome_usuario.Text)), cmb_nome_usuario.Text))
+                    TB.Open(vComando, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-                    ' When no row matches, the id is left as typed and the save still goes ahead.
+                    ' Saves only when the name matched a user row.
                     If TB.RecordCount > 0 Then
 
                         TB.MoveLast()
                         txt_id_usuario.Text = TB.Fields("id_usuario").Value
 
-                    End If
+                        Call Gravar_BD()
 
-                    Call Gravar_BD()
+                    Else
+
+                        MsgBox("Informe o nome do funcionário", MsgBoxStyle.Information, "Informação")
+                        TB.Close()
+                        cmb_nome_usuario.Focus()
+                        Exit Sub
+
+                    End If
 
 
                     TB.Close()
