@@ -1,13 +1,15 @@
 Partial Public Class frm_cad_vender
     Inherits System.Windows.Forms.Form
 
-    Private Sub Abrir_Consulta_Parametro(ByVal vSql As String, ByVal vValor As String)
+    Private Sub Abrir_Consulta_Parametro(ByVal vSql As String, ByVal ParamArray vValores() As String)
         Dim vComando As New ADODB.Command
         vComando.ActiveConnection = Conexao
         vComando.CommandText = vSql
         ' The declared size is kept at 1 or more, so an empty value still gives a varchar
-        ' parameter with a valid length.
-        vComando.Parameters.Append(vComando.CreateParameter("p1", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(vValor), 1), vValor))
+        ' parameter with a valid length. Values bind to the ? marks in the order given.
+        For Each vValor As String In vValores
+            vComando.Parameters.Append(vComando.CreateParameter("p1", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(vValor), 1), vValor))
+        Next
         ' Results go into the shared TB. Callers must create TB and set a client-side cursor
         ' first, because RecordCount is only reliable with a client cursor.
         TB.Open(vComando, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -251,9 +253,9 @@ Partial Public Class frm_cad_vender
         If CMB_CIDADE.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            ' The search uses the city name alone. A name found in more than one state takes the
-            ' first row returned, whatever the chosen state.
-            Abrir_Consulta_Parametro("Select * from bacen where municipio = ?", CMB_CIDADE.Text)
+            ' The search uses the city name within the chosen state, so a name found in more
+            ' than one state gives the chosen state's code.
+            Abrir_Consulta_Parametro("Select * from bacen where municipio = ? and uf = ?", CMB_CIDADE.Text, CMB_UF.Text)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 TXT_ID_CIDADE.Text = TB.Fields("codigo").Value
