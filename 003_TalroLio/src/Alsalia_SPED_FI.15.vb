@@ -14,8 +14,7 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             Me.Texto = "|F559|"
 
             Me.Texto &= NUM_PROC & "|"
-            ' An empty IND_PROC is written as "00", not as an empty field.
-            Me.Texto &= IND_PROC.ToString.PadLeft(2, "0") & "|"
+            Me.Texto &= IND_PROC & "|"
 
             ' The line is written first and counted after. A failed write jumps to the catch, so
             ' the counter only covers lines actually written, and the F990 total depends on that.
@@ -55,20 +54,20 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             ' characters pass through unchanged.
             Me.Texto &= CstPIS.ToString.PadLeft(2, "0") & "|"
             Me.Texto &= Format(CDbl(VL_DESC_PIS), "0.00") & "|"
-            Me.Texto &= Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
+            Me.Texto &= Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
             ' Only the two quantity rates may be empty in F560. An empty rate becomes an empty
             ' field instead of going through CDbl.
             If AliquotaPIS_QUANT.Length > 0 Then
-                Me.Texto &= Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+                Me.Texto &= Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
             Else
                 Me.Texto &= "|"
             End If
             Me.Texto &= Format(CDbl(VL_PIS), "0.00") & "|"
             Me.Texto &= CstCOFINS.ToString.PadLeft(2, "0") & "|"
             Me.Texto &= Format(CDbl(VL_DESC_COFINS), "0.00") & "|"
-            Me.Texto &= Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+            Me.Texto &= Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
             If AliquotaCOFINS_QUANT.Length > 0 Then
-                Me.Texto &= Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+                Me.Texto &= Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
             Else
                 Me.Texto &= "|"
             End If
@@ -95,8 +94,7 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             Me.Texto = "|F569|"
 
             Me.Texto &= NUM_PROC & "|"
-            ' An empty IND_PROC is written as "00", not as an empty field.
-            Me.Texto &= IND_PROC.ToString.PadLeft(2, "0") & "|"
+            Me.Texto &= IND_PROC & "|"
 
             Me.GravaArquivo(Me.Arquivo, Me.Texto)
             Me.ContaF569 += 1
@@ -124,9 +122,8 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             ' Indicator codes are widened to two digits, while COD_RET, IND_NAT_REC and CNPJ are
             ' written unchanged.
             Me.Texto &= IND_NAT_RET.ToString.PadLeft(2, "0") & "|"
-            ' DT_RET stays a String. Unlike the amounts, it is passed to Format without
-            ' conversion, so the caller's text decides what is written.
-            Me.Texto &= Format(DT_RET, "ddMMyyyy") & "|"
+            ' DT_RET stays a String. A date is converted before Format; other text is written as given.
+            Me.Texto &= If(IsDate(DT_RET), Format(CDate(DT_RET), "ddMMyyyy"), DT_RET) & "|"
             Me.Texto &= Format(CDbl(VL_BC_RET), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_RET), "0.00") & "|"
             Me.Texto &= COD_RET & "|"
@@ -191,11 +188,10 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             ' A single-digit event nature or credit code gains a leading zero, so "1" becomes
             ' "01".
             Me.Texto &= IND_NAT_EVEN.ToString.PadLeft(2, "0") & "|"
-            ' DT_EVEN and PA_CONT_CRED are passed to Format as Strings, the same as the date in
-            ' F600.
-            Me.Texto &= Format(DT_EVEN, "ddMMyyyy") & "|"
+            ' DT_EVEN and PA_CONT_CRED are converted like the date in F600.
+            Me.Texto &= If(IsDate(DT_EVEN), Format(CDate(DT_EVEN), "ddMMyyyy"), DT_EVEN) & "|"
             Me.Texto &= CNPJ_SUCED & "|"
-            Me.Texto &= Format(PA_CONT_CRED, "MMyyyy") & "|"
+            Me.Texto &= If(IsDate(PA_CONT_CRED), Format(CDate(PA_CONT_CRED), "MMyyyy"), PA_CONT_CRED) & "|"
             Me.Texto &= COD_CRED.ToString.PadLeft(2, "0") & "|"
             Me.Texto &= Format(CDbl(VL_CRED_PIS), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_CRED_COFINS), "0.00") & "|"
@@ -379,8 +375,8 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             Else
                 Me.Texto &= "|"
             End If
-            Me.Texto &= Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
-            Me.Texto &= Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+            Me.Texto &= Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
+            Me.Texto &= Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
             Me.Texto &= Format(CDbl(VL_CRED), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_AJUS_ACRES), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_AJUS_REDUC), "0.00") & "|"
@@ -421,8 +417,8 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             Me.Texto &= Format(CDbl(VL_BC_PIS_CUM), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_BC_PIS_NC), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_BC_PIS), "0.00") & "|"
-            Me.Texto &= Format(CDbl(QUANT_BC_PIS_TOT), "0.00") & "|"
-            Me.Texto &= Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
+            Me.Texto &= Format(CDbl(QUANT_BC_PIS_TOT), "0.000") & "|"
+            Me.Texto &= Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
             Me.Texto &= DESC_CRED & "|"
 
             Me.GravaArquivo(Me.Arquivo, Me.Texto)
@@ -451,7 +447,7 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             Me.Texto &= COD_AJ.ToString.PadLeft(2, "0") & "|"
             Me.Texto &= NUM_DOC & "|"
             Me.Texto &= DESCR_AJ & "|"
-            Me.Texto &= Format(DT_REF, "ddMMyyyy") & "|"
+            Me.Texto &= If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
 
             Me.GravaArquivo(Me.Arquivo, Me.Texto)
             Me.ContaM110 += 1
