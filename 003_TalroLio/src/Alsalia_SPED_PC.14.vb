@@ -58,6 +58,7 @@ Partial Public Class Alsalia_SPED_PC
             ' The counter goes up only after GravaArquivo returns without throwing, so the
             ' per-type totals match the lines written.
             ContaF205 += 1
+            Return True
         Catch ex As Exception
             ' Inside Catch, Err holds the number and description of the caught exception. Nothing
             ' is rethrown, so the caller goes on to its next record.
@@ -98,6 +99,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto += Format(CDbl(VL_CRED_COFINS_UTIL), "0.00") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF210 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F210: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -105,7 +107,7 @@ Partial Public Class Alsalia_SPED_PC
     End Function
 
     ''' <summary>
-    ''' Both values are written exactly as given. Unlike F509, F519 and F559, IND_PROC is not
+    ''' Both values are written exactly as given. As in F509, F519 and F559, IND_PROC is not
     ''' padded, so "9" stays "9".
     ''' </summary>
     Public Function Registro_F211(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_F211
@@ -121,6 +123,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto += IND_PROC & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF211 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F211: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -170,6 +173,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto += INFO_COMPL & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF500 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F500: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -177,20 +181,21 @@ Partial Public Class Alsalia_SPED_PC
     End Function
 
     ''' <summary>
-    ''' Builds and appends one F509 line. IND_PROC is padded to two digits, so "1" becomes "01".
+    ''' Builds and appends one F509 line. IND_PROC is written as given, so "1" stays "1".
     ''' </summary>
     Public Function Registro_F509(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_F509
 
         Try
 
             '|F509|Número do Processo|Indicador da Origem do Processo|
-            '|F509|150000000923|01|
+            '|F509|150000000923|1|
 
             Texto = "|F509|"
             Texto += NUM_PROC & "|"
-            Texto += IND_PROC.ToString.PadLeft(2, "0") & "|"
+            Texto += IND_PROC & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF509 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F509: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -217,15 +222,14 @@ Partial Public Class Alsalia_SPED_PC
             Texto += Format(CDbl(VL_REC_CAIXA), "0.00") & "|"
             Texto += CstPIS.ToString.PadLeft(2, "0") & "|"
             Texto += Format(CDbl(VL_DESC_PIS), "0.00") & "|"
-            ' Quantities go through the same two-decimal format as money, so a base with more
-            ' decimal places is rounded.
-            Texto += Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
-            Texto += Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+            ' Quantities keep three decimals and per-unit rates four, unlike money amounts.
+            Texto += Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
+            Texto += Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
             Texto += Format(CDbl(VL_PIS), "0.00") & "|"
             Texto += CstCOFINS.ToString.PadLeft(2, "0") & "|"
             Texto += Format(CDbl(VL_DESC_COFINS), "0.00") & "|"
-            Texto += Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
-            Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+            Texto += Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
+            Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
             Texto += Format(CDbl(VL_COFINS), "0.00") & "|"
             Texto += COD_MOD.ToString.PadLeft(2, "0") & "|"
             Texto += CFOP & "|"
@@ -233,6 +237,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto += INFO_COMPL & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF510 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F510: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -240,19 +245,20 @@ Partial Public Class Alsalia_SPED_PC
     End Function
 
     ''' <summary>
-    ''' Builds and appends one F519 line, with IND_PROC padded to two digits as in F509.
+    ''' Builds and appends one F519 line, with IND_PROC written as given as in F509.
     ''' </summary>
     Public Function Registro_F519(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_F519
 
         Try
 
             '|F519|Número do Processo|Indicador da Origem do Processo|
-            '|F519|926452365|01|
+            '|F519|926452365|1|
             Texto = "|F519|"
             Texto += NUM_PROC & "|"
-            Texto += IND_PROC.ToString.PadLeft(2, "0") & "|"
+            Texto += IND_PROC & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF519 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F519: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -287,6 +293,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto += COD_CTA & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF525 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F525: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -341,6 +348,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto += INFO_COMPL & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF550 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F550: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -348,19 +356,20 @@ Partial Public Class Alsalia_SPED_PC
     End Function
 
     ''' <summary>
-    ''' Builds and appends one F559 line, with IND_PROC padded to two digits.
+    ''' Builds and appends one F559 line, with IND_PROC written as given.
     ''' </summary>
     Public Function Registro_F559(Optional ByVal NUM_PROC As String = "", Optional ByVal IND_PROC As String = "") As Boolean Implements SPED_PC.Registro_F559
 
         Try
 
             '|F559|Número do Processo|Indicador da Origem do Processo|
-            '|F559|15002354878|01|
+            '|F559|15002354878|1|
             Texto = "|F559|"
             Texto += NUM_PROC & "|"
-            Texto += IND_PROC.ToString.PadLeft(2, "0") & "|"
+            Texto += IND_PROC & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF559 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F559: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -384,18 +393,18 @@ Partial Public Class Alsalia_SPED_PC
             Texto += Format(CDbl(VL_REC_COM), "0.00") & "|"
             Texto += CstPIS.ToString.PadLeft(2, "0") & "|"
             Texto += Format(CDbl(VL_DESC_PIS), "0.00") & "|"
-            Texto += Format(CDbl(QUANT_BC_PIS), "0.00") & "|"
+            Texto += Format(CDbl(QUANT_BC_PIS), "0.000") & "|"
             If AliquotaPIS_QUANT.Length > 0 Then
-                Texto += Format(CDbl(AliquotaPIS_QUANT), "0.00") & "|"
+                Texto += Format(CDbl(AliquotaPIS_QUANT), "0.0000") & "|"
             Else
                 Texto += "|"
             End If
             Texto += Format(CDbl(VL_PIS), "0.00") & "|"
             Texto += CstCOFINS.ToString.PadLeft(2, "0") & "|"
             Texto += Format(CDbl(VL_DESC_COFINS), "0.00") & "|"
-            Texto += Format(CDbl(QUANT_BC_COFINS), "0.00") & "|"
+            Texto += Format(CDbl(QUANT_BC_COFINS), "0.000") & "|"
             If AliquotaCOFINS_QUANT.Length > 0 Then
-                Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.00") & "|"
+                Texto += Format(CDbl(AliquotaCOFINS_QUANT), "0.0000") & "|"
             Else
                 Texto += "|"
             End If
@@ -406,6 +415,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto += INFO_COMPL & "|"
             GravaArquivo(Arquivo, Texto)
             ContaF560 += 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro F560: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
