@@ -58,6 +58,8 @@ Public Class NFeTestes
         Dim chave As String = NovaNFe()
         Dim recibo() As String = Autorizar(chave)
         Assert.Equal({"100", "Lote processado", chave}, recibo.Take(3))
+        ' A longer reply left under the same name is replaced whole, not written over.
+        File.WriteAllText(Ambiente.Pasta & "/nfe/retornos/" & recibo(5) & "-pro-rec.xml", New String("x"c, 20000))
         Dim consulta() As String = NF.NfeConsultaNFE(chave).Split("#"c)
         Assert.Equal({"100", recibo(5)}, {consulta(0), consulta(3)})
         File.Copy(Arquivos & "assinado/NFe" & chave & "-assinado.xml", Arquivos & "enviado/NFE" & chave & ".xml")

@@ -33,6 +33,38 @@ Public Class ArquivosTestes
         Assert.Equal("|9999|" & l.Length & "|", l.Last)
     End Sub
 
+    ''' <summary>Block C's records are written, and counted in C990, 9900 and 9999.</summary>
+    <Fact>
+    Public Sub SPED_PIS_COFINS_Bloco_C_Contado_No_Encerramento()
+        Dim s As New Global.TalroLio.Alsalia_SPED_PC With {.Arquivo = Ambiente.Pasta & "sped-pc-c.txt"}
+        s.Registro_0000("002", "0", "0", "", "01/01/2024", "31/01/2024", "EMPRESA TESTE", "11222333000181", "SP", "3550308", "", "00", "1")
+        Assert.True(s.Registro_C489("123", "1"))
+        s.Registro_C860("59", "900001", "15/01/2024", "1", "9")
+        s.Registro_C870("5102", "10", "P1", "01", "10", "1,65", "0,17", "01", "10", "7,6", "0,76", "")
+        s.Registro_C990()
+        s.Registro_9001("0")
+        s.Registro_9900()
+        s.Registro_9999()
+        Dim l() As String = File.ReadAllLines(s.Arquivo)
+        Assert.Equal({"|C489|123|1|", "|C860|59|900001|15012024|1|9|"}, l.Skip(2).Take(2))
+        Assert.StartsWith("|C870|5102|10,00|P1|", l(4))
+        Assert.Equal("|C990|4|", l(5))
+        Assert.Contains("|9900|C870|1|", l)
+        Assert.Equal("|9999|" & l.Length & "|", l.Last)
+    End Sub
+
+    ''' <summary>C160 reaches the file, and a date given as text is written as ddMMyyyy.</summary>
+    <Fact>
+    Public Sub SPED_Fiscal_Grava_C160_E_Datas_Em_Texto()
+        Dim s As New Global.TalroLio.Alsalia_SPED_FI With {.Arquivo = Ambiente.Pasta & "sped-fiscal-c.txt"}
+        s.Registro_0000("009", "0", "01/01/2024", "31/01/2024", "EMPRESA TESTE", "11.222.333/0001-81", "", "SP", "111111111111", "3550308", "", "", "A", "1")
+        s.Registro_C160("P", "ABC1234", "1", "10", "9", "SP")
+        s.Registro_M300("01", "1", "01", "1", "1", "01/2024", "05/01/2024")
+        Dim l() As String = File.ReadAllLines(s.Arquivo)
+        Assert.Contains("|C160|P|ABC1234|1|10|9|SP|", l)
+        Assert.Contains("|M300|01|1,00|01|1,00|1,00|012024|05012024|", l)
+    End Sub
+
     <Fact>
     Public Sub Sintegra_Registros_De_126_Posicoes()
         Dim s As New Global.TalroLio.Alsalia_Sintegra With {.ArquivoSintegra = Ambiente.Pasta & "sintegra.txt"}
@@ -69,7 +101,7 @@ Public Class ArquivosTestes
         p.Fechar_ArquivoProduto("11222333000181", "111111111111", "1")
         Dim md5 As String = BitConverter.ToString(Security.Cryptography.MD5.Create.ComputeHash(File.ReadAllBytes(p.ArquivoPAF))).Replace("-", "").ToLower
         Assert.Equal(md5, p.Gerar_MD5(p.ArquivoPAF))
-        p.Gerar_Chave()
+        Assert.True(p.Gerar_Chave())
         Assert.Equal(1, p.Assinatura(p.ArquivoPAF))
         Dim l() As String = File.ReadAllLines(p.ArquivoPAF)
         Assert.Equal({"P1", "P2", "P9", "EA"}, l.Select(Function(x) x.Substring(0, 2)))

@@ -15,6 +15,7 @@ Public Class ECFTestes
         Ambiente.Mensagens.Clear()
         Assert.True(ECF.Abrir_Porta("COM1"))
         Assert.True(ECF.Abrir_Dia(50, "01", "DINHEIRO"))
+        Assert.Equal(New String("0"c, 79), ECF.Consultar_Aliquota())
         Assert.True(ECF.Enviar_Fiscal("", "", ""))
         Assert.True(ECF.Enviar_Item("001", "PRODUTO", "UN", "FF", 2, "10,00", 0, "$"))
         Assert.True(ECF.Enviar_Total("A", "$", "0", "01", "DINHEIRO", "20,00"))

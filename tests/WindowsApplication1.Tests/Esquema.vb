@@ -53,6 +53,12 @@ Public Class Esquema
         f.cmb_cidade.Text = "SAO PAULO"
         Sair(f.cmb_cidade)
         Assert.Equal("3550308", f.txt_cod_municipio.Text)
+        ' A name found in two states takes the chosen state's code.
+        f.cmb_uf.Text = "RS"
+        Sair(f.cmb_uf)
+        f.cmb_cidade.Text = "ALVORADA"
+        Sair(f.cmb_cidade)
+        Assert.Equal("4300604", f.txt_cod_municipio.Text)
         f.Close()
     End Sub
 End Class

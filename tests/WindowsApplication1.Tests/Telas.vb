@@ -161,6 +161,9 @@ Public Class Telas
         r.txt_valor.Text = "12,50"
         r.bt_gerar.PerformClick()
         Assert.Equal(12.5, CDbl(Ler("valor", "recibo where nome = 'PAGADOR T7' and valor_extenso <> ''")))
+        r.txt_valor.Text = "2000000"
+        r.bt_gerar.PerformClick()
+        Assert.Equal("Dois Milhões Reais", Ler("valor_extenso", "recibo where nome = 'PAGADOR T7'"))
         Assert.Contains("rpt_emissao_recibo.rpt", Visor(Forms.frm_rel_recibo))
         r.Close()
     End Sub
