@@ -873,6 +873,14 @@ Public Class Alsalia_Funcao
         End Try
     End Function
 
+    ''' <summary>
+    ''' A SPED date field: text that reads as a date is written in Formato (ddMMyyyy or MMyyyy);
+    ''' any other text, an empty one included, is written as given.
+    ''' </summary>
+    Protected Function DataSPED(ByVal Texto As String, ByVal Formato As String) As String
+        Return If(IsDate(Texto), Format(CDate(Texto), Formato), Texto)
+    End Function
+
     Public Function FormataData(Optional ByVal Data As String = "", Optional ByVal Tipo As Integer = 1) As String Implements TalroLio.FormataData
         'Tipo de formatação 1 = dd/mm/yyyy
         'Tipo diferente de 1 é 2= yyyy-MM-dd

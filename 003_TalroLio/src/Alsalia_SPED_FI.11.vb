@@ -82,11 +82,11 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & SUBSERIE & "|"
             Texto = Texto & NUM_DOC & "|"
             Texto = Texto & CHV_CTE & "|"
-            Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
+            Texto = Texto & DataSPED(DT_DOC, "ddMMyyyy") & "|"
             ' An empty optional date still writes its separator so the fields after it keep their
             ' positions.
             If DT_A_P.Length > 0 Then
-                Texto = Texto & If(IsDate(DT_A_P), Format(CDate(DT_A_P), "ddMMyyyy"), DT_A_P) & "|"
+                Texto = Texto & DataSPED(DT_A_P, "ddMMyyyy") & "|"
             Else
                 Texto = Texto & "|"
             End If
@@ -230,7 +230,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & NUM_DOC_INI & "|"
             Texto = Texto & NUM_DOC_FIN & "|"
             Texto = Texto & CFOP & "|"
-            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+            Texto = Texto & DataSPED(DT_REF, "ddMMyyyy") & "|"
             ' As in D100, an empty or non-numeric VL_DOC throws before the write, so no line and
             ' no count result.
             Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
@@ -334,7 +334,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & NUM_DOC_INI & "|"
             Texto = Texto & NUM_DOC_FIN & "|"
             Texto = Texto & CFOP & "|"
-            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+            Texto = Texto & DataSPED(DT_REF, "ddMMyyyy") & "|"
             ' VL_DOC is required. Every other amount and rate on this line may be empty.
             Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
             If VL_DESC.Length > 0 Then

@@ -47,7 +47,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & ECF_FAB & "|"
 
             'DT_DOC
-            Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
+            Texto = Texto & DataSPED(DT_DOC, "ddMMyyyy") & "|"
 
             'CRO
             Texto = Texto & CRO & "|"
@@ -257,10 +257,10 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & NUM_DOC & "|"
 
             'DT_DOC
-            Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
+            Texto = Texto & DataSPED(DT_DOC, "ddMMyyyy") & "|"
 
             'DT_A_P
-            Texto = Texto & If(IsDate(DT_A_P), Format(CDate(DT_A_P), "ddMMyyyy"), DT_A_P) & "|"
+            Texto = Texto & DataSPED(DT_A_P, "ddMMyyyy") & "|"
 
             'VL_DOC
             Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
@@ -537,10 +537,10 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & QTD_CONS & "|"
 
             'DT_DOC_INI 
-            Texto = Texto & If(IsDate(DT_DOC_INI), Format(CDate(DT_DOC_INI), "ddMMyyyy"), DT_DOC_INI) & "|"
+            Texto = Texto & DataSPED(DT_DOC_INI, "ddMMyyyy") & "|"
 
             'DT_DOC_FIN
-            Texto = Texto & If(IsDate(DT_DOC_FIN), Format(CDate(DT_DOC_FIN), "ddMMyyyy"), DT_DOC_FIN) & "|"
+            Texto = Texto & DataSPED(DT_DOC_FIN, "ddMMyyyy") & "|"
 
             'VL_DOC
             Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"

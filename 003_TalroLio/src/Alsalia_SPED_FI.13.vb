@@ -156,7 +156,7 @@ Partial Class Alsalia_SPED_FI
             Texto = Texto & IND_OPER & "|"
             Texto = Texto & COD_PART & "|"
             Texto = Texto & COD_ITEM & "|"
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             ' An empty value still emits the separator, so the later fields keep their positions.
             ' Any other text must parse with CDbl, or the whole line is skipped.
             If VL_OPER.Length > 0 Then
@@ -347,7 +347,7 @@ Partial Class Alsalia_SPED_FI
             Texto = Texto & IND_ORIG_CRED.ToString.PadLeft(2, "0"c) & "|"
             ' Here IND_UTIL_BEM_IMOB is padded to two digits as well, which F120 does not do.
             Texto = Texto & IND_UTIL_BEM_IMOB.ToString.PadLeft(2, "0"c) & "|"
-            Texto = Texto & If(IsDate(MES_OPER_AQUIS), Format(CDate(MES_OPER_AQUIS), "MMyyyy"), MES_OPER_AQUIS) & "|"
+            Texto = Texto & DataSPED(MES_OPER_AQUIS, "MMyyyy") & "|"
             ' VL_OPER_AQUIS, PARC_OPER_NAO_BC_CRED, VL_BC_CRED, VL_BC_PIS, VL_PIS and VL_BC_COFINS
             ' are converted with no empty check, so each one must be numeric for the line to be
             ' written.

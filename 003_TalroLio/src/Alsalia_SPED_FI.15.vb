@@ -123,7 +123,7 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             ' written unchanged.
             Me.Texto &= IND_NAT_RET.ToString.PadLeft(2, "0") & "|"
             ' DT_RET stays a String. A date is converted before Format; other text is written as given.
-            Me.Texto &= If(IsDate(DT_RET), Format(CDate(DT_RET), "ddMMyyyy"), DT_RET) & "|"
+            Me.Texto &= DataSPED(DT_RET, "ddMMyyyy") & "|"
             Me.Texto &= Format(CDbl(VL_BC_RET), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_RET), "0.00") & "|"
             Me.Texto &= COD_RET & "|"
@@ -189,9 +189,9 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             ' "01".
             Me.Texto &= IND_NAT_EVEN.ToString.PadLeft(2, "0") & "|"
             ' DT_EVEN and PA_CONT_CRED are converted like the date in F600.
-            Me.Texto &= If(IsDate(DT_EVEN), Format(CDate(DT_EVEN), "ddMMyyyy"), DT_EVEN) & "|"
+            Me.Texto &= DataSPED(DT_EVEN, "ddMMyyyy") & "|"
             Me.Texto &= CNPJ_SUCED & "|"
-            Me.Texto &= If(IsDate(PA_CONT_CRED), Format(CDate(PA_CONT_CRED), "MMyyyy"), PA_CONT_CRED) & "|"
+            Me.Texto &= DataSPED(PA_CONT_CRED, "MMyyyy") & "|"
             Me.Texto &= COD_CRED.ToString.PadLeft(2, "0") & "|"
             Me.Texto &= Format(CDbl(VL_CRED_PIS), "0.00") & "|"
             Me.Texto &= Format(CDbl(VL_CRED_COFINS), "0.00") & "|"
@@ -447,7 +447,7 @@ Partial Public Class Alsalia_SPED_FI : Inherits Alsalia_Funcao : Implements SPED
             Me.Texto &= COD_AJ.ToString.PadLeft(2, "0") & "|"
             Me.Texto &= NUM_DOC & "|"
             Me.Texto &= DESCR_AJ & "|"
-            Me.Texto &= If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+            Me.Texto &= DataSPED(DT_REF, "ddMMyyyy") & "|"
 
             Me.GravaArquivo(Me.Arquivo, Me.Texto)
             Me.ContaM110 += 1

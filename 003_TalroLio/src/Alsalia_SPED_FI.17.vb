@@ -166,7 +166,7 @@ Partial Public Class Alsalia_SPED_FI
             'DESCR_AJ
             Texto = Texto & DESCR_AJ & "|"
             'DT_REF
-            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+            Texto = Texto & DataSPED(DT_REF, "ddMMyyyy") & "|"
 
             'Grava Arquivo
             GravaArquivo(Arquivo, Texto)
@@ -237,9 +237,9 @@ Partial Public Class Alsalia_SPED_FI
             'VL_CONT_DIFER_ANT
             Texto = Texto & Format(CDbl(VL_CONT_DIFER_ANT), "0.00") & "|"
             'PER_APUR
-            Texto = Texto & If(IsDate(PER_APUR), Format(CDate(PER_APUR), "MMyyyy"), PER_APUR) & "|"
+            Texto = Texto & DataSPED(PER_APUR, "MMyyyy") & "|"
             'DT_RECEB
-            Texto = Texto & If(IsDate(DT_RECEB), Format(CDate(DT_RECEB), "ddMMyyyy"), DT_RECEB) & "|"
+            Texto = Texto & DataSPED(DT_RECEB, "ddMMyyyy") & "|"
 
             'grava arquivo
             GravaArquivo(Arquivo, Texto)

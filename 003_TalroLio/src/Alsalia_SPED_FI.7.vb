@@ -79,7 +79,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = "|C860|"
             Texto = Texto & Modelo & "|"
             Texto = Texto & SerieSAT & "|"
-            Texto = Texto & If(IsDate(DtEmissao), Format(CDate(DtEmissao), "ddMMyyyy"), DtEmissao) & "|"
+            Texto = Texto & DataSPED(DtEmissao, "ddMMyyyy") & "|"
             Texto = Texto & Inicio & "|"
             Texto = Texto & Fim & "|"
 
@@ -508,7 +508,7 @@ Partial Public Class Alsalia_SPED_FI
             '04 ..
             Texto = Texto & IND_NAT_ACAO & "|"
             '05 ..
-            Texto = Texto & If(IsDate(DT_DEC_ADM), Format(CDate(DT_DEC_ADM), "ddMMyyyy"), DT_DEC_ADM) & "|"
+            Texto = Texto & DataSPED(DT_DEC_ADM, "ddMMyyyy") & "|"
 
             GravaArquivo(Arquivo, Texto)
 
@@ -703,7 +703,7 @@ Partial Public Class Alsalia_SPED_FI
             '08 
             Texto = Texto & NUM_DOC & "|"
             '09 
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             '10 
             Texto = Texto & CHV_NFE & "|"
             '11 

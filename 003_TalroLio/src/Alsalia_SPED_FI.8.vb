@@ -48,7 +48,7 @@ Partial Public Class Alsalia_SPED_FI
                 Texto = Texto & "|"
             End If
             If DT_RECOL.Length > 0 Then
-                Texto = Texto & If(IsDate(DT_RECOL), Format(CDate(DT_RECOL), "ddMMyyyy"), DT_RECOL) & "|"
+                Texto = Texto & DataSPED(DT_RECOL, "ddMMyyyy") & "|"
             Else
                 Texto = Texto & "|"
             End If
@@ -86,7 +86,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & CNPJ & "|"
             Texto = Texto & CstPIS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             Texto = Texto & Format(CDbl(VL_OPER), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_PIS), "0.00") & "|"
             ' Only the rate is optional in this record. VL_OPER, VL_BC_PIS and VL_PIS must hold
@@ -275,7 +275,7 @@ Partial Public Class Alsalia_SPED_FI
             Texto = Texto & SER & "|"
             Texto = Texto & SUB_SER & "|"
             Texto = Texto & NUM_DOC & "|"
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             Texto = Texto & CHV_NFE & "|"
             Texto = Texto & Format(CDbl(VL_OPER), "0.00") & "|"
             Texto = Texto & CFOP & "|"
@@ -357,7 +357,7 @@ Partial Public Class Alsalia_SPED_FI
                 Texto = Texto & "|"
             End If
             If DT_RECOL.Length > 0 Then
-                Texto = Texto & If(IsDate(DT_RECOL), Format(CDate(DT_RECOL), "ddMMyyyy"), DT_RECOL) & "|"
+                Texto = Texto & DataSPED(DT_RECOL, "ddMMyyyy") & "|"
             Else
                 Texto = Texto & "|"
             End If
@@ -389,7 +389,7 @@ Partial Public Class Alsalia_SPED_FI
             ' Written as passed, with no zero padding, so the caller must supply both digits.
             Texto = Texto & CstCOFINS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             Texto = Texto & Format(CDbl(VL_OPER), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_BC_COFINS), "0.00") & "|"
             Texto = Texto & Format(CDbl(AliquotaCOFINS), "0.00") & "|"
@@ -480,7 +480,7 @@ Partial Public Class Alsalia_SPED_FI
             ' written as "4,13".
             Texto = Texto & Format(CDbl(ALIQ_RET), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_REC_UNI), "0.00") & "|"
-            Texto = Texto & If(IsDate(DT_REC_UNI), Format(CDate(DT_REC_UNI), "ddMMyyyy"), DT_REC_UNI) & "|"
+            Texto = Texto & DataSPED(DT_REC_UNI, "ddMMyyyy") & "|"
             Texto = Texto & COD_REC & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1800 += 1

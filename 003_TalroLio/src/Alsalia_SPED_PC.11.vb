@@ -57,7 +57,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= SUBSERIE & "|"
       Me.Texto &= NUM_DOC & "|"
       Me.Texto &= CHV_CTE & "|"
-      Me.Texto &= If(IsDate(DT_DOC), VB.Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
+      Me.Texto &= DataSPED(DT_DOC, "ddMMyyyy") & "|"
       ' An empty DT_A_P still writes its pipe, so the columns after it stay aligned.
       If DT_A_P.Length > 0 Then
         Me.Texto &= VB.Format(CDate(DT_A_P), "ddMMyyyy") & "|"
@@ -198,7 +198,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= NUM_DOC_INI & "|"
       Me.Texto &= NUM_DOC_FIN & "|"
       Me.Texto &= CFOP & "|"
-      Me.Texto &= If(IsDate(DT_REF), VB.Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+      Me.Texto &= DataSPED(DT_REF, "ddMMyyyy") & "|"
       ' An empty VL_DOC throws in CDbl, so nothing is written or counted.
       Me.Texto &= VB.Format(CDbl(VL_DOC), "0.00") & "|"
       If VL_DESC.Length > 0 Then
@@ -300,7 +300,7 @@ Partial Public Class Alsalia_SPED_PC
       Me.Texto &= NUM_DOC_INI & "|"
       Me.Texto &= NUM_DOC_FIN & "|"
       Me.Texto &= CFOP & "|"
-      Me.Texto &= If(IsDate(DT_REF), VB.Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+      Me.Texto &= DataSPED(DT_REF, "ddMMyyyy") & "|"
       ' An empty VL_DOC ends the call before anything is written.
       Me.Texto &= VB.Format(CDbl(VL_DOC), "0.00") & "|"
       If VL_DESC.Length > 0 Then

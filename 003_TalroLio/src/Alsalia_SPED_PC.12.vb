@@ -18,7 +18,7 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & COD_MOD & "|"
 			Texto = Texto & ECF_MOD & "|"
 			Texto = Texto & ECF_FAB & "|"
-			Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
+			Texto = Texto & DataSPED(DT_DOC, "ddMMyyyy") & "|"
 			Texto = Texto & CRO & "|"
 			Texto = Texto & CRZ & "|"
 			Texto = Texto & NUM_COO_FIN & "|"
@@ -132,8 +132,8 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & SER & "|"
 			Texto = Texto & SUBSERIE & "|"
 			Texto = Texto & NUM_DOC & "|"
-			Texto = Texto & If(IsDate(DT_DOC), Format(CDate(DT_DOC), "ddMMyyyy"), DT_DOC) & "|"
-			Texto = Texto & If(IsDate(DT_A_P), Format(CDate(DT_A_P), "ddMMyyyy"), DT_A_P) & "|"
+			Texto = Texto & DataSPED(DT_DOC, "ddMMyyyy") & "|"
+			Texto = Texto & DataSPED(DT_A_P, "ddMMyyyy") & "|"
 			' Required amount, with no length check.
 			Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
 			' Passing Nothing instead of "" throws on .Length, and the record is dropped like any
@@ -292,8 +292,8 @@ Partial Public Class Alsalia_SPED_PC
 			Texto = Texto & IND_REC & "|"
 			' QTD_CONS is passed through as text, not reformatted as a number.
 			Texto = Texto & QTD_CONS & "|"
-			Texto = Texto & If(IsDate(DT_DOC_INI), Format(CDate(DT_DOC_INI), "ddMMyyyy"), DT_DOC_INI) & "|"
-			Texto = Texto & If(IsDate(DT_DOC_FIN), Format(CDate(DT_DOC_FIN), "ddMMyyyy"), DT_DOC_FIN) & "|"
+			Texto = Texto & DataSPED(DT_DOC_INI, "ddMMyyyy") & "|"
+			Texto = Texto & DataSPED(DT_DOC_FIN, "ddMMyyyy") & "|"
 			Texto = Texto & Format(CDbl(VL_DOC), "0.00") & "|"
 			If VL_DESC.Length > 0 Then
 				Texto = Texto & Format(CDbl(VL_DESC), "0.00") & "|"

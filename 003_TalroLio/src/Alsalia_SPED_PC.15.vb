@@ -30,7 +30,7 @@ Partial Public Class Alsalia_SPED_PC
             ' PadLeft only widens, so "1" becomes "01" and an empty code becomes "00". A code of
             ' three or more characters is written unchanged.
             Texto = Texto & IND_NAT_RET.ToString().PadLeft(2, "0") & "|"
-            Texto = Texto & If(IsDate(DT_RET), Format(CDate(DT_RET), "ddMMyyyy"), DT_RET) & "|"
+            Texto = Texto & DataSPED(DT_RET, "ddMMyyyy") & "|"
             ' CDbl throws on an empty string. An omitted amount argument therefore drops the whole
             ' line through the Catch instead of writing zero.
             Texto = Texto & Format(CDbl(VL_BC_RET), "0.00") & "|"
@@ -79,13 +79,13 @@ Partial Public Class Alsalia_SPED_PC
         Try
             Texto = "|F800|"
             Texto = Texto & IND_NAT_EVEN.ToString().PadLeft(2, "0") & "|"
-            Texto = Texto & If(IsDate(DT_EVEN), Format(CDate(DT_EVEN), "ddMMyyyy"), DT_EVEN) & "|"
+            Texto = Texto & DataSPED(DT_EVEN, "ddMMyyyy") & "|"
             ' Unlike the CNPJ fields of F600 and F700, this one is written exactly as passed, with
             ' no truncation.
             Texto = Texto & CNPJ_SUCED & "|"
             ' The period uses a month-year mask, so it has six characters where the day-month-year
             ' dates have eight.
-            Texto = Texto & If(IsDate(PA_CONT_CRED), Format(CDate(PA_CONT_CRED), "MMyyyy"), PA_CONT_CRED) & "|"
+            Texto = Texto & DataSPED(PA_CONT_CRED, "MMyyyy") & "|"
             Texto = Texto & COD_CRED.ToString().PadLeft(2, "0") & "|"
             Texto = Texto & Format(CDbl(VL_CRED_PIS), "0.00") & "|"
             Texto = Texto & Format(CDbl(VL_CRED_COFINS), "0.00") & "|"
@@ -205,7 +205,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & COD_AJ.ToString().PadLeft(2, "0") & "|"
             Texto = Texto & NUM_DOC & "|"
             Texto = Texto & DESCR_AJ & "|"
-            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+            Texto = Texto & DataSPED(DT_REF, "ddMMyyyy") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM110 = ContaM110 + 1
             Return True
@@ -308,7 +308,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & COD_AJ.ToString().PadLeft(2, "0") & "|"
             Texto = Texto & NUM_DOC & "|"
             Texto = Texto & DESCR_AJ & "|"
-            Texto = Texto & If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+            Texto = Texto & DataSPED(DT_REF, "ddMMyyyy") & "|"
             GravaArquivo(Arquivo, Texto)
             ContaM220 = ContaM220 + 1
             Return True

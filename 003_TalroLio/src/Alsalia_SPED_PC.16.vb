@@ -63,8 +63,8 @@ Partial Public Class Alsalia_SPED_PC
             Me.Texto += NAT_CRED_DESC.ToString.PadLeft(2, "0") & "|"
             Me.Texto += Format(CDbl(VL_CRED_DESC_DIFER), "0.00") & "|"
             Me.Texto += Format(CDbl(VL_CONT_DIFER_ANT), "0.00") & "|"
-            Me.Texto += If(IsDate(PER_APUR), Format(CDate(PER_APUR), "MMyyyy"), PER_APUR) & "|"
-            Me.Texto += If(IsDate(DT_RECEB), Format(CDate(DT_RECEB), "ddMMyyyy"), DT_RECEB) & "|"
+            Me.Texto += DataSPED(PER_APUR, "MMyyyy") & "|"
+            Me.Texto += DataSPED(DT_RECEB, "ddMMyyyy") & "|"
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM300 += 1
@@ -223,7 +223,7 @@ Partial Public Class Alsalia_SPED_PC
 			Me.Texto += COD_AJ.ToString.PadLeft(2,"0") & "|"
             Me.Texto += NUM_DOC & "|"
             Me.Texto += DESCR_AJ & "|"
-            Me.Texto += If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+            Me.Texto += DataSPED(DT_REF, "ddMMyyyy") & "|"
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM510 += 1
@@ -345,7 +345,7 @@ Partial Public Class Alsalia_SPED_PC
 			Me.Texto += COD_AJ.ToString.PadLeft(2,"0") & "|"
 			Me.Texto += NUM_DOC & "|"
 			Me.Texto += DESCR_AJ & "|"
-			Me.Texto += If(IsDate(DT_REF), Format(CDate(DT_REF), "ddMMyyyy"), DT_REF) & "|"
+			Me.Texto += DataSPED(DT_REF, "ddMMyyyy") & "|"
             GravaArquivo(Me.Arquivo, Me.Texto)
 
             ContaM620 += 1

@@ -14,8 +14,8 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto + NAT_CRED_DESC.ToString.PadLeft(2, "0") + "|"
             Texto = Texto + Format(CDbl(VL_CRED_DESC_DIFER), "0.00") + "|"
             Texto = Texto + Format(CDbl(VL_CONT_DIFER_ANT), "0.00") + "|"
-            Texto = Texto + If(IsDate(PER_APUR), Format(CDate(PER_APUR), "MMyyyy"), PER_APUR) + "|"
-            Texto = Texto + If(IsDate(DT_RECEB), Format(CDate(DT_RECEB), "ddMMyyyy"), DT_RECEB) + "|"
+            Texto = Texto + DataSPED(PER_APUR, "MMyyyy") + "|"
+            Texto = Texto + DataSPED(DT_RECEB, "ddMMyyyy") + "|"
             GravaArquivo(Arquivo, Texto)
             ' Counted only after the write succeeds, so the M990 total matches the lines written.
             ContaM700 = ContaM700 + 1

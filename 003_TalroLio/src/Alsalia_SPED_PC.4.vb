@@ -251,7 +251,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & NUM_PROC & "|"
             Texto = Texto & IND_NAT_ACAO & "|"
             ' Unlike 1010 and 1200, this date is formatted with no empty check.
-            Texto = Texto & If(IsDate(DT_DEC_ADM), Format(CDate(DT_DEC_ADM), "ddMMyyyy"), DT_DEC_ADM) & "|"
+            Texto = Texto & DataSPED(DT_DEC_ADM, "ddMMyyyy") & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1020 = Conta1020 + 1
             Return True
@@ -319,7 +319,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & SUB_SER & "|"
             Texto = Texto & NUM_DOC & "|"
             ' Unlike 1010 and 1200, this date is formatted with no empty check.
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             Texto = Texto & CHV_NFE & "|"
             ' CDbl parses and "0.00" prints using the current culture. Under a culture with a
             ' comma decimal separator, 7.6 is written as "7,60". No thousands separator is ever

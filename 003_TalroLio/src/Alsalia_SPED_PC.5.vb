@@ -17,7 +17,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(LpNumero(CNPJ), 1, 14) & "|"
             Texto = Texto & CstPIS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             ' CType throws on an empty or non-numeric string, so every amount formatted this way
             ' is required. A blank one jumps to the Catch, no line is written and Conta1210 stays
             ' unchanged. Format "0.00" always gives two decimals, so 7.5 becomes 7.50, using the
@@ -155,7 +155,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & SER & "|"
             Texto = Texto & SUB_SER & "|"
             Texto = Texto & NUM_DOC & "|"
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             Texto = Texto & CHV_NFE & "|"
             Texto = Texto & Format(CType(VL_OPER, Double), "0.00") & "|"
             Texto = Texto & CFOP & "|"
@@ -240,7 +240,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Mid(LpNumero(CNPJ), 1, 14) & "|"
             Texto = Texto & CstCOFINS & "|"
             Texto = Texto & COD_PART & "|"
-            Texto = Texto & If(IsDate(DT_OPER), Format(CDate(DT_OPER), "ddMMyyyy"), DT_OPER) & "|"
+            Texto = Texto & DataSPED(DT_OPER, "ddMMyyyy") & "|"
             Texto = Texto & Format(CType(VL_OPER, Double), "0.00") & "|"
             Texto = Texto & Format(CType(VL_BC_COFINS, Double), "0.00") & "|"
             Texto = Texto & Format(CType(AliquotaCOFINS, Double), "0.00") & "|"
@@ -302,7 +302,7 @@ Partial Public Class Alsalia_SPED_PC
             Texto = Texto & Format(CType(BC_RET, Double), "0.00") & "|"
             Texto = Texto & Format(CType(ALIQ_RET, Double), "0.00") & "|"
             Texto = Texto & Format(CType(VL_REC_UNI, Double), "0.00") & "|"
-            Texto = Texto & If(IsDate(DT_REC_UNI), Format(CDate(DT_REC_UNI), "ddMMyyyy"), DT_REC_UNI) & "|"
+            Texto = Texto & DataSPED(DT_REC_UNI, "ddMMyyyy") & "|"
             Texto = Texto & COD_REC & "|"
             GravaArquivo(Arquivo, Texto)
             Conta1800 += 1
