@@ -779,11 +779,7 @@ Partial Public Class Alsalia_ECF
                 iRetorno = Elgin_AcionaGaveta()
             End If
 
-            If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
-                Gaveta = (iRetorno = 0)
-            Else
-                Gaveta = (iRetorno = 1)
-            End If
+            Gaveta = Retorno_OK()
 
         End If
 

@@ -7,6 +7,14 @@ Partial Public Class Alsalia_ECF
     Public PAF As Alsalia_PAF
 
     ''' <summary>
+    ''' True when iRetorno holds the brand's success code: 0 for EPSON and DATAREGIS, 1 for the others.
+    ''' </summary>
+    Private Function Retorno_OK() As Boolean
+        If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then Return iRetorno = 0
+        Return iRetorno = 1
+    End Function
+
+    ''' <summary>
     ''' Nothing is sent unless TemGaveta is True; the optional argument defaults to False.
     ''' </summary>
     Public Function Abrir_Gaveta(Optional ByVal TemGaveta As Boolean = False) As Boolean Implements TalroLioECF.Abrir_Gaveta
@@ -27,11 +35,7 @@ Partial Public Class Alsalia_ECF
                 iRetorno = Elgin_AcionaGaveta()
             End If
 
-            If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
-                Abrir_Gaveta = (iRetorno = 0)
-            Else
-                Abrir_Gaveta = (iRetorno = 1)
-            End If
+            Abrir_Gaveta = Retorno_OK()
 
         End If
     End Function
@@ -77,11 +81,7 @@ Partial Public Class Alsalia_ECF
 
         End If
 
-        If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
-            Guilhotina = (iRetorno = 0)
-        Else
-            Guilhotina = (iRetorno = 1)
-        End If
+        Guilhotina = Retorno_OK()
 
     End Function
     ''' <summary>
@@ -122,11 +122,7 @@ Partial Public Class Alsalia_ECF
 
             End If
 
-            If Impressora = "EPSON" Or Impressora = "DATAREGIS" Then
-                Enviar_Guilhotina = (iRetorno = 0)
-            Else
-                Enviar_Guilhotina = (iRetorno = 1)
-            End If
+            Enviar_Guilhotina = Retorno_OK()
 
         End If
     End Function
