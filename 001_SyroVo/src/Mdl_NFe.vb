@@ -425,12 +425,13 @@ Module Mdl_NFe
 
             Directory.CreateDirectory(PathPrincipal & "\nfe\lotes\transmitidos\")
 
+            Dim arqganha As String = PathPrincipal & "\nfe\lotes\transmitidos\" _
+                      & nomeArq & "-nRec" & idLote & ".xml"
+
             ' This runs after the batch was sent and its reply saved. An earlier copy with the
             ' same name is deleted first so File.Move cannot fail on an existing target.
-            If File.Exists(PathPrincipal & "\nfe\lotes\transmitidos\" & nomeArq & "-nRec" & idLote & ".xml") Then _
-                File.Delete(PathPrincipal & "\nfe\lotes\transmitidos\" & nomeArq & "-nRec" & idLote & ".xml")
-            File.Move(pathXML, PathPrincipal & "\nfe\lotes\transmitidos\" _
-                      & nomeArq & "-nRec" & idLote & ".xml")
+            If File.Exists(arqganha) Then File.Delete(arqganha)
+            File.Move(pathXML, arqganha)
 
             Return vretConsReciNFe.cStat1 & "#" & vretConsReciNFe.xMotivo1 & "#" & vretConsReciNFe.nRec1
 
