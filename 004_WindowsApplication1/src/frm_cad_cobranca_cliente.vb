@@ -1,7 +1,5 @@
 Public Class frm_cad_cobranca_cliente
 
-    Private gravacao_ok As Boolean
-
     Private Sub frm_cad_cobranca_cliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview is set on the form, so these keys arrive here before the focused control gets
@@ -32,8 +30,7 @@ Public Class frm_cad_cobranca_cliente
             If txt_observacao.Text <> "" Then
                 ' Gravar_Bd traps its own errors and returns normally, so the form is cleared here
                 ' only when the insert succeeded.
-                Call Gravar_Bd()
-                If gravacao_ok Then Call limpar_form()
+                If Gravar_Bd() Then Call limpar_form()
             Else
 
                 MsgBox("Informe observacao da cobrança.", MsgBoxStyle.Critical, "Erro.")
@@ -62,30 +59,28 @@ Public Class frm_cad_cobranca_cliente
 
     End Function
 
-    Private Sub Gravar_Bd()
+    Private Function Gravar_Bd() As Boolean
 
         On Error GoTo Erro_Gravacao
-
-        gravacao_ok = False
 
         ' Dates are written as yyyy-MM-dd, the form MySQL accepts for date literals. The call date
         ' comes from the system clock (Now.Date), not from dt_hoje.
         sql = "insert into cobranca_cliente (id_cliente,data_cobranca,ligar_em,observacao) values ('" & Texto_Sql(txt_codigo.Text) & "', '" & Format(Now.Date, "yyyy-MM-dd") & "','" & Format(dt_voltar_ligar.Value, "yyyy-MM-dd") & "','" & Texto_Sql(txt_observacao.Text) & "')"
         Debug.Print(sql)
         Conexao.Execute(sql)
-        gravacao_ok = True
+        Gravar_Bd = True
 
-        Exit Sub
+        Exit Function
 
 Erro_Gravacao:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para galteno@galteno.com", MsgBoxStyle.Critical, "Erro.")
 
         MsgBox(sql)
 
-        Exit Sub
+        Exit Function
 
 
-    End Sub
+    End Function
 
     Private Sub frm_cad_cobranca_cliente_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 

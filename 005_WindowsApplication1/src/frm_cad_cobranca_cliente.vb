@@ -1,7 +1,4 @@
 Public Class frm_cad_cobranca_cliente
-
-    Private gravacao_ok As Boolean
-
     Private Sub frm_cad_cobranca_cliente_KeyDown(sender As Object, e As KeyEventArgs) _
      Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
@@ -18,10 +15,9 @@ Public Class frm_cad_cobranca_cliente
         ' customer that was looked up first.
         If txt_codigo.Text <> "" Then
             If txt_observacao.Text <> "" Then
-                Gravar_Bd()
                 ' Gravar_Bd handles its own errors and returns normally, so the form is cleared
                 ' only when the insert succeeded.
-                If gravacao_ok Then limpar_form()
+                If Gravar_Bd() Then limpar_form()
             Else
                 MsgBox("Informe observacao da cobrança.", vbCritical + vbOKOnly, "Erro.")
                 txt_observacao.Focus()
@@ -46,23 +42,22 @@ Public Class frm_cad_cobranca_cliente
         Return cmd
     End Function
 
-    Private Sub Gravar_Bd()
+    Private Function Gravar_Bd() As Boolean
         On Error GoTo Erro_Gravar
-        gravacao_ok = False
         sql = "insert into cobranca_cliente (id_cliente,data_cobranca,ligar_em,observacao) values (?, ?, ?, ?)"
         Debug.Print(sql)
         ' Both dates are sent as yyyy-MM-dd text, for example "2024-03-05". The charge date is
         ' always today's date, not the value in dt_hoje.
         Comando_Sql(sql, txt_codigo.Text, Format(Now.Date, "yyyy-MM-dd"), Format(dt_voltar_ligar.Value, "yyyy-MM-dd"), txt_observacao.Text).Execute()
-        gravacao_ok = True
+        Gravar_Bd = True
         On Error GoTo 0
-        Exit Sub
+        Exit Function
 Erro_Gravar:
         MsgBox("Houve um problema na gravação do registro." & _
         "Copie a próxima tela e envie para suporte@suporte.example", vbCritical + vbOKOnly, "Erro.")
         ' This shows the statement with its ? marks, not the values that were bound.
         MsgBox(sql)
-    End Sub
+    End Function
 
     Private Sub frm_cad_cobranca_cliente_KeyPress(sender As Object, e As KeyPressEventArgs) _
      Handles Me.KeyPress
