@@ -107,8 +107,6 @@ Public Class Frm_RegWin
             '		            302	                    |	Denegada: Irregularidade fiscal do destinatário	        |	Irregularidade fiscal do destinatário
             '		            303	                    |	Denegada: Destinatário não habilitado a operar na UF	| Denegada: Destinatário não habilitado a operar na UF
             '		            
-            If subkey IsNot Nothing Then subkey.Close()
-            subkey = CurrentUser.OpenSubKey("nfe", True)
 
             'verifica se existe alguma chave.
             If subkey Is Nothing Then

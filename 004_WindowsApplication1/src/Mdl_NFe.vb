@@ -815,8 +815,6 @@ Module Mdl_NFe
         ' Settings live under the current user's hive, so each Windows user on the machine gets a
         ' separate copy. The key is created when it is missing.
         regKey = Registry.CurrentUser.OpenSubKey("nfe", True)
-        If regKey IsNot Nothing Then regKey.Close()
-        regKey = Registry.CurrentUser.OpenSubKey("nfe", True)
         If regKey Is Nothing Then
             regKey = Registry.CurrentUser.CreateSubKey("nfe")
         End If
