@@ -219,7 +219,12 @@ Public Class frm_cad_conta_contabil
     ''' skips only that line, leaving that control empty, so the other fields still load.
     ''' </summary>
     Private Sub Atualizar_Form()
-        Call Rotina_Limpar()
+        txt_descricao_conta_contabil.Text = ""
+        txt_id_historico_conta.Text = ""
+        cmb_descricao_historico_conta.Text = ""
+        cmb_sim_nao.Text = ""
+        cmb_tipo_despesa.Text = ""
+        cmb_conta_de_juro.Text = ""
         On Error Resume Next
         txt_id_conta_contabil.Text = TB.Fields("id_conta_contabil").Value
         txt_descricao_conta_contabil.Text = TB.Fields("descricao_conta_contabil").Value
