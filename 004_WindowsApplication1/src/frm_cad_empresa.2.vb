@@ -240,7 +240,12 @@ Partial Public Class frm_cad_empresa
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' The match is on the municipality name and the selected state, so a name that
             ' exists in several states gives the code for the chosen state.
-            TB.Open("Select * from bacen where municipio = '" & Replace(Replace(cmb_cidade.Text, "\", "\\"), "'", "''") & "' and uf = '" & Replace(Replace(cmb_uf.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Dim cmd As New ADODB.Command
+            cmd.ActiveConnection = Conexao
+            cmd.CommandText = "Select * from bacen where municipio = ? and uf = ?"
+            cmd.Parameters.Append(cmd.CreateParameter("municipio", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, cmb_cidade.Text))
+            cmd.Parameters.Append(cmd.CreateParameter("uf", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, cmb_uf.Text))
+            TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' The code goes both to the label, which Verificar_Preenchimento checks, and to
                 ' txt_codigo_municipio, so the two always agree after a lookup.
