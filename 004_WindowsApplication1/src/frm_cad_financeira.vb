@@ -2,7 +2,7 @@ Public Class frm_cad_financeira
 
     ''' <summary>
     ''' KeyPreview is set on the form, so these shortcuts fire even while a text box has focus. F4
-    ''' returns without doing anything.
+    ''' opens the search form.
     ''' </summary>
     Private Sub frm_cad_financeira_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
@@ -10,7 +10,7 @@ Public Class frm_cad_financeira
         ElseIf e.KeyCode = Keys.F3 Then
             Rotina_Excluir()
         ElseIf e.KeyCode = Keys.F4 Then
-            Exit Sub
+            frm_pesq_financeira.Show()
         ElseIf e.KeyCode = Keys.F5 Then
             Rotina_Limpar()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -57,8 +57,8 @@ Public Class frm_cad_financeira
                 TB.MoveFirst()
                 If TB.Fields("codigo").Value <> "" Then txt_codigo.Text = TB.Fields("codigo").Value
                 If TB.Fields("nome").Value <> "" Then txt_nome.Text = TB.Fields("nome").Value
-                ' A rate of zero or less leaves the rate box as it was.
-                If TB.Fields("taxa").Value > 0 Then txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00").ToString
+                ' A rate of zero or less shows as zero.
+                If TB.Fields("taxa").Value > 0 Then txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00").ToString Else txt_taxa.Text = "0,00"
             Else
                 txt_nome.Text = ""
                 txt_taxa.Text = "0,00"
@@ -69,6 +69,7 @@ Public Class frm_cad_financeira
         Exit Sub
 Erro:
         ' Any failure in the lookup above ends here, and focus goes back to the code box.
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         MsgBox("Dado inválido.", MsgBoxStyle.Critical, "Erro.")
         txt_codigo.Focus()
     End Sub
