@@ -163,6 +163,7 @@ Public Class frm_cad_fp
                 lbl_tipo_despesa.Text = ""
 
             End If
+            TB.Close()
         End If
         On Error GoTo 0
 
