@@ -87,9 +87,14 @@ Public Class frm_cad_historico_conta
 
         'Verifica um registro foi selecionado para ser exluido
         If txt_id_historico.Text <> "" Then
-            Criar_Comando("delete from historico_conta where id_historico_conta = ?", txt_id_historico.Text).Execute()
-            Call Rotina_Limpar()
-            MsgBox("Registro excluído com sucesso.", MsgBoxStyle.Information, "Informação.")
+            Dim afetados As Object = Nothing
+            Criar_Comando("delete from historico_conta where id_historico_conta = ?", txt_id_historico.Text.PadLeft(6, "0")).Execute(afetados)
+            If CInt(afetados) > 0 Then
+                Call Rotina_Limpar()
+                MsgBox("Registro excluído com sucesso.", MsgBoxStyle.Information, "Informação.")
+            Else
+                MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
+            End If
             txt_id_historico.Focus()
         Else
             'Se não houver registro exibe mensagem abaixo
@@ -186,8 +191,14 @@ Public Class frm_cad_historico_conta
                   "d_c = ? where id_historico_conta = ?"
             ' The arguments follow the order of the marks: description, D/C, then the code last
             ' for the where clause.
-            Criar_Comando(sql, txt_descricao_historico.Text, cmb_dc.Text, txt_id_historico.Text).Execute()
-            Call Rotina_Limpar()
+            Dim afetados As Object = Nothing
+            Criar_Comando(sql, txt_descricao_historico.Text, cmb_dc.Text, txt_id_historico.Text.PadLeft(6, "0")).Execute(afetados)
+            If CInt(afetados) > 0 Then
+                Call Rotina_Limpar()
+            Else
+                MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
+                txt_id_historico.Focus()
+            End If
 
 
         End If
