@@ -52,7 +52,8 @@ Public Class frm_cad_horas_extras
         If txt_valor_50.Text <> "" Then
             ' The text converts with the current culture, so with a comma decimal separator "12,5"
             ' becomes 12.5 and is shown as "12,50".
-            Dim valor As Double = txt_valor_50.Text
+            Dim valor As Double
+            Double.TryParse(txt_valor_50.Text, valor)
             txt_valor_50.Text = valor.ToString("#0.00")
         Else
             ' A blank amount becomes "0,00", which Rotina_Salvar then refuses as not greater than
@@ -65,7 +66,8 @@ Public Class frm_cad_horas_extras
 
     Private Sub txt_valor_100_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_100.LostFocus
         If txt_valor_100.Text <> "" Then
-            Dim valor As Double = txt_valor_100.Text
+            Dim valor As Double
+            Double.TryParse(txt_valor_100.Text, valor)
             txt_valor_100.Text = valor.ToString("#0.00")
         Else
             txt_valor_100.Text = "0,00"
@@ -96,6 +98,14 @@ Public Class frm_cad_horas_extras
     End Sub
 
 
+    Private Sub dt_hora_50_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dt_hora_50.ValueChanged
+        dt_hora_50.CustomFormat = "HH:mm"
+    End Sub
+
+    Private Sub dt_hora_100_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dt_hora_100.ValueChanged
+        dt_hora_100.CustomFormat = "HH:mm"
+    End Sub
+
     Private Sub btn_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_sair.Click
         Me.Close()
     End Sub
@@ -116,8 +126,8 @@ Public Class frm_cad_horas_extras
         txt_id_usuario.Text = ""
         cmb_nome_usuario.Text = ""
         dt_hora_50.Format = DateTimePickerFormat.Custom
-        ' A blank custom format only hides the time, and Value still holds a time that Gravar_BD
-        ' will save.
+        ' A blank custom format hides the time until one is picked, and Rotina_Salvar refuses a
+        ' picker that is still blank.
         dt_hora_50.CustomFormat = " "
         dt_hora_100.Format = DateTimePickerFormat.Custom
         dt_hora_100.CustomFormat = " "
@@ -162,6 +172,12 @@ Public Class frm_cad_horas_extras
         ElseIf cmb_nome_usuario.Text = "" Then
             MsgBox("Informe o nome do funcionário", 64, "Informação")
             cmb_nome_usuario.Focus()
+        ElseIf dt_hora_50.CustomFormat = " " Then
+            MsgBox("Informe a hora 50%.", 64, "Informação.")
+            dt_hora_50.Focus()
+        ElseIf dt_hora_100.CustomFormat = " " Then
+            MsgBox("Informe a hora 100%.", 64, "Informação.")
+            dt_hora_100.Focus()
         ElseIf txt_valor_50.Text = "" OrElse txt_valor_50.Text <= 0 Then
             MsgBox("Informe valor maior que 0,00 ( zero ).", 64, "Informação.")
             txt_valor_50.Focus()
@@ -169,18 +185,7 @@ Public Class frm_cad_horas_extras
             MsgBox("Informe valor maior que 0,00 ( zero ).", 64, "Informação.")
             txt_valor_100.Focus()
         Else
-            TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from falta_funcionario order by id_usuario", Conexao, 2, 3)
-            If TB.RecordCount > 0 Then
-                TB.MoveLast()
-                txt_id_usuario.Text = TB.Fields("id_usuario").Value + 1
-                txt_id_usuario.Text = txt_id_usuario.Text.PadLeft(10, "0"c)
-            Else
-                txt_id_usuario.Text = "000001"
-            End If
             Gravar_BD()
-            TB.Close()
         End If
     End Sub
 
