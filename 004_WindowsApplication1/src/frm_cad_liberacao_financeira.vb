@@ -31,6 +31,7 @@ Public Class frm_cad_liberacao_financeira
 
     Private Sub Rotina_Salvar()
         If txt_id_venda.Text <> "" Then
+            txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0"c)
             sql = "update acompanhamento set liberacao_financeira_real = ? where id_venda = ?"
             ' The date goes in first and the sale id second, matching the marker order. The date
             ' is written as yyyy-MM-dd text.
@@ -94,6 +95,7 @@ Public Class frm_cad_liberacao_financeira
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
                 Limpar_Form_Liberacao_Financeira()
             End If
+            TB.Close()
         End If
     End Sub
 
