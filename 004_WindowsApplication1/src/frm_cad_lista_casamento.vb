@@ -47,11 +47,11 @@ Public Class frm_cad_lista_casamento
     ''' </summary>
     Private Sub frm_cad_lista_casamento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            Rotina_novo()
+            If bt_salvar.Enabled Then Rotina_novo()
         ElseIf e.KeyCode = Keys.F3 Then
             Rotina_Alterar()
         ElseIf e.KeyCode = Keys.F4 Then
-            Rotina_Excluir()
+            If bt_excluir.Enabled Then Rotina_Excluir()
         ElseIf e.KeyCode = Keys.F5 Then
             frm_pesq_casamento.Show()
         ElseIf e.KeyCode = Keys.F6 Then
@@ -255,13 +255,13 @@ Public Class frm_cad_lista_casamento
                 Carregar_Lista_Casamento_B()
 
             ElseIf bt_alterar.Text = "Salvar [F3]" Then
-                ' The caption goes back to "Alterar [F3]" before the check below, so an early exit
-                ' also leaves edit mode.
-                bt_alterar.Text = "Alterar [F3]"
+                ' The caption goes back to "Alterar [F3]" after the check below, so an early exit
+                ' stays in edit mode.
                 If txt_id_noivo.Text = "" Then
                     MsgBox("Informe quem é o noivo.", MsgBoxStyle.Information, "Informação.")
                     Exit Sub
                 End If
+                bt_alterar.Text = "Alterar [F3]"
                 ' Only data_casamento is updated in the header. The other header fields keep their
                 ' saved values.
                 sql = "update casamento_a set data_casamento = '" & Format(dt_data_casamento.Value, "yyyy-MM-dd") & "' where id_casamento = '" & Texto_Sql(txt_id_lista.Text) & "'"
@@ -351,7 +351,7 @@ Public Class frm_cad_lista_casamento
                     txt_id_noivo.Text = .Fields("id_cliente").Value
                     ' The partner's name is taken from the customer's conjuge field and can still
                     ' be edited.
-                    txt_nome_noiva.Text = .Fields("conjuge").Value
+                    txt_nome_noiva.Text = If(IsDBNull(.Fields("conjuge").Value), "", CStr(.Fields("conjuge").Value))
                 Else
                     MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
                 End If
