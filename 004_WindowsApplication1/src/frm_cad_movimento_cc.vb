@@ -148,9 +148,13 @@ Public Class frm_cad_movimento_cc
                 ' back in Rotina_Salvar.
                 txt_saldo.Text = Format(TB.Fields("saldo").Value, "###0.00").ToString
             Else
+                lbl_titular.Text = ""
+                lbl_banco.Text = ""
+                txt_saldo.Text = "0,00"
                 MsgBox("Conta corrente não encontrada. Verifique.", MsgBoxStyle.Information, "Informação.")
                 cmb_conta_corrente.Focus()
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -164,9 +168,12 @@ Public Class frm_cad_movimento_cc
                 ' lbl_dc decides whether Rotina_Salvar posts a debit or a credit.
                 lbl_dc.Text = TB.Fields("d_c").Value
             Else
+                txt_id_historico.Text = ""
+                lbl_dc.Text = ""
                 MsgBox("Histórico de conta não encontrado. Verifique.", MsgBoxStyle.Information, "Informação.")
                 cmb_historico.Focus()
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -179,6 +186,9 @@ Public Class frm_cad_movimento_cc
                 ' From here on, an error in this procedure is ignored and the next line runs. A
                 ' field that cannot be assigned to a control is skipped, and the remaining fields
                 ' are still filled.
+                txt_id_conta_contabil.Text = ""
+                lbl_lancar_balancete.Text = ""
+                cmb_tipo_despesa.Text = ""
                 On Error Resume Next
                 txt_id_conta_contabil.Text = TB.Fields("id_conta_contabil").Value
                 lbl_lancar_balancete.Text = TB.Fields("somar_balancete").Value
@@ -187,6 +197,7 @@ Public Class frm_cad_movimento_cc
                 MsgBox("Conta contábil não encontrada. Verifique.", MsgBoxStyle.Information, "Informação")
                 cmb_conta_contabil.Focus()
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -354,12 +365,13 @@ Public Class frm_cad_movimento_cc
         ' Saving needs a found account, a positive value, history, ledger account and cost centre.
         ' The value check converts the text to a number in the current culture. If lbl_dc is
         ' neither D nor C, nothing is written, but the form is still cleared below.
-        If lbl_titular.Text <> "" And (txt_valor_movimento.Text) > 0 And txt_id_historico.Text <> "" And txt_id_conta_contabil.Text <> "" And txt_id_ccusto.Text <> "" Then
+        cmb_conta_corrente_LostFocus(cmb_conta_corrente, EventArgs.Empty)
+        If lbl_titular.Text <> "" And IsNumeric(txt_valor_movimento.Text) AndAlso (txt_valor_movimento.Text) > 0 And txt_id_historico.Text <> "" And txt_id_conta_contabil.Text <> "" And txt_id_ccusto.Text <> "" Then
             vSoma1 = 0
             If lbl_dc.Text = "D" Then
                 ' Debit example: a balance of 1000,00 and a movement of 250,00 give saldo_anterior
-                ' 1000 and saldo_atual 750. The balance comes from txt_saldo as read when the
-                ' account lost focus; it is not re-read from the table here.
+                ' 1000 and saldo_atual 750. The balance comes from txt_saldo as read by the
+                ' account lookup, which runs again at the start of the save.
                 vSoma1 = CDbl(txt_saldo.Text) - CDbl(txt_valor_movimento.Text)
                 vSoma2 = CDbl(txt_saldo.Text)
                 ' The Double is turned into text with the culture's comma decimal, so the comma is
@@ -436,8 +448,10 @@ Public Class frm_cad_movimento_cc
                 ' Filling txt_id_ccusto here satisfies the cost centre condition in Rotina_Salvar.
                 txt_id_ccusto.Text = TB.Fields("id_ccusto").Value
             Else
+                txt_id_ccusto.Text = ""
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
+            TB.Close()
         End If
     End Sub
 
