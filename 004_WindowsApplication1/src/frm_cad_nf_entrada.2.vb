@@ -76,6 +76,7 @@ Partial Public Class frm_cad_nf_entrada
                 txt_fornecedor.Text = (TB.Fields("id_fornecedor").Value)
             Else
                 ' Focus goes back to the list, but the text stays as typed.
+                txt_fornecedor.Text = ""
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
                 cmb_fornecedor.Focus()
             End If
