@@ -31,7 +31,7 @@ Partial Public Class frm_cad_nf_entrada
             TB.Open(Comando_Sql("Select * from produto where descricao = ?", cmb_descricao_produto.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 txt_cod_prod.Text = TB.Fields("id_produto").Value
-                txt_barras.Text = TB.Fields("codigo_barras").Value
+                txt_barras.Text = Convert.ToString(TB.Fields("codigo_barras").Value)
                 txt_um.Text = TB.Fields("unidade_medida").Value
                 txt_aliquota_icms.Text = Format(TB.Fields("mais_icms").Value, "####0.00").ToString
                 txt_aliquota_ipi.Text = Format(TB.Fields("mais_ipi").Value, "####0.00").ToString
