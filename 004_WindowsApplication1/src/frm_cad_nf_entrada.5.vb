@@ -108,8 +108,8 @@ Partial Public Class frm_cad_nf_entrada
                 End If
                 'salva a movimentação do produto
                 On Error Resume Next
-                ' The On Error Resume Next above stays active until the routine ends. From here
-                ' on, a failing statement is skipped and the next one runs.
+                ' The On Error Resume Next above stays active until the On Error GoTo 0 below.
+                ' Until then, a failing statement is skipped and the next one runs.
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = 3
                 TBPesq.Open(Criar_Comando("Select * from produto where id_produto = ?", TB.Fields("id_produto").Value), , 2, 3)
@@ -117,12 +117,13 @@ Partial Public Class frm_cad_nf_entrada
                     TBPesq.MoveFirst()
                     sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento, descricao_movimento,valor) values (?,?,?,?, " _
                     & "?,?,?,?,'NFENTR','NF entrada',?)"
-                    ' The previous balance is estoque_a plus estoque_b as read here, and the new
-                    ' balance adds the invoice quantity. For example, 10 + 5 with 3 bought gives
-                    ' 15, then 18.
-                    Executar_Comando(sql, TB.Fields("id_produto").Value, TB.Fields("descricao").Value, TB.Fields("unidade_medida").Value, Replace(TB.Fields("quantidade").Value, ",", "."), Replace((TB.Fields("estoque_a").Value) + (TB.Fields("estoque_b").Value), ",", "."), Replace((TB.Fields("estoque_a").Value) + (TB.Fields("estoque_b").Value) + CDbl(TB.Fields("quantidade").Value), ",", "."), Format(Now, "yyyy/MM/dd"), txt_n_nota_fiscal.Text, Replace(TB.Fields("valor_custo").Value, ",", "."))
+                    ' The product read here already holds the invoice quantity, so the new balance
+                    ' is estoque_a plus estoque_b and the previous one is that less the quantity.
+                    ' For example, 10 + 5 with 3 bought reads 18 and gives 15, then 18.
+                    Executar_Comando(sql, TB.Fields("id_produto").Value, TB.Fields("descricao").Value, TB.Fields("unidade_medida").Value, Replace(TB.Fields("quantidade").Value, ",", "."), Replace((TBPesq.Fields("estoque_a").Value) + (TBPesq.Fields("estoque_b").Value) - CDbl(TB.Fields("quantidade").Value), ",", "."), Replace((TBPesq.Fields("estoque_a").Value) + (TBPesq.Fields("estoque_b").Value), ",", "."), Format(Now, "yyyy/MM/dd"), txt_n_nota_fiscal.Text, Replace(TBPesq.Fields("valor_custo").Value, ",", "."))
                 End If
                 TBPesq.Close()
+                On Error GoTo 0
                 TB.MoveNext()
             Loop
         End If
