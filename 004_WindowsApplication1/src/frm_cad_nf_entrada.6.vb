@@ -17,8 +17,8 @@ Partial Public Class frm_cad_nf_entrada
         If (Me.txt_arquivo_xml.Text = "") Then
         Else
 
-            ' Any vBandeira other than Romanzza or Celmar ends with IMPORTAR_NFE_OUTROS. Italinea
-            ' runs IMPORTAR_NFE_ITALINEA first and then IMPORTAR_NFE_OUTROS on the same file.
+            ' Any vBandeira other than Romanzza, Celmar or Italinea ends with IMPORTAR_NFE_OUTROS.
+            ' Italinea runs only IMPORTAR_NFE_ITALINEA.
             Select Case vBandeira
                 Case "Romanzza"
                     Call IMPORTAR_NFE_ROMANZZA()
@@ -27,8 +27,9 @@ Partial Public Class frm_cad_nf_entrada
                 Case Else
                     If vBandeira = "Italinea" Then
                         Call IMPORTAR_NFE_ITALINEA()
+                    Else
+                        Call IMPORTAR_NFE_OUTROS()
                     End If
-                    Call IMPORTAR_NFE_OUTROS()
             End Select
 
         End If
@@ -101,10 +102,10 @@ Partial Public Class frm_cad_nf_entrada
         ' match that supplier's file layout.
         vContador = vXTabla.Tables().Item(8).Rows.Count
         While vIndi < vContador
-            ' On Error Resume Next stays in force for the rest of this procedure, including the
-            ' volume read below. A failing statement is skipped and its target keeps its earlier
-            ' value. If an item lacks "NCM", for example, vNCM keeps the previous item's value.
-            On Error Resume Next
+            ' With On Error GoTo 0, a failing statement in this loop raises its error to the
+            ' caller instead of being skipped, so no item is saved with the previous item's
+            ' values.
+            On Error GoTo 0
             vPesquisa0 = vXTabla.Tables().Item(8).Rows(vIndi).Item("cProd").ToString
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -133,7 +134,9 @@ Partial Public Class frm_cad_nf_entrada
 
 
         ' After the loop vIndi equals the item row count, so the volume table index is count + 9.
-        ' For example, 3 items read table 12 and 0 items read table 9.
+        ' For example, 3 items read table 12 and 0 items read table 9. A volume read that fails
+        ' is skipped and leaves the box as it was.
+        On Error Resume Next
         vIndi = vIndi + 9
         Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
 
@@ -167,7 +170,7 @@ Partial Public Class frm_cad_nf_entrada
         vIndi = 0
         vContador = vXTabla.Tables().Item(9).Rows.Count
         While vIndi < vContador
-            On Error Resume Next
+            On Error GoTo 0
             vPesquisa0 = vXTabla.Tables().Item(9).Rows(vIndi).Item("cProd").ToString
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -190,6 +193,7 @@ Partial Public Class frm_cad_nf_entrada
         End While
 
 
+        On Error Resume Next
         vIndi = vIndi + 9
         Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
 
@@ -223,7 +227,7 @@ Partial Public Class frm_cad_nf_entrada
         vIndi = 0
         vContador = vXTabla.Tables().Item(9).Rows.Count
         While vIndi < vContador
-            On Error Resume Next
+            On Error GoTo 0
             vPesquisa0 = vXTabla.Tables().Item(9).Rows(vIndi).Item("cProd").ToString
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -246,6 +250,7 @@ Partial Public Class frm_cad_nf_entrada
         End While
 
 
+        On Error Resume Next
         vIndi = vIndi + 9
         Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
 
@@ -279,7 +284,7 @@ Partial Public Class frm_cad_nf_entrada
         vIndi = 0
         vContador = vXTabla.Tables().Item(10).Rows.Count
         While vIndi < vContador
-            On Error Resume Next
+            On Error GoTo 0
             vPesquisa0 = vXTabla.Tables().Item(10).Rows(vIndi).Item("cProd").ToString
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -302,6 +307,7 @@ Partial Public Class frm_cad_nf_entrada
         End While
 
 
+        On Error Resume Next
         vIndi = vIndi + 9
         Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
 
