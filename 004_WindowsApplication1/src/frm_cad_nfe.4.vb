@@ -140,9 +140,9 @@ Partial Public Class frm_cad_nfe
 
     Private Sub Rotina_Desfazer()
 
-        ' Any failing statement below is skipped without notice, so the form is still cleared even
-        ' if neither update reaches the database.
-        On Error Resume Next
+        ' Any failing statement below stops the routine and shows the error, so the form is only
+        ' cleared once both updates have reached the database.
+        On Error GoTo Erro_Desfazer
         ' The literal is a number, so MySQL compares numerically: any numero_nf whose leading
         ' digits read as zero matches, e.g. '000000000' and '00000NFNE' itself.
         sql = "update venda_a set numero_nf = '00000NFNE' where numero_nf = 000000000"
@@ -158,6 +158,10 @@ Partial Public Class frm_cad_nfe
         Limpar_Dados_Gerais()
         Limpar_Dados_Transportadora()
         Limpar_Formulario_Emitente()
+        Exit Sub
+
+Erro_Desfazer:
+        MsgBox("Não foi possível desfazer a emissão: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
 
     End Sub
 
@@ -181,7 +185,9 @@ Partial Public Class frm_cad_nfe
     Private Sub txt_id_venda_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_id_venda.LostFocus
         ' Same nine-digit padding as the delete button, so the box shows the form that will be
         ' searched.
-        txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0")
+        If txt_id_venda.Text <> "" Then
+            txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0")
+        End If
     End Sub
 
     Private Sub cmb_cfop_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_cfop.LostFocus
