@@ -188,6 +188,7 @@ Partial Public Class frm_cad_nfe
                                         TBPesq1.MoveNext()
                                     Loop
                                 End If
+                                TBPesq1.Close()
                             End If
                         End If
                     Else
