@@ -40,14 +40,15 @@ Partial Public Class frm_cad_nfe
 
 
         Else
+            ' The divisor comes from txt_quantidade_parcelas while the row count comes from
+            ' txt_qtde_vezes; the payment-term lookup fills both from the same column. Each row is
+            ' rounded on its own and the last row takes the remainder, so 1000 over 3 shows
+            ' 333.33, 333.33 and 333.34.
+            vValor_Parcelas = CDbl(txt_vlr_total_nf.Text) / CInt(txt_quantidade_parcelas.Text)
+
             ' From here on, a failing conversion or date step skips only that line and the loop
             ' carries on with the values it still holds.
             On Error Resume Next
-
-            ' The divisor comes from txt_quantidade_parcelas while the row count comes from
-            ' txt_qtde_vezes; the payment-term lookup fills both from the same column. Each row is
-            ' rounded on its own, so 1000 over 3 shows 333.33 three times.
-            vValor_Parcelas = CDbl(txt_vlr_total_nf.Text) / CInt(txt_quantidade_parcelas.Text)
 
             vContador = 1
 
@@ -57,7 +58,11 @@ Partial Public Class frm_cad_nfe
 
                 r.CreateCells(dbg_dividir_parcelamento)
 
-                r.Cells(0).Value = Format(vValor_Parcelas, "#0.00")
+                If vContador = CInt(txt_qtde_vezes.Text) Then
+                    r.Cells(0).Value = Format(CDbl(txt_vlr_total_nf.Text) - CDbl(Format(vValor_Parcelas, "#0.00")) * (vContador - 1), "#0.00")
+                Else
+                    r.Cells(0).Value = Format(vValor_Parcelas, "#0.00")
+                End If
 
                 ' Due dates chain through dt_inicial_vencimento. The picker is overwritten with
                 ' each date so the next one adds the interval to it. Starting 01/03 with first 30
@@ -170,10 +175,10 @@ TRATA_ERRO:
         Estado(24) = "TO"
         Estado(25) = "AP"
         Estado(26) = "PB"
-        ' Both combos bind the same array through the form's BindingContext. They therefore share
-        ' one current position, and changing one moves the other.
+        ' Each combo binds its own copy of the array through the form's BindingContext. They
+        ' therefore keep separate current positions.
         cmb_uf_municipio.DataSource = Estado
-        cmb_uf_placa_veiculo.DataSource = Estado
+        cmb_uf_placa_veiculo.DataSource = Estado.Clone()
     End Sub
 
     Private Sub cmb_transportadora_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_transportadora.LostFocus
@@ -184,16 +189,16 @@ TRATA_ERRO:
             TB.Open("Select * from transportadora where razao_social_transportadora = '" & Texto_Sql(cmb_transportadora.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
 
-                ' A null column fails to convert and is skipped, so that box keeps its previous
-                ' value. This handler stays active for the rest of the procedure.
+                ' A null column becomes an empty string, so that box is cleared rather than
+                ' keeping its previous value. This handler stays active for the rest of the procedure.
                 On Error Resume Next
-                txt_transportadora.Text = TB.Fields("id_transportadora").Value
-                txt_cnpj.Text = TB.Fields("cnpj_transportadora").Value
-                txt_inscricao.Text = TB.Fields("inscricao_transportadora").Value
-                txt_endereco.Text = TB.Fields("endereco_transportadora").Value
-                txt_municipio.Text = TB.Fields("cidade_transportadora").Value
-                cmb_uf_municipio.Text = TB.Fields("uf_transportadora").Value
-                txt_placa_veiculo.Text = TB.Fields("placa_veiculo").Value
+                txt_transportadora.Text = TB.Fields("id_transportadora").Value & ""
+                txt_cnpj.Text = TB.Fields("cnpj_transportadora").Value & ""
+                txt_inscricao.Text = TB.Fields("inscricao_transportadora").Value & ""
+                txt_endereco.Text = TB.Fields("endereco_transportadora").Value & ""
+                txt_municipio.Text = TB.Fields("cidade_transportadora").Value & ""
+                cmb_uf_municipio.Text = TB.Fields("uf_transportadora").Value & ""
+                txt_placa_veiculo.Text = TB.Fields("placa_veiculo").Value & ""
             Else
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
             End If
@@ -229,9 +234,9 @@ TRATA_ERRO:
         ' including the dot. Otherwise any existing note stays.
         If vOptante_Simples = "Sim" Then
             If cmb_cfop.Text = "5.101" Or cmb_cfop.Text = "6.101" Or cmb_cfop.Text = "5.102" Or cmb_cfop.Text = "6.102" Or cmb_cfop.Text = "5.124" Or cmb_cfop.Text = "5.401" Then
-                ' Only a value of exactly 11 characters gets the ICMS credit text. Any other
+                ' Only a value of exactly 14 characters gets the ICMS credit text. Any other
                 ' length, including a number typed with punctuation, gets the short note.
-                If Len(txt_cnpj_dados_cliente.Text) = 11 Then
+                If Len(txt_cnpj_dados_cliente.Text) = 14 Then
                     ' A total of 1000 with vAliquota_Simples at 2.5 gives 25.00 in the note.
                     vValor_Icms_Simples = txt_vlr_total_nf.Text * vAliquota_Simples / 100
                     cmb_obs_nota.Text = "1) Documento emitido por ME ou EPP Optante pelo Simples Nacional. Não gera crédito de IPI. 2) Permite o aproveitamento de credito de ICMS no valor de R$." & Format(vValor_Icms_Simples, "##0.00") & " "
