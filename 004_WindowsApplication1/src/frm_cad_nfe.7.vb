@@ -38,6 +38,7 @@ Partial Public Class frm_cad_nfe
                             TBPesq1 = New Recordset
                             TBPesq1.CursorLocation = adUseClient
                             TBPesq1.Open("Select * from produto where id_produto = '" & SqlTexto(TBPesq.Fields("codigo_produto").Value) & "'", Conexao, adOpenDynamic, adLockOptimistic)
+                            vNcm = ""
                             If TBPesq1.RecordCount > 0 Then
                                 TBPesq1.MoveFirst()
                                 vNcm = TBPesq1.Fields("ncm").Value
@@ -50,7 +51,7 @@ Partial Public Class frm_cad_nfe
                             ' from characters 3 to 5 of the CFOP combo text.
                             sql = "insert into nf_saida_b(id_cliente,numero_nf,id_produto,descricao_produto,cf,cst,cod_um,quantidade,valor_unitario,valor_desconto,valor_total,aliquota_icms,aliquota_ipi,valor_ipi,estoque_anterior,lancado_estoque,cfop,nota_impressa,valor_icms,peso_total_bruto,peso_total_liquido,complemento,iva,base_icms,ncm_sh,codigo_barras,reducao_icms,base_calculo_subst,valor_icms_subst) values ('" & _
                                                         SqlTexto(txt_cliente_codigo.Text) & "','" & _
-                                                        SqlTexto(txt_numero_nf.Text) & "','" & _
+                                                        SqlTexto(txt_nr_nfe.Text) & "','" & _
                                                         SqlTexto(TBPesq.Fields("codigo_produto").Value) & "','" & _
                                                         SqlTexto(TBPesq.Fields("descricao_produto").Value) & "','" & _
                                                         "00" & "','" & _
@@ -80,8 +81,8 @@ Partial Public Class frm_cad_nfe
                             Conexao.Execute(sql)
                             TBPesq.MoveNext()
                         Loop
-                        TBPesq.Close()
                     End If
+                    TBPesq.Close()
                     TB.MoveNext()
                 Loop
             End If
@@ -213,6 +214,7 @@ Partial Public Class frm_cad_nfe
                 Loop
 
             End If
+            TBPesq.Close()
 
 
         ElseIf vSoma > CDbl(txt_vlr_total_prod.Text) Then
@@ -253,6 +255,7 @@ Partial Public Class frm_cad_nfe
                     TBPesq.MoveNext()
                 Loop
             End If
+            TBPesq.Close()
 
 
         End If
