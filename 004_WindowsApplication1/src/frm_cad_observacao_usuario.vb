@@ -86,6 +86,7 @@ Public Class frm_cad_observacao_usuario
                     .MoveNext()
                 Loop
             End If
+            .Close()
         End With
     End Sub
 
@@ -170,9 +171,10 @@ Public Class frm_cad_observacao_usuario
     End Sub
 
     Private Sub dbg_observacao_cliente_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_observacao_cliente.CellContentDoubleClick
-        ' Any content double-click deletes at once, with no confirmation, using the current row's
-        ' cod_interno.
-        vPesquisa0 = dbg_observacao_cliente.Item(0, dbg_observacao_cliente.CurrentRow.Index).Value
+        ' A content double-click on a data row deletes at once, with no confirmation, using the
+        ' clicked row's cod_interno.
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = dbg_observacao_cliente.Item(0, e.RowIndex).Value
         Criar_Comando("delete from observacao_usuario where cod_Interno = ?", CStr(CInt(vPesquisa0))).Execute()
         Carregar_Grid()
     End Sub
