@@ -165,8 +165,10 @@ Public Class frm_cad_perca_produto
             TB.Open(Criar_Comando("Select * from usuario where nome = ?", cmb_usuario.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
-                ' An unmatched name leaves txt_usuario unchanged from any earlier pick.
                 txt_usuario.Text = TB.Fields("id_usuario").Value
+            Else
+                ' An unmatched name clears txt_usuario.
+                txt_usuario.Text = ""
             End If
             TB.Close()
         End If
@@ -179,7 +181,7 @@ Public Class frm_cad_perca_produto
     Private Sub Rotina_Salvar()
         If txt_id_produto.Text = "" Then
             MsgBox("Informe o produto.", vbInformation, "Informação")
-        ElseIf txt_quantidade.Text = 0 Then
+        ElseIf txt_quantidade.Text = "" OrElse CDbl(txt_quantidade.Text) = 0 Then
             MsgBox("Informa a quantidade perdida.", vbInformation, "Informação.")
             txt_quantidade.Focus()
         ElseIf txt_motivo.Text = "" Then
