@@ -74,13 +74,14 @@ Partial Public Class frm_cad_permissao
                 ' The permission tabs are enabled only when the name matches a stored user.
                 tab_controle.Enabled = True
             Else
+                txt_id_usuario.Text = ""
                 tab_controle.Enabled = False
             End If
             TB.Close()
         End If
 
-        ' This query runs even when the combo is empty or the name did not match, so it uses
-        ' whatever id txt_id_usuario already holds.
+        ' This query runs even when the combo is empty, so it uses whatever id txt_id_usuario
+        ' already holds. A name that did not match has emptied it above.
         Dim cmd_permissao As New ADODB.Command
         cmd_permissao.ActiveConnection = Conexao
         cmd_permissao.CommandText = "Select * from permissao where id_usuario = ?"
