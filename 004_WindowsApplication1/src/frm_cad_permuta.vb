@@ -116,6 +116,7 @@ Public Class frm_cad_permuta
             If TB.RecordCount > 0 Then
                 Call Atualizar_Formulario()
             End If
+            TB.Close()
         End If
 
     End Sub
@@ -227,9 +228,13 @@ Public Class frm_cad_permuta
             TB.Open(Criar_Comando("Select * from conta_corrente where id_conta = ?", Me.cmb_conta_corrente.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockUnspecified)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
-                ' vSoma1 is set only when the account row exists. Otherwise it keeps whatever
-                ' value it already held.
+                ' vSoma1 is set only when the account row exists. Otherwise nothing is
+                ' posted.
                 vSoma1 = TB.Fields("saldo").Value
+            Else
+                MsgBox("Conta bancária nao encontrada.", MsgBoxStyle.Information, "Informação.")
+                TB.Close()
+                Exit Sub
             End If
             TB.Close()
 
@@ -253,14 +258,14 @@ Public Class frm_cad_permuta
                     ' is the literal 0 and valor_credito is the amount.
                     Criar_Comando(sql, Format(Now, "yyyy-MM-dd"), Me.cmb_conta_corrente.Text, _
                     Replace(vSoma1, ",", "."), Format(Now, "yyyy-MM-dd"), TB.Fields("id_historico_conta").Value, TB.Fields("descricao_historico").Value, TB.Fields("d_c").Value, _
-                    TB.Fields("id_conta_contabil").Value, TB.Fields("descricao_conta_contabil").Value, "Baixa efetuada pela PERMUTA.", Replace(vSoma2, ",", "."), TB.Fields("valor_total").Value, _
+                    TB.Fields("id_conta_contabil").Value, TB.Fields("descricao_conta_contabil").Value, "Baixa efetuada pela PERMUTA.", Replace(vSoma2, ",", "."), Replace(TB.Fields("valor_total").Value, ",", "."), _
                     TB.Fields("lancar_balancete").Value, TB.Fields("id_ccusto").Value).Execute()
 
                     vSoma1 = vSoma1 + TB.Fields("valor_total").Value
                     TB.MoveNext()
                 End While
-                TB.Close()
             End If
+            TB.Close()
 
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -285,8 +290,8 @@ Public Class frm_cad_permuta
                     vSoma1 = vSoma1 - TB.Fields("valor_total").Value
                     TB.MoveNext()
                 End While
-                TB.Close()
             End If
+            TB.Close()
 
             ' The saldo written here is vSoma1 after every receivable and payable of this permuta
             ' has been applied.
