@@ -42,9 +42,10 @@ Partial Public Class frm_cad_produto
     End Sub
     Private Sub txt_peso_bruto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_peso_bruto.LostFocus
         If txt_peso_bruto.Text <> "" Then
-            ' CDbl parses with the current culture, so the decimal separator it accepts follows
-            ' the regional settings.
-            Dim NR As Double = CDbl(txt_peso_bruto.Text)
+            ' Double.TryParse parses with the current culture, so the decimal separator it accepts
+            ' follows the regional settings. Text that does not parse gives zero.
+            Dim NR As Double
+            Double.TryParse(txt_peso_bruto.Text, NR)
             ' "#0.00" keeps at least one integer digit and exactly two decimals, e.g. .5 becomes
             ' 0.50 and 7 becomes 7.00.
             txt_peso_bruto.Text = NR.ToString("#0.00")
@@ -64,7 +65,8 @@ Partial Public Class frm_cad_produto
     End Sub
     Private Sub txt_peso_liquido_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_peso_liquido.LostFocus
         If txt_peso_liquido.Text <> "" Then
-            Dim NR As Double = CDbl(txt_peso_liquido.Text)
+            Dim NR As Double
+            Double.TryParse(txt_peso_liquido.Text, NR)
             txt_peso_liquido.Text = NR.ToString("#0.00")
         Else
             txt_peso_liquido.Text = "0,00"
@@ -80,7 +82,8 @@ Partial Public Class frm_cad_produto
     End Sub
     Private Sub txt_aliquota_icms_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_aliquota_icms.LostFocus
         If txt_aliquota_icms.Text <> "" Then
-            Dim NR As Double = CDbl(txt_aliquota_icms.Text)
+            Dim NR As Double
+            Double.TryParse(txt_aliquota_icms.Text, NR)
             txt_aliquota_icms.Text = NR.ToString("#0.00")
         Else
             txt_aliquota_icms.Text = "0,00"
@@ -96,7 +99,8 @@ Partial Public Class frm_cad_produto
     End Sub
     Private Sub txt_iva_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_iva.LostFocus
         If txt_iva.Text <> "" Then
-            Dim NR As Double = CDbl(txt_iva.Text)
+            Dim NR As Double
+            Double.TryParse(txt_iva.Text, NR)
             txt_iva.Text = NR.ToString("#0.00")
         Else
             txt_iva.Text = "0,00"
@@ -112,7 +116,8 @@ Partial Public Class frm_cad_produto
     End Sub
     Private Sub txt_red_icms_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_red_icms.LostFocus
         If txt_red_icms.Text <> "" Then
-            Dim NR As Double = CDbl(txt_red_icms.Text)
+            Dim NR As Double
+            Double.TryParse(txt_red_icms.Text, NR)
             txt_red_icms.Text = NR.ToString("#0.00")
         Else
             txt_red_icms.Text = "0,00"
@@ -128,7 +133,8 @@ Partial Public Class frm_cad_produto
     End Sub
     Private Sub txt_comissao_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao.LostFocus
         If txt_comissao.Text <> "" Then
-            Dim NR As Double = CDbl(txt_comissao.Text)
+            Dim NR As Double
+            Double.TryParse(txt_comissao.Text, NR)
             txt_comissao.Text = NR.ToString("#0.00")
         Else
             txt_comissao.Text = "0,00"
