@@ -35,6 +35,7 @@ Partial Public Class frm_cad_produto
             ' previous text.
             Call Abrir_Consulta(TBPesq, "Select * from um where id_um = ?", txt_unidade_medida.Text)
             If TBPesq.RecordCount > 0 Then cmb_unidade_medida.Text = TBPesq.Fields("descricao_um").Value
+            TBPesq.Close()
 
         End If
         If TB.Fields("produto_ativo").Value <> "" Then cmb_produto_ativo.Text = TB.Fields("produto_ativo").Value
@@ -44,6 +45,7 @@ Partial Public Class frm_cad_produto
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Call Abrir_Consulta(TBPesq, "Select * from familia where id_familia = ?", txt_familia.Text)
             If TBPesq.RecordCount > 0 Then cmb_familia.Text = TBPesq.Fields("descricao_familia").Value
+            TBPesq.Close()
 
         End If
         If TB.Fields("sub_familia").Value <> "" Then
@@ -114,7 +116,7 @@ Partial Public Class frm_cad_produto
 
         ' These fields are assigned without the empty check, so an empty value clears the control.
         txt_medida_01.Text = TB.Fields("medida_01").Value
-        txt_medida_02.Text = TB.Fields("medida_01").Value
+        txt_medida_02.Text = TB.Fields("medida_02").Value
         cmb_produto_ref.Text = TB.Fields("descricao_produto_ref").Value
         txt_produto_ref.Text = TB.Fields("id_produto_ref").Value
         ' Four decimals here, e.g. 1.5 -> "1.5000".
