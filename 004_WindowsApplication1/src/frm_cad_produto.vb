@@ -204,6 +204,8 @@ Partial Class frm_cad_produto
 
         End If
 
+        TB.Close()
+
 
     End Sub
     Private Sub Carregar_Fornecedor()
@@ -336,7 +338,7 @@ Partial Class frm_cad_produto
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-            TB.Open("Select * from produto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open("Select * from produto order by id_produto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveLast()
