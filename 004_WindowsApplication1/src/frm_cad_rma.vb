@@ -46,9 +46,9 @@ Public Class frm_cad_rma
     ''' </summary>
     Private Sub frm_cad_rma_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            Rotina_Salvar()
+            If bt_salvar.Enabled Then Rotina_Salvar()
         ElseIf e.KeyCode = Keys.F3 Then
-            Rotina_Baixar()
+            If bt_excluir.Enabled Then Rotina_Baixar()
         ElseIf e.KeyCode = Keys.F4 Then
             frm_pesq_rma.MdiParent = frm_menu
             frm_pesq_rma.Show()
@@ -119,10 +119,11 @@ Public Class frm_cad_rma
     End Sub
 
     ''' <summary>
-    ''' Clears the entry fields and re-enables both action buttons. txt_id and the date picker are
+    ''' Clears the entry fields and txt_id and re-enables both action buttons. The date picker is
     ''' left unchanged.
     ''' </summary>
     Private Sub Rotina_Limpar()
+        txt_id.Text = ""
         txt_produto.Text = ""
         cmb_produto.Text = ""
         txt_pn.Text = ""
