@@ -77,13 +77,16 @@ Public Class frm_cad_status_cliente
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from cliente where razao_social = '" & Texto_Sql(cmb_razao_social.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        ' If no customer has this exact name, the fields keep their previous values.
+        ' If no customer has this exact name, the id is cleared and the other fields keep their
+        ' previous values.
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             txt_id_cliente.Text = TB.Fields("id_cliente").Value
             cmb_status.Text = TB.Fields("status_cliente").Value
             txt_observacao.Text = TB.Fields("observacao").Value
             txt_limite.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00").ToString
+        Else
+            txt_id_cliente.Text = vbNullString
         End If
         TB.Close()
 
@@ -107,7 +110,7 @@ Public Class frm_cad_status_cliente
         End If
     End Sub
 
-    Private Sub gravar_bd()
+    Private Function gravar_bd() As Boolean
 
         On Error GoTo TrataErro
 
@@ -115,13 +118,14 @@ Public Class frm_cad_status_cliente
         sql = "update cliente set status_cliente = '" & Texto_Sql(cmb_status.Text) & "', limite_cobranca = '" & Texto_Sql(Replace(txt_limite.Text, ",", ".")) & "', observacao = '" & Texto_Sql(txt_observacao.Text) & "' where id_cliente = '" & Texto_Sql(txt_id_cliente.Text) & "'"
         Debug.Print(sql)
         Conexao.Execute(sql)
+        gravar_bd = True
 
         On Error GoTo 0
-        Exit Sub
+        Exit Function
 TrataErro:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para suporte@sistemas.example", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erro.")
         MsgBox(sql)
-    End Sub
+    End Function
 
     Private Sub bt_salvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_salvar.Click
         Call Rotina_Salvar()
@@ -130,9 +134,15 @@ TrataErro:
 
     Private Sub Rotina_Salvar()
 
-        ' Any text in the days box runs the batch, even with the checkbox cleared, and the
+        ' Text in the days box runs the batch only with the checkbox marked, and the
         ' selected customer's edits are not saved on that run.
-        If Not txt_quantos_dias.Text = vbNullString Then
+        If chk_bloqueio_automatico.Checked AndAlso Not txt_quantos_dias.Text = vbNullString Then
+            Dim vDias As Integer
+            If Not Integer.TryParse(txt_quantos_dias.Text, vDias) Then
+                MsgBox("Informe a quantidade de dias.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erro.")
+                txt_quantos_dias.Focus()
+                Exit Sub
+            End If
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from ct_rec where status = 'Aberto'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -141,7 +151,7 @@ TrataErro:
                 TB.MoveFirst()
                 Do While Not TB.EOF()
                     vData_Vencimento = TB.Fields("data_vencimento").Value
-                    vData_Vencimento = vData_Vencimento.AddDays(CInt(txt_quantos_dias.Text))
+                    vData_Vencimento = vData_Vencimento.AddDays(vDias)
                     ' A receivable counts as overdue once its due date plus the chosen days falls
                     ' before the form's date. Formatting and parsing the date back drops the time
                     ' of day. Example: due 01/03 with 10 days gives 11/03, so the customer is
@@ -160,8 +170,7 @@ TrataErro:
 
         ElseIf Not txt_id_cliente.Text = vbNullString Then
             If Not cmb_status.Text = vbNullString Then
-                gravar_bd()
-                Rotina_Limpar()
+                If gravar_bd() Then Rotina_Limpar()
             Else
                 MsgBox("Informe o status do cliente.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erro.")
                 cmb_status.Focus()
