@@ -75,6 +75,7 @@ Public Class frm_cad_um
                 ' An unknown code clears any description left from a previous record.
                 txt_descricao.Text = ""
             End If
+            TB.Close()
 
         End If
 
