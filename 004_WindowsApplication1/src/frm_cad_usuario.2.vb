@@ -11,7 +11,8 @@ Partial Public Class frm_cad_usuario
 
     Private Sub txt_cota_mensal_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_cota_mensal.LostFocus
         If txt_cota_mensal.Text <> "" Then
-            Dim valor As Double = txt_cota_mensal.Text
+            Dim valor As Double
+            If Not Double.TryParse(txt_cota_mensal.Text, valor) Then valor = 0
             txt_cota_mensal.Text = valor.ToString("#0.00")
         Else
             txt_cota_mensal.Text = "0,00"
@@ -172,6 +173,7 @@ Partial Public Class frm_cad_usuario
     End Function
 
     Private Sub Atualizar_Form()
+        limpar_form()
         On Error Resume Next
         txt_id_usuario.Text = TB.Fields("id_usuario").Value
         txt_senha.Text = TB.Fields("senha").Value
@@ -252,14 +254,19 @@ erro:
                     TB = New ADODB.Recordset
                     TB.CursorLocation = CursorLocationEnum.adUseClient
                     TB.Open("Select * from usuario where id_usuario = '" & Texto_Sql(txt_id_usuario.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                    If TB.RecordCount = 0 Then
-                        Gravar_BD()
-                    Else
-                        Alterar_Bd()
-                    End If
-                    TB.Close()
-                    limpar_form()
-                    txt_id_usuario.Focus()
+                    Try
+                        If TB.RecordCount = 0 Then
+                            Gravar_BD()
+                        Else
+                            Alterar_Bd()
+                        End If
+                        limpar_form()
+                        txt_id_usuario.Focus()
+                    Catch ex As Exception
+                        MsgBox(ex.Message, vbCritical, "Erro.")
+                    Finally
+                        TB.Close()
+                    End Try
                 Else
                     MsgBox("Informe se o funcionário é ativo ou não.", vbCritical, "Erro.")
                     cmb_funcionario_ativo.Focus()
