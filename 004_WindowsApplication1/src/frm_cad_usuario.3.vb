@@ -21,7 +21,7 @@ Partial Public Class frm_cad_usuario
                 "titulo_eleitor = '" & Texto_Sql(txt_titulo_eleitor.Text) & "', " & _
                     "ctps = '" & Texto_Sql(txt_ctps.Text) & "', " & _
                     "serie = '" & Texto_Sql(txt_serie.Text) & "', " & _
-                    "pis = '" & Texto_Sql(txt_serie.Text) & "', " & _
+                    "pis = '" & Texto_Sql(txt_pis.Text) & "', " & _
                     "cnh = '" & Texto_Sql(txt_cnh.Text) & "', " & _
                     "data_nascimento = '" & Format(dt_data_nascimento.Value, "yyyy-MM-dd") & "', " & _
                     "naturalidade = '" & Texto_Sql(txt_naturalidade.Text) & "', " & _
