@@ -40,6 +40,10 @@ Partial Public Class frm_cad_vendas
             ' Backslashes are doubled because MySQL reads them as escapes in string literals, and
             ' single quotes are doubled so the text stays inside the literal.
             TB.Open("Select * from forma_pagamento where descricao_fp = '" & Replace(Replace(cmb_fp.Text, "\", "\\"), "'", "''") & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            If Err.Number <> 0 Then
+                txt_id_fp.Text = ""
+                GoTo erro
+            End If
             ' RecordCount gives a real count here because the cursor is client-side.
             If TB.RecordCount > 0 Then
                 txt_id_fp.Text = TB.Fields("id_fp").Value
@@ -60,6 +64,7 @@ Partial Public Class frm_cad_vendas
 
         On Error GoTo 0
         Exit Sub
+erro:
         MsgBox("Erro na pesquisa do registro.", MsgBoxStyle.Critical, "Erro.")
     End Sub
 
@@ -157,19 +162,19 @@ erro:
 
                 txt_cliente.Text = TB.Fields("id_cliente").Value
                 txt_endereco_cliente.Text = TB.Fields("endereco").Value & ", " & TB.Fields("numero").Value
-                txt_bairro_cliente.Text = TB.Fields("bairro").Value
-                txt_cidade_cliente.Text = TB.Fields("cidade").Value
-                txt_uf_cliente.Text = TB.Fields("uf").Value
-                txt_telefone_cliente.Text = TB.Fields("telefone_1").Value
-                txt_celular_cliente.Text = TB.Fields("celular").Value
-                txt_cpf_cliente.Text = TB.Fields("cnpj").Value
-                txt_rg_cliente.Text = TB.Fields("ie_rg").Value
+                txt_bairro_cliente.Text = TB.Fields("bairro").Value & ""
+                txt_cidade_cliente.Text = TB.Fields("cidade").Value & ""
+                txt_uf_cliente.Text = TB.Fields("uf").Value & ""
+                txt_telefone_cliente.Text = TB.Fields("telefone_1").Value & ""
+                txt_celular_cliente.Text = TB.Fields("celular").Value & ""
+                txt_cpf_cliente.Text = TB.Fields("cnpj").Value & ""
+                txt_rg_cliente.Text = TB.Fields("ie_rg").Value & ""
                 ' For example, 1500 becomes "1500,00" under a comma-decimal culture: at least one
                 ' integer digit and always two decimals.
                 txt_limite_cliente.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00").ToString
-                txt_endereco_entrega.Text = TB.Fields("endereco_entrega").Value
-                txt_id_condominio.Text = TB.Fields("ind_codigo").Value
-                txt_nome_condominio.Text = TB.Fields("nome_condominio").Value
+                txt_endereco_entrega.Text = TB.Fields("endereco_entrega").Value & ""
+                txt_id_condominio.Text = TB.Fields("ind_codigo").Value & ""
+                txt_nome_condominio.Text = TB.Fields("nome_condominio").Value & ""
             End If
             TB.Close()
 
@@ -354,7 +359,9 @@ erro:
             txt_caminho_imagem.Text = TB.Fields("caminho_imagem").Value
             ' The image is loaded from a fixed folder joined with the file name stored on the
             ' product.
+            Dim vImagemAnterior As Image = pct_caminho_imagem.Image
             pct_caminho_imagem.Image = Image.FromFile("c:\renvavo\biblioteca_img\" & txt_caminho_imagem.Text)
+            If vImagemAnterior IsNot Nothing AndAlso vImagemAnterior IsNot pct_caminho_imagem.Image Then vImagemAnterior.Dispose()
         End If
 
         vGarantia = TB.Fields("garantia").Value
