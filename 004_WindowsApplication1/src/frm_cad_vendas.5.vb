@@ -8,7 +8,7 @@ Partial Public Class frm_cad_vendas
 
     End Sub
     Private Sub Enviar_Email()
-        On Error Resume Next
+        On Error GoTo Falha_Envio
         Dim EnviarEmail As New MailMessage
         EnviarEmail.To.Add(New MailAddress("contato@empresa.example"))
 
@@ -17,6 +17,9 @@ Partial Public Class frm_cad_vendas
         EnviarEmail.Subject = "Titulo"
         EnviarEmail.Body = "envio de email"
         EnvioSMTP.Send(EnviarEmail)
+        Exit Sub
+Falha_Envio:
+        MsgBox("Não foi possível enviar o e-mail: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
 
 
     End Sub
@@ -135,9 +138,8 @@ Partial Public Class frm_cad_vendas
         Calcular_Parcelamento()
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        ' A failed conversion or date build skips only that statement, and the loop carries on
-        ' with the previous values.
-        On Error Resume Next
+        ' A failed conversion or date build stops the schedule and reports the error.
+        On Error GoTo Falha_Parcelamento
         ' An offset of 0 means the first instalment falls due today, so a down payment is required
         ' to fill it.
         If txt_primeira_parcela.Text = "0" And txt_valor_entrada.Text = 0 Then
@@ -146,6 +148,7 @@ Partial Public Class frm_cad_vendas
             Exit Sub
         End If
         dbg_parcelamento.Rows.Clear()
+        vDados_Parcelamento = ""
         vContador = 1
         vData_Vencimento = Format(dt_data_dia.Value, "dd/MM/yyyy")
 
@@ -244,6 +247,11 @@ Partial Public Class frm_cad_vendas
 
         grp_parcelamento.Visible = True
         grp_parcelamento.Location = New Point(12, 118)
+        Exit Sub
+Falha_Parcelamento:
+        dbg_parcelamento.Rows.Clear()
+        vDados_Parcelamento = ""
+        MsgBox("Não foi possível gerar o parcelamento: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
 
 
     End Sub
@@ -253,9 +261,9 @@ Partial Public Class frm_cad_vendas
     Private Sub txt_dia_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_dia.LostFocus
         Dim vMes_Vencimento As String
 
-        ' Zero is reported but not cleared. Other values move the picker to that day, clamped to
+        ' Zero or a day above 31 is reported but not cleared. Other values move the picker to that day, clamped to
         ' 28 or 30 in short months.
-        If txt_dia.Text = "00" Or txt_dia.Text = "0" Then
+        If txt_dia.Text = "00" Or txt_dia.Text = "0" OrElse (txt_dia.Text <> "" AndAlso CInt(txt_dia.Text) > 31) Then
             MsgBox("Valor inválido. O dia pode ser entre 1 e 31.", MsgBoxStyle.Information, "Informação")
         Else
             If txt_dia.Text <> "" Then
