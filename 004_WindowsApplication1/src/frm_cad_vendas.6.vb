@@ -238,7 +238,7 @@ Partial Public Class frm_cad_vendas
                 txt_desconto.Text = txt_desconto_aplicar.Text
                 grp_desconto.Visible = False
             End If
-        ElseIf txt_valor_desconto.Text > 0 = Not 0 Then
+        ElseIf txt_valor_desconto.Text <> "" AndAlso txt_valor_desconto.Text > 0 = Not 0 Then
             If txt_valor_desconto.Text <> "" Then
                 ' The text is converted with the current regional format before being rewritten
                 ' with two decimals.
@@ -266,9 +266,9 @@ Partial Public Class frm_cad_vendas
     End Sub
 
     Private Sub txt_desconto_aplicar_LostFocus(sender As Object, e As System.EventArgs) Handles txt_desconto_aplicar.LostFocus
-        If txt_valor_entrada.Text > 0 Then
-            Dim valorDecimal As Double = txt_valor_entrada.Text
-            txt_valor_entrada.Text = valorDecimal.ToString("####0.00")
+        If txt_desconto_aplicar.Text <> "" AndAlso txt_desconto_aplicar.Text > 0 Then
+            Dim valorDecimal As Double = txt_desconto_aplicar.Text
+            txt_desconto_aplicar.Text = valorDecimal.ToString("####0.00")
         End If
     End Sub
 
