@@ -313,7 +313,7 @@ Partial Public Class frm_cad_vendas
             prg_carregando.Minimum = 0
             prg_carregando.Maximum = TB.RecordCount
             prg_carregando.Step = 1
-            cmb_produto.Items.Add("")
+            cmb_usuario.Items.Add("")
             TB.MoveFirst()
             While TB.EOF = False
                 On Error Resume Next
