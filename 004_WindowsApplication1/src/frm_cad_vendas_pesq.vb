@@ -130,6 +130,8 @@ Public Class frm_cad_vendas_pesq
                 sqlpesquisa = "Select * from venda_a where id_orcamento >= '" + txt_pesquisa.Text.Replace("\", "\\").Replace("'", "''") + "' order by id_orcamento"
                 TB.Open(sqlpesquisa, Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
+            Else
+                Exit Sub
             End If
 
             If TB.RecordCount > 0 Then
