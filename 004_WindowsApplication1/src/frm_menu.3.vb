@@ -748,6 +748,7 @@ Partial Public Class frm_menu
                 BackupRestoreToolStripMenuItem.Enabled = False
             End If
         End If
+        TB.Close()
         Carregar_Empresas()
 
         'Abre o gerenciamento escolhido no cadastro do usuário
