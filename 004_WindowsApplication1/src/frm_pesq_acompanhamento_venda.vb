@@ -38,9 +38,9 @@ Public Class frm_pesq_acompanhamento_venda
         If Date.TryParseExact(CStr(valor1), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, data1) AndAlso Date.TryParseExact(CStr(valor2), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, data2) Then
             Return data1 >= data2
         End If
-        ' Reached when either value is not a dd/MM/yyyy date, such as an empty cell. The raw
-        ' values are then compared directly.
-        Return valor1 >= valor2
+        ' Reached when either value is not a dd/MM/yyyy date, such as an empty cell. The pair
+        ' is then not counted as late.
+        Return False
     End Function
 
     Private Sub bt_filtrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_filtrar.Click
@@ -124,6 +124,7 @@ Public Class frm_pesq_acompanhamento_venda
 
         End If
 
+        TB.Close()
 
     End Sub
 End Class
