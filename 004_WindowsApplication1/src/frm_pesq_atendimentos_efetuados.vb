@@ -26,23 +26,27 @@ Public Class frm_pesq_atendimentos_efetuados
             vContador = 0
             While Not TB.EOF
                 On Error Resume Next
+                Err.Clear()
                 ' The date range is applied here, not in the SQL, so every row for the employee,
                 ' or every row when none is chosen, is read and only matching ones are shown.
-                If TB("data_emissao").Value >= Format(frm_pesq_producao_funcionario.dt_data_inicial.Value, "dd/MM/yyyy") And TB("data_emissao").Value <= Format(frm_pesq_producao_funcionario.dt_data_final.Value, "dd/MM/yyyy") Then
-                    Dim Row As New DataGridViewRow
-                    Row.CreateCells(dbg_pesquisa)
-                    Row.Cells(0).Value = TB("id_atendimento").Value
-                    Row.Cells(1).Value = Format(TB("data_emissao").Value, "dd/MM/yyyy").ToString
-                    Row.Cells(2).Value = TB("id_cliente").Value
-                    Row.Cells(3).Value = TB("nome_cliente").Value
-                    ' Two decimals with no grouping, e.g. 1500.5 shows as 1500.50.
-                    Row.Cells(4).Value = Format(TB("perspectiva_investimento").Value, "#0.00").ToString
-                    Row.Cells(5).Value = TB("status").Value
-                    dbg_pesquisa.Rows.Add(Row)
+                If CDate(TB("data_emissao").Value).Date >= frm_pesq_producao_funcionario.dt_data_inicial.Value.Date And CDate(TB("data_emissao").Value).Date <= frm_pesq_producao_funcionario.dt_data_final.Value.Date Then
+                    If Err.Number = 0 Then
+                        Dim Row As New DataGridViewRow
+                        Row.CreateCells(dbg_pesquisa)
+                        Row.Cells(0).Value = TB("id_atendimento").Value
+                        Row.Cells(1).Value = Format(TB("data_emissao").Value, "dd/MM/yyyy").ToString
+                        Row.Cells(2).Value = TB("id_cliente").Value
+                        Row.Cells(3).Value = TB("nome_cliente").Value
+                        ' Two decimals with no grouping, e.g. 1500.5 shows as 1500.50.
+                        Row.Cells(4).Value = Format(TB("perspectiva_investimento").Value, "#0.00").ToString
+                        Row.Cells(5).Value = TB("status").Value
+                        If Err.Number = 0 Then dbg_pesquisa.Rows.Add(Row)
+                    End If
                 End If
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
 
     End Sub
 
