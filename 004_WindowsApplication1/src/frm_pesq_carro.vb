@@ -42,6 +42,7 @@ Public Class frm_pesq_carro
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
 
     End Sub
 End Class
