@@ -1,6 +1,6 @@
 Public Class frm_pesq_casamento
 
-    Private Sub frm_pesq_casamento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_pesq_casamento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'Limpar [F6]
         'Sair [Esc]
         'Pesquisar [F5]
