@@ -81,7 +81,7 @@ Public Class frm_pesq_cliente
                 ElseIf cmb_tipo_pesquisa.Text = "Cidade" Then
                     TB.Open("Select * from cliente where cidade >= '" & texto & "' order by cidade", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 End If
-                If TB.RecordCount > 0 Then
+                If TB.State = ADODB.ObjectStateEnum.adStateOpen AndAlso TB.RecordCount > 0 Then
                     Do While Not TB.EOF
                         Row = New DataGridViewRow()
                         ' CreateCells builds one cell per grid column, so Cells(0) to Cells(7)
@@ -100,6 +100,9 @@ Public Class frm_pesq_cliente
                         dbg_pesquisa.Rows.Add(Row)
                         TB.MoveNext()
                     Loop
+                End If
+                If TB.State = ADODB.ObjectStateEnum.adStateOpen Then
+                    TB.Close()
                 End If
             Else
                 MsgBox("Informe os dados para a pesquisa.", MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton1, "Erro.")
