@@ -68,6 +68,7 @@ Public NotInheritable Class frm_pesq_cliente_cadastro
 
                 Loop
             End If
+            .Close()
 
         End With
     End Sub
@@ -111,6 +112,7 @@ Public NotInheritable Class frm_pesq_cliente_cadastro
 
                     Loop
                 End If
+                .Close()
 
             End With
 
