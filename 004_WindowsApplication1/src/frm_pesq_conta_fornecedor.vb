@@ -72,6 +72,8 @@ Public Class frm_pesq_conta_fornecedor
         TB.Open("Select * from fornecedor where razao_social = '" & Replace(Replace(cmb_razao_social.Text, "\", "\\"), "'", "''") & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
+        Else
+            txt_id_fornecedor.Text = ""
         End If
         TB.Close()
     End Sub
@@ -103,14 +105,14 @@ Public Class frm_pesq_conta_fornecedor
         ElseIf cmb_status.Text = "Todos" Then
             TB.Open("Select * from ct_pag where id_fornecedor = '" & Replace(Replace(txt_id_fornecedor.Text, "\", "\\"), "'", "''") & "' order by data_vencimento", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         End If
+        ' Counts and values start again from zero before this result set is added up.
+        txt_quantidade_titulos_aberto.Text = "0"
+        txt_quantidade_titulos_pagos.Text = "0"
+        txt_quantidade_titulos_vencidos.Text = "0"
+        txt_valor_titulos_aberto.Text = "0,00"
+        txt_valor_titulos_pagos.Text = "0,00"
+        txt_valor_titulos_vencidos.Text = "0,00"
         If TB.RecordCount > 0 Then
-            ' Counts and values start again from zero before this result set is added up.
-            txt_quantidade_titulos_aberto.Text = "0"
-            txt_quantidade_titulos_pagos.Text = "0"
-            txt_quantidade_titulos_vencidos.Text = "0"
-            txt_valor_titulos_aberto.Text = "0,00"
-            txt_valor_titulos_pagos.Text = "0,00"
-            txt_valor_titulos_vencidos.Text = "0,00"
 
             Do While Not TB.EOF
                 ' From here on, a field that fails to read or format leaves its cell or total
@@ -161,6 +163,7 @@ Public Class frm_pesq_conta_fornecedor
             Loop
 
         End If
+        TB.Close()
     End Sub
     Private Sub bt_limpar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_limpar.Click
         Rotina_Limpar()
