@@ -6,7 +6,7 @@ Public Class frm_pesq_hist_atendimento
     ''' </summary>
     Private Sub frm_cad_atendimento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            Call Rotina_Salvar()        'F2 salva o histórico
+            Call bt_salvar_Click(sender, e)        'F2 salva o histórico
         End If
     End Sub
     Private Sub frm_pesq_hist_atendimento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -55,8 +55,11 @@ Public Class frm_pesq_hist_atendimento
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Criar_Comando("Select * from historico_atendimento where id_atendimento = ?", txt_id_atendimento.Text), , 2, 3)
-            Call Rotina_Gravar()
-            TB.Close()
+            Try
+                Call Rotina_Gravar()
+            Finally
+                TB.Close()
+            End Try
         Else
             MsgBox("Informe um comentário")
             rtb_comentario.Focus()
@@ -132,7 +135,7 @@ Public Class frm_pesq_hist_atendimento
                 LINHA_DTG.Cells(1).Value = TB.Fields("comentario").Value
                 LINHA_DTG.Cells(2).Value = Format(TB.Fields("ligar_novamente_em").Value, "dd/MM/yyyy")
                 LINHA_DTG.Cells(3).Value = TB.Fields("id_usuario").Value
-                LINHA_DTG.Cells(4).Value = Format(TB.Fields("hora").Value, "hh:mm")
+                LINHA_DTG.Cells(4).Value = Format(TB.Fields("hora").Value, "HH:mm")
                 dtg_historico.Rows.Add(LINHA_DTG)
                 TB.MoveNext()
             Loop
