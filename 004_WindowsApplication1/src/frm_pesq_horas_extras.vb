@@ -45,14 +45,14 @@ Public Class frm_pesq_horas_extras
         ' A client-side cursor makes RecordCount return the real row count, which the checks below
         ' rely on.
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from horas_extras order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TB.Open("Select distinct nome from horas_extras order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             ' The blank item is only added when at least one row exists.
             Me.cmb_nome_usuario.Items.Add("") 'adiciono este item em branco, caso a pessoa não queira selecionar qualquer item da combobox
             Do While Not TB.EOF
 
-                ' Each row adds its name, so a name appears once per row it has in horas_extras.
+                ' Each row adds its name; the query returns each name only once.
                 cmb_nome_usuario.Items.Add(TB.Fields("nome").Value)
 
                 TB.MoveNext()
