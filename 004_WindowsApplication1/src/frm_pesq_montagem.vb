@@ -42,9 +42,14 @@ Public Class frm_pesq_montagem
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             If cmb_pesquisa.Text = "id interno" Then
-                ' CInt throws on non-numeric text. The round trip also drops leading zeros, so
+                ' Non-numeric text is rejected before searching. The round trip also drops leading zeros, so
                 ' "007" becomes "7".
-                TB.Open("Select * from montagem where id_interno = '" & CStr(CInt(txt_pesquisa.Text)) & "'", Conexao,
+                Dim idInterno As Integer
+                If Not Integer.TryParse(txt_pesquisa.Text, idInterno) Then
+                    MsgBox("Id interno inválido.")
+                    Exit Sub
+                End If
+                TB.Open("Select * from montagem where id_interno = '" & CStr(idInterno) & "'", Conexao,
                         ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ElseIf cmb_pesquisa.Text = "id venda" Then
                 ' Left-pads sale numbers to nine digits, so "123" is searched as "000000123". The
@@ -58,11 +63,11 @@ Public Class frm_pesq_montagem
                 TB.Open("Select * from montagem where nome_cliente >= '" & Escapar_Sql(txt_pesquisa.Text) & "'", Conexao,
                         ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End If
-            ' RecordCount depends on the client-side cursor set above. The grid is cleared only
-            ' when there are matches, so an empty result leaves the previous rows on screen.
+            ' RecordCount depends on the client-side cursor set above. The grid is cleared before
+            ' loading, so an empty result leaves no rows on screen.
+            dbg_montagem.Rows.Clear()
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
-                dbg_montagem.Rows.Clear()
                 Do While TB.EOF = False
                     Dim row As New DataGridViewRow()
                     row.CreateCells(dbg_montagem)
