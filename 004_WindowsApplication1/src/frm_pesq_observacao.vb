@@ -44,11 +44,13 @@ Public Class frm_pesq_observacao
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
 
     End Sub
 
     Private Sub dbg_obs_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_obs.CellMouseDoubleClick
-        vPesquisa0 = dbg_obs.Item(0, dbg_obs.CurrentRow.Index).Value
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = dbg_obs.Item(0, e.RowIndex).Value
         frm_cad_observacao.txt_codigo.Text = vPesquisa0
         frm_cad_observacao.Focus()
         Me.Close()
