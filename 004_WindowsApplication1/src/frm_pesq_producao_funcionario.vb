@@ -80,9 +80,9 @@ Public Class frm_pesq_producao_funcionario
         Rotina_Pesquisar()
     End Sub
     Private Sub Rotina_Pesquisar()
-        ' DateDiff counts day boundaries, so the 1st to the 10th gives 9, and the same date on
-        ' both pickers gives 0, which makes the period quota zero.
-        txt_dias_calculo.Text = DateDiff(DateInterval.Day, dt_data_inicial.Value, dt_data_final.Value)
+        ' DateDiff counts day boundaries, so one is added to count both ends: the 1st to the 10th
+        ' gives 10, and the same date on both pickers gives 1.
+        txt_dias_calculo.Text = DateDiff(DateInterval.Day, dt_data_inicial.Value, dt_data_final.Value) + 1
         ' For example, 100,00 a day over 9 days gives 900,00.
         txt_cota_periodo.Text = Format((CDbl(txt_cota_diaria.Text) * CInt(txt_dias_calculo.Text)), "#0.00")
         txt_cota_periodo_1.Text = txt_cota_periodo.Text
@@ -95,11 +95,10 @@ Public Class frm_pesq_producao_funcionario
         Else
             TB.Open("Select * from venda_a where orc_val = 'ven'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         End If
+        ' The totals are reset before the rows are read, so a search with no rows shows zero.
+        vSoma_Total = 0 : vContador = 0
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            ' The totals are reset only when rows come back. With no rows, the earlier values in
-            ' vSoma_Total and vContador are carried into the fields below.
-            vSoma_Total = 0 : vContador = 0
             Do While Not TB.EOF
                 ' Once this runs, errors for the rest of the procedure are skipped, including
                 ' those in the ratio lines below.
@@ -129,9 +128,9 @@ Public Class frm_pesq_producao_funcionario
         Else
             TB.Open("Select * from atendimento", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         End If
+        vSoma_Total = 0 : vContador = 0
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            vSoma_Total = 0 : vContador = 0
             Do While Not TB.EOF
                 On Error Resume Next
                 If TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy") And _
@@ -147,7 +146,11 @@ Public Class frm_pesq_producao_funcionario
         txt_clientes_atendidos.Text = vContador
         txt_valor_perspectiva.Text = Format(vSoma_Total, "##0.00").ToString()
         ' For example, 4 buyers of 10 served gives 40,00, which is shown in red.
-        txt_aproveitamento_cliente.Text = Format(CDbl(txt_clientes_compraram.Text) / CInt(txt_clientes_atendidos.Text) * 100, "##0.00").ToString()
+        If CInt(txt_clientes_atendidos.Text) > 0 Then
+            txt_aproveitamento_cliente.Text = Format(CDbl(txt_clientes_compraram.Text) / CInt(txt_clientes_atendidos.Text) * 100, "##0.00").ToString()
+        Else
+            txt_aproveitamento_cliente.Text = Format(0, "##0.00").ToString()
+        End If
 
         ' The 50 matches the margin stated on Label21.
         If CDbl(txt_aproveitamento_cliente.Text) < 50 Then
@@ -156,7 +159,11 @@ Public Class frm_pesq_producao_funcionario
             txt_aproveitamento_cliente.ForeColor = Color.Black
         End If
 
-        txt_aproveitamento_valor.Text = Format(CDbl(txt_valor_vendido_1.Text) / CInt(txt_valor_perspectiva.Text) * 100, "##0.00").ToString()
+        If CDbl(txt_valor_perspectiva.Text) > 0 Then
+            txt_aproveitamento_valor.Text = Format(CDbl(txt_valor_vendido_1.Text) / CDbl(txt_valor_perspectiva.Text) * 100, "##0.00").ToString()
+        Else
+            txt_aproveitamento_valor.Text = Format(0, "##0.00").ToString()
+        End If
 
         If CDbl(txt_aproveitamento_valor.Text) < 50 Then
             txt_aproveitamento_valor.ForeColor = Color.Red
