@@ -48,7 +48,7 @@ Public Class frm_pesq_produto
                 With dbg_produto
                     Dim row As New DataGridViewRow()
                     row.CreateCells(dbg_produto)
-                    On Error Resume Next
+                    Try
                     row.Cells(0).Value = TB.Fields("id_produto").Value
                     row.Cells(1).Value = TB.Fields("unidade_medida").Value
                     row.Cells(2).Value = TB.Fields("descricao").Value
@@ -68,6 +68,9 @@ Public Class frm_pesq_produto
                     End If
                     TBPesq.Close()
                     row.Cells(7).Value = TB.Fields("codigo_produto_fornecedor").Value
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    End Try
                     .Rows.Add(row)
                 End With
                 TB.MoveNext()
@@ -102,8 +105,8 @@ Public Class frm_pesq_produto
                         row.Cells(1).Value = TB.Fields("unidade_medida").Value
                         row.Cells(2).Value = TB.Fields("descricao").Value
                         row.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00").ToString
-                        On Error Resume Next
-                        row.Cells(4).Value = TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value
+                        Try
+                        row.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000").ToString
                         row.Cells(5).Value = TB.Fields("familia").Value
                         TBPesq = New ADODB.Recordset
                         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -114,6 +117,9 @@ Public Class frm_pesq_produto
                         End If
                         TBPesq.Close()
                         row.Cells(7).Value = TB.Fields("codigo_produto_fornecedor").Value
+                        Catch ex As Exception
+                            MsgBox(ex.Message)
+                        End Try
                         .Rows.Add(row)
 
                     End With
