@@ -12,6 +12,7 @@ Public Class frm_pesq_resumo_atendimento
     End Sub
 
     Private Sub Rotina_Pesquisar()
+        Call cmb_nome_usuario_LostFocus(cmb_nome_usuario, EventArgs.Empty)
         Call bt_pesquisar_Click(bt_pesquisar, EventArgs.Empty)
     End Sub
 
@@ -54,7 +55,7 @@ Public Class frm_pesq_resumo_atendimento
 
     ''' <summary>
     ''' The search needs txt_id_usuario, which is filled only here. If the name is not found, the
-    ''' previous id stays.
+    ''' id is cleared.
     ''' </summary>
     Private Sub cmb_nome_usuario_LostFocus(sender As Object, e As EventArgs) Handles cmb_nome_usuario.LostFocus
         '------------------------CONSULTANDO BANCO DE DADOS USUÁRIO--------------------------------------
@@ -71,6 +72,7 @@ Public Class frm_pesq_resumo_atendimento
                 TB.MoveFirst()
                 txt_id_usuario.Text = TB.Fields("id_usuario").Value
             Else
+                txt_id_usuario.Text = ""
                 MsgBox("Usuário não encontrado.", MsgBoxStyle.Information, "Informação")
             End If
             TB.Close()
@@ -99,6 +101,7 @@ Public Class frm_pesq_resumo_atendimento
                 cmd.Parameters.Append(cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_id_usuario.Text), txt_id_usuario.Text))
                 cmd.Parameters.Append(cmd.CreateParameter("status", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(cmb_status.Text), cmb_status.Text))
                 TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                vValor = 0
                 If TB.RecordCount > 0 Then
                     ' Each row gets vContador before it is incremented, so three matches are
                     ' numbered 1, 2, 3 and the counter ends at 4.
