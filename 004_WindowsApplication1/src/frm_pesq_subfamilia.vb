@@ -36,6 +36,7 @@ Public Class frm_pesq_subfamilia
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub dbg_subfamilia_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_subfamilia.CellContentClick
