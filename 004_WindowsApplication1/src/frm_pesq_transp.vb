@@ -77,6 +77,8 @@ Public Class frm_pesq_transp
 
         End If
 
+        TB.Close()
+
     End Sub
 
     Private Sub txt_pesquisa_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_pesquisa.LostFocus
@@ -121,6 +123,8 @@ Public Class frm_pesq_transp
 
             End If
 
+            TB.Close()
+
         End If
 
 
@@ -137,8 +141,10 @@ Public Class frm_pesq_transp
 
     Private Sub dbg_transp_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_transp.CellMouseDoubleClick
 
+        If e.RowIndex < 0 OrElse dbg_transp.Rows(e.RowIndex).IsNewRow Then Exit Sub
+
         ' Column 0 holds the carrier code.
-        vPesquisa0 = CStr(dbg_transp.Item(0, dbg_transp.CurrentRow.Index).Value)
+        vPesquisa0 = CStr(dbg_transp.Item(0, e.RowIndex).Value)
 
         frm_cad_transportadora.txt_codigo.Text = vPesquisa0
 
