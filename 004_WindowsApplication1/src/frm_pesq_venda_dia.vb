@@ -23,11 +23,13 @@ Public Class frm_pesq_venda_dia
         vSoma1 = 0.0
         vSoma2 = 0.0
         vSoma_Total = 0.0
+        vSoma3 = 0.0
         TB = New ADODB.Recordset
         ' A client-side cursor makes RecordCount return the real row count, which the check below
         ' relies on.
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from venda_a where orc_val = 'ven'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -48,7 +50,9 @@ Public Class frm_pesq_venda_dia
                 TB.MoveNext()
             Loop
         End If
-        TB.Close()
+        Finally
+            TB.Close()
+        End Try
 
         lbl_data_inicial.Text = dt_data_inicial.Value
         lbl_data_final.Text = dt_data_final.Value
