@@ -1,5 +1,7 @@
 Public Class frm_rel_agenda_vendedor
 
+    Private vUsuarioAgenda As String = ""
+
     Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
@@ -26,6 +28,7 @@ Public Class frm_rel_agenda_vendedor
     End Sub
     Private Sub frm_rel_agenda_vendedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         txt_id_usuario.Text = vUsuario
+        vUsuarioAgenda = txt_id_usuario.Text
         TB = New ADODB.Recordset
         ' A client-side cursor gives a real RecordCount, which the check below depends on; a
         ' server-side cursor can report -1.
@@ -63,28 +66,32 @@ Public Class frm_rel_agenda_vendedor
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        ' All open records are fetched, and the date range is applied per row below, with both
-        ' ends inclusive.
-        TB.Open("Select * from atendimento where status = 'Aberto'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' All open records of the chosen user are fetched, and the date range is applied per row
+        ' below, with both ends inclusive.
+        Dim Cmd As New ADODB.Command
+        Cmd.ActiveConnection = Conexao
+        Cmd.CommandText = "Select * from atendimento where status = 'Aberto' and id_usuario = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vUsuarioAgenda)), vUsuarioAgenda))
+        TB.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             On Error Resume Next
             TB.MoveFirst()
             While Not TB.EOF
                 ' If no option is checked, the loop runs but no row is added.
                 If rb_dt_medicao.Checked = True Then
-                    If TB.Fields("data_medicao").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_medicao").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                    If Dentro_Periodo("data_medicao") Then
                         Carregar_Linha_Grid()
                     End If
                 ElseIf rb_dt_apresentacao.Checked = True Then
-                    If TB.Fields("data_apresentacao").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_apresentacao").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                    If Dentro_Periodo("data_apresentacao") Then
                         Carregar_Linha_Grid()
                     End If
                 ElseIf rb_dt_religar.Checked = True Then
-                    If TB.Fields("ligar_em").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("ligar_em").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                    If Dentro_Periodo("ligar_em") Then
                         Carregar_Linha_Grid()
                     End If
                 ElseIf opt_previsao_fechamento.Checked = True Then
-                    If TB.Fields("data_previsao_fechamento").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_previsao_fechamento").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                    If Dentro_Periodo("data_previsao_fechamento") Then
                         Carregar_Linha_Grid()
                     End If
                 End If
@@ -114,6 +121,30 @@ Public Class frm_rel_agenda_vendedor
         dbg_vendedor.Rows.Add(r)
     End Sub
 
+    Private Function Dentro_Periodo(ByVal campo As String) As Boolean
+        Try
+            Return TB.Fields(campo).Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields(campo).Value <= Format(dt_data_final.Value, "yyyy/MM/dd")
+        Catch
+            Return False
+        End Try
+    End Function
+
+    Private Function Usuario_Logado_Gerente() As Boolean
+        Dim RS As New ADODB.Recordset
+        RS.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        Dim Cmd As New ADODB.Command
+        Cmd.ActiveConnection = Conexao
+        Cmd.CommandText = "Select * from usuario where id_usuario = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vUsuario)), vUsuario))
+        RS.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
+        Usuario_Logado_Gerente = False
+        If RS.RecordCount > 0 Then
+            RS.MoveFirst()
+            If RS.Fields("cargo").Value = "Gerente" Then Usuario_Logado_Gerente = True
+        End If
+        RS.Close()
+    End Function
+
     Private Sub bt_pesquisar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_pesquisar.Click
         ' Carregar_Grid only appends, so the grid is cleared first.
         dbg_vendedor.Rows.Clear()
@@ -136,13 +167,15 @@ Public Class frm_rel_agenda_vendedor
         Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_usuario.Text)), txt_id_usuario.Text))
         TB.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
-            ' The role checked is that of the code typed in the box.
-            If TB.Fields("cargo").Value = "Gerente" Then
+            ' The role checked is that of the logged-in user.
+            If Usuario_Logado_Gerente() Then
                 TB.MoveFirst()
                 txt_nome_usuario.Text = TB.Fields("nome").Value
+                vUsuarioAgenda = txt_id_usuario.Text
             Else
                 MsgBox("Você não tem permissão para alterar código.", MsgBoxStyle.Information, "Informação.")
                 ' The grid and name stay as they were, and the typed code stays in the box.
+                TB.Close()
                 Exit Sub
             End If
             TB.Close()
