@@ -64,7 +64,7 @@ Public Class frm_rel_aniversariantes
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Do While Not TB.EOF
-                    If TB.Fields("e_mail").Value <> "" Then
+                    If Not IsDBNull(TB.Fields("e_mail").Value) AndAlso TB.Fields("e_mail").Value <> "" Then
                         txt_string_aniversario.Text = txt_string_aniversario.Text & ";" & TB.Fields("e_mail").Value
                     End If
                     TB.MoveNext()
