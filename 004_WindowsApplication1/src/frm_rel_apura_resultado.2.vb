@@ -81,6 +81,7 @@ Partial Public Class frm_rel_apura_resultado
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
             ''alimentar no Form com dados do atendimento - vendedor
             If txt_codigo_atendimento.Text <> "" Then
                 TB = New ADODB.Recordset
@@ -102,6 +103,7 @@ Partial Public Class frm_rel_apura_resultado
             'Soma Valor da NFE.
             vValor = 0
             cmb_nota_entrada.Items.Clear()
+            cmb_n_nfe.Items.Clear()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from nf_compra_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -120,6 +122,8 @@ Partial Public Class frm_rel_apura_resultado
             TB.Close()
             ' With no purchase invoices, vValor stays 0 and the box shows 0.00.
             txt_valor_nfe_entrada.Text = Format(vValor, "##0.00")
+            cmb_pos_venda.Items.Clear()
+            cmb_codigo_pos.Items.Clear()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from pos_venda where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -143,8 +147,8 @@ Partial Public Class frm_rel_apura_resultado
                     vSoma_Total = vSoma_Total + TB.Fields("comissao").Value
                     TB.MoveNext()
                 Loop
-                txt_comissao_montador.Text = Format(vSoma_Total, "##0.00")
             End If
+            txt_comissao_montador.Text = Format(vSoma_Total, "##0.00")
             TB.Close()
             'Pesquisar assistencia
             dbg_assistencia.Rows.Clear()
@@ -173,6 +177,8 @@ Partial Public Class frm_rel_apura_resultado
             TB.Close()
             'Valor das notas de saida
             txt_valor_nfe_saida.Text = "0,00"
+            cmb_nfe_saida.Items.Clear()
+            cmb_nota_saida.Items.Clear()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from nf_saida_a where id_venda='" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -226,9 +232,9 @@ Partial Public Class frm_rel_apura_resultado
             If txt_codigo_venda.Text <> "" Then
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                ' The header is looked up by invoice number alone, and its id_fornecedor is what
+                ' The header is looked up by invoice number and sale code, and its id_fornecedor is what
                 ' the item query below filters on.
-                TB.Open("Select * from nf_compra_a where numero_nf = '" & Sql_Texto(cmb_n_nfe.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                TB.Open("Select * from nf_compra_a where numero_nf = '" & Sql_Texto(cmb_n_nfe.Text) & "' and id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     dt_emissao.Text = Format(TB.Fields("data_emissao").Value, "")
                     txt_chave_acesso_ent.Text = TB.Fields("chave_acesso").Value
@@ -237,6 +243,7 @@ Partial Public Class frm_rel_apura_resultado
                     txt_fornecedor.Text = TB.Fields("razao_social").Value
                     txt_valor.Text = TB.Fields("valor_total_nota").Value
                 End If
+                TB.Close()
             Else
                 Me.txt_codigo_venda.Focus()
             End If
@@ -266,6 +273,7 @@ Partial Public Class frm_rel_apura_resultado
                         TB.MoveNext()
                     Loop
                 End If
+                TB.Close()
             End If
         End If
     End Sub
