@@ -34,6 +34,7 @@ Partial Public Class frm_rel_apura_resultado
                     txt_valor_nfe_saida.Text = TB.Fields("valor_total_nota").Value
 
                 End If
+                TB.Close()
 
             Else
                 txt_codigo_venda.Focus()
@@ -70,6 +71,7 @@ Partial Public Class frm_rel_apura_resultado
                         TB.MoveNext()
                     Loop
                 End If
+                TB.Close()
             End If
         End If
 
@@ -102,6 +104,7 @@ Partial Public Class frm_rel_apura_resultado
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
 
     End Sub
@@ -130,6 +133,7 @@ Partial Public Class frm_rel_apura_resultado
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
 
     End Sub
