@@ -25,6 +25,7 @@ Public Class frm_rel_arquiteto
     Private Sub Rotina_Gerar()
         If cmb_arquiteto_inicial.Text <> "" Then
             If cmb_arquiteto_final.Text <> "" Then
+                frm_rel_arquiteto_mostra.Close()
                 frm_rel_arquiteto_mostra.Show()
             Else
                 MsgBox("Escolha uma opção de pesquisa para o Arquiteto Final.", MsgBoxStyle.Information, "Informação.")
