@@ -4,6 +4,7 @@ Public Class frm_rel_atendimento_medicao
         Rotina_Gerar()
     End Sub
     Private Sub Rotina_Gerar()
+        frm_rel_atendimento_medicao_mostra.Close()
         frm_rel_atendimento_medicao_mostra.Show()
     End Sub
 
