@@ -2,8 +2,8 @@ Public Class frm_rel_cad_venda
 
     Private Sub frm_rel_cad_venda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Failed steps, including the export, are skipped without any message.
-        On Error Resume Next
+        ' A failed step, including the export, stops the load and shows a message.
+        Try
 
 
             Me.rpt_venda1.RecordSelectionFormula = "{venda_a1.id_venda} = " & "'" & vPesquisa0 & "'"
@@ -11,6 +11,9 @@ Public Class frm_rel_cad_venda
             Me.relatorio.Refresh()
             ' Saves the filtered report as a PDF at vPesquisa1.
             Me.rpt_venda1.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, vPesquisa1)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
 
 
     End Sub
