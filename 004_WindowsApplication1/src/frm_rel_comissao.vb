@@ -48,6 +48,7 @@ Public Class frm_rel_comissao
 
         ' The assemblers report has its own form and leaves rel_comissao untouched.
         If opt_montadores.Checked = True Then
+            frm_rel_comissao_montador_mostra.Close()
             frm_rel_comissao_montador_mostra.Show()
             Exit Sub
         End If
@@ -106,9 +107,9 @@ Public Class frm_rel_comissao
         TB.Close()
 
         If opt_fixo_usuario_venda.Checked = True Then
-            ' vPercentual_Comissao here is whatever the copy loop left in it, and that single rate
-            ' is applied to every row.
-            sql = "update rel_comissao set valor_comissao = valor_venda * '" & Replace(vPercentual_Comissao / 100, ",", ".") & "',valor_para_comissao = valor_venda"
+            ' Each row's own salesperson rate, stored in indice_comissao by the copy loop, is
+            ' applied to that row.
+            sql = "update rel_comissao set valor_comissao = valor_venda * (indice_comissao / 100),valor_para_comissao = valor_venda"
             Conexao.Execute(sql)
             GoTo vsai
         End If
@@ -116,7 +117,7 @@ Public Class frm_rel_comissao
         If opt_fixo_usuario_coeficiente.Checked = True Then
             ' The commission base is the installment divided by the payment-plan coefficient, plus
             ' the down payment. For example, 1100 / 1.1 + 200 = 1200.
-            sql = "update rel_comissao set valor_para_comissao = ((valor_parcela / indice) + valor_entrada),valor_comissao = ((valor_parcela / indice) + valor_entrada) *'" & Replace(vPercentual_Comissao / 100, ",", ".") & "' "
+            sql = "update rel_comissao set valor_para_comissao = ((valor_parcela / indice) + valor_entrada),valor_comissao = ((valor_parcela / indice) + valor_entrada) * (indice_comissao / 100) "
             Conexao.Execute(sql)
             GoTo vsai
         End If
@@ -133,6 +134,7 @@ Public Class frm_rel_comissao
                 TB.MoveFirst()
                 While Not TB.EOF
                     vPesquisa0 = TB.Fields("id_venda").Value
+                    vSoma1 = TB.Fields("valor_para_comissao").Value * (TB.Fields("indice_comissao").Value / 100)
                     ' Only cost centre 000001 uses the discount ladder. Other centres get the base
                     ' times the rate.
                     If TB.Fields("id_ccusto").Value = "000001" Then
@@ -191,7 +193,7 @@ Public Class frm_rel_comissao
                             End If
                         End If
                     Else
-                        vSoma1 = TB.Fields("valor_para_comissao").Value * (vPercentual_Comissao / 100)
+                        vSoma1 = TB.Fields("valor_para_comissao").Value * (TB.Fields("indice_comissao").Value / 100)
                     End If
 vdesconto_retroativo:
                     ' The update is keyed by id_venda, so every report row sharing that id gets
@@ -205,7 +207,7 @@ vdesconto_retroativo:
         End If
 
         If opt_comissao_progressiva.Checked = True Then
-            sql = "update rel_comissao set valor_para_comissao = ((valor_parcela / indice) + valor_entrada),valor_comissao = ((valor_parcela / indice) + valor_entrada) *'" & Replace(vPercentual_Comissao / 100, ",", ".") & "' "
+            sql = "update rel_comissao set valor_para_comissao = ((valor_parcela / indice) + valor_entrada),valor_comissao = ((valor_parcela / indice) + valor_entrada) * (indice_comissao / 100) "
             Conexao.Execute(sql)
             TB = New ADODB.Recordset
             TB.CursorLocation = 3
@@ -234,9 +236,12 @@ vdesconto_retroativo:
                         ' applies to all of the salesperson's rows. For example, a total of 15000
                         ' in a 10000–20000 band at 3% gives valor_comissao = valor_para_comissao ×
                         ' 0.03.
-                        TBPesq1.Open("select * from comissao_variavel where valor_inicial <= '" & vSoma_Total & "' and valor_final >= '" & vSoma_Total & "'", Conexao, 2, 3)
+                        TBPesq1.Open("select * from comissao_variavel where valor_inicial <= '" & Replace(vSoma_Total, ",", ".") & "' and valor_final >= '" & Replace(vSoma_Total, ",", ".") & "'", Conexao, 2, 3)
                         If TBPesq1.RecordCount > 0 Then
                             vPercentual_Comissao = TBPesq1.Fields("percentual").Value
+                            vSoma3 = vPercentual_Comissao / 100
+                        Else
+                            vPercentual_Comissao = TB.Fields("comissao").Value
                             vSoma3 = vPercentual_Comissao / 100
                         End If
                         TBPesq1.Close()
@@ -272,7 +277,7 @@ vdesconto_retroativo:
                     ElseIf TB.Fields("desconto_loja_1").Value = 30 And TB.Fields("desconto_loja_2").Value = 8 Then
                         vSoma1 = TB.Fields("valor_para_comissao").Value * 0.03
                     Else
-                        vSoma1 = TB.Fields("valor_para_comissao").Value * (vPercentual_Comissao / 100)
+                        vSoma1 = TB.Fields("valor_para_comissao").Value * (TB.Fields("indice_comissao").Value / 100)
                     End If
                     sql = "update rel_comissao set valor_comissao = '" & Replace(vSoma1, ",", ".") & "' where id_venda = '" & Sql_Texto(vPesquisa0) & "'"
                     Conexao.Execute(sql)
@@ -283,6 +288,7 @@ vdesconto_retroativo:
             GoTo vsai
         End If
 vsai:
+        frm_rel_comissao_mostra.Close()
         frm_rel_comissao_mostra.Show()
     End Sub
 
