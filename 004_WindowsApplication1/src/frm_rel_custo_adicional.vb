@@ -34,6 +34,7 @@ Public Class frm_rel_custo_adicional
 
     Private Sub frm_rel_custo_adicional_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F4 Then
+            frm_rel_custo_adicional_mostra.Close()
             frm_rel_custo_adicional_mostra.Show()
         ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
@@ -41,12 +42,14 @@ Public Class frm_rel_custo_adicional
     End Sub
 
     Private Sub bt_gerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_gerar.Click
+        frm_rel_custo_adicional_mostra.Close()
         frm_rel_custo_adicional_mostra.Show()
     End Sub
 
     Private Sub frm_rel_custo_adicional_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' These are filled only by the sale lookup, so the user cannot edit them.
         Me.txt_id_cliente.Enabled = False
+        Me.txt_nome_cliente.Enabled = False
         Me.dt_data_venda.Enabled = False
         Me.txt_id_ccusto.Enabled = False
         Me.txt_descricao_ccusto.Enabled = False
