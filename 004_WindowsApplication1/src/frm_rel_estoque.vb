@@ -71,9 +71,11 @@ Public Class frm_rel_estoque
             ' Single quotes are doubled so the typed code cannot end the SQL string literal early.
             TB.Open("Select * from familia where id_familia = '" & Replace(Replace(txt_familia_inicial.Text, "\", "\\"), "'", "''") & "'", Conexao, _
                     ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            ' When no family matches, the label keeps whatever name it showed before.
+            ' When no family matches, the label is cleared.
             If TB.RecordCount > 0 Then
                 lbl_familia_inicial.Text = CStr(TB.Fields("descricao_familia").Value)
+            Else
+                lbl_familia_inicial.Text = ""
             End If
             TB.Close()
         End If
@@ -89,6 +91,8 @@ Public Class frm_rel_estoque
                     ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 lbl_familia_final.Text = CStr(TB.Fields("descricao_familia").Value)
+            Else
+                lbl_familia_final.Text = ""
             End If
             TB.Close()
         End If
@@ -102,8 +106,10 @@ Public Class frm_rel_estoque
     Private Sub Rotina_Gerar()
         ' If neither option is checked, no report opens.
         If opt_contabil.Checked = True Then
+            frm_rel_estoque_contabil.Close()
             frm_rel_estoque_contabil.Show()
         ElseIf opt_nao_contabil.Checked = True Then
+            frm_rel_estoque_faturar.Close()
             frm_rel_estoque_faturar.Show()
         End If
     End Sub
