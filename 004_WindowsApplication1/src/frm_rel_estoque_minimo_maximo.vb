@@ -45,6 +45,8 @@ Public Class frm_rel_estoque_minimo_maximo
             TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 lbl_familia_inicial.Text = TB.Fields("descricao_familia").Value
+            Else
+                lbl_familia_inicial.Text = ""
             End If
             TB.Close()
         End If
@@ -61,6 +63,8 @@ Public Class frm_rel_estoque_minimo_maximo
             TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 lbl_familia_final.Text = TB.Fields("descricao_familia").Value
+            Else
+                lbl_familia_final.Text = ""
             End If
             TB.Close()
         End If
@@ -74,8 +78,10 @@ Public Class frm_rel_estoque_minimo_maximo
         ' The designer leaves both options unchecked, so generating does nothing until one is
         ' picked.
         If opt_maximo.Checked = True Then
+            frm_rel_estoque_maximo_mostra.Close()
             frm_rel_estoque_maximo_mostra.Show()
         ElseIf opt_minimo.Checked = True Then
+            frm_rel_estoque_minimo_mostra.Close()
             frm_rel_estoque_minimo_mostra.Show()
         End If
     End Sub
