@@ -104,6 +104,7 @@ Public Class frm_rel_etiqueta_produto
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -161,7 +162,7 @@ Public Class frm_rel_etiqueta_produto
                         SRow = New DataGridViewRow()
                         SRow.CreateCells(dbg_filtragem)
                         SRow.Cells(0).Value = (TB.Fields("id_produto").Value)
-                        If TB.Fields("codigo_barras").Value <> "" Then
+                        If Not IsDBNull(TB.Fields("codigo_barras").Value) AndAlso TB.Fields("codigo_barras").Value <> "" Then
                             ' Both branches wrap the value in asterisks. When there is no barcode,
                             ' the product id takes its place.
                             SRow.Cells(1).Value = "*" & TB.Fields("codigo_barras").Value & "*"
@@ -173,13 +174,13 @@ Public Class frm_rel_etiqueta_produto
                         ' before generating to print more.
                         SRow.Cells(3).Value = "1"
                         SRow.Cells(4).Value = (TB.Fields("valor_varejo").Value)
-                        On Error Resume Next
 
                         dbg_filtragem.Rows.Add(SRow)
 
                         TB.MoveNext()
                     Loop
                 End If
+                TB.Close()
             Else
                 MsgBox("Informe o produto final.", MsgBoxStyle.Information, "Informação.")
                 cmb_produto_final.Focus()
