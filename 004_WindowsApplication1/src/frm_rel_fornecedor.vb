@@ -52,7 +52,8 @@ Public Class frm_rel_fornecedor
         If cmb_fornecedor_inicial.Text <> "" Then
             If cmb_fornecedor_final.Text <> "" Then
                 ' The viewer reads both combo texts in Load, which runs only on first show of the
-                ' default instance.
+                ' default instance, so an open viewer is closed to get a fresh one.
+                frm_rel_fornecedor_mostra.Close()
                 frm_rel_fornecedor_mostra.Show()
             Else
                 MsgBox("Informe o fornecedor final.", MsgBoxStyle.Critical, "Erro.")
