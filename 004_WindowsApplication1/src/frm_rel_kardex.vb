@@ -18,9 +18,10 @@ Public Class frm_rel_kardex
     Private Sub Rotina_Gerar()
         ' Only the product id is checked here.
         If txt_id_produto.Text <> "" Then
+            frm_rel_kardex_mostra.Close()
             frm_rel_kardex_mostra.Show()
         Else
-            MsgBox("Informe o produto a ser pesquisado.", MsgBoxStyle.MsgBoxHelp, "Erro.")
+            MsgBox("Informe o produto a ser pesquisado.", MsgBoxStyle.Exclamation, "Erro.")
         End If
     End Sub
     Private Sub Carregar_Produto()
