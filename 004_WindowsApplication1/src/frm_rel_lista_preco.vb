@@ -72,9 +72,11 @@ Public Class frm_rel_lista_preco
             cmd.CommandText = "Select * from familia where id_familia = ?"
             cmd.Parameters.Append(cmd.CreateParameter("id_familia", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_familia_inicial.Text), txt_familia_inicial.Text))
             TB.Open(cmd, , 2, 3)
-            ' When no family matches, the label keeps its previous text.
+            ' When no family matches, the label is cleared.
             If TB.RecordCount > 0 Then
                 lbl_familia_inicial.Text = TB.Fields("descricao_familia").Value
+            Else
+                lbl_familia_inicial.Text = ""
             End If
             TB.Close()
         End If
@@ -96,6 +98,8 @@ Public Class frm_rel_lista_preco
             TB.Open(cmd, , 2, 3)
             If TB.RecordCount > 0 Then
                 lbl_familia_final.Text = TB.Fields("descricao_familia").Value
+            Else
+                lbl_familia_final.Text = ""
             End If
             TB.Close()
         End If
@@ -109,10 +113,13 @@ Public Class frm_rel_lista_preco
         ' No option is checked at start and opt_atacado is hidden, so until custo or varejo is
         ' picked, F4 opens nothing.
         If opt_custo.Checked = True Then
+            frm_rel_lista_preco_custo_mostra.Close()
             frm_rel_lista_preco_custo_mostra.Show()
         ElseIf opt_atacado.Checked = True Then
+            frm_rel_lista_preco_atacado_mostra.Close()
             frm_rel_lista_preco_atacado_mostra.Show()
         ElseIf opt_varejo.Checked = True Then
+            frm_rel_lista_preco_varejo_mostra.Close()
             frm_rel_lista_preco_varejo_mostra.Show()
         End If
     End Sub
