@@ -63,6 +63,9 @@ Public Class frm_rel_movimento_conta_corrente
 
     Private Sub bt_gerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_gerar.Click
         ' The report form reads this form's fields when it loads, so this form must stay open.
+        If frm_rel_movimento_conta_corrente_mostra.Visible Then
+            frm_rel_movimento_conta_corrente_mostra.Close()
+        End If
         frm_rel_movimento_conta_corrente_mostra.Show()
     End Sub
 End Class
