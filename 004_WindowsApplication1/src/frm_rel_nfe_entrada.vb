@@ -26,6 +26,7 @@ Public Class frm_rel_nfe_entrada
         ' formula reads them directly.
         If cmb_fornecedor_inicial.Text <> "" Then
             If cmb_fornecedor_final.Text <> "" Then
+                If frm_rel_nfe_entrada_mostra.Visible Then frm_rel_nfe_entrada_mostra.Close()
                 frm_rel_nfe_entrada_mostra.Show()
             Else
                 MsgBox("Informe o fornecedor final.", MsgBoxStyle.Information, "Informação.")
