@@ -47,6 +47,8 @@ Public Class frm_rel_observacao_usuario
             MsgBox("Informe um usuário final.", vbInformation, "Informação")
         Else
             ' The report form reads both box texts from this form when it loads.
+            ' An instance that is already open is closed first, so a new one loads the current choice.
+            frm_rel_observacao_usuario_mostra.Close()
             frm_rel_observacao_usuario_mostra.Show()
         End If
     End Sub
