@@ -38,6 +38,9 @@ Public Class frm_rel_ordem_montagem
     End Sub
 
     Private Sub bt_gerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_gerar.Click
+        If frm_rel_ordem_montagem_mostra.Visible Then
+            frm_rel_ordem_montagem_mostra.Close()
+        End If
         frm_rel_ordem_montagem_mostra.Show()
     End Sub
 
