@@ -26,6 +26,7 @@ Public Class frm_rel_ordem_servico
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
@@ -68,6 +69,7 @@ Public Class frm_rel_ordem_servico
         If cmb_status.Text = "" Then
             cmb_status.Text = "Todos"
         End If
+        frm_rel_ordem_servico_mostra.Dispose()
         frm_rel_ordem_servico_mostra.Show()
     End Sub
 End Class
