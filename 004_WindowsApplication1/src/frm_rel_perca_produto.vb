@@ -76,16 +76,19 @@ Public Class frm_rel_perca_produto
     ''' </summary>
     Private Sub Rotina_Gerar()
         If cmb_produto_inicial.Text = "" Then
-            cmb_produto_inicial.Text = "A"
+            cmb_produto_inicial.Text = If(cmb_produto_inicial.Items.Count > 1, cmb_produto_inicial.Items(1).ToString(), "A")
         End If
         If cmb_produto_final.Text = "" Then
-            cmb_produto_final.Text = "ZZ"
+            cmb_produto_final.Text = If(cmb_produto_final.Items.Count > 1, cmb_produto_final.Items(cmb_produto_final.Items.Count - 1).ToString(), "ZZ")
         End If
         If txt_id_venda_inicial.Text = "" Then
             txt_id_venda_inicial.Text = "000000000"
         End If
         If txt_id_venda_final.Text = "" Then
             txt_id_venda_final.Text = "999999999"
+        End If
+        If frm_rel_perca_produto_mostra.Visible Then
+            frm_rel_perca_produto_mostra.Close()
         End If
         frm_rel_perca_produto_mostra.Show()
     End Sub
