@@ -60,8 +60,12 @@ Public Class frm_rel_pos_venda
 
         If txt_id_venda_final.Text = "" Then txt_id_venda_final.Text = "999999999"
 
+        txt_id_venda_inicial.Text = txt_id_venda_inicial.Text.PadLeft(9, "0"c)
+        txt_id_venda_final.Text = txt_id_venda_final.Text.PadLeft(9, "0"c)
+
         If cmb_cliente_inicial.Text <> "" Then
             If cmb_cliente_final.Text <> "" Then
+                frm_rel_pos_venda_mostra.Close()
                 frm_rel_pos_venda_mostra.Show()
             Else
                 MsgBox("Informe o cliente final.", MsgBoxStyle.Information, "Informação.")
