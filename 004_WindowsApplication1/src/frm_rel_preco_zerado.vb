@@ -7,6 +7,7 @@ Public Class frm_rel_preco_zerado
     Private Sub frm_rel_preco_zerado_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' F4 opens the same report as the Gerar button.
         If e.KeyCode = Keys.F4 Then
+            frm_rel_preco_zerado_mostra.Close()
             frm_rel_preco_zerado_mostra.Show()
         ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
@@ -67,9 +68,11 @@ Public Class frm_rel_preco_zerado
             cmd.CommandText = "Select * from familia where id_familia = ?"
             cmd.Parameters.Append(cmd.CreateParameter("id_familia", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_familia_inicial.Text), txt_familia_inicial.Text))
             TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            ' When no family matches, the label keeps whatever description it showed before.
+            ' When no family matches, the label is cleared.
             If TB.RecordCount > 0 Then
                 lbl_familia_inicial.Text = CStr(TB.Fields("descricao_familia").Value)
+            Else
+                lbl_familia_inicial.Text = ""
             End If
             TB.Close()
         End If
@@ -88,12 +91,15 @@ Public Class frm_rel_preco_zerado
             TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 lbl_familia_final.Text = CStr(TB.Fields("descricao_familia").Value)
+            Else
+                lbl_familia_final.Text = ""
             End If
             TB.Close()
         End If
     End Sub
 
     Private Sub bt_gerar_Click(sender As Object, e As EventArgs) Handles bt_gerar.Click
+        frm_rel_preco_zerado_mostra.Close()
         frm_rel_preco_zerado_mostra.Show()
     End Sub
 End Class
