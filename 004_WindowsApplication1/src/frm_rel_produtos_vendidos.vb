@@ -43,6 +43,7 @@ Public Class frm_rel_produtos_vendidos
             cmb_produto_final.Focus()
         Else
             ' The report form reads these controls when it loads, so this form must stay open.
+            frm_rel_produtos_vendidos_mostra.Close()
             frm_rel_produtos_vendidos_mostra.Show()
         End If
 
