@@ -14,12 +14,6 @@ Public Class frm_rel_propaganda
     ''' designer.
     ''' </summary>
     Private Sub Montar_Relatorio()
-        ' The start and end service dates are compared with their time of day. When they are
-        ' equal, nothing is rebuilt and the viewer keeps its previous filter.
-        If dt_data_inicial.Value = dt_data_final.Value Then
-            Return
-        End If
-
 
         ' The "yyyy,MM,dd" format gives the year, month, day argument list that Crystal's date()
         ' takes. Time of day is dropped, so all four bounds are inclusive whole days.
@@ -50,6 +44,7 @@ Public Class frm_rel_propaganda
     End Sub
 
     Private Sub frm_rel_propaganda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.KeyPreview = True
         Montar_Relatorio()
     End Sub
     Private Sub relatorio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles relatorio.Load
