@@ -123,7 +123,8 @@ Public Class frm_rel_receitas_despesas
 
     ''' <summary>
     ''' Empty range boxes get full-range defaults written into the boxes themselves, so the user
-    ''' sees them and the next run reuses them. The current-account range gets no default.
+    ''' sees them and the next run reuses them. An empty current-account combo takes the first or
+    ''' last loaded id.
     ''' </summary>
     Private Sub Rotina_Gerar()
         If txt_id_historico_inicial.Text = "" Then
@@ -148,6 +149,12 @@ Public Class frm_rel_receitas_despesas
         End If
         If txt_ccusto_final.Text = "" Then
             txt_ccusto_final.Text = "999999"
+        End If
+        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
+            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
+        End If
+        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
+            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
         End If
 
 
@@ -300,9 +307,9 @@ Public Class frm_rel_receitas_despesas
                 ' order follows date order.
                 If TB.Fields("data_lancamento").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_lancamento").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
 
-                    ' From here to the end of the procedure, a failing statement is skipped and
-                    ' the next one runs. This covers later rows and TB.Close too.
-                    On Error Resume Next
+                    ' From here to the end of the procedure, a failing statement jumps to the
+                    ' handler below, which reports it and clears the grid and the totals.
+                    On Error GoTo Erro_Filtrar_Por_Um
                     Dim row As New DataGridViewRow
 
                     row.CreateCells(dbg_resumo)
@@ -313,7 +320,7 @@ Public Class frm_rel_receitas_despesas
                     row.Cells(3).Value = TB.Fields("descricao_conta_contabil").Value
                     row.Cells(4).Value = Format(TB.Fields("valor_credito").Value, "0.00")
                     row.Cells(5).Value = Format(TB.Fields("valor_debito").Value, "0.00")
-                    row.Cells(6).Value = TB.Fields("data_lancamento").Value
+                    row.Cells(6).Value = Format(vSoma1 + TB.Fields("valor_credito").Value - vSoma2 - TB.Fields("Valor_debito").Value, "0.00")
 
                     dbg_resumo.Rows.Add(row)
                     ' Sums use the raw field values, while the grid shows them formatted with two
@@ -324,14 +331,22 @@ Public Class frm_rel_receitas_despesas
 
                 TB.MoveNext()
             Loop
+        End If
             ' Balance is credits minus debits, e.g. 150.00 - 40.00 = 110.00. When no rows come
-            ' back, the three total boxes keep their previous text.
+            ' back, the three total boxes show 0.00.
             vSoma_Total = vSoma1 - vSoma2
             txt_vsoma1.Text = Format(vSoma1, "0.00")
             txt_vsoma2.Text = Format(vSoma2, "0.00")
             txt_vsoma_total.Text = Format(vSoma_Total, "0.00")
 
-        End If
+        TB.Close()
+        Exit Sub
+Erro_Filtrar_Por_Um:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        dbg_resumo.Rows.Clear()
+        txt_vsoma1.Text = ""
+        txt_vsoma2.Text = ""
+        txt_vsoma_total.Text = ""
         TB.Close()
 
 
@@ -372,8 +387,15 @@ Public Class frm_rel_receitas_despesas
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        ' The seven values bind in the order of the "?" marks. An empty current-account combo is
-        ' sent as an empty string.
+        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
+            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
+        End If
+        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
+            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
+        End If
+
+        ' The seven values bind in the order of the "?" marks. An empty current-account combo
+        ' takes the first or last loaded id.
         TB.Open(Criar_Comando("Select * from movimento_conta_corrente where id_historico_conta >= ? and id_historico_conta <= ? and id_conta_contabil >= ? and id_conta_contabil <= ? and id_conta_corrente >= ? and id_conta_corrente <= ? and somar_balancete = ?", txt_id_historico_inicial.Text, txt_id_historico_final.Text, txt_id_conta_contabil_inicial.Text, txt_id_conta_contabil_final.Text, cmb_id_conta_corrente_inicial.Text, cmb_id_conta_corrente_final.Text, cmb_filtrar.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         '------------------------------------------------
         '-- Alterar as letras conforme o banco migrado
@@ -384,7 +406,7 @@ Public Class frm_rel_receitas_despesas
 
                 If TB.Fields("data_lancamento").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_lancamento").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
 
-                    On Error Resume Next
+                    On Error GoTo Erro_Filtrar
                     Dim row As New DataGridViewRow
 
                     row.CreateCells(dbg_resumo)
@@ -395,7 +417,7 @@ Public Class frm_rel_receitas_despesas
                     row.Cells(3).Value = TB.Fields("descricao_conta_contabil").Value
                     row.Cells(4).Value = Format(TB.Fields("valor_credito").Value, "0.00")
                     row.Cells(5).Value = Format(TB.Fields("valor_debito").Value, "0.00")
-                    row.Cells(6).Value = TB.Fields("data_lancamento").Value
+                    row.Cells(6).Value = Format(vSoma1 + TB.Fields("valor_credito").Value - vSoma2 - TB.Fields("Valor_debito").Value, "0.00")
 
                     dbg_resumo.Rows.Add(row)
                     vSoma1 = vSoma1 + TB.Fields("valor_credito").Value
@@ -404,12 +426,20 @@ Public Class frm_rel_receitas_despesas
 
                 TB.MoveNext()
             Loop
+        End If
             vSoma_Total = vSoma1 - vSoma2
             txt_vsoma1.Text = Format(vSoma1, "0.00")
             txt_vsoma2.Text = Format(vSoma2, "0.00")
             txt_vsoma_total.Text = Format(vSoma_Total, "0.00")
 
-        End If
+        TB.Close()
+        Exit Sub
+Erro_Filtrar:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        dbg_resumo.Rows.Clear()
+        txt_vsoma1.Text = ""
+        txt_vsoma2.Text = ""
+        txt_vsoma_total.Text = ""
         TB.Close()
 
     End Sub
