@@ -124,7 +124,7 @@ Public Class frm_rel_recibo_entrega
             If TBPesq.RecordCount > 0 Then
                 TBPesq.MoveFirst()
 
-                If TBPesq.Fields("celular").Value <> "" Then
+                If Not IsDBNull(TBPesq.Fields("celular").Value) AndAlso TBPesq.Fields("celular").Value <> "" Then
                     vPesquisa3 = TBPesq.Fields("celular").Value
                     Call enviar_sms_entrega()
                 End If
