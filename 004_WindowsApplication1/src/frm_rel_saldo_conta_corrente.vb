@@ -69,7 +69,9 @@ Public Class frm_rel_saldo_conta_corrente
     Private Sub Rotina_Gerar()
         ' An empty label makes the report show every account.
         If cmb_conta_corrente.Text = "" Then lbl_conta_corrente.Text = ""
-        ' Load, where the filter is set, runs only when this default instance is first shown.
+        ' Load, where the filter is set, runs only when a default instance is first shown, so any
+        ' open one is released and a new one is shown.
+        My.Forms.frm_rel_saldo_conta_corrente_mostra = Nothing
         My.Forms.frm_rel_saldo_conta_corrente_mostra.Show()
     End Sub
 End Class
