@@ -62,11 +62,12 @@ Public Class frm_rel_titulo_fornecedor
         cmd.Parameters.Append(cmd.CreateParameter("razao_social", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_fornecedor.Text)), cmb_fornecedor.Text))
         TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        ' When no name matches, txt_fornecedor keeps its previous id.
+        ' When no name matches, txt_fornecedor is cleared.
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             txt_fornecedor.Text = TB.Fields("id_fornecedor").Value
-
+        Else
+            txt_fornecedor.Text = ""
         End If
 
         TB.Close()
@@ -75,6 +76,7 @@ Public Class frm_rel_titulo_fornecedor
     Private Sub Rotina_Gerar()
 
         ' The id checked here is only written by the combo's LostFocus lookup.
+        cmb_fornecedor_LostFocus(cmb_fornecedor, EventArgs.Empty)
         If txt_fornecedor.Text <> "" Then
             frm_rel_titulos_fornecedor_mostra.Show()
         Else
