@@ -36,8 +36,8 @@ Public Class frm_rel_titulos_cliente
                 cmb_cliente.Items.Add(TB.Fields("razao_social").Value)
                 TB.MoveNext()
             Loop
-            TB.Close()
         End If
+        TB.Close()
     End Sub
 
     Private Sub cmb_cliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_cliente.LostFocus
@@ -45,14 +45,17 @@ Public Class frm_rel_titulos_cliente
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Single quotes are doubled and backslashes escaped so the typed name cannot break the
-            ' SQL string. The match is exact, and if no row matches, txt_cliente keeps the code of
-            ' the last customer found.
+            ' SQL string. The match is exact, and if no row matches, txt_cliente is cleared.
             TB.Open("Select * from cliente where razao_social = '" & Replace(Replace(cmb_cliente.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_cliente.Text = TB.Fields("id_cliente").Value
+            Else
+                txt_cliente.Text = ""
             End If
             TB.Close()
+        Else
+            txt_cliente.Text = ""
         End If
     End Sub
 
@@ -63,9 +66,11 @@ Public Class frm_rel_titulos_cliente
     Private Sub Rotina_Gerar()
         If TXT_EMPRESA_INICIAL.Text = "" Then TXT_EMPRESA_INICIAL.Text = "000"
         If TXT_EMPRESA_FINAL.Text = "" Then TXT_EMPRESA_FINAL.Text = "999"
-        ' The report opens only once a customer code has been filled in from the combo's LostFocus
-        ' lookup; txt_cliente is disabled, so it cannot be typed.
+        ' The customer code comes from the combo's lookup, run again here for a name typed just
+        ' before F4; txt_cliente is disabled, so it cannot be typed.
+        cmb_cliente_LostFocus(cmb_cliente, EventArgs.Empty)
         If txt_cliente.Text <> "" Then
+            frm_rel_titulos_cliente_mostra.Close()
             frm_rel_titulos_cliente_mostra.Show()
         Else
             MsgBox("Escolha o cliente para o relatório.", MsgBoxStyle.Critical, "Erro.")
