@@ -45,8 +45,8 @@ Public Class frm_rel_titulos_fornecedor
     End Sub
    
     ''' <summary>
-    ''' txt_fornecedor gets the supplier id only here, so Rotina_Gerar sees an id only after the
-    ''' supplier combo has lost focus. If no row matches, the previous id stays.
+    ''' txt_fornecedor gets the supplier id only here; Rotina_Gerar runs it again for a name typed
+    ''' just before F4. If no row matches, the id is cleared.
     ''' </summary>
     Private Sub cmb_fornecedor_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_fornecedor.LostFocus
         TB = New ADODB.Recordset
@@ -60,13 +60,17 @@ Public Class frm_rel_titulos_fornecedor
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Me.txt_fornecedor.Text = TB.Fields("id_fornecedor").Value
+        Else
+            Me.txt_fornecedor.Text = ""
         End If
         TB.Close()
     End Sub
     Private Sub Rotina_Gerar()
         If TXT_EMPRESA_INICIAL.Text = "" Then TXT_EMPRESA_INICIAL.Text = "000"
         If TXT_EMPRESA_FINAL.Text = "" Then TXT_EMPRESA_FINAL.Text = "999"
+        cmb_fornecedor_LostFocus(cmb_fornecedor, EventArgs.Empty)
         If (txt_fornecedor.Text <> "") Then
+            frm_rel_titulos_fornecedor_mostra.Close()
             frm_rel_titulos_fornecedor_mostra.Show()
         Else
             MsgBox("Escolha um fornecedor para o relatório.", MsgBoxStyle.Critical, "Erro.")
