@@ -52,9 +52,9 @@ Public Class frm_sol_m2
     Private Sub rotina_Calcular()
         ' Checks run in the order medida 1, medida 2, quantidade, and only the first failing field
         ' is reported.
-        If CDbl(txt_medida_1.Text) > 0 Then
-            If CDbl(txt_medida_2.Text) > 0 Then
-                If CDbl(txt_quantidade.Text) > 0 Then
+        If txt_medida_1.Text <> "" AndAlso CDbl(txt_medida_1.Text) > 0 Then
+            If txt_medida_2.Text <> "" AndAlso CDbl(txt_medida_2.Text) > 0 Then
+                If txt_quantidade.Text <> "" AndAlso CDbl(txt_quantidade.Text) > 0 Then
                     ' Example: 2 pieces of 1.5 by 0.8 gives 2 * 1.5 * 0.8 = 2.400.
                     txt_medida_total.Text = Format(CDbl(txt_medida_1.Text) * CDbl(txt_medida_2.Text) * CDbl(txt_quantidade.Text), "###0.000").ToString
                 Else
