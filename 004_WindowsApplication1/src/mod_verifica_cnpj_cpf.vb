@@ -55,9 +55,9 @@ Module mod_verifica_cnpj_cpf
             dig1 = 0
             For i = 1 To 7
                 soma = Val(Mid(CGC, i, 1))
-                ' A digit with an odd value is doubled, and two-digit results add their digits, so
+                ' A digit in an odd position is doubled, and two-digit results add their digits, so
                 ' 7 gives 14, counted as 5.
-                If soma Mod 2 <> 0 Then soma = soma * 2
+                If i Mod 2 <> 0 Then soma = soma * 2
                 If soma > 9 Then
                     contador = contador + Int(soma / 10) + soma Mod 10
                 Else
