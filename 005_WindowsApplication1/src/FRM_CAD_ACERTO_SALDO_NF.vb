@@ -35,7 +35,7 @@ Public Class FRM_CAD_ACERTO_SALDO_NF
 
             ' The text is converted to a number here; a zero or negative amount writes nothing and
             ' keeps the fields.
-            If txt_valor.Text > 0 Then
+            If IsNumeric(txt_valor.Text) AndAlso txt_valor.Text > 0 Then
                 If opt_entrada.Checked Then
                     ' Values bind to the ? markers in order: date, number, date, amount, company.
                     ' Commas become dots, so "1234,56" is sent as "1234.56".
