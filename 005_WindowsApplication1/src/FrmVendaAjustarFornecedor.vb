@@ -25,6 +25,8 @@ Public Class FrmVendaAjustarFornecedor
 
             End If
 
+            TB.Close()
+
         End If
 
     End Sub
@@ -86,6 +88,7 @@ Public Class FrmVendaAjustarFornecedor
 
             Else
 
+                txt_fornecedor.Text = ""
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Critical, "Erro.")
 
             End If
