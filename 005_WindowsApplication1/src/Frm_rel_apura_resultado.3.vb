@@ -48,6 +48,7 @@ Partial Public Class frm_rel_apura_resultado
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
 
         End If
     End Sub
@@ -76,6 +77,7 @@ Partial Public Class frm_rel_apura_resultado
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
 
         End If
     End Sub
