@@ -98,8 +98,8 @@ Public Class frm_acesso
 					If vAtend_Venda = "" Then
 						vAtend_Venda = "Unico"
 					End If
-					If TB.Fields("senha").Value = txt_senha.Text Then
-						If TB.Fields("acesso_sistema").Value = "Sim" Then
+					If CStr(TB.Fields("senha").Value & "") = txt_senha.Text Then
+						If TB.Fields("acesso_sistema").Value & "" = "Sim" Then
 							Call Atualizar_Tabelas()
 							Me.Visible = False
 							frm_menu.Show()
