@@ -88,6 +88,7 @@ Partial Public Class frm_agenda
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         Me.Close()
@@ -242,6 +243,7 @@ Partial Public Class frm_agenda
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
             For i As Integer = 0 To dbg_agenda.RowCount - 1
                 ' A positive revised value shows green. A zero or negative value shows red.
                 If CDbl(dbg_agenda.Rows(i).Cells(3).Value) > 0 Then
@@ -282,6 +284,7 @@ Partial Public Class frm_agenda
                     txt_informacao.Text = "Aguarde para fazer a revisão do projeto. Liberação financeira NÃO EFETUADA."
                 End If
             End If
+            TB.Close()
         End If
     End Sub
 
