@@ -26,25 +26,26 @@ Partial Public Class frm_agenda
                 If TB.Fields("cheque_pre_recebido").Value = "Nao" And TB.Fields("contrato_ok").Value = "Sim" Then
                     Me.txt_informacao.Text = "Não foi feita a liberação financeira desta venda. Informe-se com o responsável."
                     vPergunta = MsgBox("Deseja realmente fazer a conferência?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirma?")
-                    If vPergunta = vbNo Then Exit Sub
+                    If vPergunta = vbNo Then TB.Close() : Exit Sub
                     Call Marcacao_Medida_Real()
                     Call Salvando_Anotacao()
                 ElseIf TB.Fields("cheque_pre_recebido").Value = "Nao" And TB.Fields("contrato_ok").Value = "Nao" Then
                     Me.txt_informacao.Text = "O contrato desta venda e a liberação financeira ainda não estão ok. Informe-se com o responsável."
                     vPergunta = MsgBox("Deseja realmente fazer a conferência?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirma?")
-                    If vPergunta = vbNo Then Exit Sub
+                    If vPergunta = vbNo Then TB.Close() : Exit Sub
                     Call Marcacao_Medida_Real()
                     Call Salvando_Anotacao()
                 ElseIf TB.Fields("cheque_pre_recebido").Value = "Sim" And TB.Fields("contrato_ok").Value = "Nao" Then
                     Me.txt_informacao.Text = "O contrato desta venda não esta ok. Informe-se com o responsável."
                     vPergunta = MsgBox("Deseja realmente fazer a conferência?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirma?")
-                    If vPergunta = vbNo Then Exit Sub
+                    If vPergunta = vbNo Then TB.Close() : Exit Sub
                     Call Marcacao_Medida_Real()
                     Call Salvando_Anotacao()
                 Else
                     Call Marcacao_Medida_Real()
                 End If
             End If
+            TB.Close()
         Else
             MsgBox("Escolha o ID para fazer a conferência da medida real.", vbOKOnly + vbInformation, "Informação")
         End If
@@ -67,12 +68,12 @@ Partial Public Class frm_agenda
             If Me.TxtIdInterno.Text <> "" Then
                 ' The text is converted to a number under the current culture. A zero value such
                 ' as the reset text "0,00" fails this test.
-                If Me.TxtValorRevisado.Text > 0 Then
+                If IsNumeric(Me.TxtValorRevisado.Text) AndAlso Me.TxtValorRevisado.Text > 0 Then
                     sql = "update acompanhamento set revisao_projeto_real = '" & Format(Now(), "yyyy-MM-dd") & "' where id_venda = '" & Texto_Sql(Me.Txt_Id_Venda.Text) & "'"
                     Conexao.Execute(sql)
-                    ' Swaps the decimal comma for a dot so MySQL reads "1234,50" as 1234.50. CInt
+                    ' Writes the value with a dot as decimal separator so MySQL reads "1234,50" as 1234.50. CInt
                     ' raises an error if the internal ID is not numeric.
-                    sql = "update venda_b set valor_revisado = '" & Texto_Sql(Replace(Me.TxtValorRevisado.Text, ",", ".")) & "', data_valor_revisado = '" & Format(Now(), "yyyy/MM/dd") & "', usuario_valor_revisado = '" & Texto_Sql(vUsuario) & "' where id_interno = '" & CInt(Me.TxtIdInterno.Text) & "'"
+                    sql = "update venda_b set valor_revisado = '" & Texto_Sql(CDbl(Me.TxtValorRevisado.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)) & "', data_valor_revisado = '" & Format(Now(), "yyyy/MM/dd") & "', usuario_valor_revisado = '" & Texto_Sql(vUsuario) & "' where id_interno = '" & CInt(Me.TxtIdInterno.Text) & "'"
                     Conexao.Execute(sql)
                     MsgBox("Revisão de projeto real informada.", vbOKOnly + vbInformation, "Informação.")
                 Else
@@ -90,6 +91,7 @@ Partial Public Class frm_agenda
                         MsgBox("Verifique o valor revisado. O valor DE TABELA não deve ser MENOR que o valor REVISADO.", vbOKOnly + vbInformation, "Informação.")
                     End If
                 End If
+                TB.Close()
                 ' Clears the inputs after every attempt so the next room starts empty.
                 Me.TxtIdInterno.Text = ""
                 Me.TxtValorRevisado.Text = "0,00"
@@ -268,6 +270,7 @@ Partial Public Class frm_agenda
                     ' compared with the sold room count in column 2.
                     TBPesq.Open("Select * from venda_b where id_venda = '" & Texto_Sql(TB.Fields("id_venda").Value) & "' and valor_promob > '" & "10" & "'", Conexao, 2, 3)
                     objRow.Cells(3).Value = TBPesq.RecordCount
+                    TBPesq.Close()
                     objRow.Cells(4).Value = Format(TB.Fields("total_geral").Value, "#0.00")
                     ' Only rows inside the range add to the total. For example, 100.00 and 250.50
                     ' give 350.50.
