@@ -386,7 +386,7 @@ Partial Class frm_agenda_compra
         Me.lbl_Data_Final.Name = "lbl_Data_Final"
         Me.lbl_Data_Final.Size = New System.Drawing.Size(86, 16)
         Me.lbl_Data_Final.TabIndex = 3
-        Me.lbl_Data_Final.Text = "Data Inicial"
+        Me.lbl_Data_Final.Text = "Data Final"
         '
         'TabControl1
         '
