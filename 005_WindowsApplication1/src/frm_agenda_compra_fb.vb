@@ -33,7 +33,7 @@ Public Class frm_agenda_compra_fb
         TB.Open(cmd, Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            If TB.Fields("feedback").Value <> "" Then
+            If Not IsDBNull(TB.Fields("feedback").Value) AndAlso TB.Fields("feedback").Value <> "" Then
                 txt_feedback.Text = TB.Fields("feedback").Value
             End If
         End If
