@@ -48,6 +48,7 @@ Public Class frm_agenda_financeiro
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
         For rows As Integer = 0 To dbg_produto_planejado.RowCount - 1
             On Error Resume Next
@@ -107,6 +108,7 @@ Public Class frm_agenda_financeiro
             row2.Cells(3).Value = Format$(vSoma_Total, "#0.00").ToString
             dbg_agenda.Rows.Add(row2)
         End If
+        TB.Close()
 
 
     End Sub
@@ -182,6 +184,7 @@ Public Class frm_agenda_financeiro
             Button7.BackColor = Color.Red
 
         End If
+        TB.Close()
     End Sub
 
     Private Sub Rotina_Filtrar_Requisicao()
@@ -214,6 +217,7 @@ Public Class frm_agenda_financeiro
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
         For rows As Integer = 0 To dbg_requisicao.RowCount - 1
             ' Any value other than "Sim" turns the row red. The green branch is reached only for
@@ -270,6 +274,7 @@ Public Class frm_agenda_financeiro
                     Loop
                     row.Cells(5).Value = vPesquisa
                 End If
+                TBPesq.Close()
                 row.Cells(6).Value = TB.Fields("defeito").Value
                 row.Cells(7).Value = Format(TB.Fields("ultimo_contato").Value, "dd/MM/yyyy")
 
@@ -277,10 +282,12 @@ Public Class frm_agenda_financeiro
                 ' example, last contact 01/03 and today 20/03 gives 19.
                 vcomp1 = CDate(Format(dt_now.Value, "dd/MM/yyyy"))
 
-                vcomp2 = CDate(Format(TB.Fields("ultimo_contato").Value, "dd/MM/yyyy"))
+                If IsDate(TB.Fields("ultimo_contato").Value) Then
+                    vcomp2 = CDate(Format(TB.Fields("ultimo_contato").Value, "dd/MM/yyyy"))
 
-                vcomp3 = DateDiff(DateInterval.Day, vcomp2, vcomp1)
-                row.Cells(8).Value = vcomp3
+                    vcomp3 = DateDiff(DateInterval.Day, vcomp2, vcomp1)
+                    row.Cells(8).Value = vcomp3
+                End If
                 row.Cells(9).Value = TB.Fields("modelo_os").Value
                 dbg_astec.Rows.Add(row)
                 TB.MoveNext()
@@ -399,10 +406,11 @@ Public Class frm_agenda_financeiro
         vPesquisa1 = dbg_agenda.Item(4, dbg_agenda.CurrentRow.Index).Value
 
         vPesquisa2 = dbg_agenda.Item(5, dbg_agenda.CurrentRow.Index).Value
-        vPesquisa3 = MsgBox("Deseja baixar este titulo?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "Baixar título?")
+        Dim vResposta As MsgBoxResult = MsgBox("Deseja baixar este titulo?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "Baixar título?")
+        vPesquisa3 = ""
         ' vBandeira becomes True only on Yes, after the payment form is filled with title, parcel
         ' and supplier ids. No and Cancel leave it False.
-        If vPesquisa3 = vbYes Then
+        If vResposta = vbYes Then
             frm_cad_ct_pagar.MdiParent = frm_menu
             frm_cad_ct_pagar.Show()
             frm_cad_ct_pagar.txt_id_titulo.Text = vPesquisa0
