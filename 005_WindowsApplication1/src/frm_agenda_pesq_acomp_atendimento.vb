@@ -23,11 +23,10 @@ Public Class frm_agenda_pesq_acomp_atendimento
             TBPesq.MoveFirst()
             Do While Not TBPesq.EOF
                 Dim Row As New DataGridViewRow
-                On Error Resume Next
                 ' CreateCells follows the grid's column order, so cell 0 is Data and cell 1 is
                 ' Comentário.
                 Row.CreateCells(dbg_acompanhamento)
-                Row.Cells(0).Value = Format(TBPesq("data_lancamento").Value, "dd-MM-yyyy")
+                Row.Cells(0).Value = If(IsDBNull(TBPesq("data_lancamento").Value), "", Format(TBPesq("data_lancamento").Value, "dd-MM-yyyy"))
                 Row.Cells(1).Value = TBPesq("comentario").Value
                 dbg_acompanhamento.Rows.Add(Row)
                 TBPesq.MoveNext()
