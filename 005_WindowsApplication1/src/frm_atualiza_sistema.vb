@@ -10,7 +10,7 @@ Public Class frm_atualiza_sistema
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        vPergunta = MsgBox("Deseja realmente executar esta operação? Ela é irreversível e pode causar danos ao sistema.", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Não execute sem ter certeza.")
+        vPergunta = MsgBox("Deseja realmente executar esta operação? Ela é irreversível e pode causar danos ao sistema.", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Não execute sem ter certeza.")
 
         ' Answering No closes the whole form rather than just skipping the operation.
         If vPergunta = vbNo Then
@@ -157,6 +157,8 @@ Public Class frm_atualiza_sistema
 
         End If
 
+        TB.Close()
+
         MsgBox("Termino processo.")
 
     End Sub
@@ -271,7 +273,8 @@ Public Class frm_atualiza_sistema
 
         If TB.RecordCount > 0 Then
 
-            ' The grid is not cleared, so each click appends another copy of the rows.
+            ' The grid is cleared first, so each click shows one copy of the rows.
+            dbg_ajuda.Rows.Clear()
             Do While Not TB.EOF
                 Dim linha As New DataGridViewRow
 
@@ -291,6 +294,8 @@ Public Class frm_atualiza_sistema
             Loop
 
         End If
+
+        TB.Close()
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
