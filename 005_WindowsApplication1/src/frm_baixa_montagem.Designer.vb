@@ -525,6 +525,7 @@ Partial Class frm_baixa_montagem
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(464, 65)
         Me.TextBox5.TabIndex = 12
+        Me.TextBox5.Visible = False
         '
         'Label21
         '
