@@ -7,9 +7,8 @@ Public Class frm_baixa_montagem
 
     Private Sub frm_baixa_montagem_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F4 Then
-            ' F4 calls Baixar_Montagem directly. The date, team, sale and item checks are only in
-            ' bt_baixar_Click.
-            Baixar_Montagem()
+            ' F4 goes through bt_baixar_Click, so the date, team, sale and item checks apply.
+            bt_baixar_Click(bt_baixar, EventArgs.Empty)
 
         ElseIf e.KeyCode = Keys.F5 Then
             Rotina_limpar()
@@ -76,7 +75,7 @@ Public Class frm_baixa_montagem
                     ", data_montagem_terminada = ?, equipe_montagem = ?" &
                     " where id_interno = ?"
             ' CInt then CStr drops leading zeros, e.g. "0042" becomes "42".
-            Criar_Comando(sql, Replace(txt_valor_comissao.Text, ",", "."), Format(dt_data_emissao.Value, "yyyy-MM-dd"), cmb_equipe_1.Text, CStr(CInt(txt_id_interno.Text))).Execute()
+            Criar_Comando(sql, Replace(txt_valor_comissao.Text, ",", "."), Format(dt_termino_montagem.Value, "yyyy-MM-dd"), cmb_equipe_1.Text, CStr(CInt(txt_id_interno.Text))).Execute()
 
             TB = New ADODB.Recordset
             TB.CursorLocation = CursorLocationEnum.adUseClient
@@ -89,6 +88,7 @@ Public Class frm_baixa_montagem
                 sql = "update venda_a set data_montagem_terminada = ?, servico_terminado = 'Sim' where id_venda = ?"
                 Criar_Comando(sql, Format(dt_termino_montagem.Value, "yyyy-MM-dd"), txt_id_venda.Text).Execute()
             End If
+            TB.Close()
 
         End If
         txt_id_montagem.Text = ""
@@ -140,7 +140,7 @@ Public Class frm_baixa_montagem
                     txt_id_interno.Focus()
                 End If
             Else
-                MsgBox("Informe o id da venda.", MsgBoxStyle.MsgBoxHelp, "Informação.")
+                MsgBox("Informe o id da venda.", MsgBoxStyle.Information, "Informação.")
                 txt_id_venda.Focus()
             End If
         Else
@@ -158,8 +158,18 @@ Public Class frm_baixa_montagem
             TB.Open(Criar_Comando("Select * from montagem where id_montagem = ?", txt_id_montagem.Text), , ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' From here on, On Error Resume Next stays active for the rest of the procedure. A
-                ' Null field, or any later failure, is skipped silently, and the text box keeps
-                ' its old value.
+                ' Null field, or any later failure, is skipped silently, and the text box is left
+                ' blank.
+                txt_cliente.Text = ""
+                txt_id_interno.Text = ""
+                txt_id_venda.Text = ""
+                txt_erro_montador.Text = ""
+                txt_erro_transporte.Text = ""
+                txt_erro_projeto.Text = ""
+                txt_erro_fabrica.Text = ""
+                txt_observacao_termino.Text = ""
+                txt_valor_bruto.Text = ""
+                txt_valor_liquido.Text = ""
                 On Error Resume Next
                 txt_cliente.Text = TB.Fields("nome_cliente").Value
                 txt_id_interno.Text = TB.Fields("item").Value
@@ -181,6 +191,7 @@ Public Class frm_baixa_montagem
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                 End If
+                TB.Close()
             End If
 
 
@@ -291,6 +302,7 @@ Public Class frm_baixa_montagem
                 txt_valor_bruto.Text = Format(TB.Fields("valor_total").Value, "##0.00")
                 txt_valor_liquido.Text = Format(TB.Fields("valor_deflacionado").Value, "##0.00")
             End If
+            TB.Close()
 
         End If
     End Sub
@@ -306,9 +318,12 @@ Public Class frm_baixa_montagem
             TB.Open("Select * from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
-                txt_valor_bruto.Text = Format(TB.Fields("valor_total").Value, "##0.00")
+                If vSistema_Comissao_Montador <> "Compra" Then
+                    txt_valor_bruto.Text = Format(TB.Fields("valor_total").Value, "##0.00")
+                End If
                 txt_valor_liquido.Text = Format(TB.Fields("valor_deflacionado").Value, "##0.00")
             End If
+            TB.Close()
 
         End If
 
@@ -319,11 +334,12 @@ Public Class frm_baixa_montagem
         TB.CursorLocation = CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from usuario where id_usuario = ?", cmb_equipe_1.Text), , ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
-            ' Only the base comissao is used here, and bruto and liquido are reloaded from
-            ' venda_b. This also replaces an invoice total loaded in "Compra" mode.
+            ' Only the base comissao is used here, and liquido is reloaded from venda_b. Bruto is
+            ' reloaded too, except in "Compra" mode, where the invoice total is kept.
             txt_perc_comissao.Text = Format(TB.Fields("comissao").Value, "##0.00")
             txt_valor_comissao.Text = Format(CDbl(txt_valor_liquido.Text) * (CDbl(txt_perc_comissao.Text) / 100.0), "##0.00")
         End If
+        TB.Close()
     End Sub
 
 
@@ -349,6 +365,7 @@ Public Class frm_baixa_montagem
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
         For i = 0 To dbg_montagem.RowCount - 1
             ' A Null servico_terminado makes the comparison fail. Resume Next skips that row
