@@ -165,15 +165,21 @@ Partial Public Class frm_cad_nfe
     End Sub
 
     Private Sub Rotina_Desfazer()
-        ' Any failure in the updates or the clears is skipped, so later steps still run even if an
-        ' earlier update did not.
+        ' A failure in the updates shows a message and leaves the form as it is; a failure in the
+        ' clears is skipped, so later clears still run.
         On Error Resume Next
         ' Only sales of the current company that still carry '000000000' are reset to '00000NFNE'.
         ' Both venda_a and venda_b are updated so the two tables keep the same number.
         sql = "update venda_a set numero_nf = '00000NFNE' where numero_nf = '000000000' and id_empresa = ?"
         Executar_Sql_Parametro(sql, frm_menu.TXT_ID_EMPRESA.Text)
-        sql = "update venda_b set numero_nf = '00000NFNE' where numero_nf = '000000000' and id_empresa = ?"
-        Executar_Sql_Parametro(sql, frm_menu.TXT_ID_EMPRESA.Text)
+        If Err.Number = 0 Then
+            sql = "update venda_b set numero_nf = '00000NFNE' where numero_nf = '000000000' and id_empresa = ?"
+            Executar_Sql_Parametro(sql, frm_menu.TXT_ID_EMPRESA.Text)
+        End If
+        If Err.Number <> 0 Then
+            MsgBox("Não foi possível desfazer: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
+            Exit Sub
+        End If
         ' Unlike Rotina_Limpar, this also clears the emitter fields.
         Limpar_Dados_Cliente()
         Limpar_DAdos_Condicao_Pagamento()
@@ -196,8 +202,10 @@ Partial Public Class frm_cad_nfe
     End Sub
 
     Private Sub txt_id_venda_LostFocus(sender As Object, e As EventArgs) Handles txt_id_venda.LostFocus
-        ' Leaving the field empty fills it with "000000000", which is not an empty string.
-        txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0"c)
+        ' An empty field stays empty so the empty check in bt_excluir_Click still applies.
+        If txt_id_venda.Text <> "" Then
+            txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0"c)
+        End If
     End Sub
 
     Private Sub cmb_cfop_LostFocus(sender As Object, e As EventArgs) Handles cmb_cfop.LostFocus
@@ -213,8 +221,8 @@ Partial Public Class frm_cad_nfe
             TB.Close()
 
             ' Sets the entry/exit flag from the first digit of the code, e.g. "5102" or "6108"
-            ' give "1", and "1102" gives "0".
-            If Mid(cmb_cfop.Text, 1, 1) = "5" Or Mid(cmb_cfop.Text, 1, 1) = "6" Then
+            ' or "7101" give "1", and "1102" gives "0".
+            If Mid(cmb_cfop.Text, 1, 1) = "5" Or Mid(cmb_cfop.Text, 1, 1) = "6" Or Mid(cmb_cfop.Text, 1, 1) = "7" Then
                 txt_nf_entrada_saida.Text = "1"
             Else
                 txt_nf_entrada_saida.Text = "0"
