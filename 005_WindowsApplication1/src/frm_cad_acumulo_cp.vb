@@ -12,13 +12,14 @@ Public Class frm_cad_acumulo_cp
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from ct_pag where boleto_numero = '" & Texto_Sql(txt_leitura.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Only the first record with this boleto number is added.
-            If TB.RecordCount > 0 Then
+            If TB.RecordCount > 0 AndAlso Not Titulo_No_Grid() Then
                 TB.MoveFirst()
                 Atualizar_Grid_Titulos()
                 txt_leitura.Text = ""
             Else
                 txt_leitura.Text = ""
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -51,6 +52,8 @@ Public Class frm_cad_acumulo_cp
         End If
 
         dbg_itens2.Cells(13).Value = TB.Fields("id_empresa").Value
+
+        TBPesq.Close()
 
         Me.dbg_titulos.Rows.Add(dbg_itens2)
 
@@ -144,9 +147,9 @@ Public Class frm_cad_acumulo_cp
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open("Select * from ct_pag where id_titulo = " & "'" & Texto_Sql(txt_id_titulo.Text) & "'" & " and id_parcela = " & "'" & Texto_Sql(txt_id_parcela.Text) & "'" & " and id_fornecedor = " & "'" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-                ' Rows already in the grid are not checked, so entering the same key again adds a
-                ' second row that is counted in the sum.
-                If TB.RecordCount > 0 Then
+                ' A key already in the grid is not added again, so it is counted only once in the
+                ' sum.
+                If TB.RecordCount > 0 AndAlso Not Titulo_No_Grid() Then
                     TB.MoveFirst()
                     Atualizar_Grid_Titulos()
                 End If
@@ -170,7 +173,7 @@ Public Class frm_cad_acumulo_cp
         ' marked paid by the caller.
         If frm_cad_movimento_cc.cmb_conta_corrente.Text <> "" Then
             For I As Integer = 0 To dbg_titulos.RowCount - 1
-                On Error Resume Next
+                On Error GoTo 0
                 If dbg_titulos.Rows(I).Cells("vlr_titulo").Value > 0 = 0 Then
                 Else
                     ' Each debit chains from the balance on frm_cad_movimento_cc. Example: with
@@ -224,15 +227,17 @@ Public Class frm_cad_acumulo_cp
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Do While TB.EOF = False
-                    ' The start date is exclusive and the end date inclusive, compared against the
-                    ' full picker values including time of day.
-                    If TB.Fields("data_vencimento").Value > dt_data_inicial.Value And _
-                        TB.Fields("data_vencimento").Value <= dt_data_final.Value Then
+                    ' Both dates are inclusive: the start is compared from midnight and the end
+                    ' against the full picker value including time of day.
+                    If TB.Fields("data_vencimento").Value >= dt_data_inicial.Value.Date And _
+                        TB.Fields("data_vencimento").Value <= dt_data_final.Value And _
+                        Not Titulo_No_Grid() Then
                         Atualizar_Grid_Baixar_Conta()
                     End If
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -267,6 +272,17 @@ Public Class frm_cad_acumulo_cp
 
         Somar_Valor_Titulo()
     End Sub
+
+    Private Function Titulo_No_Grid() As Boolean
+        For I As Integer = 0 To dbg_titulos.RowCount - 1
+            If Convert.ToString(dbg_titulos.Rows(I).Cells(0).Value) = Convert.ToString(TB.Fields("id_titulo").Value) And _
+                Convert.ToString(dbg_titulos.Rows(I).Cells(1).Value) = Convert.ToString(TB.Fields("id_parcela").Value) And _
+                Convert.ToString(dbg_titulos.Rows(I).Cells(2).Value) = Convert.ToString(TB.Fields("id_fornecedor").Value) Then
+                Return True
+            End If
+        Next I
+        Return False
+    End Function
 
     Private Function Texto_Sql(ByVal valor As Object) As String
         ' Backslashes are doubled because MySQL treats them as escape characters inside literals,
