@@ -24,7 +24,9 @@ Public Class frm_cad_ajuste_deposito
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_nome_cliente.Text = TB.Fields("razao_social").Value
+                TB.Close()
             Else
+                TB.Close()
                 MsgBox("Venda não encontrada.", MsgBoxStyle.Information, "Informação.")
                 ' Clearing the box makes the next LostFocus skip the lookup until a new number is
                 ' typed.
@@ -57,6 +59,7 @@ Public Class frm_cad_ajuste_deposito
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
