@@ -53,10 +53,12 @@ Public Class frm_cad_arquiteto
                 ' latter replaces TB with the contact recordset and the form fields are read from
                 ' TB.
                 Call Atualizar_Form()
+                TB.Close()
                 Call Carregar_Contatos_do_Arquiteto()
             Else
                 ' An unknown code clears the whole form, including the code itself, and returns
                 ' focus so another code can be typed.
+                TB.Close()
                 Call limpar_form()
                 txt_codigo.Focus()
             End If
@@ -110,9 +112,10 @@ Public Class frm_cad_arquiteto
     End Sub
 
     Private Sub Atualizar_Form()
-        ' Each failing assignment is skipped, so a null column leaves that control with its
-        ' previous value while the remaining fields still load.
+        ' Each failing assignment is skipped, so after the form is cleared a null column leaves
+        ' that control empty while the remaining fields still load.
         On Error Resume Next
+        limpar_form()
         txt_codigo.Text = TB.Fields("id_arquiteto").Value
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -214,6 +217,7 @@ Public Class frm_cad_arquiteto
                 TB.Close()
                 Rotina_Gravar()
             Else
+                txt_codigo.Text = txt_codigo.Text.PadLeft(6, "0")
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open("Select * from arquiteto where id_arquiteto = '" & Texto_Sql(txt_codigo.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -428,6 +432,7 @@ Public Class frm_cad_arquiteto
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_codigo_TextChanged(sender As Object, e As EventArgs) Handles txt_codigo.TextChanged
