@@ -261,9 +261,11 @@ Partial Public Class frm_cad_astec
                 txt_telefone_2_os.Text = TB.Fields("telefone_2").Value
                 txt_celular_os.Text = TB.Fields("celular").Value
                 txt_complemento.Text = TB.Fields("complemento").Value
+            Else
+                txt_cliente_os.Text = ""
             End If
-            ' When no client matches, txt_cliente_os keeps its earlier id, and the two lists below
-            ' are loaded for that id.
+            ' When no client matches, txt_cliente_os is cleared, so the two lists below load no
+            ' rows for it.
             TB.Close()
 
             '//Carregar compras efetuadas pelo cliente
@@ -312,7 +314,7 @@ Partial Public Class frm_cad_astec
             ' Only "Terminado" is coloured here. Other statuses keep the default colour.
             For l As Integer = 0 To dbg_ordens_efetuadas.RowCount - 1
                 On Error Resume Next
-                If dbg_ordens_efetuadas.Rows(l).Cells(7).Value = "Terminado" Then
+                If Convert.ToString(dbg_ordens_efetuadas.Rows(l).Cells(7).Value) = "Terminado" Then
                     dbg_ordens_efetuadas.Rows(l).DefaultCellStyle.ForeColor = Color.Green
                 End If
             Next
