@@ -57,7 +57,7 @@ Partial Public Class frm_cad_astec
         End With
 
         ' Only the first empresa row is read. Any further rows are ignored.
-        TB.MoveFirst()
+        If TB.RecordCount > 0 Then TB.MoveFirst()
 
         ' From here to the end of Load, errors are ignored. If reading modelo_venda fails, the
         ' assignment is skipped, vModelo_Venda keeps its previous value, and TB.Close still runs.
@@ -90,7 +90,7 @@ Partial Public Class frm_cad_astec
                 ' therefore does not stop the loop, and TB.Close still runs.
                 On Error Resume Next
 
-                If TB.Fields("cargo_ocupacao").Value = "Montador" Then
+                If Convert.ToString(TB.Fields("cargo_ocupacao").Value) = "Montador" AndAlso Not IsDBNull(TB.Fields("nome").Value) Then
                     ' Items are appended without clearing the list first, so each call adds the
                     ' assemblers again. Load calls this once.
                     cmb_montador.Items.Add(TB.Fields("nome").Value)
