@@ -52,9 +52,9 @@ Public Class frm_cad_baixa_varios_titulos_cp
         ' drops out on the next search.
         TB.Open("Select * from ct_pag where data_vencimento >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_vencimento <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' and id_fornecedor >= '" & Texto_Sql(txt_cliente_inicial.Text) & "' and id_fornecedor <= '" & Texto_Sql(txt_cliente_final.Text) & "' and status = 'Aberto'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        ' When nothing matches, the grid is not cleared and keeps its previous rows.
+        ' When nothing matches, the grid is cleared and stays empty.
+        dbg_cp.Rows.Clear()
         If TB.RecordCount > 0 Then
-            dbg_cp.Rows.Clear()
             Dim lin As DataGridViewRow
             Do While Not TB.EOF = True
                 lin = New DataGridViewRow
@@ -167,6 +167,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
     ''' </summary>
     Private Sub dbg_cp_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_cp.CellContentClick
         If chk_exportar.Checked = False Then
+            If e.ColumnIndex <> 7 Then Exit Sub
             vPesquisa0 = dbg_cp.CurrentRow.Cells(0).Value
             vPesquisa1 = dbg_cp.CurrentRow.Cells(1).Value
             vPesquisa2 = dbg_cp.CurrentRow.Cells(2).Value
@@ -198,13 +199,13 @@ Public Class frm_cad_baixa_varios_titulos_cp
                     Dim vsaldo_final As Double
                     TBPesq = New ADODB.Recordset
                     TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    ' This lookup matches on title, installment and supplier only.
-                    TBPesq.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(vPesquisa0) & "' and id_parcela = '" & Texto_Sql(vPesquisa1) & "' and id_fornecedor = '" & Texto_Sql(vPesquisa2) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    ' This lookup matches on title, installment, supplier and company.
+                    TBPesq.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(vPesquisa0) & "' and id_parcela = '" & Texto_Sql(vPesquisa1) & "' and id_fornecedor = '" & Texto_Sql(vPesquisa2) & "' and id_empresa = '" & Texto_Sql(vPesquisa3) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPesq.RecordCount > 0 Then
                         TBPesq.MoveFirst()
                         ' The movement and the debit happen only when the bill has both a history
                         ' id and an accounting account id.
-                        If TBPesq.Fields("id_historico_conta").Value <> "" And TBPesq.Fields("id_conta_contabil").Value <> "" Then
+                        If Texto_Sql(TBPesq.Fields("id_historico_conta").Value) <> "" And Texto_Sql(TBPesq.Fields("id_conta_contabil").Value) <> "" Then
                             '---CALCULAR O SALDO FINAL DA CONTA CORRENTE---
                             vsaldo_final = vSaldo_atual - TBPesq.Fields("valor_total").Value
                             ' The movement records the balance before and after, then the account
@@ -214,13 +215,15 @@ Public Class frm_cad_baixa_varios_titulos_cp
                             Conexao.Execute("update conta_corrente set saldo = '" & Replace(vsaldo_final, ",", ".") & "' where id_conta = '" & Texto_Sql(cmb_conta_corrente.Text) & "'")
                         End If
                     End If
+                    TBPesq.Close()
 
                 Else
                     MsgBox("Conta corrente não encontrada. Verifique.", MsgBoxStyle.Information, "Informação.")
                 End If
+                TB.Close()
             End If
-            ' Re-running the search removes the paid row. If it was the last open bill in range,
-            ' the grid is not cleared and the row stays shown.
+            ' Re-running the search removes the paid row, also when it was the last open bill in
+            ' range.
             Call Rotina_Pesquisar()
         Else
             vPesquisa0 = dbg_cp.CurrentRow.Cells(0).Value
@@ -240,6 +243,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
     End Sub
 
     Private Sub cmb_conta_corrente_LostFocus(sender As Object, e As EventArgs) Handles cmb_conta_corrente.LostFocus
+        If cmb_conta_corrente.Text = "" Then Exit Sub
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from conta_corrente where id_conta = '" & Texto_Sql(cmb_conta_corrente.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -252,6 +256,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
             cmb_conta_corrente.Text = ""
             cmb_conta_corrente.Focus()
         End If
+        TB.Close()
 
     End Sub
 
