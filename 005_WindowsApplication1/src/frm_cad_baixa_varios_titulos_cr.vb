@@ -41,6 +41,7 @@ Public Class frm_cad_baixa_varios_titulos_cr
     End Function
 
     Private Sub Carregar_Grid()
+        If TB IsNot Nothing AndAlso (TB.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then TB.Close()
         TB = New ADODB.Recordset
         ' A client-side cursor is needed so RecordCount holds the real row count; with other
         ' cursors it can be -1 and the grid would never fill.
@@ -113,9 +114,10 @@ Public Class frm_cad_baixa_varios_titulos_cr
     End Sub
 
     Private Sub dbg_cp_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_cp.CellClick
-        ' Header clicks give row -1. Any cell of a data row marks the title paid, not only the
-        ' Baixa cell.
+        ' Header clicks give row -1. Only the Baixa cell (column 7) of a data row marks the
+        ' title paid.
         If e.RowIndex < 0 OrElse dbg_cp.CurrentRow Is Nothing Then Exit Sub
+        If e.ColumnIndex <> 7 Then Exit Sub
         vPesquisa0 = dbg_cp.CurrentRow.Cells(0).Value
         vPesquisa1 = dbg_cp.CurrentRow.Cells(1).Value
         ' Cells 0, 1 and 8 must stay in the column order Carregar_Grid fills.
