@@ -6,6 +6,7 @@ Public Class frm_cad_financeira
         ElseIf e.KeyCode = Keys.F3 Then
             Rotina_Excluir()
         ElseIf e.KeyCode = Keys.F4 Then
+            frm_pesq_financeira.ShowDialog()
         ElseIf e.KeyCode = Keys.F5 Then
             Rotina_Limpar()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -65,9 +66,11 @@ Public Class frm_cad_financeira
                 If TB.Fields("nome").Value <> "" Then
                     txt_nome.Text = TB.Fields("nome").Value
                 End If
-                ' A rate of zero or less leaves the field as it was.
+                ' A rate of zero or less shows as zero.
                 If TB.Fields("taxa").Value > 0 Then
                     txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00").ToString
+                Else
+                    txt_taxa.Text = "0,00"
                 End If
             Else
                 txt_nome.Text = ""
@@ -78,6 +81,7 @@ Public Class frm_cad_financeira
         On Error GoTo 0
         Exit Sub
 L0:
+        If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
         MsgBox("Dado inválido.", MsgBoxStyle.Critical, "Erro.")
         txt_codigo.Focus()
     End Sub
