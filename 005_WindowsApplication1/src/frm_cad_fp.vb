@@ -177,6 +177,7 @@ Public Class frm_cad_fp
                 lbl_tipo_despesa.Text = ""
                 txt_taxa_mensal.Text = "0,00"
             End If
+            TB.Close()
         End If
 
         On Error GoTo 0
