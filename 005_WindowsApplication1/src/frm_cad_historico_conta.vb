@@ -73,9 +73,14 @@ Public Class frm_cad_historico_conta
     End Sub
     Private Sub Rotina_Excluir()
         If Not (txt_id_historico.Text = "") Then
-            Criar_Comando("delete from historico_conta where id_historico_conta = ?", txt_id_historico.Text).Execute()
-            Rotina_Limpar()
-            MsgBox("Registro excluído com sucesso.", vbInformation, "Informação.")
+            Dim afetados As Object = Nothing
+            Criar_Comando("delete from historico_conta where id_historico_conta = ?", txt_id_historico.Text.PadLeft(6, "0")).Execute(afetados)
+            If CInt(afetados) > 0 Then
+                Rotina_Limpar()
+                MsgBox("Registro excluído com sucesso.", vbInformation, "Informação.")
+            Else
+                MsgBox("Registro não encontrado.", vbInformation, "Informação.")
+            End If
             txt_id_historico.Focus()
         Else
             MsgBox("Escolha um registro para excluir.", vbInformation, "Informação.")
@@ -144,8 +149,14 @@ Public Class frm_cad_historico_conta
             Rotina_Limpar()
         Else
             sql = "update historico_conta set descricao_historico = ?, d_c = ? where id_historico_conta = ?"
-            Criar_Comando(sql, txt_descricao_historico.Text, cmb_dc.Text, txt_id_historico.Text).Execute()
-            Rotina_Limpar()
+            Dim afetados As Object = Nothing
+            Criar_Comando(sql, txt_descricao_historico.Text, cmb_dc.Text, txt_id_historico.Text.PadLeft(6, "0")).Execute(afetados)
+            If CInt(afetados) > 0 Then
+                Rotina_Limpar()
+            Else
+                MsgBox("Registro não encontrado.", vbInformation, "Informação.")
+                txt_id_historico.Focus()
+            End If
         End If
     End Sub
 
