@@ -44,7 +44,8 @@ Public Class frm_cad_horas_extras
         Else
             ' The text is converted using the current culture. Under a comma-decimal culture,
             ' typing "7" shows "7,00".
-            Dim valor_NP As Double = txt_valor_50.Text
+            Dim valor_NP As Double
+            Double.TryParse(txt_valor_50.Text, valor_NP)
             txt_valor_50.Text = valor_NP.ToString("#0.00")
         End If
     End Sub
@@ -53,7 +54,8 @@ Public Class frm_cad_horas_extras
         If txt_valor_100.Text = "" Then
             txt_valor_100.Text = "0,00"
         Else
-            Dim valor_NP As Double = txt_valor_100.Text
+            Dim valor_NP As Double
+            Double.TryParse(txt_valor_100.Text, valor_NP)
             txt_valor_100.Text = valor_NP.ToString("#0.00")
         End If
     End Sub
@@ -87,6 +89,14 @@ Public Class frm_cad_horas_extras
         cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(valor)), valor))
     End Sub
 
+    Private Sub dt_hora_50_ValueChanged(sender As Object, e As EventArgs) Handles dt_hora_50.ValueChanged
+        dt_hora_50.CustomFormat = "HH:mm"
+    End Sub
+
+    Private Sub dt_hora_100_ValueChanged(sender As Object, e As EventArgs) Handles dt_hora_100.ValueChanged
+        dt_hora_100.CustomFormat = "HH:mm"
+    End Sub
+
     Private Sub btn_sair_Click(sender As Object, e As EventArgs) Handles btn_sair.Click
         Me.Close()
     End Sub
@@ -107,8 +117,8 @@ Public Class frm_cad_horas_extras
         cmb_ano.Text = ""
         txt_id_usuario.Text = ""
         cmb_nome_usuario.Text = ""
-        ' The blank custom format only hides the time. Value still holds a time, and Gravar_BD
-        ' saves that time.
+        ' The blank custom format hides the time until one is picked, and Rotina_Salvar refuses
+        ' a picker that is still blank.
         dt_hora_50.Format = DateTimePickerFormat.Custom
         dt_hora_50.CustomFormat = " "
         dt_hora_100.Format = DateTimePickerFormat.Custom
@@ -150,26 +160,22 @@ Public Class frm_cad_horas_extras
     End Sub
 
     Private Sub Rotina_Salvar()
-        ' Fields are checked in screen order. The first empty or zero one shows a message and
-        ' takes focus, and nothing is saved.
+        ' Fields are checked in screen order, the hour pickers last. The first empty or zero one
+        ' shows a message and takes focus, and nothing is saved.
         If cmb_mes.Text <> "" Then
             If cmb_ano.Text <> "" Then
                 If cmb_nome_usuario.Text <> "" Then
                     If CDbl(txt_valor_50.Text) > 0 Then
                         If CDbl(txt_valor_100.Text) > 0 Then
-                            TB = New ADODB.Recordset
-                            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                            TB.Open("Select * from falta_funcionario order by id_usuario", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                            If TB.RecordCount > 0 Then
-                                TB.MoveLast()
-                                txt_id_usuario.Text = TB.Fields("id_usuario").Value + 1
-                                txt_id_usuario.Text = txt_id_usuario.Text.PadLeft(10, "0")
+                            If dt_hora_50.CustomFormat = " " Then
+                                MsgBox("Informe a hora 50%.", MsgBoxStyle.Information, "Informação.")
+                                dt_hora_50.Focus()
+                            ElseIf dt_hora_100.CustomFormat = " " Then
+                                MsgBox("Informe a hora 100%.", MsgBoxStyle.Information, "Informação.")
+                                dt_hora_100.Focus()
                             Else
-                                txt_id_usuario.Text = "000001"
+                                Gravar_BD()
                             End If
-
-                            Gravar_BD()
-                            TB.Close()
                         Else
                             MsgBox("Informe valor maior que 0,00 ( zero ).", MsgBoxStyle.Information, "Informação.")
                             txt_valor_100.Focus()
@@ -208,11 +214,11 @@ Public Class frm_cad_horas_extras
         Adicionar_Parametro(cmd, cmb_ano.Text)
         Adicionar_Parametro(cmd, txt_id_usuario.Text)
         Adicionar_Parametro(cmd, cmb_nome_usuario.Text)
-        Adicionar_Parametro(cmd, Format(dt_hora_50.Value, "hh:mm:ss"))
+        Adicionar_Parametro(cmd, Format(dt_hora_50.Value, "HH:mm:ss"))
         ' The text box holds a comma decimal (see LostFocus), which becomes a dot here; for
         ' example "12,50" is sent as "12.50".
         Adicionar_Parametro(cmd, Replace(txt_valor_50.Text, ",", "."))
-        Adicionar_Parametro(cmd, Format(dt_hora_100.Value, "hh:mm:ss"))
+        Adicionar_Parametro(cmd, Format(dt_hora_100.Value, "HH:mm:ss"))
         Adicionar_Parametro(cmd, Replace(txt_valor_100.Text, ",", "."))
         Adicionar_Parametro(cmd, lbl_status.Text)
         cmd.Execute()
