@@ -29,6 +29,7 @@ Public Class frm_cad_liberacao_financeira
     Private Sub Rotina_Salvar()
 
         If txt_id_venda.Text <> "" Then
+            txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0")
             ' The date goes in as literal text in yyyy-MM-dd form, so it does not depend on
             ' regional settings.
             sql = "update acompanhamento set liberacao_financeira_real = '" & Format(Now, "yyyy-MM-dd") & "' where id_venda = ? and id_empresa = ?"
@@ -137,6 +138,7 @@ Public Class frm_cad_liberacao_financeira
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
                 Call Limpar_Form_Liberacao_Financeira()
             End If
+            TB.Close()
         End If
     End Sub
 
