@@ -292,8 +292,8 @@ Partial Public Class frm_cad_nf_entrada
                 ' ID.
                 txt_fornecedor.Text = TB.Fields("id_fornecedor").Value
             Else
-                ' On no match, focus goes back to the supplier box, but txt_fornecedor keeps its
-                ' previous value.
+                ' On no match, focus goes back to the supplier box and txt_fornecedor is emptied.
+                txt_fornecedor.Text = ""
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
                 cmb_fornecedor.Focus()
             End If
