@@ -349,7 +349,7 @@ Partial Public Class frm_cad_nf_entrada
             TB.Open("Select * from produto where descricao = '" & Texto_Sql(cmb_descricao_produto.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 txt_cod_prod.Text = TB.Fields.Item("id_produto").Value
-                txt_barras.Text = TB.Fields.Item("codigo_barras").Value
+                txt_barras.Text = Convert.ToString(TB.Fields.Item("codigo_barras").Value)
                 txt_um.Text = TB.Fields.Item("unidade_medida").Value
                 ' Only the description lookup fills the ICMS and IPI rates and vNCM.
                 txt_aliquota_icms.Text = Format(TB.Fields.Item("mais_icms").Value, "####0.00").ToString
