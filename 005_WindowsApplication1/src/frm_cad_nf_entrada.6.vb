@@ -116,6 +116,7 @@ Partial Public Class frm_cad_nf_entrada
 
                     End If
                     TBPesq.Close()
+                    On Error GoTo 0
 
                     If cmb_alimentar_custo.Text = "Sim" Then
                         TBPesq = New ADODB.Recordset
