@@ -205,6 +205,7 @@ Partial Public Class frm_cad_nfe
                                         TBPesq1.MoveNext()
                                     End While
                                 End If
+                                TBPesq1.Close()
                             End If
                         End If
                     Else
