@@ -292,17 +292,21 @@ Partial Public Class frm_cad_nfe
             RowIVA.Cells(2).Value = "001"
             dbg_dividir_parcelamento.Rows.Add(RowIVA)
         Else
+            vValor_Parcelas = CDbl(txt_vlr_total_nf.Text) / CInt(txt_quantidade_parcelas.Text)
             ' From here on, runtime errors are skipped and execution resumes at the next
             ' statement.
             On Error Resume Next
-            vValor_Parcelas = CDbl(txt_vlr_total_nf.Text) / CInt(txt_quantidade_parcelas.Text)
             vContador = 1
             Do While vContador <= CInt(txt_qtde_vezes.Text)
                 Dim RowIVA As New DataGridViewRow
                 RowIVA.CreateCells(dbg_dividir_parcelamento)
-                ' Every row shows the same rounded value. 1000 / 3 is shown as 333.33 on each of
-                ' three rows, so the rows add up to 999.99.
-                RowIVA.Cells(0).Value = Format(vValor_Parcelas, "#0.00")
+                ' Each row is rounded on its own and the last row takes the remainder, so 1000 / 3
+                ' is shown as 333.33, 333.33 and 333.34.
+                If vContador = CInt(txt_qtde_vezes.Text) Then
+                    RowIVA.Cells(0).Value = Format(CDbl(txt_vlr_total_nf.Text) - CDbl(Format(vValor_Parcelas, "#0.00")) * (vContador - 1), "#0.00")
+                Else
+                    RowIVA.Cells(0).Value = Format(vValor_Parcelas, "#0.00")
+                End If
 
                 If vContador = 1 Then
                     If CInt(txt_primeira_parcela.Text) = 0 Then
@@ -375,11 +379,11 @@ Partial Public Class frm_cad_nfe
     End Sub
 
     Private Sub Carregar_Estado()
-        ' Both combos get this same array through the form's BindingContext, so they share one
-        ' current position: choosing a state in one also selects it in the other.
+        ' Each combo binds its own copy of the array through the form's BindingContext, so they
+        ' keep separate current positions.
         Dim vEstado() As String = {"SP", "AC", "AL", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO", "AP", "PB"}
         cmb_uf_municipio.DataSource = vEstado
-        cmb_uf_placa_veiculo.DataSource = vEstado
+        cmb_uf_placa_veiculo.DataSource = vEstado.Clone()
     End Sub
 
     Private Sub cmb_transportadora_LostFocus(sender As Object, e As EventArgs) Handles cmb_transportadora.LostFocus
@@ -393,15 +397,15 @@ Partial Public Class frm_cad_nfe
             If TB.RecordCount > 0 Then
 
                 On Error Resume Next
-                ' A Null field raises an error that is skipped here, so that text box keeps its
-                ' previous content.
-                txt_transportadora.Text = TB.Fields("id_transportadora").Value
-                txt_cnpj.Text = TB.Fields("cnpj_transportadora").Value
-                txt_inscricao.Text = TB.Fields("inscricao_transportadora").Value
-                txt_endereco.Text = TB.Fields("endereco_transportadora").Value
-                txt_municipio.Text = TB.Fields("cidade_transportadora").Value
-                cmb_uf_municipio.Text = TB.Fields("uf_transportadora").Value
-                txt_placa_veiculo.Text = TB.Fields("placa_veiculo").Value
+                ' A Null field becomes an empty string, so that text box is cleared rather than
+                ' keeping its previous content.
+                txt_transportadora.Text = TB.Fields("id_transportadora").Value & ""
+                txt_cnpj.Text = TB.Fields("cnpj_transportadora").Value & ""
+                txt_inscricao.Text = TB.Fields("inscricao_transportadora").Value & ""
+                txt_endereco.Text = TB.Fields("endereco_transportadora").Value & ""
+                txt_municipio.Text = TB.Fields("cidade_transportadora").Value & ""
+                cmb_uf_municipio.Text = TB.Fields("uf_transportadora").Value & ""
+                txt_placa_veiculo.Text = TB.Fields("placa_veiculo").Value & ""
             Else
                 ' The carrier fields are left as they were.
                 MsgBox("Registro não encontrado.", 64, "Informação.")
