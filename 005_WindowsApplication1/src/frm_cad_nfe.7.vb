@@ -37,7 +37,7 @@ Partial Public Class frm_cad_nfe
                         "quantidade,valor_unitario,valor_desconto," & _
                         "valor_total,aliquota_icms,aliquota_ipi,valor_ipi," & _
                        "estoque_anterior,lancado_estoque,cfop,nota_impressa,valor_icms,peso_total_bruto,peso_total_liquido,complemento,iva,base_icms,ncm_sh,codigo_barras,reducao_icms,base_calculo_subst,valor_icms_subst,id_empresa) " & _
-                      "values ('" & Sql_Txt(txt_cliente_codigo.Text) & "','" & Sql_Txt(txt_numero_nf.Text) & "'" & _
+                      "values ('" & Sql_Txt(txt_cliente_codigo.Text) & "','" & Sql_Txt(txt_nr_nfe.Text) & "'" & _
                       ",'" & Sql_Txt(dbg_produto_nf.Rows(i).Cells(0).Value) & "','" & Sql_Txt(dbg_produto_nf.Rows(i).Cells(2).Value) & "','" & "00" & "','" & _
                         Sql_Txt(Mid(cmb_cfop.Text, 3, 3)) & "', " & "'" & Sql_Txt(dbg_produto_nf.Rows(i).Cells(3).Value) & "','" & _
                         Sql_Txt(Replace(dbg_produto_nf.Rows(i).Cells(4).Value, ",", ".")) & "','" & Sql_Txt(Replace(dbg_produto_nf.Rows(i).Cells(5).Value, ",", ".")) & "','" & "0.00" & "','" & _
@@ -170,6 +170,7 @@ Partial Public Class frm_cad_nfe
                 Loop
 
             End If
+            TBPesq.Close()
 
         Else
             If vSoma_Atual > txt_vlr_total_prod.Text Then
@@ -211,6 +212,7 @@ Partial Public Class frm_cad_nfe
                     Loop
 
                 End If
+                TBPesq.Close()
             End If
         End If
     End Sub
