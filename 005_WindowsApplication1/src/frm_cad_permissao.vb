@@ -78,14 +78,15 @@ Partial Public Class frm_cad_permissao
 
                     tab_controle.Enabled = True
                 Else
+                    txt_id_usuario.Text = ""
                     tab_controle.Enabled = False
                 End If
                 ' The user lookup is closed before TB is reassigned for the rights lookup below.
                 .Close()
             End With
         End If
-        ' This lookup runs even when the name is blank or matched no user. It uses whatever id
-        ' txt_id_usuario already holds, because an unmatched name leaves that box unchanged.
+        ' This lookup runs even when the name is blank. It uses whatever id txt_id_usuario
+        ' already holds; an unmatched name has emptied that box above.
         TB = New ADODB.Recordset
         With TB
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
