@@ -128,8 +128,12 @@ Public Class CadastrosPessoal
             f.txt_valor_100.Text = "45"
             Sair(f.txt_valor_100)
             f.btn_salvar.PerformClick()
+            Assert.Contains("Informe a hora 50%.", d.Textos)
+            f.dt_hora_50.Value = Today.AddHours(2)
+            f.dt_hora_100.Value = Today.AddHours(1)
+            f.btn_salvar.PerformClick()
         End Using
-        Assert.Equal(45.0, CDbl(Ler("valor_100", "horas_extras where nome = 'FUNCIONARIO J1' and valor_50 = 30 and status = 'Aberto'")))
+        Assert.Equal(45.0, CDbl(Ler("valor_100", "horas_extras where nome = 'FUNCIONARIO J1' and id_usuario = '909870' and hora_50 = '02:00:00' and valor_50 = 30 and status = 'Aberto'")))
         Dim p = Forms.frm_pesq_horas_extras
         p.Show()
         p.cmb_nome_usuario.Text = "FUNCIONARIO J1"

@@ -40,6 +40,27 @@ Partial Public Class Financeiro
         End Using
     End Sub
 
+    ''' <summary>The account is changed and saved before its box is left: the posting goes on the new account's own balance.</summary>
+    <Fact>
+    Public Sub Lancamento_Na_Conta_Trocada_Sem_Sair_Do_Campo()
+        Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'J3CONTB'")
+        Conexao.Execute("delete from conta_corrente where id_conta = 'J3CONTB'")
+        Conexao.Execute("insert into conta_corrente (id_conta, nome_titular, descricao_banco, saldo) values ('J3CONTB', 'TITULAR J3 B', 'BANCO J3', 500)")
+        Using d As New Dialogos
+            Dim f = Movimento()
+            Digitar(f.cmb_historico, "DESPESA J3")
+            Digitar(f.cmb_conta_contabil, "CONTA J3")
+            Digitar(f.cmb_descricao_ccusto, "CENTRO J3")
+            Digitar(f.txt_valor_movimento, "100")
+            f.cmb_conta_corrente.Text = "J3CONTB"
+            f.bt_salvar.PerformClick()
+            f.Close()
+        End Using
+        Assert.Equal({400.0, 1000.0}, {Ler("saldo", "conta_corrente where id_conta = 'J3CONTB'"), Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'")})
+        Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'J3CONTB'")
+        Conexao.Execute("delete from conta_corrente where id_conta = 'J3CONTB'")
+    End Sub
+
     <Fact>
     Public Sub Acumulo_De_Contas_A_Pagar_Baixa_E_Debita_Cada_Titulo()
         Titulo("ct_pag", "0000J3021", "001", "2031-07-10", 100)

@@ -143,6 +143,29 @@ Partial Public Class Financeiro
         End Using
     End Sub
 
+    ''' <summary>An account number that does not exist posts nothing; the right account is credited with the cents of the title.</summary>
+    <Fact>
+    Public Sub Permuta_Em_Conta_Inexistente_Nao_Movimenta_E_Credita_Os_Centavos()
+        Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'J3NADA'")
+        Conexao.Execute("insert into permuta (id_permuta, id_cliente, razao_social, descricao) values ('000000J33', 'J3C001', 'CLIENTE J3', 'TROCA')")
+        Titulo("ct_rec", "0000J3005", "001", "2031-07-10", 200.5, "000000J33")
+        Using d As New Dialogos
+            Forms.frm_menu.CadastroPermuta.PerformClick()
+            Dim f = Forms.frm_cad_permuta
+            Digitar(f.txt_id_permuta, "J33")
+            f.bt_baixar.PerformClick()
+            f.cmb_conta_corrente.Text = "J3NADA"
+            f.bt_ok.PerformClick()
+            Assert.Contains("Conta bancária nao encontrada.", d.Textos)
+            Assert.Null(Ler("1", "movimento_conta_corrente where id_conta_corrente = 'J3NADA'"))
+            f.cmb_conta_corrente.Text = "J3CONTA"
+            f.bt_ok.PerformClick()
+            Assert.Equal(200.5, Ler("valor_credito", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and saldo_anterior = 1000"))
+            Assert.Equal(1200.5, Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+            f.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Pesquisa_Titulos_Do_Cliente_E_Valores_A_Receber()
         Titulo("ct_rec", "0000J3004", "001", "2031-07-10", 40)
