@@ -284,8 +284,9 @@ Partial Public Class frm_cad_produto
         If Me.txt_valor_base.Text <> "" Then
             ' The conversion and the "#0.00" format both use the current culture, and the "0,00"
             ' default assumes that culture uses a comma as decimal separator. For example, "12,5"
-            ' becomes "12,50". Text that is not a number makes the conversion throw.
-            Dim vValor6 As Double = Me.txt_valor_base.Text
+            ' becomes "12,50". Text that is not a number gives zero.
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_valor_base.Text, vValor6)
             Me.txt_valor_base.Text = vValor6.ToString("#0.00")
         Else
             ' An empty field becomes zero, so the price calculation below always has a number to
@@ -307,7 +308,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_desconto_a_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_a.LostFocus
         If Me.txt_desconto_a.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_desconto_a.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_desconto_a.Text, vValor6)
             Me.txt_desconto_a.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_desconto_a.Text = "0,00"
@@ -325,7 +327,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_desconto_b_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_b.LostFocus
         If Me.txt_desconto_b.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_desconto_b.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_desconto_b.Text, vValor6)
             Me.txt_desconto_b.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_desconto_b.Text = "0,00"
@@ -344,7 +347,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_desconto_c_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_c.LostFocus
         If Me.txt_desconto_c.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_desconto_c.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_desconto_c.Text, vValor6)
             Me.txt_desconto_c.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_desconto_c.Text = "0,00"
@@ -362,7 +366,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_mais_ipi_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_mais_ipi.LostFocus
         If Me.txt_mais_ipi.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_mais_ipi.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_mais_ipi.Text, vValor6)
             Me.txt_mais_ipi.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_mais_ipi.Text = "0,00"
@@ -381,7 +386,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_mais_icms_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_mais_icms.LostFocus
         If Me.txt_mais_icms.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_mais_icms.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_mais_icms.Text, vValor6)
             Me.txt_mais_icms.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_mais_icms.Text = "0,00"
@@ -400,7 +406,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_mais_frete_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_mais_frete.LostFocus
         If Me.txt_mais_frete.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_mais_frete.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_mais_frete.Text, vValor6)
             Me.txt_mais_frete.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_mais_frete.Text = "0,00"
@@ -418,7 +425,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_mais_outros_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_mais_outros.LostFocus
         If Me.txt_mais_outros.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_mais_outros.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_mais_outros.Text, vValor6)
             Me.txt_mais_outros.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_mais_outros.Text = "0,00"
@@ -436,7 +444,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_valor_custos_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_custos.LostFocus
         If Me.txt_valor_custos.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_valor_custos.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_valor_custos.Text, vValor6)
             Me.txt_valor_custos.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_valor_custos.Text = "0,00"
@@ -454,7 +463,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_perc_atacado_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_perc_atacado.LostFocus
         If Me.txt_perc_atacado.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_perc_atacado.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_perc_atacado.Text, vValor6)
             Me.txt_perc_atacado.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_perc_atacado.Text = "0,00"
@@ -472,7 +482,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_perc_varejo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_perc_varejo.LostFocus
         If Me.txt_perc_varejo.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_perc_varejo.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_perc_varejo.Text, vValor6)
             Me.txt_perc_varejo.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_perc_varejo.Text = "0,00"
@@ -491,7 +502,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_valor_atacado_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_atacado.LostFocus
         If Me.txt_valor_atacado.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_valor_atacado.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_valor_atacado.Text, vValor6)
             Me.txt_valor_atacado.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_valor_atacado.Text = "0,00"
@@ -513,7 +525,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_valor_varejo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_varejo.LostFocus
         If Me.txt_valor_varejo.Text <> "" Then
-            Dim vValor6 As Double = Me.txt_valor_varejo.Text
+            Dim vValor6 As Double
+            Double.TryParse(Me.txt_valor_varejo.Text, vValor6)
             Me.txt_valor_varejo.Text = vValor6.ToString("#0.00")
         Else
             Me.txt_valor_varejo.Text = "0,00"
