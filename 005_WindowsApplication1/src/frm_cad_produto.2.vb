@@ -121,7 +121,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_comissao_marceneiro_LostFocus(sender As Object, e As EventArgs) Handles txt_comissao_marceneiro.LostFocus
         If txt_comissao_marceneiro.Text <> "" Then
-            Dim Switch As Double = CDbl(txt_comissao_marceneiro.Text)
+            Dim Switch As Double
+            Double.TryParse(txt_comissao_marceneiro.Text, Switch)
             txt_comissao_marceneiro.Text = Switch.ToString("#0.00")
         Else
             ' The literal "0,00" assumes a comma decimal separator, while ToString above follows
@@ -141,7 +142,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_medida_01_LostFocus(sender As Object, e As EventArgs) Handles txt_medida_01.LostFocus
         If txt_medida_01.Text <> "" Then
-            Dim Switch As Double = CDbl(txt_medida_01.Text)
+            Dim Switch As Double
+            Double.TryParse(txt_medida_01.Text, Switch)
             txt_medida_01.Text = Switch.ToString("#0.00")
         Else
             txt_medida_01.Text = "0,00"
@@ -154,7 +156,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_medida_02_LostFocus(sender As Object, e As EventArgs) Handles txt_medida_02.LostFocus
         If txt_medida_02.Text <> "" Then
-            Dim Switch As Double = CDbl(txt_medida_02.Text)
+            Dim Switch As Double
+            Double.TryParse(txt_medida_02.Text, Switch)
             txt_medida_02.Text = Switch.ToString("#0.00")
         Else
             txt_medida_02.Text = "0,00"
@@ -189,7 +192,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_quantidade_ref_LostFocus(sender As Object, e As EventArgs) Handles txt_quantidade_ref.LostFocus
         If txt_quantidade_ref.Text <> "" Then
-            Dim Switch As Double = CDbl(txt_quantidade_ref.Text)
+            Dim Switch As Double
+            Double.TryParse(txt_quantidade_ref.Text, Switch)
             txt_quantidade_ref.Text = Switch.ToString("#0.00")
         Else
             txt_quantidade_ref.Text = "0,00"
@@ -246,7 +250,9 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_aliquota_ipi_LostFocus(sender As Object, e As EventArgs) Handles txt_aliquota_ipi.LostFocus
         If txt_aliquota_ipi.Text <> "" Then
-            txt_aliquota_ipi.Text = Format(CDbl(txt_aliquota_ipi.Text), "#0.00")
+            Dim Switch As Double
+            Double.TryParse(txt_aliquota_ipi.Text, Switch)
+            txt_aliquota_ipi.Text = Format(Switch, "#0.00")
         Else
             txt_aliquota_ipi.Text = "0,00"
         End If
@@ -258,7 +264,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_aliq_PIS_LostFocus(sender As Object, e As EventArgs) Handles txt_aliq_PIS.LostFocus
         If txt_aliq_PIS.Text <> "" Then
-            Dim Switch As Double = CDbl(txt_aliq_PIS.Text)
+            Dim Switch As Double
+            Double.TryParse(txt_aliq_PIS.Text, Switch)
             txt_aliq_PIS.Text = Switch.ToString("#0.00")
         Else
             txt_aliq_PIS.Text = "0,00"
@@ -271,7 +278,8 @@ Partial Public Class frm_cad_produto
 
     Private Sub txt_aliq_cofins_LostFocus(sender As Object, e As EventArgs) Handles txt_aliq_cofins.LostFocus
         If txt_aliq_cofins.Text <> "" Then
-            Dim Switch As Double = CDbl(txt_aliq_cofins.Text)
+            Dim Switch As Double
+            Double.TryParse(txt_aliq_cofins.Text, Switch)
             txt_aliq_cofins.Text = Switch.ToString("#0.00")
         Else
             txt_aliq_cofins.Text = "0,00"
