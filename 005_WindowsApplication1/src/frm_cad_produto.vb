@@ -30,6 +30,7 @@ Partial Public Class frm_cad_produto
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TBPesq.Open("Select * from um where id_um = '" & SqlTexto(txt_unidade_medida.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPesq.RecordCount > 0 Then cmb_unidade_medida.Text = TBPesq.Fields("descricao_um").Value
+            TBPesq.Close()
         End If
         If TB.Fields("produto_ativo").Value <> "" Then cmb_produto_ativo.Text = TB.Fields("produto_ativo").Value
         If TB.Fields("familia").Value <> "" Then
@@ -38,6 +39,7 @@ Partial Public Class frm_cad_produto
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TBPesq.Open("Select * from familia where id_familia = '" & SqlTexto(txt_familia.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPesq.RecordCount > 0 Then cmb_familia.Text = TBPesq.Fields("descricao_familia").Value
+            TBPesq.Close()
         End If
         If TB.Fields("sub_familia").Value <> "" Then
             txt_sub_familia.Text = TB.Fields("sub_familia").Value
@@ -109,7 +111,7 @@ Partial Public Class frm_cad_produto
 
         ' From here on, fields are assigned without the empty check.
         txt_medida_01.Text = TB.Fields("medida_01").Value
-        txt_medida_02.Text = TB.Fields("medida_01").Value
+        txt_medida_02.Text = TB.Fields("medida_02").Value
         cmb_produto_ref.Text = TB.Fields("descricao_produto_ref").Value
         txt_produto_ref.Text = TB.Fields("id_produto_ref").Value
         ' "##0.0000" keeps four decimals, so 2.5 shows as "2.5000".
