@@ -73,7 +73,8 @@ Public Class frm_cad_status_cliente
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        ' If no customer has this name, the fields keep whatever they showed before.
+        ' If no customer has this name, the id is cleared and the other fields keep whatever they
+        ' showed before.
         If TB.RecordCount > 0 Then
 
             TB.MoveFirst()
@@ -81,6 +82,8 @@ Public Class frm_cad_status_cliente
             cmb_status.Text = TB.Fields("status_cliente").Value
             txt_observacao.Text = TB.Fields("observacao").Value
             txt_limite.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00").ToString
+        Else
+            txt_id_cliente.Text = ""
         End If
         TB.Close()
 
@@ -105,7 +108,7 @@ Public Class frm_cad_status_cliente
             txt_limite.Text = "0,00"
         End If
     End Sub
-    Private Sub gravar_bd()
+    Private Function gravar_bd() As Boolean
         On Error GoTo err_
         Dim cmd As New ADODB.Command
         sql = "update cliente set status_cliente = ?, limite_cobranca = ?, observacao = ? where id_cliente = ?"
@@ -119,20 +122,27 @@ Public Class frm_cad_status_cliente
         AdicionarParametro(cmd, txt_observacao.Text)
         AdicionarParametro(cmd, txt_id_cliente.Text)
         cmd.Execute()
+        gravar_bd = True
         On Error GoTo 0
-        Exit Sub
+        Exit Function
 err_:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para suporte@empresa.example", MsgBoxStyle.Critical, "Erro.")
         MsgBox(sql)
-    End Sub
+    End Function
 
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
         Rotina_Salvar()
     End Sub
     Private Sub Rotina_Salvar()
-        ' A non-empty day count turns the save into the bulk overdue pass, and the selected
-        ' customer's own fields are not written.
-        If txt_quantos_dias.Text <> "" Then
+        ' A non-empty day count with the checkbox marked turns the save into the bulk overdue
+        ' pass, and the selected customer's own fields are not written.
+        If chk_bloqueio_automatico.Checked And txt_quantos_dias.Text <> "" Then
+            Dim vDias As Integer
+            If Not Integer.TryParse(txt_quantos_dias.Text, vDias) Then
+                MsgBox("Informe a quantidade de dias.", MsgBoxStyle.Critical, "Erro.")
+                txt_quantos_dias.Focus()
+                Exit Sub
+            End If
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from ct_rec where status = 'Aberto'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -142,7 +152,7 @@ err_:
                 While Not TB.EOF
 
                     vData_Vencimento = TB.Fields("data_vencimento").Value
-                    vData_Vencimento = vData_Vencimento.AddDays(CInt(txt_quantos_dias.Text))
+                    vData_Vencimento = vData_Vencimento.AddDays(vDias)
                     ' Going through a dd/MM/yyyy string drops the time of day, so the check
                     ' compares whole dates. Example: due 10/03 with 5 days gives 15/03, which
                     ' counts as overdue from 16/03 but not on 15/03 itself.
@@ -163,8 +173,7 @@ err_:
         Else
             If txt_id_cliente.Text <> "" Then
                 If cmb_status.Text <> "" Then
-                    gravar_bd()
-                    Rotina_Limpar()
+                    If gravar_bd() Then Rotina_Limpar()
                 Else
                     MsgBox("Informe o status do cliente.", MsgBoxStyle.Critical, "Erro.")
                     cmb_status.Focus()
