@@ -73,6 +73,7 @@ Public Class frm_cad_um
             Else
                 txt_descricao.Text = ""
             End If
+            TB.Close()
         End If
         On Error GoTo 0
         Exit Sub
