@@ -225,10 +225,9 @@ Partial Public Class frm_cad_usuario
     Private Sub txt_cota_mensal_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_cota_mensal.LostFocus
         If txt_cota_mensal.Text <> "" Then
             Dim duble As Double
-            ' The text is converted to Double using the current culture, so it must be a valid
-            ' number there or the conversion raises an error. With a comma decimal culture, "1500"
-            ' becomes "1500,00".
-            duble = txt_cota_mensal.Text
+            ' The text is converted to Double using the current culture; text that is not a valid
+            ' number there gives zero. With a comma decimal culture, "1500" becomes "1500,00".
+            Double.TryParse(txt_cota_mensal.Text, duble)
             txt_cota_mensal.Text = duble.ToString("#0.00")
         Else
             ' Uses the same "0,00" text that limpar_form writes, so an emptied field looks like a
