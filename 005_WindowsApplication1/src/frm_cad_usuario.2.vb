@@ -133,6 +133,7 @@ Partial Public Class frm_cad_usuario
         txt_id_usuario.Focus()
     End Sub
     Private Sub Atualizar_Form()
+        limpar_form()
         On Error Resume Next
         txt_id_usuario.Text = TB.Fields("id_usuario").Value
         txt_senha.Text = TB.Fields("senha").Value
@@ -266,17 +267,21 @@ L0:
                     cmd.Parameters.Append(cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_id_usuario.Text), txt_id_usuario.Text))
                     TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-                    If TB.RecordCount = 0 Then
-                        Gravar_BD()
-                    Else
-                        Alterar_Bd()
-                    End If
+                    Try
+                        If TB.RecordCount = 0 Then
+                            Gravar_BD()
+                        Else
+                            Alterar_Bd()
+                        End If
 
-                    TB.Close()
+                        limpar_form()
 
-                    limpar_form()
-
-                    txt_id_usuario.Focus()
+                        txt_id_usuario.Focus()
+                    Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro.")
+                    Finally
+                        TB.Close()
+                    End Try
 
                 Else
                     MsgBox("Informe se o funcionário é ativo ou não.", MsgBoxStyle.Critical, "Erro.")
