@@ -114,6 +114,10 @@ Erro_Pesquisar_ccusto:
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
             .Open(Comando_Pesquisa("Select * from forma_pagamento where descricao_fp = ?", cmb_fp.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End With
+        If Err.Number <> 0 Then
+            txt_id_fp.Text = ""
+            GoTo Erro_Pesquisar_fp
+        End If
         If TB.RecordCount > 0 Then
             txt_id_fp.Text = TB.Fields!id_fp.Value
             lbl_lancar_financeiro.Text = TB.Fields!movimenta_financeiro.Value
@@ -221,17 +225,17 @@ Erro_Pesquisar_cp:
             TB.MoveFirst()
             txt_cliente.Text = TB.Fields!id_cliente.Value
             txt_endereco_cliente.Text = TB.Fields!endereco.Value & ", " & TB.Fields!numero.Value
-            txt_bairro_cliente.Text = TB.Fields!bairro.Value
-            txt_cidade_cliente.Text = TB.Fields!cidade.Value
-            txt_uf_cliente.Text = TB.Fields!uf.Value
-            txt_telefone_cliente.Text = TB.Fields!telefone_1.Value
-            txt_celular_cliente.Text = TB.Fields!celular.Value
-            txt_cpf_cliente.Text = TB.Fields!cnpj.Value
-            txt_rg_cliente.Text = TB.Fields!ie_rg.Value
+            txt_bairro_cliente.Text = TB.Fields!bairro.Value & ""
+            txt_cidade_cliente.Text = TB.Fields!cidade.Value & ""
+            txt_uf_cliente.Text = TB.Fields!uf.Value & ""
+            txt_telefone_cliente.Text = TB.Fields!telefone_1.Value & ""
+            txt_celular_cliente.Text = TB.Fields!celular.Value & ""
+            txt_cpf_cliente.Text = TB.Fields!cnpj.Value & ""
+            txt_rg_cliente.Text = TB.Fields!ie_rg.Value & ""
             txt_limite_cliente.Text = Format(TB.Fields!limite_cobranca.Value, "####0.00").ToString
-            txt_endereco_entrega.Text = TB.Fields!endereco_entrega.Value
-            txt_id_condominio.Text = TB.Fields!ind_codigo.Value
-            txt_nome_condominio.Text = TB.Fields!nome_condominio.Value
+            txt_endereco_entrega.Text = TB.Fields!endereco_entrega.Value & ""
+            txt_id_condominio.Text = TB.Fields!ind_codigo.Value & ""
+            txt_nome_condominio.Text = TB.Fields!nome_condominio.Value & ""
         End If
         TB.Close()
 
@@ -416,7 +420,9 @@ ERRO_PESQUISAR_PRODUTO:
         txt_ccusto_produto.Text = TB.Fields!id_ccusto.Value
         If TB.Fields!caminho_imagem.Value <> "" Then
             txt_caminho_imagem.Text = TB.Fields!caminho_imagem.Value
+            Dim vImagemAnterior As Image = pct_caminho_imagem.Image
             pct_caminho_imagem.Image = Image.FromFile("c:\renvavo\biblioteca_img\" & txt_caminho_imagem.Text)
+            If vImagemAnterior IsNot Nothing AndAlso vImagemAnterior IsNot pct_caminho_imagem.Image Then vImagemAnterior.Dispose()
         End If
         vGarantia = TB.Fields!garantia.Value
     End Sub
