@@ -5,8 +5,8 @@ Partial Public Class frm_cad_vendas
 
     End Sub
     Private Sub Enviar_Email()
-        ' Any error, including a failed send, is skipped without notice.
-        On Error Resume Next
+        ' Any error, including a failed send, is reported.
+        On Error GoTo Falha_Envio
 
         Dim Email As New System.Net.Mail.MailMessage
         Dim Cliente_SMPT As System.Net.Mail.SmtpClient
@@ -17,6 +17,9 @@ Partial Public Class frm_cad_vendas
         Email.Subject = "Titulo"
         Email.Body = "envio de email"
         Cliente_SMPT.Send(Email)
+        Exit Sub
+Falha_Envio:
+        MsgBox("Não foi possível enviar o e-mail: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
 
     End Sub
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
@@ -136,8 +139,8 @@ Partial Public Class frm_cad_vendas
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
-        ' With this in place, a statement whose conversion fails is skipped and the next one runs.
-        On Error Resume Next
+        ' A failed conversion or date build stops the schedule and reports the error.
+        On Error GoTo Falha_Parcelamento
 
         'Se a condição de pagamento exigir dados da entrada
         If txt_primeira_parcela.Text = "0" And txt_valor_entrada.Text = 0 Then
@@ -148,6 +151,7 @@ Partial Public Class frm_cad_vendas
             ' The grid is cleared first, so clicking again rebuilds the schedule instead of adding
             ' to it.
             dbg_parcelamento.Rows.Clear()
+            vDados_Parcelamento = ""
             vContador = 1
             vData_Vencimento = Format(dt_data_dia.Value, "dd/MM/yyyy")
             While vContador <= CInt(txt_quantidade_parcela.Text)
@@ -249,6 +253,11 @@ Partial Public Class frm_cad_vendas
             grp_parcelamento.Location = New System.Drawing.Point(12, 118)
 
         End If
+        Exit Sub
+Falha_Parcelamento:
+        dbg_parcelamento.Rows.Clear()
+        vDados_Parcelamento = ""
+        MsgBox("Não foi possível gerar o parcelamento: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
 
     End Sub
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
@@ -256,8 +265,8 @@ Partial Public Class frm_cad_vendas
     End Sub
     Private Sub txt_dia_LostFocus(sender As Object, e As EventArgs) Handles txt_dia.LostFocus
 
-        ' Day 0 is rejected with a message only. The picker keeps its date.
-        If txt_dia.Text = "00" Or txt_dia.Text = "0" Then
+        ' Day 0 or a day above 31 is rejected with a message only. The picker keeps its date.
+        If txt_dia.Text = "00" Or txt_dia.Text = "0" OrElse (txt_dia.Text <> "" AndAlso CInt(txt_dia.Text) > 31) Then
             MsgBox("Valor inválido. O dia pode ser entre 1 e 31.", vbInformation, "Informação")
         Else
             If txt_dia.Text <> "" Then
