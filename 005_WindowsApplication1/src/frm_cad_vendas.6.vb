@@ -225,7 +225,7 @@ Partial Public Class frm_cad_vendas
                 txt_desconto.Text = txt_desconto_aplicar.Text
                 grp_desconto.Visible = False
             End If
-        ElseIf (txt_valor_desconto.Text > 0) = True Then
+        ElseIf txt_valor_desconto.Text <> "" AndAlso (txt_valor_desconto.Text > 0) = True Then
             If txt_valor_desconto.Text <> "" Then
                 Dim valor As Double
                 valor = CDbl(txt_valor_desconto.Text)
@@ -250,10 +250,10 @@ Partial Public Class frm_cad_vendas
     End Sub
 
     Private Sub txt_desconto_aplicar_LostFocus(sender As Object, e As EventArgs) Handles txt_desconto_aplicar.LostFocus
-        If txt_valor_entrada.Text > 0 Then
+        If txt_desconto_aplicar.Text <> "" AndAlso txt_desconto_aplicar.Text > 0 Then
             Dim valor As Double
-            valor = CDbl(txt_valor_entrada.Text)
-            txt_valor_entrada.Text = valor.ToString("####0.00")
+            valor = CDbl(txt_desconto_aplicar.Text)
+            txt_desconto_aplicar.Text = valor.ToString("####0.00")
         End If
     End Sub
 
