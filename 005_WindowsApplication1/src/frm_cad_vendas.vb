@@ -356,7 +356,7 @@ Partial Public Class frm_cad_vendas
             prg_carregando.Maximum = TB.RecordCount
             prg_carregando.Step = 1
 
-            cmb_produto.Items.Add("")
+            cmb_usuario.Items.Add("")
 
             TB.MoveFirst()
             While Not TB.EOF
