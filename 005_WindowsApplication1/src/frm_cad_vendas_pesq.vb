@@ -138,6 +138,8 @@ Public Class frm_cad_vendas_pesq
                     If cmb_procurar_por.Text = "Orçamento" Then
                         txt_pesquisa.Text = Microsoft.VisualBasic.Right(New String("0", 9) & txt_pesquisa.Text, 9)
                         TB.Open("Select * from venda_a where id_orcamento >= '" & Replace(Replace(txt_pesquisa.Text, "\", "\\"), "'", "''") & "' order by id_orcamento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    Else
+                        Exit Sub
                     End If  ' End Tabela escolhida combobox
                 End If      ' End Tabela escolhida combobox
             End If          ' End Tabela escolhida combobox
