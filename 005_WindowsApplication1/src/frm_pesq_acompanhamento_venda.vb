@@ -85,32 +85,34 @@ Public Class frm_pesq_acompanhamento_venda
 
 
             ' Each actual cell (odd index 5 to 17) is compared with the planned cell just before
-            ' it. It turns red when it is greater than or equal, so a tie also counts as late.
+            ' it. It turns red when it is greater than or equal, so a tie also counts as late. An
+            ' empty planned cell is not compared, so its actual cell is not counted as late.
             For Each item As DataGridViewRow In dbg_acompanhamento.Rows
                 On Error Resume Next
-                If item.Cells(5).Value >= item.Cells(4).Value Then
+                If item.Cells(4).Value <> "" AndAlso item.Cells(5).Value >= item.Cells(4).Value Then
                     item.Cells(5).Style.BackColor = Color.Red
                 End If
-                If item.Cells(7).Value >= item.Cells(6).Value Then
+                If item.Cells(6).Value <> "" AndAlso item.Cells(7).Value >= item.Cells(6).Value Then
                     item.Cells(7).Style.BackColor = Color.Red
                 End If
-                If item.Cells(9).Value >= item.Cells(8).Value Then
+                If item.Cells(8).Value <> "" AndAlso item.Cells(9).Value >= item.Cells(8).Value Then
                     item.Cells(9).Style.BackColor = Color.Red
                 End If
-                If item.Cells(11).Value >= item.Cells(10).Value Then
+                If item.Cells(10).Value <> "" AndAlso item.Cells(11).Value >= item.Cells(10).Value Then
                     item.Cells(11).Style.BackColor = Color.Red
                 End If
-                If item.Cells(13).Value >= item.Cells(12).Value Then
+                If item.Cells(12).Value <> "" AndAlso item.Cells(13).Value >= item.Cells(12).Value Then
                     item.Cells(13).Style.BackColor = Color.Red
                 End If
-                If item.Cells(15).Value >= item.Cells(14).Value Then
+                If item.Cells(14).Value <> "" AndAlso item.Cells(15).Value >= item.Cells(14).Value Then
                     item.Cells(15).Style.BackColor = Color.Red
                 End If
-                If item.Cells(17).Value >= item.Cells(16).Value Then
+                If item.Cells(16).Value <> "" AndAlso item.Cells(17).Value >= item.Cells(16).Value Then
                     item.Cells(17).Style.BackColor = Color.Red
                 End If
             Next
         End If
+        TB.Close()
 
     End Sub
 End Class
