@@ -30,23 +30,28 @@ Public Class frm_pesq_atendimentos_efetuados
                 ' From here on, an error on one record moves on to the next statement instead of
                 ' stopping the load.
                 On Error Resume Next
+                Err.Clear()
 
                 ' The date range is applied here, not in the query, so every record for the
-                ' employee (or all records) is read; both ends are inclusive.
-                If TB.Fields("data_emissao").Value >= Format(frm_pesq_producao_funcionario.dt_data_inicial.Value, "dd/MM/yyyy") And TB.Fields("data_emissao").Value <= Format(frm_pesq_producao_funcionario.dt_data_final.Value, "dd/MM/yyyy") Then
-                    Dim row = New DataGridViewRow()
-                    row.CreateCells(dbg_pesquisa)
-                    row.Cells(0).Value = TB.Fields("id_atendimento").Value
-                    row.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString()
-                    row.Cells(2).Value = TB.Fields("id_cliente").Value
-                    row.Cells(3).Value = TB.Fields("nome_cliente").Value
-                    row.Cells(4).Value = Format(TB.Fields("perspectiva_investimento").Value, "#0.00").ToString()
-                    row.Cells(5).Value = TB.Fields("status").Value
-                    dbg_pesquisa.Rows.Add(row)
+                ' employee (or all records) is read; both ends are inclusive. A record whose date
+                ' or values cannot be read is left out.
+                If CDate(TB.Fields("data_emissao").Value).Date >= frm_pesq_producao_funcionario.dt_data_inicial.Value.Date And CDate(TB.Fields("data_emissao").Value).Date <= frm_pesq_producao_funcionario.dt_data_final.Value.Date Then
+                    If Err.Number = 0 Then
+                        Dim row = New DataGridViewRow()
+                        row.CreateCells(dbg_pesquisa)
+                        row.Cells(0).Value = TB.Fields("id_atendimento").Value
+                        row.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString()
+                        row.Cells(2).Value = TB.Fields("id_cliente").Value
+                        row.Cells(3).Value = TB.Fields("nome_cliente").Value
+                        row.Cells(4).Value = Format(TB.Fields("perspectiva_investimento").Value, "#0.00").ToString()
+                        row.Cells(5).Value = TB.Fields("status").Value
+                        If Err.Number = 0 Then dbg_pesquisa.Rows.Add(row)
+                    End If
                 End If
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
