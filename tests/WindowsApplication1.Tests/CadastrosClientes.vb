@@ -66,6 +66,24 @@ Public Class CadastrosClientes
         Conexao.Execute("delete from cliente where id_cliente = '909870'")
     End Sub
 
+    ''' <summary>Days typed for the automatic block and then unmarked leave the save to the chosen client: his status is saved.</summary>
+    <Fact>
+    Public Sub Status_Do_Cliente_Sem_Bloqueio_Automatico_Grava_O_Cliente()
+        Cliente_De_Teste()
+        Menu(Function(m) m.AlterarStatusDoClienteToolStripMenuItem)
+        Dim f = Forms.frm_cad_status_cliente
+        f.chk_bloqueio_automatico.Checked = True
+        f.txt_quantos_dias.Text = "10"
+        f.chk_bloqueio_automatico.Checked = False
+        f.cmb_razao_social.Text = "CLIENTE J1 TESTE"
+        Sair(f.cmb_razao_social)
+        f.cmb_status.Text = "Inativo"
+        f.bt_salvar.PerformClick()
+        Assert.Equal("Inativo", Ler("status_cliente", "cliente where id_cliente = '909870'"))
+        f.Close()
+        Conexao.Execute("delete from cliente where id_cliente = '909870'")
+    End Sub
+
     ''' <summary>The credit goes to the receivables as a negative open title "C" + the day's date, parcel CRE.</summary>
     <Fact>
     Public Sub Credito_Do_Cliente()

@@ -118,6 +118,40 @@ Public Class CadastrosEstoque
         f.Close()
     End Sub
 
+    ''' <summary>A product found by its code shows each of its two measures in its own box.</summary>
+    <Fact>
+    Public Sub Produto_Mostra_Suas_Duas_Medidas()
+        Menu(Function(m) m.ProdutosToolStripMenuItem)
+        Conexao.Execute("delete from produto where id_produto = '909871'")
+        Conexao.Execute("insert into produto (id_produto, descricao, medida_01, medida_02) values ('909871', 'PRODUTO J1 MEDIDAS', 1.5, 2.5)")
+        Dim f = Forms.frm_cad_produto
+        f.txt_codigo.Text = "909871"
+        Sair(f.txt_codigo)
+        Assert.Equal({"1,5", "2,5"}, {f.txt_medida_01.Text, f.txt_medida_02.Text})
+        Conexao.Execute("delete from produto where id_produto = '909871'")
+        f.Close()
+    End Sub
+
+    ''' <summary>A new product takes the code after the highest one, not after the row stored last.</summary>
+    <Fact>
+    Public Sub Produto_Novo_Nao_Repete_Um_Codigo()
+        Menu(Function(m) m.ProdutosToolStripMenuItem)
+        Conexao.Execute("delete from kardex where descricao like 'PRODUTO J1%'")
+        Conexao.Execute("delete from produto where id_produto in ('909872', '909873') or descricao like 'PRODUTO J1%'")
+        Conexao.Execute("insert into produto (id_produto, descricao) values ('909873', 'PRODUTO J1 ALTO'), ('909872', 'PRODUTO J1 BAIXO')")
+        Dim f = Forms.frm_cad_produto
+        Using New Dialogos
+            f.txt_descricao.Text = "produto j1 novo"
+            Sair(f.txt_descricao)
+            f.bt_salvar.PerformClick()
+        End Using
+        Assert.Equal("1", Ler("count(*)", "produto where id_produto = '909873'").ToString)
+        Assert.Equal("PRODUTO J1 NOVO", Ler("descricao", "produto where id_produto > '909873' and descricao like 'PRODUTO J1%'"))
+        Conexao.Execute("delete from kardex where descricao like 'PRODUTO J1%'")
+        Conexao.Execute("delete from produto where descricao like 'PRODUTO J1%'")
+        f.Close()
+    End Sub
+
     ''' <summary>An RMA of a product to its supplier: opened, found by serial number, noted, resolved (then it can no longer be changed).</summary>
     <Fact>
     Public Sub Rma()
@@ -156,6 +190,38 @@ Public Class CadastrosEstoque
             Assert.False(f.bt_salvar.Enabled)
         End Using
         Conexao.Execute("delete from rma where sn = 'SNJ1'")
+        Conexao.Execute("delete from produto where id_produto = '909870'")
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909870'")
+        f.Close()
+    End Sub
+
+    ''' <summary>After a loaded RMA is cleared, the next one typed is saved as a new RMA and the loaded one keeps its note.</summary>
+    <Fact>
+    Public Sub Rma_Limpa_E_Grava_Outra()
+        Menu(Function(m) m.RMAToolStripMenuItem)
+        Conexao.Execute("delete from rma where sn in ('SNJ1A', 'SNJ1B')")
+        Conexao.Execute("delete from produto where id_produto = '909870'")
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909870'")
+        Conexao.Execute("insert into produto (id_produto, descricao) values ('909870', 'PRODUTO RMA J1')")
+        Conexao.Execute("insert into fornecedor (id_fornecedor, razao_social) values ('909870', 'FORNECEDOR RMA J1')")
+        Conexao.Execute("insert into rma (data_cadastro, id_produto, descricao_produto, sn, id_fornecedor, razao_social, defeito, status, observacao) values (curdate(), '909870', 'PRODUTO RMA J1', 'SNJ1A', '909870', 'FORNECEDOR RMA J1', 'NAO LIGA', 'Aberto', 'PRIMEIRA')")
+        Dim f = Forms.frm_cad_rma
+        Using New Dialogos
+            f.txt_id.Text = Ler("id_interno", "rma where sn = 'SNJ1A'").ToString
+            f.Atualizar_Form_RMA()
+            f.bt_limpar.PerformClick()
+            f.cmb_produto.Text = "PRODUTO RMA J1"
+            Sair(f.cmb_produto)
+            f.cmb_fornecedor.Text = "FORNECEDOR RMA J1"
+            Sair(f.cmb_fornecedor)
+            f.txt_sn.Text = "SNJ1B"
+            f.txt_defeito.Text = "SEM IMAGEM"
+            f.txt_observacao.Text = "SEGUNDA"
+            f.bt_salvar.PerformClick()
+        End Using
+        Assert.Equal("PRIMEIRA", Ler("observacao", "rma where sn = 'SNJ1A'"))
+        Assert.Equal("SEGUNDA", Ler("observacao", "rma where sn = 'SNJ1B'"))
+        Conexao.Execute("delete from rma where sn in ('SNJ1A', 'SNJ1B')")
         Conexao.Execute("delete from produto where id_produto = '909870'")
         Conexao.Execute("delete from fornecedor where id_fornecedor = '909870'")
         f.Close()
