@@ -85,7 +85,7 @@ Public Class frm_pesq_cliente
 
                 End If
 
-                If TB.RecordCount > 0 Then
+                If TB.State = ADODB.ObjectStateEnum.adStateOpen AndAlso TB.RecordCount > 0 Then
                     Do While TB.EOF = False
                         Dim i As New DataGridViewRow
                         i.CreateCells(dbg_pesquisa)
@@ -103,6 +103,9 @@ Public Class frm_pesq_cliente
                         TB.MoveNext()
                     Loop
 
+                End If
+                If TB.State = ADODB.ObjectStateEnum.adStateOpen Then
+                    TB.Close()
                 End If
             Else
                 MsgBox("Informe os dados para a pesquisa.", MsgBoxStyle.Critical, "Erro.")
