@@ -61,9 +61,8 @@ Public NotInheritable Class frm_pesq_cliente_cadastro
                 dbg_cliente.Rows.Add(LINHA)
                 TB.MoveNext()
             Loop
-        Else
-            Exit Sub
         End If
+        TB.Close()
 
     End Sub
 
@@ -104,9 +103,8 @@ Public NotInheritable Class frm_pesq_cliente_cadastro
                 dbg_cliente.Rows.Add(LINHA)
                 TB.MoveNext()
             Loop
-        Else
-            Exit Sub
         End If
+        TB.Close()
 
     End Sub
 
