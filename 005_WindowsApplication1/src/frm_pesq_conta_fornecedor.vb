@@ -88,6 +88,8 @@ Public Class frm_pesq_conta_fornecedor
             ' If two suppliers share the same razao_social, the first row returned supplies the
             ' id.
             txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
+        Else
+            txt_id_fornecedor.Text = ""
         End If
         TB.Close()
     End Sub
@@ -118,15 +120,14 @@ Public Class frm_pesq_conta_fornecedor
                 End If
 
 
-                ' The totals are reset only here, just before summing the rows that were returned.
+                ' The totals start again from zero before this result set is added up.
+                txt_quantidade_titulos_aberto.Text = "0"
+                txt_quantidade_titulos_pagos.Text = "0"
+                txt_quantidade_titulos_vencidos.Text = "0"
+                txt_valor_titulos_aberto.Text = "0,00"
+                txt_valor_titulos_pagos.Text = "0,00"
+                txt_valor_titulos_vencidos.Text = "0,00"
                 If TB.RecordCount > 0 Then
-
-                    txt_quantidade_titulos_aberto.Text = "0"
-                    txt_quantidade_titulos_pagos.Text = "0"
-                    txt_quantidade_titulos_vencidos.Text = "0"
-                    txt_valor_titulos_aberto.Text = "0,00"
-                    txt_valor_titulos_pagos.Text = "0,00"
-                    txt_valor_titulos_vencidos.Text = "0,00"
 
                     Do While TB.EOF = False
                         ' From here to the end of the procedure a statement that fails is skipped,
@@ -188,6 +189,7 @@ Public Class frm_pesq_conta_fornecedor
                     Loop
 
                 End If
+                TB.Close()
             Else
                 MsgBox("Escolha uma opção para consulta.", vbCritical, "Erro.")
                 cmb_status.Focus()
