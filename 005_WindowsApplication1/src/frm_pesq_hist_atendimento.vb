@@ -3,9 +3,8 @@ Public Class frm_pesq_hist_atendimento
 
     Private Sub frm_cad_atendimento_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            ' F2 goes straight to Rotina_Salvar, so only the comment check applies here; the date
-            ' and user checks run only from the button.
-            Call Rotina_Salvar()
+            ' F2 runs the save button's date and user checks too.
+            Call bt_salvar_Click(sender, e)
         End If
     End Sub
     Private Sub frm_pesq_hist_atendimento_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
@@ -63,8 +62,11 @@ Public Class frm_pesq_hist_atendimento
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Criar_Comando("Select * from historico_atendimento where id_atendimento = ?", txt_id_atendimento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            Call Rotina_Gravar()
-            TB.Close()
+            Try
+                Call Rotina_Gravar()
+            Finally
+                TB.Close()
+            End Try
         Else
             MsgBox("Informe um comentário")
             rtb_comentario.Focus()
@@ -116,7 +118,7 @@ Public Class frm_pesq_hist_atendimento
                 Row.Cells(1).Value = TB.Fields("comentario").Value
                 Row.Cells(2).Value = Format(TB.Fields("ligar_novamente_em").Value, "dd/MM/yyyy")
                 Row.Cells(3).Value = TB.Fields("id_usuario").Value
-                Row.Cells(4).Value = Format(TB.Fields("hora").Value, "hh:mm")
+                Row.Cells(4).Value = Format(TB.Fields("hora").Value, "HH:mm")
                 dtg_historico.Rows.Add(Row) 'add row
                 TB.MoveNext()
             Loop
