@@ -57,9 +57,7 @@ Public Class frm_pesq_horas_extras
         ' A client-side cursor is what makes RecordCount a real count; the checks below rely on
         ' it.
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        ' One entry is added per horas_extras row, so a name with several months appears several
-        ' times.
-        TB.Open("Select * from horas_extras order by nome", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        TB.Open("Select distinct nome from horas_extras order by nome", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_nome_usuario.Items.Add("")
