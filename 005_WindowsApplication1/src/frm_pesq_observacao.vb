@@ -58,6 +58,7 @@ Public Class frm_pesq_observacao
                 End While
 
             End If
+            .Close()
 
         End With
 
@@ -65,7 +66,8 @@ Public Class frm_pesq_observacao
 
     Private Sub dbg_obs_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_obs.CellMouseDoubleClick
         'Guarda o codigo na variável para passar o valor no campo codigo do cadastro de observação
-        vPesquisa0 = CStr(dbg_obs(0, dbg_obs.CurrentRow.Index).Value)
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = CStr(dbg_obs(0, e.RowIndex).Value)
         frm_cad_observacao.txt_codigo.Text = vPesquisa0
         ' Focus goes to the registration form itself, not to its code field.
         frm_cad_observacao.Focus()
