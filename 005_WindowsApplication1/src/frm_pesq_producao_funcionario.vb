@@ -98,9 +98,9 @@ Public Class frm_pesq_producao_funcionario
     ''' loop resets and reuses vSoma_Total and vContador.
     ''' </summary>
     Private Sub Rotina_Pesquisar()
-        ' DateDiff counts day boundaries, so the same start and end date gives 0 and the 1st to
-        ' the 31st gives 30.
-        txt_dias_calculo.Text = DateDiff(DateInterval.Day, dt_data_inicial.Value, dt_data_final.Value)
+        ' DateDiff counts day boundaries, so one is added to count both ends: the same start and
+        ' end date gives 1 and the 1st to the 30th gives 30.
+        txt_dias_calculo.Text = DateDiff(DateInterval.Day, dt_data_inicial.Value, dt_data_final.Value) + 1
         ' Period quota is the daily quota times those days, for example 30,00 × 30 = 900,00.
         txt_cota_periodo.Text = Format(((txt_cota_diaria.Text * CInt(txt_dias_calculo.Text))), "#0.00")
         txt_cota_periodo_1.Text = txt_cota_periodo.Text
@@ -112,10 +112,10 @@ Public Class frm_pesq_producao_funcionario
         Else
             TB.Open("Select * from venda_a where orc_val = 'ven'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End If
+        vSoma_Total = 0
+        vContador = 0
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            vSoma_Total = 0
-            vContador = 0
             Do While Not TB.EOF
                 On Error Resume Next
                 If (TB.Fields("data_venda").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy")) And (TB.Fields("data_venda").Value <= Format(dt_data_final.Value, "dd/MM/yyyy")) Then
@@ -135,18 +135,18 @@ Public Class frm_pesq_producao_funcionario
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from atendimento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        vSoma_Total = 0
+        vContador = 0
+
+        vContador1 = 0
+
+        txt_atendimento_aberto.Text = "0"
+        txt_atendimento_espera.Text = "0"
+        txt_atendimento_fechado.Text = "0"
+        txt_atendimento_perdido.Text = "0"
+
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            vSoma_Total = 0
-            vContador = 0
-
-            vContador1 = 0
-
-            txt_atendimento_aberto.Text = "0"
-            txt_atendimento_espera.Text = "0"
-            txt_atendimento_fechado.Text = "0"
-            txt_atendimento_perdido.Text = "0"
-
             Do While Not TB.EOF
                 On Error Resume Next
                 If (TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy")) And (TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd/MM/yyyy")) Then
@@ -177,10 +177,18 @@ Public Class frm_pesq_producao_funcionario
         txt_total_clientes_atendidos.Text = vContador1
         txt_clientes_atendidos.Text = vContador
         ' Employee share of all service, for example 12 of 48 records gives 25,00.
-        txt_participacao_vendedor.Text = Format(((CInt(txt_clientes_atendidos.Text) / CInt(txt_total_clientes_atendidos.Text)) * 100), "0.00")
+        If CInt(txt_total_clientes_atendidos.Text) > 0 Then
+            txt_participacao_vendedor.Text = Format(((CInt(txt_clientes_atendidos.Text) / CInt(txt_total_clientes_atendidos.Text)) * 100), "0.00")
+        Else
+            txt_participacao_vendedor.Text = Format(0, "0.00")
+        End If
         txt_valor_perspectiva.Text = Format(vSoma_Total, "##0.00").ToString
         ' Customers who bought over customers served, for example 6 of 12 gives 50,00.
-        txt_aproveitamento_cliente.Text = Format(((txt_clientes_compraram.Text / CInt(txt_clientes_atendidos.Text)) * 100), "##0.00").ToString
+        If CInt(txt_clientes_atendidos.Text) > 0 Then
+            txt_aproveitamento_cliente.Text = Format(((txt_clientes_compraram.Text / CInt(txt_clientes_atendidos.Text)) * 100), "##0.00").ToString
+        Else
+            txt_aproveitamento_cliente.Text = Format(0, "##0.00").ToString
+        End If
         ' The cut-off of 50 matches the notice shown in Label21. Exactly 50 stays black.
         If txt_aproveitamento_cliente.Text < 50 Then
             txt_aproveitamento_cliente.ForeColor = Color.Red
@@ -188,9 +196,12 @@ Public Class frm_pesq_producao_funcionario
             txt_aproveitamento_cliente.ForeColor = Color.Black
         End If
 
-        ' CInt rounds the expected value to a whole number before dividing, for example 500,00
-        ' sold against 1000,00 expected gives 50,00.
-        txt_aproveitamento_valor.Text = Format(((txt_valor_vendido_1.Text / CInt(txt_valor_perspectiva.Text)) * 100), "##0.00").ToString
+        ' Sold over expected value, for example 500,00 sold against 1000,00 expected gives 50,00.
+        If CDbl(txt_valor_perspectiva.Text) > 0 Then
+            txt_aproveitamento_valor.Text = Format(((txt_valor_vendido_1.Text / CDbl(txt_valor_perspectiva.Text)) * 100), "##0.00").ToString
+        Else
+            txt_aproveitamento_valor.Text = Format(0, "##0.00").ToString
+        End If
         If txt_aproveitamento_valor.Text < 50 Then
             txt_aproveitamento_valor.ForeColor = Color.Red
         Else
