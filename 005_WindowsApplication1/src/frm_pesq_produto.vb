@@ -52,9 +52,8 @@ Public Class frm_pesq_produto
                 With dbg_produto
                     Dim linha As New DataGridViewRow
                     linha.CreateCells(dbg_produto)
-                    ' From here, an error in any later statement skips to the next one, and the
-                    ' row is still added.
-                    On Error Resume Next
+                    ' An error in a cell is reported, and the row is still added.
+                    Try
                     linha.Cells(0).Value = TB.Fields("id_produto").Value
                     linha.Cells(1).Value = TB.Fields("unidade_medida").Value
                     linha.Cells(2).Value = TB.Fields("descricao").Value
@@ -76,6 +75,9 @@ Public Class frm_pesq_produto
                     TBPesq.Close()
 
                     linha.Cells(7).Value = TB.Fields("codigo_produto_fornecedor").Value
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    End Try
                     dbg_produto.Rows.Add(linha)
                     TB.MoveNext()
                 End With
@@ -101,9 +103,8 @@ Public Class frm_pesq_produto
                     linha.Cells(1).Value = TB.Fields("unidade_medida").Value
                     linha.Cells(2).Value = TB.Fields("descricao").Value
                     linha.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00").ToString
-                    On Error Resume Next
-                    ' Unlike the full load, the stock sum is stored here without formatting.
-                    linha.Cells(4).Value = TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value
+                    Try
+                    linha.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000").ToString
                     linha.Cells(5).Value = TB.Fields("familia").Value
                     TBPesq = New ADODB.Recordset
                     TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -115,6 +116,9 @@ Public Class frm_pesq_produto
                     TBPesq.Close()
 
                     linha.Cells(7).Value = TB.Fields("codigo_produto_fornecedor").Value
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    End Try
                     dbg_produto.Rows.Add(linha)
                     TB.MoveNext()
                 Loop
