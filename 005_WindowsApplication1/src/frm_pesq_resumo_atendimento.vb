@@ -67,6 +67,7 @@ Public Class frm_pesq_resumo_atendimento
                 TB.MoveFirst()
                 txt_id_usuario.Text = TB("id_usuario").Value
             Else
+                txt_id_usuario.Text = ""
                 MsgBox("Usuário não encontrado.", 64, "Informação")
             End If
             TB.Close()
@@ -85,6 +86,7 @@ Public Class frm_pesq_resumo_atendimento
                 TB = New ADODB.Recordset
                 TB.CursorLocation = 3
                 TB.Open("Select * from atendimento where id_usuario = '" & Sql_Texto(txt_id_usuario.Text) & "' and status = '" & Sql_Texto(cmb_status.Text) & "'", Conexao, 2, 3)
+                vValor = 0
                 If TB.RecordCount > 0 Then
                     ' vContador numbers only rows that pass the date filter, starting at 1, and
                     ' fills the Cont column.
