@@ -68,6 +68,7 @@ Public Class frm_pesq_transp
             Loop
 
         End If
+        TB.Close()
 
     End Sub
 
@@ -106,6 +107,7 @@ Public Class frm_pesq_transp
                 Loop
 
             End If
+            TB.Close()
 
         End If
 
@@ -121,8 +123,9 @@ Public Class frm_pesq_transp
 
     Private Sub dbg_transp_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_transp.CellMouseDoubleClick
 
-        ' The code always comes from column 0 of the current row, whichever cell was clicked.
-        vPesquisa0 = dbg_transp.Item(0, dbg_transp.CurrentRow.Index).Value
+        If e.RowIndex < 0 OrElse dbg_transp.Rows(e.RowIndex).IsNewRow Then Exit Sub
+        ' The code comes from column 0 of the clicked row, whichever cell was clicked.
+        vPesquisa0 = dbg_transp.Item(0, e.RowIndex).Value
 
         frm_cad_transportadora.txt_codigo.Text = vPesquisa0
 
