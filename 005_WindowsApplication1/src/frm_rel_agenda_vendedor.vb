@@ -3,6 +3,8 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 
 Public Class frm_rel_agenda_vendedor
+    Private vUsuarioAgenda As String = ""
+
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
@@ -32,6 +34,7 @@ Public Class frm_rel_agenda_vendedor
 
     Private Sub frm_rel_agenda_vendedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         txt_id_usuario.Text = vUsuario
+        vUsuarioAgenda = txt_id_usuario.Text
 
         TB = New Recordset
         ' 3 is a client-side cursor, so RecordCount holds the real row count for the checks below.
@@ -59,9 +62,13 @@ Public Class frm_rel_agenda_vendedor
     Private Sub Carregar_Grid()
         TB = New Recordset
         TB.CursorLocation = 3
-        ' Only open records are read here. The date range is applied row by row in the loop, not
-        ' in SQL.
-        TB.Open("Select * from atendimento where status = 'Aberto'", Conexao, 2, 3)
+        ' Only the chosen user's open records are read here. The date range is applied row by row
+        ' in the loop, not in SQL.
+        Dim Cmd As New ADODB.Command
+        Cmd.ActiveConnection = Conexao
+        Cmd.CommandText = "Select * from atendimento where status = 'Aberto' and id_usuario = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vUsuarioAgenda)), vUsuarioAgenda))
+        TB.Open(Cmd, , 2, 3)
         If TB.RecordCount > 0 Then
             ' An error while reading a record does not stop the loop, so the remaining records are
             ' still examined.
@@ -70,24 +77,24 @@ Public Class frm_rel_agenda_vendedor
             While Not TB.EOF
                 If rb_dt_medicao.Checked = True Then
                     ' Both bounds are inclusive, and the bounds carry no time of day.
-                    If TB.Fields("data_medicao").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_medicao").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                    If Dentro_Periodo("data_medicao") Then
                         Carregar_Linha_Grid()
                     End If
                 Else
                     If rb_dt_apresentacao.Checked = True Then
-                        If TB.Fields("data_apresentacao").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_apresentacao").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                        If Dentro_Periodo("data_apresentacao") Then
                             Carregar_Linha_Grid()
                         End If
                     Else
                         If rb_dt_religar.Checked = True Then
-                            If TB.Fields("ligar_em").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("ligar_em").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                            If Dentro_Periodo("ligar_em") Then
                                 Carregar_Linha_Grid()
                             End If
                         Else
                             ' If no option is checked, no row is added. The designer checks none,
                             ' so the first load shows an empty grid.
                             If opt_previsao_fechamento.Checked = True Then
-                                If TB.Fields("data_previsao_fechamento").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields("data_previsao_fechamento").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
+                                If Dentro_Periodo("data_previsao_fechamento") Then
                                     Carregar_Linha_Grid()
                                 End If
                             End If
@@ -117,6 +124,33 @@ Public Class frm_rel_agenda_vendedor
         dbg_vendedor.Rows.Add(Linha)
     End Sub
 
+    ''' <summary>
+    ''' An empty or unreadable date is outside the period.
+    ''' </summary>
+    Private Function Dentro_Periodo(campo As String) As Boolean
+        Try
+            Return TB.Fields(campo).Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields(campo).Value <= Format(dt_data_final.Value, "yyyy/MM/dd")
+        Catch
+            Return False
+        End Try
+    End Function
+
+    Private Function Usuario_Logado_Gerente() As Boolean
+        Dim RS As New Recordset
+        RS.CursorLocation = 3
+        Dim Cmd As New ADODB.Command
+        Cmd.ActiveConnection = Conexao
+        Cmd.CommandText = "Select * from usuario where id_usuario = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vUsuario)), vUsuario))
+        RS.Open(Cmd, , 2, 3)
+        Usuario_Logado_Gerente = False
+        If RS.RecordCount > 0 Then
+            RS.MoveFirst()
+            If RS.Fields("cargo").Value = "Gerente" Then Usuario_Logado_Gerente = True
+        End If
+        RS.Close()
+    End Function
+
     Private Sub bt_pesquisar_Click_1(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
         dbg_vendedor.Rows.Clear()
         Carregar_Grid()
@@ -131,13 +165,15 @@ Public Class frm_rel_agenda_vendedor
         TB.CursorLocation = 3
         TB.Open("Select * from usuario where id_usuario = '" & Replace(Replace(txt_id_usuario.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
         If TB.RecordCount > 0 Then
-            ' Only a user whose cargo is "Gerente" is accepted here. Otherwise a message is shown
-            ' and the grid is left unchanged.
-            If TB.Fields("cargo").Value = "Gerente" Then
+            ' Only a logged-in user whose cargo is "Gerente" may change the code. Otherwise a message
+            ' is shown and the grid is left unchanged.
+            If Usuario_Logado_Gerente() Then
                 TB.MoveFirst()
                 txt_nome_usuario.Text = TB.Fields("nome").Value
+                vUsuarioAgenda = txt_id_usuario.Text
             Else
                 MsgBox("Você não tem permissão para alterar código.", vbInformation, "Informação.")
+                TB.Close()
                 Exit Sub
             End If
             TB.Close()
