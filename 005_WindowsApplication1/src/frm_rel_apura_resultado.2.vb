@@ -94,6 +94,7 @@ Partial Public Class frm_rel_apura_resultado
                     TB.MoveNext()
                 End While
             End If
+            TB.Close()
 
 
             ' The visit is only looked up when the sale row supplied an id.
@@ -120,6 +121,7 @@ Partial Public Class frm_rel_apura_resultado
             vValor = 0
             'NOTAS FISCAIS DE ENTRADA 
             cmb_nota_entrada.Items.Clear()
+            cmb_n_nfe.Items.Clear()
             TB = New Recordset
             TB.CursorLocation = adUseClient
             TB.Open(Criar_Comando("Select * from nf_compra_a where id_venda = ?", txt_codigo_venda.Text), , adOpenDynamic, adLockOptimistic)
@@ -138,6 +140,8 @@ Partial Public Class frm_rel_apura_resultado
             txt_valor_nfe_entrada.Text = Strings.Format(vValor, "##0.00")
 
             'POS-VENDA
+            cmb_pos_venda.Items.Clear()
+            cmb_codigo_pos.Items.Clear()
             TB = New Recordset
             TB.CursorLocation = adUseClient
             TB.Open(Criar_Comando("Select * from pos_venda where id_venda = ?", txt_codigo_venda.Text), , adOpenDynamic, adLockOptimistic)
@@ -163,10 +167,8 @@ Partial Public Class frm_rel_apura_resultado
 
                     TB.MoveNext()
                 End While
-                ' The commission box is only written when rows exist. Otherwise it keeps its
-                ' previous text.
-                txt_comissao_montador.Text = Strings.Format(vSoma_Total, "##0.00")
             End If
+            txt_comissao_montador.Text = Strings.Format(vSoma_Total, "##0.00")
             TB.Close()
 
             'ASSISTENCIA
@@ -198,6 +200,8 @@ Partial Public Class frm_rel_apura_resultado
 
             'NOTAS FISCAIS DE SAIDA 
             txt_valor_nfe_saida.Text = "0,00"
+            cmb_nfe_saida.Items.Clear()
+            cmb_nota_saida.Items.Clear()
             TB = New Recordset
             TB.CursorLocation = adUseClient
             TB.Open(Criar_Comando("Select * from nf_saida_a where id_venda=?", txt_codigo_venda.Text), , adOpenDynamic, adLockOptimistic)
@@ -250,9 +254,9 @@ Partial Public Class frm_rel_apura_resultado
             If txt_codigo_venda.Text <> "" Then
                 TB = New Recordset
                 TB.CursorLocation = adUseClient
-                ' The invoice number is matched together with the company chosen in frm_menu, so
-                ' the same number from another company is not picked.
-                TB.Open(Criar_Comando("Select * from nf_compra_a where numero_nf = ? and id_empresa = ?", cmb_n_nfe.Text, frm_menu.TXT_ID_EMPRESA.Text), , adOpenDynamic, adLockOptimistic)
+                ' The invoice number is matched together with the sale and the company chosen in
+                ' frm_menu, so the same number from another sale, supplier or company is not picked.
+                TB.Open(Criar_Comando("Select * from nf_compra_a where numero_nf = ? and id_venda = ? and id_empresa = ?", cmb_n_nfe.Text, txt_codigo_venda.Text, frm_menu.TXT_ID_EMPRESA.Text), , adOpenDynamic, adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
                     dt_emissao.Text = Strings.Format(TB.Fields("data_emissao").Value, "")
@@ -262,6 +266,7 @@ Partial Public Class frm_rel_apura_resultado
                     txt_fornecedor.Text = TB.Fields("razao_social").Value
                     txt_valor.Text = TB.Fields("valor_total_nota").Value
                 End If
+                TB.Close()
             Else
                 txt_codigo_venda.Focus()
             End If
@@ -295,6 +300,7 @@ Partial Public Class frm_rel_apura_resultado
                         TB.MoveNext()
                     End While
                 End If
+                TB.Close()
             End If
         End If
     End Sub
@@ -316,6 +322,7 @@ Partial Public Class frm_rel_apura_resultado
                     ' the value of this one invoice.
                     txt_valor_nfe_saida.Text = TB.Fields("valor_total_nota").Value
                 End If
+                TB.Close()
             Else
                 txt_codigo_venda.Focus()
             End If
@@ -346,6 +353,7 @@ Partial Public Class frm_rel_apura_resultado
                         TB.MoveNext()
                     End While
                 End If
+                TB.Close()
             End If
         End If
     End Sub
