@@ -35,7 +35,8 @@ Public Class frm_rel_arquiteto
     Private Sub Rotina_Gerar()
         If cmb_arquiteto_inicial.Text <> "" Then
             If cmb_arquiteto_final.Text <> "" Then
-
+                ' A fresh report window runs its Load again and so takes the new name range.
+                frm_rel_arquiteto_mostra.Close()
                 frm_rel_arquiteto_mostra.MdiParent = frm_menu
                 frm_rel_arquiteto_mostra.Show()
             Else
