@@ -138,4 +138,18 @@ Public Class CadastrosClientes
         f.Close()
         Conexao.Execute("delete from cliente where id_cliente = '909870'")
     End Sub
+
+    ''' <summary>A search type typed into the combo that is none of its items runs no query and lists nothing.</summary>
+    <Fact>
+    Public Sub Pesquisa_Cliente_Por_Tipo_Que_Nao_Existe()
+        Cliente_De_Teste()
+        Menu(Function(m) m.PesquisaClienteToolStripMenuItem)
+        Dim f = Forms.frm_pesq_cliente
+        f.cmb_tipo_pesquisa.Text = "Telefone"
+        f.txt_pesquisa.Text = "90987000000"
+        f.bt_pesquisa.PerformClick()
+        Assert.Equal(0, f.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        f.Close()
+        Conexao.Execute("delete from cliente where id_cliente = '909870'")
+    End Sub
 End Class

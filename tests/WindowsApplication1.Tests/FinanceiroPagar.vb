@@ -127,6 +127,25 @@ Partial Public Class Financeiro
         End Using
     End Sub
 
+    ''' <summary>A search that finds no bill after one that found some shows zero totals, not the earlier ones.</summary>
+    <Fact>
+    Public Sub Pesquisa_Titulos_Do_Fornecedor_Sem_Titulos_Zera_Os_Totais()
+        Titulo("ct_pag", "0000J3015", "001", "2020-07-10", 15)
+        Using d As New Dialogos
+            Forms.frm_menu.PesquisaTitulosDoFornecedorToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_pesq_conta_fornecedor
+            Digitar(f.cmb_razao_social, "FORNECEDOR J3")
+            f.cmb_status.Text = "Aberto"
+            f.bt_pesquisar.PerformClick()
+            Assert.Equal({"1", "15,00"}, {f.txt_quantidade_titulos_aberto.Text, f.txt_valor_titulos_aberto.Text})
+            f.cmb_status.Text = "Pago"
+            f.bt_pesquisar.PerformClick()
+            Assert.Empty(Coluna(f.dbg_pesquisa, 2))
+            Assert.Equal({"0", "0,00", "0", "0,00"}, {f.txt_quantidade_titulos_aberto.Text, f.txt_valor_titulos_aberto.Text, f.txt_quantidade_titulos_vencidos.Text, f.txt_valor_titulos_vencidos.Text})
+            f.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Agenda_Financeira_Baixa_O_Titulo_Pelo_Contas_A_Pagar()
         Titulo("ct_pag", "0000J3014", "001", "2031-07-10", 90)

@@ -41,6 +41,24 @@ Public Class Relatorios
         Assert.Contains("{ct_pag1.id_empresa} >= '000' and {ct_pag1.id_empresa} <= '999'", t)
     End Sub
 
+    ''' <summary>With the report window still open, a new name range generates the report again with that range.</summary>
+    <Fact>
+    Public Sub Arquitetos_Gerado_De_Novo_Com_Outra_Faixa()
+        Conexao.Execute("delete from arquiteto where id_arquiteto like 'T8A%'")
+        Conexao.Execute("insert into arquiteto (id_arquiteto, nome) values ('T8A1', 'ARQUITETO T8 A'), ('T8A2', 'ARQUITETO T8 B')")
+        Forms.frm_menu.Show()
+        Dim f = Forms.frm_rel_arquiteto
+        f.Show()
+        f.cmb_arquiteto_inicial.Text = "ARQUITETO T8 A"
+        f.cmb_arquiteto_final.Text = "ARQUITETO T8 A"
+        f.bt_gerar.PerformClick()
+        f.cmb_arquiteto_final.Text = "ARQUITETO T8 B"
+        f.bt_gerar.PerformClick()
+        f.Close()
+        Conexao.Execute("delete from arquiteto where id_arquiteto like 'T8A%'")
+        Assert.Contains("{arquiteto1.nome} >= 'ARQUITETO T8 A' and {arquiteto1.nome} <= 'ARQUITETO T8 B'", Visor(Forms.frm_rel_arquiteto_mostra))
+    End Sub
+
     <Fact>
     Public Sub Comissao_Enche_A_Tabela_E_Abre_O_Relatorio()
         Conexao.Execute("delete from venda_a where id_usuario = 'T8'")
