@@ -11,7 +11,7 @@ Public Class frm_rel_preco_zerado_mostra
         ''IMPRESSAO DO RELATORIO
         ''************************************************************************************************
 
-        rpt_valor_zerado1.RecordSelectionFormula = "{produto1.descricao} >= '" & Replace(frm_rel_preco_zerado.cmb_produto_inicial.Text, "'", "''") & "' and {produto1.descricao} <= '" & Replace(frm_rel_preco_zerado.cmb_produto_final.Text, "'", "''") & "' and {produto1.familia} >= '" & Replace(frm_rel_preco_zerado.txt_familia_inicial.Text, "'", "''") & "' and {produto1.familia} <= '" & Replace(frm_rel_preco_zerado.txt_familia_final.Text, "'", "''") & "'"
+        rpt_valor_zerado1.RecordSelectionFormula = "{produto1.descricao} >= '" & Replace(frm_rel_preco_zerado.cmb_produto_inicial.Text, "'", "''") & "'" & If(frm_rel_preco_zerado.cmb_produto_final.Text = "", "", " and {produto1.descricao} <= '" & Replace(frm_rel_preco_zerado.cmb_produto_final.Text, "'", "''") & "'") & " and {produto1.familia} >= '" & Replace(frm_rel_preco_zerado.txt_familia_inicial.Text, "'", "''") & "'" & If(frm_rel_preco_zerado.txt_familia_final.Text = "", "", " and {produto1.familia} <= '" & Replace(frm_rel_preco_zerado.txt_familia_final.Text, "'", "''") & "'")
 
         relatorio.ReportSource = rpt_valor_zerado1
         relatorio.Refresh()
