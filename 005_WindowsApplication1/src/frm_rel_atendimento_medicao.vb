@@ -12,9 +12,12 @@ Public Class frm_rel_atendimento_medicao
     End Sub
 
     ''' <summary>
-    ''' MdiParent is set before Show so the report view opens inside frm_menu.
+    ''' MdiParent is set before Show so the report view opens inside frm_menu. An open view is
+    ''' disposed first (Close leaves Mono to bring this screen back over the new one), so a new one
+    ''' loads the current filters.
     ''' </summary>
     Private Sub Rotina_Gerar()
+        frm_rel_atendimento_medicao_mostra.Dispose()
         frm_rel_atendimento_medicao_mostra.MdiParent = frm_menu
         frm_rel_atendimento_medicao_mostra.Show()
     End Sub
