@@ -1,7 +1,7 @@
 Public Class frm_rel_cad_venda
 
     Private Sub frm_rel_cad_venda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        On Error Resume Next
+        Try
 
         ' Doubling single quotes keeps the ids inside Crystal's quoted string literals.
         rpt_venda1.RecordSelectionFormula = "{venda_a1.id_venda} = '" & Replace(vPesquisa0, "'", "''") & "' and {empresa1.id_empresa} = '" & Replace(frm_menu.TXT_ID_EMPRESA.Text, "'", "''") & "' and {venda_b1.id_empresa} = '" & Replace(frm_menu.TXT_ID_EMPRESA.Text, "'", "''") & "'"
@@ -10,6 +10,9 @@ Public Class frm_rel_cad_venda
 
         ' Runs after the filter is set, so the PDF at vPesquisa1 holds the same sale.
         rpt_venda1.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, vPesquisa1)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
 
     End Sub
 
