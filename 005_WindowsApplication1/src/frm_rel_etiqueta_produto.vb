@@ -122,6 +122,7 @@ Public Class frm_rel_etiqueta_produto
                 tb.MoveNext()
             Loop
         End If
+        tb.Close()
 
     End Sub
 
@@ -158,7 +159,7 @@ Public Class frm_rel_etiqueta_produto
                         dr = New DataGridViewRow
                         dr.CreateCells(dbg_filtragem)
                         dr.Cells(0).Value = tb.Fields("id_produto").Value
-                        If tb.Fields("codigo_barras").Value <> "" Then
+                        If Not IsDBNull(tb.Fields("codigo_barras").Value) AndAlso tb.Fields("codigo_barras").Value <> "" Then
                             ' If a product has no barcode, its id is used in the asterisk-wrapped
                             ' code instead.
                             dr.Cells(1).Value = "*" & tb.Fields("codigo_barras").Value & "*"
@@ -171,12 +172,12 @@ Public Class frm_rel_etiqueta_produto
                         ' edit the quantity in the grid.
                         dr.Cells(3).Value = "1"
                         dr.Cells(4).Value = tb.Fields("valor_varejo").Value
-                        On Error Resume Next
                         dbg_filtragem.Rows.Add(dr)
 
                         tb.MoveNext()
                     Loop
                 End If
+                tb.Close()
             Else
                 MsgBox("Informe o produto final.", vbInformation + vbOKOnly, "Informação.")
                 cmb_produto_final.Focus()
