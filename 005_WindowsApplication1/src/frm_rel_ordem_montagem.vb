@@ -29,7 +29,8 @@ Public Class frm_rel_ordem_montagem
         If e.KeyCode = Keys.F4 Then
 
             ' F4 opens the report but leaves this form open, while the Gerar button also closes
-            ' it.
+            ' it. An open view is disposed first, so a new one loads the current filters.
+            My.Forms.frm_rel_ordem_montagem_mostra.Dispose()
             My.Forms.frm_rel_ordem_montagem_mostra.MdiParent = My.Forms.frm_menu
             My.Forms.frm_rel_ordem_montagem_mostra.Show()
 
@@ -53,6 +54,7 @@ Public Class frm_rel_ordem_montagem
     End Sub
 
     Private Sub bt_gerar_Click(sender As Object, e As EventArgs) Handles bt_gerar.Click
+        My.Forms.frm_rel_ordem_montagem_mostra.Dispose()
         My.Forms.frm_rel_ordem_montagem_mostra.MdiParent = My.Forms.frm_menu
         My.Forms.frm_rel_ordem_montagem_mostra.Show()
 
