@@ -29,6 +29,7 @@ Public Class frm_rel_ordem_servico
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
@@ -84,7 +85,9 @@ Public Class frm_rel_ordem_servico
             cmb_status.Text = "Todos"
         End If
 
-        ' The viewer opens inside the main window; this filter form then closes.
+        ' The viewer opens inside the main window; this filter form then closes. An open viewer
+        ' is disposed first, so a new one loads the current filters.
+        frm_rel_ordem_servico_mostra.Dispose()
         frm_rel_ordem_servico_mostra.MdiParent = frm_menu
 
         frm_rel_ordem_servico_mostra.Show()
