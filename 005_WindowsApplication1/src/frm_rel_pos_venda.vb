@@ -56,9 +56,15 @@ Public Class frm_rel_pos_venda
         If txt_empresa_final.Text = "" Then
             txt_empresa_final.Text = "999"
         End If
+        ' Padded here too, for a box that never lost focus before F4.
+        txt_id_venda_inicial.Text = txt_id_venda_inicial.Text.PadLeft(9, "0")
+        txt_id_venda_final.Text = txt_id_venda_final.Text.PadLeft(9, "0")
+        txt_empresa_inicial.Text = txt_empresa_inicial.Text.PadLeft(3, "0")
+        txt_empresa_final.Text = txt_empresa_final.Text.PadLeft(3, "0")
         ' The client lists are DropDownList, so Text is empty only when nothing is picked.
         If cmb_cliente_inicial.Text <> "" Then
             If cmb_cliente_final.Text <> "" Then
+                frm_rel_pos_venda_mostra.Dispose()
                 frm_rel_pos_venda_mostra.MdiParent = frm_menu
                 frm_rel_pos_venda_mostra.Show()
             Else
