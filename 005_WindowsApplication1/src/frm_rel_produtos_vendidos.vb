@@ -59,7 +59,9 @@ Public Class frm_rel_produtos_vendidos
             Exit Sub
         End If
 
-        ' The report form reads this form's fields on Load, so keep this form open.
+        ' The report form reads this form's fields on Load, so keep this form open. An open
+        ' report form is disposed first, so a new one loads the current choice.
+        frm_rel_produtos_vendidos_mostra.Dispose()
         frm_rel_produtos_vendidos_mostra.MdiParent = frm_menu
         frm_rel_produtos_vendidos_mostra.Show()
 
