@@ -8,11 +8,6 @@ Public Class frm_rel_propaganda
 
     End Sub
     Private Sub Montar_Relatorio()
-        ' Nothing is built while both service-date pickers hold the same value, and the comparison
-        ' includes the time of day.
-        If (dt_data_inicial.Value = dt_data_final.Value) Then
-            Exit Sub
-        End If
         ' All four bounds are inclusive, and a record must fall in both the service-date and
         ' sale-date ranges. Format gives year,month,day arguments for Crystal's date().
         rpt_investimento_propaganda1.RecordSelectionFormula = "{atendimento1.data_emissao} >= date(" & Format(dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") and {atendimento1.data_emissao} <= date(" & Format(dt_data_final.Value, "yyyy,MM,dd").ToString & ") and {atendimento1.data_venda} >= date(" & Format(dt_data_venda_inicial.Value, "yyyy,MM,dd").ToString & ") and {atendimento1.data_venda} <= date(" & Format(dt_data_venda_final.Value, "yyyy,MM,dd").ToString & ") "
@@ -30,6 +25,7 @@ Public Class frm_rel_propaganda
     End Sub
 
     Private Sub frm_rel_propaganda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.KeyPreview = True
 
     End Sub
 
