@@ -137,17 +137,28 @@ Public Class frm_rel_receitas_despesas
         If txt_ccusto_final.Text = "" Then
             txt_ccusto_final.Text = "999999"
         End If
+        ' An empty current-account combo takes the first or last loaded id.
+        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
+            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
+        End If
+        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
+            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
+        End If
         ' The zero-sum report takes precedence; the chart checkbox is only read when the zero-sum
         ' box is unchecked.
         If chk_somatoria_zerada.Checked = True Then
-            ' These report forms are default instances shown as MDI children of frm_menu.
+            ' These report forms are default instances shown as MDI children of frm_menu; an open one
+            ' is disposed first, so a new one loads the current filters.
+            frm_rel_receitas_despesas_sem_soma_mostra.Dispose()
             frm_rel_receitas_despesas_sem_soma_mostra.MdiParent = frm_menu
             frm_rel_receitas_despesas_sem_soma_mostra.Show()
         Else
             If chk_grafico_completo.Checked = True Then
+                frm_rel_receitas_despesas_grafico_mostra.Dispose()
                 frm_rel_receitas_despesas_grafico_mostra.MdiParent = frm_menu
                 frm_rel_receitas_despesas_grafico_mostra.Show()
             Else
+                frm_rel_receitas_despesas_mostra.Dispose()
                 frm_rel_receitas_despesas_mostra.MdiParent = frm_menu
                 frm_rel_receitas_despesas_mostra.Show()
             End If
@@ -259,8 +270,7 @@ Public Class frm_rel_receitas_despesas
             End If
         End If
 
-        ' With no matching rows the grid is cleared, but the three totals boxes keep whatever they
-        ' showed before.
+        ' With no matching rows the grid is cleared and the three totals boxes show 0.00.
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While Not TB.EOF
@@ -268,10 +278,9 @@ Public Class frm_rel_receitas_despesas
                 ' Both ends are inclusive, and the bounds are written year first so that text
                 ' order matches date order.
                 If TB.Fields.Item("data_lancamento").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields.Item("data_lancamento").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
-                    ' From here to the end of the procedure, any failing statement is skipped and
-                    ' the next one runs. A bad field value does not stop the loop; it only loses
-                    ' that cell or that sum.
-                    On Error Resume Next
+                    ' From here to the end of the procedure, a failing statement jumps to the
+                    ' handler below, which reports it and clears the grid and the totals.
+                    On Error GoTo Erro_Filtrar_Por_Um
                     Dim row As DataGridViewRow = New DataGridViewRow()
                     row.CreateCells(Me.dbg_resumo)
                     row.Cells(0).Value = TB.Fields.Item("id_conta_corrente").Value
@@ -280,7 +289,7 @@ Public Class frm_rel_receitas_despesas
                     row.Cells(3).Value = TB.Fields.Item("descricao_conta_contabil").Value
                     row.Cells(4).Value = Format(TB.Fields.Item("valor_credito").Value, "0.00")
                     row.Cells(5).Value = Format(TB.Fields.Item("valor_debito").Value, "0.00")
-                    row.Cells(6).Value = TB.Fields.Item("data_lancamento").Value
+                    row.Cells(6).Value = Format(vSoma1 + TB.Fields.Item("valor_credito").Value - vSoma2 - TB.Fields.Item("Valor_debito").Value, "0.00")
                     Me.dbg_resumo.Rows.Add(row)
                     ' Only rows inside the date range reach the sums, so the totals always match
                     ' the rows in the grid.
@@ -289,13 +298,21 @@ Public Class frm_rel_receitas_despesas
                 End If
                 TB.MoveNext()
             End While
-            ' Balance is credit minus debit. For example, credits of 150.00 and debits of 40.00
-            ' give 110.00; debits of 200.00 give -50.00.
-            vSoma_Total = vSoma1 - vSoma2
-            txt_vsoma1.Text = Format$(vSoma1, "0.00")
-            txt_vsoma2.Text = Format$(vSoma2, "0.00")
-            txt_vsoma_total.Text = Format$(vSoma_Total, "0.00")
         End If
+        ' Balance is credit minus debit. For example, credits of 150.00 and debits of 40.00
+        ' give 110.00; debits of 200.00 give -50.00.
+        vSoma_Total = vSoma1 - vSoma2
+        txt_vsoma1.Text = Format$(vSoma1, "0.00")
+        txt_vsoma2.Text = Format$(vSoma2, "0.00")
+        txt_vsoma_total.Text = Format$(vSoma_Total, "0.00")
+        TB.Close()
+        Exit Sub
+Erro_Filtrar_Por_Um:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        dbg_resumo.Rows.Clear()
+        txt_vsoma1.Text = ""
+        txt_vsoma2.Text = ""
+        txt_vsoma_total.Text = ""
         TB.Close()
     End Sub
     Private Sub Rotina_Filtrar()
@@ -323,23 +340,29 @@ Public Class frm_rel_receitas_despesas
             txt_ccusto_final.Text = "999999"
         End If
 
+        ' An empty current-account combo takes the first or last loaded id.
+        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
+            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
+        End If
+        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
+            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
+        End If
+
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Every bound is compared as quoted text, so the six-digit padding keeps these ranges in
         ' numeric order. cmb_filtrar goes in without Texto_Sql; its drop-down list limits it to
         ' Sim, Nao or nothing.
         TB.Open("Select * from movimento_conta_corrente where id_historico_conta >= '" & Texto_Sql(txt_id_historico_inicial.Text) & "' and id_historico_conta <= '" & Texto_Sql(txt_id_historico_final.Text) & "' and id_conta_contabil >= '" & Texto_Sql(txt_id_conta_contabil_inicial.Text) & "' and id_conta_contabil <= '" & Texto_Sql(txt_id_conta_contabil_final.Text) & "' and id_conta_corrente >= '" & Texto_Sql(cmb_id_conta_corrente_inicial.Text) & "' and id_conta_corrente <= '" & Texto_Sql(cmb_id_conta_corrente_final.Text) & "' and somar_balancete = '" & cmb_filtrar.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        ' With no matching rows the grid is cleared, but the totals boxes keep their previous
-        ' text.
+        ' With no matching rows the grid is cleared and the totals boxes show 0.00.
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While Not TB.EOF
                 ' Both date bounds are inclusive and written year first, so the date test gives
                 ' the same result as in rotina_filtrar_por_um.
                 If TB.Fields.Item("data_lancamento").Value >= Format(dt_data_inicial.Value, "yyyy/MM/dd") And TB.Fields.Item("data_lancamento").Value <= Format(dt_data_final.Value, "yyyy/MM/dd") Then
-                    ' Any error after this point is skipped statement by statement, so one bad row
-                    ' cannot end the loop early.
-                    On Error Resume Next
+                    ' A failing statement after this point jumps to the handler below.
+                    On Error GoTo Erro_Filtrar
                     Dim row As DataGridViewRow = New DataGridViewRow()
                     row.CreateCells(Me.dbg_resumo)
                     row.Cells(0).Value = TB.Fields.Item("id_conta_corrente").Value
@@ -348,18 +371,26 @@ Public Class frm_rel_receitas_despesas
                     row.Cells(3).Value = TB.Fields.Item("descricao_conta_contabil").Value
                     row.Cells(4).Value = Format(TB.Fields.Item("valor_credito").Value, "0.00")
                     row.Cells(5).Value = Format(TB.Fields.Item("valor_debito").Value, "0.00")
-                    row.Cells(6).Value = TB.Fields.Item("data_lancamento").Value
+                    row.Cells(6).Value = Format(vSoma1 + TB.Fields.Item("valor_credito").Value - vSoma2 - TB.Fields.Item("Valor_debito").Value, "0.00")
                     Me.dbg_resumo.Rows.Add(row)
                     vSoma1 = vSoma1 + TB.Fields.Item("valor_credito").Value
                     vSoma2 = vSoma2 + TB.Fields.Item("Valor_debito").Value
                 End If
                 TB.MoveNext()
             End While
-            vSoma_Total = vSoma1 - vSoma2
-            txt_vsoma1.Text = Format$(vSoma1, "0.00")
-            txt_vsoma2.Text = Format$(vSoma2, "0.00")
-            txt_vsoma_total.Text = Format$(vSoma_Total, "0.00")
         End If
+        vSoma_Total = vSoma1 - vSoma2
+        txt_vsoma1.Text = Format$(vSoma1, "0.00")
+        txt_vsoma2.Text = Format$(vSoma2, "0.00")
+        txt_vsoma_total.Text = Format$(vSoma_Total, "0.00")
+        TB.Close()
+        Exit Sub
+Erro_Filtrar:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        dbg_resumo.Rows.Clear()
+        txt_vsoma1.Text = ""
+        txt_vsoma2.Text = ""
+        txt_vsoma_total.Text = ""
         TB.Close()
     End Sub
 
