@@ -132,9 +132,11 @@ Public Class frm_rel_recibo_entrega
 
                     Next
                     Call procurando_celular_cliente()
+                    frm_rel_recibo_entrega_venda_mostra.Close()
                     frm_rel_recibo_entrega_venda_mostra.Show()
                 ElseIf opt_pela_compra.Checked = True Then
                     Call procurando_celular_cliente()
+                    frm_rel_recibo_entrega_compra_mostra.Close()
                     frm_rel_recibo_entrega_compra_mostra.Show()
                 End If
 
@@ -168,7 +170,7 @@ Public Class frm_rel_recibo_entrega
             If TBPesq.RecordCount > 0 Then
                 TBPesq.MoveFirst()
 
-                If TBPesq.Fields("celular").Value <> "" Then
+                If Not IsDBNull(TBPesq.Fields("celular").Value) AndAlso TBPesq.Fields("celular").Value <> "" Then
                     vPesquisa3 = TBPesq.Fields("celular").Value
                     Call enviar_sms_entrega()
                 End If
