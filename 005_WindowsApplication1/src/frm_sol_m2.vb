@@ -63,10 +63,10 @@ Public Class frm_sol_m2
 
         ' Checks run in order medida 1, medida 2, then quantity, and only the first failure is
         ' reported. Focus moves back only for the two measures.
-        If CDbl(txt_medida_1.Text) > 0 Then
-            If CDbl(txt_medida_2.Text) > 0 Then
+        If txt_medida_1.Text <> "" AndAlso CDbl(txt_medida_1.Text) > 0 Then
+            If txt_medida_2.Text <> "" AndAlso CDbl(txt_medida_2.Text) > 0 Then
 
-                If CDbl(txt_quantidade.Text) > 0 Then
+                If txt_quantidade.Text <> "" AndAlso CDbl(txt_quantidade.Text) > 0 Then
                     ' Total is medida 1 times medida 2 times the piece count, kept to three
                     ' decimals; for example 2.5 x 1.2 x 3 gives 9.000.
                     txt_medida_total.Text = Format((CDbl(txt_medida_1.Text) * CDbl(txt_medida_2.Text) * CDbl(txt_quantidade.Text)), "###0.000").ToString
