@@ -81,6 +81,70 @@ Public Class Relatorios
     End Sub
 
     <Fact>
+    Public Sub Comissao_Fixa_Usa_A_Taxa_De_Cada_Vendedor()
+        Conexao.Execute("delete from venda_a where id_usuario in ('T8', 'T9')")
+        Conexao.Execute("delete from usuario where id_usuario in ('T8', 'T9')")
+        Conexao.Execute("insert into usuario (id_usuario, nome, comissao) values ('T8', 'VENDEDOR T8', 5), ('T9', 'VENDEDOR T9', 2)")
+        Conexao.Execute("insert into venda_a (id_venda, data_venda, id_usuario, id_ccusto, total_geral, valor_entrada, coeficiente_cp, corrigir_valor) values ('T8V1', '2024-05-10', 'T8', '000001', 1000, 0, 1, 1000), ('T9V1', '2024-05-11', 'T9', '000001', 500, 0, 1, 500)")
+        Dim f = Forms.frm_rel_comissao
+        f.Show()
+        f.txt_vendedor_inicial.Text = "T8"
+        f.txt_vendedor_final.Text = "T9"
+        f.dt_data_inicial.Value = #5/1/2024#
+        f.dt_data_final.Value = #5/31/2024#
+        f.opt_fixo_usuario_venda.Checked = True
+        f.bt_gerar.PerformClick()
+        f.Close()
+        Assert.Equal(50.0, CDbl(Ler("valor_comissao", "rel_comissao where id_venda = 'T8V1'")))
+        Assert.Equal(10.0, CDbl(Ler("valor_comissao", "rel_comissao where id_venda = 'T9V1'")))
+        Conexao.Execute("delete from venda_a where id_usuario = 'T9'")
+        Conexao.Execute("delete from usuario where id_usuario = 'T9'")
+    End Sub
+
+    <Fact>
+    Public Sub Relatorio_Gerado_De_Novo_Usa_Os_Novos_Filtros()
+        Dim f = Forms.frm_rel_fornecedor
+        f.Show()
+        f.cmb_fornecedor_inicial.Text = "A"
+        f.cmb_fornecedor_final.Text = "B"
+        f.bt_gerar.PerformClick()
+        f.cmb_fornecedor_inicial.Text = "C"
+        f.cmb_fornecedor_final.Text = "D"
+        f.bt_gerar.PerformClick()
+        Assert.Contains("{fornecedor1.razao_social} >= 'C' and {fornecedor1.razao_social} <= 'D'", Visor(Forms.frm_rel_fornecedor_mostra))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Estoque_A_Faturar_Com_Os_Fins_Em_Branco_Nao_Fecha_A_Faixa()
+        Dim f = Forms.frm_rel_estoque
+        f.Show()
+        f.opt_nao_contabil.Checked = True
+        f.bt_gerar.PerformClick()
+        Dim t As String = Visor(Forms.frm_rel_estoque_faturar)
+        f.Close()
+        Assert.Contains("{produto1.descricao} >= '' and {produto1.familia} >= ''", t)
+        Assert.DoesNotContain("<= ''", t)
+    End Sub
+
+    <Fact>
+    Public Sub Receitas_E_Despesas_Filtra_Todas_As_Contas_E_Mostra_O_Saldo()
+        Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'T8CC'")
+        Conexao.Execute("delete from conta_corrente where id_conta = 'T8CC'")
+        Conexao.Execute("insert into conta_corrente (id_conta, nome_titular) values ('T8CC', 'TITULAR T8')")
+        Conexao.Execute("insert into movimento_conta_corrente (id_conta_corrente, data_lancamento, valor_credito, valor_debito, somar_balancete, id_historico_conta, id_conta_contabil) values ('T8CC', '2037-03-02', 150, 0, 'Sim', '000001', '000001'), ('T8CC', '2037-03-03', 0, 40, 'Sim', '000001', '000001')")
+        Dim f = Forms.frm_rel_receitas_despesas
+        f.Show()
+        f.dt_data_inicial.Value = #3/2/2037#
+        f.dt_data_final.Value = #3/3/2037#
+        f.cmb_filtrar.Text = "Sim"
+        f.bt_apresentar.PerformClick()
+        Assert.Equal({"150,00", "110,00"}, f.dbg_resumo.Rows.Cast(Of Windows.Forms.DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(6).Value)))
+        Assert.Equal("110,00", f.txt_vsoma_total.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Fluxo_De_Caixa_Grava_Os_Dias_E_Abre_O_Relatorio()
         Conexao.Execute("delete from ct_rec where id_titulo = 'T8'")
         Conexao.Execute("insert into ct_rec (id_titulo, id_parcela, id_empresa, status, data_vencimento, valor_total) values ('T8', '001', '001', 'Aberto', '2031-07-02', 123.45)")
