@@ -312,8 +312,8 @@ Partial Public Class frm_agenda
                 ' The typed amount is stored in valor_custo, while the room list shows
                 ' valor_revisado.
                 sql = "update venda_b set valor_custo = ? where id_interno = '" & CInt(TxtIdInterno.Text) & "'"
-                ' The decimal comma is replaced by a point, so "150,75" is sent as "150.75".
-                Criar_Comando(sql, Replace(TxtValorRevisado.Text, ",", ".")).Execute()
+                ' The amount is sent with a point as decimal separator, so "150,75" is sent as "150.75".
+                Criar_Comando(sql, CDbl(TxtValorRevisado.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)).Execute()
                 TxtIdInterno.Text = ""
                 TxtValorRevisado.Text = "0,00"
                 ' Moving focus back raises TxtIdInterno_GotFocus, which reloads the room list for
