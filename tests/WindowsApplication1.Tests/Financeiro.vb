@@ -32,7 +32,8 @@ Partial Public Class Financeiro
                        "conta_corrente where id_conta = 'J3CONTA'", "historico_conta where id_historico_conta like 'J3H_'",
                        "conta_contabil where id_conta_contabil = 'J3K'", "ct_rec where id_titulo like '%J3%'", "ct_pag where id_titulo like '%J3%'",
                        "movimento_conta_corrente where id_conta_corrente = 'J3CONTA'", "permuta where id_permuta like '%J3%'",
-                       "cheques_devolvidos where cnpj like '%J3'", "venda_a where id_venda like '%J3%'", "acompanhamento where id_venda like '%J3%'"}
+                       "cheques_devolvidos where cnpj like '%J3'", "venda_a where id_venda like '%J3%'", "acompanhamento where id_venda like '%J3%'",
+                       "requisicao_compra_b where id_venda like '%J3%'", "anotacao where id_venda like '%J3%'"}
             Conexao.Execute("delete from " & s)
         Next
     End Sub

@@ -172,6 +172,28 @@ Partial Public Class Financeiro
         End Using
     End Sub
 
+    ''' <summary>A title answered on the financial agenda, then "Produto comprado" with no requisition picked: no requisition is marked bought and no note is logged.</summary>
+    <Fact>
+    Public Sub Agenda_Financeira_Produto_Comprado_Sem_Requisicao_Nao_Marca_Nada()
+        Titulo("ct_pag", "0000J3016", "001", "2031-07-10", 90)
+        Conexao.Execute("insert into requisicao_compra_b (id_ambiente, id_venda, produto_comprado, descricao) values ('6', '0000J3RQ', 'Nao', 'REQUISICAO J3')")
+        Using d As New Dialogos
+            Forms.frm_menu.Close()
+            vTipo_Agenda = "Financeiro"
+            Forms.frm_menu.Show()
+            vTipo_Agenda = ""
+            Dim a = Forms.frm_agenda_financeiro
+            a.Dt_Data_Inicial.Value = #7/9/2031#
+            a.Dt_Data_Final.Value = #7/11/2031#
+            a.Button1.PerformClick()
+            Clicar(a.dbg_agenda, "CellContentDoubleClick", 0, Array.IndexOf(Coluna(a.dbg_agenda, 0), "0000J3016"))
+            a.bt_produto_comprado.PerformClick()
+            Assert.Equal("Nao", Ler("produto_comprado", "requisicao_compra_b where id_venda = '0000J3RQ'"))
+            Assert.Null(Ler("1", "anotacao where id_venda = 'J3F001'"))
+            a.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Pesquisa_Titulos_Da_Agenda_Pela_Data()
         Titulo("ct_rec", "0000J3015", "001", "2031-07-17", 33)

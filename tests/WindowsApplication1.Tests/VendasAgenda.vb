@@ -154,6 +154,23 @@ Public Class VendasAgenda
         End Using
     End Sub
 
+    ''' <summary>The supplier of a sold product changed as the management screen opens it: a name that no supplier has is refused, and the product keeps its supplier.</summary>
+    <Fact>
+    Public Sub Ajustar_Fornecedor_Com_Nome_Desconhecido_Nao_Grava()
+        Conexao.Execute("insert into venda_b (id_venda, id_cliente, descricao_produto, id_familia) values ('990000905', '990204', 'ARMARIO J2', '9901')")
+        Dim id As String = Valor("select id_interno v from venda_b where id_venda = '990000905'").ToString
+        Using d As New Dialogos
+            Dim f = Forms.FrmVendaAjustarFornecedor
+            f.Show()
+            f.lbl_id_interno.Text = id
+            Digitar(f.cmb_fornecedor, "FAMILIA J2")
+            Assert.Equal("9902", f.txt_fornecedor.Text)
+            Digitar(f.cmb_fornecedor, "FAMILIA SEM CADASTRO J2")
+            f.Button1.PerformClick()
+            Assert.Equal("9901", Valor("select id_familia v from venda_b where id_interno = " & id))
+        End Using
+    End Sub
+
     ''' <summary>A new visit registered on the sales screen for the salesperson chosen by name, then marked lost with its reason.</summary>
     <Fact>
     Public Sub Vender_Registra_Atendimento_E_O_Marca_Perdido()
