@@ -34,8 +34,8 @@ Public Class frm_baixa_montagem
             sql = "update montagem set erro_montador = '" & Sql_Texto(txt_erro_montador.Text) & "', erro_transporte = '" & Sql_Texto(txt_erro_transporte.Text) & "', erro_projeto = '" & Sql_Texto(txt_erro_projeto.Text) & "', erro_fabrica = '" & Sql_Texto(txt_erro_fabrica.Text) & "', valor_bruto = '" & Sql_Texto(Replace(txt_valor_bruto.Text, ",", ".")) & "', valor_liquido = '" & Sql_Texto(Replace(txt_valor_liquido.Text, ",", ".")) & "', comissao = '" & Sql_Texto(Replace(txt_valor_comissao.Text, ",", ".")) & "', pago_comissao = 'Nao', observacao_termino = '" & Sql_Texto(txt_observacao_termino.Text) & "', data_termino_montagem = '" & Format(dt_termino_montagem.Value, "yyyy-MM-dd") & "', perc_comissao = '" & Sql_Texto(Replace(txt_perc_comissao.Text, ",", ".")) & "' WHERE id_montagem = '" & Sql_Texto(txt_id_montagem.Text) & "'"
             Conexao.Execute(sql)
 
-            ' This item uses dt_data_emissao, while montagem and venda_a use dt_termino_montagem.
-            sql = "update venda_b set servico_terminado = 'Sim', data_montagem_terminada = '" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "' where id_interno = '" & CInt(txt_id_interno.Text) & "'"
+            ' This item uses dt_termino_montagem, as montagem and venda_a do.
+            sql = "update venda_b set servico_terminado = 'Sim', data_montagem_terminada = '" & Format(dt_termino_montagem.Value, "yyyy-MM-dd") & "' where id_interno = '" & CInt(txt_id_interno.Text) & "'"
             Conexao.Execute(sql)
 
             ' The whole sale is closed only when the user ticks the box.
@@ -82,8 +82,17 @@ Public Class frm_baixa_montagem
                 .Open("Select * from montagem where id_montagem = '" & Sql_Texto(txt_id_montagem.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If .RecordCount > 0 Then
                     ' Once reached, this stays in effect until the sub ends, so later failures
-                    ' (null fields, the CInt conversions, division by zero) are skipped and leave
-                    ' fields unchanged instead of stopping.
+                    ' (null fields, the CInt conversions, division by zero) are skipped; the fields
+                    ' read here are cleared first, so a null one is left blank.
+                    txt_cliente.Text = ""
+                    txt_id_interno.Text = ""
+                    txt_id_venda.Text = ""
+                    txt_equipe.Text = ""
+                    txt_erro_montador.Text = ""
+                    txt_erro_transporte.Text = ""
+                    txt_erro_projeto.Text = ""
+                    txt_erro_fabrica.Text = ""
+                    txt_observacao_termino.Text = ""
                     On Error Resume Next
                     txt_cliente.Text = .Fields("nome_cliente").Value
                     ' The item field is the id_interno of the venda_b row read below.
