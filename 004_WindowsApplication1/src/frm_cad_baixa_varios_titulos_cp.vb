@@ -54,9 +54,9 @@ Public Class frm_cad_baixa_varios_titulos_cp
         TB.Open(cmd, , 2, 3)
 
         ' RecordCount is reliable here because the cursor is client-side. With no matching rows
-        ' the grid keeps whatever it showed before.
+        ' the grid is left empty.
+        dbg_cp.Rows.Clear()
         If TB.RecordCount > 0 Then
-            dbg_cp.Rows.Clear()
 
             While TB.EOF = False
 
@@ -120,9 +120,10 @@ Public Class frm_cad_baixa_varios_titulos_cp
             Exit Sub
         End If
 
-        ' With the box unchecked, any cell click marks the installment paid at once. All three
-        ' keys together pick out one installment.
+        ' With the box unchecked, a click on the Baixa cell (column 7) marks the installment paid
+        ' at once. All three keys together pick out one installment.
         If chk_exportar.Checked = False Then
+            If e.ColumnIndex <> 7 Then Exit Sub
             vPesquisa0 = dbg_cp.CurrentRow.Cells(0).Value
             vPesquisa1 = dbg_cp.CurrentRow.Cells(1).Value
             vPesquisa2 = dbg_cp.CurrentRow.Cells(2).Value
