@@ -111,9 +111,10 @@ Public Class frm_cad_baixa_varios_titulos_cr
     End Sub
 
     Private Sub dbg_cp_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_cp.CellClick
-        ' Header clicks have RowIndex -1. A click on any cell of a data row settles that row's
-        ' title and parcel.
+        ' Header clicks have RowIndex -1. Only a click on the Baixa cell (column 7) of a data row
+        ' settles that row's title and parcel.
         If e.RowIndex < 0 OrElse dbg_cp.CurrentRow Is Nothing Then Exit Sub
+        If e.ColumnIndex <> 7 Then Exit Sub
         vPesquisa0 = dbg_cp.CurrentRow.Cells(0).Value
         vPesquisa1 = dbg_cp.CurrentRow.Cells(1).Value
         sql = "update ct_rec set status = 'Pago', data_pagamento = ? where id_titulo = ? and id_parcela = ?"
