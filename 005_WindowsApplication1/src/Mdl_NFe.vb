@@ -445,9 +445,9 @@ Module Mdl_NFe
             Else
                 Select Case (Mid(CFOP, 1, 1))
                     Case Is = 7
-                    ' Between different states, first digits 7, 6 and 2 pass. For example, "6102"
+                    ' Between different states, first digits 7, 6, 3 and 2 pass. For example, "6102"
                     ' from SP to RJ passes, while "5102" is rejected with the message below.
-                    Case Is = 6, 2
+                    Case Is = 6, 2, 3
 
                     Case Else
                         vlCFOP = "Unidade federal do destinatário (" + UF_destino + ") Requer CFOP de OPERAÇÃO FORA DO ESTADO!"
@@ -476,7 +476,7 @@ Module Mdl_NFe
         NFE.Emit.xComplEnd = ""
         NFE.Emit.xBairro = "bairro"
         NFE.Emit.cMun = "3518800"
-        NFE.Emit.xMun = "guarulhos              ' nome do município"
+        NFE.Emit.xMun = "guarulhos"              ' nome do município
         NFE.Emit.UF = "SP"
         NFE.Emit.CEP = "07230260"
         NFE.Emit.cPais = "1058"
