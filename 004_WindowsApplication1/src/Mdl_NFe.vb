@@ -584,12 +584,12 @@ Module Mdl_NFe
                     Return False
                 End If
             Else
-                ' Across states only first digits 7, 6 and 2 pass. A CFOP starting with 7 is
+                ' Across states only first digits 7, 6, 3 and 2 pass. A CFOP starting with 7 is
                 ' rejected when both states are equal, because that branch accepts only 1 and 5.
                 Select Case Mid(CFOP, 1, 1)
                     Case 7
 
-                    Case 6, 2
+                    Case 6, 2, 3
                     Case Else
                         msg = "Unidade federal do destinatário (" & UF_destino _
                         & ") Requer CFOP de OPERAÇÃO FORA DO ESTADO!"
