@@ -117,7 +117,7 @@ Public Class frm_cad_banco
     End Sub
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
-        frm_pesq_banco.ShowDialog()
+        If frm_pesq_banco.Visible Then frm_pesq_banco.Activate() Else frm_pesq_banco.ShowDialog()
     End Sub
 
     Private Sub bt_salvar_Click_1(sender As Object, e As EventArgs) Handles bt_salvar.Click
