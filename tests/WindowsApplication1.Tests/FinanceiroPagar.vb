@@ -111,6 +111,24 @@ Partial Public Class Financeiro
         f.Close()
     End Sub
 
+    ''' <summary>A click on a bill's supplier name settles nothing and debits nothing; only its Baixa cell does.</summary>
+    <Fact>
+    Public Sub Baixa_De_Varios_Titulos_A_Pagar_So_Pela_Celula_Baixa()
+        Titulo("ct_pag", "0000J3018", "001", "2031-07-10", 300)
+        Forms.frm_menu.BaixaDeVáriosTítulosContasAPagarToolStripMenuItem.PerformClick()
+        Dim f = Forms.frm_cad_baixa_varios_titulos_cp
+        f.dt_data_inicial.Value = #7/1/2031#
+        f.dt_data_final.Value = #7/31/2031#
+        Digitar(f.txt_cliente_inicial, "J3F001")
+        Digitar(f.txt_cliente_final, "J3F001")
+        Digitar(f.cmb_conta_corrente, "J3CONTA")
+        f.bt_pesquisar.PerformClick()
+        Clicar(f.dbg_cp, "CellContentClick", 3, 0)
+        Assert.Equal("Aberto", Ler("status", "ct_pag where id_titulo = '0000J3018'"))
+        Assert.Equal(1000.0, Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'"))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub Pesquisa_Titulos_Do_Fornecedor()
         Titulo("ct_pag", "0000J3013", "001", "2020-07-10", 15)

@@ -75,6 +75,23 @@ Partial Public Class Financeiro
         f.Close()
     End Sub
 
+    ''' <summary>A click on a title's client name settles nothing; only its Baixa cell does.</summary>
+    <Fact>
+    Public Sub Baixa_De_Varios_Titulos_A_Receber_So_Pela_Celula_Baixa()
+        Titulo("ct_rec", "0000J3019", "001", "2031-07-10", 50)
+        Forms.frm_menu.BaixaDeVáriosTítulosContasAReceberToolStripMenuItem.PerformClick()
+        Dim f = Forms.frm_cad_baixa_varios_titulos_cr
+        f.dt_data_inicial.Value = #7/1/2031#
+        f.dt_data_final.Value = #7/31/2031#
+        Digitar(f.txt_cliente_inicial, "J3C001")
+        Digitar(f.txt_cliente_final, "J3C001")
+        f.bt_pesquisar.PerformClick()
+        Clicar(f.dbg_cp, "CellClick", 3, 0)
+        Assert.Equal("Aberto", Ler("status", "ct_rec where id_titulo = '0000J3019'"))
+        Assert.Equal({"001"}, Coluna(f.dbg_cp, 1))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub Liberacao_Financeira_Da_Venda()
         Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social, total_geral, id_empresa, cheque_pre_recebido, id_fp, descricao_fp) values ('00000J3V1', 'J3C001', 'CLIENTE J3', 1500, '903', 'Nao', 'J3FP', 'FORMA J3')")

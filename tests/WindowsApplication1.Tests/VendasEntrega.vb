@@ -72,6 +72,23 @@ Public Class VendasEntrega
         Assert.Equal(0, Valor("select count(*) v from montagem where id_venda = '990000903'"))
     End Sub
 
+    ''' <summary>Closing an assembly writes the chosen end date, not the emission date, to the sale's item.</summary>
+    <Fact>
+    Public Sub Baixa_Da_Montagem_Grava_No_Item_A_Data_De_Termino()
+        Conexao.Execute("insert into montagem (id_montagem, id_venda, item, nome_cliente, valor_bruto, valor_liquido) values ('000990009', '990000903', '" & Item & "', 'CLIENTE MONTAGEM J2', 1000, 800)")
+        Using New Dialogos
+            Dim b As New frm_baixa_montagem
+            b.Show()
+            Digitar(b.txt_id_montagem, "990009")
+            Digitar(b.cmb_equipe_1, "J2M")
+            b.dt_termino_montagem.Value = #3/20/2031#
+            b.dt_termino_montagem.Checked = True
+            b.bt_baixar.PerformClick()
+            b.Close()
+        End Using
+        Assert.Equal(#3/20/2031#, Valor("select data_montagem_terminada v from venda_b where id_interno = '" & Item & "'"))
+    End Sub
+
     ''' <summary>The delivery receipt of a sale: the items marked delivered are written so, an unplanned one ends its service, the real delivery date goes to the follow-up.</summary>
     <Fact>
     Public Sub Recibo_De_Entrega_Marca_Os_Itens_Entregues()
