@@ -178,11 +178,16 @@ Public Class Recordset
         Using c As MySqlCommand = cmd.ToMySql(), r As MySqlDataReader = c.ExecuteReader()
             For i As Integer = 0 To r.FieldCount - 1
                 Dim n As String = r.GetName(i)
-                Table.Columns.Add(If(Table.Columns.Contains(n), n & "_" & i, n), r.GetFieldType(i))
+                ' A TIME column comes as ADODB gives it: a Date on 30/12/1899 with that time of day.
+                Dim t As Type = r.GetFieldType(i)
+                Table.Columns.Add(If(Table.Columns.Contains(n), n & "_" & i, n), If(t Is GetType(TimeSpan), GetType(Date), t))
             Next
             Dim v(r.FieldCount - 1) As Object
             Do While r.Read()
                 r.GetValues(v)
+                For i As Integer = 0 To v.Length - 1
+                    If TypeOf v(i) Is TimeSpan Then v(i) = New Date(1899, 12, 30).Add(CType(v(i), TimeSpan))
+                Next
                 Table.Rows.Add(v)
             Loop
         End Using
