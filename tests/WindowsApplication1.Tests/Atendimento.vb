@@ -64,7 +64,7 @@ Public Class Atendimento
     <Fact>
     Public Sub Historico_Do_Atendimento_E_Checklist()
         Conexao.Execute("insert into atendimento (id_atendimento, id_usuario, nome_cliente, status) values ('990299', 'J2A', 'CLIENTE ATENDIDO J2', 'Aberto')")
-        Conexao.Execute("insert into historico_atendimento (id_atendimento, data_lancamento, comentario) values ('990299', '2031-01-02', 'Início atendimento.')")
+        Conexao.Execute("insert into historico_atendimento (id_atendimento, data_lancamento, comentario, hora) values ('990299', '2031-01-02', 'Início atendimento.', '14:30:00')")
         Using d As New Dialogos
             Forms.frm_menu.Show()
             Forms.frm_menu.AtendimentoToolStripMenuItem.PerformClick()
@@ -73,6 +73,7 @@ Public Class Atendimento
             f.bt_acompanhamento.PerformClick()
             Dim h = Forms.frm_pesq_hist_atendimento
             Assert.Equal("Início atendimento.", h.dtg_historico.Rows(0).Cells(1).Value)
+            Assert.Equal("14:30", h.dtg_historico.Rows(0).Cells(4).Value)
             h.rtb_comentario.Text = "LIGAR PARA MARCAR MEDICAO"
             h.dt_ligar_novamente_em.Value = Today
             h.bt_salvar.PerformClick()
