@@ -150,12 +150,7 @@ Public Class frm_rel_receitas_despesas
         If txt_ccusto_final.Text = "" Then
             txt_ccusto_final.Text = "999999"
         End If
-        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
-            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
-        End If
-        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
-            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
-        End If
+        Contas_Correntes_Padrao()
 
 
         ' The checkbox only picks which of the two report forms is shown.
@@ -387,12 +382,7 @@ Erro_Filtrar_Por_Um:
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
-            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
-        End If
-        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
-            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
-        End If
+        Contas_Correntes_Padrao()
 
         ' The seven values bind in the order of the "?" marks. An empty current-account combo
         ' takes the first or last loaded id.
@@ -485,6 +475,16 @@ Erro_Filtrar:
             cmb_historico_conta.Text = ""
             cmb_conta_contabil.Text = ""
             Call rotina_filtrar_por_um()
+        End If
+    End Sub
+
+    ''' <summary>An empty current-account combo takes the first or last loaded id.</summary>
+    Private Sub Contas_Correntes_Padrao()
+        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
+            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
+        End If
+        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
+            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
         End If
     End Sub
 End Class

@@ -137,13 +137,7 @@ Public Class frm_rel_receitas_despesas
         If txt_ccusto_final.Text = "" Then
             txt_ccusto_final.Text = "999999"
         End If
-        ' An empty current-account combo takes the first or last loaded id.
-        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
-            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
-        End If
-        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
-            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
-        End If
+        Contas_Correntes_Padrao()
         ' The zero-sum report takes precedence; the chart checkbox is only read when the zero-sum
         ' box is unchecked.
         If chk_somatoria_zerada.Checked = True Then
@@ -340,13 +334,7 @@ Erro_Filtrar_Por_Um:
             txt_ccusto_final.Text = "999999"
         End If
 
-        ' An empty current-account combo takes the first or last loaded id.
-        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
-            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
-        End If
-        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
-            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
-        End If
+        Contas_Correntes_Padrao()
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -429,6 +417,16 @@ Erro_Filtrar:
             cmb_historico_conta.Text = ""
             cmb_conta_contabil.Text = ""
             Call rotina_filtrar_por_um()
+        End If
+    End Sub
+
+    ''' <summary>An empty current-account combo takes the first or last loaded id.</summary>
+    Private Sub Contas_Correntes_Padrao()
+        If cmb_id_conta_corrente_inicial.Text = "" AndAlso cmb_id_conta_corrente_inicial.Items.Count > 0 Then
+            cmb_id_conta_corrente_inicial.Text = cmb_id_conta_corrente_inicial.Items(0).ToString()
+        End If
+        If cmb_id_conta_corrente_final.Text = "" AndAlso cmb_id_conta_corrente_final.Items.Count > 0 Then
+            cmb_id_conta_corrente_final.Text = cmb_id_conta_corrente_final.Items(cmb_id_conta_corrente_final.Items.Count - 1).ToString()
         End If
     End Sub
 End Class
