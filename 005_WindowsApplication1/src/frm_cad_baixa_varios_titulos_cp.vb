@@ -205,7 +205,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
                         TBPesq.MoveFirst()
                         ' The movement and the debit happen only when the bill has both a history
                         ' id and an accounting account id.
-                        If Texto_Sql(TBPesq.Fields("id_historico_conta").Value) <> "" And Texto_Sql(TBPesq.Fields("id_conta_contabil").Value) <> "" Then
+                        If Convert.ToString(TBPesq.Fields("id_historico_conta").Value) <> "" And Convert.ToString(TBPesq.Fields("id_conta_contabil").Value) <> "" Then
                             '---CALCULAR O SALDO FINAL DA CONTA CORRENTE---
                             vsaldo_final = vSaldo_atual - TBPesq.Fields("valor_total").Value
                             ' The movement records the balance before and after, then the account
