@@ -35,8 +35,9 @@ Public Class frm_rel_arquiteto
     Private Sub Rotina_Gerar()
         If cmb_arquiteto_inicial.Text <> "" Then
             If cmb_arquiteto_final.Text <> "" Then
-                ' A fresh report window runs its Load again and so takes the new name range.
-                frm_rel_arquiteto_mostra.Close()
+                ' A fresh report window runs its Load again and so takes the new name range. The open
+                ' one is disposed, not closed: Close leaves Mono to bring this screen back over the new one.
+                frm_rel_arquiteto_mostra.Dispose()
                 frm_rel_arquiteto_mostra.MdiParent = frm_menu
                 frm_rel_arquiteto_mostra.Show()
             Else
