@@ -79,6 +79,8 @@ Public Class frm_cad_historico_conta
                 Rotina_Limpar()
                 MsgBox("Registro excluído com sucesso.", vbInformation, "Informação.")
             Else
+                ' Cleared first: the message box takes the focus, and the code box's lookup would repeat the message.
+                txt_id_historico.Text = ""
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
             End If
             txt_id_historico.Focus()
@@ -154,6 +156,7 @@ Public Class frm_cad_historico_conta
             If CInt(afetados) > 0 Then
                 Rotina_Limpar()
             Else
+                txt_id_historico.Text = ""
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
                 txt_id_historico.Focus()
             End If
