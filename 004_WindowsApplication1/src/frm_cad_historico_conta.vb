@@ -93,6 +93,8 @@ Public Class frm_cad_historico_conta
                 Call Rotina_Limpar()
                 MsgBox("Registro excluído com sucesso.", MsgBoxStyle.Information, "Informação.")
             Else
+                ' Cleared first: the message box takes the focus, and the code box's lookup would repeat the message.
+                txt_id_historico.Text = ""
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
             End If
             txt_id_historico.Focus()
@@ -196,6 +198,7 @@ Public Class frm_cad_historico_conta
             If CInt(afetados) > 0 Then
                 Call Rotina_Limpar()
             Else
+                txt_id_historico.Text = ""
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
                 txt_id_historico.Focus()
             End If
