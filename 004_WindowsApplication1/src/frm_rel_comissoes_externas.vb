@@ -31,11 +31,15 @@ Public Class frm_rel_comissoes_externas
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from arquiteto where nome = '" & cmb_externo.Text.Replace("\", "\\").Replace("'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            ' With no matching name, txt_id_externo keeps its previous id.
+            ' With no matching name, or none chosen, txt_id_externo is cleared.
             If TB.RecordCount > 0 Then
                 txt_id_externo.Text = CStr(TB.Fields("id_arquiteto").Value)
+            Else
+                txt_id_externo.Text = ""
             End If
             TB.Close()
+        Else
+            txt_id_externo.Text = ""
         End If
     End Sub
     Private Sub bt_gerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_gerar.Click

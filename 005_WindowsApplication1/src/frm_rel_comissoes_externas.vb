@@ -27,7 +27,8 @@ Public Class frm_rel_comissoes_externas
     End Sub
 
     ''' <summary>
-    ''' When the text is empty or matches no name, txt_id_externo keeps its previous id.
+    ''' When the text is empty or matches no name, txt_id_externo is cleared, so the report lists
+    ''' every partner rather than the one chosen before.
     ''' </summary>
     Private Sub cmb_externo_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_externo.LostFocus
         If cmb_externo.Text <> "" Then
@@ -37,8 +38,12 @@ Public Class frm_rel_comissoes_externas
             TB.Open("Select * from arquiteto where nome = '" & Replace(Replace(cmb_externo.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 txt_id_externo.Text = TB.Fields("id_arquiteto").Value
+            Else
+                txt_id_externo.Text = ""
             End If
             TB.Close()
+        Else
+            txt_id_externo.Text = ""
         End If
     End Sub
 
