@@ -10,6 +10,14 @@ Public Class frm_cad_cartao_ponto
         Return Replace(Replace(CStr(valor), "\", "\\"), "'", "''")
     End Function
 
+    ''' <summary>
+    ''' Reads hour:minute text, which may hold more than 24 hours, as a time span.
+    ''' </summary>
+    Private Function HoraTexto(ByVal valor As Object) As TimeSpan
+        Dim partes() As String = CStr(valor).Split(":"c)
+        Return New TimeSpan(CInt(partes(0)), CInt(partes(1)), 0)
+    End Function
+
     Private Sub bt_salvar_Click(sender As System.Object, e As System.EventArgs) Handles bt_salvar.Click
         If txt_usuario_inicial.Text = "" Then
             MsgBox("Informe usuário inicial.", 64 + 0, "Informação.")
@@ -219,10 +227,6 @@ Public Class frm_cad_cartao_ponto
 
 
     Private Sub BT_IMPRIMIR_Click(sender As System.Object, e As System.EventArgs) Handles BT_IMPRIMIR.Click
-        ' These are Static, so they keep their values between clicks. If a read below fails under
-        ' On Error Resume Next, the previous click's value is used.
-        Static horaextra As Date
-        Static horadevida As Date
         vHoraSomada = 0
         vHoraSomada1 = 0
         vHoraSomada2 = 0
@@ -269,25 +273,24 @@ Public Class frm_cad_cartao_ponto
             sql = "update usuario set hora_trabalhada = '" & vPesquisa0 & "', hora_extra = '" & vPesquisa1 & "', hora_devida = '" & vPesquisa2 & "' where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'"
             Conexao.Execute(sql)
         End If
+        TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from usuario where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockUnspecified)
         If TB.RecordCount > 0 Then
             On Error Resume Next
             TB.MoveFirst()
-            horaextra = TB.Fields!hora_extra.Value
-            horadevida = TB.Fields!hora_devida.Value
             Dim diferenca As TimeSpan
-            diferenca = horaextra.Subtract(horadevida)
+            diferenca = HoraTexto(TB.Fields!hora_extra.Value).Subtract(HoraTexto(TB.Fields!hora_devida.Value))
             vPesquisa0 = diferenca.ToString()
             sql = "update usuario set diferenca_hora = '" & vPesquisa0 & "' where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'"
             Conexao.Execute(sql)
             ' status_hora becomes "Extra" when hora_extra is greater, "Devedor" when hora_devida
             ' is greater, and is set empty when they are equal.
-            If TB.Fields!hora_extra.Value > TB.Fields!hora_devida.Value Then
+            If diferenca > TimeSpan.Zero Then
                 sql = "update usuario set status_hora = '" & "Extra" & "' where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'"
                 Conexao.Execute(sql)
-            ElseIf TB.Fields!hora_extra.Value < TB.Fields!hora_devida.Value Then
+            ElseIf diferenca < TimeSpan.Zero Then
                 sql = "update usuario set status_hora = '" & "Devedor" & "' where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'"
                 Conexao.Execute(sql)
             Else
@@ -295,6 +298,7 @@ Public Class frm_cad_cartao_ponto
                 Conexao.Execute(sql)
             End If
         End If
+        TB.Close()
 
         frm_rel_cartao_ponto_mostra.MdiParent = frm_menu
         frm_rel_cartao_ponto_mostra.Show()
@@ -335,6 +339,7 @@ Public Class frm_cad_cartao_ponto
                 vHNSexta = TBPesq.Fields!hora_total_sexta.Value
                 vHNSabado = TBPesq.Fields!hora_total_sabado.Value
                 vHNDomingo = TBPesq.Fields!hora_total_domingo.Value
+                diferenca1 = TimeSpan.Zero
                 TB = New ADODB.Recordset
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -354,7 +359,7 @@ Public Class frm_cad_cartao_ponto
                         'saida02
                         data_data_final_1 = TB.Fields!saida02.Value
                         'observacao
-                        vObservacao = TB.Fields!observacao.Value
+                        vObservacao = If(IsDBNull(TB.Fields!observacao.Value), "", CStr(TB.Fields!observacao.Value))
                         'entrada e saída 01
                         data_diferenca = data_data_final.Subtract(data_data_inicial)
                         'entrada e saida 02
@@ -400,9 +405,11 @@ Public Class frm_cad_cartao_ponto
                     sql = "update cartaoponto set horaacumulada = '" & lbl_hora_acumulada.Text & "' where id_usuario = '" & SqlTexto(vPesquisa1) & "'"
                     Conexao.Execute(sql)
                 End If
+                TB.Close()
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
 
         ' This second pass reads horatrabalhada and hora_normal as the first pass stored them, so
         ' it must run after it.
@@ -427,7 +434,7 @@ Public Class frm_cad_cartao_ponto
                         ' worked 07:30 gives "00:30:00", which goes to hora_devida while
                         ' hora_extra is set to "00:00".
                         data_diferenca3 = data_hora_normal.Subtract(data_horatrabalhada)
-                        lbl_hora_extra.Text = data_diferenca3.ToString()
+                        lbl_hora_extra.Text = data_diferenca3.Duration().ToString()
                         If TB.Fields!horatrabalhada.Value > TB.Fields!hora_normal.Value Then
                             sql = "update cartaoponto set hora_extra = '" & lbl_hora_extra.Text & "', hora_devida = '" & "00:00" & "' where codigo = '" & SqlTexto(vPesquisa0) & "' and id_usuario = '" & SqlTexto(vPesquisa1) & "'"
                         Else
@@ -437,9 +444,11 @@ Public Class frm_cad_cartao_ponto
                         TB.MoveNext()
                     Loop
                 End If
+                TB.Close()
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
         ' Holidays are applied last so their zeroed hora_normal, hora_extra and hora_devida
         ' overwrite what the two passes above wrote for those days.
         TB = New ADODB.Recordset
@@ -460,6 +469,7 @@ Public Class frm_cad_cartao_ponto
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
     End Sub
 
