@@ -112,6 +112,7 @@ Public Class frm_cad_cheque_devolvido
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_salvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_salvar.Click
@@ -122,7 +123,7 @@ Public Class frm_cad_cheque_devolvido
             MsgBox("Informe o C.N.P.J. ou C.P.F. do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_cnpj.Focus()
             Exit Sub
-        ElseIf CDbl(txt_valor.Text) = CDbl("0") Then
+        ElseIf txt_valor.Text = "" OrElse CDbl(txt_valor.Text) = CDbl("0") Then
             MsgBox("Informe o valor do cheque a ser lançado.", MsgBoxStyle.Information, "Informação.")
             txt_valor.Focus()
             Exit Sub
