@@ -82,6 +82,7 @@ Public Class frm_cad_cheques_venda
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub cmb_nome_cliente_LostFocus(sender As Object, e As EventArgs) Handles cmb_nome_cliente.LostFocus
@@ -97,6 +98,7 @@ Public Class frm_cad_cheques_venda
                 txt_id_cliente.Text = TB.Fields("id_cliente").Value
 
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -168,6 +170,7 @@ Public Class frm_cad_cheques_venda
             Loop
 
         End If
+        TBPesq.Close()
     End Sub
 
     Private Sub txt_id_venda_TextChanged(sender As Object, e As EventArgs) Handles txt_id_venda.TextChanged
@@ -252,10 +255,9 @@ Public Class frm_cad_cheques_venda
                 If txt_agencia.Text <> "" Then
                     If txt_conta_corrente.Text <> "" Then
                         For pp = 0 To dbg_cheque.RowCount - 1
-                            ' With On Error Resume Next active, a failing insert or update does
-                            ' not stop the loop. The next statements and rows still run, and no
-                            ' message is shown.
-                            On Error Resume Next
+                            ' A failing insert or update stops the loop and shows the error
+                            ' message. Rows saved before it stay saved.
+                            On Error GoTo Erro_Gravar
                             sql = "insert into cheque_pre_recebido(id_banco,agencia,comp,conta_corrente,valor_cheque,id_cliente,id_fornecedor,data_emissao, " & _
                                 "pre_para,cheque_numero,nome_cliente,nome_fornecedor,id_venda,id_empresa) " & _
                                 "values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
@@ -290,6 +292,9 @@ Public Class frm_cad_cheques_venda
             End If
 
         End If
+        Exit Sub
+Erro_Gravar:
+        MsgBox("Erro ao gravar o cheque: " & Err.Description, vbCritical, "Erro.")
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
@@ -316,7 +321,7 @@ Public Class frm_cad_cheques_venda
                 TB.MoveFirst()
                 Call Atualizar_Cheque()
             End If
-
+            TB.Close()
         End If
     End Sub
     ''' <summary>
