@@ -132,9 +132,14 @@ L0:
         If txt_limite_cobranca.Text <> "" Then
             Dim valor As Double
 
-            valor = CDbl(txt_limite_cobranca.Text)
+            If IsNumeric(txt_limite_cobranca.Text) Then
+                valor = CDbl(txt_limite_cobranca.Text)
 
-            txt_limite_cobranca.Text = valor.ToString("#0.00")
+                txt_limite_cobranca.Text = valor.ToString("#0.00")
+            Else
+                MsgBox("Dado inválido", 16, "Erro.")
+                txt_limite_cobranca.Text = "0,00"
+            End If
         Else
             ' Blank becomes zero in the same comma form, so the save always has a number to send.
             txt_limite_cobranca.Text = "0,00"
@@ -144,9 +149,14 @@ L0:
         If txt_renda_principal.Text <> "" Then
             Dim valor As Double
 
-            valor = CDbl(txt_renda_principal.Text)
+            If IsNumeric(txt_renda_principal.Text) Then
+                valor = CDbl(txt_renda_principal.Text)
 
-            txt_renda_principal.Text = valor.ToString("#0.00")
+                txt_renda_principal.Text = valor.ToString("#0.00")
+            Else
+                MsgBox("Dado inválido", 16, "Erro.")
+                txt_renda_principal.Text = "0,00"
+            End If
         Else
             txt_renda_principal.Text = "0,00"
         End If
@@ -269,6 +279,7 @@ L0:
         If txt_id_cliente.Text <> "" Then
             If cmb_cliente_relacionado.Text <> "" Then
                 If txt_id_cliente_relacionado.Text <> "" Then
+                    Dim vId_Selecionado As String = txt_id_cliente_relacionado.Text
                     TB = New ADODB.Recordset
                     ' A client-side cursor gives a real RecordCount. Server-side cursors can
                     ' report -1.
@@ -287,8 +298,8 @@ L0:
                         txt_id_cliente_relacionado.Text = "000001"
                     End If
                     TB.Close()
-                    ' Inserts using whatever txt_id_cliente_relacionado holds at this point, which
-                    ' is the value set just above.
+                    txt_id_cliente_relacionado.Text = vId_Selecionado
+                    ' Inserts using the related id that was selected before the lookup above.
                     Rotina_Gravar()
                 Else
                     MsgBox("Selecione o campo de Cliente Relacionado.", vbInformation, "Informação.")
