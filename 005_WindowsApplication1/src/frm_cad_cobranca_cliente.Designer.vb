@@ -341,6 +341,7 @@ Partial Class frm_cad_cobranca_cliente
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(89, 20)
         Me.TextBox1.TabIndex = 4
+        Me.TextBox1.Visible = False
         '
         'TextBox2
         '
@@ -353,6 +354,7 @@ Partial Class frm_cad_cobranca_cliente
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(250, 20)
         Me.TextBox2.TabIndex = 3
+        Me.TextBox2.Visible = False
         '
         'TextBox3
         '
@@ -391,6 +393,7 @@ Partial Class frm_cad_cobranca_cliente
         Me.GroupBox3.TabIndex = 5
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Relação títulos em aberto"
+        Me.GroupBox3.Visible = False
         '
         'DataGridView1
         '
@@ -432,6 +435,7 @@ Partial Class frm_cad_cobranca_cliente
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(89, 20)
         Me.DateTimePicker1.TabIndex = 35
+        Me.DateTimePicker1.Visible = False
         '
         'Label10
         '
