@@ -1,18 +1,20 @@
 Imports ADODB
 Public Class frm_cad_ct_pagar
 
+    Private vFalha_Gravacao As Boolean
+
     ''' <summary>
     ''' The form's KeyPreview setting lets these shortcuts work while any field has focus.
     ''' </summary>
     Private Sub frm_cad_ct_pag_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            Rotina_Salvar()
+            If bt_salvar.Enabled Then bt_salvar_Click(bt_salvar, EventArgs.Empty)
 
         ElseIf e.KeyCode = Keys.F3 Then
-            Rotina_Excluir()
+            If bt_excluir.Enabled Then Rotina_Excluir()
 
         ElseIf e.KeyCode = Keys.F4 Then
-            Rotina_Baixar()
+            If bt_baixar.Enabled Then Rotina_Baixar()
 
         ElseIf e.KeyCode = Keys.F5 Then
             Rotina_Limpar()
@@ -65,6 +67,7 @@ Public Class frm_cad_ct_pagar
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
     End Sub
 
@@ -499,14 +502,18 @@ Public Class frm_cad_ct_pagar
                             ' supplier under another company is therefore inserted as a new row,
                             ' not updated.
                             TB.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, 2, 3)
+                            vFalha_Gravacao = False
                             If TB.RecordCount > 0 Then
                                 Alterar_Bd()
                             Else
                                 Gravar_BD()
 
                             End If
-                            limpar_form()
-                            txt_id_titulo.Focus()
+                            TB.Close()
+                            If Not vFalha_Gravacao Then
+                                limpar_form()
+                                txt_id_titulo.Focus()
+                            End If
                         Else
                             MsgBox("Informe o centro de custo.", MsgBoxStyle.Information, "Erro.")
                             cmb_id_custo.Focus()
@@ -533,8 +540,8 @@ Public Class frm_cad_ct_pagar
             vPergunta = MsgBox("Deseja realmente excluir?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Erro.")
             ' 6 is the Yes answer of the Yes/No message box.
             If vPergunta = 6 Then
-                ' The delete matches on title, instalment and supplier only, without id_empresa.
-                Conexao.Execute("delete from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'")
+                ' The delete matches on title, instalment, supplier and id_empresa.
+                Conexao.Execute("delete from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'")
                 limpar_form()
                 txt_id_titulo.Focus()
             End If
@@ -672,13 +679,12 @@ Erro:
         frm_menu.TXT_ID_EMPRESA.Text = TB.Fields("id_empresa").Value
         frm_menu.CMB_RAZAO_EMPRESA.Text = TB.Fields("razao_social_empresa").Value
 
-        ' A paid row can't be saved, deleted or settled again. The reversal button stays active,
-        ' and limpar_form enables the buttons again.
-        If txt_status.Text = "Pago" Then
-            bt_salvar.Enabled = False
-            bt_excluir.Enabled = False
-            bt_baixar.Enabled = False
-        End If
+        ' A paid row can't be saved, deleted or settled again, by button or by F2, F3 or F4; any
+        ' other row loaded can. The reversal button stays active, and limpar_form enables the
+        ' buttons again.
+        bt_salvar.Enabled = txt_status.Text <> "Pago"
+        bt_excluir.Enabled = txt_status.Text <> "Pago"
+        bt_baixar.Enabled = txt_status.Text <> "Pago"
 
     End Sub
 
@@ -732,8 +738,11 @@ Erro:
             Rotina_Processar()
             ' Resets the due date after a series, because the loop left it pushed past the last
             ' instalment.
-            dt_data_vencimento.Value = Now
+            If Not vFalha_Gravacao Then
+                dt_data_vencimento.Value = Now
+            End If
         End If
+        TB.Close()
 
     End Sub
 
@@ -757,6 +766,12 @@ Erro:
                                         ' first two characters of its text form. Later months use
                                         ' it to put the day back after AddMonths has moved it.
                                         ' This depends on dates being shown as dd/MM/yyyy.
+                                        If txt_dia_fixo.Text = "" And txt_dias_calculo.Text = "" Then
+                                            MsgBox("Informe o dia fixo ou os dias para cálculo.", MsgBoxStyle.Critical, "Erro.")
+                                            pnl_informacao.Visible = True
+                                            txt_dia_fixo.Focus()
+                                            Exit Sub
+                                        End If
                                         vDia_Vencimento = Mid(dt_data_vencimento.Value, 1, 2)
                                         vContador = txt_id_parcela.Text
                                         On Error Resume Next
@@ -813,6 +828,7 @@ Erro:
                                             ' pass are the only things that differ between the
                                             ' rows written.
                                             Gravar_BD()
+                                            If vFalha_Gravacao Then Exit Sub
                                             vContador = vContador + 1
                                             ' Pads the counter to three digits, the same width
                                             ' txt_id_parcela_LostFocus gives, so the rows carry
@@ -871,6 +887,7 @@ Erro:
     End Sub
 
     Private Sub Gravar_BD()
+        vFalha_Gravacao = False
         On Error GoTo Erro
         ' Amounts are formatted "#0.00" with no thousands separator, so the only comma is the
         ' decimal one. Replacing it gives MySQL a point decimal, for example "1234,56" becomes
@@ -884,6 +901,7 @@ Erro:
 Erro:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para suporte@fornecedor.example", MsgBoxStyle.Critical, "Erro.")
         MsgBox(sql)
+        vFalha_Gravacao = True
     End Sub
 
     Private Sub Alterar_Bd()
@@ -898,6 +916,7 @@ Erro:
 Erro:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para suporte@fornecedor.example", MsgBoxStyle.Critical, "Erro.")
         MsgBox(sql)
+        vFalha_Gravacao = True
     End Sub
 
     Private Sub bt_excluir_Click(sender As Object, e As EventArgs) Handles bt_excluir.Click
