@@ -3,16 +3,17 @@ Imports system.data.SqlClient
 Imports System.Drawing.Imaging
 
 Public Class frm_cad_ct_rec
+    Private vSalvou_Ok As Boolean
     ''' <summary>
     ''' With KeyPreview these shortcuts work whichever control has focus.
     ''' </summary>
     Private Sub frm_cad_ct_rec_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            Rotina_Salvar()
+            If bt_salvar.Enabled Then Rotina_Salvar()
         ElseIf e.KeyCode = Keys.F3 Then
-            Rotina_Excluir()
+            If bt_excluir.Enabled Then Rotina_Excluir()
         ElseIf e.KeyCode = Keys.F4 Then
-            Rotina_Baixar()
+            If bt_baixar.Enabled Then Rotina_Baixar()
         ElseIf e.KeyCode = Keys.F5 Then
             Rotina_Limpar()
         ElseIf e.KeyCode = Keys.F6 Then
@@ -63,6 +64,7 @@ Public Class frm_cad_ct_rec
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub Carregar_Historico_Conta()
@@ -199,6 +201,9 @@ Public Class frm_cad_ct_rec
         lbl_lancar_balancete.Text = ""
         txt_id_permuta.Text = ""
         cmb_tipo_despesa.Text = ""
+        bt_salvar.Enabled = True
+        bt_excluir.Enabled = True
+        bt_baixar.Enabled = True
     End Sub
 
     ''' <summary>
@@ -427,13 +432,17 @@ Public Class frm_cad_ct_rec
                             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                             TB.Open("Select * from ct_rec where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'", Conexao, 2, 3)
 
+                            vSalvou_Ok = False
                             If TB.RecordCount > 0 Then
                                 Alterar_Bd()
                             Else
                                 Gravar_BD()
                             End If
-                            limpar_form()
-                            txt_id_titulo.Focus()
+                            TB.Close()
+                            If vSalvou_Ok Then
+                                limpar_form()
+                                txt_id_titulo.Focus()
+                            End If
                         Else
                             MsgBox("Informar o centro de custo.", MsgBoxStyle.Information, "Erro.")
                         End If
@@ -456,7 +465,7 @@ Public Class frm_cad_ct_rec
 
     ''' <summary>
     ''' Deletes the single row matching title and instalment after a Yes answer. Paid rows are
-    ''' protected only by the disabled button, and F3 still reaches this routine.
+    ''' protected by the disabled button, which the F3 shortcut also respects.
     ''' </summary>
     Private Sub Rotina_Excluir()
         If txt_id_titulo.Text <> "" And txt_id_parcela.Text <> "" Then
@@ -591,13 +600,11 @@ Trata_Erro:
         dt_data_pagamento.Value = TB.Fields("data_pagamento").Value
         txt_status.Text = TB.Fields("status").Value
         txt_linha_digitavel.Text = TB.Fields("leitura_cheque").Value
-        ' A paid instalment locks save, delete and pay. Only the Limpar and Extorno button clicks
-        ' turn these buttons back on.
-        If txt_status.Text = "Pago" Then
-            bt_salvar.Enabled = False
-            bt_excluir.Enabled = False
-            bt_baixar.Enabled = False
-        End If
+        ' A paid instalment locks save, delete and pay, by button or by F2, F3 or F4; any other
+        ' instalment loaded unlocks them, and so does clearing the form.
+        bt_salvar.Enabled = txt_status.Text <> "Pago"
+        bt_excluir.Enabled = txt_status.Text <> "Pago"
+        bt_baixar.Enabled = txt_status.Text <> "Pago"
         txt_id_historico_conta.Text = TB.Fields("id_historico_conta").Value
         cmb_descricao_historico_conta.Text = TB.Fields("descricao_historico").Value
         lbl_dc.Text = TB.Fields("d_c").Value
@@ -630,6 +637,7 @@ Trata_Erro:
                 TB.MoveFirst()
                 Call Atualizar_Form()
             End If
+            TB.Close()
         End If
         On Error GoTo 0
     End Sub
@@ -661,6 +669,7 @@ Trata_Erro:
               Texto_Sql(cmb_tipo_despesa.Text) & "', '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "','" & Texto_Sql(frm_menu.CMB_RAZAO_EMPRESA.Text) & "','" & Texto_Sql(cmb_id_fp.Text) & "')"
         Debug.Print(sql)
         Conexao.Execute(sql)
+        vSalvou_Ok = True
         On Error GoTo 0
         Exit Sub
 
@@ -703,6 +712,7 @@ Trata_Erro:
               " where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'"
         Debug.Print(sql)
         Conexao.Execute(sql)
+        vSalvou_Ok = True
         On Error GoTo 0
         Exit Sub
 
@@ -769,6 +779,7 @@ Trata_Erro:
                     Call Atualizar_Form()
                 End If
             End If
+            TB.Close()
         End If
     End Sub
 
