@@ -99,8 +99,8 @@ Public Class frm_cad_custo_adicional_venda
                 ' From here to the end of the procedure, errors are skipped silently, including
                 ' those in the cost sum below.
                 On Error Resume Next
-                txt_id_cliente.Text = TB.Fields("id_cliente").Value
-                txt_razao_cliente.Text = TB.Fields("razao_social").Value
+                txt_id_cliente.Text = TB.Fields("id_cliente").Value & ""
+                txt_razao_cliente.Text = TB.Fields("razao_social").Value & ""
                 dt_data_venda.Value = TB.Fields("data_venda").Value
                 txt_valor_venda.Text = Format(TB.Fields("total_geral").Value, "####0.00").ToString
             Else
@@ -119,7 +119,7 @@ Public Class frm_cad_custo_adicional_venda
             'buscando o custo anterior e atualizando o total/
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from custo_adicional_venda where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'", Conexao, 2, 3)
-            ' With no cost rows the previous value of txt_custo_anterior is kept. This sum is not
+            ' With no cost rows txt_custo_anterior is set to zero. This sum is not
             ' filtered by company, unlike Carregar_Grid.
             If TB.RecordCount > 0 Then
                 vSoma_Total = 0
@@ -130,7 +130,10 @@ Public Class frm_cad_custo_adicional_venda
                     TB.MoveNext()
                 Loop
                 txt_custo_anterior.Text = Format(vSoma_Total, "##0.00")
+            Else
+                txt_custo_anterior.Text = "0,00"
             End If
+            TB.Close()
 
         End If
     End Sub
@@ -152,6 +155,7 @@ Public Class frm_cad_custo_adicional_venda
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
     End Sub
     Private Sub Carregar_Grid()
         dbg_custo_adicional.Rows.Clear()
@@ -267,6 +271,9 @@ Public Class frm_cad_custo_adicional_venda
         ' row and earlier updates stay in place.
         Conexao.Execute(sql)
 
+        sql = "update venda_a set custo_adicional = '" & Replace(vSoma_Total, ",", ".") & "' where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'"
+        Conexao.Execute(sql)
+
         'atualizando o custo adicional naquele ambiente
         '  venda_b
 
@@ -294,7 +301,7 @@ Public Class frm_cad_custo_adicional_venda
         Conexao.Execute(sql)
 
         'atualizar o valor de custo dentro de venda
-        If chk_adicionar_na_venda.Checked = True And txt_id_interno.Text = "" Then
+        If chk_adicionar_na_venda.Checked = True And txt_id_interno.Text <> "" Then
             sql = "update venda_a set valor_custo = valor_custo + '" & Replace(CDbl(txt_custo_adicionar.Text), ",", ".") & "' where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'"
             Conexao.Execute(sql)
         End If
@@ -393,7 +400,7 @@ Public Class frm_cad_custo_adicional_venda
                 ' written for the return.
                 Conexao.Execute(sql)
                 If chk_adicionar_na_venda.Checked = True Then
-                    sql = "update venda_a set valor_custo = custo_adicional - '" & Sql_Texto(Replace(vValor, ",", ".")) & "' where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'"
+                    sql = "update venda_a set valor_custo = valor_custo - '" & Sql_Texto(Replace(vValor, ",", ".")) & "' where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'"
                     Conexao.Execute(sql)
                 End If
                 sql = "update venda_a set custo_adicional = custo_adicional - '" & Sql_Texto(Replace(vValor, ",", ".")) & "' where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'"
