@@ -32,6 +32,7 @@ Partial Public Class frm_cad_empresa
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -50,7 +51,7 @@ Partial Public Class frm_cad_empresa
         If txt_imposto_acumulado.Text <> "" Then
             ' CDbl parses with the current culture, so "1,5" reads as one and a half only where
             ' comma is the decimal separator.
-            Dim Recebe_Valor As Double = CDbl(txt_imposto_acumulado.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_imposto_acumulado.Text), CDbl(txt_imposto_acumulado.Text), 0)
             ' This rounds to two places in the current culture. For example, 3.456 shows as 3,46
             ' and 12 as 12,00 under a comma-decimal culture.
             txt_imposto_acumulado.Text = Recebe_Valor.ToString("#0.00")
@@ -74,7 +75,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_comissao_montador_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao_montador.LostFocus
         If txt_comissao_montador.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_comissao_montador.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_comissao_montador.Text), CDbl(txt_comissao_montador.Text), 0)
             txt_comissao_montador.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_comissao_montador.Text = "0,00"
@@ -98,7 +99,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_valor_acrescimo_nota_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_acrescimo_nota.LostFocus
         If txt_valor_acrescimo_nota.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_valor_acrescimo_nota.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_valor_acrescimo_nota.Text), CDbl(txt_valor_acrescimo_nota.Text), 0)
             txt_valor_acrescimo_nota.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_valor_acrescimo_nota.Text = "0,00"
@@ -150,7 +151,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_media_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_media_consumo.LostFocus
         If txt_media_consumo.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_media_consumo.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_media_consumo.Text), CDbl(txt_media_consumo.Text), 0)
             txt_media_consumo.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_media_consumo.Text = "0,00"
@@ -162,7 +163,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_valor_combustivel_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor_combustivel.LostFocus
         If txt_valor_combustivel.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_valor_combustivel.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_valor_combustivel.Text), CDbl(txt_valor_combustivel.Text), 0)
             txt_valor_combustivel.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_valor_combustivel.Text = "0,00"
@@ -174,7 +175,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_aditivo_consumo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_aditivo_consumo.LostFocus
         If txt_aditivo_consumo.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_aditivo_consumo.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_aditivo_consumo.Text), CDbl(txt_aditivo_consumo.Text), 0)
             txt_aditivo_consumo.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_aditivo_consumo.Text = "0,00"
@@ -186,7 +187,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_medida_dc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_medida_dc.LostFocus
         If txt_medida_dc.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_medida_dc.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_medida_dc.Text), CDbl(txt_medida_dc.Text), 0)
             txt_medida_dc.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_medida_dc.Text = "0,00"
@@ -198,7 +199,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_medida_fc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_medida_fc.LostFocus
         If txt_medida_fc.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_medida_fc.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_medida_fc.Text), CDbl(txt_medida_fc.Text), 0)
             txt_medida_fc.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_medida_fc.Text = "0,00"
@@ -236,7 +237,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_taxa_juros_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_taxa_juros.LostFocus
         If txt_taxa_juros.Text <> "" Then
-            Dim Recebe_Valor As Double = CDbl(txt_taxa_juros.Text)
+            Dim Recebe_Valor As Double = If(IsNumeric(txt_taxa_juros.Text), CDbl(txt_taxa_juros.Text), 0)
             txt_taxa_juros.Text = Recebe_Valor.ToString("#0.00")
         Else
             txt_taxa_juros.Text = "0,00"
