@@ -204,11 +204,11 @@ Partial Public Class frm_cad_empresa
     ''' <summary>
     ''' Normalises the entry to two decimals. CDbl and ToString both use the current culture, so
     ''' under a comma-decimal culture "12,5" becomes "12,50" and ",5" becomes "0,50". An empty box
-    ''' becomes "0,00".
+    ''' becomes "0,00", and so does text that is no number.
     ''' </summary>
     Private Sub txt_desconto_01_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_01.LostFocus
         If Not txt_desconto_01.Text = "" Then
-            Dim valor As Double = CDbl(Me.txt_desconto_01.Text)
+            Dim valor As Double = If(IsNumeric(Me.txt_desconto_01.Text), CDbl(Me.txt_desconto_01.Text), 0)
             txt_desconto_01.Text = valor.ToString("#0.00")
         Else
             Me.txt_desconto_01.Text = "0,00"
@@ -223,7 +223,7 @@ Partial Public Class frm_cad_empresa
     End Sub
     Private Sub txt_desconto_02_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_02.LostFocus
         If Not txt_desconto_02.Text = "" Then
-            Dim valor As Double = CDbl(Me.txt_desconto_02.Text)
+            Dim valor As Double = If(IsNumeric(Me.txt_desconto_02.Text), CDbl(Me.txt_desconto_02.Text), 0)
             txt_desconto_02.Text = valor.ToString("#0.00")
         Else
             Me.txt_desconto_02.Text = "0,00"
@@ -238,7 +238,7 @@ Partial Public Class frm_cad_empresa
     End Sub
     Private Sub txt_desconto_03_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_03.LostFocus
         If Not txt_desconto_03.Text = "" Then
-            Dim valor As Double = CDbl(Me.txt_desconto_03.Text)
+            Dim valor As Double = If(IsNumeric(Me.txt_desconto_03.Text), CDbl(Me.txt_desconto_03.Text), 0)
             txt_desconto_03.Text = valor.ToString("#0.00")
         Else
             Me.txt_desconto_03.Text = "0,00"
@@ -253,7 +253,7 @@ Partial Public Class frm_cad_empresa
     End Sub
     Private Sub txt_desconto_04_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_04.LostFocus
         If Not txt_desconto_04.Text = "" Then
-            Dim valor As Double = CDbl(Me.txt_desconto_04.Text)
+            Dim valor As Double = If(IsNumeric(Me.txt_desconto_04.Text), CDbl(Me.txt_desconto_04.Text), 0)
             txt_desconto_04.Text = valor.ToString("#0.00")
         Else
             Me.txt_desconto_04.Text = "0,00"
@@ -292,7 +292,7 @@ Partial Public Class frm_cad_empresa
             If txt_empresa.Text <> "" Then
                 frm_cad_comissao_variavel.Show()
             Else
-                MsgBox("Informe a empresa.", vbMsgBoxHelp, "Informação.")
+                MsgBox("Informe a empresa.", vbInformation, "Informação.")
             End If
         End If
     End Sub
@@ -361,7 +361,7 @@ Partial Public Class frm_cad_empresa
     ''' </summary>
     Private Sub txt_percentual_vale_funcionario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_percentual_vale_funcionario.LostFocus
         If Not txt_percentual_vale_funcionario.Text = "" Then
-            Dim valor As Double = CDbl(Me.txt_percentual_vale_funcionario.Text)
+            Dim valor As Double = If(IsNumeric(Me.txt_percentual_vale_funcionario.Text), CDbl(Me.txt_percentual_vale_funcionario.Text), 0)
             txt_percentual_vale_funcionario.Text = valor.ToString("#0.00")
         Else
             Me.txt_percentual_vale_funcionario.Text = "0,00"
