@@ -127,9 +127,18 @@ Public Class frm_cad_excluir_venda
                 txt_id_orcamento.Text = TB.Fields("id_orcamento").Value
                 txt_motivo.Focus()
             Else
+                txt_id_cliente.Text = ""
+                txt_razao_social.Text = ""
+                txt_id_fp.Text = ""
+                txt_descricao_fp.Text = ""
+                txt_id_cp.Text = ""
+                txt_descricao_cp.Text = ""
+                txt_total.Text = "0,00"
+                txt_id_orcamento.Text = ""
                 MsgBox("Venda não encontrada.", vbInformation, "Informação.")
                 txt_id_venda.Focus()
             End If
+            TB.Close()
         End If
     End Sub
     Private Sub bt_excluir_Click(sender As Object, e As EventArgs) Handles bt_excluir.Click
@@ -150,7 +159,9 @@ Public Class frm_cad_excluir_venda
                 vSoma_Total = vSoma_Total + TB.Fields("valor_custo").Value
                 TB.MoveNext()
             End While
+            On Error GoTo 0
         End If
+        TB.Close()
         If vSoma_Total > 30 Then
             MsgBox("Você não pode mais excluir esta venda. Existe custo lançado. Fale com o Administrador", vbInformation, "Informação.")
             Exit Sub
@@ -194,6 +205,7 @@ Public Class frm_cad_excluir_venda
                     On Error Resume Next
                     sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento, descricao_movimento,valor) values (?,?,?,?,?,?,?,?,'EXCVD','Exclusão de venda.',?)"
                     Comando(sql, TB.Fields("codigo_produto").Value, TB.Fields("descricao_produto").Value, TB.Fields("codigo_um").Value, Replace(TB.Fields("quantidade").Value, ",", "."), Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value, ",", "."), Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value + TB.Fields("quantidade").Value, ",", "."), Format(Now, "yyyy/MM/dd"), txt_id_venda.Text, Replace(TB.Fields("valor_final").Value, ",", ".")).Execute()
+                    On Error GoTo 0
                 End If
                 TBPesq.Close()
 
@@ -204,6 +216,8 @@ Public Class frm_cad_excluir_venda
             End While
         Else
             MsgBox("Venda não encontrada. Verifique se foi informado CODIGO DA VENDA E DA EMPRESA.", vbInformation, "Informação.")
+            TB.Close()
+            Exit Sub
         End If
         TB.Close()
 
