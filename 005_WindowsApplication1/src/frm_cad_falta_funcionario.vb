@@ -211,6 +211,11 @@ Public Class frm_cad_falta_funcionario
     End Sub
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
-        frm_pesq_falta_funcionario.ShowDialog()
+        If frm_pesq_falta_funcionario.IsMdiChild Then
+            frm_pesq_falta_funcionario.Show()
+            frm_pesq_falta_funcionario.Activate()
+        Else
+            frm_pesq_falta_funcionario.ShowDialog()
+        End If
     End Sub
 End Class
