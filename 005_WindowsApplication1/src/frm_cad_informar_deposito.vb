@@ -6,6 +6,7 @@ Public Class frm_cad_informar_deposito
     ''' Appends every depot description to the combo without clearing existing items.
     ''' </summary>
     Private Sub Carregar_Deposito()
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         With TB
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -40,6 +41,7 @@ Public Class frm_cad_informar_deposito
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         vPesquisa0 = MsgBox("Deseja realmente excluir esse cadastro?", vbQuestion + vbYesNo, "Exclusão")
         If vPesquisa0 = vbYes Then
+            If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
             TB = New ADODB.Recordset
             With TB
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -49,6 +51,7 @@ Public Class frm_cad_informar_deposito
                 If TB.RecordCount = 0 Then
                     ' Deletion happens only when no venda_b row references this depot.
                     Criar_Comando("delete from deposito where descricao_deposito = ?", cmb_deposito.Text).Execute()
+                    cmb_deposito.Items.Remove(cmb_deposito.Text)
                     cmb_deposito.Text = ""
                 Else
                     MsgBox("Impossível excluir. Existem produtos lançados neste local de estocagem.", vbInformation, "Informação.")
@@ -66,6 +69,7 @@ Public Class frm_cad_informar_deposito
     ''' </summary>
     Private Sub txt_id_interno_produto_LostFocus(sender As Object, e As EventArgs) Handles txt_id_interno_produto.LostFocus
         If txt_id_interno_produto.Text <> "" Then
+            If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
             TB = New ADODB.Recordset
             With TB
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -86,9 +90,15 @@ Public Class frm_cad_informar_deposito
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
         If txt_id_interno_produto.Text <> "" Then
             If cmb_deposito.Text <> "" Then
+                Dim vId As Integer
+                If Not Integer.TryParse(txt_id_interno_produto.Text, vId) Then
+                    MsgBox("Informe o id interno do produto.", vbInformation, "Falta dados.")
+                    txt_id_interno_produto.Focus()
+                    Exit Sub
+                End If
                 ' The depot is stored in id_deposito as its description text, and the item is
-                ' reset to not delivered. CInt throws on non-numeric text before any update runs.
-                Criar_Comando("update venda_b set id_deposito = ?, mercadoria_entregue = 'Nao' where id_interno = '" & CInt(txt_id_interno_produto.Text) & "'", cmb_deposito.Text).Execute()
+                ' reset to not delivered. Only a whole-number id reaches the update.
+                Criar_Comando("update venda_b set id_deposito = ?, mercadoria_entregue = 'Nao' where id_interno = '" & vId & "'", cmb_deposito.Text).Execute()
                 txt_id_interno_produto.Text = ""
                 txt_id_venda.Text = ""
                 cmb_deposito.Text = ""
