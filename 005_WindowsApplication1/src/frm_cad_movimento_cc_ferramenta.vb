@@ -44,6 +44,7 @@ Public Class frm_cad_movimento_cc_ferramenta
             Else
                 MsgBox("Conta corrente não encontrada. Verifique.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Informação.")
             End If
+            TB.Close()
 
         End If
     End Sub
@@ -67,7 +68,7 @@ Public Class frm_cad_movimento_cc_ferramenta
             With TB
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' Both dates are inclusive. The yyyy-MM-dd format matches MySQL's date literal.
-                .Open("Select * from movimento_conta_corrente where id_conta_corrente = '" & Replace(Replace(cmb_conta_corrente.Text, "\", "\\"), "'", "''") & "' and data_lancamento >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_lancamento <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                .Open("Select * from movimento_conta_corrente where id_conta_corrente = '" & Replace(Replace(cmb_conta_corrente.Text, "\", "\\"), "'", "''") & "' and data_lancamento >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_lancamento <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by data_lancamento, id_interno", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End With
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -94,6 +95,7 @@ Public Class frm_cad_movimento_cc_ferramenta
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -171,8 +173,11 @@ Public Class frm_cad_movimento_cc_ferramenta
     ''' at the balance left before the deleted one.
     ''' </summary>
     Private Sub Excluir_Movimento_Conta()
+        Dim anterior As Object = Nothing
+        If dbg_movimento_cc.RowCount > 0 AndAlso CInt(dbg_movimento_cc.Rows.Item(0).Cells(0).Value) = CInt(vPesquisa0) Then anterior = dbg_movimento_cc.Rows.Item(0).Cells(3).Value
         Conexao.Execute("delete from movimento_conta_corrente where id_interno = '" & CInt(vPesquisa0) & "'")
         Call Pesquisar_Movimento_Conta()
+        If anterior IsNot Nothing AndAlso dbg_movimento_cc.RowCount > 0 Then dbg_movimento_cc.Rows.Item(0).Cells(3).Value = anterior
         Call Recalcular_Movimento_Conta()
         Call Salvar_Movimento_Conta()
     End Sub
