@@ -123,6 +123,7 @@ Partial Public Class frm_cad_nf_entrada
                 txt_primeira_parcela.Text = TB.Fields.Item("primeira_parcela_cp").Value
 
             End If
+            TB.Close()
             ' Runs even when no payment term matched, using whatever count, interval and
             ' first-installment values the fields already hold.
             Call Calcular_Parcelamento()
@@ -148,6 +149,8 @@ Partial Public Class frm_cad_nf_entrada
         ' the division.
         If CDbl(txt_valor_total_nota.Text) > 0 And CDbl(txt_qtde_parcela.Text) > 0 Then
             vValor_Parcelas = CDbl(txt_valor_total_nota.Text) / CDbl(txt_qtde_parcela.Text)
+        Else
+            vValor_Parcelas = 0
         End If
         Do While vContador <= CDbl(txt_qtde_parcela.Text)
 
@@ -357,7 +360,7 @@ Partial Public Class frm_cad_nf_entrada
                 vNCM = TB.Fields.Item("ncm").Value
             Else
                 MsgBox("Registro não encontrado.", vbOKOnly + vbInformation, "Informação.")
-                txt_barras.Focus()
+                cmb_descricao_produto.Focus()
 
 
             End If
