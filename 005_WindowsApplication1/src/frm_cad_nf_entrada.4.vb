@@ -279,12 +279,12 @@ Partial Public Class frm_cad_nf_entrada
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from venda_b where id_interno = '" & CInt(txt_id_int_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
-            ' From here on, a failing statement does not stop the procedure. If reading
-            ' volume_fornecedor fails, for example on a null, vVolume stays 0 and the Else branch
-            ' stores the item volume alone.
-            On Error Resume Next
+            ' From here on, a failing statement is reported and skipped, so the item already
+            ' stored still reaches the grid. If volume_fornecedor is null, vVolume stays 0 and
+            ' the Else branch stores the item volume alone.
+            On Error GoTo Erro_Volume
             Dim vVolume As Double = 0
-            vVolume = TB.Fields("volume_fornecedor").Value
+            If Not IsDBNull(TB.Fields("volume_fornecedor").Value) Then vVolume = TB.Fields("volume_fornecedor").Value
             ' An existing volume is increased by this item's volume, e.g. 10 + 2,5 = 12,5. With no
             ' volume yet, the item volume is written as is. Both paths also store the supplier
             ' name on the sale record.
@@ -301,11 +301,16 @@ Partial Public Class frm_cad_nf_entrada
             End If
 
         End If
+        TB.Close()
         ' The grid must load before Limpar_Form_B, because its rows copy txt_vol_unitario and
         ' txt_id_int_venda, which the clear resets. Supplier and invoice number are kept, so the
         ' next item goes to the same invoice.
         Call Carregar_Grid_Produto()
         Call Limpar_Form_B()
+        Exit Sub
+Erro_Volume:
+        MsgBox("Erro ao atualizar a venda: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
+        Resume Next
     End Sub
 
     ''' <summary>
