@@ -56,8 +56,10 @@ Partial Public Class frm_cad_nf_entrada
             If TB.RecordCount = 1 Then
                 TB.MoveFirst()
                 vCodEmpresaNF = TB("id_empresa").Value
+                TB.Close()
                 Rotina_Salvar()
             Else
+                TB.Close()
                 frm_pesq_empresa.MdiParent = frm_menu
                 frm_pesq_empresa.Show()
             End If
