@@ -50,12 +50,13 @@ Partial Public Class frm_cad_nf_entrada
                 TB.CursorLocation = CursorLocationEnum.adUseClient
                 TB.Open(Criar_Comando_Pesquisa("Select * from nf_compra_a where id_fornecedor = ? and numero_nf = ?", txt_fornecedor.Text, txt_n_nota_fiscal.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
-                ' Saving is enabled only when no invoice with the same supplier and number exists.
+                ' Saving is enabled only when a supplier is set and no invoice with the same supplier
+                ' and number exists.
                 If TB.RecordCount > 0 Then
                     MsgBox("Nota fiscal já lançada.", MsgBoxStyle.Information, "Informação.")
                     bt_salvar.Enabled = False
                 Else
-                    bt_salvar.Enabled = True
+                    bt_salvar.Enabled = (txt_fornecedor.Text <> "")
                 End If
 
                 TB.Close()
@@ -105,6 +106,8 @@ Partial Public Class frm_cad_nf_entrada
             MsgBox("Fornecedor não cadastrado. Cadastre-o", MsgBoxStyle.Information, "Informação.")
             ' An unknown supplier stops the import before the duplicate check and before any item
             ' is recorded. The caller's own check then sets bt_salvar afterwards.
+            TBPesq.Close()
+            txt_fornecedor.Text = ""
             Exit Sub
         End If
         TBPesq.Close()
@@ -117,6 +120,7 @@ Partial Public Class frm_cad_nf_entrada
         If TB.RecordCount > 0 Then
             MsgBox("Nota fiscal já lançada.", MsgBoxStyle.Information, "Informação.")
             bt_salvar.Enabled = False
+            TB.Close()
         Else
             bt_salvar.Enabled = True
             TB.Close()
@@ -201,6 +205,8 @@ Partial Public Class frm_cad_nf_entrada
 
         Else
             MsgBox("Fornecedor não cadastrado. Cadastre-o", MsgBoxStyle.Information, "Informação.")
+            TBPesq.Close()
+            txt_fornecedor.Text = ""
             Exit Sub
         End If
         TBPesq.Close()
@@ -212,6 +218,7 @@ Partial Public Class frm_cad_nf_entrada
         If TB.RecordCount > 0 Then
             MsgBox("Nota fiscal já lançada.", MsgBoxStyle.Information, "Informação.")
             bt_salvar.Enabled = False
+            TB.Close()
         Else
             bt_salvar.Enabled = True
             TB.Close()
@@ -285,6 +292,8 @@ Partial Public Class frm_cad_nf_entrada
 
         Else
             MsgBox("Fornecedor não cadastrado. Cadastre-o", MsgBoxStyle.Information, "Informação.")
+            TBPesq.Close()
+            txt_fornecedor.Text = ""
             Exit Sub
         End If
         TBPesq.Close()
@@ -296,6 +305,7 @@ Partial Public Class frm_cad_nf_entrada
         If TB.RecordCount > 0 Then
             MsgBox("Nota fiscal já lançada.", MsgBoxStyle.Information, "Informação.")
             bt_salvar.Enabled = False
+            TB.Close()
         Else
             bt_salvar.Enabled = True
             TB.Close()
@@ -349,6 +359,7 @@ Partial Public Class frm_cad_nf_entrada
                 End If
 
             Loop
+            xml_Volume.Close()
 
             Dim xml_especie As XmlReader
             xml_especie = XmlReader.Create(txt_arquivo_xml.Text)
@@ -360,6 +371,7 @@ Partial Public Class frm_cad_nf_entrada
                 End If
 
             Loop
+            xml_especie.Close()
 
             Dim xml_pesoB As XmlReader
             xml_pesoB = XmlReader.Create(txt_arquivo_xml.Text)
@@ -371,6 +383,7 @@ Partial Public Class frm_cad_nf_entrada
                 End If
 
             Loop
+            xml_pesoB.Close()
 
             Dim xml_pesoL As XmlReader
             xml_pesoL = XmlReader.Create(txt_arquivo_xml.Text)
@@ -382,6 +395,7 @@ Partial Public Class frm_cad_nf_entrada
                 End If
 
             Loop
+            xml_pesoL.Close()
 
         End If
 
@@ -413,6 +427,8 @@ Partial Public Class frm_cad_nf_entrada
 
         Else
             MsgBox("Fornecedor não cadastrado. Cadastre-o", MsgBoxStyle.Information, "Informação.")
+            TBPesq.Close()
+            txt_fornecedor.Text = ""
             Exit Sub
         End If
         TBPesq.Close()
@@ -424,6 +440,7 @@ Partial Public Class frm_cad_nf_entrada
         If TB.RecordCount > 0 Then
             MsgBox("Nota fiscal já lançada.", MsgBoxStyle.Information, "Informação.")
             bt_salvar.Enabled = False
+            TB.Close()
         Else
             bt_salvar.Enabled = True
             TB.Close()
