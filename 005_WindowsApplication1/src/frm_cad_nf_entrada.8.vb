@@ -65,7 +65,7 @@ Partial Public Class frm_cad_nf_entrada
             TB.Open("Select * from usuario where nome = '" & TextoSql(cmb_nome_usuario.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 On Error Resume Next
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If TB.Fields("id_usuario").Value <> "" Then
                     txt_id_usuario.Text = TB.Fields("id_usuario").Value
                 End If
             Else
@@ -143,6 +143,7 @@ Partial Public Class frm_cad_nf_entrada
                     txt_id_ordem.Focus()
                 End If
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -158,9 +159,10 @@ Partial Public Class frm_cad_nf_entrada
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from deposito where descricao_deposito = '" & TextoSql(cmb_deposito.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        If TB.RecordCount = 0 Then
+        If TB.RecordCount = 0 AndAlso cmb_deposito.Text <> "" Then
             Conexao.Execute("insert into deposito (descricao_deposito) values ('" & TextoSql(cmb_deposito.Text) & "')")
         End If
+        TB.Close()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
