@@ -27,7 +27,13 @@ Partial Public Class frm_cad_nfe
             ' quantidade_parcela_cp fills both the installment count and the number of times.
             txt_qtde_vezes.Text = TB.Fields("quantidade_parcela_cp").Value
         Else
-            ' An empty or unknown description leaves the previous term details in the fields.
+            ' An empty or unknown description clears the previous term details from the fields.
+            txt_cond_pgto.Text = ""
+            txt_quantidade_parcelas.Text = ""
+            txt_acrescimo.Text = ""
+            txt_primeira_parcela.Text = ""
+            txt_intervalo.Text = ""
+            txt_qtde_vezes.Text = ""
             MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
         End If
         TB.Close()
