@@ -80,15 +80,15 @@ Partial Public Class frm_cad_nfe
                     ' example, installments of 100,00 and 100,00 with 15,00 of substitution become
                     ' 115,00 and 100,00.
                     If vPesquisa0 = "AAE" Then
-                        vValor = Format(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_valor").Value + CDbl(txt_vlr_icms_subst.Text), "##,##0.00")
+                        vValor = Format(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_valor").Value + CDbl(txt_vlr_icms_subst.Text), "##0.00")
                     Else
-                        vValor = Format(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_valor").Value, "##0.00")
+                        vValor = Format(CDbl(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_valor").Value), "##0.00")
                     End If
                 Else
-                    vValor = Format(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_valor").Value, "##0.00")
+                    vValor = Format(CDbl(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_valor").Value), "##0.00")
                 End If
 
-                dt_inicial_vencimento.Value = Format(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_data_vencimento").Value, "##0.00")
+                dt_inicial_vencimento.Value = CDate(dbg_dividir_parcelamento.Rows(vRow).Cells("dbg_data_vencimento").Value)
                 ' interest, fine and discount are fixed at 0.00. That is why the same value is
                 ' bound to both valor_principal and valor_total. id_titulo takes the invoice
                 ' number.
@@ -137,78 +137,78 @@ Partial Public Class frm_cad_nfe
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             On Error Resume Next
-            If TB.Fields("cnpj").Value <> "" Then
+            If "" & TB.Fields("cnpj").Value <> "" Then
                 txt_cnpj_dados_emitente.Text = TB.Fields("cnpj").Value
             Else
                 MsgBox("CNPJ do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("razao_social").Value <> "" Then
+            If "" & TB.Fields("razao_social").Value <> "" Then
                 txt_razao_social.Text = TB.Fields("razao_social").Value
             Else
                 MsgBox("Razão Social do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("ie").Value <> "" Then
+            If "" & TB.Fields("ie").Value <> "" Then
                 txt_inscricao_estadual.Text = TB.Fields("ie").Value
             Else
                 MsgBox("I.E. do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("endereco").Value <> "" Then
+            If "" & TB.Fields("endereco").Value <> "" Then
                 txt_endereco_dados_emitente.Text = TB.Fields("endereco").Value
             Else
                 MsgBox("Endereco do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("numero").Value <> "" Then
+            If "" & TB.Fields("numero").Value <> "" Then
                 txt_numero_emitente.Text = TB.Fields("numero").Value
             Else
                 MsgBox("Numero do endereço do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("bairro").Value <> "" Then
+            If "" & TB.Fields("bairro").Value <> "" Then
                 txt_bairro_dados_emitente.Text = TB.Fields("bairro").Value
             Else
                 MsgBox("Bairro do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("cep").Value <> "" Then
+            If "" & TB.Fields("cep").Value <> "" Then
                 txt_cep_dados_emitente.Text = TB.Fields("cep").Value
             Else
                 MsgBox("CEP do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("uf").Value <> "" Then
+            If "" & TB.Fields("uf").Value <> "" Then
                 txt_uf_dados_emitente.Text = TB.Fields("uf").Value
             Else
                 MsgBox("U.F. do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("cidade").Value <> "" Then
+            If "" & TB.Fields("cidade").Value <> "" Then
                 txt_municipio_dados_emitente.Text = TB.Fields("cidade").Value
             Else
                 MsgBox("Cidade do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("endereco").Value <> "" Then
+            If "" & TB.Fields("endereco").Value <> "" Then
                 txt_endereco_dados_emitente.Text = TB.Fields("endereco").Value
             Else
                 MsgBox("Endereco do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("telefone_1").Value <> "" Then
+            If "" & TB.Fields("telefone_1").Value <> "" Then
                 txt_telefone_dados_emitente.Text = TB.Fields("telefone_1").Value
             Else
                 MsgBox("Telefone do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("codigo_uf").Value <> "" Then
+            If "" & TB.Fields("codigo_uf").Value <> "" Then
                 txt_cod_uf_dados_emitente.Text = TB.Fields("codigo_uf").Value
             Else
                 ' When empty, the state code falls back to "35" without a message.
                 txt_cod_uf_dados_emitente.Text = "35"
             End If
-            If TB.Fields("cod_mod_dcto_fiscal").Value <> "" Then
+            If "" & TB.Fields("cod_mod_dcto_fiscal").Value <> "" Then
                 txt_modelo.Text = TB.Fields("cod_mod_dcto_fiscal").Value
             Else
                 MsgBox("Modelo da NFe do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("serie").Value <> "" Then
+            If "" & TB.Fields("serie").Value <> "" Then
                 txt_serie_nfe.Text = TB.Fields("serie").Value
             Else
                 MsgBox("Série do emitente não informado.", vbInformation, "Informação.")
             End If
-            If TB.Fields("codigo_municipio").Value <> "" Then
+            If "" & TB.Fields("codigo_municipio").Value <> "" Then
                 txt_cod_municipio_dados_emitente.Text = TB.Fields("codigo_municipio").Value
             Else
                 MsgBox("Código do município do emitente não informado.", vbInformation, "Informação.")
@@ -216,14 +216,14 @@ Partial Public Class frm_cad_nfe
             ' Emission type and purpose are always set to normal, whatever the stored data says.
             cmb_forma_emissao.Text = "1 - Normal"
             cmb_finalidade.Text = "1 - Normal"
-            If TB.Fields("nome_fantasia").Value <> "" Then
+            If "" & TB.Fields("nome_fantasia").Value <> "" Then
                 txt_nome_fantasia_emitente.Text = TB.Fields("nome_fantasia").Value
             Else
                 MsgBox("Nome fantasia do emitente não informado.", vbInformation, "Informação.")
             End If
             ' Only a missing CRT is shown as an error. The other missing fields are shown as
             ' information.
-            If TB.Fields("crt").Value = "" Then
+            If "" & TB.Fields("crt").Value = "" Then
                 MsgBox("CRT não informado.", vbCritical, "Erro.")
             Else
                 txt_crt_emitente.Text = TB.Fields("crt").Value
@@ -260,16 +260,16 @@ Partial Public Class frm_cad_nfe
             TB.Open(Criar_Comando_Parametros("Select * from venda_a where id_cliente = ? and numero_nf = '000000000'", txt_cliente_codigo.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
+                ' The totals restart once here. After the loop they hold the items of every
+                ' pending sale.
+                txt_vlr_total_prod.Text = "0,00"
+                txt_vlr_total_nf.Text = "0,00"
                 Do While Not TB.EOF
                     'Procura valores de Produto.
                     TBPesq = New ADODB.Recordset
                     TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     TBPesq.Open(Criar_Comando_Parametros("Select * from venda_b where id_venda = ?", TB.Fields("id_venda").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPesq.RecordCount > 0 Then
-                        ' The totals restart for every sale that has items. After the loop they
-                        ' hold only the items of the last such sale.
-                        txt_vlr_total_prod.Text = "0,00"
-                        txt_vlr_total_nf.Text = "0,00"
                         TBPesq.MoveFirst()
                         Do While Not TBPesq.EOF
                             txt_vlr_total_prod.Text = Format(CDbl(txt_vlr_total_prod.Text) + TBPesq.Fields("valor_total").Value, "##0.00").ToString
@@ -336,12 +336,12 @@ Partial Public Class frm_cad_nfe
         vPesquisa0 = ""
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        ' The id_cliente placeholder receives the value of txt_id_venda.
-        TB.Open(Criar_Comando_Parametros("Select * from venda_a where id_cliente = ? and numero_nf = '000000000' and id_empresa = ?", txt_id_venda.Text, frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' The id_cliente placeholder receives the value of txt_cliente_codigo.
+        TB.Open(Criar_Comando_Parametros("Select * from venda_a where id_cliente = ? and numero_nf = '000000000' and id_empresa = ?", txt_cliente_codigo.Text, frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             Do While Not TB.EOF
                 vPesquisa0 = TB.Fields("id_venda").Value
-                Criar_Comando_Parametros("delete * from ct_rec where id_titulo = ? and id_empresa = ?", vPesquisa0, frm_menu.TXT_ID_EMPRESA.Text).Execute()
+                Criar_Comando_Parametros("delete from ct_rec where id_titulo = ? and id_empresa = ?", vPesquisa0, frm_menu.TXT_ID_EMPRESA.Text).Execute()
                 TB.MoveNext()
             Loop
         End If
