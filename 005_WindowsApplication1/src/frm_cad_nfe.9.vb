@@ -29,7 +29,7 @@ Partial Public Class frm_cad_nfe
         TALROLIO_NFE.Ambiente = vAmbiente
         TALROLIO_NFE.Estado = txt_cod_uf_dados_emitente.Text
 
-        TALROLIO_NFE.TpEmissao = Mid(cmb_finalidade.Text, 1, 1)
+        TALROLIO_NFE.TpEmissao = Mid(cmb_forma_emissao.Text, 1, 1)
         TALROLIO_NFE.LocalEnviado = "c:\Renvavo\nfe_saida\log\"
         TALROLIO_NFE.LocalAutoriza = "c:\Renvavo\nfe_saida\xmldestinatario\"
         TALROLIO_NFE.LocalEsquema = "c:\Renvavo\nfe_saida\esquema2\"
@@ -56,7 +56,7 @@ Partial Public Class frm_cad_nfe
         Dim strCGCEMI As String = txt_cnpj_dados_emitente.Text
         Dim intMODNF As Integer = "55"
         Dim intSERINT As Integer = txt_serie_nfe.Text
-        Dim vTPeMISSAO As Integer = Mid(cmb_tipo_emissao.Text, 1, 1)
+        Dim vTPeMISSAO As Integer = Mid(cmb_forma_emissao.Text, 1, 1)
         ' Convert.ToInt32 throws FormatException on empty text and drops the padding zeros, e.g.
         ' "000000123" becomes 123.
         Dim vNRNFENTREE As Integer = Convert.ToInt32(txt_nr_nfe.Text)
@@ -104,9 +104,9 @@ Partial Public Class frm_cad_nfe
         Dim tpSaida As String = "1"                                                                                     ' ENTRADA / SAIDA
         Dim cMunFG As String = txt_cod_municipio_dados_emitente.Text                                                    ' CODIGO DA CIDADE
         Dim tpImp As Integer = 1                                                                                        ' INDICA O LAYOUT DE IMPRESSAO
-        ' Fixed at 1 here, while the key above takes its emission type from the first character of
-        ' cmb_tipo_emissao. This field and the key agree only when that combo starts with 1.
-        Dim tpEmis As Integer = "1"                                                                                     ' TIPO DE EMISSAO
+        ' Taken from the same emission type the key above uses (first character of
+        ' cmb_forma_emissao), so this field and the key agree.
+        Dim tpEmis As Integer = vTPeMISSAO                                                                              ' TIPO DE EMISSAO
         Dim tpAmb As Integer = vAmbiente                                                                                ' AMBIENTE
         Dim finNFe As Integer = Mid(cmb_finalidade.Text, 1, 1)                                                          ' FINALIDADE DA NOTA
         Dim verProc As Integer = 0                                                                                      ' VERSAO DO PROCESSO
@@ -556,10 +556,6 @@ Partial Public Class frm_cad_nfe
             If Not txt_canc_chave_nf.Text = "" Then
                 If Not txt_canc_protocolo_nf.Text = "" Then
                     If Not txt_canc_motivo_nf.Text = "" Then
-                        ' Runs before the service check, the status test and the cancel request,
-                        ' and outside the Try, so it takes effect even when the request is refused
-                        ' or throws. An exception raised by it is not caught here.
-                        Excluir_NFS_Tabela()
 
 
                         Try
@@ -615,11 +611,14 @@ Partial Public Class frm_cad_nfe
                                 '
                                 If TALROLIO_NFE.NFeStatus = "102" Then
                                     ' For status 102 the reason is shown a second time and the
-                                    ' method returns. Other statuses end with the single message
-                                    ' above.
+                                    ' method returns. Other statuses show the single message
+                                    ' above, and only a cancellation the service recorded (135,
+                                    ' or 155 past the deadline) removes the record.
                                     MsgBox(TALROLIO_NFE.NFeMotivo)
                                     Exit Sub
                                 End If
+
+                                If TALROLIO_NFE.NFeStatus = "135" Or TALROLIO_NFE.NFeStatus = "155" Then Excluir_NFS_Tabela()
 
                             Else
 
@@ -634,7 +633,7 @@ Partial Public Class frm_cad_nfe
 
                         Catch ex As Exception
                             ' Exceptions from the component during setup or cancelling land here,
-                            ' after the record removal above has already run.
+                            ' and the record removal above is then skipped.
                             MsgBox("Atenção : " & ex.Message, vbOKOnly, "Aviso!")
                         End Try
                     Else
