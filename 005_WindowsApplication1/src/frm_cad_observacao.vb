@@ -81,6 +81,7 @@ Public Class frm_cad_observacao
                 If .RecordCount > 0 Then
                     Atualizar_Form()
                 End If
+                .Close()
             End With
         End If
         On Error GoTo 0
