@@ -185,6 +185,7 @@ Partial Public Class frm_cad_ordem_compra
     TB.Close()
   End Sub
   Private Sub cmb_fornecedor_LostFocus(sender As Object, e As EventArgs) Handles cmb_fornecedor.LostFocus
+    txt_id_fornecedor.Text = ""
     If cmb_fornecedor.Text <> "" Then
       TB = New Recordset
       TB.CursorLocation = CursorLocationEnum.adUseClient
@@ -192,7 +193,7 @@ Partial Public Class frm_cad_ordem_compra
       Cmd.ActiveConnection = Conexao
       Cmd.CommandText = "Select * from fornecedor where razao_social = ?"
       ' The parameter size is the text's own length, so any entry fits. With no match the id box
-      ' keeps its previous value, and with duplicate names the first row's id is taken.
+      ' is left empty, and with duplicate names the first row's id is taken.
       Cmd.Parameters.Append(Cmd.CreateParameter("razao_social", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(cmb_fornecedor.Text), cmb_fornecedor.Text))
       TB.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
       If TB.RecordCount > 0 Then
