@@ -1826,7 +1826,7 @@ Partial Class frm_cad_permissao
         Me.chk_gerenciamento_arquiteto.Name = "chk_gerenciamento_arquiteto"
         Me.chk_gerenciamento_arquiteto.Size = New System.Drawing.Size(128, 17)
         Me.chk_gerenciamento_arquiteto.TabIndex = 54
-        Me.chk_gerenciamento_arquiteto.Text = "Gerenciamento venda"
+        Me.chk_gerenciamento_arquiteto.Text = "Gerenciamento arquiteto"
         Me.chk_gerenciamento_arquiteto.UseVisualStyleBackColor = True
         '
         'chk_lanca_custo
