@@ -92,12 +92,14 @@ Partial Public Class frm_cad_permissao
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' The id is sent as a quoted string and goes through the same escaping as the name.
             .Open("Select * from permissao where id_usuario = '" & Replace(Replace(txt_id_usuario.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            ' With no permissao row the checkboxes are left as they were, not cleared. The screen
-            ' can then still show the rights from the previous selection.
+            ' A user with no permissao row has every right (the menu keeps all its items), so
+            ' every box is ticked rather than left with the previous selection's rights.
             If .RecordCount > 0 Then
                 ' Called while TB is still open and positioned on the first permissao row for this
                 ' id. This call must stay before .Close.
                 Call Atualizar_Form()
+            Else
+                Call rotina_Marcar()
             End If
             .Close()
         End With
