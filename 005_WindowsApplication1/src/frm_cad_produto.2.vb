@@ -87,6 +87,7 @@ Partial Public Class frm_cad_produto
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
                 cmb_ccusto.Focus()
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -106,7 +107,9 @@ Partial Public Class frm_cad_produto
         ' The image is always read from this fixed folder, so a file chosen anywhere else only
         ' loads if a file of the same name exists there. A cancelled dialog or failed load is
         ' skipped, which leaves the previous image in place.
+        Dim imgAnterior As System.Drawing.Image = pct_caminho_imagem.Image
         pct_caminho_imagem.Image = System.Drawing.Bitmap.FromFile("c:\renvavo\biblioteca_img\" & clClass)
+        If imgAnterior IsNot Nothing AndAlso pct_caminho_imagem.Image IsNot imgAnterior Then imgAnterior.Dispose()
     End Sub
 
     Private Sub txt_descricao_LostFocus(sender As Object, e As EventArgs) Handles txt_descricao.LostFocus
@@ -319,6 +322,7 @@ Partial Public Class frm_cad_produto
                 MsgBox("Registro não encontrado", vbInformation, "Informação.")
                 cmb_cfop.Focus()
             End If
+            TB.Close()
 
         End If
     End Sub
