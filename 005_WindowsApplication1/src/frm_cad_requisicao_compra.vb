@@ -41,6 +41,7 @@ Public Class frm_cad_requisicao_compra
 
         ' Nothing happens when no requisition is loaded.
         If txt_cod_requisicao.Text <> "" Then
+            Comando_Sql("delete from requisicao_compra_b where cod_requisicao = ?", txt_cod_requisicao.Text).Execute()
             Comando_Sql("delete from requisicao_compra_a where cod_requisicao = ?", txt_cod_requisicao.Text).Execute()
             Call Limpar_Formulario_Requisicao()
             txt_cod_requisicao.Focus()
@@ -139,9 +140,8 @@ Public Class frm_cad_requisicao_compra
                     TBPesq.MoveNext()
                 Loop
 
-                TBPesq.Close()
-
             End If
+            TBPesq.Close()
 
         Else
             MsgBox("Venda não encontrada.", MsgBoxStyle.Information, "Informação.")
@@ -174,6 +174,7 @@ Public Class frm_cad_requisicao_compra
             Loop
 
         End If
+        TB.Close()
 
     End Sub
 
@@ -344,6 +345,7 @@ Public Class frm_cad_requisicao_compra
         ' is written back, so the grid is the complete item list after a save.
         Comando_Sql("delete from requisicao_compra_b where cod_requisicao = ?", txt_cod_requisicao.Text).Execute()
 
+        Dim falha_item As Boolean = False
         For lin As Integer = 0 To dbg_produto.RowCount - 1
             ' From here on, a row whose insert fails does not stop the rows after it.
             On Error Resume Next
@@ -363,7 +365,16 @@ Public Class frm_cad_requisicao_compra
                   cmb_causador.Text, _
                   txt_id_fornecedor.Text, _
                   cmb_nome_fornecedor.Text).Execute()
+            If Err.Number <> 0 Then
+                falha_item = True
+                Err.Clear()
+            End If
         Next
+
+        If falha_item Then
+            MsgBox("Erro ao gravar os itens da requisição.", MsgBoxStyle.Critical, "Erro.")
+            GoTo Finaliza
+        End If
 
         frm_rel_requisicao_compra_mostra.MdiParent = frm_menu
         frm_rel_requisicao_compra_mostra.Show()
@@ -458,6 +469,7 @@ Finaliza:
 
         Call Consultar_Usuario()
 
+        dbg_produto.Rows.Clear()
         TBPesq1 = New ADODB.Recordset
         TBPesq1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TBPesq1.Open(Comando_Sql("Select * from requisicao_compra_b where cod_requisicao = ?", txt_cod_requisicao.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -527,6 +539,7 @@ Finaliza:
             Else
                 MsgBox("Registro não encontado.", MsgBoxStyle.Information, "Informação.")
             End If
+            TB.Close()
         End If
     End Sub
 
