@@ -54,6 +54,7 @@ Public Class frm_cad_saida_funcionario
             ' Pads to nine digits, matching the "000000000" placeholder used when saving.
             txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0"c)
             TB = New ADODB.Recordset
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(NovoComando("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
                 MsgBox("Registro de venda não encontrado.", vbInformation, "Informação")
@@ -87,8 +88,8 @@ Public Class frm_cad_saida_funcionario
 
     Private Sub frm_cad_saida_funcionario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            ' F2 calls Rotina_Salvar directly. The field checks are only in bt_salvar_Click.
-            Call Rotina_Salvar()
+            ' F2 runs the same field checks as the save button.
+            Call bt_salvar_Click(bt_salvar, EventArgs.Empty)
         ElseIf e.KeyCode = Keys.F3 Then
             Call Rotina_Excluir()
         ElseIf e.KeyCode = Keys.F4 Then
@@ -125,6 +126,7 @@ Public Class frm_cad_saida_funcionario
             vMedida_Dc = TB.Fields("medida_dc").Value
             vMedida_Fc = TB.Fields("medida_fc").Value
         End If
+        TB.Close()
     End Sub
 
     Private Sub Limpar_Formulario_Saida_Funcionario()
@@ -168,8 +170,6 @@ Public Class frm_cad_saida_funcionario
                                     End If
 
                                     Call Rotina_Salvar()
-                                    Call Limpar_Formulario_Saida_Funcionario()
-                                    txt_id_usuario.Focus()
 
 
                                 End If
@@ -211,9 +211,11 @@ Public Class frm_cad_saida_funcionario
         ' per day are allowed: with two rows the insert runs and makes the third, with three it
         ' stops.
         If TB.RecordCount > 2 Then
+            TB.Close()
             MsgBox("Limite de lançamento diário esgotado.", vbInformation, "Informação.")
             Exit Sub
         Else
+            TB.Close()
 
             sql = "insert into saida_funcionario (data_emissao,id_usuario,nome,id_atendimento,id_venda,valor,comentario,pago,tipo_saida,km_inicial,km_final,motivo_saida) value " & _
             "(?, ?,?,?,?,?,?,'Nao', ?,?,?,?)"
@@ -229,6 +231,8 @@ Public Class frm_cad_saida_funcionario
                 txt_km_inicial.Text, _
                 txt_km_final.Text, _
                 cmb_motivo.Text).Execute()
+            Call Limpar_Formulario_Saida_Funcionario()
+            txt_id_usuario.Focus()
 
 
         End If
@@ -358,8 +362,8 @@ Public Class frm_cad_saida_funcionario
     Private Sub Efetuar_Soma()
         ' Both readings must be above zero or the value is left as it was. A final reading below
         ' the initial one gives a negative value, which the save checks reject.
-        If CInt(txt_km_inicial.Text) > 0 Then
-            If CInt(txt_km_final.Text) > 0 Then
+        If txt_km_inicial.Text <> "" AndAlso CInt(txt_km_inicial.Text) > 0 Then
+            If txt_km_final.Text <> "" AndAlso CInt(txt_km_final.Text) > 0 Then
                 ' Value is the distance divided by 10, times the fuel price and the consumption
                 ' factor from the company row. For example, 1000 to 1100 km with price 5.00 and
                 ' factor 1.2 gives 100 / 10 * 5 * 1.2 = 60,00.
