@@ -16,8 +16,8 @@ Public Class frm_cad_subir_imagens
         Dim ftpResponse As System.Net.FtpWebResponse = Nothing
         Dim path As String = Nothing
 
-        ' Any failure, including an error reply from the server, is rethrown as a plain Exception
-        ' that carries only the message.
+        ' A folder that already exists is left as it is. Any other failure, including another error
+        ' reply from the server, is rethrown as a plain Exception that carries only the message.
         Try
             path = (My.Settings.Servidor_FTP & "/projetos/" & txt_id_venda.Text)
             ftpRequest = DirectCast(System.Net.FtpWebRequest.Create(New Uri(path)), System.Net.FtpWebRequest)
@@ -29,6 +29,9 @@ Public Class frm_cad_subir_imagens
             ftpStream.Close()
             ftpResponse.Close()
 
+        Catch ex As System.Net.WebException When TypeOf ex.Response Is System.Net.FtpWebResponse AndAlso DirectCast(ex.Response, System.Net.FtpWebResponse).StatusCode = System.Net.FtpStatusCode.ActionNotTakenFileUnavailable
+            ' The folder is already on the server, so there is nothing more to create.
+            ex.Response.Close()
         Catch ex As Exception
             If (Not ftpStream Is Nothing) Then
                 ftpStream.Close()
@@ -64,6 +67,7 @@ Public Class frm_cad_subir_imagens
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_nome_cliente.Text = (TB.Fields("razao_social").Value)
+                TB.Close()
                 Atualizar_Grid()
                 ' The local folder is created before the FTP folder, so a failure in Criar_Pastas
                 ' still leaves the local folder in place.
@@ -71,6 +75,7 @@ Public Class frm_cad_subir_imagens
                 System.IO.Directory.CreateDirectory(caminho)
                 Criar_Pastas()
             Else
+                TB.Close()
                 MsgBox("Venda não encontrada.", vbCritical, "Erro")
                 txt_id_venda.Text = ""
                 ' Clearing the client name is what makes Salvar_Imagem refuse to save until a sale
@@ -168,6 +173,7 @@ Public Class frm_cad_subir_imagens
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
         ' Status colours: "e" blue violet, "m" blue, "p" red, "w" green; any other code keeps the
         ' default background.
         For i As Integer = 0 To dbg_imagem.RowCount - 1
