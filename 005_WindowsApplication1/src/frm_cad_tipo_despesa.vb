@@ -77,6 +77,11 @@ Public Class frm_cad_tipo_despesa
         If txt_id_interno.Text = "" Then
             sql = "insert into tipo_despesa (tipo_despesa) values (?)"
             Criar_Comando(sql, txt_descricao.Text).Execute()
+            ' Keeps the new row's id on the form so the next save updates it.
+            TB = New ADODB.Recordset
+            TB.Open(Criar_Comando("select max(id_interno) as id_interno from tipo_despesa where tipo_despesa = ?", txt_descricao.Text))
+            txt_id_interno.Text = TB.Fields("id_interno").Value
+            TB.Close()
         Else
             ' CInt throws on non-numeric text, so only a whole number reaches the SQL text.
             sql = "update tipo_despesa set tipo_despesa = ? where id_interno = '" & CInt(txt_id_interno.Text) & "'"
