@@ -235,7 +235,7 @@ Partial Public Class frm_cad_usuario
         Dim t As Double
         If txt_comissao_01.Text <> "" Then
 
-            t = txt_comissao_01.Text
+            Double.TryParse(txt_comissao_01.Text, t)
 
             txt_comissao_01.Text = t.ToString("#0.00")
         Else
@@ -257,7 +257,7 @@ Partial Public Class frm_cad_usuario
         Dim t As Double
         If txt_comissao_02.Text <> "" Then
 
-            t = txt_comissao_02.Text
+            Double.TryParse(txt_comissao_02.Text, t)
 
             txt_comissao_02.Text = t.ToString("#0.00")
         Else
@@ -278,7 +278,7 @@ Partial Public Class frm_cad_usuario
         Dim t As Double
         If txt_comissao_03.Text <> "" Then
 
-            t = txt_comissao_03.Text
+            Double.TryParse(txt_comissao_03.Text, t)
 
             txt_comissao_03.Text = t.ToString("#0.00")
         Else
@@ -299,7 +299,7 @@ Partial Public Class frm_cad_usuario
         Dim t As Double
         If txt_comissao_04.Text <> "" Then
 
-            t = txt_comissao_04.Text
+            Double.TryParse(txt_comissao_04.Text, t)
 
             txt_comissao_04.Text = t.ToString("#0.00")
         Else
