@@ -33,11 +33,14 @@ Public Class frm_cad_valor_promob_venda
                     If TB.RecordCount = 0 Then
                         MsgBox("Dados não conferem.", vbInformation, "Informação.")
                         txt_id_venda.Focus()
+                        TB.Close()
                         Exit Sub
                     End If
                     ' A stored value above 10 counts as already recorded; only a user whose
                     ' vAltera_Valor_Promob is not "0" may overwrite it.
-                    If CDbl(TB.Fields("valor_promob").Value) > 10 Then
+                    Dim vValorGravado As Double = CDbl(TB.Fields("valor_promob").Value)
+                    TB.Close()
+                    If vValorGravado > 10 Then
                         If vAltera_Valor_Promob = "0" Then
                             MsgBox("Lançamento já efetuado. Não permitido fazer alteração. Consulte o gerente", vbInformation, "Informaçao.")
                             txt_id_venda.Focus()
@@ -144,6 +147,7 @@ Public Class frm_cad_valor_promob_venda
             End While
 
         End If
+        TBPesq.Close()
 
     End Sub
 
