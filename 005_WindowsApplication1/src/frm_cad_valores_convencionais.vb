@@ -13,6 +13,7 @@ Public Class frm_cad_valores_convencionais
     End Sub
 
     Private Sub frm_cad_valores_convencionais_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.KeyPreview = True
         Atualizar_Grid()
     End Sub
 
@@ -39,6 +40,7 @@ Public Class frm_cad_valores_convencionais
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
     End Sub
 
     Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_promob.KeyPress
@@ -56,9 +58,9 @@ Public Class frm_cad_valores_convencionais
     ''' grid.
     ''' </summary>
     Private Sub Salvar_Valor()
-        If txt_id_interno.Text <> "" Then
+        If txt_id_interno.Text <> "" AndAlso IsNumeric(txt_id_interno.Text) Then
             ' Zero or negative values are refused with a message.
-            If CDbl(txt_valor_promob.Text) > 0 Then
+            If IsNumeric(txt_valor_promob.Text) AndAlso CDbl(txt_valor_promob.Text) > 0 Then
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open("Select * from venda_b where id_interno = '" & CDbl(txt_id_interno.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -85,6 +87,7 @@ Public Class frm_cad_valores_convencionais
                         Limpar_Formulario()
                     End If
                 End If
+                TB.Close()
             Else
                 MsgBox("Informe um valor maior que 0 para alteração.", 64, "Informação.")
             End If
