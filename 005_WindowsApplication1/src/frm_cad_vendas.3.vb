@@ -3,6 +3,8 @@ Imports ADODB
 Partial Public Class frm_cad_vendas
     Inherits System.Windows.Forms.Form
 
+    Private vProduto_Gravado As Boolean
+
     Private Sub bt_adicionar_produto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt_adicionar_produto.Click
 
         ' Payment terms are checked on their own, before the nested checks below.
@@ -24,11 +26,11 @@ Partial Public Class frm_cad_vendas
                         If txt_id_produto.Text <> "" And cmb_produto.Text <> "" Then
 
                             ' The text is converted to a number for this comparison.
-                            If txt_quantidade.Text > 0 Then
+                            If IsNumeric(txt_quantidade.Text) AndAlso CDbl(txt_quantidade.Text) > 0 Then
 
                                 ' This checks the line total, although the message asks for the
                                 ' unit value.
-                                If txt_valor_total_produto.Text > 0 Then
+                                If IsNumeric(txt_valor_total_produto.Text) AndAlso CDbl(txt_valor_total_produto.Text) > 0 Then
 
 
                                     ' Save comes first so the grid and the totals read the new
@@ -36,6 +38,7 @@ Partial Public Class frm_cad_vendas
                                     ' until Gravar_Produtos has read them. Parcelling runs after
                                     ' the totals are set.
                                     Call Gravar_Produtos()
+                                    If Not vProduto_Gravado Then Exit Sub
                                     Call Carregar_Grid_Produtos()
                                     Call Somar_Pedido()
                                     Call Limpar_Dados_Produto()
@@ -83,6 +86,7 @@ Partial Public Class frm_cad_vendas
 
     Private Sub Gravar_Produtos()
         On Error GoTo Trata_Erro
+        vProduto_Gravado = False
 
         ' An empty internal id means a new line. Otherwise the line being edited is replaced.
         If txt_id_interno.Text = "" Then
@@ -100,10 +104,8 @@ Partial Public Class frm_cad_vendas
         Else
 
 
-            Conexao.Execute("delete from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'")
-
-            ' An existing line was deleted just above and is written back as a new row. Unlike the
-            ' new-line insert, this one does not set mercadoria_entregue.
+            ' An existing line is written back as a new row; the old row is deleted only after this
+            ' insert succeeds. Unlike the new-line insert, this one does not set mercadoria_entregue.
             sql = "insert into venda_b" & _
                  "(id_orcamento,codigo_barras_produto,descricao_produto,codigo_um," & _
                  "valor_fixo,valor_custo,margem_atacado,margem_varejo,quantidade, valor_final," & _
@@ -148,11 +150,16 @@ Partial Public Class frm_cad_vendas
 
         Debug.Print(sql)
         Criar_Comando(sql, valores).Execute()
+        vProduto_Gravado = True
+
+        If txt_id_interno.Text <> "" Then
+            Conexao.Execute("delete from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'")
+        End If
 
 
         Exit Sub
-' The error is only shown, never raised again. The caller goes on to reload the grid and totals
-' even when the save failed.
+' The error is only shown, never raised again. The caller reads vProduto_Gravado and stops
+' when the insert failed.
 Trata_Erro:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para suporte@fornecedor.example", MsgBoxStyle.Exclamation, "Erro.")
         MsgBox(sql)
