@@ -9,6 +9,7 @@ Partial Public Class frm_cad_vendas
                 .Open("Select * from venda_a where id_orcamento = '" & txt_id_orcamento.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End With
             If TB.RecordCount = 0 Then
+                TB.Close()
                 sql = "insert into venda_a(id_orcamento,data_venda,id_cliente,razao_social,id_cp,descricao_cp,quantidade_parcela_cp," &
                "acrescimo_cp,intervalo_cp,coeficiente_cp, primeira_parcela_cp,id_fp,descricao_fp,endereco_entrega,id_transportadora,razao_social_transportadora,id_usuario,nome_usuario,autenticado,numero_nf,total_geral, " &
                "comissao,observacao,desconto_geral,subtotal,orc_val,id_ccusto,descricao_ccusto,valor_custo,data_entrega,valor_recebido,valor_troco,corrigir_valor,corrigir_data, " &
@@ -32,6 +33,7 @@ Partial Public Class frm_cad_vendas
                 '----------------------------------------REFERENCIAL PRODUTO-------------------------------------
                 dbg_produto.Rows.Clear()
             Else
+                TB.Close()
                 sql = "update venda_a set data_venda = '" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "', " &
                 "id_cliente = '" & txt_cliente.Text & "', " &
                 "razao_social = '" & cmb_cliente.Text & "', " &
@@ -54,8 +56,8 @@ Partial Public Class frm_cad_vendas
                 "total_geral = '" & Replace(txt_total.Text, ",", ".") & "', " &
                 "comissao = '" & "0.00" & "', " &
                 "observacao = '" & txt_observacao.Text & "', " &
-                "desconto_geral = '" & "0.00" & "', " &
-                "subtotal = '" & Replace(txt_total.Text, ",", ".") & "', " &
+                "desconto_geral = '" & Replace(txt_desconto.Text, ",", ".") & "', " &
+                "subtotal = '" & Replace(txt_sub_total.Text, ",", ".") & "', " &
                 "orc_val = 'orc', " &
                 "id_ccusto = '" & txt_ccusto.Text & "', " &
                 "descricao_ccusto = '" & cmb_ccusto.Text & "', " &
@@ -102,7 +104,7 @@ Partial Public Class frm_cad_vendas
             Limpar_Dados_Produto()
         ElseIf opt_venda.Checked = True Then
             pesquisar_fp()
-            If txt_primeira_parcela.Text = "1" And txt_valor_entrada.Text = 0 Then
+            If txt_primeira_parcela.Text = "1" And txt_valor_entrada.Text <> "" AndAlso txt_valor_entrada.Text = 0 Then
                 MsgBox("Dados inválidos para faturamento. Parcelamento com entrada e valor da entrada não informado.", MsgBoxStyle.Information, "Informação.")
                 txt_valor_entrada.Focus()
                 Exit Sub
@@ -110,10 +112,15 @@ Partial Public Class frm_cad_vendas
             If txt_id_cp.Text = "000001" Then
                 txt_valor_financiar.Text = "0,00"
                 txt_valor_parcela.Text = "0,00"
-                txt_dia.Text = "0,00"
+                txt_dia.Text = ""
             End If
             If txt_valor_entrada.Text = "" Then
                 MsgBox("Campo de entrada não pode ser vazio.", MsgBoxStyle.Information, "Informação")
+                Exit Sub
+            End If
+            If txt_primeira_parcela.Text = "0" And txt_valor_entrada.Text = 0 Then
+                MsgBox("Esta condição de pagamento exige que seja informada o valor de entrada.", MsgBoxStyle.Critical, "Falta de dados.")
+                txt_valor_entrada.Focus()
                 Exit Sub
             End If
             If txt_valor_parcela.Text = "" Then
@@ -217,12 +224,16 @@ Partial Public Class frm_cad_vendas
                     Else
                         MsgBox("Verifique o cadastro de empresa. Falta o número da venda. Não será possível continuar como orçamento/venda.", MsgBoxStyle.Critical, "Erro.")
                         Me.Close()
+                        TB.Close()
+                        Exit Sub
                     End If
                     sql = "update empresa set prox_venda = '" & txt_id_venda.Text + 1 & "'"
                     Conexao.Execute(sql)
                 Else
                     MsgBox("Erro no cadastro da empresa. Falta registro.", MsgBoxStyle.Critical, "Erro.")
                     Me.Close()
+                    TB.Close()
+                    Exit Sub
                 End If
                 TB.Close()
             End If
@@ -250,6 +261,8 @@ Partial Public Class frm_cad_vendas
 
             '__________________________________________________________________________________________
 
+            On Error GoTo 0
+
             If txt_atendimento.Text <> "" Then
                 sql = "update rastreio_atendimento set id_venda = '" & txt_id_venda.Text & "' where id_atendimento = '" & txt_atendimento.Text & "'"
                 Conexao.Execute(sql)
@@ -274,6 +287,7 @@ Partial Public Class frm_cad_vendas
                 .Open("Select * from venda_a where id_orcamento = '" & txt_id_orcamento.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End With
             If TB.RecordCount = 0 Then
+                TB.Close()
                 sql = "insert into venda_a(id_orcamento,data_venda,id_cliente,razao_social,id_cp,descricao_cp,quantidade_parcela_cp," &
                 "acrescimo_cp,intervalo_cp,coeficiente_cp, primeira_parcela_cp,id_fp,descricao_fp,endereco_entrega,id_usuario,nome_usuario,autenticado,numero_nf,total_geral, " &
                "observacao,desconto_geral,subtotal,orc_val,id_venda,id_ccusto,descricao_ccusto,valor_custo,data_entrega,valor_recebido,valor_troco,corrigir_valor,corrigir_data, " &
@@ -291,6 +305,7 @@ Partial Public Class frm_cad_vendas
                 '----------------------------------Inserindo produtos na tabela venda---------------
                 Carregar_Grid_Produtos()
             Else
+                TB.Close()
                 sql = "update venda_a set data_venda = '" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "', " &
                 "id_cliente = '" & txt_cliente.Text & "', " &
                 "razao_social = '" & cmb_cliente.Text & "', " &
@@ -314,7 +329,7 @@ Partial Public Class frm_cad_vendas
                 "nome_usuario = '" & cmb_usuario.Text & "', " &
                 "autenticado = 'Nao', " &
                 "numero_nf = '00000NFNE', " &
-                "total_geral = '" & Replace(txt_sub_total.Text, ",", ".") & "', " &
+                "total_geral = '" & Replace(txt_total.Text, ",", ".") & "', " &
                 " observacao = '" & txt_observacao.Text & "', " &
                 "desconto_geral = '" & Replace(txt_desconto.Text, ",", ".") & "', " &
                 "subtotal = '" & Replace(txt_sub_total.Text, ",", ".") & "', " &
@@ -397,6 +412,7 @@ Partial Public Class frm_cad_vendas
                     "'" & Format(Now, "yyyy/MM/dd") & "','" & txt_id_venda.Text & "','" & "VENDA" & "','" &
                      "Venda normal do produto. Valor final de venda." & "','" & Replace(TB.Fields("valor_final").Value, ",", ".") & "')"
                         Conexao.Execute(sql)
+                        On Error GoTo 0
                     End If
                     TBPesq.Close()
                     sql = "update produto set estoque_b = estoque_b - '" & Replace(CStr(CDbl(TB.Fields("quantidade").Value)), ",", ".") & "' where id_produto = " & TB.Fields("codigo_produto").Value
@@ -406,7 +422,7 @@ Partial Public Class frm_cad_vendas
                 End While
             End If
             TB.Close()
-            If txt_cliente.Text <> "000000" Then
+            If txt_cliente.Text <> "000000" And txt_cliente.Text <> "" Then
                 If txt_id_cp.Text <> "000000" Then
                     sql = "update cliente set valor_aberto = valor_aberto + '" & Replace(CStr(CDbl(txt_total.Text)), ",", ".") & "' where id_cliente = " & txt_cliente.Text
                     Debug.Print(sql)
@@ -435,11 +451,6 @@ Partial Public Class frm_cad_vendas
                     txt_dia.Text = ""
                 End If
                 vDados_Parcelamento = ""
-                If txt_primeira_parcela.Text = "0" And txt_valor_entrada.Text = 0 Then
-                    MsgBox("Esta condição de pagamento exige que seja informada o valor de entrada.", MsgBoxStyle.Critical, "Falta de dados.")
-                    txt_valor_entrada.Focus()
-                    Exit Sub
-                End If
                 sql = "delete from ct_rec where id_titulo = '" & txt_id_venda.Text & "'"
                 Debug.Print(sql)
                 Conexao.Execute(sql)
@@ -550,8 +561,8 @@ Partial Public Class frm_cad_vendas
                     vPesquisa1 = "c:\renvavo\clientes\" & txt_atendimento.Text & "\pedido_venda.pdf"
                     vPesquisa2 = "c:\renvavo\clientes\" & txt_atendimento.Text & "\contrato_venda.pdf"
                 Else
-                    vPesquisa1 = vServidor & "\\renvavo\clientes\" & txt_atendimento.Text & "\pedido_venda.pdf"
-                    vPesquisa2 = vServidor & "\\renvavo\clientes\" & txt_atendimento.Text & "\contrato_venda.pdf"
+                    vPesquisa1 = "\\" & vServidor & "\renvavo\clientes\" & txt_atendimento.Text & "\pedido_venda.pdf"
+                    vPesquisa2 = "\\" & vServidor & "\renvavo\clientes\" & txt_atendimento.Text & "\contrato_venda.pdf"
                 End If
                 Limpar_Dados_Cliente()
                 Limpar_Dados_Pedido()
