@@ -170,6 +170,7 @@ Public Class frm_cad_vendas_pesq
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If      ' End verifica se cmb pesquisar_por esta vazio
     End Sub
     Private Sub Carrega_Linha_Pesquisa()
@@ -188,6 +189,7 @@ Public Class frm_cad_vendas_pesq
     ''' </summary>
     Private Sub dbg_pesquisa_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_pesquisa.CellMouseDoubleClick
 
+        If dbg_pesquisa.CurrentRow Is Nothing Then Exit Sub
         If vNome_Formulario = "rel_custo_adicional" Then
             vPesquisa0 = dbg_pesquisa.Item(1, dbg_pesquisa.CurrentRow.Index).Value
             frm_rel_custo_adicional.txt_id_venda.Text = vPesquisa0
