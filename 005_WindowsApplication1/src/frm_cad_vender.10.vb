@@ -79,6 +79,7 @@ Partial Public Class frm_cad_vender
             "motivo_fechamento = '" & Texto_Sql(TXT_PERDIDO.Text) & "'," &
             "ind_codigo = '" & Texto_Sql(TXT_ID_CONDOMINIO.Text) & "'," &
             "nome_condominio = '" & Texto_Sql(CMB_NOME_CONDOMINIO.Text) & "', " &
+            "data_previsao_fechamento = '" & Format(DT_DATA_FECHAMENTO.Value, "yyyy-MM-dd") & "', " &
             "ponto_referencia = '" & Texto_Sql(TXT_PONTO_REFERENCIA.Text) & "', " &
             "bairro = '" & Texto_Sql(TXT_BAIRRO.Text) & "', " &
             "contato = '" & Texto_Sql(TXT_CONTATO.Text) & "', " &
