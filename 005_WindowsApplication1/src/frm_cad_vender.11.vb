@@ -7,10 +7,9 @@ Partial Public Class frm_cad_vender
     Private Sub Rotina_Pesquisar_Forma_Pagamento()
 
         frm_acesso.Carregar_Dados_Conexao()
-        ' From here on any failing statement is skipped and the next one runs, so a failed lookup
-        ' keeps the previous id. The connection reload above runs before this, so its errors are
-        ' not suppressed.
-        On Error Resume Next
+        ' From here on any failing statement jumps to the error message below. The connection
+        ' reload above runs before this, so its errors are not handled here.
+        On Error GoTo Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro
 
         If CMB_NOME_FORMA_PAGAMENTO.Text <> "" Then
 
@@ -90,6 +89,8 @@ Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro:
 
                 End If
 
+                TB.Close()
+
             Catch ex As Exception
 
                 MsgBox("Erro de conexão de rede. Tente novamente.", vbInformation, "Informação.")
@@ -137,7 +138,7 @@ Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro:
                     TXT_VALOR_ENTRADA.Enabled = True
                     TXT_VALOR_PARCELA.Enabled = False
                     TXT_VALOR_PARCELA.Text = "0,00"
-                    TXT_DIA_VENCIMENTO.Text = False
+                    TXT_DIA_VENCIMENTO.Enabled = False
                     TXT_DIA_VENCIMENTO.Text = ""
                     TXT_VALOR_FINANCIAR.Text = "0,00"
 
@@ -178,6 +179,8 @@ Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro:
                 End If
 
             End If
+
+            TB.Close()
 
             ' Runs even when the condition was not found. The plan is calculated before the grid
             ' is rebuilt because the grid reads the instalment fields.
@@ -452,6 +455,8 @@ Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro:
 
             Loop
         End If
+
+        TBPesq1.Close()
 
     End Sub
 
