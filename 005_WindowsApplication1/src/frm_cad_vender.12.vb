@@ -7,10 +7,10 @@ Partial Public Class frm_cad_vender
 
     ''' <summary>
     ''' Moves every installment in the grid onto the typed day, clamped to what each month has. "0"
-    ''' and "00" are rejected, and an empty box leaves the grid as it is.
+    ''' and "00" are rejected, as is any day above 31, and an empty box leaves the grid as it is.
     ''' </summary>
     Private Sub TXT_DIA_VENCIMENTO_LostFocus(sender As Object, e As System.EventArgs) Handles TXT_DIA_VENCIMENTO.LostFocus
-        If TXT_DIA_VENCIMENTO.Text = "00" Or TXT_DIA_VENCIMENTO.Text = "0" Then
+        If TXT_DIA_VENCIMENTO.Text = "00" Or TXT_DIA_VENCIMENTO.Text = "0" Or (TXT_DIA_VENCIMENTO.Text <> "" AndAlso Val(TXT_DIA_VENCIMENTO.Text) > 31) Then
             MsgBox("Valor inválido. O dia tem que ser entre 1 e 31.", MsgBoxStyle.Information, "Informação.")
         Else
             If TXT_DIA_VENCIMENTO.Text <> "" Then
@@ -116,7 +116,7 @@ Partial Public Class frm_cad_vender
         End If
         ' The annex is flagged as printed before the report form opens.
         sql = "update venda_a set impresso_anexo_um = 'Sim' where id_venda = ? and id_empresa = ?"
-        Criar_Comando(sql, vPesquisa0, frm_menu.TXT_ID_EMPRESA.Text).Execute()
+        Criar_Comando(sql, vNumero_Contrato, frm_menu.TXT_ID_EMPRESA.Text).Execute()
         frm_rel_anexo_um_mostra.MdiParent = frm_menu
         frm_rel_anexo_um_mostra.Show()
     End Sub
@@ -222,6 +222,7 @@ Partial Public Class frm_cad_vender
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub Atualizar_Grid_Historico_Venda()
@@ -242,6 +243,7 @@ Partial Public Class frm_cad_vender
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub Atualizar_Acompanhamento()
