@@ -10,7 +10,7 @@ Partial Public Class frm_cad_vender
     Private Sub BT_IMPRIMIR_Click(sender As Object, e As EventArgs) Handles BT_IMPRIMIR.Click
         If TXT_ID_VENDA.Text <> "" Then
             ' The sale id is padded to 9 digits, so "123" becomes "000000123". vPesquisa0 is
-            ' shared with the email and XML handlers.
+            ' shared with the email handler.
             vPesquisa0 = TXT_ID_VENDA.Text.PadLeft(9, "0")
 
             ' A vModelo_Venda value that matches none of these names opens no report.
@@ -83,26 +83,29 @@ Partial Public Class frm_cad_vender
                     If vSMTP_EMPRESA <> "" Then
                         If VSENHA_E_MAIL <> "" Then
                             If VPORTA <> "" Then
-                                Dim sendMail As New System.Net.Mail.MailMessage
+                                Using sendMail As New System.Net.Mail.MailMessage
 
-                                sendMail.Subject = "Prezado(a) cliente"
+                                    sendMail.Subject = "Prezado(a) cliente"
 
 
-                                ' A malformed address makes To.Add raise an error before any
-                                ' sending starts.
-                                sendMail.To.Add(TXT_EMAIL.Text)
-                                sendMail.From = New System.Net.Mail.MailAddress(VE_MAIL_DE_ENVIO)
-                                sendMail.Body = vPesquisa0
+                                    ' A malformed address makes To.Add raise an error before any
+                                    ' sending starts.
+                                    sendMail.To.Add(TXT_EMAIL.Text)
+                                    sendMail.From = New System.Net.Mail.MailAddress(VE_MAIL_DE_ENVIO)
+                                    sendMail.Body = vPesquisa0
 
-                                Dim smtp As New System.Net.Mail.SmtpClient(vSMTP_EMPRESA)
+                                    Using smtp As New System.Net.Mail.SmtpClient(vSMTP_EMPRESA)
 
-                                smtp.Credentials = New System.Net.NetworkCredential(VE_MAIL_DE_ENVIO, VSENHA_E_MAIL)
-                                ' VPORTA is converted implicitly to an integer. It is only checked
-                                ' for being non-empty, so non-numeric text raises an error here.
-                                smtp.Port = VPORTA
-                                ' Sending is synchronous, so the form waits for the server. Any
-                                ' send failure is raised to the caller.
-                                smtp.Send(sendMail)
+                                        smtp.Credentials = New System.Net.NetworkCredential(VE_MAIL_DE_ENVIO, VSENHA_E_MAIL)
+                                        ' VPORTA is converted implicitly to an integer. It is only
+                                        ' checked for being non-empty, so non-numeric text raises an
+                                        ' error here.
+                                        smtp.Port = VPORTA
+                                        ' Sending is synchronous, so the form waits for the server.
+                                        ' Any send failure is raised to the caller.
+                                        smtp.Send(sendMail)
+                                    End Using
+                                End Using
                             Else
                                 MsgBox("Informe a porta de saida do email em empresa.", MsgBoxStyle.Information, "Informação")
                             End If
@@ -125,9 +128,9 @@ Partial Public Class frm_cad_vender
         ' From here on, an error on any line is skipped and the next line runs, including a failed
         ' Process.Start or an unreadable XML file.
         On Error Resume Next
-        ' The folder path ends with whatever vPesquisa0 last held; other handlers in this form
-        ' also write that variable.
-        System.Diagnostics.Process.Start("c:\RenvaVo\Clientes\" & Me.TXT_ID_ATENDIMENTO.Text & vPesquisa0)
+        ' The attendance's folder is its id followed by the menu's company id, as Criar_Pasta
+        ' makes it and the folder button opens it.
+        System.Diagnostics.Process.Start("c:\RenvaVo\Clientes\" & Me.TXT_ID_ATENDIMENTO.Text & frm_menu.TXT_ID_EMPRESA.Text)
 
         Dim Arquivo As New OpenFileDialog
         Arquivo.Title = "Abrir como"
@@ -140,8 +143,9 @@ Partial Public Class frm_cad_vender
 
         Dim vValor As String = ""
 
-        If vArquivo <> "" Then
+        If res = DialogResult.OK AndAlso vArquivo <> "" Then
 
+            Err.Clear()
             Dim Leitor As System.Xml.XmlReader = System.Xml.XmlReader.Create(vArquivo)
 
             While Leitor.Read
@@ -156,6 +160,7 @@ Partial Public Class frm_cad_vender
                     End If
                 End If
             End While
+            Leitor.Close()
 
             ' A second reader starts again from the top of the file, so BUDGET is found whether it
             ' comes before or after TOTALPRICES.
@@ -172,6 +177,11 @@ Partial Public Class frm_cad_vender
                     End If
                 End If
             End While
+            Leitor1.Close()
+            If Err.Number <> 0 Then
+                MsgBox("Não foi possível ler o arquivo XML.", MsgBoxStyle.Information, "Informação.")
+                Exit Sub
+            End If
             ' This must follow both reads, because it uses the cost and the price just loaded.
             Carregar_Variaveis_Para_Preco()
             TXT_VALOR_UNITARIO.Focus()
@@ -343,6 +353,7 @@ Partial Public Class frm_cad_vender
                 Else
                     MsgBox("Registro não encontrador.", MsgBoxStyle.Information, "Informação.")
                 End If
+                TB.Close()
             Else
                 MsgBox("Senha não informada.", MsgBoxStyle.Information, "Informação.")
                 txt_libera_senha.Focus()
@@ -383,9 +394,9 @@ Partial Public Class frm_cad_vender
     End Sub
 
     Private Sub BT_DESCONTO_Click(sender As Object, e As EventArgs) Handles BT_DESCONTO.Click
-        ' The text is compared with a number through implicit conversion. An empty box raises an
-        ' error instead of doing nothing.
-        If TXT_DESCONTO_GERAL_1.Text > 0 Then
+        ' The text is checked to be numeric before it is compared with a number. An empty box
+        ' does nothing.
+        If IsNumeric(TXT_DESCONTO_GERAL_1.Text) AndAlso CDbl(TXT_DESCONTO_GERAL_1.Text) > 0 Then
             TB = New Recordset
             TB.CursorLocation = CursorLocationEnum.adUseClient
             TB.Open(Criar_Comando("Select * from empresa where id_empresa = ?", frm_menu.TXT_ID_EMPRESA.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -402,6 +413,7 @@ Partial Public Class frm_cad_vender
                     Recalcular_Grid_Produto()
                 End If
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -456,9 +468,9 @@ Partial Public Class frm_cad_vender
     End Sub
 
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
-        ' No maior_desconto lookup is made on this path. An empty box raises an error in this
+        ' No maior_desconto lookup is made on this path. An empty box does nothing in this
         ' comparison.
-        If txt_desconto_gerente.Text > 0 Then
+        If IsNumeric(txt_desconto_gerente.Text) AndAlso CDbl(txt_desconto_gerente.Text) > 0 Then
 
             For I = 0 To DBG_PRODUTOS.RowCount - 1
                 DBG_PRODUTOS.Rows(I).Cells("desconto").Value = txt_desconto_gerente.Text
