@@ -33,6 +33,7 @@ Partial Public Class frm_cad_vender
             End If
 
         End If
+        TB.Close()
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
@@ -250,6 +251,7 @@ Partial Public Class frm_cad_vender
         If TB.RecordCount > 0 Then
             vContador = TB.RecordCount
             TB.MoveFirst()
+            TB.Close()
 
             If vContador > 0 Then
                 vPergunta = MsgBox("Existe " & vContador & " medição agendada para este dia. Deseja visualizar a agenda?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Informação.")
@@ -258,6 +260,8 @@ Partial Public Class frm_cad_vender
 
                 End If
             End If
+        Else
+            TB.Close()
         End If
     End Sub
 
@@ -271,11 +275,13 @@ Partial Public Class frm_cad_vender
                                 ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 On Error Resume Next
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If Not IsDBNull(TB.Fields("id_usuario").Value) AndAlso CStr(TB.Fields("id_usuario").Value) <> "" Then
                     txt_id_captador.Text = TB.Fields("id_usuario").Value
 
                 End If
+                TB.Close()
             Else
+                TB.Close()
                 MsgBox("Registro não encontrado.", vbRetryCancel, "Erro na escolha.")
                 cmb_captador.Focus()
             End If
@@ -295,9 +301,12 @@ Partial Public Class frm_cad_vender
         vPesquisa0 = txt_cheque_inicial.Text
         For V As Integer = 0 To DBG_VENCIMENTOS.RowCount - 1
             ' CInt requires a numeric start number. Format pads the result to six digits.
-            DBG_VENCIMENTOS.Rows(V).Cells.Item("NCheque").Value = Format(CInt(txt_cheque_inicial.Text), "000000")
+            Dim vCheque As Integer
+            If Integer.TryParse(txt_cheque_inicial.Text, vCheque) Then
+                DBG_VENCIMENTOS.Rows(V).Cells.Item("NCheque").Value = Format(CInt(txt_cheque_inicial.Text), "000000")
 
-            txt_cheque_inicial.Text = CInt(txt_cheque_inicial.Text) + 1
+                txt_cheque_inicial.Text = CInt(txt_cheque_inicial.Text) + 1
+            End If
 
             DBG_VENCIMENTOS.Rows(V).Cells.Item("CCorrente").Value = txt_conta_corrente.Text
             DBG_VENCIMENTOS.Rows(V).Cells.Item("Banco").Value = txt_banco.Text
@@ -389,8 +398,10 @@ Partial Public Class frm_cad_vender
             vStatus_Ponto = "0"
             vStatus_Ponto_Terceiro = "0"
             vTipo_Indicador = "C"
+            TB.Close()
 
         Else
+            TB.Close()
             MsgBox("Venda não encontrada. Verifique!", vbInformation, "Informação.")
             txt_idvenda_indicador.Text = ""
             txt_idvenda_indicador.Focus()
@@ -461,9 +472,12 @@ Partial Public Class frm_cad_vender
         TB.CursorLocation = 3
         TB.Open(Criar_Comando("Select * from concorrente where concorrente = ?", cmb_concorrente_1.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                             ADODB.LockTypeEnum.adLockOptimistic)
-        If TB.RecordCount = 0 Then
+        If TB.RecordCount = 0 AndAlso cmb_concorrente_1.Text <> "" Then
+            TB.Close()
             Criar_Comando("insert into concorrente(concorrente) values (?)", cmb_concorrente_1.Text).Execute()
             Carregar_Concorrente()
+        Else
+            TB.Close()
         End If
     End Sub
 
@@ -477,9 +491,12 @@ Partial Public Class frm_cad_vender
         TB.CursorLocation = 3
         TB.Open(Criar_Comando("Select * from concorrente where concorrente = ?", cmb_concorrente_2.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                             ADODB.LockTypeEnum.adLockOptimistic)
-        If TB.RecordCount = 0 Then
+        If TB.RecordCount = 0 AndAlso cmb_concorrente_2.Text <> "" Then
+            TB.Close()
             Criar_Comando("insert into concorrente(concorrente) values (?)", cmb_concorrente_2.Text).Execute()
             Carregar_Concorrente()
+        Else
+            TB.Close()
         End If
 
     End Sub
@@ -494,9 +511,12 @@ Partial Public Class frm_cad_vender
         TB.CursorLocation = 3
         TB.Open(Criar_Comando("Select * from concorrente where concorrente = ?", cmb_concorrente_3.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                             ADODB.LockTypeEnum.adLockOptimistic)
-        If TB.RecordCount = 0 Then
+        If TB.RecordCount = 0 AndAlso cmb_concorrente_3.Text <> "" Then
+            TB.Close()
             Criar_Comando("insert into concorrente(concorrente) values (?)", cmb_concorrente_3.Text).Execute()
             Carregar_Concorrente()
+        Else
+            TB.Close()
         End If
     End Sub
 
@@ -528,12 +548,16 @@ Partial Public Class frm_cad_vender
                 ' A related sale is accepted only when it belongs to the client on this order.
                 ' Otherwise the field is cleared and focus returns to it.
                 If TB.Fields("id_cliente").Value <> TXT_ID_CLIENTE.Text Then
+                    TB.Close()
                     MsgBox("Esta venda não pertence ao mesmo cliente", MsgBoxStyle.Information, "Informação.")
                     txt_venda_relacionada.Text = ""
                     txt_venda_relacionada.Focus()
+                Else
+                    TB.Close()
                 End If
 
             Else
+                TB.Close()
                 MsgBox("Registro de venda não encontrado", MsgBoxStyle.Information, "Informação.")
                 txt_venda_relacionada.Text = ""
                 txt_venda_relacionada.Focus()
