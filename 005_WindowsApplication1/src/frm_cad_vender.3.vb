@@ -33,8 +33,8 @@ Partial Public Class frm_cad_vender
             If TB.RecordCount > 0 Then
                 sql = "update atendimento set motivo_fechamento = ?, cmb_perdido = ?, status = 'Perdido' where id_atendimento = ?"
                 Criar_Comando(sql, TXT_PERDIDO.Text, cmb_perdido.Text, TXT_ID_ATENDIMENTO.Text).Execute()
-                sql = "insert into historico_atendimento (id_atendimento,data_lancamento,comentario,id_usuario) values ('" & TXT_ID_ATENDIMENTO.Text & "', '" & Format(Now, "yyyy-MM-dd") & "','Venda perdida','" & TXT_ID_VENDEDOR.Text & "')"
-                Debug.Print(sql)
+                sql = "insert into historico_atendimento (id_atendimento,data_lancamento,comentario,id_usuario) values (?, ?, 'Venda perdida', ?)"
+                Criar_Comando(sql, TXT_ID_ATENDIMENTO.Text, Format(Now, "yyyy-MM-dd"), TXT_ID_VENDEDOR.Text).Execute()
             Else
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
             End If
@@ -153,6 +153,7 @@ Partial Public Class frm_cad_vender
                         ' Shows one message per open attendance that matches, so several may
                         ' appear in a row.
                         If TBPesq1.RecordCount > 0 Then MsgBox("Esta referência já possui atendimento em aberto com o vendedor de código: " & TBPesq1.Fields("nome").Value, MsgBoxStyle.Information, "Informação.")
+                        TBPesq1.Close()
 
                     End If
 
@@ -161,6 +162,8 @@ Partial Public Class frm_cad_vender
                 Loop
 
             End If
+
+            TBPesq.Close()
 
         End If
 
@@ -309,6 +312,8 @@ Partial Public Class frm_cad_vender
 
         End If
 
+        TB.Close()
+
     End Sub
 
     ''' <summary>
@@ -383,6 +388,8 @@ Partial Public Class frm_cad_vender
                 TXT_ID_FINANCEIRA.Text = TB.Fields("codigo").Value
 
             End If
+
+            TB.Close()
 
             Carregar_Condicao_Pagamento()
 
@@ -508,6 +515,7 @@ Partial Public Class frm_cad_vender
         On Error GoTo 0
         Exit Sub
 1:
+        If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
         MsgBox("Erro na pesquisa do registro.", MsgBoxStyle.Critical, "Erro")
 
     End Sub
