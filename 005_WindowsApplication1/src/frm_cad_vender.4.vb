@@ -48,9 +48,8 @@ Partial Public Class frm_cad_vender
                     vValor_Financiar_Arredondado = TXT_VALOR_FINANCIAR.Text
                     TXT_VALOR_FINANCIAR.Text = vValor_Financiar_Arredondado.ToString("0.00")
                     ' When the first instalment field is 0, the financed value is split over
-                    ' quantity minus one. A quantity of 1 makes the divisor 0, and the Double
-                    ' division then yields Infinity, or NaN when the numerator is also 0.
-                    If TXT_PRIMEIRA_PARCELA.Text = 0 Then
+                    ' quantity minus one. A quantity of 1 splits it over that one instalment.
+                    If TXT_PRIMEIRA_PARCELA.Text = 0 AndAlso TXT_QUANTIDADE_PARCELA.Text > 1 Then
                         TXT_VALOR_PARCELA.Text = TXT_VALOR_FINANCIAR.Text / (TXT_QUANTIDADE_PARCELA.Text - 1)
                     Else
                         TXT_VALOR_PARCELA.Text = TXT_VALOR_FINANCIAR.Text / TXT_QUANTIDADE_PARCELA.Text
@@ -67,10 +66,10 @@ Partial Public Class frm_cad_vender
                     TXT_VALOR_FINAL_FINANCIADO.Text = vValor_Financ_Final_Arredondado.ToString(".00")
                 End If
             Else
-                ' A coefficient of zero or less puts the item total field, not the order total,
-                ' into both down payment and instalment.
-                TXT_VALOR_ENTRADA.Text = TXT_VALOR_TOTAL.Text
-                TXT_VALOR_PARCELA.Text = TXT_VALOR_TOTAL.Text
+                ' A coefficient of zero or less puts the order total into both down payment and
+                ' instalment.
+                TXT_VALOR_ENTRADA.Text = TXT_TOTAL_GERAL.Text
+                TXT_VALOR_PARCELA.Text = TXT_TOTAL_GERAL.Text
             End If
         End If
         vvalor_liquido = 0
@@ -141,6 +140,7 @@ Partial Public Class frm_cad_vender
     ''' the layout used by Carregar_Grid_Produtos_do_BD.
     ''' </summary>
     Private Sub Carregar_Grid_Produto()
+        Dim vCusto_Item As Double = vValor_Custo_Promob
         If vValor_Custo_Promob = 0 Then
             TBPesq = New ADODB.Recordset
             ' A client-side cursor is needed for RecordCount to report the real number of rows.
@@ -153,6 +153,7 @@ Partial Public Class frm_cad_vender
             If TBPesq.RecordCount > 0 Then
                 TBPesq.MoveFirst()
                 vCusto_promob = TBPesq.Fields("valor_custo").Value
+                vCusto_Item = vCusto_promob
             End If
             TBPesq.Close()
         End If
@@ -168,7 +169,7 @@ Partial Public Class frm_cad_vender
         dgvrow.Cells(6).Value = TXT_DESCRICAO_PRODUTO.Text
         ' Cell 7 is left empty for new items. Rows loaded from a quote fill it from margem_varejo.
         dgvrow.Cells(8).Value = vArquivo
-        dgvrow.Cells(9).Value = Format(vValor_Custo_Promob, "##0.00")
+        dgvrow.Cells(9).Value = Format(vCusto_Item, "##0.00")
         dgvrow.Cells(10).Value = Format(xMargem, "#0.00")
         dgvrow.Cells(11).Value = Format(xAliquota_ICMS, "#0.00")
         dgvrow.Cells(12).Value = Format(xValor_ICMS, "#0.00")
@@ -252,10 +253,11 @@ Partial Public Class frm_cad_vender
                 DBG_PRODUTOS.Rows.Add(dgvrow)
                 TBPesq.MoveNext()
             Loop
-            ' Totals are only recomputed when rows were found. With none, the cleared grid keeps
-            ' the previous totals on screen.
+            ' Totals are only recomputed when rows were found. With none, the totals keep what
+            ' Atualizar_Form_Venda has just read from the record.
             Somar_Valor_Venda()
         End If
+        TBPesq.Close()
     End Sub
     ''' <summary>
     ''' Rebuilds every order total from the grid rows, reading cells by column name.
