@@ -109,7 +109,7 @@ Partial Public Class frm_cad_vender
         CMB_OPERADORA_02.Text = TB.Fields("operadora_02").Value
         TXT_ID_CONDOMINIO.Text = TB.Fields("ind_codigo").Value
         CMB_NOME_CONDOMINIO.Text = TB.Fields("nome_condominio").Value
-        DT_DATA_FECHAMENTO.Value = TB.Fields("data_medicao").Value
+        DT_DATA_FECHAMENTO.Value = TB.Fields("data_previsao_fechamento").Value
         TXT_PONTO_REFERENCIA.Text = TB.Fields("ponto_referencia").Value
         TXT_BAIRRO.Text = TB.Fields("bairro").Value
         TXT_CONTATO.Text = TB.Fields("contato").Value
@@ -345,7 +345,7 @@ Partial Public Class frm_cad_vender
             vPesquisa1 = "c:\winnet\clientes\" & TXT_ID_ATENDIMENTO.Text & "\ficha_atendimento.pdf"
 
         Else
-            vPesquisa1 = vServidor & "\\winnet\\clientes\" & TXT_ID_ATENDIMENTO.Text & "\ficha_atendimento.pdf"
+            vPesquisa1 = "\\" & vServidor & "\winnet\clientes\" & TXT_ID_ATENDIMENTO.Text & "\ficha_atendimento.pdf"
         End If
         ' The form is cleared only after vPesquisa0 and vPesquisa1 have read the id from
         ' TXT_ID_ATENDIMENTO.
