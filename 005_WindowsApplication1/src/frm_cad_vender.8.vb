@@ -56,6 +56,8 @@ Partial Public Class frm_cad_vender
 
             End If
 
+            TBPesq.Close()
+
         Next
 
     End Sub
