@@ -126,6 +126,7 @@ Partial Public Class frm_cad_vender
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Concorrente()
         ' These lists are cleared first, so reloading them does not duplicate the competitor
@@ -145,6 +146,7 @@ Partial Public Class frm_cad_vender
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Familia()
         TB = New ADODB.Recordset
@@ -158,6 +160,7 @@ Partial Public Class frm_cad_vender
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Centro_Custo()
         TB = New ADODB.Recordset
@@ -169,15 +172,15 @@ Partial Public Class frm_cad_vender
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub Rotina_Configuracao_Venda()
         If My.Forms.frm_menu.TXT_ID_EMPRESA.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            ' The settings are always read from company '001', whatever id is selected. The
-            ' selected id only decides whether they are read at all.
-            TB.Open("Select * from empresa where id_empresa = '001'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            ' MoveFirst runs before On Error Resume Next, so a missing '001' row raises its error
+            ' The settings are read from the company selected in the main menu.
+            TB.Open(Criar_Comando("Select * from empresa where id_empresa = ?", My.Forms.frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            ' MoveFirst runs before On Error Resume Next, so a missing company row raises its error
             ' to the caller.
             TB.MoveFirst()
             ' From here on, a failing field read skips only that assignment. That setting keeps
