@@ -6,6 +6,7 @@ Public Class frm_pesq_acompanha_atendimento
     End Sub
 
     Private Sub frm_pesq_acompanha_atendimento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        vPesquisa0 = ""
         Carregar_Atendimentos()
     End Sub
     Private Sub Carregar_Atendimentos()
@@ -73,6 +74,8 @@ Public Class frm_pesq_acompanha_atendimento
             lbl_email.Text = ""
             lbl_telefone.Text = ""
             lbl_venda_nr.Text = ""
+            lbl_vendedor.Text = ""
+            lbl_atendente.Text = ""
 
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -158,7 +161,7 @@ Public Class frm_pesq_acompanha_atendimento
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         ' An empty note is not saved, and the panel stays open.
-        If txt_historico.Text <> "" Then
+        If txt_historico.Text <> "" AndAlso vPesquisa0 <> "" Then
             ' The date is sent as text in yyyy-MM-dd form, the layout MySQL accepts for a date.
             Comando_Sql("insert into historico_atendimento (id_atendimento,data_lancamento,comentario,id_usuario) values ( ?, ?, ?, ?)", vPesquisa0, Format(Now, "yyyy-MM-dd"), txt_historico.Text, vUsuario).Execute()
             txt_historico.Text = ""
