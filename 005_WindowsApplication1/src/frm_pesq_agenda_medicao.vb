@@ -44,6 +44,7 @@ Public Class frm_pesq_agenda_medicao
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
     End Sub
 
     Private Sub BT_SAIR_Click(sender As Object, e As EventArgs) Handles BT_SAIR.Click
