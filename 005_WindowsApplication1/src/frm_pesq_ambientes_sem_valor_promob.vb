@@ -37,6 +37,7 @@ Public Class frm_pesq_ambientes_sem_valor_promob
 
             Loop
         End If
+        TBPesq.Close()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
