@@ -40,6 +40,7 @@ Public Class frm_pesq_aniversariante
                         TB.MoveNext()
                     Loop
                 End If
+                TB.Close()
 
                 For i = 0 To dbg_aniversariante.RowCount - 1
                     ' Runs after all rows are added. The whole row turns red when the birth date
