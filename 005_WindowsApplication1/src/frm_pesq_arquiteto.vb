@@ -89,7 +89,7 @@ Public Class frm_pesq_arquiteto
                     AbrirPesquisa("Select * from arquiteto where uf = ? order by uf", txt_pesquisa.Text)
                 End If
 
-                If TB.RecordCount > 0 Then
+                If TB.State = ADODB.ObjectStateEnum.adStateOpen AndAlso TB.RecordCount > 0 Then
                     TB.MoveFirst()
 
                     While Not TB.EOF
@@ -104,15 +104,16 @@ Public Class frm_pesq_arquiteto
                         LinhaResultado.Cells(5).Value = TB.Fields("cidade").Value
                         LinhaResultado.Cells(6).Value = TB.Fields("tipo_profissional").Value
                         LinhaResultado.Cells(7).Value = TB.Fields("tipo_trabalho").Value
-                        LinhaResultado.Cells(8).Value = TB.Fields("tipo_parceria").Value
+                        LinhaResultado.Cells(8).Value = Convert.ToString(TB.Fields("tipo_parceria").Value)
                         ' Columns 9 to 11 are left empty. The status text in column 12 drives the
                         ' colouring below.
-                        LinhaResultado.Cells(12).Value = TB.Fields("status_arquiteto").Value
+                        LinhaResultado.Cells(12).Value = Convert.ToString(TB.Fields("status_arquiteto").Value)
 
                         dg_pesquisa.Rows.Add(LinhaResultado)
                         TB.MoveNext()
                     End While
                 End If
+                If TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
 
                 For i As Integer = 0 To dg_pesquisa.RowCount - 1
                     On Error Resume Next
