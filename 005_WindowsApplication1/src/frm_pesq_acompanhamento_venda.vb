@@ -84,30 +84,30 @@ Public Class frm_pesq_acompanhamento_venda
             Loop
 
 
-            ' Each actual cell (odd index 5 to 17) is compared with the planned cell just before
+            ' Each actual cell (odd index 5 to 17) is compared as a date with the planned cell before
             ' it. It turns red when it is greater than or equal, so a tie also counts as late. An
             ' empty planned cell is not compared, so its actual cell is not counted as late.
             For Each item As DataGridViewRow In dbg_acompanhamento.Rows
                 On Error Resume Next
-                If item.Cells(4).Value <> "" AndAlso item.Cells(5).Value >= item.Cells(4).Value Then
+                If item.Cells(4).Value <> "" AndAlso DataCelula(item.Cells(5).Value) >= DataCelula(item.Cells(4).Value) Then
                     item.Cells(5).Style.BackColor = Color.Red
                 End If
-                If item.Cells(6).Value <> "" AndAlso item.Cells(7).Value >= item.Cells(6).Value Then
+                If item.Cells(6).Value <> "" AndAlso DataCelula(item.Cells(7).Value) >= DataCelula(item.Cells(6).Value) Then
                     item.Cells(7).Style.BackColor = Color.Red
                 End If
-                If item.Cells(8).Value <> "" AndAlso item.Cells(9).Value >= item.Cells(8).Value Then
+                If item.Cells(8).Value <> "" AndAlso DataCelula(item.Cells(9).Value) >= DataCelula(item.Cells(8).Value) Then
                     item.Cells(9).Style.BackColor = Color.Red
                 End If
-                If item.Cells(10).Value <> "" AndAlso item.Cells(11).Value >= item.Cells(10).Value Then
+                If item.Cells(10).Value <> "" AndAlso DataCelula(item.Cells(11).Value) >= DataCelula(item.Cells(10).Value) Then
                     item.Cells(11).Style.BackColor = Color.Red
                 End If
-                If item.Cells(12).Value <> "" AndAlso item.Cells(13).Value >= item.Cells(12).Value Then
+                If item.Cells(12).Value <> "" AndAlso DataCelula(item.Cells(13).Value) >= DataCelula(item.Cells(12).Value) Then
                     item.Cells(13).Style.BackColor = Color.Red
                 End If
-                If item.Cells(14).Value <> "" AndAlso item.Cells(15).Value >= item.Cells(14).Value Then
+                If item.Cells(14).Value <> "" AndAlso DataCelula(item.Cells(15).Value) >= DataCelula(item.Cells(14).Value) Then
                     item.Cells(15).Style.BackColor = Color.Red
                 End If
-                If item.Cells(16).Value <> "" AndAlso item.Cells(17).Value >= item.Cells(16).Value Then
+                If item.Cells(16).Value <> "" AndAlso DataCelula(item.Cells(17).Value) >= DataCelula(item.Cells(16).Value) Then
                     item.Cells(17).Style.BackColor = Color.Red
                 End If
             Next
@@ -115,4 +115,10 @@ Public Class frm_pesq_acompanhamento_venda
         TB.Close()
 
     End Sub
+
+    Private Function DataCelula(valor As Object) As Date
+        Dim data As Date
+        Date.TryParseExact(Convert.ToString(valor), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, data)
+        Return data
+    End Function
 End Class
