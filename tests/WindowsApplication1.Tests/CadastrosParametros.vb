@@ -226,8 +226,10 @@ Public Class CadastrosParametros
             Dim codigo As String = Ler("id_arquiteto", "arquiteto where nome = 'ARQUITETO J1' and comissao = 5")
             Dim p = Forms.frm_pesq_arquiteto
             p.Show()
-            p.cmb_pesquisa.Text = "Nome"
+            p.cmb_pesquisa.Text = "Nom"
             p.txt_pesquisa.Text = "ARQUITETO J1"
+            p.bt_pesquisa.PerformClick()
+            p.cmb_pesquisa.Text = "Nome"
             p.bt_pesquisa.PerformClick()
             Escolher(p.dg_pesquisa, codigo, "CellContentDoubleClick")
             Sair(f.txt_codigo)

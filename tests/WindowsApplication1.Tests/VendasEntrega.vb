@@ -143,7 +143,7 @@ Public Class VendasEntrega
         Assert.Equal("1/", Valor("select concat(count(*), '/', max(txt_ficou_pendencia)) v from pos_venda where id_venda = '990000903'"))
     End Sub
 
-    ''' <summary>The sale follow-up search lists the sale's planned dates for the period; the day's sales search lists the sale of the menu's company; the sales comparison counts it for its salesperson's range only.</summary>
+    ''' <summary>The sale follow-up search lists the sale's planned dates for the period and marks a stage done next month, after its planned date, late; the day's sales search lists the sale of the menu's company; the sales comparison counts it for its salesperson's range only.</summary>
     <Fact>
     Public Sub Pesquisas_De_Acompanhamento_Venda_Do_Dia_E_Comparativo_Acham_A_Venda()
         Forms.frm_menu.Show()
@@ -151,9 +151,11 @@ Public Class VendasEntrega
         Dim a = Forms.frm_pesq_acompanhamento_venda
         a.dt_data_inicial.Value = #3/1/2031#
         a.dt_data_final.Value = #3/31/2031#
+        Conexao.Execute("update acompanhamento set conferencia_medida_prev = '2031-03-28', conferencia_medida_real = '2031-04-02' where id_venda = '990000903'")
         a.bt_filtrar.PerformClick()
         Dim linha = a.dbg_acompanhamento.Rows.Cast(Of DataGridViewRow).First(Function(l) "990000903".Equals(l.Cells(0).Value))
         Assert.Equal({"990203-CLIENTE MONTAGEM J2", "10/03/2031"}, {linha.Cells(2).Value, linha.Cells(14).Value})
+        Assert.Equal(Drawing.Color.Red, linha.Cells(5).Style.BackColor)
         Forms.frm_menu.PesquisaVendaDoDiaToolStripMenuItem.PerformClick()
         Dim v = Forms.frm_pesq_venda_dia
         v.dt_data_inicial.Value = #3/1/2031#
