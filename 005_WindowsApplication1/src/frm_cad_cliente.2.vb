@@ -418,11 +418,13 @@ Partial Public Class frm_cad_cliente
 
     ''' <summary>
     ''' Any non-empty text, including the single-space entry, is overwritten with "Brasil" by
-    ''' Atualizar_Pais.
+    ''' Atualizar_Pais. The state shown before is chosen again after the state list is rebound.
     ''' </summary>
     Private Sub cmb_pais_LostFocus(sender As Object, e As EventArgs) Handles cmb_pais.LostFocus
         If cmb_pais.Text <> "" Then
+            Dim uf_atual As String = cmb_uf.Text
             Atualizar_Pais()
+            If uf_atual <> "" Then cmb_uf.Text = uf_atual
         End If
     End Sub
 
