@@ -34,9 +34,14 @@ Partial Public Class frm_cad_cliente
         txt_endereco_entrega.Focus()
     End Sub
 
+    ''' <summary>
+    ''' The state shown before is chosen again after Atualizar_Pais rebinds the state list.
+    ''' </summary>
     Private Sub cmb_pais_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_pais.LostFocus
         If cmb_pais.Text <> "" Then
+            Dim uf_atual As String = cmb_uf.Text
             Atualizar_Pais()
+            If uf_atual <> "" Then cmb_uf.Text = uf_atual
         End If
     End Sub
 
@@ -157,6 +162,8 @@ Partial Public Class frm_cad_cliente
     ''' </summary>
     Private Sub cmb_uf_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_uf.LostFocus
         cmb_cidade.Items.Clear()
+        cmb_uf.Text = UCase(cmb_uf.Text)
+        lbl_codigo_uf.Text = ""
         TB = New ADODB.RecordsetClass
         ' A client-side cursor is what makes RecordCount a real count. With a server cursor ADODB
         ' can report -1, and the loop would be skipped.
@@ -165,8 +172,8 @@ Partial Public Class frm_cad_cliente
         If TB.RecordCount > 0 Then
             Do While TB.EOF = False
 
-                ' This is set inside the loop, so lbl_codigo_uf only changes when bacen has at
-                ' least one row for the UF. A UF not listed below also keeps the previous code.
+                ' This is set inside the loop, so lbl_codigo_uf stays empty when bacen has no
+                ' row for the UF, as it does for a UF not listed below.
                 If cmb_uf.Text = "AC" Then
                     lbl_codigo_uf.Text = "12"
                 ElseIf cmb_uf.Text = "AL" Then
