@@ -17,14 +17,16 @@ Partial Public Class frm_cad_cliente
 
     Private Sub cmb_uf_LostFocus(sender As Object, e As EventArgs) Handles cmb_uf.LostFocus
         cmb_cidade.Items.Clear()
+        cmb_uf.Text = UCase(cmb_uf.Text)
+        lbl_codigo_uf.Text = ""
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from bacen where uf = '" & Escapar_Sql(cmb_uf.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             While Not TB.EOF
-                ' The numeric state code is set inside the row loop, so it is only updated when
-                ' the chosen UF returns at least one municipality. An unknown UF leaves
-                ' lbl_codigo_uf with its previous value, and that value is saved as codigo_uf.
+                ' The numeric state code is set inside the row loop, so it is only set when the
+                ' chosen UF returns at least one municipality. An unknown UF leaves
+                ' lbl_codigo_uf empty.
                 If cmb_uf.Text = "AC" Then
                     lbl_codigo_uf.Text = "12"
                 ElseIf cmb_uf.Text = "AL" Then
@@ -270,6 +272,7 @@ Partial Public Class frm_cad_cliente
 ' Any failure in the lookup, including a bad conversion while filling the form, lands here and
 ' returns focus to the id field.
 erro:
+        If Not TB Is Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         MsgBox("Dado inválido", 16, "Erro.")
         txt_id_cliente.Focus()
     End Sub
@@ -291,10 +294,10 @@ erro:
             Exit Sub
         End If
         Dim IdadeDiferenca As Long
-        ' DateDiff by year counts calendar-year boundaries crossed, not birthdays. Someone born in
-        ' December and registered in January 18 calendar years later gets 18 here while still 17,
-        ' so the age check can pass up to a year early.
+        ' DateDiff by year counts calendar-year boundaries crossed, not birthdays, so one year is
+        ' taken off when the birthday has not yet come in the registration year.
         IdadeDiferenca = DateDiff(DateInterval.Year, dt_data_nascimento.Value, dt_data_cadastro.Value)
+        If dt_data_cadastro.Value.Date < dt_data_nascimento.Value.Date.AddYears(CInt(IdadeDiferenca)) Then IdadeDiferenca = IdadeDiferenca - 1
         If IdadeDiferenca < 18 Then
             MsgBox("Cliente menor de idade. Informe uma data correta.", 64, "Informação.")
             dt_data_nascimento.Focus()
@@ -327,6 +330,7 @@ erro:
             Else
                 txt_id_cliente.Text = "000001"
             End If
+            TB.Close()
             'verificar se ja cadastrado com cnpj
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -336,6 +340,7 @@ erro:
             TB.Open("Select * from cliente where cnpj = '" & Escapar_Sql(txt_cnpj.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 MsgBox("Já existe registro com esse C.P.F./C.N.P.J. Código do cliente: " & TB.Fields("id_cliente").Value, 64, "Informação.")
+                TB.Close()
                 limpar_form()
                 txt_id_cliente.Focus()
                 Exit Sub
@@ -352,10 +357,10 @@ erro:
     Private Sub Gravar_Bd()
         ' Dates are sent as yyyy-MM-dd, the literal format MySQL expects, regardless of the
         ' display format used on the form.
-        dt_data_nascimento.Value = CDate(dt_data_nascimento.Value.Date.ToString("dd/MM/yyyy"))
+        dt_data_nascimento.Value = dt_data_nascimento.Value.Date
         ' The registration date is overwritten with today just before insert, so the saved
         ' data_cadastro is always the current day, not the date shown on the form.
-        dt_data_cadastro.Value = Format(CDate(Date.Now.ToShortDateString), "dd/MM/yyyy")
+        dt_data_cadastro.Value = Date.Today
         ' The column list and the value list are matched by position. Adding, removing or
         ' reordering a column means changing both lists at the same spot. ind_codigo receives
         ' txt_id_condominio and nome_condominio receives cmb_condominio.
