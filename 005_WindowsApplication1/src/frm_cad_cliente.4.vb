@@ -25,9 +25,8 @@ Partial Public Class frm_cad_cliente
     ''' </summary>
     Private Sub Alterar_Bd()
         On Error GoTo L0
-        ' CDate reads the string with the current culture, so this round trip relies on a
-        ' day-first date order. It leaves only the date part in the picker.
-        dt_data_nascimento.Value = CDate(dt_data_nascimento.Value.Date.ToString("dd/MM/yyyy"))
+        ' Only the date part is left in the picker.
+        dt_data_nascimento.Value = dt_data_nascimento.Value.Date
         ' Each "?" here pairs with one argument below, in the same order. The last placeholder, in
         ' the where clause, takes txt_id_cliente. Adding or moving a column means moving its
         ' argument to the same position.
