@@ -201,7 +201,7 @@ Erro_Gravar:
     Private Sub dbg_cobrancas_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dbg_titulos.CellFormatting
         Select Case dbg_titulos.Columns(e.ColumnIndex).Name
             Case "vencimento"
-                If IsDate(e.Value) AndAlso CDate(e.Value) > Now.Date Then
+                If IsDate(e.Value) AndAlso CDate(e.Value) < Now.Date Then
                     dbg_titulos(e.ColumnIndex, e.RowIndex).Style.ForeColor = Color.Red
                 End If
         End Select
