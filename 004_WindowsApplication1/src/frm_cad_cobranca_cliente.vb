@@ -303,7 +303,7 @@ Erro_Gravacao:
         If coluna = "vencimento" Then
 
 
-            If IsDate(e.Value) AndAlso CDate(e.Value) > Now.Date Then
+            If IsDate(e.Value) AndAlso CDate(e.Value) < Now.Date Then
 
                 dbg_titulos(e.ColumnIndex, e.RowIndex).Style.ForeColor = Color.Red
 
