@@ -101,7 +101,7 @@ Public Class frm_cad_status_cliente
 
     Private Sub txt_limite_LostFocus(sender As Object, e As EventArgs) Handles txt_limite.LostFocus
         Dim X As Double
-        If txt_limite.Text <> "" Then
+        If IsNumeric(txt_limite.Text) Then
             X = txt_limite.Text
             txt_limite.Text = X.ToString("#0.00")
         Else
