@@ -101,7 +101,7 @@ Public Class frm_cad_status_cliente
     End Sub
 
     Private Sub txt_limite_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_limite.LostFocus
-        If Not txt_limite.Text = vbNullString Then
+        If IsNumeric(txt_limite.Text) Then
             ' This conversion from text uses the current culture's decimal separator.
             Dim vn_valor As Double = txt_limite.Text
             txt_limite.Text = vn_valor.ToString("#0.00")
