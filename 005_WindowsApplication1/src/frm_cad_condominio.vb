@@ -106,14 +106,15 @@ Public Class frm_cad_condominio
                     ' before the insert.
                     TB = New ADODB.Recordset
                     TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TB.Open("Select * from condominio",
+                    TB.Open("Select * from condominio order by ind_codigo + 0",
                            Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     If TB.RecordCount > 0 Then
 
                         TB.MoveLast()
-                        ' The last row's ind_codigo must be numeric. For example, 7 gives a new
-                        ' code of 8.
+                        ' Rows come in numeric code order (the text "10" after "9"), so the last
+                        ' row holds the highest code, which must be numeric. For example, 7 gives
+                        ' a new code of 8.
                         txt_id_condominio.Text = CStr(CInt(TB.Fields("ind_codigo").Value) + 1)
 
                     Else
@@ -185,6 +186,7 @@ Public Class frm_cad_condominio
         Exit Sub
 L0:
         MsgBox("Dado inválido.", vbCritical, "Erro.")
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         txt_id_condominio.Focus()
     End Sub
 
@@ -239,6 +241,11 @@ L0:
     End Sub
 
     Private Sub bt_imprimir_imagem_Click(sender As System.Object, e As System.EventArgs) Handles bt_imprimir_imagem.Click
+
+        If PCT_PLANTA.Image Is Nothing Then
+            MsgBox("Nenhuma imagem carregada.", vbInformation, "Informação.")
+            Exit Sub
+        End If
 
         On Error Resume Next
 
