@@ -283,10 +283,13 @@ L0:
 #Region "Imprimir Imagem do Condominio"
 
     Private Sub bt_imprimir_imagem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_imprimir_imagem.Click
+        If PCT_PLANTA.Image Is Nothing Then
+            MsgBox("Nenhuma imagem carregada.", MsgBoxStyle.Information, "Informação.")
+            Exit Sub
+        End If
         On Error Resume Next
         ' The print rectangle takes its size from the picture box, so the box is sized to the
-        ' image: an 800x600 image prints as 801x601 in page units. With no image loaded, the error
-        ' is skipped.
+        ' image: an 800x600 image prints as 801x601 in page units.
         PCT_PLANTA.Width = PCT_PLANTA.Image.Width + 1
         PCT_PLANTA.Height = PCT_PLANTA.Image.Height + 1
         PrintDocument1.Print()
