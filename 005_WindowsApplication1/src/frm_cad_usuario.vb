@@ -85,7 +85,7 @@ Partial Public Class frm_cad_usuario
     Private Sub Carregar_Estado()
         ' SP is listed first so it is the state chosen when the list is bound. The others follow
         ' in alphabetical order.
-        Dim lista_estado() As String = New String() {"SP", "AC", "AL", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
+        Dim lista_estado() As String = New String() {"SP", "AC", "AL", "AP", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PB", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
         ' Once a DataSource is bound, this combo's items cannot be changed through Items.Add.
         cmb_uf.DataSource = lista_estado
     End Sub
@@ -250,7 +250,7 @@ Partial Public Class frm_cad_usuario
     Private Sub txt_salario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_salario.LostFocus
         If txt_salario.Text <> "" Then
             Dim duble As Double
-            duble = txt_salario.Text
+            Double.TryParse(txt_salario.Text, duble)
             txt_salario.Text = duble.ToString("#0.00")
         Else
             txt_salario.Text = "0,00"
@@ -267,7 +267,7 @@ Partial Public Class frm_cad_usuario
     Private Sub txt_ajuda_custo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_ajuda_custo.LostFocus
         If txt_ajuda_custo.Text <> "" Then
             Dim duble As Double
-            duble = txt_ajuda_custo.Text
+            Double.TryParse(txt_ajuda_custo.Text, duble)
             txt_ajuda_custo.Text = duble.ToString("#0.00")
         Else
             txt_ajuda_custo.Text = "0,00"
@@ -284,7 +284,7 @@ Partial Public Class frm_cad_usuario
     Private Sub txt_comissao_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao.LostFocus
         If txt_comissao.Text <> "" Then
             Dim duble As Double
-            duble = txt_comissao.Text
+            Double.TryParse(txt_comissao.Text, duble)
             txt_comissao.Text = duble.ToString("#0.00")
         Else
             txt_comissao.Text = "0,00"
