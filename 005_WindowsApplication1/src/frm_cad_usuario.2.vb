@@ -18,7 +18,7 @@ Partial Public Class frm_cad_usuario
         If txt_salario_familia.Text <> "" Then
             Dim l As Double
 
-            l = txt_salario_familia.Text
+            Double.TryParse(txt_salario_familia.Text, l)
             txt_salario_familia.Text = l.ToString("#0.00")
         Else
             txt_salario_familia.Text = "0,00"
@@ -37,7 +37,7 @@ Partial Public Class frm_cad_usuario
         If txt_vale_refeicao.Text <> "" Then
             Dim l As Double
 
-            l = txt_vale_refeicao.Text
+            Double.TryParse(txt_vale_refeicao.Text, l)
             txt_vale_refeicao.Text = l.ToString("#0.00")
         Else
             txt_vale_refeicao.Text = "0,00"
@@ -56,7 +56,7 @@ Partial Public Class frm_cad_usuario
         If txt_vale_transporte.Text <> "" Then
             Dim l As Double
 
-            l = txt_vale_transporte.Text
+            Double.TryParse(txt_vale_transporte.Text, l)
             txt_vale_transporte.Text = l.ToString("#0.00")
         Else
             txt_vale_transporte.Text = "0,00"
@@ -75,7 +75,7 @@ Partial Public Class frm_cad_usuario
         If txt_vale_combustivel.Text <> "" Then
             Dim l As Double
 
-            l = txt_vale_combustivel.Text
+            Double.TryParse(txt_vale_combustivel.Text, l)
             txt_vale_combustivel.Text = l.ToString("#0.00")
         Else
             txt_vale_combustivel.Text = "0,00"
@@ -94,7 +94,7 @@ Partial Public Class frm_cad_usuario
         If txt_plano_saude.Text <> "" Then
             Dim l As Double
 
-            l = txt_plano_saude.Text
+            Double.TryParse(txt_plano_saude.Text, l)
             txt_plano_saude.Text = l.ToString("#0.00")
         Else
             txt_plano_saude.Text = "0,00"
@@ -113,7 +113,7 @@ Partial Public Class frm_cad_usuario
         If txt_seguro_vida.Text <> "" Then
             Dim l As Double
 
-            l = txt_seguro_vida.Text
+            Double.TryParse(txt_seguro_vida.Text, l)
             txt_seguro_vida.Text = l.ToString("#0.00")
         Else
             txt_seguro_vida.Text = "0,00"
