@@ -103,7 +103,7 @@ Partial Public Class frm_cad_usuario
 
     Private Sub Carregar_Estado()
         Dim estagio_sigla As String()
-        estagio_sigla = New String() {"SP", "AC", "AL", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
+        estagio_sigla = New String() {"SP", "AC", "AL", "AP", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PB", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
         ' Binding selects the first entry, so SP is the default state.
         cmb_uf.DataSource = estagio_sigla
     End Sub
