@@ -26,7 +26,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_salario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_salario.LostFocus
-        If txt_salario.Text <> "" Then
+        If IsNumeric(txt_salario.Text) Then
             Dim valor As Double = txt_salario.Text
             txt_salario.Text = valor.ToString("#0.00")
         Else
@@ -41,7 +41,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_ajuda_custo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_ajuda_custo.LostFocus
-        If txt_ajuda_custo.Text <> "" Then
+        If IsNumeric(txt_ajuda_custo.Text) Then
             Dim valor As Double = txt_ajuda_custo.Text
             txt_ajuda_custo.Text = valor.ToString("#0.00")
         Else
@@ -56,7 +56,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_comissao_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao.LostFocus
-        If txt_comissao.Text <> "" Then
+        If IsNumeric(txt_comissao.Text) Then
             Dim valor As Double = txt_comissao.Text
             txt_comissao.Text = valor.ToString("#0.00")
         Else
@@ -71,7 +71,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_salario_familia_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_salario_familia.LostFocus
-        If txt_salario_familia.Text <> "" Then
+        If IsNumeric(txt_salario_familia.Text) Then
             Dim valor As Double = txt_salario_familia.Text
             txt_salario_familia.Text = valor.ToString("#0.00")
         Else
@@ -86,7 +86,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_vale_refeicao_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_vale_refeicao.LostFocus
-        If txt_vale_refeicao.Text <> "" Then
+        If IsNumeric(txt_vale_refeicao.Text) Then
             Dim valor As Double = txt_vale_refeicao.Text
             txt_vale_refeicao.Text = valor.ToString("#0.00")
         Else
@@ -101,7 +101,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_vale_transporte_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_vale_transporte.LostFocus
-        If txt_vale_transporte.Text <> "" Then
+        If IsNumeric(txt_vale_transporte.Text) Then
             Dim valor As Double = txt_vale_transporte.Text
             txt_vale_transporte.Text = valor.ToString("#0.00")
         Else
@@ -116,7 +116,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_vale_combustivel_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_vale_combustivel.LostFocus
-        If txt_vale_combustivel.Text <> "" Then
+        If IsNumeric(txt_vale_combustivel.Text) Then
             Dim valor As Double = txt_vale_combustivel.Text
             txt_vale_combustivel.Text = valor.ToString("#0.00")
         Else
@@ -131,7 +131,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_plano_saude_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_plano_saude.LostFocus
-        If txt_plano_saude.Text <> "" Then
+        If IsNumeric(txt_plano_saude.Text) Then
             Dim valor As Double = txt_plano_saude.Text
             txt_plano_saude.Text = valor.ToString("#0.00")
         Else
@@ -146,7 +146,7 @@ Partial Public Class frm_cad_usuario
     End Sub
 
     Private Sub txt_seguro_vida_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_seguro_vida.LostFocus
-        If txt_seguro_vida.Text <> "" Then
+        If IsNumeric(txt_seguro_vida.Text) Then
             Dim valor As Double = txt_seguro_vida.Text
             txt_seguro_vida.Text = valor.ToString("#0.00")
         Else
