@@ -121,7 +121,7 @@ Partial Public Class frm_cad_usuario
 
     Private Sub txt_comissao_01_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao_01.LostFocus
         Dim valor As Double
-        If txt_comissao_01.Text <> "" Then
+        If IsNumeric(txt_comissao_01.Text) Then
             valor = CDbl(txt_comissao_01.Text)
             txt_comissao_01.Text = valor.ToString("#0.00")
         Else
@@ -137,7 +137,7 @@ Partial Public Class frm_cad_usuario
 
     Private Sub txt_comissao_02_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao_02.LostFocus
         Dim valor As Double
-        If txt_comissao_02.Text <> "" Then
+        If IsNumeric(txt_comissao_02.Text) Then
             valor = CDbl(txt_comissao_02.Text)
             txt_comissao_02.Text = valor.ToString("#0.00")
         Else
@@ -153,7 +153,7 @@ Partial Public Class frm_cad_usuario
 
     Private Sub txt_comissao_03_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao_03.LostFocus
         Dim valor As Double
-        If txt_comissao_03.Text <> "" Then
+        If IsNumeric(txt_comissao_03.Text) Then
             valor = CDbl(txt_comissao_03.Text)
             txt_comissao_03.Text = valor.ToString("#0.00")
         Else
@@ -174,7 +174,7 @@ Partial Public Class frm_cad_usuario
 
     Private Sub txt_comissao_04_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_comissao_04.LostFocus
         Dim valor As Double
-        If txt_comissao_04.Text <> "" Then
+        If IsNumeric(txt_comissao_04.Text) Then
             valor = CDbl(txt_comissao_04.Text)
             txt_comissao_04.Text = valor.ToString("#0.00")
         Else
