@@ -94,6 +94,10 @@ Partial Public Class frm_cad_permissao
             ' TB still holds the permission rows during this call and is closed only after it
             ' returns.
             Call Atualizar_Form()
+        Else
+            ' A user with no permissao row has every right (the menu keeps all its items), so
+            ' every box is ticked rather than left with the previous selection's rights.
+            Call rotina_Marcar()
         End If
         TB.Close()
 
