@@ -249,12 +249,12 @@ Partial Public Class frm_cad_empresa
     Private Sub txt_maior_desconto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_maior_desconto.LostFocus
 
         ' Normalizes to two decimals on leaving the field, so 7,5 becomes "7,50" under a
-        ' comma-decimal culture. Text that CDbl cannot parse under the current culture throws
-        ' here. Empty becomes "0,00" so alterar_bd and Gravar_BD always receive a number, which
+        ' comma-decimal culture. Text that is no number under the current culture becomes "0,00",
+        ' as empty text does, so alterar_bd and Gravar_BD always receive a number, which
         ' they send as '0.00'. The margin and ICMS fields below follow the same rule.
         If txt_maior_desconto.Text <> "" Then
 
-            Dim desconto As Double = CDbl(txt_maior_desconto.Text)
+            Dim desconto As Double = If(IsNumeric(txt_maior_desconto.Text), CDbl(txt_maior_desconto.Text), 0)
             txt_maior_desconto.Text = desconto.ToString("#0.00")
 
         Else
@@ -276,7 +276,7 @@ Partial Public Class frm_cad_empresa
     Private Sub txt_margem_minima_atacado_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_margem_minima_atacado.LostFocus
         If txt_margem_minima_atacado.Text <> "" Then
 
-            Dim margem_minima_atacado As Double = CDbl(txt_margem_minima_atacado.Text)
+            Dim margem_minima_atacado As Double = If(IsNumeric(txt_margem_minima_atacado.Text), CDbl(txt_margem_minima_atacado.Text), 0)
             txt_margem_minima_atacado.Text = margem_minima_atacado.ToString("#0.00")
 
         Else
@@ -298,7 +298,7 @@ Partial Public Class frm_cad_empresa
     Private Sub txt_margem_minima_varejo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_margem_minima_varejo.LostFocus
         If txt_margem_minima_varejo.Text <> "" Then
 
-            Dim margem_minima_varejo As Double = CDbl(txt_margem_minima_varejo.Text)
+            Dim margem_minima_varejo As Double = If(IsNumeric(txt_margem_minima_varejo.Text), CDbl(txt_margem_minima_varejo.Text), 0)
             txt_margem_minima_varejo.Text = margem_minima_varejo.ToString("#0.00")
 
         Else
@@ -320,10 +320,10 @@ Partial Public Class frm_cad_empresa
     Private Sub txt_qtd_max_parc_vista_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_qtd_max_parc_vista.LostFocus
         ' CInt rounds to the nearest even whole number, so "2,5" becomes 2 and "3,5" becomes 4.
         ' The "00" format pads to two digits, so 3 shows as "03". Empty becomes "1", not "01", so
-        ' an empty field saves 1 instead of 0.
+        ' an empty field saves 1 instead of 0. Text that is no number becomes "01".
         If txt_qtd_max_parc_vista.Text <> "" Then
 
-            Dim qtd_max_parc_vista As Integer = CInt(txt_qtd_max_parc_vista.Text)
+            Dim qtd_max_parc_vista As Integer = If(IsNumeric(txt_qtd_max_parc_vista.Text), CInt(txt_qtd_max_parc_vista.Text), 1)
             txt_qtd_max_parc_vista.Text = qtd_max_parc_vista.ToString("00")
 
         Else
@@ -346,7 +346,7 @@ Partial Public Class frm_cad_empresa
     Private Sub txt_aliquota_icms_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_aliquota_icms.LostFocus
         If txt_aliquota_icms.Text <> "" Then
 
-            Dim aliquota_icms As Double = CDbl(txt_aliquota_icms.Text)
+            Dim aliquota_icms As Double = If(IsNumeric(txt_aliquota_icms.Text), CDbl(txt_aliquota_icms.Text), 0)
             txt_aliquota_icms.Text = aliquota_icms.ToString("#0.00")
 
         Else
