@@ -180,14 +180,14 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_desconto_01_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_01.LostFocus
-        If txt_desconto_01.Text <> "" Then
+        If IsNumeric(txt_desconto_01.Text) Then
             ' The implicit String-to-Double conversion follows the current culture, e.g. "7,5"
-            ' becomes 7.5 and is shown as "7,50". Text that is not a number makes the conversion
-            ' throw.
+            ' becomes 7.5 and is shown as "7,50".
             Dim valor As Double = txt_desconto_01.Text
             txt_desconto_01.Text = valor.ToString("#0.00")
         Else
-            ' An empty field is normalised to zero so that it is never left blank.
+            ' An empty field, or text that is not a number, is normalised to zero so that it is
+            ' never left blank.
             txt_desconto_01.Text = "0,00"
 
         End If
@@ -204,7 +204,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_desconto_02_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_02.LostFocus
-        If txt_desconto_02.Text <> "" Then
+        If IsNumeric(txt_desconto_02.Text) Then
             Dim valor As Double = txt_desconto_02.Text
             txt_desconto_02.Text = valor.ToString("#0.00")
         Else
@@ -224,7 +224,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_desconto_03_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_03.LostFocus
-        If txt_desconto_03.Text <> "" Then
+        If IsNumeric(txt_desconto_03.Text) Then
             Dim valor As Double = txt_desconto_03.Text
             txt_desconto_03.Text = valor.ToString("#0.00")
         Else
@@ -243,7 +243,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_desconto_04_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_desconto_04.LostFocus
-        If txt_desconto_04.Text <> "" Then
+        If IsNumeric(txt_desconto_04.Text) Then
             Dim valor As Double = txt_desconto_04.Text
             txt_desconto_04.Text = valor.ToString("#0.00")
         Else
@@ -285,7 +285,7 @@ Partial Public Class frm_cad_empresa
             If txt_empresa.Text <> "" Then
                 frm_cad_comissao_variavel.Show()
             Else
-                MsgBox("Informe a empresa.", vbMsgBoxHelp, "Informação.")
+                MsgBox("Informe a empresa.", vbInformation, "Informação.")
             End If
 
         End If
@@ -363,7 +363,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_percentual_vale_funcionario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_percentual_vale_funcionario.LostFocus
-        If txt_percentual_vale_funcionario.Text <> "" Then
+        If IsNumeric(txt_percentual_vale_funcionario.Text) Then
             Dim valor As Double = txt_percentual_vale_funcionario.Text
             txt_percentual_vale_funcionario.Text = valor.ToString("#0.00")
         Else
