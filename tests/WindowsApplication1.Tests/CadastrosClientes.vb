@@ -11,7 +11,7 @@ Public Class CadastrosClientes
         Conexao.Execute("insert into cliente (id_cliente, razao_social, cnpj, cidade, status_cliente) values ('909870', 'CLIENTE J1 TESTE', '90987000000', 'SANTOS', 'Ativo')")
     End Sub
 
-    ''' <summary>A new client takes the next code; one under 18 or without a CPF is refused with the program's message.</summary>
+    ''' <summary>A new client takes the next code; one under 18 or without a CPF is refused with the program's message. Leaving the country box keeps the state.</summary>
     <Fact>
     Public Sub Cliente()
         Menu(Function(m) m.CadastroManutençãoDeClienteToolStripMenuItem)
@@ -39,6 +39,9 @@ Public Class CadastrosClientes
             Escolher(p.dbg_cliente, codigo, "CellContentDoubleClick")
             Sair(f.txt_id_cliente)
             Assert.Equal("90987000001", f.txt_cnpj.Text)
+            f.cmb_uf.Text = "RJ"
+            Sair(f.cmb_pais)
+            Assert.Equal("RJ", f.cmb_uf.Text)
             f.txt_razao_social.Text = "CLIENTE J1 NOVO B"
             f.bt_salvar.PerformClick()
             Assert.Equal("CLIENTE J1 NOVO B", Ler("razao_social", "cliente where id_cliente = '" & codigo & "'"))

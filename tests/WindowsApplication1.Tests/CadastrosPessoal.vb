@@ -52,7 +52,7 @@ Public Class CadastrosPessoal
         f.Close()
     End Sub
 
-    ''' <summary>The permissions saved for a user decide which menu items he finds enabled at his login.</summary>
+    ''' <summary>The permissions saved for a user decide which menu items he finds enabled at his login; a user with none saved (ADMIN) is shown with every right.</summary>
     <Fact>
     Public Sub Permissoes()
         Funcionario_De_Teste("permissao")
@@ -66,6 +66,9 @@ Public Class CadastrosPessoal
             f.chk_forma_pagamento.Checked = False
             f.bt_salvar.PerformClick()
             Assert.Contains("Permissões gravadas.", d.Textos)
+            f.cmb_nome_usuario.Text = "ADMINISTRADOR"
+            Sair(f.cmb_nome_usuario)
+            Assert.True(f.chk_forma_pagamento.Checked)
         End Using
         f.Close()
         Assert.Equal({"1", "0"}, {Ler("centro_custo", "permissao where id_usuario = '909870'"), Ler("forma_pagamento", "permissao where id_usuario = '909870'")})
