@@ -235,7 +235,7 @@ Partial Public Class frm_cad_vender
         If vServidor = "localhost" Then
             vPesquisa1 = "c:\renvavo\clientes\" & TXT_ID_ATENDIMENTO.Text & "\ficha_atendimento.pdf"
         Else
-            vPesquisa1 = vServidor & "\\renvavo\\clientes\" & TXT_ID_ATENDIMENTO.Text & "\ficha_atendimento.pdf"
+            vPesquisa1 = "\\" & vServidor & "\renvavo\clientes\" & TXT_ID_ATENDIMENTO.Text & "\ficha_atendimento.pdf"
         End If
 
         Limpar_Form()
