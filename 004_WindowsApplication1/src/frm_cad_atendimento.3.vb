@@ -126,12 +126,12 @@ Final:
                                             ' clear.
                                             vPesquisa0 = txt_id_atendimento.Text
                                             ' A local server uses the C: folder that Criar_Pasta
-                                            ' creates. Any other server name is prefixed to the
-                                            ' share path.
+                                            ' creates. Any other server is reached through its
+                                            ' share.
                                             If vServidor = "localhost" Then
                                                 vPesquisa1 = "c:\renvavo\clientes\" & txt_id_atendimento.Text & "\ficha_atendimento.pdf"
                                             Else
-                                                vPesquisa1 = vServidor & "\\renvavo\clientes\" & txt_id_atendimento.Text & "\ficha_atendimento.pdf"
+                                                vPesquisa1 = "\\" & vServidor & "\renvavo\clientes\" & txt_id_atendimento.Text & "\ficha_atendimento.pdf"
                                             End If
                                             Call limpar_form()
                                             txt_id_atendimento.Focus()
