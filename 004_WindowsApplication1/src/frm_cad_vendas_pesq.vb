@@ -177,6 +177,7 @@ Public Class frm_cad_vendas_pesq
     End Sub
 
     Private Sub dbg_pesquisa_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_pesquisa.CellMouseDoubleClick
+        If dbg_pesquisa.CurrentRow Is Nothing Then Exit Sub
         If vNome_Formulario = "rel_custo_adicional" Then
             ' Column 1 holds id_venda; the last branch instead reads column 0, id_orcamento.
             vPesquisa0 = dbg_pesquisa(1, dbg_pesquisa.CurrentRow.Index).Value
