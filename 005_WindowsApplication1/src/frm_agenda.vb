@@ -170,8 +170,7 @@ Partial Public Class frm_agenda
         End If
 
         TBPesq1.Close()
-        ' Always reads vModelo_Venda from company '001'. The menu's company only has to be
-        ' non-empty.
+        ' Reads vModelo_Venda from the menu's company.
         Call Rotina_Configurar_Venda()
         Call Rotina_Filtrar_Venda_Ambiente()
     End Sub
@@ -232,7 +231,7 @@ Partial Public Class frm_agenda
         If frm_menu.TXT_ID_EMPRESA.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = 3
-            TB.Open("Select * from empresa where id_empresa = '001'", Conexao, 2, 3)
+            TB.Open(Criar_Comando("Select * from empresa where id_empresa = ?", frm_menu.TXT_ID_EMPRESA.Text), , 2, 3)
             TB.MoveFirst()
             On Error Resume Next
             vModelo_Venda = TB.Fields("modelo_venda").Value
