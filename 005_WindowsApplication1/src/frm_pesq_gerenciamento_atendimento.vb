@@ -90,7 +90,7 @@ Public Class frm_pesq_gerenciamento_atendimento
             TB.Open(Criar_Comando("Select * from usuario where nome = ?", cmb_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 On Error Resume Next
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If TB.Fields("id_usuario").Value <> "" Then
                     txt_usuario.Text = TB.Fields("id_usuario").Value
 
                 End If
