@@ -411,7 +411,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             If TB.RecordCount > 0 Then
                 On Error Resume Next
 
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If TB.Fields("id_usuario").Value <> "" Then
                     txt_montador.Text = TB.Fields("id_usuario").Value
                 End If
                 ' Keeps the fitter's commission percentage for later use on this form.
