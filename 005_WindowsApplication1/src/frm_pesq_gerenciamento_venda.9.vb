@@ -209,7 +209,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             TB.Open(Criar_Comando("Select * from usuario where nome = ?", cmb_descricao_vendedor.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 On Error Resume Next
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If TB.Fields("id_usuario").Value <> "" Then
                     txt_filtro_inicial.Text = TB.Fields("id_usuario").Value
                 End If
             Else
