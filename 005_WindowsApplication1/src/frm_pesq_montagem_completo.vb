@@ -134,7 +134,7 @@ Public Class frm_pesq_montagem_completo
             TB.Open("Select * from usuario where nome = '" & cmb_montador.Text.Replace("\", "\\").Replace("'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 On Error Resume Next
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If TB.Fields("id_usuario").Value <> "" Then
                     txt_montador.Text = TB.Fields("id_usuario").Value
                 End If
             Else
