@@ -14,7 +14,7 @@ Public Class VendasAgenda
                      "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'",
                      "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'"},
                    "insert into usuario (id_usuario, nome, senha, acesso_sistema, carregar_gerenciamento, cargo, cargo_ocupacao, funcionario_ativo, id_empresa_acesso, nome_empresa_acesso) values ('J2G', 'VENDEDORA J2', 'j2', 'Sim', 'Venda', 'Vendedor', 'Gerente', 'Sim', '992', 'EMPRESA J2')",
-                   "insert into empresa (id_empresa, razao_social, prox_orcamento, prox_venda) values ('992', 'EMPRESA J2', '990001', '990001')",
+                   "insert into empresa (id_empresa, razao_social, prox_orcamento, prox_venda, alterar_coeficiente) values ('992', 'EMPRESA J2', '990001', '990001', 'Sim')",
                    "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, telefone_1, e_mail) values ('990204', 'CLIENTE AGENDA J2', 'Ativo', 'RUA J2', '9', 'CENTRO', 'SAO PAULO', 'SP', '1133335555', 'agenda@teste.example')",
                    "insert into familia (id_familia, descricao_familia) values ('9902', 'FAMILIA J2')",
                    "insert into centro_custo (id_ccusto, descricao_ccusto) values ('9903', 'CCUSTO AGENDA J2')",
@@ -22,12 +22,12 @@ Public Class VendasAgenda
                    "insert into forma_pagamento (id_fp, descricao_fp, movimenta_financeiro) values ('9903', 'FP AGENDA J2', 'Sim')",
                    "insert into financeira (codigo, nome) values ('9903', 'FIN AGENDA J2')",
                    "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9903', 'CP AGENDA J2 2X', 'FIN AGENDA J2', '2', '30', '30', 1)",
-                   "insert into atendimento (id_atendimento, id_usuario, nome_vendedor, id_cliente, nome_cliente, status, data_emissao, data_medicao, data_apresentacao, id_empresa, razao_social_empresa, descricao) values ('990390', 'J2G', 'VENDEDORA J2', '990204', 'CLIENTE AGENDA J2', 'Aberto', curdate(), curdate(), curdate(), '992', 'EMPRESA J2', 'COZINHA')")
+                   "insert into atendimento (id_atendimento, id_usuario, nome_vendedor, id_cliente, nome_cliente, status, data_emissao, data_medicao, data_apresentacao, data_previsao_fechamento, id_empresa, razao_social_empresa, descricao) values ('990390', 'J2G', 'VENDEDORA J2', '990204', 'CLIENTE AGENDA J2', 'Aberto', curdate(), curdate(), curdate(), '2031-06-30', '992', 'EMPRESA J2', 'COZINHA')")
         Empresa001 = Valor("select count(*) v from empresa where id_empresa = '001'") = 0
         If Empresa001 Then Conexao.Execute("insert into empresa (id_empresa, razao_social) values ('001', 'EMPRESA 001 J2')")
     End Sub
 
-    ''' <summary>The sales screen reads its settings from company 001: one is made for the test when the database has none.</summary>
+    ''' <summary>A company 001 besides the salesperson's 992 (made for the test when the database has none): the sales screen reads the settings of the menu's company.</summary>
     Public Overrides Sub Dispose()
         MyBase.Dispose()
         If Empresa001 Then Conexao.Execute("delete from empresa where id_empresa = '001' and razao_social = 'EMPRESA 001 J2'")
@@ -41,7 +41,7 @@ Public Class VendasAgenda
         Forms.frm_acesso.bt_ok.PerformClick()
     End Sub
 
-    ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments; the sale found by the agenda's search (a dialog), then again by the sales screen's.</summary>
+    ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen with its closing date and the settings of the menu's company; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments; the sale found by the agenda's search (a dialog), then again by the sales screen's.</summary>
     <Fact>
     Public Sub Agenda_Abre_O_Atendimento_E_Vender_Grava_Orcamento_E_Venda()
         Using d As New Dialogos
@@ -52,6 +52,8 @@ Public Class VendasAgenda
             Dim v = Forms.frm_cad_vender
             v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
             Assert.Equal("CLIENTE AGENDA J2", v.CMB_NOME_CLIENTE.Text)
+            Assert.Equal(#6/30/2031#, v.DT_DATA_FECHAMENTO.Value.Date)
+            Assert.True(v.TXT_COEFICIENTE.Enabled)
             v.CMB_STATUS.Text = "orc"
             Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
             Digitar(v.TXT_QUANTIDADE, "1")
@@ -171,7 +173,7 @@ Public Class VendasAgenda
         End Using
     End Sub
 
-    ''' <summary>A new visit registered on the sales screen for the salesperson chosen by name, then marked lost with its reason.</summary>
+    ''' <summary>A new visit registered on the sales screen for the salesperson chosen by name, then marked lost with its reason and a line in its history.</summary>
     <Fact>
     Public Sub Vender_Registra_Atendimento_E_O_Marca_Perdido()
         Using d As New Dialogos
@@ -197,6 +199,7 @@ Public Class VendasAgenda
             Forms.frm_menu.Close()
             Forms.frm_acesso.Close()
             Assert.Equal("Perdido/ACHOU CARO", Valor("select concat(status, '/', motivo_fechamento) v from atendimento where id_atendimento = '" & id & "'"))
+            Assert.Equal(1, Valor("select count(*) v from historico_atendimento where id_atendimento = '" & id & "' and comentario = 'Venda perdida'"))
         End Using
     End Sub
 End Class
