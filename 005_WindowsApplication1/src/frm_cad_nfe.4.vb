@@ -123,8 +123,8 @@ Partial Public Class frm_cad_nfe
                             txt_cond_pgto.Text = TB.Fields("id_cp").Value
                             cmb_cond_pgto.Text = TB.Fields("descricao_cp").Value
                         End If
-                        ' With an item id, rows come from nf_compra_b and fill only four cells, in
-                        ' a different column order from the sixteen-cell venda_b layout below.
+                        ' With an item id, rows come from nf_compra_b and fill only four cells of
+                        ' the sixteen-cell venda_b layout below, leaving the code column empty.
                         If txt_id_venda.Text <> "" And txt_id_item.Text <> "" Then
                             TBPesq1 = New ADODB.Recordset
                             TBPesq1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -138,9 +138,9 @@ Partial Public Class frm_cad_nfe
                                     Dim linha As New DataGridViewRow
                                     linha.CreateCells(dbg_produto_nf)
                                     linha.Cells(0).Value = TBPesq1.Fields("numero_nf").Value
-                                    linha.Cells(1).Value = TBPesq1.Fields("descricao_produto").Value
-                                    linha.Cells(2).Value = TBPesq1.Fields("unidade_medida").Value
-                                    linha.Cells(3).Value = TBPesq1.Fields("quantidade").Value
+                                    linha.Cells(2).Value = TBPesq1.Fields("descricao_produto").Value
+                                    linha.Cells(3).Value = TBPesq1.Fields("unidade_medida").Value
+                                    linha.Cells(4).Value = TBPesq1.Fields("quantidade").Value
                                     dbg_produto_nf.Rows.Add(linha)
                                     TBPesq1.MoveNext()
                                 End While
@@ -201,6 +201,7 @@ Partial Public Class frm_cad_nfe
                                             linha.Cells(14).Value = "0,00"
                                             linha.Cells(15).Value = "0,00"
                                         End If
+                                        TBPesq.Close()
                                         dbg_produto_nf.Rows.Add(linha)
                                         TBPesq1.MoveNext()
                                     End While
