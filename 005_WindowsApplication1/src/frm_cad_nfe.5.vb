@@ -155,8 +155,8 @@ Partial Public Class frm_cad_nfe
 
         Dim vCont As Integer
         For vCont = 0 To dbg_produto_nf.RowCount - 1
-            ' From here to the end of the procedure, runtime errors are skipped and execution
-            ' resumes at the next statement, including in the saving steps below.
+            ' Until the product checks end, runtime errors are skipped and execution
+            ' resumes at the next statement.
             On Error Resume Next
             ' Rows with an empty fourth column are skipped, so blank rows are not checked for tax
             ' data.
@@ -195,6 +195,7 @@ Partial Public Class frm_cad_nfe
 
             End If
         Next
+        On Error GoTo 0
 
         ' The first character of the purpose text is its code. Code 4 needs a reference invoice
         ' number.
@@ -236,11 +237,11 @@ Partial Public Class frm_cad_nfe
             Call Lancar_Bd_NF_Saida_B()
             Call Lancar_Bd_NF_Saida_A()
 
-            ' Every sale of this company still marked '000000000' gets the new number, not only
-            ' the sale on screen. Backslashes and quotes are doubled because MySQL treats both as
-            ' special inside quoted strings.
-            sql = "update venda_a set numero_nf = '" & Replace(Replace(txt_nr_nfe.Text, "\", "\\"), "'", "''") & "' where numero_nf = '000000000' and id_empresa = '" & Replace(Replace(frm_menu.TXT_ID_EMPRESA.Text, "\", "\\"), "'", "''") & "'"
-            Conexao.Execute(sql)
+            ' Every sale of this customer in this company still marked '000000000' gets the new
+            ' number, not only the sale on screen. Backslashes and quotes are doubled because MySQL
+            ' treats both as special inside quoted strings.
+            sql = "update venda_a set numero_nf = '" & Replace(Replace(txt_nr_nfe.Text, "\", "\\"), "'", "''") & "' where numero_nf = '000000000' and id_cliente = ? and id_empresa = '" & Replace(Replace(frm_menu.TXT_ID_EMPRESA.Text, "\", "\\"), "'", "''") & "'"
+            Criar_Comando_Parametros(sql, txt_cliente_codigo.Text).Execute()
 
             ' With a sale id but no item id, all pending items of the company are linked. In every
             ' other case only the item matching both ids is, even when those ids are empty.
