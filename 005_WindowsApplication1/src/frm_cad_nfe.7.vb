@@ -26,9 +26,10 @@ Partial Public Class frm_cad_nfe
         If txt_id_venda.Text <> "" And txt_id_item.Text = "" Then
             vValor_Aprox_Tributos = 0
             vAliq_Aprox_Tributos = 0
+            Dim vFalha_Linha As Boolean = False
             For i = 0 To dbg_produto_nf.RowCount - 1
-                ' Once this runs, errors for the rest of the procedure are skipped, so a failed
-                ' insert or NCM lookup on one row does not stop the remaining rows.
+                ' While the rows are stored, errors are skipped, so a failed insert or NCM
+                ' lookup on one row does not stop the remaining rows.
                 On Error Resume Next
                 ' Grid cells used: 0 product id, 1 barcode, 2 description, 3 unit, 4 quantity, 5
                 ' unit price, 6 item total, 7 NCM. Decimal commas become dots for MySQL.
@@ -44,6 +45,7 @@ Partial Public Class frm_cad_nfe
                         Sql_Txt(Replace(dbg_produto_nf.Rows(i).Cells(6).Value, ",", ".")) & "','" & "0.00" & "', " & "'" & "0.00" & "','0','0','" & "Sim" & "','" & Sql_Txt(cmb_cfop.Text) & "','" & "Nao" & "','" & "0.00" & "', " & "'" & "0.00" & "','" & "0.00" & "','" & "" & "', '" & Sql_Txt(vIVA) & "','" & Sql_Txt(vBase_ICMS) & "', '" & _
                         Sql_Txt(dbg_produto_nf.Rows(i).Cells(7).Value) & "','" & Sql_Txt(dbg_produto_nf.Rows(i).Cells(1).Value) & "','" & "0.00" & "','" & "0.00" & "', " & "'" & "0.00" & "','" & Sql_Txt(frm_menu.TXT_ID_EMPRESA.Text) & "')"
                 Conexao.Execute(sql)
+                If Err.Number <> 0 Then vFalha_Linha = True
 
                 TBProd = New ADODB.Recordset
                 TBProd.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -65,7 +67,13 @@ Partial Public Class frm_cad_nfe
                     ' rows, e.g. 45.00 over 300.00 gives 15.00.
                     vAliq_Aprox_Tributos = ((vValor_Aprox_Tributos / CDbl(txt_vlr_total_nf.Text)) * 100)
                 End If
+                TBProd.Close()
             Next
+            On Error GoTo 0
+            If vFalha_Linha Then
+                MsgBox("Nem todos os produtos foram gravados na nota; os valores não foram ajustados.", 64, "Informação.")
+                Exit Sub
+            End If
 
             ' Appended to the existing note text, so each run adds another sentence.
             cmb_obs_nota.Text = cmb_obs_nota.Text & "/Doc.Emitido por ME ou EPP Optante pelo Simples Nacional. Vlr Aprox.Tributos R$" & Format(vValor_Aprox_Tributos, "##0.00") & "(" & Format(vAliq_Aprox_Tributos, "##0.00") & ") Fonte IBPT Lei 12.741/2012"
