@@ -17,7 +17,7 @@ Partial Public Class frm_cad_nf_entrada
                 ' The volume and sale ID go into the SQL text through CDbl and CInt, so
                 ' non-numeric input throws here before anything runs. The supplier name is bound
                 ' to the single ? placeholder.
-                sql = "update venda_b set volume_fornecedor = '" & CDbl(txt_vol_unitario.Text) & "',razao_social = ? where id_interno = '" & CInt(txt_id_int_venda.Text) & "'"
+                sql = "update venda_b set volume_fornecedor = '" & CDbl(txt_vol_unitario.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & "',razao_social = ? where id_interno = '" & CInt(txt_id_int_venda.Text) & "'"
                 Dim cmd As New ADODB.Command
                 cmd.ActiveConnection = Conexao
                 cmd.CommandText = sql
@@ -117,12 +117,13 @@ Partial Public Class frm_cad_nf_entrada
                 ' execution carries on with the next statement.
                 On Error Resume Next
                 ' Only users whose funcionario_ativo is exactly "Sim" are listed.
-                If TB.Fields("funcionario_ativo").Value = "Sim" Then
+                If Convert.ToString(TB.Fields("funcionario_ativo").Value) = "Sim" Then
                     cmb_nome_usuario.Items.Add(TB.Fields("nome").Value)
                 End If
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Deposito()
         TB = New ADODB.Recordset
@@ -136,6 +137,7 @@ Partial Public Class frm_cad_nf_entrada
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     ' CARREGAR DESPESAS
     Private Sub Carregar_Tipos_de_Despesa()
@@ -149,6 +151,7 @@ Partial Public Class frm_cad_nf_entrada
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Historico_Conta()
         TB = New ADODB.Recordset
@@ -313,6 +316,7 @@ Partial Public Class frm_cad_nf_entrada
             cmd.Parameters.Append(cmd.CreateParameter("numero_nf", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(txt_n_nota_fiscal.Text) + 1, txt_n_nota_fiscal.Text))
             cmd.Parameters.Append(cmd.CreateParameter("id_fornecedor", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(txt_fornecedor.Text) + 1, txt_fornecedor.Text))
             TB.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            Dim rsNf As ADODB.Recordset = TB
             If TB.RecordCount > 0 Then
                 vPergunta = MsgBox("Existe uma nota fiscal ja lançada para esse fornecedor. Deseja visualizar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Informação")
                 ' 6 is the Yes result of MsgBox. Yes loads the existing invoice and disables
@@ -330,6 +334,7 @@ Partial Public Class frm_cad_nf_entrada
                 bt_salvar.Enabled = True
                 Button1.Enabled = True
             End If
+            If rsNf.State = ObjectStateEnum.adStateOpen Then rsNf.Close()
 
         End If
     End Sub
