@@ -149,8 +149,8 @@ Public Class frm_cad_excluir_nf_entrada
                         TB.Fields("descricao_produto").Value, _
                         TB.Fields("unidade_medida").Value, _
                         Replace(TB.Fields("quantidade").Value, ",", "."), _
+                        Replace((TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value) + CDbl(TB.Fields("quantidade").Value), ",", "."), _
                         Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value, ",", "."), _
-                        Replace((TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value) - CDbl(TB.Fields("quantidade").Value), ",", "."), _
                         Format(Now, "yyyy/MM/dd"), _
                         TB.Fields("numero_nf").Value, _
                         Replace(TB.Fields("valor_unitario").Value, ",", ".")).Execute()
