@@ -296,11 +296,11 @@ Partial Public Class frm_cad_nfe
                             Lancar_Bd_NF_Saida_B()
                             Lancar_Bd_NF_Saida_A()
 
-                            ' Every venda_a row still marked '000000000' gets this invoice number,
-                            ' not only the sale in txt_id_venda. This is how all sales added for
-                            ' the same customer end up on one invoice.
-                            sql = "update venda_a set numero_nf = ? where numero_nf = '000000000'"
-                            Criar_Comando(sql, txt_nr_nfe.Text).Execute()
+                            ' Every venda_a row of this customer still marked '000000000' gets this
+                            ' invoice number, not only the sale in txt_id_venda. This is how all
+                            ' sales added for the same customer end up on one invoice.
+                            sql = "update venda_a set numero_nf = ? where numero_nf = '000000000' and id_cliente = ?"
+                            Criar_Comando(sql, txt_nr_nfe.Text, txt_cliente_codigo.Text).Execute()
 
                             If txt_id_venda.Text <> "" And txt_id_item.Text = "" Then
                                 ' With no item id, every venda_b row still holding '000000000'
