@@ -224,6 +224,12 @@ TRATA_ERRO:
             txt_intervalo.Text = TB.Fields("intervalo_cp").Value
             txt_qtde_vezes.Text = TB.Fields("quantidade_parcela_cp").Value
         Else
+            txt_cond_pgto.Text = ""
+            txt_quantidade_parcelas.Text = ""
+            txt_acrescimo.Text = ""
+            txt_primeira_parcela.Text = ""
+            txt_intervalo.Text = ""
+            txt_qtde_vezes.Text = ""
             MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
         End If
         TB.Close()
