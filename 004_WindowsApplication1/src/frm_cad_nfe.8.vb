@@ -82,14 +82,14 @@ Partial Public Class frm_cad_nfe
                 ' all later installments carry just their grid value.
                 If txt_vlr_icms_subst.Text > 0 Then
                     If vPesquisa0 = "AAE" Then
-                        vValor = Format(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_valor").Value + CDbl(txt_vlr_icms_subst.Text), "##,##0.00")
+                        vValor = Format(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_valor").Value + CDbl(txt_vlr_icms_subst.Text), "##0.00")
                     Else
-                        vValor = Format(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_valor").Value, "##0.00")
+                        vValor = Format(CDbl(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_valor").Value), "##0.00")
                     End If
                 Else
-                    vValor = Format(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_valor").Value, "##0.00")
+                    vValor = Format(CDbl(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_valor").Value), "##0.00")
                 End If
-                dt_inicial_vencimento.Value = Format(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_data_vencimento").Value, "##0.00")
+                dt_inicial_vencimento.Value = CDate(dbg_dividir_parcelamento.Rows(vIndex0).Cells("dbg_data_vencimento").Value)
                 ' Decimal commas become points for SQL, dates go as yyyy/MM/dd, interest, fine and
                 ' discount are zero, and the total equals the principal; every row starts as an
                 ' open receivable.
@@ -135,87 +135,85 @@ Partial Public Class frm_cad_nfe
         TB.Open("Select * from empresa", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            ' A Null field makes the comparison raise; execution then resumes inside the Then
-            ' branch, whose assignment also fails, so that text box keeps its old value and no
-            ' message is shown.
+            ' A Null field reads as empty, so it shows its message.
             On Error Resume Next
-            If TB.Fields("cnpj").Value <> "" Then
+            If "" & TB.Fields("cnpj").Value <> "" Then
                 txt_cnpj_dados_emitente.Text = TB.Fields("cnpj").Value
             Else
                 MsgBox("CNPJ do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("razao_social").Value <> "" Then
+            If "" & TB.Fields("razao_social").Value <> "" Then
                 txt_razao_social.Text = TB.Fields("razao_social").Value
             Else
                 MsgBox("Razão Social do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("ie").Value <> "" Then
+            If "" & TB.Fields("ie").Value <> "" Then
                 txt_inscricao_estadual.Text = TB.Fields("ie").Value
             Else
                 MsgBox("I.E. do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("endereco").Value <> "" Then
+            If "" & TB.Fields("endereco").Value <> "" Then
                 txt_endereco_dados_emitente.Text = TB.Fields("endereco").Value
             Else
                 MsgBox("Endereco do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("numero").Value <> "" Then
+            If "" & TB.Fields("numero").Value <> "" Then
                 txt_numero_emitente.Text = TB.Fields("numero").Value
             Else
                 MsgBox("Numero do endereço do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("bairro").Value <> "" Then
+            If "" & TB.Fields("bairro").Value <> "" Then
                 txt_bairro_dados_emitente.Text = TB.Fields("bairro").Value
             Else
                 MsgBox("Bairro do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("cep").Value <> "" Then
+            If "" & TB.Fields("cep").Value <> "" Then
                 txt_cep_dados_emitente.Text = TB.Fields("cep").Value
             Else
                 MsgBox("CEP do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("uf").Value <> "" Then
+            If "" & TB.Fields("uf").Value <> "" Then
                 txt_uf_dados_emitente.Text = TB.Fields("uf").Value
             Else
                 MsgBox("U.F. do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("cidade").Value <> "" Then
+            If "" & TB.Fields("cidade").Value <> "" Then
                 txt_municipio_dados_emitente.Text = TB.Fields("cidade").Value
             Else
                 MsgBox("Cidade do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("endereco").Value <> "" Then
+            If "" & TB.Fields("endereco").Value <> "" Then
                 txt_endereco_dados_emitente.Text = TB.Fields("endereco").Value
             Else
                 MsgBox("Endereco do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("telefone_1").Value <> "" Then
+            If "" & TB.Fields("telefone_1").Value <> "" Then
                 txt_telefone_dados_emitente.Text = TB.Fields("telefone_1").Value
             Else
                 MsgBox("Telefone do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("codigo_uf").Value <> "" Then
+            If "" & TB.Fields("codigo_uf").Value <> "" Then
                 txt_cod_uf_dados_emitente.Text = TB.Fields("codigo_uf").Value
             Else
                 ' An empty state code falls back to "35" instead of showing a message.
                 txt_cod_uf_dados_emitente.Text = "35"
             End If
-            If TB.Fields("cod_mod_dcto_fiscal").Value <> "" Then
+            If "" & TB.Fields("cod_mod_dcto_fiscal").Value <> "" Then
                 txt_modelo.Text = TB.Fields("cod_mod_dcto_fiscal").Value
             Else
                 MsgBox("Modelo da NFe do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("serie").Value <> "" Then
+            If "" & TB.Fields("serie").Value <> "" Then
                 txt_serie_nfe.Text = TB.Fields("serie").Value
             Else
                 MsgBox("Série do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("codigo_municipio").Value <> "" Then
+            If "" & TB.Fields("codigo_municipio").Value <> "" Then
                 txt_cod_municipio_dados_emitente.Text = TB.Fields("codigo_municipio").Value
             Else
                 MsgBox("Código do município do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("chave_nfe").Value <> "" Then
+            If "" & TB.Fields("chave_nfe").Value <> "" Then
                 txt_chave_nfe_emitente.Text = TB.Fields("chave_nfe").Value
             Else
                 MsgBox("Chave da NF-e do emitente não informado.", MsgBoxStyle.Information, "Informação.")
@@ -224,12 +222,12 @@ Partial Public Class frm_cad_nfe
             ' data is loaded.
             cmb_forma_emissao.Text = "1 - Normal"
             cmb_finalidade.Text = "1 - Normal"
-            If TB.Fields("nome_fantasia").Value <> "" Then
+            If "" & TB.Fields("nome_fantasia").Value <> "" Then
                 txt_nome_fantasia_emitente.Text = TB.Fields("nome_fantasia").Value
             Else
                 MsgBox("Nome fantasia do emitente não informado.", MsgBoxStyle.Information, "Informação.")
             End If
-            If TB.Fields("crt").Value = "" Then
+            If "" & TB.Fields("crt").Value = "" Then
                 MsgBox("CRT não informado.", MsgBoxStyle.Critical, "Erro.")
             Else
                 txt_crt_emitente.Text = TB.Fields("crt").Value
