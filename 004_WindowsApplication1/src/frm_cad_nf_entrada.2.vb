@@ -87,6 +87,7 @@ Partial Public Class frm_cad_nf_entrada
             TB = New Recordset
             TB.CursorLocation = CursorLocationEnum.adUseClient
             TB.Open("Select * from nf_compra_a where numero_nf = '" & EscaparSql(txt_n_nota_fiscal.Text) & "' and id_fornecedor = '" & EscaparSql(txt_fornecedor.Text) & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            Dim rsNf As Recordset = TB
             If TB.RecordCount > 0 Then
                 vPergunta = MsgBox("Existe uma nota fiscal ja lançada para esse fornecedor. Deseja visualizar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Informação")
                 If vPergunta = MsgBoxResult.Yes Then
@@ -102,6 +103,7 @@ Partial Public Class frm_cad_nf_entrada
                 bt_salvar.Enabled = True
                 Button1.Enabled = True
             End If
+            If rsNf.State = ObjectStateEnum.adStateOpen Then rsNf.Close()
         End If
     End Sub
     ''' <summary>
