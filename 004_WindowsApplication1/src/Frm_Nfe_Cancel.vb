@@ -24,10 +24,12 @@ Public Class Frm_Nfe_Cancel
         envios.CNPJ = txt_cnpj_cliente.Text
         envios.NFeDtEmissao = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         envios.Sequencia = "1"
+        envios.NFeStatus = ""
         envios.NFeCancelar()
 
-        ' An empty invoice number skips all three deletes.
-        If txt_nr_nfe.Text <> "" Then
+        ' An empty invoice number, or a cancellation the service did not record (135, or 155 past
+        ' the deadline), skips all three deletes.
+        If txt_nr_nfe.Text <> "" And (envios.NFeStatus = "135" Or envios.NFeStatus = "155") Then
             ' Pads to nine digits before matching, so "123" becomes "000000123"; the box keeps the
             ' padded value.
             txt_nr_nfe.Text = txt_nr_nfe.Text.PadLeft(9, "0"c)
