@@ -37,7 +37,7 @@ Partial Public Class frm_cad_nf_entrada
                 txt_aliquota_ipi.Text = Format(TB.Fields("mais_ipi").Value, "####0.00").ToString
             Else
                 MsgBox(("Registro não encontrado."), MsgBoxStyle.Information, "Informação.")
-                txt_barras.Focus()
+                cmb_descricao_produto.Focus()
             End If
             TB.Close()
         End If
