@@ -212,6 +212,16 @@ Public Class NfeTestes
         Assert.StartsWith("100#", New SyroVo.NFe().NfeConsultaNFE(chave))
         Assert.Equal("000000005", nf_venda)
 
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_canc_nr_nfe.Text = "000000005"
+            f.txt_canc_chave_nf.Text = chave
+            f.txt_canc_protocolo_nf.Text = "135000000000001"
+            f.txt_canc_motivo_nf.Text = "Cancelamento por erro de digitacao"
+            f.bt_cancelar.PerformClick()
+        End Using
+        Assert.Equal(chave, Ler("chave_acesso", "nf_saida_a where id_empresa = '079' and numero_nf = '000000005'"))
+
         Using d As New Dialogos, c As New Frm_Nfe_Cancel
             c.Show()
             c.Txt_Chave.Text = chave
@@ -228,7 +238,8 @@ Public Class NfeTestes
     <Fact>
     Public Sub Impostos_Do_Produto_Salvos_Na_Tela_Vao_Para_A_Nota()
         Empresa("6")
-        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from venda_a where id_venda = '000007902'", "delete from venda_b where id_venda = '000007902'",
+        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from venda_a where id_venda in ('000007902', '000007903')", "delete from venda_b where id_venda = '000007902'", "delete from ct_rec where id_empresa = '079'",
+                "insert into venda_a (id_venda, id_cliente, numero_nf, id_empresa) values ('000007903', '079002', '000000000', '079')",
                 "delete from cliente where id_cliente = '079001'", "delete from produto where descricao = 'PRODUTO NFE J2'", "delete from cfop where id_cfop = '5.102'",
                 "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL')",
                 "insert into cfop (id_cfop, descricao_cfop) values ('5.102', 'VENDA J2')"}
@@ -255,6 +266,7 @@ Public Class NfeTestes
         Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007902', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')")
         Conexao.Execute("insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007902', '" & codigo & "', 'PRODUTO NFE J2', 'UN', 2, 5, 10)")
         Emitir("7902")
+        Assert.Equal({"000000000", "10"}, {Ler("numero_nf", "venda_a where id_venda = '000007903'"), CStr(Ler("valor_total", "ct_rec where id_titulo = '000000006' and id_empresa = '079'"))})
         Assert.Matches("<CFOP>5102</CFOP>.*<ICMS><ICMS00><orig>0</orig><CST>00</CST>.*</ICMS><PIS><PISNT><CST>07</CST></PISNT></PIS><COFINS><COFINSNT><CST>07</CST>",
                        File.ReadAllText("c:/Renvavo/nfe_saida/log/" & Ler("chave_acesso", "nf_saida_a where id_empresa = '079' and numero_nf = '000000006'") & "-nfe.XML"))
     End Sub
