@@ -50,8 +50,8 @@ Public Class frm_cad_ccusto
                 If TB.Fields("id_ccusto").Value <> "" Then txt_codigo.Text = TB.Fields("id_ccusto").Value
                 If TB.Fields("descricao_ccusto").Value <> "" Then txt_descricao.Text = TB.Fields("descricao_ccusto").Value
 
-                ' A commission of zero or less leaves the box unchanged.
-                If TB.Fields("comissao_ccusto").Value > 0 Then txt_perc_comissao.Text = Format(TB.Fields("comissao_ccusto").Value, "#0.00").ToString
+                ' A commission of zero or less clears the box.
+                If TB.Fields("comissao_ccusto").Value > 0 Then txt_perc_comissao.Text = Format(TB.Fields("comissao_ccusto").Value, "#0.00").ToString Else txt_perc_comissao.Text = ""
             Else
                 ' No record exists for this code, so the fields are cleared and data from a
                 ' previously loaded code is not saved under the new one.
@@ -65,6 +65,7 @@ Public Class frm_cad_ccusto
         On Error GoTo 0
         Exit Sub
 erro:
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         MsgBox("Dado inválido.", MsgBoxStyle.Critical, "Erro.")
         txt_codigo.Focus()
     End Sub
@@ -131,7 +132,7 @@ erro:
     End Sub
     Private Sub bt_pesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_pesquisar.Click
 
-        frm_pesq_ccusto.ShowDialog()
+        If frm_pesq_ccusto.Visible Then frm_pesq_ccusto.Activate() Else frm_pesq_ccusto.ShowDialog()
 
     End Sub
     Private Sub frm_cad_ccusto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -141,7 +142,7 @@ erro:
             Rotina_Excluir()
         ElseIf e.KeyCode = Keys.F4 Then
             ' F4 opens the search inside frm_menu without blocking, while the button shows it as a
-            ' modal dialog.
+            ' modal dialog, or brings forward the one that F4 opened.
             frm_pesq_ccusto.MdiParent = frm_menu
             frm_pesq_ccusto.Show()
         ElseIf e.KeyCode = Keys.F5 Then
