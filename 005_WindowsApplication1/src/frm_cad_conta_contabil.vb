@@ -160,6 +160,7 @@ Public Class frm_cad_conta_contabil
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Historico_Conta()
         TB = New ADODB.Recordset
