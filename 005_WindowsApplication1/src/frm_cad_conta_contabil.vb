@@ -36,7 +36,7 @@ Public Class frm_cad_conta_contabil
     End Function
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
-        frm_pesq_conta_contabil.ShowDialog()
+        If frm_pesq_conta_contabil.Visible Then frm_pesq_conta_contabil.Activate() Else frm_pesq_conta_contabil.ShowDialog()
     End Sub
 
     Private Sub bt_excluir_Click(sender As Object, e As EventArgs) Handles bt_excluir.Click
@@ -115,8 +115,8 @@ Public Class frm_cad_conta_contabil
             If e.KeyCode = Keys.F3 Then
                 Call Rotina_Excluir()
             Else
-                ' Unlike the button, which opens the search as a modal dialog, F4 opens it
-                ' modeless inside frm_menu.
+                ' Unlike the button, which opens the search as a modal dialog or brings forward
+                ' the one open, F4 opens it modeless inside frm_menu.
                 If e.KeyCode = Keys.F4 Then
                     frm_pesq_conta_contabil.MdiParent = frm_menu
                     frm_pesq_conta_contabil.Show()
