@@ -331,6 +331,7 @@ Public Class frm_cad_fp
                 MsgBox("Histórico de conta não encontrado. Verifique.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Informação.")
                 cmb_descricao_historico_conta.Focus()
             End If
+            TB.Close()
         End If
     End Sub
 
