@@ -25,7 +25,7 @@ Public Class frm_cad_financeira
         Me.Close()
     End Sub
     Private Sub txt_taxa_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_taxa.LostFocus
-        If txt_taxa.Text <> "" Then
+        If IsNumeric(txt_taxa.Text) Then
             Dim resp As Double
             resp = CDbl(txt_taxa.Text)
             txt_taxa.Text = resp.ToString("#0.00")
@@ -63,6 +63,7 @@ Public Class frm_cad_financeira
                 If TB.Fields("codigo").Value <> "" Then
                     txt_codigo.Text = TB.Fields("codigo").Value
                 End If
+                txt_nome.Text = ""
                 If TB.Fields("nome").Value <> "" Then
                     txt_nome.Text = TB.Fields("nome").Value
                 End If
