@@ -32,7 +32,7 @@ Public Class frm_cad_financeira
     End Sub
 
     Private Sub txt_taxa_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_taxa.LostFocus
-        If txt_taxa.Text <> "" Then
+        If IsNumeric(txt_taxa.Text) Then
             ' This converts using the current culture. With a comma-decimal culture, "1,5" becomes
             ' "1,50".
             Dim precovenda As Double = txt_taxa.Text
@@ -56,6 +56,7 @@ Public Class frm_cad_financeira
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 If TB.Fields("codigo").Value <> "" Then txt_codigo.Text = TB.Fields("codigo").Value
+                txt_nome.Text = ""
                 If TB.Fields("nome").Value <> "" Then txt_nome.Text = TB.Fields("nome").Value
                 ' A rate of zero or less shows as zero.
                 If TB.Fields("taxa").Value > 0 Then txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00").ToString Else txt_taxa.Text = "0,00"
