@@ -164,7 +164,7 @@ Public Class frm_cad_historico_conta
     End Sub
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
-        frm_pesq_conta_historico.ShowDialog()
+        If frm_pesq_conta_historico.Visible Then frm_pesq_conta_historico.Activate() Else frm_pesq_conta_historico.ShowDialog()
     End Sub
 
     Private Sub txt_descricao_historico_LostFocus(sender As Object, e As EventArgs) Handles txt_descricao_historico.LostFocus
