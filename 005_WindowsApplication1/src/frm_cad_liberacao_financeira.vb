@@ -115,16 +115,20 @@ Public Class frm_cad_liberacao_financeira
             ' A client-side cursor makes RecordCount an actual count; a server cursor may report
             ' -1.
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            ' This lookup filters by sale id only, while the updates in Rotina_Salvar also filter
-            ' by company id.
+            ' This lookup filters by sale id only; a sale of another company than the menu's,
+            ' which the updates in Rotina_Salvar would not reach, counts as not found below.
             TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , 2, 3)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
-                ' An already released sale only shows a message, and the displayed fields are left
-                ' unchanged.
-                If TB.Fields("cheque_pre_recebido").Value = "Sim" Then
+                ' An already released sale only shows a message and clears the form, so a save
+                ' cannot overwrite its release date.
+                If TB.Fields("id_empresa").Value <> frm_menu.TXT_ID_EMPRESA.Text Then
+                    MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
+                    Call Limpar_Form_Liberacao_Financeira()
+                ElseIf TB.Fields("cheque_pre_recebido").Value = "Sim" Then
                     MsgBox("Liberação financeira já efetuada.", MsgBoxStyle.Information, "Informação.")
+                    Call Limpar_Form_Liberacao_Financeira()
                 Else
                     txt_cliente.Text = TB.Fields("id_cliente").Value & " - " & TB.Fields("razao_social").Value
                     ' Format uses the current culture's decimal separator, so 1234.5 shows as
