@@ -49,6 +49,8 @@ Public Class frm_cad_ccusto
                 End If
                 If TB.Fields("comissao_ccusto").Value > 0 Then
                     txt_perc_comissao.Text = Format(TB.Fields("comissao_ccusto").Value, "#0.00").ToString
+                Else
+                    txt_perc_comissao.Text = ""
                 End If
             Else
                 txt_descricao.Text = ""
