@@ -136,6 +136,9 @@ Partial Public Class Financeiro
             f.bt_excluir.PerformClick()
             Assert.Equal({"1100,00", "1090,00"}, Coluna(f.dbg_movimento_cc, 6))
             Assert.Equal(1090.0, Ler("saldo_atual", "movimento_conta_corrente where id_conta_corrente = 'J3CONTA' and valor_debito = 10"))
+            Clicar(f.dbg_movimento_cc, "CellContentDoubleClick", 0, 0)
+            f.bt_excluir.PerformClick()
+            Assert.Equal({"990,00"}, Coluna(f.dbg_movimento_cc, 6))
             f.Close()
         End Using
     End Sub

@@ -33,8 +33,9 @@ Partial Public Class Financeiro
             f.bt_salvar.PerformClick()
             Assert.Equal(240.0, Ler("valor_total", "ct_pag where id_titulo = '0000J3010'"))
 
+            Conexao.Execute("insert into ct_pag (id_titulo, id_parcela, id_fornecedor, id_empresa) values ('0000J3010', '001', 'J3F001', '904')")
             Titulo_A_Pagar("1").bt_excluir.PerformClick()
-            Assert.Null(Ler("1", "ct_pag where id_titulo = '0000J3010'"))
+            Assert.Equal("904", Ler("id_empresa", "ct_pag where id_titulo = '0000J3010'"))
             f.Close()
         End Using
     End Sub
@@ -49,6 +50,7 @@ Partial Public Class Financeiro
             Assert.Equal("Pago", Ler("status", "ct_pag where id_titulo = '0000J3010' and data_pagamento = '2031-07-11'"))
             f = Titulo_A_Pagar("1")
             Assert.False(f.bt_baixar.Enabled)
+            Cadastros.Evento(f, "KeyDown", New KeyEventArgs(Keys.F3))
             f.bt_extorno.PerformClick()
             Assert.Equal("Aberto", Ler("status", "ct_pag where id_titulo = '0000J3010'"))
             f.Close()
