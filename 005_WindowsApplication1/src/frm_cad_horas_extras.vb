@@ -145,7 +145,7 @@ Public Class frm_cad_horas_extras
             Do While Not TB.EOF
                 ' Only rows whose flag is exactly "Sim" are listed; anything else, including null,
                 ' leaves the employee out.
-                If TB.Fields("funcionario_ativo").Value = "Sim" Then
+                If Not IsDBNull(TB.Fields("funcionario_ativo").Value) AndAlso TB.Fields("funcionario_ativo").Value = "Sim" Then
                     cmb_nome_usuario.Items.Add(TB.Fields("nome").Value)
 
                 End If
@@ -165,8 +165,8 @@ Public Class frm_cad_horas_extras
         If cmb_mes.Text <> "" Then
             If cmb_ano.Text <> "" Then
                 If cmb_nome_usuario.Text <> "" Then
-                    If CDbl(txt_valor_50.Text) > 0 Then
-                        If CDbl(txt_valor_100.Text) > 0 Then
+                    If txt_valor_50.Text <> "" AndAlso CDbl(txt_valor_50.Text) > 0 Then
+                        If txt_valor_100.Text <> "" AndAlso CDbl(txt_valor_100.Text) > 0 Then
                             If dt_hora_50.CustomFormat = " " Then
                                 MsgBox("Informe a hora 50%.", MsgBoxStyle.Information, "Informação.")
                                 dt_hora_50.Focus()
