@@ -149,7 +149,7 @@ Public Class frm_cad_horas_extras
             TB.MoveFirst()
             Do While Not TB.EOF
                 ' Only employees marked "Sim" are offered, so inactive staff cannot be picked.
-                If TB.Fields("funcionario_ativo").Value = "Sim" Then
+                If Not IsDBNull(TB.Fields("funcionario_ativo").Value) AndAlso TB.Fields("funcionario_ativo").Value = "Sim" Then
                     cmb_nome_usuario.Items.Add(TB.Fields("nome").Value)
                 End If
                 TB.MoveNext()
