@@ -106,7 +106,9 @@ Partial Public Class frm_cad_produto
             ' The stored value is only a file name, joined to a fixed folder. If the file is
             ' missing, the load fails, the error is skipped and the picture box keeps its previous
             ' image.
+            Dim imagemAnterior As System.Drawing.Image = pct_caminho_imagem.Image
             pct_caminho_imagem.Image = System.Drawing.Image.FromFile("c:\renvavo\biblioteca_img\" & txt_caminho_imagem.Text)
+            If imagemAnterior IsNot Nothing AndAlso imagemAnterior IsNot pct_caminho_imagem.Image Then imagemAnterior.Dispose()
         End If
 
         ' From here on, fields are assigned without the empty check.
