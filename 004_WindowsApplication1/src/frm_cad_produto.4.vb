@@ -111,7 +111,9 @@ Partial Public Class frm_cad_produto
             txt_caminho_imagem.Text = TB.Fields("caminho_imagem").Value
             ' The stored value is only a file name under a fixed folder. If the file is missing,
             ' the error is skipped and the previous image stays.
+            Dim imagemAnterior As Image = pct_caminho_imagem.Image
             pct_caminho_imagem.Image = Image.FromFile("c:\winnet\biblioteca_img\" & txt_caminho_imagem.Text)
+            If imagemAnterior IsNot Nothing AndAlso imagemAnterior IsNot pct_caminho_imagem.Image Then imagemAnterior.Dispose()
         End If
 
         ' These fields are assigned without the empty check, so an empty value clears the control.
