@@ -176,7 +176,9 @@ Partial Public Class frm_cad_produto
 
         'Mostra a imagem no pct_caminho_imagem
         On Error Resume Next 'Faço isso caso o usuário crie uma pasta com outro nome
+        Dim imagemAnterior As Image = pct_caminho_imagem.Image
         pct_caminho_imagem.Image = Image.FromFile("c:\renvavo\biblioteca_img\" & janela_atalho)
+        If imagemAnterior IsNot Nothing AndAlso imagemAnterior IsNot pct_caminho_imagem.Image Then imagemAnterior.Dispose()
 
     End Sub
 
