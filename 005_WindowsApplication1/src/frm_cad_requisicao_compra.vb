@@ -528,6 +528,7 @@ Finaliza:
 
     Private Sub cmb_nome_fornecedor_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_nome_fornecedor.LostFocus
         ' Unlike the user lookups, an empty supplier name gives no message.
+        txt_id_fornecedor.Text = ""
         If cmb_nome_fornecedor.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
