@@ -183,7 +183,7 @@ Public Class CadastrosPessoal
         Conexao.Execute("delete from usuario where id_usuario = '909870'")
     End Sub
 
-    ''' <summary>No menu item opens the time card: the month is generated for the employee (a leap February has 29 days), found by period and its times changed in the grid.</summary>
+    ''' <summary>No menu item opens the time card: the month is generated for the employee (a leap February has 29 days), found by period and its times changed in the grid; a day worked past its normal hours gets the excess as extra hours.</summary>
     <Fact>
     Public Sub Cartao_Ponto()
         Funcionario_De_Teste("cartaoponto")
@@ -206,6 +206,10 @@ Public Class CadastrosPessoal
         f.dbg_ponto.Rows(0).Cells("entrada01").Value = "08:00"
         f.Button1.PerformClick()
         Assert.Equal("08:00", Ler("entrada01", "cartaoponto where id_usuario = '909870' and codigo = '05022024'"))
+        Conexao.Execute("update cartaoponto set saida01 = '12:00', entrada02 = '13:00', saida02 = '18:00' where id_usuario = '909870' and codigo = '05022024'")
+        Conexao.Execute("update usuario set hora_total_segunda = '08:00' where id_usuario = '909870'")
+        f.Button2.PerformClick()
+        Assert.Equal("01:00:00", Ler("hora_extra", "cartaoponto where id_usuario = '909870' and codigo = '05022024'"))
         f.Close()
         Conexao.Execute("delete from cartaoponto where id_usuario = '909870'")
         Conexao.Execute("delete from usuario where id_usuario = '909870'")

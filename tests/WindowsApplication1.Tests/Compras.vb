@@ -175,6 +175,7 @@ Public Class Compras
         f.txt_cod_requisicao.Text = codigo
         f.bt_excluir.PerformClick()
         Assert.Null(Ler("1", "requisicao_compra_a where cod_requisicao = '" & codigo & "'"))
+        Assert.Null(Ler("1", "requisicao_compra_b where cod_requisicao = '" & codigo & "'"))
         f.Close()
     End Sub
 

@@ -140,9 +140,7 @@ Public Class Eventos
     Public Sub Erro_Num_Clique_Mostra_O_Dialogo_E_O_Programa_Segue()
         Pelo_Menu(Function(m) m.LançamentoDeHorasExtrasToolStripMenuItem)
         Dim f = Forms.frm_cad_horas_extras
-        f.cmb_mes.Text = "Abril"
-        f.cmb_ano.Text = "2024"
-        f.cmb_nome_usuario.Text = "FUNCIONARIO 121"
+        AddHandler f.Label1.Click, Sub() Throw New InvalidCastException("Conversion from string """" to type 'Double' is not valid.")
         Dim mensagem As String = Nothing
         Using relogio As New Timer With {.Interval = 100, .Enabled = True}
             AddHandler relogio.Tick, Sub()
@@ -151,7 +149,7 @@ Public Class Eventos
                                              d.DialogResult = DialogResult.Ignore
                                          Next
                                      End Sub
-            Clicar(f.btn_salvar, New Drawing.Point(10, 10), 1, Function() mensagem IsNot Nothing)
+            Clicar(f.Label1, New Drawing.Point(5, 5), 1, Function() mensagem IsNot Nothing)
         End Using
         Assert.Contains("Conversion from string """" to type 'Double' is not valid.", mensagem)
         Assert.True(f.Visible AndAlso Forms.frm_menu.Visible)
