@@ -125,6 +125,7 @@ Partial Public Class frm_cad_vendas
         vQtde_Dias_Entrega = TB.Fields("qtde_dias_entrega").Value
         vSomar_Dias_Uteis_Corridos = TB.Fields("dias_corridos_uteis_entrega").Value
         TB.Close()
+        On Error GoTo 0
 
         Carregar_Grid_Produtos()
         Verificar_Mercadoria_Entregue()
@@ -311,11 +312,15 @@ Partial Public Class frm_cad_vendas
                     End If
                     TB.Close()
 
-                    sql = "update empresa set prox_orcamento = ? where id_empresa = ?"
-                    ' The text is padded, for example "000000042"; VB turns it into a number for
-                    ' the + 1, so the counter is stored as "43" with no leading zeros and padded
-                    ' again when it is next read.
-                    Criar_Comando(sql, CStr(txt_id_orcamento.Text + 1), frm_menu.TXT_ID_EMPRESA.Text).Execute()
+                    If txt_id_orcamento.Text <> "" Then
+                        sql = "update empresa set prox_orcamento = ? where id_empresa = ?"
+                        ' The text is padded, for example "000000042"; VB turns it into a number for
+                        ' the + 1, so the counter is stored as "43" with no leading zeros and padded
+                        ' again when it is next read.
+                        Criar_Comando(sql, CStr(txt_id_orcamento.Text + 1), frm_menu.TXT_ID_EMPRESA.Text).Execute()
+                    End If
+                Else
+                    TB.Close()
                 End If
             End If
         Else
