@@ -39,6 +39,8 @@ Partial Public Class frm_cad_vendas
                     Else
                         MsgBox("Verifique cadastro de empresa. Falta o número do orçamento. Não será possível continuar com o orçamento/venda.", MsgBoxStyle.Critical, "Erro.")
                         Me.Close()
+                        TB.Close()
+                        Exit Sub
                     End If
                     TB.Close()
                     'Atualizar o id do prox orcamento
@@ -70,6 +72,7 @@ Partial Public Class frm_cad_vendas
             MsgBox("Centro de custo não cadastrado.", vbCritical, "Erro.")
             ' Focus goes back to the cost centre combo until a registered description is chosen.
             cmb_ccusto.Focus()
+            TB.Close()
             Exit Sub
         Else
             txt_ccusto.Text = TB.Fields!id_ccusto.Value
@@ -103,6 +106,8 @@ Erro_Pesquisar_ccusto:
         vDescricao_Conta_Contabil = ""
         vLancar_Balancete = ""
         vTipo_Despesa = ""
+        txt_id_fp.Text = ""
+        lbl_lancar_financeiro.Text = ""
         ' Any error from here on skips to the next line. A missing column leaves its field
         ' unchanged instead of stopping the lookup.
         On Error Resume Next
@@ -131,6 +136,7 @@ Erro_Pesquisar_ccusto:
         Else
             MsgBox("Forma de pagamento não encontrada.", vbCritical, "Erro.")
             cmb_fp.Focus()
+            TB.Close()
             Exit Sub
         End If
         TB.Close()
@@ -209,6 +215,7 @@ Erro_Pesquisar_cp:
     End Sub
 
     Private Sub cmb_cliente_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_cliente.LostFocus
+        On Error GoTo Erro_Pesquisar_cliente
 
         If cmb_cliente.Text = "" Then
             Exit Sub
@@ -236,6 +243,10 @@ Erro_Pesquisar_cp:
             txt_endereco_entrega.Text = TB.Fields!endereco_entrega.Value & ""
             txt_id_condominio.Text = TB.Fields!ind_codigo.Value & ""
             txt_nome_condominio.Text = TB.Fields!nome_condominio.Value & ""
+        Else
+            txt_cliente.Text = ""
+            txt_endereco_entrega.Text = ""
+            Limpar_Dados_Cliente()
         End If
         TB.Close()
 
@@ -253,6 +264,10 @@ Erro_Pesquisar_cp:
         TB.Close()
 
         On Error GoTo 0
+        Exit Sub
+Erro_Pesquisar_cliente:
+        MsgBox("Erro na pesquisa do registro.", MsgBoxStyle.Critical, "Erro.")
+        If TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
 
     End Sub
 
@@ -449,9 +464,10 @@ ERRO_PESQUISAR_PRODUTO:
             If CDbl(txt_quantidade.Text) > 0 Then
                 Calcular_Valor_Produto()
             Else
-                ' A zero or negative quantity is replaced by 1,00 without recalculating the item
-                ' total.
+                ' A zero or negative quantity is replaced by 1,00 and the item total is
+                ' recalculated.
                 txt_quantidade.Text = "1,00"
+                Calcular_Valor_Produto()
             End If
         End If
     End Sub
