@@ -79,8 +79,8 @@ Falha_Envio:
                 End If
             Else
                 'Calcula parcelamento
-                txt_valor_entrada.Text = txt_valor_total_produto.Text
-                txt_valor_parcela.Text = txt_valor_total_produto.Text
+                txt_valor_entrada.Text = txt_total.Text
+                txt_valor_parcela.Text = txt_total.Text
 
             End If
         End If
@@ -183,6 +183,8 @@ Falha_Envio:
                                 Else
                                     vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                                 End If
+                            Else
+                                vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                             End If
                         Else
                             If CInt(txt_primeira_parcela.Text) = 0 And txt_dia.Text = "" Then
@@ -199,6 +201,8 @@ Falha_Envio:
                                         Else
                                             vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                                         End If
+                                    Else
+                                        vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                                     End If
                                 End If
                             End If
