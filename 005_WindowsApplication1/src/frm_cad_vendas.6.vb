@@ -216,6 +216,7 @@ Partial Public Class frm_cad_vendas
                     Criar_Comando(sql, Replace(vQuantidade, ",", "."), Replace(vNovo_Valor_Unitario, ",", "."), Replace(vNovo_Valor_Total, ",", "."), Replace(txt_desconto_aplicar.Text, ",", ".")).Execute()
                     TB.MoveNext()
                 Loop
+                TB.Close()
                 ' Totals, instalments and the grid are refreshed only after every item row has
                 ' been updated.
                 Somar_Pedido()
@@ -224,6 +225,8 @@ Partial Public Class frm_cad_vendas
                 Carregar_Grid_Produtos()
                 txt_desconto.Text = txt_desconto_aplicar.Text
                 grp_desconto.Visible = False
+            Else
+                TB.Close()
             End If
         ElseIf txt_valor_desconto.Text <> "" AndAlso (txt_valor_desconto.Text > 0) = True Then
             If txt_valor_desconto.Text <> "" Then
