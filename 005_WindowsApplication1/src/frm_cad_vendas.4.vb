@@ -477,6 +477,8 @@ Partial Public Class frm_cad_vendas
                                         Case Else
                                             vData_Vencimento = CDate(txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy"))
                                     End Select
+                                Else
+                                    vData_Vencimento = CDate(txt_dia.Text & "/" & Format(vData_Vencimento, "MM/yyyy"))
                                 End If
                             Else
                                 If CInt(txt_primeira_parcela.Text) = 0 And txt_dia.Text = "" Then
@@ -493,6 +495,8 @@ Partial Public Class frm_cad_vendas
                                                 Case Else
                                                     vData_Vencimento = CDate(txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy"))
                                             End Select
+                                        Else
+                                            vData_Vencimento = CDate(txt_dia.Text & "/" & Format(vData_Vencimento, "MM/yyyy"))
                                         End If
                                     End If
                                 End If
