@@ -13,6 +13,7 @@ Partial Public Class frm_cad_vendas
             ' Whether a row exists for this quote decides between insert and update.
             TB.Open(Comando_Sql("Select * from venda_a where id_orcamento = ?", txt_id_orcamento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
+                TB.Close()
                 ' The quoted literals fill fixed columns, and only the "?" marks take values, in
                 ' the order of the list on the next line.
                 sql = "insert into venda_a(id_orcamento,data_venda,id_cliente,razao_social,id_cp,descricao_cp,quantidade_parcela_cp,acrescimo_cp,intervalo_cp,coeficiente_cp, " &
@@ -25,11 +26,12 @@ Partial Public Class frm_cad_vendas
                 Carregar_Grid_Produtos()
                 dbg_produto.Rows.Clear()
             Else
-                sql = "update venda_a set data_venda = ?, id_cliente = ?, razao_social = ?, id_cp = ?, descricao_cp = ?, quantidade_parcela_cp = ?, acrescimo_cp = '0.00', intervalo_cp = ?, coeficiente_cp = ?, primeira_parcela_cp = ?, id_fp = ?, descricao_fp = ?, endereco_entrega = ?, id_transportadora = '', razao_social_transportadora = '', id_usuario = ?, nome_usuario = ?, autenticado = 'Nao', numero_nf = '00000NFNE', total_geral = ?, comissao = '0.00', observacao = ?, desconto_geral = '0.00', subtotal = ?, orc_val = 'orc', id_ccusto = ?, descricao_ccusto = ?, valor_custo = ?, data_entrega = ?, valor_recebido = '0.00', valor_troco = '0.00', corrigir_valor = ?, corrigir_data = '', novo_valor = ?, valor_juros = ?, valor_entrada = ?, dados_financeiros = '', valor_frete = '0.00', codigo_municipio = '', cheque_pre_recebido = 'Nao', rel_cheque_recebido = 'Nao', servico_terminado = 'Nao', pos_venda = 'Nao', desconto_01 = '0.00', desconto_02 = '0.00', desconto_03 = '0.00', desconto_04 = '0.00', desconto_05 = '0.00', id_arquiteto = ?, id_atendimento = ?, id_condominio = ?, id_usuario_2 = ?, nome_usuario_2 = ?, id_usuario_3 = ?, nome_usuario_3 = ?, id_captador = ?, nome_captador = ?, nome_condominio = ? where  id_orcamento = ?"
+                TB.Close()
+                sql = "update venda_a set data_venda = ?, id_cliente = ?, razao_social = ?, id_cp = ?, descricao_cp = ?, quantidade_parcela_cp = ?, acrescimo_cp = '0.00', intervalo_cp = ?, coeficiente_cp = ?, primeira_parcela_cp = ?, id_fp = ?, descricao_fp = ?, endereco_entrega = ?, id_transportadora = '', razao_social_transportadora = '', id_usuario = ?, nome_usuario = ?, autenticado = 'Nao', numero_nf = '00000NFNE', total_geral = ?, comissao = '0.00', observacao = ?, desconto_geral = ?, subtotal = ?, orc_val = 'orc', id_ccusto = ?, descricao_ccusto = ?, valor_custo = ?, data_entrega = ?, valor_recebido = '0.00', valor_troco = '0.00', corrigir_valor = ?, corrigir_data = '', novo_valor = ?, valor_juros = ?, valor_entrada = ?, dados_financeiros = '', valor_frete = '0.00', codigo_municipio = '', cheque_pre_recebido = 'Nao', rel_cheque_recebido = 'Nao', servico_terminado = 'Nao', pos_venda = 'Nao', desconto_01 = '0.00', desconto_02 = '0.00', desconto_03 = '0.00', desconto_04 = '0.00', desconto_05 = '0.00', id_arquiteto = ?, id_atendimento = ?, id_condominio = ?, id_usuario_2 = ?, nome_usuario_2 = ?, id_usuario_3 = ?, nome_usuario_3 = ?, id_captador = ?, nome_captador = ?, nome_condominio = ? where  id_orcamento = ?"
                 Debug.Print(sql)
                 ' valor_juros is the financed value minus the total. With 1100,50 and 1000,00,
                 ' CDbl gives 100,5, and the Replace turns it into "100.5".
-                Comando_Sql(sql, Format(dt_data_emissao.Value, "yyyy-MM-dd"), txt_cliente.Text, cmb_cliente.Text, txt_id_cp.Text, cmb_cp.Text, txt_quantidade_parcela.Text, txt_intervalo_cp.Text, Replace(txt_indice_financeiro.Text, ",", "."), txt_primeira_parcela.Text, txt_id_fp.Text, cmb_fp.Text, txt_endereco_entrega.Text, txt_usuario.Text, cmb_usuario.Text, Replace(txt_total.Text, ",", "."), txt_observacao.Text, Replace(txt_total.Text, ",", "."), txt_ccusto.Text, cmb_ccusto.Text, Replace(vValor_Custo, ",", "."), Format(dt_entregar_em.Value, "yyyy-MM-dd"), Replace(txt_valor_parcela.Text, ",", "."), Replace(txt_valor_final_financiado.Text, ",", "."), Replace(CDbl(txt_valor_final_financiado.Text) - CDbl(txt_total.Text), ",", "."), Replace(txt_valor_entrada.Text, ",", "."), txt_id_arquiteto.Text, txt_atendimento.Text, txt_id_condominio.Text, txt_usuario_2.Text, cmb_usuario_2.Text, txt_usuario_3.Text, cmb_usuario_3.Text, txt_captador.Text, cmb_captador.Text, txt_nome_condominio.Text, txt_id_orcamento.Text).Execute()
+                Comando_Sql(sql, Format(dt_data_emissao.Value, "yyyy-MM-dd"), txt_cliente.Text, cmb_cliente.Text, txt_id_cp.Text, cmb_cp.Text, txt_quantidade_parcela.Text, txt_intervalo_cp.Text, Replace(txt_indice_financeiro.Text, ",", "."), txt_primeira_parcela.Text, txt_id_fp.Text, cmb_fp.Text, txt_endereco_entrega.Text, txt_usuario.Text, cmb_usuario.Text, Replace(txt_total.Text, ",", "."), txt_observacao.Text, Replace(txt_desconto.Text, ",", "."), Replace(txt_sub_total.Text, ",", "."), txt_ccusto.Text, cmb_ccusto.Text, Replace(vValor_Custo, ",", "."), Format(dt_entregar_em.Value, "yyyy-MM-dd"), Replace(txt_valor_parcela.Text, ",", "."), Replace(txt_valor_final_financiado.Text, ",", "."), Replace(CDbl(txt_valor_final_financiado.Text) - CDbl(txt_total.Text), ",", "."), Replace(txt_valor_entrada.Text, ",", "."), txt_id_arquiteto.Text, txt_atendimento.Text, txt_id_condominio.Text, txt_usuario_2.Text, cmb_usuario_2.Text, txt_usuario_3.Text, cmb_usuario_3.Text, txt_captador.Text, cmb_captador.Text, txt_nome_condominio.Text, txt_id_orcamento.Text).Execute()
                 Carregar_Grid_Produtos()
             End If
             ' These are set before the Limpar_ routines run, and the report form is shown after
@@ -50,7 +52,7 @@ Partial Public Class frm_cad_vendas
         ElseIf opt_venda.Checked = True Then
             pesquisar_fp()
             ' primeira_parcela "1" with a zero entry is rejected before anything is saved.
-            If txt_primeira_parcela.Text = "1" And CDbl(txt_valor_entrada.Text) = 0 Then
+            If txt_primeira_parcela.Text = "1" And txt_valor_entrada.Text <> "" AndAlso CDbl(txt_valor_entrada.Text) = 0 Then
                 MsgBox("Dados inválidos para faturamento. Parcelamento com entrada e valor da entrada não informado.", MsgBoxStyle.Information, "Informação.")
                 txt_valor_entrada.Focus()
                 Exit Sub
@@ -60,10 +62,15 @@ Partial Public Class frm_cad_vendas
             If txt_id_cp.Text = "000001" Then
                 txt_valor_financiar.Text = "0,00"
                 txt_valor_parcela.Text = "0,00"
-                txt_dia.Text = "0,00"
+                txt_dia.Text = ""
             End If
             If txt_valor_entrada.Text = "" Then
                 MsgBox("Campo de entrada não pode ser vazio.", MsgBoxStyle.Information, "Informação")
+                Exit Sub
+            End If
+            If txt_primeira_parcela.Text = "0" And CDbl(txt_valor_entrada.Text) = 0 Then
+                MsgBox("Esta condição de pagamento exige que seja informada o valor de entrada.", MsgBoxStyle.Critical, "Falta de dados.")
+                txt_valor_entrada.Focus()
                 Exit Sub
             End If
             If txt_valor_parcela.Text = "" Then
@@ -161,6 +168,8 @@ Partial Public Class frm_cad_vendas
                     Else
                         MsgBox("Verifique o cadastro de empresa. Falta o número da venda. Não será possível continuar como orçamento/venda.", MsgBoxStyle.Critical, "Erro.")
                         Me.Close()
+                        TB.Close()
+                        Exit Sub
                     End If
                     ' VB adds numerically here, so "000000123" + 1 is stored as "124" without
                     ' padding. The padding to nine digits is applied again on the next read.
@@ -169,12 +178,13 @@ Partial Public Class frm_cad_vendas
                 Else
                     MsgBox("Erro no cadastro da empresa. Falta registro.", MsgBoxStyle.Critical, "Erro.")
                     Me.Close()
+                    TB.Close()
+                    Exit Sub
                 End If
                 TB.Close()
             End If
-            ' From here to the end of the routine, any runtime error is skipped and the next
-            ' statement runs. This keeps an SMS failure from stopping the save, but it also covers
-            ' every database write below, including stock, balance and instalments.
+            ' Errors are skipped only while the SMS is sent, so an SMS failure does not stop the
+            ' save.
             On Error Resume Next
             If vUsar_SMS = "Sim" Then
                 If vVenda_SMS = "Sim" Then
@@ -198,6 +208,7 @@ Partial Public Class frm_cad_vendas
                     End If
                 End If
             End If
+            On Error GoTo 0
             If txt_atendimento.Text <> "" Then
                 sql = "update rastreio_atendimento set id_venda = ? where id_atendimento = ?"
                 Comando_Sql(sql, txt_id_venda.Text, txt_atendimento.Text).Execute()
@@ -221,6 +232,7 @@ Partial Public Class frm_cad_vendas
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Comando_Sql("Select * from venda_a where id_orcamento = ?", txt_id_orcamento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
+                TB.Close()
                 ' dados_financeiros receives whatever vDados_Parcelamento holds at this point. It
                 ' is rebuilt by the instalment loop and written again after it.
                 sql = "insert into venda_a(id_orcamento,data_venda,id_cliente,razao_social,id_cp,descricao_cp,quantidade_parcela_cp,acrescimo_cp,intervalo_cp,coeficiente_cp, primeira_parcela_cp,id_fp,descricao_fp,endereco_entrega,id_usuario,nome_usuario,autenticado,numero_nf,total_geral, observacao,desconto_geral,subtotal,orc_val,id_venda,id_ccusto,descricao_ccusto,valor_custo,data_entrega,valor_recebido,valor_troco,corrigir_valor,corrigir_data, novo_valor,valor_juros,valor_entrada,dados_financeiros,valor_frete,cheque_pre_recebido,rel_cheque_recebido,servico_terminado,pos_venda, id_atendimento,impresso_anexo_um,desconto_01,desconto_02,desconto_03,desconto_04,mercadoria_entregue,id_arquiteto,id_condominio,nome_condominio,id_historico_conta,descricao_historico, d_c,id_conta_contabil,descricao_conta_contabil,lancar_balancete,id_usuario_2,nome_usuario_2,id_usuario_3,nome_usuario_3,id_captador,nome_captador,tipo_despesa) values (?,?,?,?,?, ?,?,'0.00',?,?,?,?,?,?,?, ?,'Nao','00000NFNE',?,?,?,?,'ven',?,?,?,?,?, '0.00','0.00',?,'00',?,?,?, ?,'0.00','Nao','Nao','Nao','Nao',?,'Nao','0.00','0.00','0.00','0.00','Nao',?,?,?, ?,?,?,?,?,?,?,?,?,?,?,?,?)"
@@ -228,9 +240,10 @@ Partial Public Class frm_cad_vendas
                 Comando_Sql(sql, txt_id_orcamento.Text, Format(dt_data_emissao.Value, "yyyy-MM-dd"), txt_cliente.Text, cmb_cliente.Text, txt_id_cp.Text, cmb_cp.Text, CInt(txt_quantidade_parcela.Text), CInt(txt_intervalo_cp.Text), Replace(txt_indice_financeiro.Text, ",", "."), Replace(txt_primeira_parcela.Text, ",", "."), txt_id_fp.Text, cmb_fp.Text, txt_endereco_entrega.Text, txt_usuario.Text, cmb_usuario.Text, Replace(txt_total.Text, ",", "."), txt_observacao.Text, Replace(txt_desconto.Text, ",", "."), Replace(txt_sub_total.Text, ",", "."), txt_id_venda.Text, txt_ccusto.Text, cmb_ccusto.Text, Replace(vValor_Custo, ",", "."), Format(dt_entregar_em.Value, "yyyy-MM-dd"), Replace(txt_valor_parcela.Text, ",", "."), Replace(txt_valor_final_financiado.Text, ",", "."), Replace(CDbl(txt_valor_final_financiado.Text) - CDbl(txt_total.Text), ",", "."), Replace(txt_valor_entrada.Text, ",", "."), vDados_Parcelamento, txt_atendimento.Text, txt_id_arquiteto.Text, txt_id_condominio.Text, txt_nome_condominio.Text, vId_Historico_Conta, vDescricao_Historico, vD_C, vId_Conta_Contabil, vDescricao_Conta_Contabil, vLancar_Balancete, txt_usuario_2.Text, cmb_usuario_2.Text, txt_usuario_3.Text, cmb_usuario_3.Text, txt_captador.Text, cmb_captador.Text, vTipo_Despesa).Execute()
                 Carregar_Grid_Produtos()
             Else
+                TB.Close()
                 sql = "update venda_a set data_venda = ?, id_cliente = ?, razao_social = ?, id_cp = ?, descricao_cp = ?, quantidade_parcela_cp = ?, acrescimo_cp = '0.00', intervalo_cp = ?, coeficiente_cp = ?, primeira_parcela_cp = ?, id_fp = ?, id_historico_conta = ?, descricao_historico = ?, d_c = ?, id_conta_contabil = ?, descricao_conta_contabil = ?, lancar_balancete = ?, descricao_fp = ?, endereco_entrega = ?, id_usuario = ?, nome_usuario = ?, autenticado = 'Nao', numero_nf = '00000NFNE', total_geral = ?,  observacao = ?, desconto_geral = ?, subtotal = ?, orc_val = 'ven', id_venda = ?, id_ccusto = ?, descricao_ccusto = ?, valor_custo = ?, data_entrega = ?, valor_recebido = '0.00', valor_troco = '0.00', corrigir_valor = ?, corrigir_data = '00', novo_valor = ?, valor_juros = ?, valor_entrada = ?, dados_financeiros = ?, valor_frete = '0.00', cheque_pre_recebido = 'Nao', rel_cheque_recebido = 'Nao', servico_terminado = 'Nao', pos_venda = 'Nao', impresso_anexo_um = 'Nao', id_atendimento = ?, mercadoria_entregue = 'Nao', id_arquiteto = ?, id_venda = ?, id_condominio = ?, id_usuario_2 = ?, nome_usuario_2 = ?, id_usuario_3 = ?, nome_usuario_3 = ?, id_captador = ?, nome_captador = ?, nome_condominio = ? where id_orcamento = ?"
                 Debug.Print(sql)
-                Comando_Sql(sql, Format(dt_data_emissao.Value, "yyyy-MM-dd"), txt_cliente.Text, cmb_cliente.Text, txt_id_cp.Text, cmb_cp.Text, txt_quantidade_parcela.Text, txt_intervalo_cp.Text, Replace(txt_indice_financeiro.Text, ",", "."), txt_primeira_parcela.Text, txt_id_fp.Text, vId_Historico_Conta, vDescricao_Historico, vD_C, vId_Conta_Contabil, vDescricao_Conta_Contabil, vLancar_Balancete, cmb_fp.Text, txt_endereco_entrega.Text, txt_usuario.Text, cmb_usuario.Text, Replace(txt_sub_total.Text, ",", "."), txt_observacao.Text, Replace(txt_desconto.Text, ",", "."), Replace(txt_sub_total.Text, ",", "."), txt_id_venda.Text, txt_ccusto.Text, cmb_ccusto.Text, Replace(vValor_Custo, ",", "."), Format(dt_entregar_em.Value, "yyyy-MM-dd"), Replace(txt_valor_parcela.Text, ",", "."), Replace(txt_valor_final_financiado.Text, ",", "."), Replace(CDbl(txt_valor_final_financiado.Text) - CDbl(txt_total.Text), ",", "."), Replace(txt_valor_entrada.Text, ",", "."), vDados_Parcelamento, txt_atendimento.Text, txt_id_arquiteto.Text, txt_id_venda.Text, txt_id_condominio.Text, txt_usuario_2.Text, cmb_usuario_2.Text, txt_usuario_3.Text, cmb_usuario_3.Text, txt_captador.Text, cmb_captador.Text, txt_nome_condominio.Text, txt_id_orcamento.Text).Execute()
+                Comando_Sql(sql, Format(dt_data_emissao.Value, "yyyy-MM-dd"), txt_cliente.Text, cmb_cliente.Text, txt_id_cp.Text, cmb_cp.Text, txt_quantidade_parcela.Text, txt_intervalo_cp.Text, Replace(txt_indice_financeiro.Text, ",", "."), txt_primeira_parcela.Text, txt_id_fp.Text, vId_Historico_Conta, vDescricao_Historico, vD_C, vId_Conta_Contabil, vDescricao_Conta_Contabil, vLancar_Balancete, cmb_fp.Text, txt_endereco_entrega.Text, txt_usuario.Text, cmb_usuario.Text, Replace(txt_total.Text, ",", "."), txt_observacao.Text, Replace(txt_desconto.Text, ",", "."), Replace(txt_sub_total.Text, ",", "."), txt_id_venda.Text, txt_ccusto.Text, cmb_ccusto.Text, Replace(vValor_Custo, ",", "."), Format(dt_entregar_em.Value, "yyyy-MM-dd"), Replace(txt_valor_parcela.Text, ",", "."), Replace(txt_valor_final_financiado.Text, ",", "."), Replace(CDbl(txt_valor_final_financiado.Text) - CDbl(txt_total.Text), ",", "."), Replace(txt_valor_entrada.Text, ",", "."), vDados_Parcelamento, txt_atendimento.Text, txt_id_arquiteto.Text, txt_id_venda.Text, txt_id_condominio.Text, txt_usuario_2.Text, cmb_usuario_2.Text, txt_usuario_3.Text, cmb_usuario_3.Text, txt_captador.Text, cmb_captador.Text, txt_nome_condominio.Text, txt_id_orcamento.Text).Execute()
             End If
             enviando_sms()
             vNumero_Contrato = txt_id_venda.Text
@@ -253,6 +266,7 @@ Partial Public Class frm_cad_vendas
                         ' as the previous stock and 12 as the current stock.
                         sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento, descricao_movimento,valor) values (?,?,?,?, ?,?, ?,?,'VENDA','Venda normal do produto. Valor final de venda.',?)"
                         Comando_Sql(sql, TB.Fields("codigo_produto").Value, TB.Fields("descricao_produto").Value, TB.Fields("codigo_um").Value, Replace(TB.Fields("quantidade").Value, ",", "."), Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value, ",", "."), Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value - TB.Fields("quantidade").Value, ",", "."), Format(Now, "yyyy/MM/dd"), txt_id_venda.Text, Replace(TB.Fields("valor_final").Value, ",", ".")).Execute()
+                        On Error GoTo 0
                     End If
                     TBPesq.Close()
                     ' Only estoque_b is reduced, and this runs even when the product row was not
@@ -296,8 +310,7 @@ Partial Public Class frm_cad_vendas
                     txt_dia.Text = ""
                 End If
                 vDados_Parcelamento = ""
-                ' This check runs after venda_a, the items, stock and the client balance have
-                ' already been written. Rejecting here skips only the instalments and the report.
+                ' The save has already stopped before writing anything when this holds.
                 If txt_primeira_parcela.Text = "0" And CDbl(txt_valor_entrada.Text) = 0 Then
                     MsgBox("Esta condição de pagamento exige que seja informada o valor de entrada.", MsgBoxStyle.Critical, "Falta de dados.")
                     txt_valor_entrada.Focus()
@@ -338,6 +351,8 @@ Partial Public Class frm_cad_vendas
                                         Case Else
                                             vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                                     End Select
+                                Else
+                                    vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                                 End If
                             ElseIf CInt(txt_primeira_parcela.Text) = 0 And txt_dia.Text = "" Then
                                 vData_Vencimento = Format(Now, "dd/MM/yyyy")
@@ -352,6 +367,8 @@ Partial Public Class frm_cad_vendas
                                         Case Else
                                             vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                                     End Select
+                                Else
+                                    vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                                 End If
                             End If
                         Else
@@ -408,8 +425,8 @@ Partial Public Class frm_cad_vendas
                         vPesquisa1 = "c:\renvavo\clientes\" & txt_atendimento.Text & "\pedido_venda.pdf"
                         vPesquisa2 = "c:\renvavo\clientes\" & txt_atendimento.Text & "\contrato_venda.pdf"
                     Else
-                        vPesquisa1 = vServidor & "\\renvavo\clientes\" & txt_atendimento.Text & "\pedido_venda.pdf"
-                        vPesquisa2 = vServidor & "\\renvavo\clientes\" & txt_atendimento.Text & "\contrato_venda.pdf"
+                        vPesquisa1 = "\\" & vServidor & "\renvavo\clientes\" & txt_atendimento.Text & "\pedido_venda.pdf"
+                        vPesquisa2 = "\\" & vServidor & "\renvavo\clientes\" & txt_atendimento.Text & "\contrato_venda.pdf"
                     End If
                     Limpar_Dados_Cliente()
                     Limpar_Dados_Pedido()
