@@ -96,7 +96,7 @@ Partial Public Class frm_cad_vendas
         TB.CursorLocation = 3
         TB.Open("Select * from empresa", Conexao, 2, 3)
         TB.MoveFirst()
-        ' From here to the end of Load, a missing or unreadable column is skipped and leaves its
+        ' Up to TB.Close below, a missing or unreadable column is skipped and leaves its
         ' variable unchanged. MoveFirst above runs before this, so an empty empresa table still
         ' raises.
         On Error Resume Next
@@ -127,6 +127,7 @@ Partial Public Class frm_cad_vendas
         vSomar_Dias_Uteis_Corridos = TB.Fields("dias_corridos_uteis_entrega").Value
 
         TB.Close()
+        On Error GoTo 0
 
         Call Carregar_Grid_Produtos()
         Call Verificar_Mercadoria_Entregue()
@@ -395,9 +396,9 @@ Erro:
                         txt_id_orcamento.Text = txt_id_orcamento.Text.PadLeft(9, "0")
                     Else
                         MsgBox("Verifique cadastro de empresa. Falta o número do orçamento. Não será possível continuar com o orçamento/venda.", MsgBoxStyle.Critical, "Erro.")
-                        ' Me.Close does not end this method, so the close and update below still
-                        ' run after this message.
                         Me.Close()
+                        TB.Close()
+                        Exit Sub
                     End If
                     TB.Close()
                     ' The + 1 turns the padded text back into a number before it is joined as
