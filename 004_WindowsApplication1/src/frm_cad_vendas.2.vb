@@ -29,6 +29,8 @@ Partial Public Class frm_cad_vendas
         vDescricao_Conta_Contabil = ""
         vLancar_Balancete = ""
         vTipo_Despesa = ""
+        txt_id_fp.Text = ""
+        lbl_lancar_financeiro.Text = ""
 
         ' From here on, a failing line is skipped and the next one runs. A null column leaves its
         ' text box unchanged and its variable at the empty value set above.
@@ -149,6 +151,7 @@ erro:
         SendKeys.Send("%{DOWN}")
     End Sub
     Private Sub cmb_cliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_cliente.LostFocus
+        On Error GoTo erro
 
         If cmb_cliente.Text <> "" Then
             TB = New ADODB.Recordset
@@ -175,6 +178,10 @@ erro:
                 txt_endereco_entrega.Text = TB.Fields("endereco_entrega").Value & ""
                 txt_id_condominio.Text = TB.Fields("ind_codigo").Value & ""
                 txt_nome_condominio.Text = TB.Fields("nome_condominio").Value & ""
+            Else
+                txt_cliente.Text = ""
+                txt_endereco_entrega.Text = ""
+                Limpar_Dados_Cliente()
             End If
             TB.Close()
 
@@ -191,6 +198,10 @@ erro:
         End If
 
         On Error GoTo 0
+        Exit Sub
+erro:
+        MsgBox("Erro na pesquisa do registro.", MsgBoxStyle.Critical, "Erro.")
+        If TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
 
     End Sub
 
@@ -385,12 +396,12 @@ erro:
     End Sub
     Private Sub txt_quantidade_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_quantidade.LostFocus
         If txt_quantidade.Text <> "" Then
-            ' A zero or negative quantity is replaced by 1,00, and that branch does not
-            ' recalculate the total.
+            ' A zero or negative quantity is replaced by 1,00, and the total is recalculated.
             If CDbl(txt_quantidade.Text) > 0 Then
                 Calcular_Valor_Produto()
             Else
                 txt_quantidade.Text = "1,00"
+                Calcular_Valor_Produto()
             End If
         End If
     End Sub
@@ -435,12 +446,13 @@ erro:
                         If txt_id_produto.Text <> "" And cmb_produto.Text <> "" Then
                             ' The text is compared as a number, converted with the current
                             ' culture.
-                            If txt_quantidade.Text > 0 Then
-                                If txt_valor_total_produto.Text > 0 Then
+                            If IsNumeric(txt_quantidade.Text) AndAlso CDbl(txt_quantidade.Text) > 0 Then
+                                If IsNumeric(txt_valor_total_produto.Text) AndAlso CDbl(txt_valor_total_produto.Text) > 0 Then
                                     ' The order matters: save the item, reload the grid, total the
                                     ' order, clear the product fields, and only then recalculate
                                     ' instalments on the new total.
                                     Gravar_Produtos()
+                                    If Not vProduto_Gravado Then Exit Sub
                                     Carregar_Grid_Produtos()
                                     Somar_Pedido()
                                     Limpar_Dados_Produto()
