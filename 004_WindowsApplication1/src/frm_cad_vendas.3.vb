@@ -11,8 +11,11 @@ Partial Public Class frm_cad_vendas
         Return Replace(Replace(valor, "\", "\\"), "'", "''")
     End Function
 
+    Private vProduto_Gravado As Boolean
+
     Private Sub Gravar_Produtos()
         On Error GoTo trata
+        vProduto_Gravado = False
         If txt_id_interno.Text = "" Then
             ' Commas become periods so decimals typed as "12,50" reach MySQL as "12.50". The three
             ' products multiply the text boxes as numbers, for example 2 * "1,5" gives 3.
@@ -20,16 +23,18 @@ Partial Public Class frm_cad_vendas
             ' and perc_comissao always '0.00' on this path.
             sql = "insert into venda_b(id_orcamento,codigo_barras_produto,descricao_produto,codigo_um,valor_fixo,valor_custo,margem_atacado,margem_varejo,quantidade, valor_final,codigo_produto,valor_total,orc_val,id_venda,peso_unitario_bruto,peso_unitario_liquido,peso_total_bruto,peso_total_liquido, id_ccusto,valor_custo_total,id_familia,id_subfamilia,id_cliente,data_venda,complemento,numero_nf,perc_comissao,id_usuario,caminho_imagem,mercadoria_entregue) values ('" & Sql_Texto(txt_id_orcamento.Text) & "', '" & Sql_Texto(txt_codigo_barras.Text) & "', '" & Sql_Texto(cmb_produto.Text) & "','" & Sql_Texto(txt_um.Text) & "','" & Sql_Texto(Replace(txt_valor_fixo.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_valor_custo.Text, ",", ".")) & "', '" & Sql_Texto(Replace(txt_margem_atacado.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_margem_varejo.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_quantidade.Text, ",", ".")) & "', '" & Sql_Texto(Replace(txt_valor_unitario.Text, ",", ".")) & "','" & Sql_Texto(txt_id_produto.Text) & "','" & Sql_Texto(Replace(txt_valor_total_produto.Text, ",", ".")) & "','orc','" & Sql_Texto(txt_id_venda.Text) & "', '" & Sql_Texto(Replace(txt_peso_unitario_bruto.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_peso_unitario_liquido.Text, ",", ".")) & "','" & Replace((txt_quantidade.Text * txt_peso_unitario_bruto.Text), ",", ".") & "', '" & Replace((txt_quantidade.Text * txt_peso_unitario_liquido.Text), ",", ".") & "','" & Sql_Texto(txt_ccusto.Text) & "', '" & Replace((txt_quantidade.Text * txt_valor_custo.Text), ",", ".") & "', '" & Sql_Texto(txt_id_familia.Text) & "','" & Sql_Texto(txt_id_subfamilia.Text) & "','" & Sql_Texto(txt_cliente.Text) & "','" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "','" & Sql_Texto(txt_descricao_produto.Text) & "','00000NFNE','0.00', '" & Sql_Texto(txt_usuario.Text) & "','" & Sql_Texto(txt_caminho_imagem.Text) & "','Nao')"
         Else
-            ' An edit deletes the stored line and inserts it again. Unlike the new-line insert,
-            ' this insert does not write mercadoria_entregue. CInt raises an error for non-numeric
-            ' text, which jumps to the handler before anything is deleted.
-            Conexao.Execute("delete from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'")
+            ' An edit inserts the line again and deletes the stored one only after that insert
+            ' succeeds. Unlike the new-line insert, this insert does not write mercadoria_entregue.
             sql = "insert into venda_b(id_orcamento,codigo_barras_produto,descricao_produto,codigo_um,valor_fixo,valor_custo,margem_atacado,margem_varejo,quantidade, valor_final,codigo_produto,valor_total,orc_val,id_venda,peso_unitario_bruto,peso_unitario_liquido,peso_total_bruto,peso_total_liquido, id_ccusto,valor_custo_total,id_familia,id_subfamilia,id_cliente,data_venda,complemento,numero_nf,perc_comissao,id_usuario,caminho_imagem) values ('" & Sql_Texto(txt_id_orcamento.Text) & "', '" & Sql_Texto(txt_codigo_barras.Text) & "', '" & Sql_Texto(cmb_produto.Text) & "','" & Sql_Texto(txt_um.Text) & "','" & Sql_Texto(Replace(txt_valor_fixo.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_valor_custo.Text, ",", ".")) & "', '" & Sql_Texto(Replace(txt_margem_atacado.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_margem_varejo.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_quantidade.Text, ",", ".")) & "', '" & Sql_Texto(Replace(txt_valor_unitario.Text, ",", ".")) & "','" & Sql_Texto(txt_id_produto.Text) & "','" & Sql_Texto(Replace(txt_valor_total_produto.Text, ",", ".")) & "','orc','" & Sql_Texto(txt_id_venda.Text) & "', '" & Sql_Texto(Replace(txt_peso_unitario_bruto.Text, ",", ".")) & "','" & Sql_Texto(Replace(txt_peso_unitario_liquido.Text, ",", ".")) & "','" & Replace((txt_quantidade.Text * txt_peso_unitario_bruto.Text), ",", ".") & "', '" & Replace((txt_quantidade.Text * txt_peso_unitario_liquido.Text), ",", ".") & "','" & Sql_Texto(txt_ccusto.Text) & "', '" & Replace((txt_quantidade.Text * txt_valor_custo.Text), ",", ".") & "', '" & Sql_Texto(txt_id_familia.Text) & "','" & Sql_Texto(txt_id_subfamilia.Text) & "','" & Sql_Texto(txt_cliente.Text) & "','" & Format(dt_data_emissao.Value, "yyyy-MM-dd") & "','" & Sql_Texto(txt_descricao_produto.Text) & "','00000NFNE','0.00', '" & Sql_Texto(txt_usuario.Text) & "','" & Sql_Texto(txt_caminho_imagem.Text) & "')"
         End If
 
         Debug.Print(sql)
 
         Conexao.Execute(sql)
+        vProduto_Gravado = True
+        If txt_id_interno.Text <> "" Then
+            Conexao.Execute("delete from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'")
+        End If
         On Error GoTo 0
         Exit Sub
 trata:
