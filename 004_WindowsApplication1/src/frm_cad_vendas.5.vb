@@ -91,9 +91,9 @@ Falha_Envio:
                     txt_valor_final_financiado.Text = vValor_Final_Financiado.ToString("####0.00")
                 End If
             Else
-                txt_valor_entrada.Text = txt_valor_total_produto.Text
+                txt_valor_entrada.Text = txt_total.Text
 
-                txt_valor_parcela.Text = txt_valor_total_produto.Text
+                txt_valor_parcela.Text = txt_total.Text
             End If
         End If
     End Sub
@@ -167,7 +167,8 @@ Falha_Envio:
                 End If
 
                 ' The first due date is the picker date plus the offset in days, or today when the
-                ' offset is 0. A fixed day above 28 is then clamped to the month's last day.
+                ' offset is 0. A fixed day then sets its day, a day above 28 clamped to the month's
+                ' last day.
                 If CInt(txt_primeira_parcela.Text) > 0 And txt_dia.Text = "" Then
                     vData_Vencimento = (vData_Vencimento.AddDays(CInt(txt_primeira_parcela.Text)))
 
@@ -186,6 +187,8 @@ Falha_Envio:
                         Else
                             vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                         End If
+                    Else
+                        vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                     End If
                 ElseIf CInt(txt_primeira_parcela.Text) = 0 And txt_dia.Text = "" Then
                     vData_Vencimento = Format(Now(), "dd/MM/yyyy")
@@ -201,7 +204,8 @@ Falha_Envio:
                         Else
                             vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                         End If
-
+                    Else
+                        vData_Vencimento = txt_dia.Text & "/" & Format(vData_Vencimento, "MM-yyyy")
                     End If
                 End If
 
