@@ -231,12 +231,15 @@ Partial Public Class frm_cad_vendas
                     Criar_Comando_Sql(sql, Replace(vQuantidade, ",", "."), Replace(vNovo_Valor_Unitario, ",", "."), Replace(vNovo_Valor_Total, ",", "."), Replace(txt_desconto_aplicar.Text, ",", "."), vInteger).Execute()
                     TB.MoveNext()
                 Loop
+                TB.Close()
                 Somar_Pedido()
                 Limpar_Dados_Produto()
                 Calcular_Parcelamento()
                 Carregar_Grid_Produtos()
                 txt_desconto.Text = txt_desconto_aplicar.Text
                 grp_desconto.Visible = False
+            Else
+                TB.Close()
             End If
         ElseIf txt_valor_desconto.Text <> "" AndAlso txt_valor_desconto.Text > 0 = Not 0 Then
             If txt_valor_desconto.Text <> "" Then
