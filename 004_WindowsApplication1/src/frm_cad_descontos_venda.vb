@@ -121,6 +121,7 @@ Public Class frm_cad_descontos_venda
         If e.KeyCode = Keys.F5 Then
             Call Rotina_Limpar()
         ElseIf e.KeyCode = Keys.F2 Then
+            bt_salvar_descontos.Focus()
             Call Rotina_Salvar_Descontos()
         ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
