@@ -49,7 +49,7 @@ Public Class Vendas
     Public Sub New()
         MyBase.New({"delete from usuario where id_usuario = 'J2V'", "delete from centro_custo where id_ccusto = '9902'",
                      "delete from cliente where id_cliente = '990201'", "delete from forma_pagamento where id_fp = '9902'",
-                     "delete from financeira where codigo = '9902'", "delete from condicao_pagamento where id_cp = '9902'",
+                     "delete from financeira where codigo = '9902'", "delete from condicao_pagamento where id_cp = '9902'", "delete from condicao_pagamento where id_cp = '9903'",
                      "delete from produto where id_produto = '990201'", "delete from venda_a where id_cliente = '990201'",
                      "delete from venda_b where id_cliente = '990201'", "delete from ct_rec where id_cliente = '990201'",
                      "delete from acompanhamento where id_cliente = '990201'", "delete from kardex where id_produto = '990201'",
@@ -61,6 +61,7 @@ Public Class Vendas
                    "insert into forma_pagamento (id_fp, descricao_fp, movimenta_financeiro) values ('9902', 'FP J2', 'Sim')",
                    "insert into financeira (codigo, nome) values ('9902', 'FIN J2')",
                    "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9902', 'CP J2 3X', 'FIN J2', '3', '30', '30', 1)",
+                   "insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9903', 'CP J2 ENTRADA', 'FIN J2', '3', '30', '0', 1)",
                    "insert into produto (id_produto, descricao, valor_varejo, valor_custo, estoque_b, unidade_medida) values ('990201', 'PRODUTO J2', 100, 0, 10, 'UN')",
                    "insert into fornecedor (id_fornecedor, razao_social) values ('9902', 'FORNECEDOR J2')",
                    "insert into empresa (id_empresa, razao_social) values ('992', 'EMPRESA J2')",
@@ -106,14 +107,18 @@ Public Class Vendas
         End Using
     End Sub
 
-    ''' <summary>A sale: numbered, its instalments in receivables, its stock taken; the search finds it; excluding it returns it to a quote and the stock.</summary>
+    ''' <summary>A sale: refused before anything is written while its condition lacks the down payment; numbered, its instalments in receivables, its stock taken; the search finds it; an unknown number excludes nothing; excluding it returns it to a quote and the stock.</summary>
     <Fact>
     Public Sub Venda_Grava_Titulos_E_Estoque_E_A_Exclusao_Devolve()
         Dim venda As String
         Using d As New Dialogos
             Dim f = Pedido()
             Dim orc As String = f.txt_id_orcamento.Text
+            Digitar(f.cmb_cp, "CP J2 ENTRADA")
             f.opt_venda.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            Assert.Equal(10.0, Valor("select estoque_b v from produto where id_produto = '990201'"))
+            Digitar(f.cmb_cp, "CP J2 3X")
             Ctl(f, "bt_salvar").PerformClick()
             venda = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
             Assert.Equal(3, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 66.67"))
@@ -131,6 +136,10 @@ Public Class Vendas
             x.txt_usuario.Text = "ADMIN"
             x.txt_senha.Text = "admin"
             x.bt_ok.PerformClick()
+            Digitar(x.txt_id_venda, venda)
+            Digitar(x.txt_id_venda, "999999999")
+            x.bt_excluir.PerformClick()
+            Assert.Equal("ven", Valor("select min(orc_val) v from venda_b where id_orcamento = '" & orc & "'"))
             Digitar(x.txt_id_venda, venda)
             Assert.Equal("200,00", x.txt_total.Text)
             x.txt_motivo.Text = "DESISTIU"

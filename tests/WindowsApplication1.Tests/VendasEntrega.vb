@@ -199,5 +199,6 @@ Public Class VendasEntrega
         End Using
         Assert.Equal(0, Valor("select count(*) v from custo_adicional_venda where id_venda = '990000903'"))
         Assert.Equal(10.0, Valor("select estoque_b v from produto where id_produto = '990203'"))
+        Assert.Equal(0.0, Valor("select custo_adicional v from venda_a where id_venda = '990000903'"))
     End Sub
 End Class
