@@ -202,7 +202,7 @@ Erro_Gravar:
         Select Case dbg_titulos.Columns(e.ColumnIndex).Name
             Case "vencimento"
                 If IsDate(e.Value) AndAlso CDate(e.Value) < Now.Date Then
-                    dbg_titulos(e.ColumnIndex, e.RowIndex).Style.ForeColor = Color.Red
+                    e.CellStyle.ForeColor = Color.Red
                 End If
         End Select
 
