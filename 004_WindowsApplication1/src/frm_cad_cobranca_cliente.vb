@@ -305,7 +305,7 @@ Erro_Gravacao:
 
             If IsDate(e.Value) AndAlso CDate(e.Value) < Now.Date Then
 
-                dbg_titulos(e.ColumnIndex, e.RowIndex).Style.ForeColor = Color.Red
+                e.CellStyle.ForeColor = Color.Red
 
             End If
 
