@@ -29,9 +29,9 @@ Partial Public Class Financeiro
     Private Shared Sub Limpar()
         For Each s In {"empresa where id_empresa = '903'", "cliente where id_cliente = 'J3C001'", "fornecedor where id_fornecedor = 'J3F001'",
                        "centro_custo where id_ccusto = 'J3CC'", "forma_pagamento where id_fp = 'J3FP'", "banco where id_banco = 'J3B'",
-                       "conta_corrente where id_conta = 'J3CONTA'", "historico_conta where id_historico_conta like 'J3H_'",
+                       "conta_corrente where id_conta in ('J3CONTA', 'J3CONTB')", "historico_conta where id_historico_conta like 'J3H_'",
                        "conta_contabil where id_conta_contabil = 'J3K'", "ct_rec where id_titulo like '%J3%'", "ct_pag where id_titulo like '%J3%'",
-                       "movimento_conta_corrente where id_conta_corrente = 'J3CONTA'", "permuta where id_permuta like '%J3%'",
+                       "movimento_conta_corrente where id_conta_corrente in ('J3CONTA', 'J3CONTB', 'J3NADA')", "permuta where id_permuta like '%J3%'",
                        "cheques_devolvidos where cnpj like '%J3'", "venda_a where id_venda like '%J3%'", "acompanhamento where id_venda like '%J3%'",
                        "requisicao_compra_b where id_venda like '%J3%'", "anotacao where id_venda like '%J3%'"}
             Conexao.Execute("delete from " & s)

@@ -43,8 +43,6 @@ Partial Public Class Financeiro
     ''' <summary>The account is changed and saved before its box is left: the posting goes on the new account's own balance.</summary>
     <Fact>
     Public Sub Lancamento_Na_Conta_Trocada_Sem_Sair_Do_Campo()
-        Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'J3CONTB'")
-        Conexao.Execute("delete from conta_corrente where id_conta = 'J3CONTB'")
         Conexao.Execute("insert into conta_corrente (id_conta, nome_titular, descricao_banco, saldo) values ('J3CONTB', 'TITULAR J3 B', 'BANCO J3', 500)")
         Using d As New Dialogos
             Dim f = Movimento()
@@ -57,8 +55,6 @@ Partial Public Class Financeiro
             f.Close()
         End Using
         Assert.Equal({400.0, 1000.0}, {Ler("saldo", "conta_corrente where id_conta = 'J3CONTB'"), Ler("saldo", "conta_corrente where id_conta = 'J3CONTA'")})
-        Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'J3CONTB'")
-        Conexao.Execute("delete from conta_corrente where id_conta = 'J3CONTB'")
     End Sub
 
     <Fact>

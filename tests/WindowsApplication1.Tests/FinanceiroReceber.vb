@@ -163,7 +163,6 @@ Partial Public Class Financeiro
     ''' <summary>An account number that does not exist posts nothing; the right account is credited with the cents of the title.</summary>
     <Fact>
     Public Sub Permuta_Em_Conta_Inexistente_Nao_Movimenta_E_Credita_Os_Centavos()
-        Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'J3NADA'")
         Conexao.Execute("insert into permuta (id_permuta, id_cliente, razao_social, descricao) values ('000000J33', 'J3C001', 'CLIENTE J3', 'TROCA')")
         Titulo("ct_rec", "0000J3005", "001", "2031-07-10", 200.5, "000000J33")
         Using d As New Dialogos
