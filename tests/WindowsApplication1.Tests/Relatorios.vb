@@ -61,27 +61,6 @@ Public Class Relatorios
 
     <Fact>
     Public Sub Comissao_Enche_A_Tabela_E_Abre_O_Relatorio()
-        Conexao.Execute("delete from venda_a where id_usuario = 'T8'")
-        Conexao.Execute("delete from usuario where id_usuario = 'T8'")
-        Conexao.Execute("insert into usuario (id_usuario, nome, comissao) values ('T8', 'VENDEDOR T8', 5)")
-        Conexao.Execute("insert into venda_a (id_venda, data_venda, id_usuario, id_ccusto, total_geral, valor_entrada, coeficiente_cp, corrigir_valor) values ('T8V1', '2024-05-10', 'T8', '000001', 1000, 0, 1, 1000)")
-        Dim f = Forms.frm_rel_comissao
-        f.Show()
-        f.txt_vendedor_inicial.Text = "T8"
-        f.txt_vendedor_final.Text = "T8"
-        f.dt_data_inicial.Value = #5/1/2024#
-        f.dt_data_final.Value = #5/31/2024#
-        f.opt_fixo_usuario_venda.Checked = True
-        f.bt_gerar.PerformClick()
-        f.Close()
-        Assert.Contains("rel_comissao.rpt", Visor(Forms.frm_rel_comissao_mostra))
-        TB = New ADODB.Recordset
-        TB.Open("select valor_comissao from rel_comissao where id_venda = 'T8V1'", Conexao, 2, 3)
-        Assert.Equal(50.0, CDbl(TB.Fields("valor_comissao").Value))
-    End Sub
-
-    <Fact>
-    Public Sub Comissao_Fixa_Usa_A_Taxa_De_Cada_Vendedor()
         Conexao.Execute("delete from venda_a where id_usuario in ('T8', 'T9')")
         Conexao.Execute("delete from usuario where id_usuario in ('T8', 'T9')")
         Conexao.Execute("insert into usuario (id_usuario, nome, comissao) values ('T8', 'VENDEDOR T8', 5), ('T9', 'VENDEDOR T9', 2)")
@@ -95,7 +74,11 @@ Public Class Relatorios
         f.opt_fixo_usuario_venda.Checked = True
         f.bt_gerar.PerformClick()
         f.Close()
-        Assert.Equal(50.0, CDbl(Ler("valor_comissao", "rel_comissao where id_venda = 'T8V1'")))
+        Assert.Contains("rel_comissao.rpt", Visor(Forms.frm_rel_comissao_mostra))
+        TB = New ADODB.Recordset
+        TB.Open("select valor_comissao from rel_comissao where id_venda = 'T8V1'", Conexao, 2, 3)
+        Assert.Equal(50.0, CDbl(TB.Fields("valor_comissao").Value))
+        ' Each seller's own rate: T9's 2% of 500.
         Assert.Equal(10.0, CDbl(Ler("valor_comissao", "rel_comissao where id_venda = 'T9V1'")))
         Conexao.Execute("delete from venda_a where id_usuario = 'T9'")
         Conexao.Execute("delete from usuario where id_usuario = 'T9'")
