@@ -346,8 +346,6 @@ Partial Public Class Alsalia_ECF
             Elgin_NumeroIntervencoes(CRO)
             Elgin_NumeroOperacoesNaoFiscais(GNF)
             Elgin_ContadorRelatoriosGerenciaisMFD(GRG)
-            ' GRG is passed through LpNumero here and again with the other counters below.
-            GRG = LpNumero(Trim(GRG))
             Elgin_NumeroReducoes(CRZ)
 
         End If
