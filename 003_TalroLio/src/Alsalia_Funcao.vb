@@ -326,11 +326,7 @@ Public Class Alsalia_Funcao
             MailSMTP.Port = Porta
             MailSMTP.Timeout = Tempo
 
-            If Autenticacao Then
-                MailSMTP.Credentials = New NetworkCredential(Usuario, Senha)
-            Else
-                MailSMTP.Credentials = New NetworkCredential(Usuario, Senha)
-            End If
+            MailSMTP.Credentials = New NetworkCredential(Usuario, Senha)
             If Ssl Then
                 MailSMTP.EnableSsl = True
             Else
