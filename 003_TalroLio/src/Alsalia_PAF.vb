@@ -495,7 +495,6 @@ Public Class Alsalia_PAF
                     If CDate(StrLinha) < CDate(DataMovimento) Then ' Caso seja anterior a data do movimento acrescenta o arquivo
                         PreVendaAntiga = PreVendaAntiga & Right(Documentos(Index), 10)
                     End If
-                    StrAbrir.Close() ' Fecha o arquivo aberto
                     Exit While
                 End While
                 Finally
@@ -538,7 +537,6 @@ Public Class Alsalia_PAF
                 StrLinha = StrAbrir.ReadLine.Substring(0, 10)
                 While StrLinha IsNot Nothing
                     PreVendaAtual = PreVendaAtual & Right(Documentos(Index), 10)
-                    StrAbrir.Close()
                     Exit While
                 End While
                 Finally
