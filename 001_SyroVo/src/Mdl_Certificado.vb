@@ -56,7 +56,6 @@ Module Mdl_Certificado
                     store.Close()
                 End If
             Loop While (True)
-            store.Close()
             Return CertSelecionado
         Catch ex As Exception
             Throw New Exception(ex.Message())
@@ -100,7 +99,6 @@ Module Mdl_Certificado
                     CertSelecionado = Certificado2.Item(0)
                 End If
             End If
-            store.Close()
             Return CertSelecionado
         Catch ex As Exception
             Throw New Exception(ex.Message())
