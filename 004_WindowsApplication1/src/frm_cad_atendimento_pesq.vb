@@ -31,7 +31,6 @@ Public Class frm_cad_atendimento_pesq
     dbg_atendimento.Columns(7).Width = 110 ' celular
 
     Carregar_Grid()
-    If Not TB.EOF Then Carrega_Linha_Pesquisa()
 
   End Sub
 
