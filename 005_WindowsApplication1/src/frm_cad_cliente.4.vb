@@ -278,27 +278,18 @@ L0:
         If txt_id_cliente.Text <> "" Then
             If cmb_cliente_relacionado.Text <> "" Then
                 If txt_id_cliente_relacionado.Text <> "" Then
-                    Dim vId_Selecionado As String = txt_id_cliente_relacionado.Text
                     TB = New ADODB.Recordset
                     ' A client-side cursor gives a real RecordCount. Server-side cursors can
                     ' report -1.
                     TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     TB.Open("Select * from cliente_cliente order by nome_relacionado", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    ' The lookup only decides whether the message shows: it does when
+                    ' cliente_cliente already holds any link row.
                     If TB.RecordCount > 0 Then
-                        ' After the ordering, the last row is the link whose nome_relacionado
-                        ' sorts last, taken across all clients and not just this one.
-                        TB.MoveLast()
-                        txt_id_cliente_relacionado.Text = TB.Fields("cliente_relacionado").Value
-                        ' Pads to six digits, so 42 becomes "000042".
-                        txt_id_cliente_relacionado.Text = txt_id_cliente_relacionado.Text.PadLeft(6, "0")
                         MsgBox("Cliente relacionado salvo com sucesso.", vbInformation, "Informação.")
-                    Else
-                        ' With no rows yet in cliente_cliente, the related id becomes "000001".
-                        txt_id_cliente_relacionado.Text = "000001"
                     End If
                     TB.Close()
-                    txt_id_cliente_relacionado.Text = vId_Selecionado
-                    ' Inserts using the related id that was selected before the lookup above.
+                    ' Inserts using the related id that was selected.
                     Rotina_Gravar()
                 Else
                     MsgBox("Selecione o campo de Cliente Relacionado.", vbInformation, "Informação.")
