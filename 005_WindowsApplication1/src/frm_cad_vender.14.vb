@@ -300,12 +300,13 @@ Partial Public Class frm_cad_vender
     Private Sub txt_agencia_LostFocus(sender As Object, e As EventArgs) Handles txt_agencia.LostFocus
         vPesquisa0 = txt_cheque_inicial.Text
         For V As Integer = 0 To DBG_VENCIMENTOS.RowCount - 1
-            ' CInt requires a numeric start number. Format pads the result to six digits.
+            ' A start that is not a whole number leaves the cheque numbers as they are. Format
+            ' pads the number to six digits.
             Dim vCheque As Integer
             If Integer.TryParse(txt_cheque_inicial.Text, vCheque) Then
-                DBG_VENCIMENTOS.Rows(V).Cells.Item("NCheque").Value = Format(CInt(txt_cheque_inicial.Text), "000000")
+                DBG_VENCIMENTOS.Rows(V).Cells.Item("NCheque").Value = Format(vCheque, "000000")
 
-                txt_cheque_inicial.Text = CInt(txt_cheque_inicial.Text) + 1
+                txt_cheque_inicial.Text = vCheque + 1
             End If
 
             DBG_VENCIMENTOS.Rows(V).Cells.Item("CCorrente").Value = txt_conta_corrente.Text
