@@ -135,8 +135,8 @@ Public Class frm_rel_comissao
                 While Not TB.EOF
                     vPesquisa0 = TB.Fields("id_venda").Value
                     vSoma1 = TB.Fields("valor_para_comissao").Value * (TB.Fields("indice_comissao").Value / 100)
-                    ' Only cost centre 000001 uses the discount ladder. Other centres get the base
-                    ' times the rate.
+                    ' Only cost centre 000001 uses the discount ladder. Other centres keep the base
+                    ' times the rate set just above.
                     If TB.Fields("id_ccusto").Value = "000001" Then
                         ' With no discounts, the salesperson's own rate stored in indice_comissao
                         ' applies.
@@ -192,8 +192,6 @@ Public Class frm_rel_comissao
                                 GoTo vdesconto_retroativo
                             End If
                         End If
-                    Else
-                        vSoma1 = TB.Fields("valor_para_comissao").Value * (TB.Fields("indice_comissao").Value / 100)
                     End If
 vdesconto_retroativo:
                     ' The update is keyed by id_venda, so every report row sharing that id gets
