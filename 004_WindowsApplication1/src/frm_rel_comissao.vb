@@ -237,11 +237,10 @@ vdesconto_retroativo:
                         TBPesq1.Open("select * from comissao_variavel where valor_inicial <= '" & Replace(vSoma_Total, ",", ".") & "' and valor_final >= '" & Replace(vSoma_Total, ",", ".") & "'", Conexao, 2, 3)
                         If TBPesq1.RecordCount > 0 Then
                             vPercentual_Comissao = TBPesq1.Fields("percentual").Value
-                            vSoma3 = vPercentual_Comissao / 100
                         Else
                             vPercentual_Comissao = TB.Fields("comissao").Value
-                            vSoma3 = vPercentual_Comissao / 100
                         End If
+                        vSoma3 = vPercentual_Comissao / 100
                         TBPesq1.Close()
                         ' ---- Fim da pesquisa
                     End If
