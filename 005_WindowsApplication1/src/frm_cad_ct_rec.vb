@@ -406,9 +406,6 @@ Public Class frm_cad_ct_rec
 
     Private Sub bt_limpar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_limpar.Click
         Rotina_Limpar()
-        bt_salvar.Enabled = True
-        bt_excluir.Enabled = True
-        bt_baixar.Enabled = True
     End Sub
 
     Private Sub Rotina_Limpar()
