@@ -3,7 +3,6 @@ Imports system.data.SqlClient
 Imports System.Drawing.Imaging
 
 Public Class frm_cad_ct_rec
-    Private vSalvou_Ok As Boolean
     ''' <summary>
     ''' With KeyPreview these shortcuts work whichever control has focus.
     ''' </summary>
@@ -429,11 +428,11 @@ Public Class frm_cad_ct_rec
                             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                             TB.Open("Select * from ct_rec where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'", Conexao, 2, 3)
 
-                            vSalvou_Ok = False
+                            Dim vSalvou_Ok As Boolean
                             If TB.RecordCount > 0 Then
-                                Alterar_Bd()
+                                vSalvou_Ok = Alterar_Bd()
                             Else
-                                Gravar_BD()
+                                vSalvou_Ok = Gravar_BD()
                             End If
                             TB.Close()
                             If vSalvou_Ok Then
@@ -653,7 +652,7 @@ Trata_Erro:
     ''' duplicata_emitida set to 'Não'. On failure the handler shows a message and then the
     ''' generated statement.
     ''' </summary>
-    Private Sub Gravar_BD()
+    Private Function Gravar_BD() As Boolean
         On Error GoTo Trata_Erro
         sql = "insert into ct_rec(id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_juros,valor_multa," & _
               "valor_desconto,valor_total,data_vencimento,id_fp,id_banco,id_ccusto, observacao,nosso_numero,boleto_numero,data_lancamento,data_pagamento,boleto_emitido,duplicata_emitida,status,leitura_cheque," & _
@@ -666,20 +665,20 @@ Trata_Erro:
               Texto_Sql(cmb_tipo_despesa.Text) & "', '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "','" & Texto_Sql(frm_menu.CMB_RAZAO_EMPRESA.Text) & "','" & Texto_Sql(cmb_id_fp.Text) & "')"
         Debug.Print(sql)
         Conexao.Execute(sql)
-        vSalvou_Ok = True
+        Gravar_BD = True
         On Error GoTo 0
-        Exit Sub
+        Exit Function
 
 Trata_Erro:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para galteno@galteno.com", MsgBoxStyle.Critical, "Erro.")
         MsgBox(sql)
-    End Sub
+    End Function
 
     ''' <summary>
     ''' The update leaves status, data_lancamento and data_pagamento untouched. Editing therefore
     ''' never changes whether an instalment is paid or when it was entered.
     ''' </summary>
-    Private Sub Alterar_Bd()
+    Private Function Alterar_Bd() As Boolean
         On Error GoTo Trata_Erro
 
         sql = "update ct_rec set valor_principal = '" & Texto_Sql(Replace(txt_valor_principal.Text, ",", ".")) & "', " & _
@@ -709,14 +708,14 @@ Trata_Erro:
               " where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'"
         Debug.Print(sql)
         Conexao.Execute(sql)
-        vSalvou_Ok = True
+        Alterar_Bd = True
         On Error GoTo 0
-        Exit Sub
+        Exit Function
 
 Trata_Erro:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para galteno@galteno.com", MsgBoxStyle.Critical, "Erro.")
         MsgBox(sql)
-    End Sub
+    End Function
 
     Private Sub bt_excluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_excluir.Click
         Rotina_Excluir()
