@@ -451,8 +451,7 @@ erro:
                                     ' The order matters: save the item, reload the grid, total the
                                     ' order, clear the product fields, and only then recalculate
                                     ' instalments on the new total.
-                                    Gravar_Produtos()
-                                    If Not vProduto_Gravado Then Exit Sub
+                                    If Not Gravar_Produtos() Then Exit Sub
                                     Carregar_Grid_Produtos()
                                     Somar_Pedido()
                                     Limpar_Dados_Produto()

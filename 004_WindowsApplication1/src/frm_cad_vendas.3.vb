@@ -11,11 +11,8 @@ Partial Public Class frm_cad_vendas
         Return Replace(Replace(valor, "\", "\\"), "'", "''")
     End Function
 
-    Private vProduto_Gravado As Boolean
-
-    Private Sub Gravar_Produtos()
+    Private Function Gravar_Produtos() As Boolean
         On Error GoTo trata
-        vProduto_Gravado = False
         If txt_id_interno.Text = "" Then
             ' Commas become periods so decimals typed as "12,50" reach MySQL as "12.50". The three
             ' products multiply the text boxes as numbers, for example 2 * "1,5" gives 3.
@@ -31,17 +28,17 @@ Partial Public Class frm_cad_vendas
         Debug.Print(sql)
 
         Conexao.Execute(sql)
-        vProduto_Gravado = True
+        Gravar_Produtos = True
         If txt_id_interno.Text <> "" Then
             Conexao.Execute("delete from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'")
         End If
         On Error GoTo 0
-        Exit Sub
+        Exit Function
 trata:
         ' The second box shows the failing SQL text, so the exact statement can be copied.
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para suporte@empresa.example", MsgBoxStyle.Critical, "Erro.")
         MsgBox(sql)
-    End Sub
+    End Function
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         grp_produto.Visible = False
     End Sub

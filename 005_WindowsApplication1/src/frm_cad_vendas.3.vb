@@ -3,8 +3,6 @@ Imports ADODB
 Partial Public Class frm_cad_vendas
     Inherits System.Windows.Forms.Form
 
-    Private vProduto_Gravado As Boolean
-
     Private Sub bt_adicionar_produto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt_adicionar_produto.Click
 
         ' Payment terms are checked on their own, before the nested checks below.
@@ -37,8 +35,7 @@ Partial Public Class frm_cad_vendas
                                     ' line from venda_b. Clearing the product fields has to wait
                                     ' until Gravar_Produtos has read them. Parcelling runs after
                                     ' the totals are set.
-                                    Call Gravar_Produtos()
-                                    If Not vProduto_Gravado Then Exit Sub
+                                    If Not Gravar_Produtos() Then Exit Sub
                                     Call Carregar_Grid_Produtos()
                                     Call Somar_Pedido()
                                     Call Limpar_Dados_Produto()
@@ -84,9 +81,8 @@ Partial Public Class frm_cad_vendas
 
     End Sub
 
-    Private Sub Gravar_Produtos()
+    Private Function Gravar_Produtos() As Boolean
         On Error GoTo Trata_Erro
-        vProduto_Gravado = False
 
         ' An empty internal id means a new line. Otherwise the line being edited is replaced.
         If txt_id_interno.Text = "" Then
@@ -150,21 +146,21 @@ Partial Public Class frm_cad_vendas
 
         Debug.Print(sql)
         Criar_Comando(sql, valores).Execute()
-        vProduto_Gravado = True
+        Gravar_Produtos = True
 
         If txt_id_interno.Text <> "" Then
             Conexao.Execute("delete from venda_b where id_interno = '" & CInt(txt_id_interno.Text) & "'")
         End If
 
 
-        Exit Sub
-' The error is only shown, never raised again. The caller reads vProduto_Gravado and stops
+        Exit Function
+' The error is only shown, never raised again. The caller reads the returned value and stops
 ' when the insert failed.
 Trata_Erro:
         MsgBox("Houve um problema na gravação do registro.Copie a próxima tela e envie para suporte@fornecedor.example", MsgBoxStyle.Exclamation, "Erro.")
         MsgBox(sql)
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Builds a command on the shared connection, with one input parameter per value, in the order
