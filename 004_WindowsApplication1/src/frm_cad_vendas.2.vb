@@ -43,7 +43,6 @@ Partial Public Class frm_cad_vendas
             ' single quotes are doubled so the text stays inside the literal.
             TB.Open("Select * from forma_pagamento where descricao_fp = '" & Replace(Replace(cmb_fp.Text, "\", "\\"), "'", "''") & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If Err.Number <> 0 Then
-                txt_id_fp.Text = ""
                 GoTo erro
             End If
             ' RecordCount gives a real count here because the cursor is client-side.

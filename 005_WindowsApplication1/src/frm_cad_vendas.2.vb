@@ -120,7 +120,6 @@ Erro_Pesquisar_ccusto:
             .Open(Comando_Pesquisa("Select * from forma_pagamento where descricao_fp = ?", cmb_fp.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End With
         If Err.Number <> 0 Then
-            txt_id_fp.Text = ""
             GoTo Erro_Pesquisar_fp
         End If
         If TB.RecordCount > 0 Then
