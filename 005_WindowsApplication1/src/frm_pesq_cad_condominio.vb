@@ -41,30 +41,15 @@ Public Class frm_pesq_cad_condominio
         TB.Open(Comando_Consulta("Select * from condominio where nome_condominio = ?", cmb_condominio.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            ' The id of the first matching condominium is kept in this text box; the sales and
-            ' service loads later read it from here, so a search must run before a row is
-            ' double-clicked.
+            ' The id of the first matching condominium is kept in this text box until a row is
+            ' double-clicked; the sales and service loads read it from here.
             txt_id_condominio.Text = TB.Fields("ind_codigo").Value
-            ' Counts the sales of that first condominium only; the same count goes into the QP
-            ' column of every row added below.
-            vContador = 0
-            TBPesq = New ADODB.Recordset
-            TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPesq.Open(Comando_Consulta("Select * from venda_a where id_condominio = ?", txt_id_condominio.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            If TBPesq.RecordCount > 0 Then
-                TBPesq.MoveFirst()
-                While Not TBPesq.EOF
-                    vContador = vContador + 1
-                    TBPesq.MoveNext()
-                End While
-            End If
-            TBPesq.Close()
             ' TB is still on its first record, so every condominium with this name gets a row.
             While Not TB.EOF
                 Dim linha As New DataGridViewRow
                 linha.CreateCells(dg_descricao)
                 linha.Cells(0).Value = TB.Fields("descricao").Value
-                linha.Cells(1).Value = vContador
+                linha.Cells(1).Value = Contar_Vendas(Convert.ToString(TB.Fields("ind_codigo").Value))
                 linha.Cells(2).Value = TB.Fields("ind_codigo").Value
                 dg_descricao.Rows.Add(linha)
                 TB.MoveNext()
@@ -72,6 +57,15 @@ Public Class frm_pesq_cad_condominio
         End If
         TB.Close()
     End Sub
+
+    Private Function Contar_Vendas(ByVal id As String) As Integer
+        Dim rs As New ADODB.Recordset
+        rs.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        rs.Open(Comando_Consulta("Select * from venda_a where id_condominio = ?", id), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Dim n As Integer = rs.RecordCount
+        rs.Close()
+        Return n
+    End Function
 
     Private Sub bt_pesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_pesquisar.Click
         If cmb_condominio.Text = "" Then
@@ -114,6 +108,7 @@ Public Class frm_pesq_cad_condominio
     Private Sub dg_descricao_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg_descricao.CellContentDoubleClick
         ' Column 2 is the hidden INDCOND column holding the condominium code.
         vPesquisa0 = dg_descricao.Item(2, dg_descricao.CurrentRow.Index).Value
+        txt_id_condominio.Text = Convert.ToString(vPesquisa0)
 
         Call Carregar_Grid()
         Call Carregar_Grid_Atendimento()
@@ -128,7 +123,7 @@ Public Class frm_pesq_cad_condominio
         dtg_venda_condominio.Rows.Clear()
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        ' Filters by the id from the last search, not by the value read from the clicked row.
+        ' Filters by the id held in the text box, which holds the code of the clicked row.
         TBPesq.Open(Comando_Consulta("Select * from venda_a where id_condominio = ?", txt_id_condominio.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
