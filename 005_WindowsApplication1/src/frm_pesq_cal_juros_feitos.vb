@@ -45,5 +45,7 @@ Public Class frm_pesq_cal_juros_feitos
                 TB.MoveNext()
             End While
         End If
+
+        TB.Close()
     End Sub
 End Class
