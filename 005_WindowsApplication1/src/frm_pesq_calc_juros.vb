@@ -28,10 +28,12 @@ Public Class frm_pesq_calc_juros
 
                     vTaxa_Promob = 1 - (TB.Fields("taxa_promob_60").Value) / 100
                 Else
-                    ' Any other text, such as "0", matches no branch and leaves vTaxa_Promob at
-                    ' its previous value.
+                    ' Any other text, such as "0", resets vTaxa_Promob to 0, the value it has
+                    ' before any day is picked.
                     If cmb_entrada_em.Text = "90" Then
                         vTaxa_Promob = 1 - (TB.Fields("taxa_promob_90").Value) / 100
+                    Else
+                        vTaxa_Promob = 0
                     End If
                 End If
             End If
@@ -162,13 +164,14 @@ Public Class frm_pesq_calc_juros
         vElevado = 0
         vElevado_Acumulado = 0
 
-        ' vTaxa_Promob is set only when a day is picked in cmb_entrada_em. Until then it is 0, the
-        ' cash value is 0 and the calculation ends at the warning below. Example: 10000.00 with a
-        ' 5% discount gives 9500.00, rounded to cents.
+        ' vTaxa_Promob is read again from the term now in cmb_entrada_em, typed or picked. A term
+        ' other than 30, 60 or 90 gives 0, so the cash value is 0 and the calculation ends at the
+        ' warning below. Example: 10000.00 with a 5% discount gives 9500.00, rounded to cents.
+        Call Carregar_Empresa()
         vValor_A_Vista = Format((CDbl(txt_valor_total.Text) * vTaxa_Promob), "#0.00")
         ' This overwrites whatever the TextChanged handlers wrote, so the instalment below is
-        ' based on the discounted total only.
-        txt_valor_financiar.Text = vValor_A_Vista
+        ' based on the discounted total less the down payment.
+        txt_valor_financiar.Text = Format(vValor_A_Vista - CDbl(txt_valor_entrada.Text), "#0.00")
 
 
         Dim cmd As New ADODB.Command
