@@ -83,6 +83,8 @@ Public Class frm_pesq_casamento
             Abrir_Pesquisa("Select * from casamento_a where nome_noiva >= ? order by nome_noiva", txt_pesquisa.Text)
         ElseIf cmb_pesquisa.Text = "Noivo" Then
             Abrir_Pesquisa("Select * from casamento_a WHERE nome_noivo >= ? order by nome_noivo", txt_pesquisa.Text)
+        Else
+            Exit Sub
         End If
         ' Cleared here because the fill loop only appends rows.
         dbg_casamentos.Rows.Clear()
