@@ -48,6 +48,7 @@ Public Class frm_pesq_cfop
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub dbg_cfop_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_cfop.CellContentClick
