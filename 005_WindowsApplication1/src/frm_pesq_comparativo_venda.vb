@@ -98,7 +98,7 @@ Public Class frm_pesq_comparativo_venda
 
             ' The whole recordset is scanned again for each day. For example, 31 days and 1,000
             ' sales make 31,000 comparisons.
-            TB.MoveFirst()
+            If TB.RecordCount > 0 Then TB.MoveFirst()
             vValor = 0
             vValor_Custo = 0
             Do While Not TB.EOF
@@ -129,6 +129,7 @@ Public Class frm_pesq_comparativo_venda
             vSoma_Total = vSoma_Total + vValor
 
         Loop
+        TB.Close()
         ' The loop below uses the start date picker itself as the day counter, so the chosen start
         ' date must be saved here and restored afterwards.
         Me.dt_data_inicial_p1.Value = vData_Agora
@@ -143,7 +144,7 @@ Public Class frm_pesq_comparativo_venda
         vData_Agora = Format(dt_data_inicial_p2.Value, "dd/MM/yyyy").ToString
         Do While dt_data_inicial_p2.Value <= dt_data_final_p2.Value
 
-            TB.MoveFirst()
+            If TB.RecordCount > 0 Then TB.MoveFirst()
             vValor = 0
             vValor_Custo = 0
             Do While Not TB.EOF
@@ -168,6 +169,7 @@ Public Class frm_pesq_comparativo_venda
             vSoma_Total = vSoma_Total + vValor
 
         Loop
+        TB.Close()
         Me.dt_data_inicial_p2.Value = vData_Agora
         txt_total_p2.Text = Format(vSoma_Total, "##0.00").ToString
 
