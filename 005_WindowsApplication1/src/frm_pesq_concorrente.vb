@@ -49,10 +49,10 @@ Public Class frm_pesq_concorrente
                         TBPesq.MoveNext()
                     End While
                 End If
+                TBPesq.Close()
 
                 X = New DataGridViewRow
 
-                On Error Resume Next
                 X.CreateCells(dbg_concorrente)
                 X.Cells(0).Value = TB.Fields("concorrente").Value
                 X.Cells(1).Value = vContador
