@@ -98,13 +98,16 @@ Public Class frm_pesq_conta_cliente
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        ' The id is set only when a customer matches. With no match, txt_id_cliente keeps its
-        ' earlier value.
+        ' The id is set only when a customer matches. With no match, txt_id_cliente is cleared.
         TB.Open(Criar_Comando("Select * from cliente where razao_social = ?", cmb_razao_social.Text), , ADODB.CursorTypeEnum.adOpenDynamic, 3)
 
         If TB.RecordCount > 0 Then
             txt_id_cliente.Text = TB.Fields.Item("id_cliente").Value
+        Else
+            txt_id_cliente.Text = ""
         End If
+
+        TB.Close()
 
     End Sub
 
@@ -139,17 +142,17 @@ Public Class frm_pesq_conta_cliente
 
                 End If
 
-                If TB.RecordCount > 0 Then
+                ' The running totals are kept in the text boxes themselves and read back with
+                ' CInt/CDbl on each row. They must stay parseable in the current culture, so
+                ' the "0,00" starting text assumes a comma decimal separator.
+                txt_quantidade_titulos_aberto.Text = "0"
+                txt_quantidade_titulos_pagos.Text = "0"
+                txt_quantidade_titulos_vencidos.Text = "0"
+                txt_valor_titulos_aberto.Text = "0,00"
+                txt_valor_titulos_pagos.Text = "0,00"
+                txt_valor_titulos_vencidos.Text = "0,00"
 
-                    ' The running totals are kept in the text boxes themselves and read back with
-                    ' CInt/CDbl on each row. They must stay parseable in the current culture, so
-                    ' the "0,00" starting text assumes a comma decimal separator.
-                    txt_quantidade_titulos_aberto.Text = "0"
-                    txt_quantidade_titulos_pagos.Text = "0"
-                    txt_quantidade_titulos_vencidos.Text = "0"
-                    txt_valor_titulos_aberto.Text = "0,00"
-                    txt_valor_titulos_pagos.Text = "0,00"
-                    txt_valor_titulos_vencidos.Text = "0,00"
+                If TB.RecordCount > 0 Then
 
 
                     Do While TB.EOF <> True
@@ -230,6 +233,8 @@ Public Class frm_pesq_conta_cliente
                         TB.MoveNext()
                     Loop
                 End If
+
+                TB.Close()
 
             Else
                 MsgBox("Escolha uma opção para consulta.", MsgBoxStyle.Critical, "Erro.")
