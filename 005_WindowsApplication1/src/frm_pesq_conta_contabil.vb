@@ -67,7 +67,8 @@ Public Class frm_pesq_conta_contabil
     Private Sub dbg_conta_contabil_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_conta_contabil.CellContentDoubleClick
         ' Column 0 is id_conta_contabil. The id is written into the registration form's box, focus
         ' moves there, and this lookup closes.
-        vPesquisa0 = Me.dbg_conta_contabil(0, Me.dbg_conta_contabil.CurrentRow.Index).Value
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = Me.dbg_conta_contabil(0, e.RowIndex).Value
         frm_cad_conta_contabil.txt_id_conta_contabil.Text = vPesquisa0
         frm_cad_conta_contabil.txt_id_conta_contabil.Focus()
         Me.Close()
