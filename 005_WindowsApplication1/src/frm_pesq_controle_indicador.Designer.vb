@@ -220,7 +220,7 @@ Partial Class frm_pesq_controle_indicador
         '
         Me.PontosPrincipal.HeaderText = "Vlr.Principal"
         Me.PontosPrincipal.Name = "PontosPrincipal"
-        Me.PontosPrincipal.Width = 12
+        Me.PontosPrincipal.Width = 125
         '
         'PontosTerceiros
         '
