@@ -10,8 +10,9 @@ Public Class frm_pesq_controle_indicador
     End Sub
 
     Private Sub chk_arquiteto_CheckedChanged(sender As Object, e As EventArgs) Handles chk_arquiteto.CheckedChanged
-        ' txt_codigo is not cleared here, so the old code remains until the combo loses focus
-        ' again.
+        ' txt_codigo is cleared here, so a code from the other list is never searched with the
+        ' new type.
+        txt_codigo.Text = ""
         If chk_arquiteto.Checked = False Then
             cmb_nome.Items.Clear()
             Call Carregar_Cliente_Credito()
@@ -39,6 +40,7 @@ Public Class frm_pesq_controle_indicador
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub Carregar_Arquiteto_Credito()
@@ -56,6 +58,7 @@ Public Class frm_pesq_controle_indicador
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -84,12 +87,15 @@ Public Class frm_pesq_controle_indicador
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
-                ' With duplicate names, the first match wins. If nothing matches, txt_codigo keeps
-                ' its previous value.
+                ' With duplicate names, the first match wins. If nothing matches, txt_codigo is
+                ' cleared.
                 txt_codigo.Text = TB.Fields("id_cliente").Value
 
 
+            Else
+                txt_codigo.Text = ""
             End If
+            TB.Close()
 
         Else
             txt_codigo.Text = ""
@@ -115,7 +121,10 @@ Public Class frm_pesq_controle_indicador
                 txt_codigo.Text = TB.Fields("id_arquiteto").Value
 
 
+            Else
+                txt_codigo.Text = ""
             End If
+            TB.Close()
 
         Else
             txt_codigo.Text = ""
@@ -128,6 +137,7 @@ Public Class frm_pesq_controle_indicador
         Label5.Text = "0,00"
         Label6.Text = "0,00"
         Label7.Text = "0,00"
+        dbg_creditos.Rows.Clear()
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -142,10 +152,6 @@ Public Class frm_pesq_controle_indicador
             TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
-
-                ' The grid is only cleared when rows are found. With an empty code or no match,
-                ' the previous rows stay on screen.
-                dbg_creditos.Rows.Clear()
 
                 TB.MoveFirst()
                 vvalor1 = 0
@@ -168,8 +174,8 @@ Public Class frm_pesq_controle_indicador
                     linha.Cells(3).Value = Format(TB.Fields("valor_credito_terceiro").Value, "currency")
                     linha.Cells(4).Value = Format(TB.Fields("pontos_utilizados").Value, "currency")
                     ' The row total is credit plus third-party credit minus points used, each cast
-                    ' with CInt first. For example, 10 + 5 - 3 shows 12.
-                    linha.Cells(5).Value = Format(CInt(TB.Fields("valor_credito").Value) + CInt(TB.Fields("valor_credito_terceiro").Value) - CInt(TB.Fields("pontos_utilizados").Value), "currency")
+                    ' with CDec first. For example, 10 + 5 - 3 shows 12.
+                    linha.Cells(5).Value = Format(CDec(TB.Fields("valor_credito").Value) + CDec(TB.Fields("valor_credito_terceiro").Value) - CDec(TB.Fields("pontos_utilizados").Value), "currency")
                     linha.Cells(6).Value = TB.Fields("status").Value
 
                     ' Status "0" adds to the blocked total (Label5), "1" to the released total
@@ -178,13 +184,13 @@ Public Class frm_pesq_controle_indicador
                     If TB.Fields("status").Value = "0" Then
                         ' The running total lives in the label text and is parsed back on every
                         ' row. That is why the labels are reset at the start of each search.
-                        Label5.Text = Format(CInt(Label5.Text) + CInt(TB.Fields("valor_credito").Value) + CInt(TB.Fields("valor_credito_terceiro").Value), "currency")
+                        Label5.Text = Format(CDec(Label5.Text) + CDec(TB.Fields("valor_credito").Value) + CDec(TB.Fields("valor_credito_terceiro").Value), "currency")
                     Else
                         If TB.Fields("status").Value = "1" Then
-                            Label6.Text = Format(CInt(Label6.Text) + CInt(TB.Fields("valor_credito").Value) + CInt(TB.Fields("valor_credito_terceiro").Value), "currency")
+                            Label6.Text = Format(CDec(Label6.Text) + CDec(TB.Fields("valor_credito").Value) + CDec(TB.Fields("valor_credito_terceiro").Value), "currency")
                         Else
                             If TB.Fields("status").Value = "2" Then
-                                Label7.Text = Format(CInt(Label7.Text) + CInt(TB.Fields("pontos_utilizados").Value), "currency")
+                                Label7.Text = Format(CDec(Label7.Text) + CDec(TB.Fields("pontos_utilizados").Value), "currency")
                             End If
                         End If
                     End If
@@ -194,6 +200,7 @@ Public Class frm_pesq_controle_indicador
                 End While
 
             End If
+            TB.Close()
         End If
 
 
