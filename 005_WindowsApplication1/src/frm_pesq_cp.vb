@@ -70,9 +70,11 @@ Public Class frm_pesq_cp
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub dbg_cp_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_cp.CellMouseDoubleClick
-        vPesquisa0 = CStr(dbg_cp.Item(0, dbg_cp.CurrentRow.Index).Value)
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = CStr(dbg_cp.Item(0, e.RowIndex).Value)
 
         My.Forms.frm_cad_cp.txt_codigo.Text = vPesquisa0
         My.Forms.frm_cad_cp.txt_codigo.Focus()
@@ -83,7 +85,7 @@ Public Class frm_pesq_cp
         vDados_Parcelamento = "" : vValor = 0
         For I = 0 To dbg_cp.RowCount - 1
             vPesquisa2 = CStr(dbg_cp.Rows(I).Cells("codigo").Value)
-            If Not vPesquisa2 = "" Then
+            If Not vPesquisa2 = "" AndAlso Not IsDBNull(dbg_cp.Rows(I).Cells("coefic").Value) Then
                 ' Decimal commas become dots before quoting, so "1,0523" is written as 1.0523.
                 ' Rows with an empty code, such as the grid's blank new-entry row, are skipped.
                 sql = "update condicao_pagamento set coeficiente_cp = '" & SqlTexto(Replace(CStr(dbg_cp.Rows(I).Cells("coefic").Value), ",", ".")) & "' where id_cp = '" & SqlTexto(vPesquisa2) & "'"
