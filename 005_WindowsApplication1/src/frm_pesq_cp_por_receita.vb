@@ -86,6 +86,8 @@ Public Class frm_pesq_cp_por_receita
             Loop
         End If
 
+        If TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
+
         txt_valor.Text = Format(vSoma_Total, "0.00")
 
         If chk_relatorio.Checked = True Then
@@ -124,6 +126,7 @@ Public Class frm_pesq_cp_por_receita
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Historico_Conta()
         TB = New Recordset
