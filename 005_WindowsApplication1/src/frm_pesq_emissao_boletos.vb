@@ -37,6 +37,7 @@ Public Class frm_pesq_emissao_boletos
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub dbg_boletos_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_boletos.CellContentClick
