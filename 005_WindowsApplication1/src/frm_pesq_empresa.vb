@@ -27,6 +27,7 @@ Public Class frm_pesq_empresa
       Loop
 
     End If
+    TB.Close()
 
 
   End Sub
