@@ -79,6 +79,8 @@ Public Class frm_pesq_falta_funcionario
             TB.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         ElseIf cmb_status.Text = "Descontado" Then
             TB.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Else
+            Exit Sub
         End If
 
         If TB.RecordCount > 0 Then
@@ -114,6 +116,7 @@ Public Class frm_pesq_falta_funcionario
 
     Private Sub cmb_nome_usuario_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_nome_usuario.LostFocus
 
+        txt_id_usuario.Text = ""
         If cmb_nome_usuario.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
