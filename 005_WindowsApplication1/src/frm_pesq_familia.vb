@@ -80,12 +80,16 @@ Public Class frm_pesq_familia
             Loop
         End If
 
+        'Fecha o recordset após a leitura.
+        TB.Close()
+
     End Sub
 
     Private Sub dbg_familia_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_familia.CellMouseDoubleClick
 
-        ' An empty grid leaves CurrentRow as Nothing, so nothing is sent back.
-        If dbg_familia.CurrentRow Is Nothing Then Exit Sub
+        ' An empty grid leaves CurrentRow as Nothing, so nothing is sent back. A blank code, as on
+        ' the new-entry row or the blank row Mono commits from it, is skipped the same way.
+        If dbg_familia.CurrentRow Is Nothing OrElse CStr(dbg_familia(0, dbg_familia.CurrentRow.Index).Value) = "" Then Exit Sub
 
         ' vNome_Formulario must be set by the opening screen; it picks which text box gets the
         ' code. Any unmatched value, including an empty one, falls through to the family
