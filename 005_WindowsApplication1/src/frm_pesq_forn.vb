@@ -59,6 +59,7 @@ Public Class frm_pesq_forn
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
     End Sub
 
@@ -99,12 +100,15 @@ Public Class frm_pesq_forn
                 Loop
             End If
 
+            TB.Close()
+
         End If
 
     End Sub
 
     Private Sub dbg_fornecedor_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_fornecedor.CellMouseDoubleClick
 
+        If dbg_fornecedor.CurrentRow Is Nothing Then Exit Sub
         ' Column 0 holds the supplier code.
         vPesquisa0 = dbg_fornecedor.Item(0, dbg_fornecedor.CurrentRow.Index).Value
 
