@@ -30,8 +30,8 @@ Public Class frm_pesq_fornecedor
                 ElseIf Me.cmb_tipo_pesquisa.Text = "CNPJ" Then
                     TB.Open("Select * from fornecedor where cnpj >= '" & valor & "' order by cnpj", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf Me.cmb_tipo_pesquisa.Text = "Endereco" Then
-                    ' Address uses equality, so only exact matches are listed.
-                    TB.Open("Select * from fornecedor where endereco = '" & valor & "' order by endereco", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    ' Address uses the same >= filter as the other search types.
+                    TB.Open("Select * from fornecedor where endereco >= '" & valor & "' order by endereco", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf Me.cmb_tipo_pesquisa.Text = "Bairro" Then
                     TB.Open("Select * from fornecedor where bairro >= '" & valor & "' order by bairro", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf Me.cmb_tipo_pesquisa.Text = "Cidade" Then
@@ -56,6 +56,7 @@ Public Class frm_pesq_fornecedor
                         TB.MoveNext()
                     End While
                 End If
+                TB.Close()
             Else
                 MsgBox("Informe os dados para a pesquisa.", vbCritical, "Erro.")
                 Me.txt_pesquisa.Focus()
