@@ -54,6 +54,7 @@ Public Class frm_pesq_gerenciamento_arquiteto
     Private Sub cmb_arquiteto_LostFocus(sender As Object, e As EventArgs) Handles cmb_arquiteto.LostFocus
         If cmb_arquiteto.Text <> "" Then
 
+            If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
             TB = New ADODB.Recordset
 
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -75,6 +76,7 @@ Public Class frm_pesq_gerenciamento_arquiteto
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Clears earlier results so a new search does not add to them.
         dbg_consulta.Rows.Clear()
+        If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
 
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -130,6 +132,7 @@ Public Class frm_pesq_gerenciamento_arquiteto
                         row.Cells(8).Value = Format(TBPesq.Fields!total_geral.Value, "Currency")
 
                     End If
+                    TBPesq.Close()
                     dbg_consulta.Rows.Add(row)
                 End If
 
