@@ -55,6 +55,7 @@ Public Class frm_pesq_gerenciamento_atendimento
 
             Loop
         End If
+        TB.Close()
 
     End Sub
 
@@ -97,10 +98,12 @@ Public Class frm_pesq_gerenciamento_atendimento
 
             Else
                 MsgBox("Registro não encontrado.", MsgBoxStyle.RetryCancel, "Erro na escolha.")
+                txt_usuario.Text = ""
 
                 cmb_usuario.Focus()
 
             End If
+            TB.Close()
 
         Else
             txt_usuario.Text = ""
@@ -126,16 +129,16 @@ Public Class frm_pesq_gerenciamento_atendimento
         txt_atendimento_aberto.Text = "0,00"
         txt_atendimento_fechado.Text = "0,00"
         txt_atendimento_perdido.Text = "0,00"
+        txt_perspectiva_investimento.Text = "0,00"
+        txt_perspectiva_fechado.Text = "0,00"
+        txt_perspectiva_perdido.Text = "0,00"
         dbg_atendimento.Rows.Clear()
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             vContador = 1
             txt_atendimento_aberto.Text = 0
-            txt_perspectiva_investimento.Text = "0,00"
             txt_atendimento_fechado.Text = 0
-            txt_perspectiva_fechado.Text = "0,00"
             txt_atendimento_perdido.Text = 0
-            txt_perspectiva_perdido.Text = "0,00"
             txt_total_atendimento.Text = "0"
             Do While Not TB.EOF
 
@@ -332,6 +335,7 @@ Public Class frm_pesq_gerenciamento_atendimento
                 End If
             End If
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_empresa_inicial_LostFocus(sender As Object, e As System.EventArgs) Handles txt_empresa_inicial.LostFocus
