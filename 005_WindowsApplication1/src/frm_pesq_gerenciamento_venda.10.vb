@@ -14,8 +14,6 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
         If txt_cliente_credito.Text <> "" Then
             ' A chosen person narrows by person and indicator type and ignores the status combo.
-            ' vTipoIndicador is set only in chk_arquiteto_Click, so it is Nothing until the box
-            ' has been clicked.
             TB.Open("Select * from controle_indicador where id_cliente_1 = '" & SqlTexto(txt_cliente_credito.Text) & "' and tipo_indicador = '" & vTipoIndicador & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Else
 
@@ -28,15 +26,16 @@ Partial Public Class frm_pesq_gerenciamento_venda
             End If
         End If
 
+        dbg_creditos.Rows.Clear()
+        vvalor1 = 0
+        vvalor2 = 0
+        vvalor3 = 0
+        vvalor4 = 0
+        vvalor5 = 0
+        vvalor6 = 0
+
         If TB.RecordCount > 0 Then
-            dbg_creditos.Rows.Clear()
             TB.MoveFirst()
-            vvalor1 = 0
-            vvalor2 = 0
-            vvalor3 = 0
-            vvalor4 = 0
-            vvalor5 = 0
-            vvalor6 = 0
 
             Do While TB.EOF = False
                 vvalor3 = 0
@@ -70,13 +69,13 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 ' Labels 4, 5 and 6 hold totals grouped by status '0', '1' and '2', which are also
                 ' the orange, green and red row colours below.
                 If linha.Cells(11).Value = "0" Then
-                    vvalor4 = vvalor4 + vvalor3
+                    vvalor4 = vvalor4 + TB.Fields("valor_credito").Value + TB.Fields("valor_credito_terceiro").Value
                 Else
                     If linha.Cells(11).Value = "1" Then
-                        vvalor5 = vvalor5 + vvalor3
+                        vvalor5 = vvalor5 + TB.Fields("valor_credito").Value + TB.Fields("valor_credito_terceiro").Value
                     Else
                         If linha.Cells(11).Value = "2" Then
-                            vvalor6 = vvalor6 + vvalor3
+                            vvalor6 = vvalor6 + TB.Fields("valor_credito").Value + TB.Fields("valor_credito_terceiro").Value
                         End If
                     End If
                 End If
@@ -316,7 +315,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         TB.Open("Select * from venda_a where id_venda = '" & SqlTexto(vPesquisa0) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.Fields("cheque_pre_recebido").Value = "Sim" Then
-            sql = "update acompanhamento set liberacao_financeira_real = '" & Format(Now, "yyyy-MM-dd") & "' where id_venda = '" & SqlTexto(txt_codigo_venda.Text) & "'"
+            sql = "update acompanhamento set liberacao_financeira_real = '" & Format(Now, "yyyy-MM-dd") & "' where id_venda = '" & SqlTexto(vPesquisa0) & "'"
             Conexao.Execute(sql)
 
             sql = "update venda_a set cheque_pre_recebido = 'Nao' where id_venda = '" & SqlTexto(vPesquisa0) & "'"
@@ -324,7 +323,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         Else
 
             If TB.Fields("cheque_pre_recebido").Value = "Nao" Then
-                sql = "update acompanhamento set liberacao_financeira_real = '" & Format(Now, "yyyy-MM-dd") & "' where id_venda = '" & SqlTexto(txt_codigo_venda.Text) & "'"
+                sql = "update acompanhamento set liberacao_financeira_real = '" & Format(Now, "yyyy-MM-dd") & "' where id_venda = '" & SqlTexto(vPesquisa0) & "'"
                 Conexao.Execute(sql)
                 sql = "update venda_a set cheque_pre_recebido = 'Sim' where id_venda = '" & SqlTexto(vPesquisa0) & "'"
                 Conexao.Execute(sql)
