@@ -46,6 +46,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     TB.MoveLast()
                     vsomatotalsaldo = TB.Fields!saldo.Value
                 End If
+                TB.Close()
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open(Criar_Comando_Consulta("select * from familia where descricao_familia = ?", {dbg_venda_b.Rows(k).Cells(15).Value}), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -56,6 +57,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     ' example, a value of 400 at a rate of 5 gives 20.
                     vValorRoyates = dbg_venda_b.Rows(k).Cells(4).Value * (vTaxaRoyates / 100)
                 End If
+                TB.Close()
                 ' Items with zero or negative value are skipped entirely. They get no account row
                 ' and no paid flags.
                 If CDbl(dbg_venda_b.Rows(k).Cells(4).Value) > 0 Then
@@ -80,7 +82,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                         sql = "insert into conta_corrente_fabrica(id_loja,id_venda,cliente,ambiente,id_fabrica,debito,desconto,data_emissao,credito,forma_pagto,saldo,assistencia,id_fornecedor,id_interno_produto,royates,royates_pago) values (?, ?, ?, ?, ?, ?, '0', ?, '0', ?, ?, '', ?, ?, ?, 'Nao')"
                         ' Commas are replaced with dots so values formatted with a comma decimal
                         ' separator reach MySQL as dot decimals.
-                        Criar_Comando_Consulta(sql, {dbg_venda.Rows(k).Cells(1).Value, txt_codigo_venda.Text, TBPesq1.Fields!razao_social.Value, dbg_venda_b.Rows(k).Cells(2).Value, dbg_venda_b.Rows(k).Cells(3).Value, Replace(dbg_venda_b.Rows(k).Cells(4).Value, ",", "."), Format(Now, "yyyy/MM/dd"), txt_descricao_fp.Text, Replace(vsomatotalsaldo, ",", "."), dbg_venda_b.Rows(k).Cells(15).Value, dbg_venda_b.Rows(k).Cells(0).Value, Replace(vValorRoyates, ",", ".")}).Execute()
+                        Criar_Comando_Consulta(sql, {TBPesq1.Fields!id_empresa.Value, txt_codigo_venda.Text, TBPesq1.Fields!razao_social.Value, dbg_venda_b.Rows(k).Cells(2).Value, dbg_venda_b.Rows(k).Cells(3).Value, Replace(dbg_venda_b.Rows(k).Cells(4).Value, ",", "."), Format(Now, "yyyy/MM/dd"), txt_descricao_fp.Text, Replace(vsomatotalsaldo, ",", "."), dbg_venda_b.Rows(k).Cells(15).Value, dbg_venda_b.Rows(k).Cells(0).Value, Replace(vValorRoyates, ",", ".")}).Execute()
                         ' An item id of 0 is not flagged as paid. The order below is flagged
                         ' regardless.
                         If dbg_venda_b.Rows(k).Cells(0).Value <> 0 Then
@@ -90,10 +92,13 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
 
                         sql = "update venda_a set pedido_pago = 'Sim' where id_venda = ?"
-                        Criar_Comando_Consulta(sql, {dbg_venda.Rows(k).Cells(0).Value}).Execute()
+                        Criar_Comando_Consulta(sql, {txt_codigo_venda.Text}).Execute()
+                        TBPesq1.Close()
                     End If
+                    TB.Close()
                 End If
             End If
+            TBPesq.Close()
 
         Next
     End Sub
@@ -139,7 +144,6 @@ Partial Public Class frm_pesq_gerenciamento_venda
             TB.Open(Criar_Comando_Consulta("Select * from venda_a where id_usuario = ? and data_venda >= ? and data_venda <= ?", {lbl_usuario_pesq.Text, Format(dt_data_inicial.Value, "yyyy/MM/dd"), Format(dt_data_final.Value, "yyyy/MM/dd")}), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
-                dbg_venda.Rows.Clear()
                 While TB.EOF = False
                     linha = New DataGridViewRow
                     linha.CreateCells(dbg_venda_vendedor)
@@ -254,7 +258,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     txt_conferente.Text = TB.Fields("id_usuario").Value
                 End If
             Else
-                MsgBox("Registro não encontrado.", vbRetryCancel, "Erro na escolha.")
+                MsgBox("Registro não encontrado.", vbInformation, "Erro na escolha.")
                 ' Focus moves to cmb_montador, not back to cmb_conferente.
                 cmb_montador.Focus()
             End If
