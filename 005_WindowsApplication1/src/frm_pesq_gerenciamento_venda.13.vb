@@ -66,6 +66,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TBPesq.MoveFirst()
 
                 lRows.Cells(3).Value = TB.Fields("id_cliente").Value & " - " & TBPesq.Fields("razao_social").Value
+                TBPesq.Close()
                 lRows.Cells(4).Value = TB.Fields("descricao_produto").Value
                 ' The column shows valor_deflacionado divided by 0.975. For example, 97,50 shows
                 ' as 100,00.
@@ -83,6 +84,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             Loop
 
         End If
+        TB.Close()
 
         lbl_valor_total.Text = "0,00"
         lbl_valor_deflacionado.Text = "0,00"
@@ -104,10 +106,6 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
             End If
 
-
-            dbg_montagem.Rows(i).DefaultCellStyle.ForeColor = Color.Red
-
-
             ' The total sums column 5, not the reviewed values. The running text is parsed back
             ' with CDbl, starting from "0,00".
             lbl_valor_das_conferencias.Text = Format(CDbl(lbl_valor_das_conferencias.Text) + CDbl(dbg_conferencia.Rows(i).Cells(5).Value), "Currency")
@@ -119,7 +117,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
         vPesquisa0 = dbg_montagem.Item(8, dbg_montagem.CurrentRow.Index).Value
 
-        Dim valor As Double = InputBox("Informe o novo valor de montagem")
+        Dim valor As Double
+        If Not Double.TryParse(InputBox("Informe o novo valor de montagem"), valor) Then Exit Sub
 
         ' The comma becomes a point so MySQL reads it as a decimal. For example, 150,5 is sent as
         ' "150.5".
