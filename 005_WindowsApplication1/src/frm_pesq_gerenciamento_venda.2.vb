@@ -165,6 +165,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     TBPesq.MoveFirst()
                     Tabela.Cells(6).Value = TBPesq.Fields("razao_social").Value
                 End If
+                TBPesq.Close()
 
                 dbg_produto_planejado.Rows.Add(Tabela)
 
@@ -177,11 +178,11 @@ Partial Public Class frm_pesq_gerenciamento_venda
         ' value keeps the default colour.
         For I = 0 To dbg_produto_planejado.RowCount - 1
             On Error Resume Next
-            If dbg_produto_planejado.Rows(I).Cells(4).Value = "Nao" Then
+            If Convert.ToString(dbg_produto_planejado.Rows(I).Cells(4).Value) = "Nao" Then
 
                 dbg_produto_planejado.Rows(I).DefaultCellStyle.ForeColor = Color.Red
 
-            ElseIf dbg_produto_planejado.Rows(I).Cells(4).Value = "Sim" Then
+            ElseIf Convert.ToString(dbg_produto_planejado.Rows(I).Cells(4).Value) = "Sim" Then
 
                 dbg_produto_planejado.Rows(I).DefaultCellStyle.ForeColor = Color.Green
 
