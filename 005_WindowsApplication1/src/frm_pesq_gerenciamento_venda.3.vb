@@ -69,6 +69,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                         End While
                         linha.Cells(8).Value = montador
                     End If
+                    TBPesq.Close()
 
 
                     linha.Cells(9).Value = TB.Fields("mercadoria_entregue").Value
@@ -80,17 +81,19 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     ' fails, cell 9 keeps that flag.
                     linha.Cells(9).Value = Format(TB.Fields("ultimo_contato").Value, "dd/MM/yyyy")
 
-                    ' Both dates go through "dd/MM/yyyy" text and back, which drops the time of
-                    ' day so DateDiff counts whole calendar days. The text is read back with the
-                    ' current culture's date order.
-                    Dim dtautal As Date = Format(dt_now.Value, "dd/MM/yyyy")
-                    Dim ultimocontato As Date = Format(TB.Fields("ultimo_contato").Value, "dd/MM/yyyy")
+                    If Not IsDBNull(TB.Fields("ultimo_contato").Value) Then
+                        ' Both dates go through "dd/MM/yyyy" text and back, which drops the time of
+                        ' day so DateDiff counts whole calendar days. The text is read back with the
+                        ' current culture's date order.
+                        Dim dtautal As Date = Format(dt_now.Value, "dd/MM/yyyy")
+                        Dim ultimocontato As Date = Format(TB.Fields("ultimo_contato").Value, "dd/MM/yyyy")
 
-                    ' Example: last contact 01/03 and today 20/03 gives 19, which colours cell 2
-                    ' BlueViolet below.
-                    Dim dias As Long = DateDiff(DateInterval.Day, ultimocontato, dtautal)
+                        ' Example: last contact 01/03 and today 20/03 gives 19, which colours cell 2
+                        ' BlueViolet below.
+                        Dim dias As Long = DateDiff(DateInterval.Day, ultimocontato, dtautal)
 
-                    linha.Cells(11).Value = dias
+                        linha.Cells(11).Value = dias
+                    End If
                     linha.Cells(12).Value = TB.Fields("prioridade_os").Value
                     linha.Cells(13).Value = TB.Fields("tipo_finalizacao").Value
 
@@ -103,6 +106,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TB.MoveNext()
             End While
         End If
+
+        TB.Close()
 
         Dim contador As Integer
         For contador = 0 To dbg_assistencia_pendente.RowCount - 1
@@ -127,7 +132,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 End If
             End If
 
-            If dbg_assistencia_pendente.Rows(contador).Cells(9).Value = "S" Then
+            If dbg_assistencia_pendente.Rows(contador).Cells(15).Value = "S" Then
                 dbg_assistencia_pendente.Rows(contador).DefaultCellStyle.ForeColor = Color.Red
             End If
 
@@ -186,6 +191,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
 
     End Sub
 
@@ -335,7 +341,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 If txt_empresa.Text = "" Then
                     TB.Open("Select * from venda_a where orc_val = 'ven' and razao_social >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and razao_social <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, 3, 3)
                 Else
-                    TB.Open("Select * from venda_a where orc_val = 'ven' and razao_social >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and razao_social <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, 3, 3)
+                    TB.Open(Criar_Comando("Select * from venda_a where orc_val = 'ven' and id_empresa = ? and razao_social >= ? and razao_social <= ? and data_venda >= ? and data_venda <= ? order by id_venda", txt_empresa.Text, txt_filtro_inicial.Text, txt_filtro_final.Text, Format(dt_data_inicial.Value, "yyyy-MM-dd"), Format(dt_data_final.Value, "yyyy-MM-dd")), , 3, 3)
                 End If
 
             Else
@@ -358,7 +364,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     Exit Sub
                 Else
                     If cmb_filtro.Text = "Vendedor" Then
-                        TB.Open("Select * from venda_a where id_usuario = '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and  data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, 3, 3)
+                        TB.Open("Select * from venda_a where orc_val = 'ven' and id_usuario = '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and  data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, 3, 3)
                     Else
                         If cmb_filtro.Text = "Forma Pagamento" Then
                             ' This search has no date, sale number or company limits.
@@ -379,6 +385,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                                     TBPesq.CursorLocation = CursorLocationEnum.adUseClient
                                     TBPesq.Open("Select * from venda_b where numero_pedido_fornecedor = '" & Escapar_Sql(txt_filtro_inicial.Text) & "'", Conexao, 3, 3)
 
+                                    Carregar_Dados_Venda_B()
                                     Ajustar_Tela_Venda_B()
 
                                     Exit Sub
