@@ -80,6 +80,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     NovaLinha.Cells(15).Value = (TBPesq1.Fields("descricao_familia").Value)
 
                 End If
+                TBPesq1.Close()
 
                 NovaLinha.Cells(16).Value = (TBPesq.Fields("produto_pago").Value)
                 NovaLinha.Cells(17).Value = (TBPesq.Fields("complemento").Value)
@@ -103,6 +104,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     NovaLinha.Cells(21).Value = (TBPesq1.Fields("id_equipe").Value)
 
                 End If
+                TBPesq1.Close()
 
                 ' The arrival date is shown as day/month/year text.
                 NovaLinha.Cells(22).Value = (Format(TBPesq.Fields("data_chegada_mercadoria").Value, "dd/MM/yyyy").ToString)
@@ -115,13 +117,13 @@ Partial Public Class frm_pesq_gerenciamento_venda
             End While
 
             ' The trailing total row is only added when there were records. Its only value is the
-            ' volume sum in cell 12, and every other cell is left blank.
+            ' volume sum in cell 13, and every other cell is left blank.
             Dim NovaLinha0 As New DataGridViewRow()
 
             On Error Resume Next
             NovaLinha0.CreateCells(dbg_venda_b)
 
-            NovaLinha0.Cells(12).Value = vContador
+            NovaLinha0.Cells(13).Value = vContador
 
             dbg_venda_b.Rows.Add(NovaLinha0)
 
@@ -190,6 +192,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             If TBPesq1.RecordCount > 0 Then
                 dbg_venda.Rows(Vlinha).Cells(38).Style.BackColor = Color.Black
             End If
+            TBPesq1.Close()
 
             If dbg_venda.Rows(Vlinha).Cells(33).Value = "Nao" Then
 
@@ -343,6 +346,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             If TB.RecordCount > 0 Then
                 dbg_venda.Rows(Vlinha).Cells(46).Style.BackColor = Color.Yellow
             End If
+            TB.Close()
 
             If dbg_venda.Rows(Vlinha).Cells(47).Value = "S" Then
                 dbg_venda.Rows(Vlinha).Cells(4).Style.BackColor = Color.Black
