@@ -63,6 +63,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TBPesq.MoveFirst()
 
                 blank.Cells(3).Value = TB.Fields("id_cliente").Value & " - " & TBPesq.Fields("razao_social").Value
+                TBPesq.Close()
                 blank.Cells(4).Value = TB.Fields("descricao_produto").Value
 
                 blank.Cells(5).Value = Format(TB.Fields("data_montagem_terminada").Value, "dd/MM/yyyy").ToString
@@ -302,16 +303,16 @@ Partial Public Class frm_pesq_gerenciamento_venda
     Private Sub Carregar_Cores_Venda_B()
         For I As Integer = 0 To dbg_venda_b.RowCount - 1
 
-            ' A cell that CDbl cannot parse raises an error. That check is skipped and the row's
-            ' other checks still run.
+            ' IsNumeric keeps a cell that is not a number out of the two number checks. With Resume
+            ' Next in force, an error on one line does not stop the row's other checks.
             On Error Resume Next
 
-            If CDbl(dbg_venda_b.Rows(I).Cells(8).Value) < 0 Then
+            If IsNumeric(dbg_venda_b.Rows(I).Cells(8).Value) AndAlso CDbl(dbg_venda_b.Rows(I).Cells(8).Value) < 0 Then
                 dbg_venda_b.Rows(I).Cells(8).Style.BackColor = Color.Black
                 dbg_venda_b.Rows(I).Cells(8).Style.ForeColor = Color.White
             End If
 
-            If CDbl(dbg_venda_b.Rows(I).Cells(5).Value) >= 32 Then
+            If IsNumeric(dbg_venda_b.Rows(I).Cells(5).Value) AndAlso CDbl(dbg_venda_b.Rows(I).Cells(5).Value) >= 32 Then
                 dbg_venda_b.Rows(I).Cells(5).Style.BackColor = Color.Black
                 dbg_venda_b.Rows(I).Cells(5).Style.ForeColor = Color.White
             End If
