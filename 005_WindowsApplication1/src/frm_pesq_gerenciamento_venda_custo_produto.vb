@@ -20,6 +20,7 @@ Public Class frm_pesq_gerenciamento_venda_custo_produto
             TB.CursorLocation = CursorLocationEnum.adUseClient
             TB.Open(cmdVenda, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
+            dbg_itens.Rows.Clear()
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 lbl_nome_cliente.Text = TB.Fields("razao_social").Value
@@ -30,7 +31,6 @@ Public Class frm_pesq_gerenciamento_venda_custo_produto
                 TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
                 If TBPesq.RecordCount > 0 Then
-                    dbg_itens.Rows.Clear()
                     TBPesq.MoveFirst()
                     Do While TBPesq.EOF = False
 
@@ -59,6 +59,8 @@ Public Class frm_pesq_gerenciamento_venda_custo_produto
                             Loop
                         End If
 
+                        TBPesq1.Close()
+
                         dbRow.Cells(3).Value = Format(CustoAdic, "##0.00")
 
                         dbg_itens.Rows.Add(dbRow)
@@ -67,7 +69,9 @@ Public Class frm_pesq_gerenciamento_venda_custo_produto
 
                     Loop
                 End If
+                TBPesq.Close()
             End If
+            TB.Close()
 
         End If
 
