@@ -29,6 +29,8 @@ Public Class frm_pesq_minhas_vendas
             txt_Inf_Inicial.Text = txt_Inf_Inicial.Text.PadLeft(9, "0"c)
             txt_Inf_Final.Text = txt_Inf_Final.Text.PadLeft(9, "0"c)
             TB.Open("Select * from venda_a where id_usuario = '" & Texto_Sql(mod_declara_variavel.vUsuario) & "' and id_venda >= '" & Texto_Sql(txt_Inf_Inicial.Text) & "' and id_venda <= '" & Texto_Sql(txt_Inf_Final.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Else
+            Exit Sub
         End If
 
         Dim total_geral As Double
@@ -75,6 +77,8 @@ Public Class frm_pesq_minhas_vendas
 
                 End If
 
+                TBPesq.Close()
+
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
@@ -89,6 +93,8 @@ Public Class frm_pesq_minhas_vendas
                     linha2.Cells(6).Value = ImageList1.Images(1)
 
                 End If
+
+                TBPesq.Close()
 
                 '-----------------------------------------------------
                 dbg_venda_vendedor.Rows.Add(linha2)
@@ -119,6 +125,7 @@ Public Class frm_pesq_minhas_vendas
                 End If
 
                 '-----------------------------------------------------
+                TBPesq.Close()
                 linha2.Cells(7).Value = Texto_Montador
 
 
@@ -135,6 +142,8 @@ Public Class frm_pesq_minhas_vendas
             dbg_venda_vendedor.Rows.Add(linha)
 
         End If
+
+        TB.Close()
 
         For A As Integer = 0 To dbg_venda_vendedor.RowCount - 1
             On Error Resume Next
