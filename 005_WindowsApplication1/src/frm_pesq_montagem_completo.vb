@@ -9,6 +9,7 @@ Public Class frm_pesq_montagem_completo
 
     Private Sub Carregar_Montador()
 
+        If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
         TB = New ADODB.Recordset
         ' A client-side cursor gives a real RecordCount; a server-side forward-only cursor reports
         ' -1, and the check below would then skip every row.
@@ -42,6 +43,7 @@ Public Class frm_pesq_montagem_completo
             dbg_montagem_posterior.Rows.Clear()
 
 
+            If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
@@ -59,7 +61,8 @@ Public Class frm_pesq_montagem_completo
                 Do While Not TB.EOF
                     ' Each job goes into at most one grid by issue date: before Data Inicial, from
                     ' Data Inicial through Data Final inclusive, or after Data Final.
-                    If TB.Fields("data_emissao").Value < Format(Dt_Data_Inicial.Value, "dd-MM-yyyy") Then
+                    Dim Grade As Integer = Classificar_Emissao()
+                    If Grade = 1 Then
                         Dim Itens As DataGridViewRow = New DataGridViewRow()
                         ' Once reached, On Error Resume Next stays in force for the rest of this
                         ' Sub, so a field that fails to read or format leaves its cell empty and
@@ -79,7 +82,7 @@ Public Class frm_pesq_montagem_completo
                         dbg_montagem_anterior.Rows.Add(Itens)
 
 
-                    ElseIf TB.Fields("data_emissao").Value >= Format(Dt_Data_Inicial.Value, "dd-MM-yyyy") And TB.Fields("data_emissao").Value <= Format(Dt_Data_Final.Value, "dd-MM-yyyy") Then
+                    ElseIf Grade = 2 Then
 
                         Dim Itens As DataGridViewRow = New DataGridViewRow()
                         On Error Resume Next
@@ -94,7 +97,7 @@ Public Class frm_pesq_montagem_completo
 
                         dbg_montagem.Rows.Add(Itens)
 
-                    ElseIf TB.Fields("data_emissao").Value > Format(Dt_Data_Final.Value, "dd-MM-yyyy") Then
+                    ElseIf Grade = 3 Then
 
                         Dim Itens As DataGridViewRow = New DataGridViewRow()
                         On Error Resume Next
@@ -128,6 +131,7 @@ Public Class frm_pesq_montagem_completo
     ''' </summary>
     Private Sub cmb_montador_LostFocus(sender As Object, e As EventArgs) Handles cmb_montador.LostFocus
         If cmb_montador.Text <> "" Then
+            If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
@@ -143,6 +147,16 @@ Public Class frm_pesq_montagem_completo
             End If
         End If
     End Sub
+
+    Private Function Classificar_Emissao() As Integer
+        Try
+            If TB.Fields("data_emissao").Value < Format(Dt_Data_Inicial.Value, "dd-MM-yyyy") Then Return 1
+            If TB.Fields("data_emissao").Value >= Format(Dt_Data_Inicial.Value, "dd-MM-yyyy") And TB.Fields("data_emissao").Value <= Format(Dt_Data_Final.Value, "dd-MM-yyyy") Then Return 2
+            If TB.Fields("data_emissao").Value > Format(Dt_Data_Final.Value, "dd-MM-yyyy") Then Return 3
+        Catch
+        End Try
+        Return 0
+    End Function
 
     Private Sub cmb_montador_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_montador.SelectedIndexChanged
 
