@@ -33,6 +33,7 @@ Public Class frm_pesq_pedidos_pendentes
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
