@@ -83,6 +83,7 @@ Public Class frm_pesq_produto
                 End With
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub txt_pesquisa_LostFocus(sender As Object, e As EventArgs) Handles txt_pesquisa.LostFocus
         ' An empty search box leaves the current grid as it is.
@@ -123,6 +124,7 @@ Public Class frm_pesq_produto
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
     End Sub
 
