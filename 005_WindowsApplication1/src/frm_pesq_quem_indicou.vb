@@ -36,6 +36,7 @@ Public Class frm_pesq_quem_indicou
             Loop
 
         End If
+        TB.Close()
 
     End Sub
 
