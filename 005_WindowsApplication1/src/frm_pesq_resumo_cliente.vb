@@ -26,6 +26,7 @@ Public Class frm_pesq_resumo_cliente
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         Catch ex As Exception
             MsgBox("Erro de conexão de rede. Tente novamente.", vbInformation, "Informação.")
             frm_acesso.Carregar_Dados_Conexao()
@@ -58,7 +59,15 @@ Public Class frm_pesq_resumo_cliente
                 Call Consultar_Assistencia()
                 Call Consultar_Montagem()
 
+            Else
+                txt_id_cliente.Text = ""
+                Me.txt_valor_total_compra.Text = "0,00"
+                Me.dbg_venda_a.Rows.Clear()
+                Me.dbg_Venda_b.Rows.Clear()
+                Me.dbg_assistencia.Rows.Clear()
+                Me.dbg_montagem.Rows.Clear()
             End If
+            TB.Close()
         End If
     End Sub
     ''' <summary>
@@ -108,6 +117,7 @@ Public Class frm_pesq_resumo_cliente
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
 
     End Sub
     Private Sub Consultar_Venda_B()
@@ -148,6 +158,7 @@ Public Class frm_pesq_resumo_cliente
 
                     Loop
                 End If
+                TBPesq.Close()
             End If
 
         Next
@@ -183,6 +194,7 @@ Public Class frm_pesq_resumo_cliente
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
     End Sub
     Private Sub Consultar_Montagem()
         Me.dbg_montagem.Rows.Clear()
@@ -212,6 +224,7 @@ Public Class frm_pesq_resumo_cliente
                 TBPesq.MoveNext()
             Loop
         End If
+        TBPesq.Close()
     End Sub
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         Me.Close()
