@@ -52,6 +52,10 @@ Public Class frm_pesq_rma
             ElseIf cmb_pesquisa.Text = "Id fornecedor" Then
                 txt_pesquisa.Text = txt_pesquisa.Text.PadLeft(6, "0")
                 TB.Open("Select * from rma where id_fornecedor = '" & TextoSql(txt_pesquisa.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Else
+                MsgBox("Escolha uma opção para consulta.", MsgBoxStyle.Information, "Informação.")
+                cmb_pesquisa.Focus()
+                Exit Sub
             End If
 
             ' RecordCount is only reliable here because the cursor is client-side, set above; a
