@@ -13,8 +13,10 @@ Public Class frm_pesq_saida_funcionario
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_nome.Text = TB.Fields("nome").Value
+                TB.Close()
                 Efetuar_Pesquisa()
             Else
+                TB.Close()
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
                 txt_id_usuario.Focus()
             End If
@@ -113,6 +115,7 @@ Public Class frm_pesq_saida_funcionario
             frm_cad_saida_funcionario.txt_km_final.Text = TB.Fields("km_final").Value
             frm_cad_saida_funcionario.cmb_tipo_saida.Text = TB.Fields("tipo_saida").Value
         End If
+        TB.Close()
     End Sub
 
     Private Sub frm_pesq_saida_funcionario_Load(sender As Object, e As EventArgs) Handles Me.Load
