@@ -86,8 +86,8 @@ Partial Class frm_pesq_usuario
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(986, 468)
         Me.Controls.Add(Me.bt_sair)
-        Me.Controls.Add(Me.dbg_pesquisa)
         Me.Controls.Add(Me.txt_pesquisa)
+        Me.Controls.Add(Me.dbg_pesquisa)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "frm_pesq_usuario"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
