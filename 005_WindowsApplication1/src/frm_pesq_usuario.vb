@@ -41,6 +41,7 @@ Public Class frm_pesq_usuario
                 End With
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_pesquisa_LostFocus(sender As Object, e As EventArgs) Handles txt_pesquisa.LostFocus
@@ -69,6 +70,7 @@ Public Class frm_pesq_usuario
                     End With
                 Loop
             End If
+            TB.Close()
         End If
     End Sub
 
