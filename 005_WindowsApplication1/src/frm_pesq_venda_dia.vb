@@ -77,6 +77,7 @@ Public Class frm_pesq_venda_dia
             Somar_Valores_Grid()
 
         End If
+        TB.Close()
 
     End Sub
 
