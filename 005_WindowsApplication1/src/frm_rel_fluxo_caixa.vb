@@ -84,7 +84,7 @@ do while dt_data_inicial.value <= dt_data_final.Value
 
                     If TB.Fields!data_vencimento.value < Format(dt_data_inicial.Value, "dd-MM-yyyy") Then
 
-                        vTotal_Receber_Anterior = vTotal_Receber_Anterior + Tb.Fields!valor_total.value
+                        If dt_data_inicial.Value = dt_help.Value Then vTotal_Receber_Anterior = vTotal_Receber_Anterior + Tb.Fields!valor_total.value
 
                     Else
                         If TB.Fields!data_vencimento.value = Format(dt_data_inicial.Value, "dd-MM-yyyy") Then
@@ -103,6 +103,7 @@ do while dt_data_inicial.value <= dt_data_final.Value
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
 
         'PESQUISAR TODAS AS CONTAS , AONDE O DIA EH DIFERENTE DA DATA DETERMINADA
@@ -124,7 +125,7 @@ do while dt_data_inicial.value <= dt_data_final.Value
 
                     If tb.fields!data_vencimento.value < Format(dt_data_inicial.Value, "dd-MM-yyyy") Then
 
-                        Vtotal_pagar_anterior = vTotal_pagar_anterior + Tb.Fields!valor_total.value
+                        If dt_data_inicial.Value = dt_help.Value Then Vtotal_pagar_anterior = vTotal_pagar_anterior + Tb.Fields!valor_total.value
 
                     Else
                         If tb.fields!data_vencimento.value = Format(dt_data_inicial.Value, "dd-MM-yyyy") Then
@@ -140,6 +141,7 @@ do while dt_data_inicial.value <= dt_data_final.Value
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
         
             ' vValor holds the previous day's closing balance, which Atualizar_Grid sets. For
