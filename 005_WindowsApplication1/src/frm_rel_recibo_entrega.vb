@@ -37,6 +37,7 @@ Public Class frm_rel_recibo_entrega
                 vPesquisa2 = txt_id_venda.Text
                 vPesquisa3 = TBPesq1.Fields("id_empresa").Value
             End If
+            TBPesq1.Close()
         End If
     End Sub
 
@@ -70,13 +71,14 @@ Public Class frm_rel_recibo_entrega
 
         For j As Integer = 0 To dbg_produtos.RowCount - 1
             On Error Resume Next
-            ' Only a stored value of "Sim" turns the row green.
-            If dbg_produtos.Rows(j).Cells(4).Value = "Sim" Then
+            ' Only a stored value of "S" turns the row green.
+            If dbg_produtos.Rows(j).Cells(4).Value = "S" Then
                 dbg_produtos.Rows(j).DefaultCellStyle.ForeColor = Color.Green
             End If
         Next
 
 
+        On Error GoTo 0
         dbg_requisicao.Rows.Clear()
 
         TB = New ADODB.Recordset
@@ -95,6 +97,7 @@ Public Class frm_rel_recibo_entrega
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -128,6 +131,7 @@ Public Class frm_rel_recibo_entrega
                                 sql = "update venda_b set servico_terminado = '" & "Sim" & "' where id_interno = ?"
                                 Comando(sql, dbg_produtos.Rows(i).Cells("id_interno").Value).Execute()
                             End If
+                            TB.Close()
                         End If
 
                     Next
