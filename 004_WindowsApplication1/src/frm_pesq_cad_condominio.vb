@@ -37,29 +37,28 @@ Public Class frm_pesq_cad_condominio
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            ' Only the first matching condominium's code is used, even if several rows share the
-            ' name.
-            txt_id_condominio.Text = TB.Fields!ind_codigo.Value
-
-            ' The sale count is taken once for that code and written on every description row.
-            vContador = 0
-
-            TBPesq = New ADODB.Recordset
-            TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPesq.Open("Select * from venda_a where id_condominio = '" & Replace(Replace(txt_id_condominio.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
-
-            If TBPesq.RecordCount > 0 Then
-                TBPesq.MoveFirst()
-                Do While Not TBPesq.EOF
-                    vContador = vContador + 1
-                    TBPesq.MoveNext()
-                Loop
-            End If
-
-            ' TBPesq is closed here, before TB is walked.
-            TBPesq.Close()
-
             Do While Not TB.EOF
+                ' Each matching condominium's code is used for its own row, so the box ends with
+                ' the code of the last row.
+                txt_id_condominio.Text = TB.Fields!ind_codigo.Value
+
+                ' The sale count is taken for that code and written on its description row.
+                vContador = 0
+
+                TBPesq = New ADODB.Recordset
+                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TBPesq.Open("Select * from venda_a where id_condominio = '" & Replace(Replace(txt_id_condominio.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+
+                If TBPesq.RecordCount > 0 Then
+                    TBPesq.MoveFirst()
+                    Do While Not TBPesq.EOF
+                        vContador = vContador + 1
+                        TBPesq.MoveNext()
+                    Loop
+                End If
+
+                TBPesq.Close()
+
                 Drow = New DataGridViewRow
                 Drow.CreateCells(dg_descricao)
 
