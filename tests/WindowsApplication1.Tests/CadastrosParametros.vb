@@ -303,6 +303,24 @@ Public Class CadastrosParametros
         f.Close()
     End Sub
 
+    ''' <summary>Two towers of one condominium name: the search shows each with the count of its own sales.</summary>
+    <Fact>
+    Public Sub Condominio_Pesquisa_Conta_As_Vendas_De_Cada_Torre()
+        Conexao.Execute("delete from condominio where ind_codigo in ('998801', '998802')")
+        Conexao.Execute("delete from venda_a where id_venda = '998801'")
+        Conexao.Execute("insert into condominio (ind_codigo, nome_condominio, descricao) values ('998801', 'CONDOMINIO J1 QP', 'TORRE A'), ('998802', 'CONDOMINIO J1 QP', 'TORRE B')")
+        Conexao.Execute("insert into venda_a (id_venda, id_condominio) values ('998801', '998802')")
+        Dim p = Forms.frm_pesq_cad_condominio
+        p.Show()
+        p.cmb_condominio.Text = "CONDOMINIO J1 QP"
+        Sair(p.cmb_condominio)
+        Dim linhas = p.dg_descricao.Rows.Cast(Of DataGridViewRow).Where(Function(l) Not l.IsNewRow).Select(Function(l) l.Cells(0).Value & "=" & l.Cells(1).Value).OrderBy(Function(s) s)
+        Assert.Equal({"TORRE A=0", "TORRE B=1"}, linhas)
+        p.Close()
+        Conexao.Execute("delete from condominio where ind_codigo in ('998801', '998802')")
+        Conexao.Execute("delete from venda_a where id_venda = '998801'")
+    End Sub
+
     ''' <summary>The company: saved (the form closes), found again by its code, changed; the NF-e entry's company search lists it.</summary>
     <Fact>
     Public Sub Empresa()

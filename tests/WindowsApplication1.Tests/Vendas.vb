@@ -256,4 +256,15 @@ Public Class Vendas
         End Using
         Assert.Equal(0, Valor("select count(*) v from casamento_a where id_cliente = '990201'"))
     End Sub
+
+    ''' <summary>The wedding-list search run with no search type chosen (as after F6 clears it) leaves the list as it is.</summary>
+    <Fact>
+    Public Sub Pesquisa_De_Casamento_Sem_Tipo_Mantem_A_Lista()
+        Dim p = Forms.frm_pesq_casamento
+        p.Show()
+        Dim linhas As Integer = p.dbg_casamentos.Rows.Count
+        p.Button1.PerformClick()
+        Assert.Equal(linhas, p.dbg_casamentos.Rows.Count)
+        p.Close()
+    End Sub
 End Class

@@ -202,4 +202,23 @@ Public Class VendasAgenda
             Assert.Equal(1, Valor("select count(*) v from historico_atendimento where id_atendimento = '" & id & "' and comentario = 'Venda perdida'"))
         End Using
     End Sub
+
+    ''' <summary>The sales screen's instalment simulator: the down payment comes off the discounted price before the instalments are worked out.</summary>
+    <Fact>
+    Public Sub Simulador_Desconta_A_Entrada_Do_Valor_A_Financiar()
+        Conexao.Execute("update forma_pagamento set taxa_mensal = 2 where id_fp = '9903'")
+        Dim desconto As Double = 1 - CDbl(Valor("select taxa_promob_30 v from empresa limit 1")) / 100
+        Using d As New Dialogos
+            Dim c = Forms.frm_pesq_calc_juros
+            c.Show()
+            c.txt_valor_total.Text = "1000,00"
+            c.cmb_entrada_em.SelectedIndex = 0
+            c.txt_valor_entrada.Text = "100,00"
+            c.cmb_forma_pagamento.Text = "FP AGENDA J2"
+            c.txt_quantidade_de_parcelas.Text = "10"
+            c.bt_salvar.PerformClick()
+            Assert.Equal(Format(1000 * desconto - 100, "#0.00"), c.txt_valor_financiar.Text)
+            c.Close()
+        End Using
+    End Sub
 End Class
