@@ -41,9 +41,10 @@ Public Class frm_pesq_emissao_boletos
     End Sub
 
     Private Sub dbg_boletos_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_boletos.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         ' This label holds the sale id that Confirmar updates.
-        lbl_contrato.Text = dbg_boletos.Item(0, dbg_boletos.CurrentRow.Index).Value
-        lbl_cliente.Text = dbg_boletos.Item(2, dbg_boletos.CurrentRow.Index).Value
+        lbl_contrato.Text = dbg_boletos.Item(0, e.RowIndex).Value
+        lbl_cliente.Text = dbg_boletos.Item(2, e.RowIndex).Value
     End Sub
 
     Private Sub dbg_boletos_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_boletos.CellContentDoubleClick
