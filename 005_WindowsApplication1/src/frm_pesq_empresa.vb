@@ -34,8 +34,9 @@ Public Class frm_pesq_empresa
 
   Private Sub dbg_empresa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_empresa.CellContentDoubleClick
     ' Values are read by column position, so reordering the columns changes what is returned.
-    vCodEmpresaNF = Me.dbg_empresa.Item(0, dbg_empresa.CurrentRow.Index).Value
-    vRazaoEmpresaNF = Me.dbg_empresa.Item(1, dbg_empresa.CurrentRow.Index).Value
+    If e.RowIndex < 0 Then Exit Sub
+    vCodEmpresaNF = Me.dbg_empresa.Item(0, e.RowIndex).Value
+    vRazaoEmpresaNF = Me.dbg_empresa.Item(1, e.RowIndex).Value
     Me.Close()
   End Sub
 
