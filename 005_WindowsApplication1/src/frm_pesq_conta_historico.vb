@@ -52,7 +52,8 @@ Public Class frm_pesq_conta_historico
 
     Private Sub dbg_historico_conta_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_historico_conta.CellContentDoubleClick
         ' Column 0 holds the id; fires only when the cell text itself is double-clicked.
-        vPesquisa0 = CStr(Me.dbg_historico_conta.Item(0, Me.dbg_historico_conta.CurrentRow.Index).Value)
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = CStr(Me.dbg_historico_conta.Item(0, e.RowIndex).Value)
         frm_cad_historico_conta.txt_id_historico.Text = vPesquisa0
         frm_cad_historico_conta.txt_id_historico.Focus()
         Me.Close()
