@@ -57,7 +57,8 @@ Public Class frm_pesq_conta_historico
 
     Private Sub dbg_historico_conta_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_historico_conta.CellContentDoubleClick
         ' Column 0 holds the id, which is handed back to the registration screen as text.
-        vPesquisa0 = CStr(dbg_historico_conta.Item(0, dbg_historico_conta.CurrentRow.Index).Value)
+        If e.RowIndex < 0 Then Exit Sub
+        vPesquisa0 = CStr(dbg_historico_conta.Item(0, e.RowIndex).Value)
 
         frm_cad_historico_conta.txt_id_historico.Text = vPesquisa0
         frm_cad_historico_conta.txt_id_historico.Focus()
