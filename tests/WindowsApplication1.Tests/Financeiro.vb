@@ -33,7 +33,7 @@ Partial Public Class Financeiro
                        "conta_contabil where id_conta_contabil = 'J3K'", "ct_rec where id_titulo like '%J3%'", "ct_pag where id_titulo like '%J3%'",
                        "movimento_conta_corrente where id_conta_corrente in ('J3CONTA', 'J3CONTB', 'J3NADA')", "permuta where id_permuta like '%J3%'",
                        "cheques_devolvidos where cnpj like '%J3'", "venda_a where id_venda like '%J3%'", "acompanhamento where id_venda like '%J3%'",
-                       "requisicao_compra_b where id_venda like '%J3%'", "anotacao where id_venda like '%J3%'"}
+                       "requisicao_compra_b where id_venda like '%J3%'", "anotacao where id_venda like '%J3%'", "controle_indicador where id_cliente_1 = 'J3C001'"}
             Conexao.Execute("delete from " & s)
         Next
     End Sub

@@ -207,4 +207,35 @@ Partial Public Class Financeiro
             v.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Pesquisa_Titulos_Do_Cliente_Sem_Resultado_Zera_Os_Totais()
+        Titulo("ct_rec", "0000J3006", "001", "2031-07-10", 40)
+        Using d As New Dialogos
+            Forms.frm_menu.PesquisaTitulosDoClienteToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_pesq_conta_cliente
+            Digitar(f.cmb_razao_social, "CLIENTE J3")
+            f.cmb_status.Text = "Aberto"
+            f.bt_pesquisar.PerformClick()
+            Assert.Equal({"1", "40,00"}, {f.txt_quantidade_titulos_aberto.Text, f.txt_valor_titulos_aberto.Text})
+            f.cmb_status.Text = "Pago"
+            f.bt_pesquisar.PerformClick()
+            Assert.Empty(Coluna(f.dbg_pesquisa, 2))
+            Assert.Equal({"0", "0,00"}, {f.txt_quantidade_titulos_aberto.Text, f.txt_valor_titulos_aberto.Text})
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Controle_Do_Indicador_Soma_Os_Centavos()
+        Conexao.Execute("insert into controle_indicador (id_venda_1, data_venda_1, id_cliente_1, tipo_indicador, status, valor_credito, valor_credito_terceiro, pontos_utilizados) values ('00000J3V6', '2031-07-10', 'J3C001', 'C', '0', 10.5, 0.25, 0)")
+        Dim f = Forms.frm_pesq_controle_indicador
+        f.Show()
+        f.cmb_nome.Text = "CLIENTE J3"
+        Sair(f.cmb_nome)
+        f.bt_pesquisar.PerformClick()
+        Assert.Equal(Format(10.75, "currency"), f.dbg_creditos(5, 0).Value)
+        Assert.Equal(Format(10.75, "currency"), f.Label5.Text)
+        f.Close()
+    End Sub
 End Class
