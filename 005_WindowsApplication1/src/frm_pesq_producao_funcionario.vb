@@ -60,8 +60,8 @@ Public Class frm_pesq_producao_funcionario
     End Sub
 
     ''' <summary>
-    ''' Fills the id and quota only when a user with exactly this name exists. An empty box leaves
-    ''' the fields as they are.
+    ''' Fills the id and quota when a user with exactly this name exists and clears them when none
+    ''' does. An empty box leaves the fields as they are.
     ''' </summary>
     Private Sub cmb_nome_funcionario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_nome_funcionario.LostFocus
         If cmb_nome_funcionario.Text = "" Then
@@ -80,6 +80,10 @@ Public Class frm_pesq_producao_funcionario
             ' Daily quota is the monthly quota over a fixed 30 days, for example 900,00 / 30 =
             ' 30,00.
             txt_cota_diaria.Text = Format(txt_cota_mensal.Text / 30, "##0.00").ToString
+        Else
+            txt_id_funcionario.Text = ""
+            txt_cota_mensal.Text = "0,00"
+            txt_cota_diaria.Text = "0,00"
         End If
         TB.Close()
     End Sub
@@ -118,7 +122,7 @@ Public Class frm_pesq_producao_funcionario
             TB.MoveFirst()
             Do While Not TB.EOF
                 On Error Resume Next
-                If (TB.Fields("data_venda").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy")) And (TB.Fields("data_venda").Value <= Format(dt_data_final.Value, "dd/MM/yyyy")) Then
+                If Not IsDBNull(TB.Fields("data_venda").Value) AndAlso ((TB.Fields("data_venda").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy")) And (TB.Fields("data_venda").Value <= Format(dt_data_final.Value, "dd/MM/yyyy"))) Then
                     vSoma_Total = vSoma_Total + TB.Fields("total_geral").Value
                     vContador = vContador + 1
                 End If
@@ -149,7 +153,7 @@ Public Class frm_pesq_producao_funcionario
             TB.MoveFirst()
             Do While Not TB.EOF
                 On Error Resume Next
-                If (TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy")) And (TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd/MM/yyyy")) Then
+                If Not IsDBNull(TB.Fields("data_emissao").Value) AndAlso ((TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy")) And (TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd/MM/yyyy"))) Then
                     If TB.Fields("id_usuario").Value = txt_id_funcionario.Text Then
                         vSoma_Total = vSoma_Total + TB.Fields("perspectiva_investimento").Value
                         vContador = vContador + 1
