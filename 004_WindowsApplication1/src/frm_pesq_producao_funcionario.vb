@@ -44,8 +44,8 @@ Public Class frm_pesq_producao_funcionario
 
     ''' <summary>
     ''' The id and quota are filled only when the combo loses focus. The search uses
-    ''' txt_cota_diaria, so a name typed but never left keeps the old quota. An unmatched name also
-    ''' leaves the previous values.
+    ''' txt_cota_diaria, so a name typed but never left keeps the old quota. An unmatched name
+    ''' clears them.
     ''' </summary>
     Private Sub cmb_nome_funcionario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_nome_funcionario.LostFocus
 
@@ -66,6 +66,8 @@ Public Class frm_pesq_producao_funcionario
                 ' length. For example, 3000,00 gives 100,00.
                 txt_cota_diaria.Text = Format(CDbl(txt_cota_mensal.Text) / 30, "##0.00").ToString()
 
+            Else
+                txt_id_funcionario.Text = "" : txt_cota_mensal.Text = "0,00" : txt_cota_diaria.Text = "0,00"
             End If
             TB.Close()
         End If
@@ -105,8 +107,8 @@ Public Class frm_pesq_producao_funcionario
                 On Error Resume Next
                 ' Both ends of the range are inclusive. The bounds are the picker dates as
                 ' day/month/year text.
-                If TB.Fields("data_venda").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy") And _
-                    TB.Fields("data_venda").Value <= Format(dt_data_final.Value, "dd/MM/yyyy") Then
+                If Not IsDBNull(TB.Fields("data_venda").Value) AndAlso (TB.Fields("data_venda").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy") And _
+                    TB.Fields("data_venda").Value <= Format(dt_data_final.Value, "dd/MM/yyyy")) Then
                     vSoma_Total = vSoma_Total + TB.Fields("total_geral").Value
                     vContador = vContador + 1
                 End If
@@ -133,8 +135,8 @@ Public Class frm_pesq_producao_funcionario
             TB.MoveFirst()
             Do While Not TB.EOF
                 On Error Resume Next
-                If TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy") And _
-                    TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd/MM/yyyy") Then
+                If Not IsDBNull(TB.Fields("data_emissao").Value) AndAlso (TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd/MM/yyyy") And _
+                    TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd/MM/yyyy")) Then
                     vSoma_Total = vSoma_Total + TB.Fields("perspectiva_investimento").Value
                     vContador = vContador + 1
                 End If
