@@ -72,9 +72,8 @@ Public Class frm_pesq_cliente
                     TB.Open("Select * from cliente where cnpj >= '" & filtro & "'" & _
                                " order by cnpj", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf cmb_tipo_pesquisa.Text = "Endereco" Then
-                    ' Unlike the other fields, address uses "=", so only an exact full match is
-                    ' returned.
-                    TB.Open("Select * from cliente where endereco = '" & filtro & "'" & _
+                    ' Address uses the same ">=" filter as the other fields.
+                    TB.Open("Select * from cliente where endereco >= '" & filtro & "'" & _
                                " order by endereco", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf cmb_tipo_pesquisa.Text = "Bairro" Then
                     TB.Open("Select * from cliente where bairro >= '" & filtro & "'" & _
