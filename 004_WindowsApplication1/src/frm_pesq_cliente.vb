@@ -73,9 +73,8 @@ Public Class frm_pesq_cliente
                 ElseIf cmb_tipo_pesquisa.Text = "CNPJ" Then
                     TB.Open("Select * from cliente where cnpj >= '" & texto & "' order by cnpj", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf cmb_tipo_pesquisa.Text = "Endereco" Then
-                    ' Address search returns only rows whose address equals the typed text
-                    ' exactly, unlike the other fields.
-                    TB.Open("Select * from cliente where endereco = '" & texto & "' order by endereco", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    ' Address search uses the same >= match as the other fields.
+                    TB.Open("Select * from cliente where endereco >= '" & texto & "' order by endereco", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf cmb_tipo_pesquisa.Text = "Bairro" Then
                     TB.Open("Select * from cliente where bairro >= '" & texto & "' order by bairro", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ElseIf cmb_tipo_pesquisa.Text = "Cidade" Then
