@@ -108,7 +108,7 @@ Public Class frm_pesq_forn
 
     Private Sub dbg_fornecedor_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_fornecedor.CellMouseDoubleClick
 
-        If dbg_fornecedor.CurrentRow Is Nothing Then Exit Sub
+        If dbg_fornecedor.CurrentRow Is Nothing OrElse CStr(dbg_fornecedor(0, dbg_fornecedor.CurrentRow.Index).Value) = "" Then Exit Sub
         ' Column 0 holds the supplier code.
         vPesquisa0 = dbg_fornecedor.Item(0, dbg_fornecedor.CurrentRow.Index).Value
 
