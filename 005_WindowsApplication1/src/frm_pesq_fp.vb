@@ -134,7 +134,7 @@ Public Class frm_pesq_fp
     End Sub
 
     Private Sub dbg_fp_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_fp.CellMouseDoubleClick
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse CStr(dbg_fp(0, e.RowIndex).Value) = "" Then Exit Sub
         'Guarda o codigo na variável para passar o valor no campo codigo do cadastro de forma de pagamento
         vPesquisa0 = CStr(dbg_fp(0, dbg_fp.CurrentRow.Index).Value)
         frm_cad_fp.txt_codigo_forma_pagamento.Text = vPesquisa0
