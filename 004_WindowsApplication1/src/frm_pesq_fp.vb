@@ -87,7 +87,7 @@ Public Class frm_pesq_fp
     End Sub
 
     Private Sub dbg_fp_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_fp.CellMouseDoubleClick
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse CStr(dbg_fp(0, e.RowIndex).Value) = "" Then Exit Sub
         vPesquisa0 = CStr(dbg_fp.Item(0, dbg_fp.CurrentRow.Index).Value)
         ' Sends the code to the registration screen's default instance before closing.
         My.Forms.frm_cad_fp.txt_codigo_forma_pagamento.Text = vPesquisa0
