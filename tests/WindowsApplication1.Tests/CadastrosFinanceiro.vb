@@ -42,6 +42,22 @@ Public Class CadastrosFinanceiro
         f.Close()
     End Sub
 
+    ''' <summary>The supplier search by address finds a supplier from the start of its street.</summary>
+    <Fact>
+    Public Sub Fornecedor_Por_Endereco()
+        Menu()
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909872'")
+        Conexao.Execute("insert into fornecedor (id_fornecedor, razao_social, endereco) values ('909872', 'FORNECEDOR J2', 'RUA DAS ACACIAS J2, 100')")
+        Dim q = Forms.frm_pesq_fornecedor
+        q.Show()
+        q.cmb_tipo_pesquisa.Text = "Endereco"
+        q.txt_pesquisa.Text = "RUA DAS ACACIAS J2"
+        q.bt_pesquisa.PerformClick()
+        Assert.Equal({"909872", "FORNECEDOR J2"}, {q.dbg_pesquisa(0, 0).Value, q.dbg_pesquisa(1, 0).Value})
+        q.Close()
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909872'")
+    End Sub
+
     <Fact>
     Public Sub Banco()
         Menu(Function(m) m.BancoToolStripMenuItem)

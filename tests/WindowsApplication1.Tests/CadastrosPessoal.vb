@@ -111,6 +111,27 @@ Public Class CadastrosPessoal
         Conexao.Execute("delete from usuario where id_usuario = '909870'")
     End Sub
 
+    ''' <summary>The absence search without its fields: F4 with no status lists nothing, and a name set back to blank is asked for again.</summary>
+    <Fact>
+    Public Sub Falta_Pesquisa_Incompleta()
+        Funcionario_De_Teste()
+        Dim p = Forms.frm_pesq_falta_funcionario
+        Abrir(p)
+        p.cmb_nome_usuario.Text = "FUNCIONARIO J1"
+        Sair(p.cmb_nome_usuario)
+        Evento(p, "KeyDown", New KeyEventArgs(Keys.F4))
+        Assert.Equal(0, p.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        p.cmb_nome_usuario.Text = ""
+        Sair(p.cmb_nome_usuario)
+        p.cmb_status.Text = "Aberto"
+        Using d As New Dialogos
+            p.btn_pesquisar.PerformClick()
+            Assert.Contains("Verifique se os campos Funcionário e Status estão preenchidos corretamente", d.Textos)
+        End Using
+        p.Close()
+        Conexao.Execute("delete from usuario where id_usuario = '909870'")
+    End Sub
+
     <Fact>
     Public Sub Horas_Extras()
         Funcionario_De_Teste()
