@@ -165,7 +165,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             vSoma_Total = 0
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from conta_corrente_fabrica where id_fornecedor = '" & Texto_Sql(cmb_razao_social.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open("Select * from conta_corrente_fabrica where id_fornecedor = '" & Texto_Sql(cmb_razao_social.Text) & "' order by id_interno", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' The saldo of the last row in the result is taken as the current balance. With no
                 ' entries the balance starts at 0.
@@ -193,8 +193,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
     End Sub
 
     Private Sub bt_credito_Click(sender As Object, e As EventArgs) Handles bt_credito.Click
-        ' Rejects zero and negative totals; a credit must be a positive amount.
-        If CDbl(txt_total.Text) > 0 = False Then
+        ' Rejects zero and negative totals for a new credit, which must be a positive amount. A
+        ' loaded entry only has its assistance rewritten below, so its total is not checked.
+        If txt_id_lancamento.Text = "" And CDbl(txt_total.Text) > 0 = False Then
             MsgBox("Informe um valor", MsgBoxStyle.Information, "Informação.")
             Exit Sub
         End If
@@ -270,7 +271,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         If txt_id_lancamento.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from conta_corrente_fabrica where id_interno = '" & CInt(txt_id_lancamento.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open(Criar_Comando("Select * from conta_corrente_fabrica where id_interno = ?", txt_id_lancamento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -293,7 +294,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
         txt_cliente.Text = TB.Fields("cliente").Value
         txt_ambiente.Text = TB.Fields("ambiente").Value
         txt_id_ped_fabrica.Text = TB.Fields("id_fabrica").Value
-        txt_subtotal.Text = Format(TB.Fields("debito").Value, "##0.00").ToString()
+        ' The stored debit is already net of the discount, so the discount is added back here
+        ' and Efetuar_Soma gives the stored debit again as the total.
+        txt_subtotal.Text = Format(CDbl(TB.Fields("debito").Value) + CDbl(TB.Fields("desconto").Value), "##0.00").ToString()
         txt_desconto.Text = Format(TB.Fields("desconto").Value, "##0.00").ToString()
 
         ' The total shown is recomputed from the stored debit and discount rather than read from
@@ -356,6 +359,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
                 Loop
             End If
+
+            TB.Close()
 
             txt_valor_royates.Text = vRoyates
 
