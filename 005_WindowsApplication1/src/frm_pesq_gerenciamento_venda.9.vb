@@ -52,15 +52,24 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
     Private Sub Salvar_Resumo_Entrega()
         Dim i
+        Dim falhou As Boolean = False
 
         For i = 0 To dbg_previsao_montagem.RowCount - 1
             ' Once set, Resume Next stays active for the rest of the procedure. A row whose update
-            ' fails is skipped and the loop carries on.
+            ' fails is skipped and the loop carries on, and the user is told once at the end.
             On Error Resume Next
             sql = "update venda_a set observacao_entrega = ? where id_venda = ?"
             ' Column 4 holds the delivery remark and column 0 the sale id.
             Criar_Comando(sql, dbg_previsao_montagem.Rows(i).Cells(4).Value, dbg_previsao_montagem.Rows(i).Cells(0).Value).Execute()
+            If Err.Number <> 0 Then
+                falhou = True
+                Err.Clear()
+            End If
         Next
+
+        If falhou Then
+            MsgBox("Não foi possível salvar todas as observações de entrega.", vbCritical, "Erro.")
+        End If
 
     End Sub
     Private Sub Gerar_Cores_Entrega()
@@ -89,6 +98,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub cmb_fornecedor_LostFocus(sender As Object, e As System.EventArgs) Handles cmb_fornecedor.LostFocus
@@ -104,6 +114,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             ' If no family matches, the filter keeps its previous value.
             txt_filtro_inicial.Text = TB.Fields("id_familia").Value
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_segunda_via_Click(sender As System.Object, e As System.EventArgs) Handles bt_segunda_via.Click
@@ -139,7 +150,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             frm_menu.TXT_ID_EMPRESA.Text = vPesquisa1
         Else
             MsgBox("Informe um código para pesquisa.", vbInformation, "Informação.")
-            txt_id_venda.Focus()
+            txt_codigo_venda.Focus()
         End If
     End Sub
 
@@ -217,6 +228,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 txt_filtro_inicial.Text = ""
                 cmb_descricao_vendedor.Focus()
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -288,6 +300,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
         Dim n
         For n = 0 To dbg_requisicao_compra.RowCount - 1
