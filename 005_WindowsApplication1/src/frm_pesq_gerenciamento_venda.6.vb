@@ -206,7 +206,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             vSoma_Total = 0
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from conta_corrente_fabrica where id_fornecedor = '" & Texto_Sql(cmb_razao_social.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open("Select * from conta_corrente_fabrica where id_fornecedor = '" & Texto_Sql(cmb_razao_social.Text) & "' order by id_interno", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveLast()
                 vSoma_Total = TB.Fields("saldo").Value
@@ -423,7 +423,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 vPercComMontador = TB.Fields("comissao").Value
 
             Else
-                MsgBox("Registro não encontrado.", vbRetryCancel, "Erro na escolha.")
+                MsgBox("Registro não encontrado.", vbInformation, "Erro na escolha.")
                 cmb_montador.Focus()
             End If
         End If
