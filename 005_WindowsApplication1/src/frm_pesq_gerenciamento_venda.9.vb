@@ -224,7 +224,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     txt_filtro_inicial.Text = TB.Fields("id_usuario").Value
                 End If
             Else
-                MsgBox("Registro não encontrado.", vbRetryCancel, "Erro na escolha.")
+                MsgBox("Registro não encontrado.", vbInformation, "Erro na escolha.")
                 txt_filtro_inicial.Text = ""
                 cmb_descricao_vendedor.Focus()
             End If
