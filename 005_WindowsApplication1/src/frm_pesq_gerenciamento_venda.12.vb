@@ -39,7 +39,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             If TBPesq.RecordCount = 0 Then
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open(Criar_Comando_Consulta("Select * from conta_corrente_fabrica where id_fornecedor = ?", {dbg_venda_b.Rows(k).Cells(15).Value}), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                TB.Open(Criar_Comando_Consulta("Select * from conta_corrente_fabrica where id_fornecedor = ? order by id_interno", {dbg_venda_b.Rows(k).Cells(15).Value}), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     ' The supplier's current balance is taken from the last row returned. With no
                     ' rows it starts from 0.
