@@ -368,7 +368,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     Else
                         If cmb_filtro.Text = "Forma Pagamento" Then
                             ' This search has no date, sale number or company limits.
-                            TB.Open("Select * from venda_a where descricao_fp = '" & Escapar_Sql(cmb_forma_pagamento.Text) & "'", Conexao, 3, 3)
+                            TB.Open("Select * from venda_a where orc_val = 'ven' and descricao_fp = '" & Escapar_Sql(cmb_forma_pagamento.Text) & "'", Conexao, 3, 3)
                         Else
                             If cmb_filtro.Text = "Fornecedor" Then
                                 TBPesq = New ADODB.Recordset
