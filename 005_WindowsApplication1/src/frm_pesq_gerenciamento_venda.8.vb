@@ -209,7 +209,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     TBX.CursorLocation = 3
                     ' Cell 15 keys both this supplier lookup and the family lookup by description
                     ' below.
-                    TBX.Open("Select * from conta_corrente_fabrica where id_fornecedor = '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(15).Value) & "'", Conexao, 2, 3)
+                    TBX.Open("Select * from conta_corrente_fabrica where id_fornecedor = '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(15).Value) & "' order by id_interno", Conexao, 2, 3)
                     If TBX.RecordCount > 0 Then
                         TBX.MoveLast()
                         ' The running balance starts from the saldo of the last row returned for
@@ -247,14 +247,14 @@ Partial Public Class frm_pesq_gerenciamento_venda
                             ' Each debit is written with desconto and credito at 0 and
                             ' royates_pago as 'Nao'. The royalty is recorded here but not
                             ' subtracted from saldo.
-                            sql = "insert into conta_corrente_fabrica(id_loja,id_venda,cliente,ambiente,id_fabrica,debito,desconto,data_emissao,credito,forma_pagto,saldo,assistencia,id_fornecedor,id_interno_produto,royates,royates_pago) values ('" & Sql_Texto(dbg_venda.Rows(Contador).Cells(1).Value) & "', '" & Sql_Texto(txt_codigo_venda.Text) & "','" & Sql_Texto(TBPesq1X.Fields("razao_social").Value) & "','" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(2).Value) & "', '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(3).Value) & "','" & Sql_Texto(Strings.Replace(dbg_venda_b.Rows(Contador).Cells(4).Value, ",", ".")) & "','" & "0" & "','" & Format(Now, "yyyy/MM/dd") & "', '" & "0" & "','" & Sql_Texto(txt_descricao_fp.Text) & "','" & Strings.Replace(vsomatotalsaldo, ",", ".") & "','" & "" & "','" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(15).Value) & "', '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(0).Value) & "','" & Strings.Replace(vValorRoyates, ",", ".") & "','" & "Nao" & "')"
+                            sql = "insert into conta_corrente_fabrica(id_loja,id_venda,cliente,ambiente,id_fabrica,debito,desconto,data_emissao,credito,forma_pagto,saldo,assistencia,id_fornecedor,id_interno_produto,royates,royates_pago) values ('" & Sql_Texto(TBPesq1X.Fields("id_empresa").Value) & "', '" & Sql_Texto(txt_codigo_venda.Text) & "','" & Sql_Texto(TBPesq1X.Fields("razao_social").Value) & "','" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(2).Value) & "', '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(3).Value) & "','" & Sql_Texto(Strings.Replace(dbg_venda_b.Rows(Contador).Cells(4).Value, ",", ".")) & "','" & "0" & "','" & Format(Now, "yyyy/MM/dd") & "', '" & "0" & "','" & Sql_Texto(txt_descricao_fp.Text) & "','" & Strings.Replace(vsomatotalsaldo, ",", ".") & "','" & "" & "','" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(15).Value) & "', '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(0).Value) & "','" & Strings.Replace(vValorRoyates, ",", ".") & "','" & "Nao" & "')"
                             Conexao.Execute(sql)
                             ' A zero internal id skips the produto_pago update.
                             If dbg_venda_b.Rows(Contador).Cells(0).Value <> 0 Then
                                 sql = "update venda_b set produto_pago = 'Sim' where id_interno = '" & CInt(dbg_venda_b.Rows(Contador).Cells(0).Value) & "'"
                                 Conexao.Execute(sql)
                             End If
-                            sql = "update venda_a set pedido_pago = 'Sim' where id_venda = '" & Sql_Texto(dbg_venda.Rows(Contador).Cells(0).Value) & "'"
+                            sql = "update venda_a set pedido_pago = 'Sim' where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'"
                             Conexao.Execute(sql)
                         End If
                     End If
