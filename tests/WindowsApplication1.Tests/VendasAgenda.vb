@@ -12,7 +12,7 @@ Public Class VendasAgenda
                      "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')", "delete from rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
                      "delete from atendimento where id_atendimento = '990390' or id_cliente = '990204'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
                      "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'",
-                     "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'"},
+                     "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'", "delete from controle_indicador where id_cliente_1 = '990204'", "delete from conta_corrente_fabrica where id_venda like '99000090_'"},
                    "insert into usuario (id_usuario, nome, senha, acesso_sistema, carregar_gerenciamento, cargo, cargo_ocupacao, funcionario_ativo, id_empresa_acesso, nome_empresa_acesso) values ('J2G', 'VENDEDORA J2', 'j2', 'Sim', 'Venda', 'Vendedor', 'Gerente', 'Sim', '992', 'EMPRESA J2')",
                    "insert into empresa (id_empresa, razao_social, prox_orcamento, prox_venda, alterar_coeficiente) values ('992', 'EMPRESA J2', '990001', '990001', 'Sim')",
                    "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, telefone_1, e_mail) values ('990204', 'CLIENTE AGENDA J2', 'Ativo', 'RUA J2', '9', 'CENTRO', 'SAO PAULO', 'SP', '1133335555', 'agenda@teste.example')",
@@ -153,6 +153,60 @@ Public Class VendasAgenda
             Assert.Equal("Sim", Valor("select resolvido v from anotacao where id_interno = " & id))
             g.Close()
             Forms.frm_menu.Close()
+        End Using
+    End Sub
+
+    ''' <summary>The pending finance list of the management screen, no sale opened there: the sale double-clicked has its cheque flag toggled and its own tracking record dated as released.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Libera_O_Financeiro_Da_Venda_Clicada()
+        Conexao.Execute("insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda, cheque_pre_recebido) values ('990000906', '992', 'ven', '990204', 'CLIENTE AGENDA J2', 500, curdate(), 'Nao')")
+        Conexao.Execute("insert into acompanhamento (id_venda, id_cliente) values ('990000906', '990204')")
+        Using d As New Dialogos
+            Dim g = Forms.frm_pesq_gerenciamento_venda
+            g.Show()
+            g.TabControl1.SelectedTab = g.TabPage12
+            Escolher(g.dbg_financeiro_pendente, 0, "990000906")
+            Assert.Equal("Sim", Valor("select cheque_pre_recebido v from venda_a where id_venda = '990000906'"))
+            Assert.Equal(Format(Today, "yyyy-MM-dd"), Valor("select date_format(liberacao_financeira_real, '%Y-%m-%d') v from acompanhamento where id_venda = '990000906'") & "")
+            g.Close()
+        End Using
+    End Sub
+
+    ''' <summary>The credits of a client on the management screen: each status total adds its own rows' credits, here 100 + 20 and 50 of status 1.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Soma_Os_Creditos_Do_Cliente_Por_Status()
+        Conexao.Execute("insert into controle_indicador (id_cliente_1, razao_social_1, tipo_indicador, status, valor_credito, valor_credito_terceiro) values ('990204', 'CLIENTE AGENDA J2', 'C', '1', 100, 20), ('990204', 'CLIENTE AGENDA J2', 'C', '1', 50, 0)")
+        Using d As New Dialogos
+            Dim g = Forms.frm_pesq_gerenciamento_venda
+            g.Show()
+            g.TabControl1.SelectedTab = g.TabPage14
+            g.cmb_cliente_credito.Text = "CLIENTE AGENDA J2"
+            Sair(g.cmb_cliente_credito)
+            g.bt_pesquisar.PerformClick()
+            Assert.Equal(2, g.dbg_creditos.Rows.Cast(Of DataGridViewRow).Count(Function(l) "990204" = l.Cells(3).Value & ""))
+            Assert.Equal(Format(170, "currency"), g.lbl_valor3.Text)
+            Assert.Equal(Format(170, "currency"), g.lbl_valor5.Text)
+            g.Close()
+        End Using
+    End Sub
+
+    ''' <summary>The second of two sales found on the management screen, opened and posted to the factory account: that sale is flagged paid and its store recorded, the first sale is left alone.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Lanca_Na_Conta_Da_Fabrica_A_Venda_Aberta()
+        Conexao.Execute("insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda, pedido_pago) values ('990000907', '001', 'ven', '990204', 'CLIENTE AGENDA J2', 500, curdate(), 'Nao'), ('990000908', '992', 'ven', '990204', 'CLIENTE AGENDA J2', 300, curdate(), 'Nao')")
+        Conexao.Execute("insert into venda_b (id_venda, id_cliente, descricao_produto, id_familia, valor_custo, valor_total) values ('990000908', '990204', 'ARMARIO J2', '9902', 300, 300)")
+        Using d As New Dialogos
+            Dim g = Forms.frm_pesq_gerenciamento_venda
+            g.Show()
+            g.txt_venda_inicial.Text = "990000907"
+            g.txt_venda_final.Text = "990000908"
+            g.btn_pesquisar.PerformClick()
+            Escolher(g.dbg_venda, 0, "990000908", "CellContentClick")
+            g.Button16.PerformClick()
+            Assert.Equal("Sim", Valor("select pedido_pago v from venda_a where id_venda = '990000908'"))
+            Assert.Equal("Nao", Valor("select pedido_pago v from venda_a where id_venda = '990000907'"))
+            Assert.Equal("992", Valor("select id_loja v from conta_corrente_fabrica where id_venda = '990000908'"))
+            g.Close()
         End Using
     End Sub
 
