@@ -143,6 +143,7 @@ Public Class frm_pesq_montagem_completo
                 End If
             Else
                 MsgBox("Registro não encontrado.", MsgBoxStyle.RetryCancel, "Erro na escolha.")
+                txt_montador.Text = ""
                 cmb_montador.Focus()
             End If
         End If
