@@ -62,6 +62,8 @@ Public Class frm_pesq_montagem
                 ' every name that sorts after it, such as "Paulo".
                 TB.Open("Select * from montagem where nome_cliente >= '" & Escapar_Sql(txt_pesquisa.Text) & "'", Conexao,
                         ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Else
+                Exit Sub
             End If
             ' RecordCount depends on the client-side cursor set above. The grid is cleared before
             ' loading, so an empty result leaves no rows on screen.
