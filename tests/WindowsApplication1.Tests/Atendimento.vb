@@ -92,6 +92,26 @@ Public Class Atendimento
         Assert.Equal("ADMIN", Valor("select id_usuario v from historico_atendimento where comentario = 'LIGAR PARA MARCAR MEDICAO' and id_atendimento = '990299'"))
     End Sub
 
+    ''' <summary>The visits management screen: a user's open visit totalled; a search of hers that finds nothing shows zero, and a name that no user has clears the user.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Zera_Os_Totais_E_Esquece_O_Usuario_Desconhecido()
+        Conexao.Execute("insert into atendimento (id_atendimento, id_usuario, nome_cliente, status, data_emissao, perspectiva_investimento, id_empresa, tipo_contato) values ('990298', 'J2A', 'CLIENTE ATENDIDO J2', 'Aberto', curdate(), 1500, '992', 'ate')")
+        Using d As New Dialogos
+            Dim g = Forms.frm_pesq_gerenciamento_atendimento
+            g.Show()
+            Digitar(g.cmb_usuario, "ATENDENTE J2")
+            g.bt_pesquisar.PerformClick()
+            Assert.Equal("1500,00", g.txt_perspectiva_investimento.Text)
+            g.cmb_status.Text = "Perdido"
+            g.bt_pesquisar.PerformClick()
+            Assert.Equal("0,00", g.txt_perspectiva_investimento.Text)
+            Digitar(g.cmb_usuario, "ATENDENTE SEM CADASTRO J2")
+            Assert.Contains("Registro não encontrado.", d.Textos)
+            Assert.Equal("", g.txt_usuario.Text)
+            g.Close()
+        End Using
+    End Sub
+
     ''' <summary>A technical-assistance order from the menu: refused without a client, numbered from the menu company's counter and saved; found by the search tab, loaded, changed and deleted.</summary>
     <Fact>
     Public Sub Assistencia_Tecnica_Grava_Acha_Altera_E_Exclui()
