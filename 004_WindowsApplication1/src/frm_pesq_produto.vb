@@ -76,6 +76,7 @@ Public Class frm_pesq_produto
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -126,6 +127,7 @@ Public Class frm_pesq_produto
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
     End Sub
 
