@@ -226,4 +226,19 @@ Public Class CadastrosEstoque
         Conexao.Execute("delete from fornecedor where id_fornecedor = '909870'")
         f.Close()
     End Sub
+
+    ''' <summary>In the RMA search, a text typed before a filter is chosen asks for the filter instead of failing.</summary>
+    <Fact>
+    Public Sub Rma_Pesquisa_Sem_Filtro_Pede_O_Filtro()
+        Menu()
+        Dim p = Forms.frm_pesq_rma
+        Using d As New Dialogos
+            p.Show()
+            p.txt_pesquisa.Text = "SNJ1"
+            Sair(p.txt_pesquisa)
+            Assert.Contains("Escolha uma opção para consulta.", d.Textos)
+        End Using
+        Assert.Equal(0, p.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Count(Function(l) Not l.IsNewRow))
+        p.Close()
+    End Sub
 End Class

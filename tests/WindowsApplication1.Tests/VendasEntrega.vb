@@ -111,6 +111,19 @@ Public Class VendasEntrega
         Assert.Equal(#3/5/2031#, Valor("select programacao_entrega_real v from acompanhamento where id_venda = '990000903'"))
     End Sub
 
+    ''' <summary>Typed again, the delivery receipt shows in green the items already marked delivered, and the others as before.</summary>
+    <Fact>
+    Public Sub Recibo_De_Entrega_Mostra_Em_Verde_Os_Itens_Ja_Entregues()
+        Conexao.Execute("update venda_b set mercadoria_entregue = 'S' where descricao_produto = 'MESA J2' and id_cliente = '990203'")
+        Forms.frm_menu.Show()
+        Forms.frm_menu.ReciboDeEntregaDeMercadoriaToolStripMenuItem.PerformClick()
+        Dim r = Forms.frm_rel_recibo_entrega
+        Digitar(r.txt_id_venda, "990000903")
+        Dim cor = Function(d As String) r.dbg_produtos.Rows.Cast(Of DataGridViewRow).First(Function(l) d.Equals(l.Cells("descricao").Value)).DefaultCellStyle.ForeColor
+        Assert.Equal({Drawing.Color.Green, Drawing.Color.Empty}, {cor("MESA J2"), cor("COZINHA J2")})
+        Forms.frm_menu.Close()
+    End Sub
+
     ''' <summary>The after-sale survey: refused without a sale; a finished sale found by its search, answered and numbered, the sale marked surveyed; typed again it comes back and is changed.</summary>
     <Fact>
     Public Sub Pos_Venda_Grava_Acha_E_Altera()
