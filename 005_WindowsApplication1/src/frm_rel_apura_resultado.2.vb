@@ -265,6 +265,8 @@ Partial Public Class frm_rel_apura_resultado
                     txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
                     txt_fornecedor.Text = TB.Fields("razao_social").Value
                     txt_valor.Text = TB.Fields("valor_total_nota").Value
+                Else
+                    txt_id_fornecedor.Text = ""
                 End If
                 TB.Close()
             Else
@@ -284,7 +286,7 @@ Partial Public Class frm_rel_apura_resultado
                 TB.CursorLocation = adUseClient
                 ' Items are matched by invoice number and supplier. The supplier id comes from
                 ' txt_id_fornecedor, which the header lookup above must fill first. If no header
-                ' was found, the box keeps whatever supplier it held before.
+                ' was found, the box is emptied and no items match.
                 TB.Open(Criar_Comando("Select * from nf_compra_b where numero_nf = ? and id_fornecedor=?", cmb_n_nfe.Text, txt_id_fornecedor.Text), , adOpenDynamic, adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
