@@ -32,7 +32,7 @@ Public Class frm_rel_atendimento_medicao
     ''' </summary>
     Private Sub frm_rel_atendimento_medicao_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F4 Then
-            Rotina_Gerar()
+            bt_gerar_Click(bt_gerar, EventArgs.Empty)
         ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
