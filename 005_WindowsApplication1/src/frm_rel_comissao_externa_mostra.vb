@@ -6,7 +6,7 @@ Public Class frm_rel_comissao_externa_mostra
         rpt_comissao_externa1.RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & Format(frm_rel_comissoes_externas.dt_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
             " and {venda_a1.data_venda} <= date(" & Format(frm_rel_comissoes_externas.dt_final.Value, "yyyy,MM,dd").ToString & ")" & _
             " and {venda_a1.id_arquiteto} " & IIf(frm_rel_comissoes_externas.txt_id_externo.Text = "", ">=", "=") & " '" & Replace(frm_rel_comissoes_externas.txt_id_externo.Text, "'", "''") & "' " & _
-            " and {venda_a1.orc_val} <= '" & "ven" & "'"
+            " and {venda_a1.orc_val} = '" & "ven" & "'"
         vPesquisa0 = "ven"
         vPesquisa1 = frm_rel_comissoes_externas.cmb_externo.Text
         relatorio.ReportSource = rpt_comissao_externa1
