@@ -66,11 +66,19 @@ Public Class frm_rel_ordem_servico
         End If
 
         If cmb_cliente_inicial.Text = "" Then
-            cmb_cliente_inicial.Text = "A"
+            If cmb_cliente_inicial.Items.Count > 0 Then
+                cmb_cliente_inicial.Text = cmb_cliente_inicial.Items(0).ToString()
+            Else
+                cmb_cliente_inicial.Text = "A"
+            End If
         End If
 
         If cmb_cliente_final.Text = "" Then
-            cmb_cliente_final.Text = "ZZ"
+            If cmb_cliente_final.Items.Count > 0 Then
+                cmb_cliente_final.Text = cmb_cliente_final.Items(cmb_cliente_final.Items.Count - 1).ToString()
+            Else
+                cmb_cliente_final.Text = "ZZ"
+            End If
         End If
 
         If TXT_EMPRESA_INICIAL.Text = "" Then
