@@ -60,11 +60,19 @@ Public Class frm_rel_ordem_servico
             txt_venda_final.Text = "999999999"
         End If
         If cmb_cliente_inicial.Text = "" Then
-            ' Blank customer bounds become "A" to "Z".
-            cmb_cliente_inicial.Text = "A"
+            ' Blank customer bounds become the first and last loaded client.
+            If cmb_cliente_inicial.Items.Count > 0 Then
+                cmb_cliente_inicial.Text = cmb_cliente_inicial.Items(0).ToString()
+            Else
+                cmb_cliente_inicial.Text = "A"
+            End If
         End If
         If cmb_cliente_final.Text = "" Then
-            cmb_cliente_final.Text = "Z"
+            If cmb_cliente_final.Items.Count > 0 Then
+                cmb_cliente_final.Text = cmb_cliente_final.Items(cmb_cliente_final.Items.Count - 1).ToString()
+            Else
+                cmb_cliente_final.Text = "Z"
+            End If
         End If
         If cmb_status.Text = "" Then
             cmb_status.Text = "Todos"
