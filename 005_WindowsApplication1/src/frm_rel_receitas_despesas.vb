@@ -55,6 +55,7 @@ Public Class frm_rel_receitas_despesas
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Historico_Conta()
         TB = New ADODB.Recordset
