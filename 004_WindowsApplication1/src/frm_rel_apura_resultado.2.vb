@@ -242,6 +242,8 @@ Partial Public Class frm_rel_apura_resultado
                     txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
                     txt_fornecedor.Text = TB.Fields("razao_social").Value
                     txt_valor.Text = TB.Fields("valor_total_nota").Value
+                Else
+                    txt_id_fornecedor.Text = ""
                 End If
                 TB.Close()
             Else
@@ -258,7 +260,7 @@ Partial Public Class frm_rel_apura_resultado
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' Items are matched on invoice number plus supplier, using txt_id_fornecedor set
                 ' by the header lookup. This query must therefore stay after it; if the header was
-                ' not found, the box keeps its earlier supplier.
+                ' not found, the box is emptied and no items match.
                 TB.Open("Select * from nf_compra_b where numero_nf = '" & Sql_Texto(cmb_n_nfe.Text) & "' and id_fornecedor='" & Sql_Texto(txt_id_fornecedor.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
