@@ -146,6 +146,44 @@ Public Class Relatorios
         Assert.Equal(1, TB.RecordCount)
     End Sub
 
+    ''' <summary>Titles due before the start date count once in the previous totals, whatever the number of days, and titles due inside the range not at all.</summary>
+    <Fact>
+    Public Sub Fluxo_De_Caixa_Conta_Os_Titulos_Anteriores_Uma_Vez()
+        Conexao.Execute("delete from ct_rec where id_empresa = 'T8F'")
+        Conexao.Execute("delete from ct_pag where id_empresa = 'T8F'")
+        Conexao.Execute("insert into ct_rec (id_titulo, id_parcela, id_empresa, status, data_vencimento, valor_total) values ('T8F', '001', 'T8F', 'Aberto', '2031-06-30', 100), ('T8F', '002', 'T8F', 'Aberto', '2031-07-02', 10)")
+        Conexao.Execute("insert into ct_pag (id_titulo, id_parcela, id_empresa, status, data_vencimento, valor_total) values ('T8F', '001', 'T8F', 'Aberto', '2031-06-29', 40), ('T8F', '002', 'T8F', 'Aberto', '2031-07-03', 5)")
+        Dim f = Forms.frm_rel_fluxo_caixa
+        f.Show()
+        f.dt_data_inicial.Value = #7/1/2031#
+        f.dt_data_final.Value = #7/3/2031#
+        f.chk_contas_receber.Checked = True
+        f.chk_contas_pagar.Checked = True
+        f.TXT_EMPRESA_INICIAL.Text = "T8F"
+        f.TXT_EMPRESA_FINAL.Text = "T8F"
+        f.Button1.PerformClick()
+        Dim anteriores As String = f.txt_total_receber_anterior.Text & "/" & f.txt_total_pagar_anterior.Text
+        f.Close()
+        Conexao.Execute("delete from ct_rec where id_empresa = 'T8F'")
+        Conexao.Execute("delete from ct_pag where id_empresa = 'T8F'")
+        Assert.Equal("100,00/40,00", anteriores)
+    End Sub
+
+    ''' <summary>With the client range left blank, the service-order report runs from the first to the last client, also ones outside "A" to "ZZ".</summary>
+    <Fact>
+    Public Sub Ordem_De_Servico_Com_Os_Clientes_Em_Branco_Cobre_Todos()
+        Conexao.Execute("delete from cliente where id_cliente in ('998801', '998802')")
+        Conexao.Execute("insert into cliente (id_cliente, razao_social) values ('998801', '3T8 CLIENTE'), ('998802', 'ZZZ T8 CLIENTE')")
+        Dim primeiro As String = Ler("razao_social", "cliente order by razao_social limit 1")
+        Dim ultimo As String = Ler("razao_social", "cliente order by razao_social desc limit 1")
+        Forms.frm_menu.Show()
+        Dim f = Forms.frm_rel_ordem_servico
+        f.Show()
+        f.bt_gerar.PerformClick()
+        Conexao.Execute("delete from cliente where id_cliente in ('998801', '998802')")
+        Assert.Contains("{ordem_servico1.razao_social} >= '" & primeiro & "' and {ordem_servico1.razao_social} <= '" & ultimo & "'", Visor(Forms.frm_rel_ordem_servico_mostra))
+    End Sub
+
     <Fact>
     Public Sub Botao_Carne_Da_Venda_Abre_O_Relatorio_Da_Venda()
         Dim f = Forms.frm_cad_vendas
