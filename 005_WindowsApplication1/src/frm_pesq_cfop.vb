@@ -56,7 +56,9 @@ Public Class frm_pesq_cfop
     End Sub
 
     Private Sub dbg_cfop_CellMouseDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_cfop.CellMouseDoubleClick
-        If dbg_cfop.CurrentRow Is Nothing Then Exit Sub
+        ' A blank code, as on the new-entry row or the blank row Mono commits from it once its
+        ' editor has been opened, hands nothing back.
+        If dbg_cfop.CurrentRow Is Nothing OrElse CStr(dbg_cfop(0, dbg_cfop.CurrentRow.Index).Value) = "" Then Exit Sub
 
         ' Column 0 holds id_cfop, the code handed to frm_cad_cfop.
         vPesquisa0 = dbg_cfop(0, dbg_cfop.CurrentRow.Index).Value
