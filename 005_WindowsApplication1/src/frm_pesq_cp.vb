@@ -73,7 +73,9 @@ Public Class frm_pesq_cp
         TB.Close()
     End Sub
     Private Sub dbg_cp_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_cp.CellMouseDoubleClick
-        If e.RowIndex < 0 Then Exit Sub
+        ' A blank code, as on the new-entry row or the blank row Mono commits from it once its
+        ' editor has been opened, hands nothing back.
+        If e.RowIndex < 0 OrElse CStr(dbg_cp.Item(0, e.RowIndex).Value) = "" Then Exit Sub
         vPesquisa0 = CStr(dbg_cp.Item(0, e.RowIndex).Value)
 
         My.Forms.frm_cad_cp.txt_codigo.Text = vPesquisa0
