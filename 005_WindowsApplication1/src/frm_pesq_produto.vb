@@ -129,8 +129,10 @@ Public Class frm_pesq_produto
     End Sub
 
     Private Sub dbg_produto_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_produto.CellMouseDoubleClick
-        ' Column 0 holds id_produto.
-        vPesquisa0 = dbg_produto.Item(0, dbg_produto.CurrentRow.Index).Value
+        ' Column 0 holds id_produto. A header or a blank code, as on the new-entry row or the
+        ' blank row Mono commits from it once its editor has been opened, hands nothing back.
+        If e.RowIndex < 0 OrElse CStr(dbg_produto.Item(0, e.RowIndex).Value) = "" Then Exit Sub
+        vPesquisa0 = dbg_produto.Item(0, e.RowIndex).Value
         frm_cad_produto.txt_codigo.Text = vPesquisa0
         frm_cad_produto.txt_codigo.Focus()
         Me.Close()
