@@ -133,8 +133,10 @@ Public Class frm_pesq_produto
 
     Private Sub dbg_produto_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_produto.CellMouseDoubleClick
         ' Column 0 holds id_produto, so this is the product code handed back to the registration
-        ' screen.
-        vPesquisa0 = dbg_produto.Item(0, dbg_produto.CurrentRow.Index).Value
+        ' screen. A header or a blank code, as on the new-entry row or the blank row Mono commits
+        ' from it once its editor has been opened, hands nothing back.
+        If e.RowIndex < 0 OrElse CStr(dbg_produto.Item(0, e.RowIndex).Value) = "" Then Exit Sub
+        vPesquisa0 = dbg_produto.Item(0, e.RowIndex).Value
         frm_cad_produto.txt_codigo.Text = vPesquisa0
         frm_cad_produto.txt_codigo.Focus()
         Me.Close()
