@@ -141,7 +141,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             dbg_venda_vendedor.Rows.Clear()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open(Criar_Comando_Consulta("Select * from venda_a where id_usuario = ? and data_venda >= ? and data_venda <= ?", {lbl_usuario_pesq.Text, Format(dt_data_inicial.Value, "yyyy/MM/dd"), Format(dt_data_final.Value, "yyyy/MM/dd")}), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open(Criar_Comando_Consulta("Select * from venda_a where orc_val = 'ven' and id_usuario = ? and data_venda >= ? and data_venda <= ?", {lbl_usuario_pesq.Text, Format(dt_data_inicial.Value, "yyyy/MM/dd"), Format(dt_data_final.Value, "yyyy/MM/dd")}), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 While TB.EOF = False
