@@ -208,9 +208,11 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
     ''' <summary>
     ''' Click is raised after the CheckBox has toggled, so Checked already holds the new state here.
-    ''' The list is cleared before reloading so names are not appended twice.
+    ''' The list is cleared before reloading so names are not appended twice, and the code, so a
+    ''' code from the other list is never searched with the new type.
     ''' </summary>
     Private Sub chk_arquiteto_Click(sender As Object, e As EventArgs) Handles chk_arquiteto.Click
+        txt_cliente_credito.Text = ""
         If chk_arquiteto.Checked = False Then
             cmb_cliente_credito.Items.Clear()
             Carregar_Cliente_Credito()
