@@ -123,7 +123,7 @@ Public Class frm_pesq_transp
 
     Private Sub dbg_transp_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dbg_transp.CellMouseDoubleClick
 
-        If e.RowIndex < 0 OrElse dbg_transp.Rows(e.RowIndex).IsNewRow Then Exit Sub
+        If e.RowIndex < 0 OrElse CStr(dbg_transp.Item(0, e.RowIndex).Value) = "" Then Exit Sub
         ' The code comes from column 0 of the clicked row, whichever cell was clicked.
         vPesquisa0 = dbg_transp.Item(0, e.RowIndex).Value
 
