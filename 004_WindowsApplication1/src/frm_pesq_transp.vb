@@ -141,7 +141,7 @@ Public Class frm_pesq_transp
 
     Private Sub dbg_transp_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg_transp.CellMouseDoubleClick
 
-        If e.RowIndex < 0 OrElse dbg_transp.Rows(e.RowIndex).IsNewRow Then Exit Sub
+        If e.RowIndex < 0 OrElse CStr(dbg_transp.Item(0, e.RowIndex).Value) = "" Then Exit Sub
 
         ' Column 0 holds the carrier code.
         vPesquisa0 = CStr(dbg_transp.Item(0, e.RowIndex).Value)
