@@ -37,17 +37,18 @@ Public Class frm_pesq_cad_condominio
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            Do While Not TB.EOF
-                ' Each matching condominium's code is used for its own row, so the box ends with
-                ' the code of the last row.
-                txt_id_condominio.Text = TB.Fields!ind_codigo.Value
+            ' Only the first matching condominium's code is kept in the box, even if several rows
+            ' share the name.
+            txt_id_condominio.Text = TB.Fields!ind_codigo.Value
 
-                ' The sale count is taken for that code and written on its description row.
+            Do While Not TB.EOF
+                ' The sale count is taken for each row's own code and written on its description
+                ' row.
                 vContador = 0
 
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TBPesq.Open("Select * from venda_a where id_condominio = '" & Replace(Replace(txt_id_condominio.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+                TBPesq.Open("Select * from venda_a where id_condominio = '" & Replace(Replace(TB.Fields!ind_codigo.Value, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
 
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
