@@ -100,14 +100,14 @@ Module mAssinarXML
             docXMLAssinado.PreserveWhitespace = False
             docXMLAssinado = docXML
 
-            Dim DiretorioDosa3 As String = System.IO.Path.GetDirectoryName(NomeArquivo)
+            Dim DiretorioArquivo As String = System.IO.Path.GetDirectoryName(NomeArquivo)
             strRaizNome = System.IO.Path.GetFileNameWithoutExtension(NomeArquivo)
-            System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\assinado")
-            System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\Gerados")
+            System.IO.Directory.CreateDirectory(DiretorioArquivo & "\assinado")
+            System.IO.Directory.CreateDirectory(DiretorioArquivo & "\Gerados")
 
             ' The doubled separator collapses, so this names the assinado folder created above.
-            Dim strCaminhoSalvoAssinatura As String = DiretorioDosa3 & "\assinado\\" & strRaizNome & "-assinado.xml"
-            Dim strCaminhoSalvoGerado As String = DiretorioDosa3 & "\Gerados\\" & strRaizNome & ".xml"
+            Dim strCaminhoSalvoAssinatura As String = DiretorioArquivo & "\assinado\\" & strRaizNome & "-assinado.xml"
+            Dim strCaminhoSalvoGerado As String = DiretorioArquivo & "\Gerados\\" & strRaizNome & ".xml"
 
             ' FileMode.OpenOrCreate does not truncate, so without this delete a shorter output
             ' would keep the tail of an older file.
@@ -197,12 +197,12 @@ Module mAssinarXML
         docXMLAssinado.PreserveWhitespace = False
         docXMLAssinado = docXML
 
-        Dim DiretorioDosa3 As String = System.IO.Path.GetDirectoryName(NomeArquivo)
+        Dim DiretorioArquivo As String = System.IO.Path.GetDirectoryName(NomeArquivo)
         Dim raiz_nome As String
         raiz_nome = System.IO.Path.GetFileNameWithoutExtension(NomeArquivo)
-        System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\Assinado")
+        System.IO.Directory.CreateDirectory(DiretorioArquivo & "\Assinado")
 
-        Dim StrCaminhoSalvo As String = DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml"
+        Dim StrCaminhoSalvo As String = DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml"
 
         ' Save overwrites an existing file and writes in the encoding named by the XML
         ' declaration, UTF-8 when there is none.
@@ -263,28 +263,28 @@ Module mAssinarXML
                 Dim xmlDigitalSignature As XmlElement = signedXml.GetXml()
                 doc.DocumentElement.AppendChild(doc.ImportNode(xmlDigitalSignature, True))
 
-                Dim DiretorioDosa3 As String = System.IO.Path.GetDirectoryName(ArqXMLAssinar)
+                Dim DiretorioArquivo As String = System.IO.Path.GetDirectoryName(ArqXMLAssinar)
                 Dim raiz_nome As String
                 raiz_nome = System.IO.Path.GetFileNameWithoutExtension(ArqXMLAssinar)
-                System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\Assinado")
-                If System.IO.File.Exists(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml") Then System.IO.File.Delete(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml")
+                System.IO.Directory.CreateDirectory(DiretorioArquivo & "\Assinado")
+                If System.IO.File.Exists(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml") Then System.IO.File.Delete(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml")
 
 
                 ' This StreamWriter constructor writes UTF-8 without a byte order mark.
-                Dim SW_2 As StreamWriter = New StreamWriter(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml")
+                Dim SW_2 As StreamWriter = New StreamWriter(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml")
 
                 SW_2.Write(doc.OuterXml)
                 SW_2.Close()
                 SW_2.Dispose()
 
 
-                If System.IO.File.Exists(DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml") Then System.IO.File.Delete(DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml")
+                If System.IO.File.Exists(DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml") Then System.IO.File.Delete(DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml")
 
                 ' File.Move needs the target folder to exist.
-                System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\\gerados\\")
+                System.IO.Directory.CreateDirectory(DiretorioArquivo & "\\gerados\\")
                 ' The input is moved away, so a second call with the same path fails and
                 ' returns False.
-                System.IO.File.Move(ArqXMLAssinar, DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml")
+                System.IO.File.Move(ArqXMLAssinar, DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml")
 
                 AssinarDocumento_XML = True
             End If
@@ -338,24 +338,24 @@ Module mAssinarXML
             Dim xmlDigitalSignature As XmlElement = signedXml.GetXml()
             doc.DocumentElement.AppendChild(doc.ImportNode(xmlDigitalSignature, True))
 
-            Dim DiretorioDosa3 As String = System.IO.Path.GetDirectoryName(ArqXMLAssinar)
+            Dim DiretorioArquivo As String = System.IO.Path.GetDirectoryName(ArqXMLAssinar)
             Dim raiz_nome As String
             raiz_nome = System.IO.Path.GetFileNameWithoutExtension(ArqXMLAssinar)
-            System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\Assinado")
-            If System.IO.File.Exists(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml") Then System.IO.File.Delete(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml")
+            System.IO.Directory.CreateDirectory(DiretorioArquivo & "\Assinado")
+            If System.IO.File.Exists(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml") Then System.IO.File.Delete(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml")
 
 
-            Dim SW_2 As StreamWriter = New StreamWriter(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml")
+            Dim SW_2 As StreamWriter = New StreamWriter(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml")
 
             SW_2.Write(doc.OuterXml)
             SW_2.Close()
             SW_2.Dispose()
 
 
-            If System.IO.File.Exists(DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml") Then System.IO.File.Delete(DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml")
+            If System.IO.File.Exists(DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml") Then System.IO.File.Delete(DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml")
 
-            System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\\gerados\\")
-            System.IO.File.Move(ArqXMLAssinar, DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml")
+            System.IO.Directory.CreateDirectory(DiretorioArquivo & "\\gerados\\")
+            System.IO.File.Move(ArqXMLAssinar, DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml")
 
             AssinarDocumento_XML_old = True
 
@@ -429,22 +429,22 @@ Module mAssinarXML
                     doc.DocumentElement.AppendChild(doc.ImportNode(xmlDigitalSignature, True))
 
 
-                    Dim DiretorioDosa3 As String = System.IO.Path.GetDirectoryName(ArqXMLAssinar)
+                    Dim DiretorioArquivo As String = System.IO.Path.GetDirectoryName(ArqXMLAssinar)
                     Dim raiz_nome As String
                     raiz_nome = System.IO.Path.GetFileNameWithoutExtension(ArqXMLAssinar)
-                    System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\Assinado")
-                    If System.IO.File.Exists(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml") Then System.IO.File.Delete(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml")
+                    System.IO.Directory.CreateDirectory(DiretorioArquivo & "\Assinado")
+                    If System.IO.File.Exists(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml") Then System.IO.File.Delete(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml")
 
 
-                    Dim SW_2 As StreamWriter = New StreamWriter(DiretorioDosa3 & "\assinado\\" & raiz_nome & "-assinado.xml")
+                    Dim SW_2 As StreamWriter = New StreamWriter(DiretorioArquivo & "\assinado\\" & raiz_nome & "-assinado.xml")
 
                     SW_2.Write(doc.OuterXml)
                     SW_2.Close()
                     SW_2.Dispose()
-                    If System.IO.File.Exists(DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml") Then System.IO.File.Delete(DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml")
+                    If System.IO.File.Exists(DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml") Then System.IO.File.Delete(DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml")
 
-                    System.IO.Directory.CreateDirectory(DiretorioDosa3 & "\\gerados\\")
-                    System.IO.File.Move(ArqXMLAssinar, DiretorioDosa3 & "\\gerados\\" & raiz_nome & ".xml")
+                    System.IO.Directory.CreateDirectory(DiretorioArquivo & "\\gerados\\")
+                    System.IO.File.Move(ArqXMLAssinar, DiretorioArquivo & "\\gerados\\" & raiz_nome & ".xml")
                     AssinarDocumentoXML = True
                 End If
             End If
