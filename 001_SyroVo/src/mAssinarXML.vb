@@ -115,11 +115,11 @@ Module mAssinarXML
             Dim oFileStreamAssinatura As FileStream = New FileStream(strCaminhoSalvoAssinatura, FileMode.OpenOrCreate)
 
 
-            Dim strOuterXml_OBsolet As New StreamWriter(oFileStreamAssinatura, New UTF8Encoding(False))
+            Dim oStreamWriterAssinatura As New StreamWriter(oFileStreamAssinatura, New UTF8Encoding(False))
 
             ' WriteLine adds a line break after the root element, outside the signed content.
-            strOuterXml_OBsolet.WriteLine(docXMLAssinado.OuterXml)
-            strOuterXml_OBsolet.Close()
+            oStreamWriterAssinatura.WriteLine(docXMLAssinado.OuterXml)
+            oStreamWriterAssinatura.Close()
 
             ' File.Move throws when the target exists, hence the delete first.
             If System.IO.File.Exists(strCaminhoSalvoGerado) Then System.IO.File.Delete(strCaminhoSalvoGerado)
