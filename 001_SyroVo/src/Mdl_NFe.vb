@@ -64,7 +64,7 @@ Module Mdl_NFe
 
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -284,7 +284,7 @@ Module Mdl_NFe
             Return pathNFeT
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
             ' Callers get the batch path on success and this fixed text, after a message box, on
             ' failure.
             Return "Falha ao gerar Lote"
@@ -436,7 +436,7 @@ Module Mdl_NFe
             Return vretConsReciNFe.cStat1 & "#" & vretConsReciNFe.xMotivo1 & "#" & vretConsReciNFe.nRec1
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -501,7 +501,7 @@ Module Mdl_NFe
                       & vretConsReciNFe.chNFe & "#" & vretConsReciNFe.nRec1 & "#" & vretConsReciNFe.dhRecbto & "#" & vretConsReciNFe.nProt & "#" & vretConsReciNFe.xMotivo
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
 
         End Try
 
@@ -575,7 +575,7 @@ Module Mdl_NFe
 
             Return vretConsReciNFe.cStat1 & "#" & vretConsReciNFe.xMotivo1 & "#" & vretConsReciNFe.dhRecbto & "#" & vretConsReciNFe.nProt
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -685,7 +685,7 @@ Module Mdl_NFe
 
                     Else
                         Erro = "Arquivo assinado não localizado." & pathNFE
-                        MsgBox(Erro.ToString, MsgBoxStyle.Critical, "NF-e")
+                        MsgBox(Erro, MsgBoxStyle.Critical, "NF-e")
                     End If
 
                 Else
@@ -694,8 +694,8 @@ Module Mdl_NFe
 
             Catch ex As Exception
                 salvIUx.Close()
-                MsgBox(ex.Message.ToString)
-                Erro = ex.Message.ToString
+                MsgBox(ex.Message)
+                Erro = ex.Message
             End Try
 
         End If
@@ -739,7 +739,7 @@ Module Mdl_NFe
 
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -758,7 +758,7 @@ Module Mdl_NFe
             Return NfeprotocolarCCe(PatchXML, PatchProt)
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -836,7 +836,7 @@ Module Mdl_NFe
                 "#" & vretConsReciNFe.nProt & "#" & vretConsReciNFe.dhRecbto & "#" & vretConsReciNFe.chNFe
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -1059,7 +1059,7 @@ Module Mdl_NFe
                 vretConsReciNFe.cStat & "#" & vretConsReciNFe.xMotivo & "#" & vretConsReciNFe.nProt & "#" & vretConsReciNFe.dhRecbto
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -1152,7 +1152,7 @@ Module Mdl_NFe
                 vretConsReciNFe.cStat & "#" & vretConsReciNFe.xMotivo & "#" & vretConsReciNFe.nProt & "#" & vretConsReciNFe.dhRecbto
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -1243,7 +1243,7 @@ Module Mdl_NFe
                 vretConsReciNFe.cStat & "#" & vretConsReciNFe.xMotivo & "#" & vretConsReciNFe.nProt & "#" & vretConsReciNFe.dhRecbto
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
 
     End Function
@@ -1328,7 +1328,7 @@ Module Mdl_NFe
             Return pathNFeT
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
             Return "Falha ao gerar Lote"
 
 
@@ -1399,7 +1399,7 @@ Module Mdl_NFe
             Return pathNFeT
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
             Return "Falha ao gerar Lote"
 
 

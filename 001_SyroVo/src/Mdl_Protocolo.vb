@@ -77,7 +77,7 @@ Module Mdl_Protocolo
       r.Close()
       Return nomeArquivo
     Catch e As Exception
-      Return e.Message.ToString()
+      Return e.Message
 
 
 
@@ -350,7 +350,7 @@ Module Mdl_Protocolo
       r.Close()
       Return nomeArquivo
     Catch e As Exception
-      Return e.Message.ToString()
+      Return e.Message
     End Try
   End Function
 

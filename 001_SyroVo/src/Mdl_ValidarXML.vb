@@ -43,7 +43,7 @@ Module Mdl_ValidarXML
             ' False if the handler saw any event, whether a warning or an error.
             Return resultado
         Catch ex As Exception
-            MsgBox(ex.Message.ToString())
+            MsgBox(ex.Message)
             Return False
         End Try
 
