@@ -846,7 +846,6 @@ Module Mdl_NFe
         Dim objCertificado As X509Certificate2
         Dim store As X509Store
         Dim Relacao As X509Certificate2Collection
-        Dim Retorno As String
         Try
 
             objCertificado = New X509Certificate2()
@@ -859,11 +858,9 @@ Module Mdl_NFe
             If Relacao.Count > 0 Then
                 ' The result is "dns|serial|notBefore|notAfter|" with a trailing "|" and dates in
                 ' the current culture. Nothing means the user cancelled or an error occurred.
-                Retorno = Relacao.Item(0).GetNameInfo(X509NameType.DnsName, False).ToString & _
+                Return Relacao.Item(0).GetNameInfo(X509NameType.DnsName, False).ToString & _
                     "|" & Relacao.Item(0).SerialNumber.ToString & "|" & Relacao.Item(0).NotBefore.ToString & "|" & _
                      Relacao.Item(0).NotAfter.ToString & "|"
-
-                Return Retorno
             Else
                 Return Nothing
             End If
@@ -887,7 +884,6 @@ Module Mdl_NFe
         Dim certCollection As New X509Certificate2Collection
         Dim certCollection1 As New X509Certificate2Collection
         Dim certCollection2 As New X509Certificate2Collection
-        Dim Retorno As String
 
         Try
             objCertificado = New X509Certificate2()
@@ -906,11 +902,9 @@ Module Mdl_NFe
 
             objCertificado = certCollection1.Item(0)
 
-            Retorno = objCertificado.GetNameInfo(X509NameType.DnsName, False).ToString & _
+            Return objCertificado.GetNameInfo(X509NameType.DnsName, False).ToString & _
                     "|" & objCertificado.SerialNumber.ToString & "|" & objCertificado.NotBefore.ToString & "|" & _
                      objCertificado.NotAfter.ToString & "|"
-
-            Return Retorno
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -928,7 +922,6 @@ Module Mdl_NFe
         Dim certCollection As New X509Certificate2Collection
         Dim certCollection1 As New X509Certificate2Collection
         Dim certCollection2 As New X509Certificate2Collection
-        Dim Retorno As String
 
         Try
             objCertificado = New X509Certificate2()
@@ -946,11 +939,9 @@ Module Mdl_NFe
 
             objCertificado = certCollection1.Item(0)
 
-            Retorno = objCertificado.GetNameInfo(X509NameType.DnsName, False).ToString & _
+            Return objCertificado.GetNameInfo(X509NameType.DnsName, False).ToString & _
                     "|" & objCertificado.SerialNumber.ToString & "|" & objCertificado.NotBefore.ToString & "|" & _
                      objCertificado.NotAfter.ToString & "|"
-
-            Return Retorno
 
         Catch ex As Exception
             MsgBox(ex.Message)

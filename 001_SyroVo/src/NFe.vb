@@ -130,11 +130,8 @@ Public Class NFe : Implements IClasseNet
     Public Function VersaoFrameWork() As String Implements IClasseNet.VersaoFrameWork
         ' Environment.Version is the runtime version, not the Framework release. Every 4.x
         ' Framework, 4.5 included, reports 4.0.x here.
-        Dim s As String
-
         ' Get the current version.
-        s = System.Environment.Version.ToString()
-        Return s
+        Return System.Environment.Version.ToString()
     End Function
 
     Public Function ExisteConexaoInternet(url As String) As Boolean Implements IClasseNet.ExisteConexaoInternet
