@@ -91,8 +91,7 @@ namespace nfec
                 , string.Format("{0:00000000}", codNum)
                 );
 
-            string result = chave + DigitoModulo11(chave).ToString();
-            return result;
+            return chave + DigitoModulo11(chave).ToString();
         }
 
         public void NFeDanfe(string pathXML, string pathPDF, int tipoImp, bool formSeguranca)

@@ -153,9 +153,7 @@ namespace nfec
                 NFec.Close();
             }
 
-            string _url = url;
-
-            return _url;
+            return url;
         }
     }
 }

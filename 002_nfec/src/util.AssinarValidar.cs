@@ -34,7 +34,6 @@ namespace nfec
 
             Int32 iRetorno = oAD.Assinar(xml, tagUri, ICPBRCertificadoDigital);
 
-            String retorno;
             if (iRetorno == 0)
             {
                 string volume = pathArquivo.Substring(0, pathArquivo.LastIndexOf("\\") + 1).Trim();
@@ -48,8 +47,7 @@ namespace nfec
                 File.Move(pathArquivo, volume + @"\BAK\" + filename + ".xml");
             }
 
-            retorno = oAD.mensagemResultado;
-            return retorno;
+            return oAD.mensagemResultado;
         }
         #endregion
 
@@ -71,8 +69,7 @@ namespace nfec
             while (v.Read());
             v.Close();
 
-            Boolean t = ret;
-            return t;
+            return ret;
         }
 
         private static void reader_ValidationEventHandler(object sender, ValidationEventArgs e)

@@ -94,8 +94,7 @@ namespace nfec {
             c = c + texto[nInd];
     }
     
-    string TirarAcentos = c;
-    return TirarAcentos;
+    return c;
 }
 	}
 }

@@ -253,8 +253,7 @@ namespace nfec
         {
             Regex rg = new Regex("<[/]*" + tag + @"[^<,>]*>(.*?)</" + tag + @"[^<,>]*>");
             Match mc = rg.Match(xml);
-            string ret = mc.Groups[1].Value.Trim();
-            return ret;
+            return mc.Groups[1].Value.Trim();
         }
     }
 }
