@@ -60,7 +60,7 @@ namespace nfec
                 Status = RetornaValorTag(XMLNfe, "cStat");
                 varMotivo = RetornaValorTag(XMLNfe, "xMotivo");
 
-                XMLNfe = Convert.ToString(Status + " - " + varMotivo).Trim();
+                XMLNfe = (Status + " - " + varMotivo).Trim();
                 XMLNfe = XMLNfe + (Protocolo == string.Empty ? "" : " Protocolo: " + Protocolo);
                 XMLNfe = (XMLNfe == string.Empty ? NodeRetorno.InnerText : XMLNfe);
 
@@ -103,7 +103,7 @@ namespace nfec
 
                 string Protocolo = RetornaValorTag(RetNotaXml, "nProt");
                 RegAcess.Close();
-                string Motivo = Convert.ToString(RetornaValorTag(RetNotaXml, "cStat") + " - " + RetornaValorTag(RetNotaXml, "xMotivo")).Trim();
+                string Motivo = (RetornaValorTag(RetNotaXml, "cStat") + " - " + RetornaValorTag(RetNotaXml, "xMotivo")).Trim();
                 Motivo = Motivo + (Protocolo == string.Empty ? "" : " Protocolo: " + Protocolo);
 
                 return Motivo;

@@ -33,7 +33,7 @@ namespace nfec
                 //Mostra o arquivo Enviado
                 if (trace)
                 {
-                    DialogResult vendoXMLEnv = MessageBox.Show(xml.DocumentElement.InnerXml.ToString(), "Mensagem Enviada");
+                    DialogResult vendoXMLEnv = MessageBox.Show(xml.DocumentElement.InnerXml, "Mensagem Enviada");
                 }
 
                 // ---- chamada da funcao --------------
@@ -46,11 +46,11 @@ namespace nfec
                 string[] caminho = new string[8];
                 caminho[0] = (chaveReg.GetValue("VALOR_PATH_PLACEHOLDER").ToString() == string.Empty ? Application.StartupPath : chaveReg.GetValue("VALOR_PATH_PLACEHOLDER").ToString());
                 caminho[1] = @"\ArqRetorno_";
-                caminho[2] = RetornaValorTag(xml.DocumentElement.InnerXml.ToString(), "tpAmb");
-                caminho[3] = RetornaValorTag(xml.DocumentElement.InnerXml.ToString(), "CNPJ");
-                caminho[4] = RetornaValorTag(xml.DocumentElement.InnerXml.ToString(), "serie");
-                caminho[5] = RetornaValorTag(xml.DocumentElement.InnerXml.ToString(), "nNFIni");
-                caminho[6] = RetornaValorTag(xml.DocumentElement.InnerXml.ToString(), "nNFFin");
+                caminho[2] = RetornaValorTag(xml.DocumentElement.InnerXml, "tpAmb");
+                caminho[3] = RetornaValorTag(xml.DocumentElement.InnerXml, "CNPJ");
+                caminho[4] = RetornaValorTag(xml.DocumentElement.InnerXml, "serie");
+                caminho[5] = RetornaValorTag(xml.DocumentElement.InnerXml, "nNFIni");
+                caminho[6] = RetornaValorTag(xml.DocumentElement.InnerXml, "nNFFin");
                 caminho[7] = ".xml";
                 //Gravar o XML
                 StreamWriter tw = new StreamWriter(String.Concat(caminho));
