@@ -12,10 +12,10 @@ namespace nfec
         {
             util util = new util();
             RegistryKey key = Registry.CurrentUser.OpenSubKey(@"SOFTWARE\nfecsharp", true);
-            string a = string.Empty;
+            string retorno = string.Empty;
             try
             {
-                a = util.AssinarXML(pathArquivo, key.GetValue("TipoAssinatura").ToString(), tagURI);
+                retorno = util.AssinarXML(pathArquivo, key.GetValue("TipoAssinatura").ToString(), tagURI);
             }
             catch (Exception exception)
             {
@@ -25,22 +25,22 @@ namespace nfec
             {
                 key.Close();
             }
-            return a;
+            return retorno;
         }
 
         public bool ValidarArquivoXML(string pathArquivo, string schema)
         {
             util util = new util();
             RegistryKey key = Registry.CurrentUser.OpenSubKey(@"SOFTWARE\nfecsharp", true);
-            bool flag = false;
+            bool valido = false;
             try
             {
-                string str = (key.GetValue("PathSchema").ToString() == string.Empty) ? Application.StartupPath : key.GetValue("PathSchema").ToString();
-                string str2 = str + @"\" + key.GetValue("OrgaoGerador").ToString() + schema;
-                flag = util.ValidarXML(pathArquivo, str2);
+                string pastaSchema = (key.GetValue("PathSchema").ToString() == string.Empty) ? Application.StartupPath : key.GetValue("PathSchema").ToString();
+                string arquivoSchema = pastaSchema + @"\" + key.GetValue("OrgaoGerador").ToString() + schema;
+                valido = util.ValidarXML(pathArquivo, arquivoSchema);
                 string pathErro = (key.GetValue("PathErro").ToString() == string.Empty) ? Application.StartupPath : key.GetValue("PathErro").ToString();
                 string path = pathErro + @"\ValidaArq.txt";
-                if (!flag)
+                if (!valido)
                 {
                     if (File.Exists(path))
                     {
@@ -68,7 +68,7 @@ namespace nfec
             {
                 key.Close();
             }
-            return flag;
+            return valido;
         }
     }
 }
