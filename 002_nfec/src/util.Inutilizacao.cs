@@ -77,9 +77,9 @@ namespace nfec
             else // WEBSERVICE ANTIGO
             {
                 //==============================================================================
-                nfec.sefazNfeInutilizacaoNF.NfeInutilizacao b = new nfec.sefazNfeInutilizacaoNF.NfeInutilizacao();
-                b.Url = hostWS;
-                b.ClientCertificates.Add(certificado.BuscaNroSerie(noSerieCert));
+                nfec.sefazNfeInutilizacaoNF.NfeInutilizacao ws = new nfec.sefazNfeInutilizacaoNF.NfeInutilizacao();
+                ws.Url = hostWS;
+                ws.ClientCertificates.Add(certificado.BuscaNroSerie(noSerieCert));
                 
                 //Prepara o arquivo para envio
                 String nfeCabecMsg = "<nfeCabecMsg xmlns=\"http://www.portalfiscal.inf.br/nfe/wsdl/NfeInutilizacao\"><cUF>35</cUF><versaoDados>1.07</versaoDados></nfeCabecMsg>";
@@ -98,13 +98,13 @@ namespace nfec
                 }
 
                 // ---- chamada da funcao --------------
-                String retorna = b.nfeInutilizacaoNF(nfeCabecMsg, conteudoarq);
+                String retorna = ws.nfeInutilizacaoNF(nfeCabecMsg, conteudoarq);
                 // -------------------------------------
                 if (trace)
                 {
                     DialogResult vendoXMLRec = MessageBox.Show(retorna, "MENSAGEM RECEBIDA");
                 }
-                b.Dispose();
+                ws.Dispose();
 
                 //Caminho
                 string[] caminho = new string[8];
