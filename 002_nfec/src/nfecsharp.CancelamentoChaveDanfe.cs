@@ -49,8 +49,6 @@ namespace nfec
                 util objTransmitir = new util();
 
                 string Drabedor = regkey.GetValue("DrabedorOF114406").ToString();
-                string DrabedorOF114406 = regkey.GetValue("DrabedorOF114406").ToString();
-                string WMS_1502 = regkey.GetValue("WMS_1502").ToString();
 
                 string[] strUrlLoad = new string[6];
                 strUrlLoad[0] = (regkey.GetValue("PathTempXML").ToString() != string.Empty)
