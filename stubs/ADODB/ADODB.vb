@@ -50,7 +50,7 @@ Public Class Connection
 
     Public ReadOnly Property State As Integer
         Get
-            Return If(Db IsNot Nothing AndAlso Db.State = ConnectionState.Open, 1, 0)
+            Return If(Db IsNot Nothing AndAlso Db.State = ConnectionState.Open, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
         End Get
     End Property
 
@@ -108,7 +108,7 @@ Public Class Command
     Public Property CommandType As Integer = CommandTypeEnum.adCmdText
     Public ReadOnly Property Parameters As New Parameters
 
-    Public Function CreateParameter(Optional Name As String = "", Optional Type As Integer = 0, Optional Direction As Integer = 1, Optional Size As Integer = 0, Optional Value As Object = Nothing) As Parameter
+    Public Function CreateParameter(Optional Name As String = "", Optional Type As Integer = 0, Optional Direction As Integer = ParameterDirectionEnum.adParamInput, Optional Size As Integer = 0, Optional Value As Object = Nothing) As Parameter
         Return New Parameter With {.Name = Name, .Type = Type, .Direction = Direction, .Size = Size, .Value = Value}
     End Function
 
@@ -171,7 +171,7 @@ Public Class Recordset
     End Property
 
     ''' <summary>Source is SQL text (run on ActiveConnection) or a Command (run on its own connection with its parameters).</summary>
-    Public Sub Open(Optional Source As Object = Nothing, Optional ActiveConnection As Object = Nothing, Optional CursorType As Integer = -1, Optional LockType As Integer = -1, Optional Options As Integer = -1)
+    Public Sub Open(Optional Source As Object = Nothing, Optional ActiveConnection As Object = Nothing, Optional CursorType As Integer = -1, Optional LockType As Integer = LockTypeEnum.adLockUnspecified, Optional Options As Integer = -1)
         Dim cmd As Command = TryCast(Source, Command)
         If cmd Is Nothing Then cmd = New Command With {.ActiveConnection = ActiveConnection, .CommandText = CStr(Source)}
         Table = New DataTable
@@ -196,7 +196,7 @@ Public Class Recordset
 
     Public ReadOnly Property State As Integer
         Get
-            Return If(Table Is Nothing, 0, 1)
+            Return If(Table Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
         End Get
     End Property
 
