@@ -120,9 +120,8 @@ Module Servidor
     End Function
 
     Sub Registrar(dados As XmlElement, ret As String)
-        Dim m As RegularExpressions.MatchCollection = RegularExpressions.Regex.Matches(ret, "<cStat>(\d+)</cStat>")
         Dim s As String = ""
-        For Each c As RegularExpressions.Match In m
+        For Each c As RegularExpressions.Match In RegularExpressions.Regex.Matches(ret, "<cStat>(\d+)</cStat>")
             s &= " " & c.Groups(1).Value
         Next
         Console.WriteLine(Now.ToString("HH:mm:ss") & " " & dados.LocalName & ":" & s)
