@@ -2,10 +2,6 @@ Imports ADODB
 Partial Public Class frm_pesq_gerenciamento_venda
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Every value is bound in order to a ? placeholder as Unicode text. Nothing or a null becomes
-    ''' "" through the &amp; "" concatenation.
-    ''' </summary>
     Private Sub cmb_filtro_LostFocus(sender As Object, e As System.EventArgs) Handles cmb_filtro.LostFocus
         cmb_fornecedor.Visible = False
         ' Each lookup combo is shown only while its matching filter is selected.
