@@ -37,17 +37,17 @@ Public Class frm_pesq_banco
             TB.MoveFirst()
             Do While TB.EOF = False
 
-                Dim addContindo As DataGridViewRow = New DataGridViewRow()
+                Dim linha As DataGridViewRow = New DataGridViewRow()
                 ' CreateCells gives one cell per grid column, so indices 0 to 3 follow the
                 ' designer column order.
-                addContindo.CreateCells(dbg_pesquisa)
+                linha.CreateCells(dbg_pesquisa)
 
-                addContindo.Cells(0).Value = TB.Fields("id_banco").Value
-                addContindo.Cells(1).Value = TB.Fields("descricao_banco").Value
-                addContindo.Cells(2).Value = TB.Fields("carencia").Value
-                addContindo.Cells(3).Value = TB.Fields("dias_cartorio").Value
+                linha.Cells(0).Value = TB.Fields("id_banco").Value
+                linha.Cells(1).Value = TB.Fields("descricao_banco").Value
+                linha.Cells(2).Value = TB.Fields("carencia").Value
+                linha.Cells(3).Value = TB.Fields("dias_cartorio").Value
 
-                dbg_pesquisa.Rows.Add(addContindo)
+                dbg_pesquisa.Rows.Add(linha)
                 TB.MoveNext()
 
             Loop

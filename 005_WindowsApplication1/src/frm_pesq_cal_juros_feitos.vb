@@ -9,7 +9,7 @@ Public Class frm_pesq_cal_juros_feitos
     ''' form must already be loaded.
     ''' </summary>
     Private Sub frm_pesq_cal_juros_feitos_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim x As DataGridViewRow
+        Dim linha As DataGridViewRow
 
         dbg_pesquisa.Rows.Clear()
 
@@ -25,22 +25,22 @@ Public Class frm_pesq_cal_juros_feitos
 
         If TB.RecordCount > 0 Then
             While Not TB.EOF
-                x = New DataGridViewRow
+                linha = New DataGridViewRow
 
-                x.CreateCells(dbg_pesquisa)
+                linha.CreateCells(dbg_pesquisa)
 
                 ' Cell indexes follow the designer column order: date, the four amounts,
                 ' instalment count, first due term, payment method.
-                x.Cells(0).Value = Format(TB.Fields("data_simulacao").Value, "yyyy/MM/dd")
-                x.Cells(1).Value = Format(TB.Fields("valor_promob").Value, "Currency")
-                x.Cells(2).Value = Format(TB.Fields("valor_entrada").Value, "Currency")
-                x.Cells(3).Value = Format(TB.Fields("valor_total").Value, "Currency")
-                x.Cells(4).Value = Format(TB.Fields("valor_parcela").Value, "Currency")
-                x.Cells(5).Value = TB.Fields("qtde_parcela").Value
-                x.Cells(6).Value = TB.Fields("prazo_primeira").Value
-                x.Cells(7).Value = TB.Fields("forma_pagamento").Value
+                linha.Cells(0).Value = Format(TB.Fields("data_simulacao").Value, "yyyy/MM/dd")
+                linha.Cells(1).Value = Format(TB.Fields("valor_promob").Value, "Currency")
+                linha.Cells(2).Value = Format(TB.Fields("valor_entrada").Value, "Currency")
+                linha.Cells(3).Value = Format(TB.Fields("valor_total").Value, "Currency")
+                linha.Cells(4).Value = Format(TB.Fields("valor_parcela").Value, "Currency")
+                linha.Cells(5).Value = TB.Fields("qtde_parcela").Value
+                linha.Cells(6).Value = TB.Fields("prazo_primeira").Value
+                linha.Cells(7).Value = TB.Fields("forma_pagamento").Value
 
-                dbg_pesquisa.Rows.Add(x)
+                dbg_pesquisa.Rows.Add(linha)
 
                 TB.MoveNext()
             End While

@@ -8,7 +8,7 @@ Public Class frm_pesq_concorrente
     ''' Shows one row per registered competitor, including those with a count of zero.
     ''' </summary>
     Private Sub frm_pesq_concorrente_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim X As DataGridViewRow
+        Dim linha As DataGridViewRow
 
         dbg_concorrente.Rows.Clear()
 
@@ -51,13 +51,13 @@ Public Class frm_pesq_concorrente
                 End If
                 TBPesq.Close()
 
-                X = New DataGridViewRow
+                linha = New DataGridViewRow
 
-                X.CreateCells(dbg_concorrente)
-                X.Cells(0).Value = TB.Fields("concorrente").Value
-                X.Cells(1).Value = vContador
+                linha.CreateCells(dbg_concorrente)
+                linha.Cells(0).Value = TB.Fields("concorrente").Value
+                linha.Cells(1).Value = vContador
 
-                dbg_concorrente.Rows.Add(X)
+                dbg_concorrente.Rows.Add(linha)
 
                 TB.MoveNext()
             End While

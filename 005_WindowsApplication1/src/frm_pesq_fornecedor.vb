@@ -38,21 +38,21 @@ Public Class frm_pesq_fornecedor
                     TB.Open("Select * from fornecedor where cidade >= '" & valor & "' order by cidade", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 End If
                 If TB.RecordCount > 0 Then
-                    Dim x As DataGridViewRow
+                    Dim linha As DataGridViewRow
                     While TB.EOF = False
-                        x = New DataGridViewRow
-                        x.CreateCells(Me.dbg_pesquisa)
+                        linha = New DataGridViewRow
+                        linha.CreateCells(Me.dbg_pesquisa)
                         ' Cell indexes follow the designer column order: codigo, razao_social,
                         ' nome_fantasia, cnpj, telefones, endereco, bairro, cidade.
-                        x.Cells(0).Value = TB.Fields("id_fornecedor").Value
-                        x.Cells(1).Value = TB.Fields("razao_social").Value
-                        x.Cells(2).Value = TB.Fields("nome_fantasia").Value
-                        x.Cells(3).Value = TB.Fields("cnpj").Value
-                        x.Cells(4).Value = TB.Fields("telefone_01").Value
-                        x.Cells(5).Value = TB.Fields("endereco").Value
-                        x.Cells(6).Value = TB.Fields("bairro").Value
-                        x.Cells(7).Value = TB.Fields("cidade").Value
-                        Me.dbg_pesquisa.Rows.Add(x)
+                        linha.Cells(0).Value = TB.Fields("id_fornecedor").Value
+                        linha.Cells(1).Value = TB.Fields("razao_social").Value
+                        linha.Cells(2).Value = TB.Fields("nome_fantasia").Value
+                        linha.Cells(3).Value = TB.Fields("cnpj").Value
+                        linha.Cells(4).Value = TB.Fields("telefone_01").Value
+                        linha.Cells(5).Value = TB.Fields("endereco").Value
+                        linha.Cells(6).Value = TB.Fields("bairro").Value
+                        linha.Cells(7).Value = TB.Fields("cidade").Value
+                        Me.dbg_pesquisa.Rows.Add(linha)
                         TB.MoveNext()
                     End While
                 End If

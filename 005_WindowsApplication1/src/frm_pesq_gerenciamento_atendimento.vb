@@ -143,41 +143,41 @@ Public Class frm_pesq_gerenciamento_atendimento
             Do While Not TB.EOF
 
                 If TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd-MM-yyyy") And TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd-MM-yyyy") Then
-                    Dim xvalor As New DataGridViewRow
+                    Dim linha As New DataGridViewRow
 
                     ' Once reached, On Error Resume Next stays in effect for the rest of this
                     ' procedure, totals included. A field that fails to read leaves its cell or
                     ' total unchanged and the loop goes on.
                     On Error Resume Next
 
-                    xvalor.CreateCells(dbg_atendimento)
-                    xvalor.Cells(0).Value = vContador
-                    xvalor.Cells(1).Value = TB.Fields("id_atendimento").Value
-                    xvalor.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
-                    xvalor.Cells(3).Value = TB.Fields("nome_cliente").Value & "-" & TB.Fields("id_cliente").Value
-                    xvalor.Cells(4).Value = TB.Fields("bairro").Value
-                    xvalor.Cells(5).Value = TB.Fields("como_conheceu").Value
-                    xvalor.Cells(6).Value = TB.Fields("nome_vendedor").Value
-                    xvalor.Cells(7).Value = TB.Fields("telefone_01").Value
-                    xvalor.Cells(8).Value = TB.Fields("nome_condominio").Value
-                    xvalor.Cells(9).Value = TB.Fields("cidade_cliente").Value
-                    xvalor.Cells(10).Value = TB.Fields("contato").Value
-                    xvalor.Cells(11).Value = TB.Fields("interesse").Value
-                    xvalor.Cells(12).Value = TB.Fields("descricao").Value
-                    xvalor.Cells(13).Value = TB.Fields("nome_vendedor").Value
-                    xvalor.Cells(14).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
-                    xvalor.Cells(15).Value = Format(TB.Fields("data_medida").Value, "dd/MM/yyyy")
-                    xvalor.Cells(16).Value = Format(TB.Fields("data_apresentacao").Value, "dd/MM/yyyy")
+                    linha.CreateCells(dbg_atendimento)
+                    linha.Cells(0).Value = vContador
+                    linha.Cells(1).Value = TB.Fields("id_atendimento").Value
+                    linha.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
+                    linha.Cells(3).Value = TB.Fields("nome_cliente").Value & "-" & TB.Fields("id_cliente").Value
+                    linha.Cells(4).Value = TB.Fields("bairro").Value
+                    linha.Cells(5).Value = TB.Fields("como_conheceu").Value
+                    linha.Cells(6).Value = TB.Fields("nome_vendedor").Value
+                    linha.Cells(7).Value = TB.Fields("telefone_01").Value
+                    linha.Cells(8).Value = TB.Fields("nome_condominio").Value
+                    linha.Cells(9).Value = TB.Fields("cidade_cliente").Value
+                    linha.Cells(10).Value = TB.Fields("contato").Value
+                    linha.Cells(11).Value = TB.Fields("interesse").Value
+                    linha.Cells(12).Value = TB.Fields("descricao").Value
+                    linha.Cells(13).Value = TB.Fields("nome_vendedor").Value
+                    linha.Cells(14).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
+                    linha.Cells(15).Value = Format(TB.Fields("data_medida").Value, "dd/MM/yyyy")
+                    linha.Cells(16).Value = Format(TB.Fields("data_apresentacao").Value, "dd/MM/yyyy")
 
-                    xvalor.Cells(17).Value = Format(TB.Fields("perspectiva_investimento").Value, "#####0.00").ToString
-                    xvalor.Cells(18).Value = TB.Fields("nome_arquiteto").Value
-                    xvalor.Cells(19).Value = TB.Fields("status").Value
-                    xvalor.Cells(20).Value = TB.Fields("cmb_perdido").Value
-                    xvalor.Cells(21).Value = TB.Fields("motivo_fechamento").Value
-                    xvalor.Cells(22).Value = TB.Fields("id_empresa").Value
+                    linha.Cells(17).Value = Format(TB.Fields("perspectiva_investimento").Value, "#####0.00").ToString
+                    linha.Cells(18).Value = TB.Fields("nome_arquiteto").Value
+                    linha.Cells(19).Value = TB.Fields("status").Value
+                    linha.Cells(20).Value = TB.Fields("cmb_perdido").Value
+                    linha.Cells(21).Value = TB.Fields("motivo_fechamento").Value
+                    linha.Cells(22).Value = TB.Fields("id_empresa").Value
 
 
-                    dbg_atendimento.Rows.Add(xvalor)
+                    dbg_atendimento.Rows.Add(linha)
 
                     If TB.Fields("status").Value = "Aberto" Then
                         txt_atendimento_aberto.Text = CInt(txt_atendimento_aberto.Text) + 1
@@ -269,16 +269,16 @@ Public Class frm_pesq_gerenciamento_atendimento
 
             Do While Not TBPesq.EOF
 
-                Dim xvalor As New DataGridViewRow
+                Dim linha As New DataGridViewRow
 
                 On Error Resume Next
 
-                xvalor.CreateCells(dbg_acompanhamento)
-                xvalor.Cells(0).Value = Format(TBPesq.Fields("data_lancamento").Value, "dd-MM-yyyy")
-                xvalor.Cells(1).Value = TBPesq.Fields("comentario").Value
+                linha.CreateCells(dbg_acompanhamento)
+                linha.Cells(0).Value = Format(TBPesq.Fields("data_lancamento").Value, "dd-MM-yyyy")
+                linha.Cells(1).Value = TBPesq.Fields("comentario").Value
 
 
-                dbg_acompanhamento.Rows.Add(xvalor)
+                dbg_acompanhamento.Rows.Add(linha)
 
                 TBPesq.MoveNext()
 

@@ -141,19 +141,19 @@ Partial Public Class frm_pesq_gerenciamento_venda
         ' records with orc_val 'ven'.
         TB.Open("Select * from venda_b where produto_planejado = 'Nao' and numero_pedido_fornecedor = '' and orc_val = 'ven'", Conexao, 2, 3)
         If TB.RecordCount > 0 Then
-            Dim Tabela As DataGridViewRow
+            Dim linha As DataGridViewRow
 
             TB.MoveFirst()
             Do While Not TB.EOF
-                Tabela = New DataGridViewRow
-                Tabela.CreateCells(dbg_produto_planejado)
-                Tabela.Cells(0).Value = TB.Fields("id_venda").Value
-                Tabela.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
-                Tabela.Cells(2).Value = TB.Fields("descricao_produto").Value
+                linha = New DataGridViewRow
+                linha.CreateCells(dbg_produto_planejado)
+                linha.Cells(0).Value = TB.Fields("id_venda").Value
+                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                linha.Cells(2).Value = TB.Fields("descricao_produto").Value
                 ' Quantities show two decimals, e.g. 1.5 becomes "1.50".
-                Tabela.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
-                Tabela.Cells(4).Value = TB.Fields("autorizado_compra").Value
-                Tabela.Cells(5).Value = TB.Fields("id_interno").Value
+                linha.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                linha.Cells(4).Value = TB.Fields("autorizado_compra").Value
+                linha.Cells(5).Value = TB.Fields("id_interno").Value
 
 
                 TBPesq = New ADODB.Recordset
@@ -163,11 +163,11 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 Abrir_TBPesq("Select * from venda_a where id_venda = ?", TB.Fields("id_venda").Value)
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
-                    Tabela.Cells(6).Value = TBPesq.Fields("razao_social").Value
+                    linha.Cells(6).Value = TBPesq.Fields("razao_social").Value
                 End If
                 TBPesq.Close()
 
-                dbg_produto_planejado.Rows.Add(Tabela)
+                dbg_produto_planejado.Rows.Add(linha)
 
                 TB.MoveNext()
             Loop
@@ -244,19 +244,19 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 Abrir_TBPesq("Select * from venda_b where id_venda = ? and produto_planejado = '" & "Sim" & "'", TB.Fields("id_venda").Value)
                 If TBPesq.RecordCount > 0 Then
 
-                    Dim Tabela As DataGridViewRow
+                    Dim linha As DataGridViewRow
 
-                    Tabela = New DataGridViewRow
-                    Tabela.CreateCells(dbg_previsao_montagem)
-                    Tabela.Cells(0).Value = TB.Fields("id_venda").Value
-                    Tabela.Cells(1).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy").ToString
-                    Tabela.Cells(2).Value = TB.Fields("razao_social").Value
-                    Tabela.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
-                    Tabela.Cells(4).Value = TB.Fields("observacao_entrega").Value
-                    Tabela.Cells(5).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
-                    Tabela.Cells(6).Value = TB.Fields("id_empresa").Value
-                    Tabela.Cells(7).Value = TB.Fields("nome_usuario").Value
-                    dbg_previsao_montagem.Rows.Add(Tabela)
+                    linha = New DataGridViewRow
+                    linha.CreateCells(dbg_previsao_montagem)
+                    linha.Cells(0).Value = TB.Fields("id_venda").Value
+                    linha.Cells(1).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(2).Value = TB.Fields("razao_social").Value
+                    linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
+                    linha.Cells(4).Value = TB.Fields("observacao_entrega").Value
+                    linha.Cells(5).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(6).Value = TB.Fields("id_empresa").Value
+                    linha.Cells(7).Value = TB.Fields("nome_usuario").Value
+                    dbg_previsao_montagem.Rows.Add(linha)
                 End If
 
 
@@ -300,18 +300,18 @@ Partial Public Class frm_pesq_gerenciamento_venda
         ' Records with an empty id_venda are left out of the pending contracts.
         TB.Open("Select * from venda_a where contrato_ok = 'Nao' and id_venda <> ''", Conexao, 2, 3)
         If TB.RecordCount > 0 Then
-            Dim Tabela As DataGridViewRow
+            Dim linha As DataGridViewRow
             TB.MoveFirst()
             Do While Not TB.EOF
-                Tabela = New DataGridViewRow
-                Tabela.CreateCells(dbg_contratos_pendentes)
-                Tabela.Cells(0).Value = TB.Fields("id_venda").Value
-                Tabela.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
-                Tabela.Cells(2).Value = TB.Fields("razao_social").Value
-                Tabela.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
-                Tabela.Cells(4).Value = TB.Fields("id_empresa").Value
-                Tabela.Cells(5).Value = TB.Fields("nome_usuario").Value
-                dbg_contratos_pendentes.Rows.Add(Tabela)
+                linha = New DataGridViewRow
+                linha.CreateCells(dbg_contratos_pendentes)
+                linha.Cells(0).Value = TB.Fields("id_venda").Value
+                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                linha.Cells(2).Value = TB.Fields("razao_social").Value
+                linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
+                linha.Cells(4).Value = TB.Fields("id_empresa").Value
+                linha.Cells(5).Value = TB.Fields("nome_usuario").Value
+                dbg_contratos_pendentes.Rows.Add(linha)
                 TB.MoveNext()
             Loop
 
@@ -332,17 +332,17 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
             Do While Not TB.EOF
 
-                Dim Tabela As DataGridViewRow
+                Dim linha As DataGridViewRow
 
-                Tabela = New DataGridViewRow
-                Tabela.CreateCells(dbg_financeiro_pendente)
-                Tabela.Cells(0).Value = TB.Fields("id_venda").Value
-                Tabela.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
-                Tabela.Cells(2).Value = TB.Fields("razao_social").Value
-                Tabela.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
-                Tabela.Cells(4).Value = TB.Fields("id_empresa").Value
-                Tabela.Cells(5).Value = TB.Fields("nome_usuario").Value
-                dbg_financeiro_pendente.Rows.Add(Tabela)
+                linha = New DataGridViewRow
+                linha.CreateCells(dbg_financeiro_pendente)
+                linha.Cells(0).Value = TB.Fields("id_venda").Value
+                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                linha.Cells(2).Value = TB.Fields("razao_social").Value
+                linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
+                linha.Cells(4).Value = TB.Fields("id_empresa").Value
+                linha.Cells(5).Value = TB.Fields("nome_usuario").Value
+                dbg_financeiro_pendente.Rows.Add(linha)
 
 
                 TB.MoveNext()

@@ -25,16 +25,16 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     TB.MoveNext()
                 Loop
             End If
-            Dim celula = New DataGridViewRow
-            celula.CreateCells(dbg_venda)
-            celula.Cells(4).Value = ""
-            dbg_venda.Rows.Add(celula)
+            Dim linha = New DataGridViewRow
+            linha.CreateCells(dbg_venda)
+            linha.Cells(4).Value = ""
+            dbg_venda.Rows.Add(linha)
         End If
 
     End Sub
 
     Private Sub Carregar_Grid_Dados_Venda()
-        Dim celula = New DataGridViewRow
+        Dim linha = New DataGridViewRow
         Dim percentual1, percentual2 As String
         Dim prod_cliente As Integer = 0
         Dim prod_rev As Integer = 0
@@ -80,23 +80,23 @@ Partial Public Class frm_pesq_gerenciamento_venda
             VCoeficienteLiquido = TB.Fields("valor_liquido_venda").Value / TB.Fields("total_geral").Value
         End If
         TBPesq.Close()
-        celula.CreateCells(dbg_venda)
-        celula.Cells(0).Value = TB.Fields("id_venda").Value
-        celula.Cells(1).Value = TB.Fields("id_empresa").Value
-        celula.Cells(2).Value = percentual1
-        celula.Cells(3).Value = Strings.Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
+        linha.CreateCells(dbg_venda)
+        linha.Cells(0).Value = TB.Fields("id_venda").Value
+        linha.Cells(1).Value = TB.Fields("id_empresa").Value
+        linha.Cells(2).Value = percentual1
+        linha.Cells(3).Value = Strings.Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
 
         If vBandeira Then
-            celula.Cells(4).Value = TB.Fields("razao_social").Value
+            linha.Cells(4).Value = TB.Fields("razao_social").Value
         Else
-            celula.Cells(4).Value = "***" & TB.Fields("razao_social").Value
+            linha.Cells(4).Value = "***" & TB.Fields("razao_social").Value
         End If
 
-        celula.Cells(5).Value = Strings.Format(TB.Fields("total_geral").Value, "##0.00").ToString
+        linha.Cells(5).Value = Strings.Format(TB.Fields("total_geral").Value, "##0.00").ToString
 
-        celula.Cells(10).Value = Strings.Format(vSoma1, "#####0.00").ToString
+        linha.Cells(10).Value = Strings.Format(vSoma1, "#####0.00").ToString
 
-        celula.Cells(11).Value = Strings.Format(vSoma1 * VCoeficienteLiquido, "##0.00").ToString
+        linha.Cells(11).Value = Strings.Format(vSoma1 * VCoeficienteLiquido, "##0.00").ToString
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
@@ -111,95 +111,95 @@ Partial Public Class frm_pesq_gerenciamento_venda
             Loop
         End If
 
-        celula.Cells(12).Value = Strings.Format(vSoma2, "##0.00").ToString
-        celula.Cells(15).Value = Strings.Format(vSoma3, "####0.00").ToString
+        linha.Cells(12).Value = Strings.Format(vSoma2, "##0.00").ToString
+        linha.Cells(15).Value = Strings.Format(vSoma3, "####0.00").ToString
 
-        celula.Cells(16).Value = Strings.Format(vSoma3 * VCoeficienteLiquido, "##0.00").ToString
+        linha.Cells(16).Value = Strings.Format(vSoma3 * VCoeficienteLiquido, "##0.00").ToString
 
-        celula.Cells(17).Value = Strings.Format(vSoma4, "###0.00").ToString
+        linha.Cells(17).Value = Strings.Format(vSoma4, "###0.00").ToString
 
 
-        If celula.Cells(12).Value > 30 And celula.Cells(10).Value > 0 Then
-            celula.Cells(13).Value = Strings.Format(celula.Cells(11).Value / celula.Cells(12).Value, "##0.00")
+        If linha.Cells(12).Value > 30 And linha.Cells(10).Value > 0 Then
+            linha.Cells(13).Value = Strings.Format(linha.Cells(11).Value / linha.Cells(12).Value, "##0.00")
         Else
-            celula.Cells(13).Value = "0,00"
+            linha.Cells(13).Value = "0,00"
         End If
-        If celula.Cells(12).Value > 30 And celula.Cells(7).Value > 0 Then
-            celula.Cells(14).Value = Strings.Format(celula.Cells(11).Value / celula.Cells(7).Value, "##0.00")
+        If linha.Cells(12).Value > 30 And linha.Cells(7).Value > 0 Then
+            linha.Cells(14).Value = Strings.Format(linha.Cells(11).Value / linha.Cells(7).Value, "##0.00")
         Else
-            celula.Cells(14).Value = "0,00"
-        End If
-
-        If celula.Cells(16).Value > 30 And celula.Cells(17).Value > 0 Then
-            celula.Cells(18).Value = Strings.Format(CDbl(celula.Cells(16).Value) / CDbl(celula.Cells(17).Value), "##0.00")
-        Else
-            celula.Cells(18).Value = "0,00"
+            linha.Cells(14).Value = "0,00"
         End If
 
-        celula.Cells(20).Value = Strings.Format(CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value) - (CDbl(celula.Cells(12).Value) + CDbl(celula.Cells(17).Value)), "##0.00").ToString
+        If linha.Cells(16).Value > 30 And linha.Cells(17).Value > 0 Then
+            linha.Cells(18).Value = Strings.Format(CDbl(linha.Cells(16).Value) / CDbl(linha.Cells(17).Value), "##0.00")
+        Else
+            linha.Cells(18).Value = "0,00"
+        End If
 
-        celula.Cells(21).Value = Strings.Format(celula.Cells(14).Value - celula.Cells(17).Value, "##0.00").ToString
+        linha.Cells(20).Value = Strings.Format(CDbl(linha.Cells(11).Value) + CDbl(linha.Cells(16).Value) - (CDbl(linha.Cells(12).Value) + CDbl(linha.Cells(17).Value)), "##0.00").ToString
+
+        linha.Cells(21).Value = Strings.Format(linha.Cells(14).Value - linha.Cells(17).Value, "##0.00").ToString
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from usuario where id_usuario = '" & TB.Fields("id_usuario").Value & "'", Conexao, adOpenDynamic, adLockOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
-            celula.Cells(22).Value = Strings.Format((CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value)) * (TBPesq.Fields("comissao").Value / 100), "##0.00").ToString
+            linha.Cells(22).Value = Strings.Format((CDbl(linha.Cells(11).Value) + CDbl(linha.Cells(16).Value)) * (TBPesq.Fields("comissao").Value / 100), "##0.00").ToString
         End If
 
-        celula.Cells(23).Value = Strings.Format(((CDbl(celula.Cells(11).Value) + CDbl(celula.Cells(16).Value)) * 0.07), "##0.00").ToString
+        linha.Cells(23).Value = Strings.Format(((CDbl(linha.Cells(11).Value) + CDbl(linha.Cells(16).Value)) * 0.07), "##0.00").ToString
 
-        celula.Cells(24).Value = Strings.Format(((CDbl(celula.Cells(10).Value) + CDbl(celula.Cells(15).Value)) * 0.0743), "##0.00").ToString
+        linha.Cells(24).Value = Strings.Format(((CDbl(linha.Cells(10).Value) + CDbl(linha.Cells(15).Value)) * 0.0743), "##0.00").ToString
 
-        celula.Cells(25).Value = Strings.Format(((CDbl(celula.Cells(10).Value) + CDbl(celula.Cells(15).Value)) * 0.03), "##0.00").ToString
+        linha.Cells(25).Value = Strings.Format(((CDbl(linha.Cells(10).Value) + CDbl(linha.Cells(15).Value)) * 0.03), "##0.00").ToString
 
-        celula.Cells(26).Value = Strings.Format((CDbl(celula.Cells(22).Value) + CDbl(celula.Cells(23).Value) + CDbl(celula.Cells(24).Value) + CDbl(celula.Cells(25).Value)), "##0.00").ToString
+        linha.Cells(26).Value = Strings.Format((CDbl(linha.Cells(22).Value) + CDbl(linha.Cells(23).Value) + CDbl(linha.Cells(24).Value) + CDbl(linha.Cells(25).Value)), "##0.00").ToString
 
-        celula.Cells(27).Value = Strings.Format((CDbl(celula.Cells(20).Value) - CDbl(celula.Cells(26).Value)), "##0.00").ToString
+        linha.Cells(27).Value = Strings.Format((CDbl(linha.Cells(20).Value) - CDbl(linha.Cells(26).Value)), "##0.00").ToString
 
-        celula.Cells(28).Value = TB.Fields("produto_chegou").Value
-        celula.Cells(29).Value = TB.Fields("pedido_pago").Value
-        celula.Cells(30).Value = TB.Fields("deposito").Value
-        celula.Cells(31).Value = CInt(TB.Fields("volume").Value)
-        celula.Cells(32).Value = TB.Fields("razao_social_empresa").Value
-        celula.Cells(33).Value = TB.Fields("cheque_pre_recebido").Value
-        celula.Cells(34).Value = TB.Fields("servico_terminado").Value
-        celula.Cells(35).Value = TB.Fields("finalizado").Value
-        celula.Cells(36).Value = TB.Fields("contrato_ok").Value
-        celula.Cells(37).Value = Strings.Format(TB.Fields("data_entrega").Value, "yyyy/MM/dd")
+        linha.Cells(28).Value = TB.Fields("produto_chegou").Value
+        linha.Cells(29).Value = TB.Fields("pedido_pago").Value
+        linha.Cells(30).Value = TB.Fields("deposito").Value
+        linha.Cells(31).Value = CInt(TB.Fields("volume").Value)
+        linha.Cells(32).Value = TB.Fields("razao_social_empresa").Value
+        linha.Cells(33).Value = TB.Fields("cheque_pre_recebido").Value
+        linha.Cells(34).Value = TB.Fields("servico_terminado").Value
+        linha.Cells(35).Value = TB.Fields("finalizado").Value
+        linha.Cells(36).Value = TB.Fields("contrato_ok").Value
+        linha.Cells(37).Value = Strings.Format(TB.Fields("data_entrega").Value, "yyyy/MM/dd")
 
-        celula.Cells(39).Value = percentual2
+        linha.Cells(39).Value = percentual2
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "' and valor_promob > 2", Conexao, adOpenDynamic, adLockOptimistic)
-        celula.Cells(40).Value = TBPesq.RecordCount
+        linha.Cells(40).Value = TBPesq.RecordCount
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "' and valor_revisado > 2", Conexao, adOpenDynamic, adLockOptimistic)
-        celula.Cells(41).Value = TBPesq.RecordCount
+        linha.Cells(41).Value = TBPesq.RecordCount
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "' and numero_nf_fornecedor <> '" & "" & "'", Conexao, adOpenDynamic, adLockOptimistic)
-        celula.Cells(42).Value = TBPesq.RecordCount
+        linha.Cells(42).Value = TBPesq.RecordCount
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "' and servico_terminado = '" & "Sim" & "'", Conexao, adOpenDynamic, adLockOptimistic)
-        celula.Cells(43).Value = TBPesq.RecordCount
+        linha.Cells(43).Value = TBPesq.RecordCount
 
         If vBandeira = False Then
-            celula.Cells(44).Value = "EF"
+            linha.Cells(44).Value = "EF"
         End If
 
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = adUseClient
         TBPesq.Open("Select * from venda_b where id_venda = '" & TB.Fields("id_venda").Value & "' and volume_fornecedor > 0", Conexao, adOpenDynamic, adLockOptimistic)
-        celula.Cells(45).Value = TBPesq.RecordCount
+        linha.Cells(45).Value = TBPesq.RecordCount
 
 
         Dim Montadores As String
@@ -212,11 +212,11 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 Montadores = Montadores & " " & TBPesq.Fields("id_equipe").Value
                 TBPesq.MoveNext()
             Loop
-            celula.Cells(46).Value = Montadores
+            linha.Cells(46).Value = Montadores
         End If
-        celula.Cells(47).Value = TB.Fields("venda_cancelada").Value
+        linha.Cells(47).Value = TB.Fields("venda_cancelada").Value
 
-        dbg_venda.Rows.Add(celula)
+        dbg_venda.Rows.Add(linha)
 
 
     End Sub

@@ -115,29 +115,29 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     Loop
                 End If
                 tot_saida = tot_saida + tot_nf_saida
-                Dim dbg_not = New DataGridViewRow
+                Dim linha = New DataGridViewRow
                 ' Once executed, On Error Resume Next stays in force for the rest of the
                 ' procedure. Any later failure, in this or later passes, is skipped silently and
                 ' the row is still added.
                 On Error Resume Next
-                dbg_not.CreateCells(dbg_notas)
+                linha.CreateCells(dbg_notas)
 
                 ' Column 0 holds MM/yyyy. The double-click handler compares this exact text
                 ' against invoice dates.
-                dbg_not.Cells(0).Value = Mid(dt_controle_mes.Value, 4, 7)
+                linha.Cells(0).Value = Mid(dt_controle_mes.Value, 4, 7)
                 ' This column shows the balance carried in before this month's invoices.
-                dbg_not.Cells(1).Value = Format(tot_icms, "currency")
-                dbg_not.Cells(2).Value = Format(tot_nf_entrada, "currency")
+                linha.Cells(1).Value = Format(tot_icms, "currency")
+                linha.Cells(2).Value = Format(tot_nf_entrada, "currency")
                 ' Formatting to currency and converting back rounds to currency precision. The
                 ' conversion depends on the current culture being able to parse its own currency
                 ' string.
                 Dim val_icms As Double = Format(tot_nf_entrada * 1.2, "Currency")
-                dbg_not.Cells(3).Value = Format(val_icms, "Currency")
-                dbg_not.Cells(4).Value = Format(tot_nf_saida, "currency")
+                linha.Cells(3).Value = Format(val_icms, "Currency")
+                linha.Cells(4).Value = Format(tot_nf_saida, "currency")
                 ' Closing balance = carried + 1.2 × purchases - sales. Example: 300 carried, 500
                 ' in purchases (600) and 400 in sales give 500.
-                dbg_not.Cells(5).Value = Format(tot_icms + val_icms - tot_nf_saida, "currency")
-                dbg_notas.Rows.Add(dbg_not)
+                linha.Cells(5).Value = Format(tot_icms + val_icms - tot_nf_saida, "currency")
+                dbg_notas.Rows.Add(linha)
                 vContador = vContador + 1
                 dt_controle_mes.Value = dt_controle_mes.Value.AddMonths(+1)
                 ' The closing balance becomes the next row's opening balance. This has to run
@@ -243,26 +243,26 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
                 End If
-                Dim dbg_dep = New DataGridViewRow
+                Dim linha = New DataGridViewRow
                 ' When no venda_a row exists, reading TBPesq fields fails at EOF. The resume-next
                 ' handler then leaves the seller, customer and delivery date cells blank.
                 On Error Resume Next
-                dbg_dep.CreateCells(dbg_deposito)
-                dbg_dep.Cells(0).Value = TB.Fields("id_empresa").Value
-                dbg_dep.Cells(1).Value = TBPesq.Fields("nome_usuario").Value
-                dbg_dep.Cells(2).Value = TBPesq.Fields("razao_social").Value
-                dbg_dep.Cells(3).Value = Format(TB.Fields("data_chegada_mercadoria").Value, "dd/MM/yyyy")
-                dbg_dep.Cells(4).Value = TB.Fields("razao_social").Value
-                dbg_dep.Cells(5).Value = TB.Fields("numero_nf_fornecedor").Value
-                dbg_dep.Cells(6).Value = TB.Fields("id_venda").Value
-                dbg_dep.Cells(7).Value = TB.Fields("descricao_produto").Value
-                dbg_dep.Cells(8).Value = Format(TBPesq.Fields("data_entrega").Value, "dd/MM/yyyy")
-                dbg_dep.Cells(9).Value = TB.Fields("id_deposito").Value
-                dbg_dep.Cells(10).Value = TB.Fields("volume_fornecedor").Value
+                linha.CreateCells(dbg_deposito)
+                linha.Cells(0).Value = TB.Fields("id_empresa").Value
+                linha.Cells(1).Value = TBPesq.Fields("nome_usuario").Value
+                linha.Cells(2).Value = TBPesq.Fields("razao_social").Value
+                linha.Cells(3).Value = Format(TB.Fields("data_chegada_mercadoria").Value, "dd/MM/yyyy")
+                linha.Cells(4).Value = TB.Fields("razao_social").Value
+                linha.Cells(5).Value = TB.Fields("numero_nf_fornecedor").Value
+                linha.Cells(6).Value = TB.Fields("id_venda").Value
+                linha.Cells(7).Value = TB.Fields("descricao_produto").Value
+                linha.Cells(8).Value = Format(TBPesq.Fields("data_entrega").Value, "dd/MM/yyyy")
+                linha.Cells(9).Value = TB.Fields("id_deposito").Value
+                linha.Cells(10).Value = TB.Fields("volume_fornecedor").Value
                 ' Column 11 carries id_interno, which the double-click handler reads to open the
                 ' record.
-                dbg_dep.Cells(11).Value = TB.Fields("id_interno").Value
-                dbg_deposito.Rows.Add(dbg_dep)
+                linha.Cells(11).Value = TB.Fields("id_interno").Value
+                dbg_deposito.Rows.Add(linha)
                 TB.MoveNext()
             Loop
         End If

@@ -113,15 +113,15 @@ Public Class frm_pesq_resumo_atendimento
     ''' Reads the current TB record, so TB must be open and positioned on a row.
     ''' </summary>
     Private Sub CARREGAR_GRID()
-        Dim x As New DataGridViewRow
+        Dim linha As New DataGridViewRow
 
-        x.CreateCells(dbg_resumo)
-        x.Cells(0).Value = TB("id_usuario").Value
-        x.Cells(1).Value = Format(TB("data_emissao").Value, "dd/MM/yyyy")
-        x.Cells(2).Value = TB("nome_cliente").Value
-        x.Cells(3).Value = Format(TB("perspectiva_investimento").Value, "##0.00")
-        x.Cells(4).Value = vContador
-        x.Cells(5).Value = TB("ligar_em").Value
-        dbg_resumo.Rows.Add(x)
+        linha.CreateCells(dbg_resumo)
+        linha.Cells(0).Value = TB("id_usuario").Value
+        linha.Cells(1).Value = Format(TB("data_emissao").Value, "dd/MM/yyyy")
+        linha.Cells(2).Value = TB("nome_cliente").Value
+        linha.Cells(3).Value = Format(TB("perspectiva_investimento").Value, "##0.00")
+        linha.Cells(4).Value = vContador
+        linha.Cells(5).Value = TB("ligar_em").Value
+        dbg_resumo.Rows.Add(linha)
     End Sub
 End Class
