@@ -9,7 +9,7 @@ Public Class frm_pesq_clientes_relacionados
     Private Sub frm_pesq_clientes_relacionados_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts as Tab to move to the next control. This works only because KeyPreview is on,
         ' and Handled keeps the key from reaching the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

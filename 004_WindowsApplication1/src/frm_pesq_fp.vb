@@ -9,7 +9,7 @@ Public Class frm_pesq_fp
     Private Sub frm_pesq_fp_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter becomes Tab, which with KeyPreview on moves focus off the filter box and so runs
         ' its LostFocus search.
-        If (e.KeyChar = Convert.ToChar(13)) Then
+        If (e.KeyChar = Convert.ToChar(Keys.Enter)) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

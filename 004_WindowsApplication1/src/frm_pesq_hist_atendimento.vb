@@ -17,7 +17,7 @@ Public Class frm_pesq_hist_atendimento
     Private Sub frm_pesq_hist_atendimento_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview also brings Enter from rtb_comentario here, so Enter moves to the next field
         ' instead of adding a line break to the comment.
-        If e.KeyChar = Convert.ToChar(13) Then  'Enter passa para o proximo campo
+        If e.KeyChar = Convert.ToChar(Keys.Return) Then  'Enter passa para o proximo campo
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -2,7 +2,7 @@ Public Class frm_pesq_horas_extras
 
     Private Sub frm_pesq_horas_extras_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter (char 13) is swallowed and replaced by Tab so it moves to the next field.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -9,7 +9,7 @@ Public NotInheritable Class frm_pesq_cliente_cadastro
     End Sub
 
     Private Sub frm_pesq_cliente_cadastro_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
@@ -17,7 +17,7 @@ Public NotInheritable Class frm_pesq_cliente_cadastro
     Private Sub frm_pesq_cliente_cadastro_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves focus like Tab. KeyPreview lets the form see keys before its controls, and
         ' Handled stops the Enter from reaching them.
-        If Convert.ToInt32(e.KeyChar) = 13 Then
+        If Convert.ToInt32(e.KeyChar) = Keys.Return Then
             e.Handled = True
             SendKeys.Send("{TAB}")
             Exit Sub

@@ -20,7 +20,7 @@ Public Class frm_pesq_comparativo_venda
 
     Private Sub frm_pesq_comparativo_venda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next control as Tab does.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -17,7 +17,7 @@ Public Class frm_pesq_fp
     ''' </summary>
     Private Sub frm_pesq_fp_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         'Pressione <ENTER> para ir para o proximo campo
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -9,7 +9,7 @@ Public Class frm_pesq_rma
     Private Sub frm_pesq_rma_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter becomes Tab, so pressing Enter in the search box moves focus away and runs the
         ' search in LostFocus.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Return) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -19,7 +19,7 @@ Public Class frm_pesq_transp
 
         ' KeyPreview is on, so Enter from any control arrives here first; it is swallowed and
         ' replaced by Tab to move focus on.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If
