@@ -49,9 +49,9 @@ Public Class frm_pesq_acompanhamento_venda
 
         Dim LinhaTabela As DataGridViewRow
         TB = New ADODB.Recordset
-        ' 3 is adUseClient. A client cursor gives the real RecordCount that is tested below.
-        TB.CursorLocation = 3
-        TB.Open("Select * from acompanhamento", Conexao, 2, 3)
+        ' A client cursor gives the real RecordCount that is tested below.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from acompanhamento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             Do While Not TB.EOF

@@ -31,7 +31,7 @@ Public Class frm_pesq_cad_condominio
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Quotes and backslashes are doubled so the name stays one quoted literal in the SQL text.
-        TB.Open("Select * from condominio where nome_condominio = '" & Replace(Replace(cmb_condominio.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+        TB.Open("Select * from condominio where nome_condominio = '" & Replace(Replace(cmb_condominio.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Dim Drow As DataGridViewRow
 
@@ -48,7 +48,7 @@ Public Class frm_pesq_cad_condominio
 
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TBPesq.Open("Select * from venda_a where id_condominio = '" & Replace(Replace(TB.Fields!ind_codigo.Value, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+                TBPesq.Open("Select * from venda_a where id_condominio = '" & Replace(Replace(TB.Fields!ind_codigo.Value, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
@@ -95,7 +95,7 @@ Public Class frm_pesq_cad_condominio
     Private Sub Carregar_Condominio()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from condominio order by nome_condominio", Conexao, 2, 3)
+        TB.Open("Select * from condominio order by nome_condominio", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             ' The blank first entry is only added when rows exist.

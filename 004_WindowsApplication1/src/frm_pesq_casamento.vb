@@ -53,9 +53,8 @@ Public Class frm_pesq_casamento
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        ' A client-side cursor makes RecordCount hold the real row count; 2 and 3 are
-        ' adOpenDynamic and adLockOptimistic.
-        TB.Open("Select * from casamento_a order by nome_noivo", Conexao, 2, 3)
+        ' A client-side cursor makes RecordCount hold the real row count.
+        TB.Open("Select * from casamento_a order by nome_noivo", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             While Not TB.EOF
@@ -94,9 +93,9 @@ Public Class frm_pesq_casamento
         If cmb_pesquisa.Text = "Noiva" Then
             ' This is a range start, not a match: "Maria" also returns "Mariana" and "Paula", and
             ' empty text returns every row.
-            TB.Open("Select * from casamento_a where nome_noiva >= '" & filtro & "' order by nome_noiva", Conexao, 2, 3)
+            TB.Open("Select * from casamento_a where nome_noiva >= '" & filtro & "' order by nome_noiva", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ElseIf cmb_pesquisa.Text = "Noivo" Then
-            TB.Open("Select * from casamento_a WHERE nome_noivo >= '" & filtro & "' order by nome_noivo", Conexao, 2, 3)
+            TB.Open("Select * from casamento_a WHERE nome_noivo >= '" & filtro & "' order by nome_noivo", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Else
             ' A blank or unknown choice returns before the grid is cleared, so the previous rows
             ' stay.

@@ -37,7 +37,7 @@ Public Class frm_pesq_clientes_relacionados
         cmd.Parameters.Append(cmd.CreateParameter("cliente_principal", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, vPesquisa2))
         ' A client-side cursor is set above so RecordCount is a real count; a server cursor can
         ' report -1, which this check would treat as no rows.
-        TB.Open(cmd, , 2, 3)
+        TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF

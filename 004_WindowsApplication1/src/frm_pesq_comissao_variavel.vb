@@ -24,7 +24,7 @@ Public Class frm_pesq_comissao_variavel
         ' Bands are filtered by the text in the company form's txt_empresa, so that form must hold
         ' the current company when this one loads.
         cmd.Parameters.Append(cmd.CreateParameter("id_empresa", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, frm_cad_empresa.txt_empresa.Text))
-        TB.Open(cmd, , 2, 3)
+        TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF

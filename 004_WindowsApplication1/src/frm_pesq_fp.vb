@@ -27,9 +27,9 @@ Public Class frm_pesq_fp
         dbg_fp.Rows.Clear()
 
         TB = New ADODB.Recordset
-        ' A client-side cursor (3) is needed for RecordCount to give the real row count.
-        TB.CursorLocation = 3
-        TB.Open("Select * from forma_pagamento", Conexao, 2, 3)
+        ' A client-side cursor is needed for RecordCount to give the real row count.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from forma_pagamento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -60,10 +60,10 @@ Public Class frm_pesq_fp
             Dim vFiltro As String = Replace(Replace(txt_pesquisa_fp.Text, "\", "\\"), "'", "''")
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Uses >= rather than LIKE, so the list starts at the first description sorting at or
             ' after the typed text; typing "C" also shows "Dinheiro".
-            TB.Open("Select * from forma_pagamento where descricao_fp >= '" & vFiltro & "' order by descricao_fp", Conexao, 2, 3)
+            TB.Open("Select * from forma_pagamento where descricao_fp >= '" & vFiltro & "' order by descricao_fp", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Do While Not TB.EOF

@@ -54,7 +54,7 @@ Public Class frm_pesq_hist_atendimento
         If rtb_comentario.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open(Criar_Comando("Select * from historico_atendimento where id_atendimento = ?", txt_id_atendimento.Text), , 2, 3)
+            TB.Open(Criar_Comando("Select * from historico_atendimento where id_atendimento = ?", txt_id_atendimento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Try
                 Call Rotina_Gravar()
             Finally
@@ -118,9 +118,8 @@ Public Class frm_pesq_hist_atendimento
         dtg_historico.Rows.Clear()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        ' 2 and 3 are adOpenDynamic and adLockOptimistic. The client cursor makes RecordCount
-        ' usable.
-        TB.Open(Criar_Comando("Select * from historico_atendimento where id_atendimento = ?", vPesquisa2), , 2, 3)
+        ' The client cursor makes RecordCount usable.
+        TB.Open(Criar_Comando("Select * from historico_atendimento where id_atendimento = ?", vPesquisa2), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim LINHA_DTG As System.Windows.Forms.DataGridViewRow
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -149,7 +148,7 @@ Public Class frm_pesq_hist_atendimento
         If TXT_ID_USUARIO.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open(Criar_Comando("Select * from usuario where id_usuario = ?", TXT_ID_USUARIO.Text), , 2, 3)
+            TB.Open(Criar_Comando("Select * from usuario where id_usuario = ?", TXT_ID_USUARIO.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 LBL_USUARIO.Text = TB.Fields("nome").Value
             Else

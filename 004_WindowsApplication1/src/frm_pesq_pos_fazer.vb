@@ -44,7 +44,7 @@ Public Class frm_pesq_pos_fazer
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Matches the combo text exactly, so the blank choice finds only rows whose column holds
         ' an empty string, not all rows.
-        TB.Open("Select * from venda_a where servico_terminado = '" & EscaparSql(Me.cmb_montagem_terminada.Text) & "' and pos_venda = '" & EscaparSql(Me.cmb_pos_venda_efetuada.Text) & "'", Conexao, 2, 3)
+        TB.Open("Select * from venda_a where servico_terminado = '" & EscaparSql(Me.cmb_montagem_terminada.Text) & "' and pos_venda = '" & EscaparSql(Me.cmb_pos_venda_efetuada.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             dbg_pos_venda.Rows.Clear()

@@ -24,7 +24,7 @@ Public Class frm_pesq_subfamilia
         ' Client-side cursor so RecordCount gives the real row count; a server cursor may report
         ' -1 and the grid would stay empty.
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from subfamilia", Conexao, 2, 3)
+        TB.Open("Select * from subfamilia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF

@@ -46,10 +46,10 @@ Public Class frm_pesq_transp
 
         TB = New ADODB.Recordset
 
-        ' A client-side cursor (3) makes RecordCount a real count, so the check below works.
-        TB.CursorLocation = 3
+        ' A client-side cursor makes RecordCount a real count, so the check below works.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        TB.Open("Select * from " & "transportadora", mod_abrir_mysql.Conexao, 2, 3)
+        TB.Open("Select * from " & "transportadora", mod_abrir_mysql.Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Dim LINHA As DataGridViewRow
 
@@ -90,12 +90,12 @@ Public Class frm_pesq_transp
 
             TB = New ADODB.Recordset
 
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
             ' Returns names sorting at or after the typed text, not only names containing it.
             ' MySQL reads backslash as an escape inside string literals, so backslashes and quotes
             ' are doubled to keep the text literal.
-            TB.Open("Select * from " & "transportadora where razao_social_transportadora >= '" & Replace(Replace(txt_pesquisa.Text, "\", "\\"), "'", "''") & "'", mod_abrir_mysql.Conexao, 2, 3)
+            TB.Open("Select * from " & "transportadora where razao_social_transportadora >= '" & Replace(Replace(txt_pesquisa.Text, "\", "\\"), "'", "''") & "'", mod_abrir_mysql.Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Dim LINHA As DataGridViewRow
 

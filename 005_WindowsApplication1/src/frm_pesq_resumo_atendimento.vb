@@ -31,10 +31,10 @@ Public Class frm_pesq_resumo_atendimento
 
     Private Sub Carregar_Usuario()
         TB = New ADODB.Recordset
-        ' 3 is adUseClient; a client-side cursor makes RecordCount hold the real row count, which
+        ' A client-side cursor makes RecordCount hold the real row count, which
         ' the checks below rely on.
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario where cargo = 'Vendedor' OR cargo = 'Gerente' order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario where cargo = 'Vendedor' OR cargo = 'Gerente' order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While TB.EOF = False
@@ -61,8 +61,8 @@ Public Class frm_pesq_resumo_atendimento
     Private Sub cmb_nome_usuario_LostFocus(sender As Object, e As EventArgs) Handles cmb_nome_usuario.LostFocus
         If cmb_nome_usuario.Text <> "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from usuario where nome = '" & Sql_Texto(cmb_nome_usuario.Text) & "'", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from usuario where nome = '" & Sql_Texto(cmb_nome_usuario.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_usuario.Text = TB("id_usuario").Value
@@ -84,8 +84,8 @@ Public Class frm_pesq_resumo_atendimento
             If cmb_status.Text <> "" Then
                 dbg_resumo.Rows.Clear()
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open("Select * from atendimento where id_usuario = '" & Sql_Texto(txt_id_usuario.Text) & "' and status = '" & Sql_Texto(cmb_status.Text) & "'", Conexao, 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from atendimento where id_usuario = '" & Sql_Texto(txt_id_usuario.Text) & "' and status = '" & Sql_Texto(cmb_status.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 vValor = 0
                 If TB.RecordCount > 0 Then
                     ' vContador numbers only rows that pass the date filter, starting at 1, and

@@ -14,10 +14,10 @@ Public Class frm_pesq_resumo_cliente
 
             cmb_nome_cliente.Items.Clear()
             TB = New ADODB.Recordset
-            ' 3 is the client-side cursor, which lets RecordCount return the real row count.
-            TB.CursorLocation = 3
+            ' The client-side cursor lets RecordCount return the real row count.
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-            Call TB.Open("Select * from cliente order by razao_social", Conexao, 2, 3)
+            Call TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -41,7 +41,7 @@ Public Class frm_pesq_resumo_cliente
         If cmb_nome_cliente.Text = "" Then
         Else
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
             Call Abrir_Consulta(TB, "Select * from cliente where razao_social = ?", cmb_nome_cliente.Text)
 
@@ -81,7 +81,7 @@ Public Class frm_pesq_resumo_cliente
         ' The size is kept at least 1, so an empty value still declares a valid variable-length
         ' parameter.
         Cmd.Parameters.Append(Cmd.CreateParameter("valor", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(vValor), 1), vValor))
-        Call vRecordset.Open(Cmd, , 2, 3)
+        Call vRecordset.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
     Private Sub Consultar_Venda_A()
 
