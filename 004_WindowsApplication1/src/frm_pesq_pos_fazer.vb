@@ -36,7 +36,7 @@ Public Class frm_pesq_pos_fazer
     End Function
 
     Private Sub Carregar_Grid()
-        Dim dbg As DataGridViewRow
+        Dim linha As DataGridViewRow
         Me.dbg_pos_venda.Rows.Clear()
         TB = New ADODB.Recordset
         ' The client-side cursor is what lets RecordCount below return the real row count; a
@@ -50,16 +50,16 @@ Public Class frm_pesq_pos_fazer
             dbg_pos_venda.Rows.Clear()
             While Not TB.EOF
 
-                dbg = New DataGridViewRow
-                dbg.CreateCells(Me.dbg_pos_venda)
+                linha = New DataGridViewRow
+                linha.CreateCells(Me.dbg_pos_venda)
 
-                dbg.Cells(0).Value = TB.Fields("id_venda").Value
-                dbg.Cells(1).Value = TB.Fields("razao_social").Value
-                dbg.Cells(2).Value = TB.Fields("data_venda").Value
-                dbg.Cells(3).Value = TB.Fields("data_montagem_terminada").Value
-                dbg.Cells(4).Value = TB.Fields("servico_terminado").Value
-                dbg.Cells(5).Value = TB.Fields("pos_venda").Value
-                Me.dbg_pos_venda.Rows.Add(dbg)
+                linha.Cells(0).Value = TB.Fields("id_venda").Value
+                linha.Cells(1).Value = TB.Fields("razao_social").Value
+                linha.Cells(2).Value = TB.Fields("data_venda").Value
+                linha.Cells(3).Value = TB.Fields("data_montagem_terminada").Value
+                linha.Cells(4).Value = TB.Fields("servico_terminado").Value
+                linha.Cells(5).Value = TB.Fields("pos_venda").Value
+                Me.dbg_pos_venda.Rows.Add(linha)
                 TB.MoveNext()
             End While
         End If

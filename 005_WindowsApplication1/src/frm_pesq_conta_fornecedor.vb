@@ -134,18 +134,18 @@ Public Class frm_pesq_conta_fornecedor
                         ' so a bad field leaves its cell or total unchanged and the row is still
                         ' added.
                         On Error Resume Next
-                        Dim dbg As New DataGridViewRow
+                        Dim row As New DataGridViewRow
 
-                        dbg.CreateCells(dbg_pesquisa)
+                        row.CreateCells(dbg_pesquisa)
 
-                        dbg.Cells(0).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
-                        dbg.Cells(1).Value = TB.Fields("id_titulo").Value
-                        dbg.Cells(2).Value = TB.Fields("id_parcela").Value
-                        dbg.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "####0.00").ToString()
-                        dbg.Cells(4).Value = Format(TB.Fields("valor_juros").Value, "####0.00").ToString()
-                        dbg.Cells(5).Value = Format(TB.Fields("valor_multa").Value, "####0.00").ToString()
-                        dbg.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "####0.00").ToString()
-                        dbg.Cells(7).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString()
+                        row.Cells(0).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                        row.Cells(1).Value = TB.Fields("id_titulo").Value
+                        row.Cells(2).Value = TB.Fields("id_parcela").Value
+                        row.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "####0.00").ToString()
+                        row.Cells(4).Value = Format(TB.Fields("valor_juros").Value, "####0.00").ToString()
+                        row.Cells(5).Value = Format(TB.Fields("valor_multa").Value, "####0.00").ToString()
+                        row.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "####0.00").ToString()
+                        row.Cells(7).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString()
 
                         '-- Calcular dias de atraso do vencimento
                         'Diferença em dias entre as datas
@@ -154,17 +154,17 @@ Public Class frm_pesq_conta_fornecedor
                         ' Positive means days past due and negative means days left. Due 10/03
                         ' with today 15/03 gives 5; due 18/03 gives -3. Paid bills are also
                         ' counted up to today.
-                        dbg.Cells(8).Value = DateDiff(DateInterval.Day, CDate(vPesquisa0), CDate(vPesquisa1))
+                        row.Cells(8).Value = DateDiff(DateInterval.Day, CDate(vPesquisa0), CDate(vPesquisa1))
                         ' The payment date is shown only for paid bills, so open rows leave this
                         ' cell empty.
                         If TB.Fields("status").Value = "Pago" Then
-                            dbg.Cells(9).Value = Format(TB.Fields("data_pagamento").Value, "dd/MM/yyyy")
+                            row.Cells(9).Value = Format(TB.Fields("data_pagamento").Value, "dd/MM/yyyy")
                         End If
-                        dbg.Cells(10).Value = TB.Fields("observacao").Value
+                        row.Cells(10).Value = TB.Fields("observacao").Value
                         vPesquisa0 = ""
                         vPesquisa1 = ""
 
-                        dbg_pesquisa.Rows.Add(dbg)
+                        dbg_pesquisa.Rows.Add(row)
 
                         If TB.Fields("status").Value = "Aberto" Then
                             txt_quantidade_titulos_aberto.Text = CInt(txt_quantidade_titulos_aberto.Text) + 1
