@@ -42,7 +42,7 @@ Public Class frm_rel_comissao
 
         ' No method is checked by default, so the user must choose one before anything is deleted.
         If opt_fixo_usuario_venda.Checked = False And opt_retroativo.Checked = False And opt_fixo_usuario_coeficiente.Checked = False And opt_comissao_progressiva.Checked = False And opt_montadores.Checked = False And opt_variavel_pelo_desconto.Checked = False Then
-            MsgBox("Escolha um método para a geração da comissão.", 64, "Informação.")
+            MsgBox("Escolha um método para a geração da comissão.", MsgBoxStyle.Information, "Informação.")
             Exit Sub
         End If
 

@@ -48,13 +48,13 @@ Public Class frm_rel_produtos_vendidos
 
 
         If cmb_produto_inicial.Text = "" Then
-            MsgBox("Escolha o produto inicial.", 64, "Informação.")
+            MsgBox("Escolha o produto inicial.", MsgBoxStyle.Information, "Informação.")
             cmb_produto_inicial.Focus()
             Exit Sub
         End If
 
         If cmb_produto_final.Text = "" Then
-            MsgBox("Escolha o produto final.", 64, "Informação.")
+            MsgBox("Escolha o produto final.", MsgBoxStyle.Information, "Informação.")
             cmb_produto_final.Focus()
             Exit Sub
         End If
