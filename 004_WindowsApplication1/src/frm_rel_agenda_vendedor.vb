@@ -16,7 +16,7 @@ Public Class frm_rel_agenda_vendedor
     End Sub
 
     Private Sub frm_rel_agenda_vendedor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             'transforma Enter em Tab
             e.Handled = True
             SendKeys.Send("{TAB}")

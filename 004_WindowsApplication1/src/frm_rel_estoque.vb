@@ -18,7 +18,7 @@ Public Class frm_rel_estoque
         MyBase.KeyPress
         ' Enter acts as Tab, and marking it handled stops the default beep; KeyPreview lets the
         ' form see it first.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -18,7 +18,7 @@ Public Class frm_rel_ordem_compra
     Private Sub frm_rel_ordem_compra_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves focus to the next field; marking it handled keeps the focused control from
         ' also acting on it.
-        If e.KeyChar = System.Convert.ToChar(13) Then
+        If e.KeyChar = System.Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             System.Windows.Forms.SendKeys.Send("{TAB}")
         End If

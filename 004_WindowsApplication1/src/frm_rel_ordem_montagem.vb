@@ -31,7 +31,7 @@ Public Class frm_rel_ordem_montagem
     Private Sub frm_rel_ordem_montagem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter is swallowed and turned into Tab so it moves to the next field. This works only
         ' because KeyPreview is on, which lets the form see keys first.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -1,7 +1,7 @@
 Public Class frm_rel_ordem_servico
     Private Sub frm_rel_ordem_servico_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         'Pressionar ENTER da o efeito de TAB
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' KeyPreview lets the form see Enter first. Marking it handled stops the control from
             ' getting it as well.
             e.Handled = True

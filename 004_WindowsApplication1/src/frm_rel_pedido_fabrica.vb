@@ -18,7 +18,7 @@ Public Class frm_rel_pedido_fabrica
     End Sub
 
     Private Sub frm_rel_pedido_fabrica_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' Marking Enter handled keeps the control from acting on it, and the sent TAB moves
             ' focus to the next TabIndex.
             e.Handled = True

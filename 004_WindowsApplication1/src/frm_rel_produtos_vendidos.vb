@@ -6,7 +6,7 @@ Public Class frm_rel_produtos_vendidos
 
     Private Sub frm_rel_produtos_vendidos_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts as Tab; KeyPreview lets the form see the key before the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -186,7 +186,7 @@ Public Class frm_rel_recibo_entrega
 
     Private Sub frm_rel_recibo_entrega_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next field like Tab; KeyPreview lets the form see keys first.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -15,7 +15,7 @@ Public Class frm_rel_saldo_conta_corrente
     Private Sub frm_rel_saldo_conta_corrente_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview lets the form see Enter first, and Enter is swallowed and sent as Tab so
         ' focus moves on.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -16,7 +16,7 @@ Public Class frm_rel_titulos_cliente
     Private Sub frm_rel_titulos_cliente_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter becomes Tab so it moves to the next field. This works only because KeyPreview is
         ' True.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

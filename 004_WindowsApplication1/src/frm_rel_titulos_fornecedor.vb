@@ -10,7 +10,7 @@ Public Class frm_rel_titulos_fornecedor
     Private Sub frm_rel_titulos_fornecedor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts as Tab, moving to the next control. Handled stops the key from also reaching
         ' the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

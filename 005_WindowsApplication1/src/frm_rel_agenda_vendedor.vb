@@ -22,7 +22,7 @@ Public Class frm_rel_agenda_vendedor
     Private Sub frm_rel_agenda_vendedor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' With KeyPreview on, Enter acts like Tab and moves focus to the next control; Handled
         ' stops the default Enter handling.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

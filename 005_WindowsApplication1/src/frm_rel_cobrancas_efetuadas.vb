@@ -35,7 +35,7 @@ Public Class frm_rel_cobrancas_efetuadas
     Private Sub frm_rel_cobrancas_efetuadas_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview is on, so Enter from any field arrives here. It is swallowed and replaced by
         ' Tab, moving focus along TabIndex order.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -41,7 +41,7 @@ Public Class frm_rel_etiqueta_produto
 
     Private Sub frm_rel_etiqueta_produto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Pressing Enter moves focus to the next control, the same as Tab.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -36,9 +36,9 @@ Public Class frm_rel_orcamento_feito
     End Sub
 
     Private Sub frm_rel_vendas_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
-        ' Character 13 is Enter. Marking it handled and sending Tab makes Enter move focus to the
+        ' Marking Enter handled and sending Tab makes it move focus to the
         ' next field in tab order.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

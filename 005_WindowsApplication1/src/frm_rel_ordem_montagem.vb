@@ -46,7 +46,7 @@ Public Class frm_rel_ordem_montagem
     ''' </summary>
     Private Sub frm_rel_ordem_montagem_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
 
-        If e.KeyChar() = Convert.ToChar(13) Then
+        If e.KeyChar() = Convert.ToChar(Keys.Enter) Then
             e.Handled = True                ' Aqui informa-se que o caracter pressionado foi manipulado
             SendKeys.Send("{TAB}")            ' Aqui sera executado o TAB 
         End If
