@@ -25,9 +25,9 @@ Partial Public Class frm_rel_apura_resultado
             ' Otherwise focus moves to a field so it can be filled.
             If txt_codigo_venda.Text <> "" Then
                 TB = New ADODB.Recordset
-                ' 3 is adUseClient. With a client-side cursor, RecordCount holds the real row
+                ' With a client-side cursor, RecordCount holds the real row
                 ' count, and the checks below rely on that count.
-                TB.CursorLocation = 3
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open(CriarComando("Select * from nf_saida_a where numero_nf = ?", cmb_nfe_saida.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     dt_emissao.Text = Format(TB.Fields("data_emissao").Value, "")
@@ -52,7 +52,7 @@ Partial Public Class frm_rel_apura_resultado
                 ' rows from the previous invoice stay on screen.
                 dbg_saida.Rows.Clear()
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open(CriarComando("Select * from nf_saida_b where numero_nf = ?", cmb_nfe_saida.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
@@ -83,7 +83,7 @@ Partial Public Class frm_rel_apura_resultado
             ' previous ones and are not added to them.
             dbg_perda_produto.Rows.Clear()
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(CriarComando("Select * from perca_produto where id_venda = ?", txt_codigo_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
@@ -113,7 +113,7 @@ Partial Public Class frm_rel_apura_resultado
         If txt_codigo_venda.Text <> "" Then
             dbg_montagem.Rows.Clear()
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(CriarComando("Select * from montagem where id_venda = ?", txt_codigo_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
@@ -152,7 +152,7 @@ Partial Public Class frm_rel_apura_resultado
             Exit Sub
         End If
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(CriarComando("Select * from pos_venda where id_pos = ?", cmb_codigo_pos.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             dt_data.Text = Format(TB.Fields("data_pos").Value, "")

@@ -26,8 +26,8 @@ Public Class frm_rel_cliente
     Private Sub Carregar_Cliente()
         TB = New ADODB.Recordset
         ' A client-side cursor (3) makes RecordCount a real count for the check below.
-        TB.CursorLocation = 3
-        TB.Open("Select * from cliente order by razao_social", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -59,7 +59,7 @@ Public Class frm_rel_cliente
                     'apenas email 
                     vPesquisa0 = ""
                     TB = New ADODB.Recordset
-                    TB.CursorLocation = 3
+                    TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     Dim cmd As New ADODB.Command
                     cmd.ActiveConnection = Conexao
                     ' Placeholders are positional, so the three Append calls must stay in this
@@ -71,7 +71,7 @@ Public Class frm_rel_cliente
                     cmd.Parameters.Append(cmd.CreateParameter("inicial", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(cmb_cliente_inicial.Text) + 1, cmb_cliente_inicial.Text))
                     cmd.Parameters.Append(cmd.CreateParameter("final", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(cmb_cliente_final.Text) + 1, cmb_cliente_final.Text))
                     cmd.Parameters.Append(cmd.CreateParameter("email", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(vPesquisa0) + 1, vPesquisa0))
-                    TB.Open(cmd, , 2, 3)
+                    TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TB.RecordCount > 0 Then
                         TB.MoveFirst()
                         Do While Not TB.EOF

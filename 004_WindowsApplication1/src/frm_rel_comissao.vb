@@ -58,10 +58,10 @@ Public Class frm_rel_comissao
 
         TB = New ADODB.Recordset
         ' A client-side cursor (3) fills RecordCount, which the loops below test before moving.
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Dates are sent as yyyy-MM-dd text so the comparison does not depend on the machine's
         ' locale. Sales with an empty id_venda are left out.
-        TB.Open("Select * from venda_a where id_usuario >= '" & Sql_Texto(txt_vendedor_inicial.Text) & "' and id_usuario <= '" & Sql_Texto(txt_vendedor_final.Text) & "' and id_ccusto >= '" & Sql_Texto(txt_ccusto_inicial.Text) & "' and id_ccusto <= '" & Sql_Texto(txt_ccusto_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' and id_venda <> ''", Conexao, 2, 3)
+        TB.Open("Select * from venda_a where id_usuario >= '" & Sql_Texto(txt_vendedor_inicial.Text) & "' and id_usuario <= '" & Sql_Texto(txt_vendedor_final.Text) & "' and id_ccusto >= '" & Sql_Texto(txt_ccusto_inicial.Text) & "' and id_ccusto <= '" & Sql_Texto(txt_ccusto_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' and id_venda <> ''", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While Not TB.EOF
@@ -69,8 +69,8 @@ Public Class frm_rel_comissao
                 ' previous salesperson's rate.
                 vPercentual_Comissao = 0
                 TBPesq = New ADODB.Recordset
-                TBPesq.CursorLocation = 3
-                TBPesq.Open("Select * from usuario where id_usuario = '" & Sql_Texto(TB.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TBPesq.Open("Select * from usuario where id_usuario = '" & Sql_Texto(TB.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TBPesq.RecordCount > 0 Then
                     vPercentual_Comissao = TBPesq.Fields("comissao").Value
                 End If
@@ -128,8 +128,8 @@ Public Class frm_rel_comissao
             sql = "update rel_comissao set valor_para_comissao = ((valor_parcela / indice) + valor_entrada),valor_comissao = ((valor_parcela / indice) + valor_entrada) *'" & Replace(vPercentual_Comissao / 100, ",", ".") & "' "
             Conexao.Execute(sql)
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from rel_comissao", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from rel_comissao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 While Not TB.EOF
@@ -208,16 +208,16 @@ vdesconto_retroativo:
             sql = "update rel_comissao set valor_para_comissao = ((valor_parcela / indice) + valor_entrada),valor_comissao = ((valor_parcela / indice) + valor_entrada) * (indice_comissao / 100) "
             Conexao.Execute(sql)
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Only Vendedor and Gerente users are recalculated. Other rows keep the flat result
             ' from the update above.
-            TB.Open("Select * from usuario where cargo_ocupacao = 'Vendedor' or cargo_ocupacao = 'Gerente'", Conexao, 2, 3)
+            TB.Open("Select * from usuario where cargo_ocupacao = 'Vendedor' or cargo_ocupacao = 'Gerente'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 While Not TB.EOF
                     TBPesq = New ADODB.Recordset
-                    TBPesq.CursorLocation = 3
-                    TBPesq.Open("select * from rel_comissao where id_usuario = '" & Sql_Texto(TB.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                    TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                    TBPesq.Open("select * from rel_comissao where id_usuario = '" & Sql_Texto(TB.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPesq.RecordCount > 0 Then
                         vSoma_Total = 0
                         TBPesq.MoveFirst()
@@ -229,12 +229,12 @@ vdesconto_retroativo:
                         End While
                         ' Calcula o percentual conforme a soma para comissã
                         TBPesq1 = New ADODB.Recordset
-                        TBPesq1.CursorLocation = 3
+                        TBPesq1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                         ' Picks the band whose range contains the total, and its percentage
                         ' applies to all of the salesperson's rows. For example, a total of 15000
                         ' in a 10000–20000 band at 3% gives valor_comissao = valor_para_comissao ×
                         ' 0.03.
-                        TBPesq1.Open("select * from comissao_variavel where valor_inicial <= '" & Replace(vSoma_Total, ",", ".") & "' and valor_final >= '" & Replace(vSoma_Total, ",", ".") & "'", Conexao, 2, 3)
+                        TBPesq1.Open("select * from comissao_variavel where valor_inicial <= '" & Replace(vSoma_Total, ",", ".") & "' and valor_final >= '" & Replace(vSoma_Total, ",", ".") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TBPesq1.RecordCount > 0 Then
                             vPercentual_Comissao = TBPesq1.Fields("percentual").Value
                         Else
@@ -259,8 +259,8 @@ vdesconto_retroativo:
             sql = "update rel_comissao set valor_para_comissao = ((valor_parcela / indice) + valor_entrada),valor_comissao = ((valor_parcela / indice) + valor_entrada) *'" & Replace(vPercentual_Comissao / 100, ",", ".") & "' "
             Conexao.Execute(sql)
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from rel_comissao", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from rel_comissao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 While Not TB.EOF

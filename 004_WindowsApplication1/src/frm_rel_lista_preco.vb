@@ -45,8 +45,8 @@ Public Class frm_rel_lista_preco
         TB = New ADODB.Recordset
         ' Client-side cursor, so RecordCount holds the real row count that the checks below rely
         ' on.
-        TB.CursorLocation = 3
-        TB.Open("Select * from produto order by descricao", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from produto order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             ' A blank first entry lets the user set a product box back to empty.
             cmb_produto_inicial.Items.Add("")
@@ -66,12 +66,12 @@ Public Class frm_rel_lista_preco
             ' the parameter size uses the padded length.
             txt_familia_inicial.Text = txt_familia_inicial.Text.PadLeft(6, "0")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmd As New ADODB.Command
             cmd.ActiveConnection = Conexao
             cmd.CommandText = "Select * from familia where id_familia = ?"
             cmd.Parameters.Append(cmd.CreateParameter("id_familia", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_familia_inicial.Text), txt_familia_inicial.Text))
-            TB.Open(cmd, , 2, 3)
+            TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' When no family matches, the label is cleared.
             If TB.RecordCount > 0 Then
                 lbl_familia_inicial.Text = TB.Fields("descricao_familia").Value
@@ -90,12 +90,12 @@ Public Class frm_rel_lista_preco
         If txt_familia_final.Text <> "" Then
             txt_familia_final.Text = txt_familia_final.Text.PadLeft(6, "0")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmd As New ADODB.Command
             cmd.ActiveConnection = Conexao
             cmd.CommandText = "Select * from familia where id_familia = ?"
             cmd.Parameters.Append(cmd.CreateParameter("id_familia", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_familia_final.Text), txt_familia_final.Text))
-            TB.Open(cmd, , 2, 3)
+            TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 lbl_familia_final.Text = TB.Fields("descricao_familia").Value
             Else

@@ -16,8 +16,8 @@ Public Class frm_rel_observacao_usuario
         TB = New ADODB.Recordset
         ' Client-side cursor (3) makes RecordCount a real count; a server cursor can report -1,
         ' and then the lists would stay empty.
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             ' A blank first entry leaves both boxes unselected at first, and rotina_gerar refuses
             ' an empty choice.

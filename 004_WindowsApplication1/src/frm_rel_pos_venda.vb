@@ -31,10 +31,10 @@ Public Class frm_rel_pos_venda
 
         ' A client-side cursor makes RecordCount return the real row count instead of -1, which
         ' the check below relies on.
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
 
-        TB.Open("Select * from cliente order by razao_social", Conexao, 2, 3)
+        TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()

@@ -21,10 +21,10 @@ Public Class frm_rel_recibo_entrega
 
         TB = New ADODB.Recordset
         With TB
-            .CursorLocation = 3
+            .CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Lists only items not yet marked 'Sim', so delivered items never come back. The
             ' client cursor (3) is what lets RecordCount below be read.
-            .Open(Comando_Parametro("Select * from venda_b where mercadoria_entregue <>'Sim' and id_venda = ?", txt_id_venda.Text), , 2, 3)
+            .Open(Comando_Parametro("Select * from venda_b where mercadoria_entregue <>'Sim' and id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End With
 
         If TB.RecordCount > 0 Then
@@ -108,8 +108,8 @@ Public Class frm_rel_recibo_entrega
 
         TB = New ADODB.Recordset
         With TB
-            .CursorLocation = 3
-            .Open(Comando_Parametro("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , 2, 3)
+            .CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            .Open(Comando_Parametro("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End With
 
         If TB.RecordCount > 0 Then
@@ -117,8 +117,8 @@ Public Class frm_rel_recibo_entrega
 
             TBPesq = New ADODB.Recordset
             With TBPesq
-                .CursorLocation = 3
-                .Open(Comando_Parametro("Select * from cliente where id_cliente = ?", TB.Fields("id_cliente").Value), , 2, 3)
+                .CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                .Open(Comando_Parametro("Select * from cliente where id_cliente = ?", TB.Fields("id_cliente").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End With
 
             If TBPesq.RecordCount > 0 Then

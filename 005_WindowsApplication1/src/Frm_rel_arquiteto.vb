@@ -59,7 +59,7 @@ Public Class frm_rel_arquiteto
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("select * from arquiteto " & _
-                "order by nome", Conexao, 2, 3)
+                "order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
 
@@ -111,7 +111,7 @@ Public Class frm_rel_arquiteto
             TB.Open(CriarComandoSql("Select * from arquiteto" &
             " where nome >= ?" &
             " and nome <= ?" &
-            " and e_mail <> ? ", cmb_arquiteto_inicial.Text, cmb_arquiteto_final.Text, vPesquisa0), , 2, 3)
+            " and e_mail <> ? ", cmb_arquiteto_inicial.Text, cmb_arquiteto_final.Text, vPesquisa0), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()

@@ -37,11 +37,11 @@ Public Class frm_rel_agenda_vendedor
         vUsuarioAgenda = txt_id_usuario.Text
 
         TB = New Recordset
-        ' 3 is a client-side cursor, so RecordCount holds the real row count for the checks below.
-        TB.CursorLocation = 3
+        ' A client-side cursor makes RecordCount hold the real row count for the checks below.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' The backslash is doubled because MySQL treats it as an escape inside string literals by
         ' default, and the quote is doubled so the typed id cannot end the literal.
-        TB.Open("Select * from usuario where id_usuario = '" & Replace(Replace(txt_id_usuario.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+        TB.Open("Select * from usuario where id_usuario = '" & Replace(Replace(txt_id_usuario.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             txt_nome_usuario.Text = TB.Fields("nome").Value
@@ -61,14 +61,14 @@ Public Class frm_rel_agenda_vendedor
 
     Private Sub Carregar_Grid()
         TB = New Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Only the chosen user's open records are read here. The date range is applied row by row
         ' in the loop, not in SQL.
         Dim Cmd As New ADODB.Command
         Cmd.ActiveConnection = Conexao
         Cmd.CommandText = "Select * from atendimento where status = 'Aberto' and id_usuario = ?"
         Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vUsuarioAgenda)), vUsuarioAgenda))
-        TB.Open(Cmd, , 2, 3)
+        TB.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             ' An error while reading a record does not stop the loop, so the remaining records are
             ' still examined.
@@ -137,12 +137,12 @@ Public Class frm_rel_agenda_vendedor
 
     Private Function Usuario_Logado_Gerente() As Boolean
         Dim RS As New Recordset
-        RS.CursorLocation = 3
+        RS.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim Cmd As New ADODB.Command
         Cmd.ActiveConnection = Conexao
         Cmd.CommandText = "Select * from usuario where id_usuario = ?"
         Cmd.Parameters.Append(Cmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vUsuario)), vUsuario))
-        RS.Open(Cmd, , 2, 3)
+        RS.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Usuario_Logado_Gerente = False
         If RS.RecordCount > 0 Then
             RS.MoveFirst()
@@ -162,8 +162,8 @@ Public Class frm_rel_agenda_vendedor
 
     Private Sub txt_id_usuario_LostFocus(sender As Object, e As EventArgs) Handles txt_id_usuario.LostFocus
         TB = New Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario where id_usuario = '" & Replace(Replace(txt_id_usuario.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario where id_usuario = '" & Replace(Replace(txt_id_usuario.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             ' Only a logged-in user whose cargo is "Gerente" may change the code. Otherwise a message
             ' is shown and the grid is left unchanged.

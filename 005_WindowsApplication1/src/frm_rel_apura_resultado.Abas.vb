@@ -30,7 +30,7 @@ Partial Public Class frm_rel_apura_resultado
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Filtering by company as well as sale keeps other companies' losses with the same
             ' sale number out of the grid.
-            TB.Open(CriarComandoSql("Select * from perca_produto where id_venda = ? and id_empresa = ?", txt_codigo_venda.Text, frm_menu.TXT_ID_EMPRESA.Text), , 2, 3)
+            TB.Open(CriarComandoSql("Select * from perca_produto where id_venda = ? and id_empresa = ?", txt_codigo_venda.Text, frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Dim ROW As DataGridViewRow
             If TB.RecordCount > 0 Then
@@ -60,7 +60,7 @@ Partial Public Class frm_rel_apura_resultado
 
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open(CriarComandoSql("Select * from montagem where id_venda = ? and id_empresa = ?", txt_codigo_venda.Text, frm_menu.TXT_ID_EMPRESA.Text), , 2, 3)
+            TB.Open(CriarComandoSql("Select * from montagem where id_venda = ? and id_empresa = ?", txt_codigo_venda.Text, frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Dim ROW As DataGridViewRow
             If TB.RecordCount > 0 Then
@@ -95,7 +95,7 @@ Partial Public Class frm_rel_apura_resultado
 
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open(CriarComandoSql("Select * from pos_venda where id_pos = ? and id_empresa = ?", cmb_codigo_pos.Text, frm_menu.TXT_ID_EMPRESA.Text), , 2, 3)
+            TB.Open(CriarComandoSql("Select * from pos_venda where id_pos = ? and id_empresa = ?", cmb_codigo_pos.Text, frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
             If TB.RecordCount > 0 Then

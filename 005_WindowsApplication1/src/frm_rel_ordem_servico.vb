@@ -17,9 +17,9 @@ Public Class frm_rel_ordem_servico
 
     Private Sub carregar_cliente()
         TB = New ADODB.Recordset
-        ' 3 is a client-side cursor, which makes RecordCount a real count instead of -1.
-        TB.CursorLocation = 3
-        TB.Open("Select * from cliente order by razao_social", Conexao, 2, 3)
+        ' A client-side cursor makes RecordCount a real count instead of -1.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
