@@ -11,18 +11,18 @@ Public Class frm_rel_ordem_montagem_mostra
             ' Crystal's date() takes year, month and day as separate arguments, so the
             ' "yyyy,MM,dd" format yields date(yyyy,MM,dd). Single quotes are doubled so typed text
             ' stays inside the quoted literals.
-            rpt_ordem_montagem1.RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_inicial.Value, "yyyy,MM,dd").ToString) & _
-                                                          ") and {venda_a1.data_venda} <= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_final.Value, "yyyy,MM,dd").ToString) & _
-                                                          ") and {venda_a1.data_montagem_terminada} >= date(" & (Format(frm_rel_ordem_montagem.dt_termino_montagem_inicial.Value, "yyyy,MM,dd").ToString) & _
-                                                          ") and {venda_a1.data_montagem_terminada} <= date(" & (Format(frm_rel_ordem_montagem.dt_termino_montagem_final.Value, "yyyy,MM,dd").ToString) & _
+            rpt_ordem_montagem1.RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_inicial.Value, "yyyy,MM,dd")) & _
+                                                          ") and {venda_a1.data_venda} <= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_final.Value, "yyyy,MM,dd")) & _
+                                                          ") and {venda_a1.data_montagem_terminada} >= date(" & (Format(frm_rel_ordem_montagem.dt_termino_montagem_inicial.Value, "yyyy,MM,dd")) & _
+                                                          ") and {venda_a1.data_montagem_terminada} <= date(" & (Format(frm_rel_ordem_montagem.dt_termino_montagem_final.Value, "yyyy,MM,dd")) & _
                                                           ") and {venda_a1.servico_terminado} = '" & frm_rel_ordem_montagem.cmb_montagem_terminada.Text & "'" & _
                                                           " and {venda_a1.id_venda} >= '" & Replace(frm_rel_ordem_montagem.txt_id_venda_inicial.Text, "'", "''") & _
                                                           "' and {venda_a1.id_venda} <= '" & Replace(frm_rel_ordem_montagem.txt_id_venda_final.Text, "'", "''") & _
                                                           "' and {venda_b1.equipe_montagem} >= '" & Replace(frm_rel_ordem_montagem.txt_equipe_inicial.Text, "'", "''") & _
                                                           "' and {venda_b1.equipe_montagem} <= '" & Replace(frm_rel_ordem_montagem.txt_equipe_final.Text, "'", "''") & "'"
         ElseIf frm_rel_ordem_montagem.cmb_montagem_terminada.Text = "Nao" Then
-            rpt_ordem_montagem1.RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_inicial.Value, "yyyy,MM,dd").ToString) & _
-                                                          ") and {venda_a1.data_venda} <= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_final.Value, "yyyy,MM,dd").ToString) & _
+            rpt_ordem_montagem1.RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_inicial.Value, "yyyy,MM,dd")) & _
+                                                          ") and {venda_a1.data_venda} <= date(" & (Format(frm_rel_ordem_montagem.dt_emissao_montagem_final.Value, "yyyy,MM,dd")) & _
                                                           ") and {venda_a1.servico_terminado} = '" & frm_rel_ordem_montagem.cmb_montagem_terminada.Text & "'" & _
                                                           " and {venda_a1.id_venda} >= '" & Replace(frm_rel_ordem_montagem.txt_id_venda_inicial.Text, "'", "''") & _
                                                           "' and {venda_a1.id_venda} <= '" & Replace(frm_rel_ordem_montagem.txt_id_venda_final.Text, "'", "''") & _

@@ -18,13 +18,13 @@ Public Class frm_rel_propaganda
         ' The "yyyy,MM,dd" format gives the year, month, day argument list that Crystal's date()
         ' takes. Time of day is dropped, so all four bounds are inclusive whole days.
         Me.rpt_investimento_propaganda1.RecordSelectionFormula = "{atendimento1.data_emissao} >= date(" & _
-            Format(dt_data_inicial.Value, "yyyy,MM,dd").ToString & _
+            Format(dt_data_inicial.Value, "yyyy,MM,dd") & _
         ") and {atendimento1.data_emissao} <= date(" & _
-            Format(dt_data_final.Value, "yyyy,MM,dd").ToString & _
+            Format(dt_data_final.Value, "yyyy,MM,dd") & _
          ") and {atendimento1.data_venda} >= date(" & _
-             Format(dt_data_venda_inicial.Value, "yyyy,MM,dd").ToString & _
+             Format(dt_data_venda_inicial.Value, "yyyy,MM,dd") & _
          ") and {atendimento1.data_venda} <= date(" & _
-             Format(dt_data_venda_final.Value, "yyyy,MM,dd").ToString & _
+             Format(dt_data_venda_final.Value, "yyyy,MM,dd") & _
          ") "
 
         Me.relatorio.ReportSource = Me.rpt_investimento_propaganda1

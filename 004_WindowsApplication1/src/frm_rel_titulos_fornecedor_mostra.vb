@@ -11,11 +11,11 @@ Public Class frm_rel_titulos_fornecedor_mostra
 
             ' Doubling single quotes keeps them inside the formula's quoted strings; dates are
             ' written in the formula's date(yyyy,MM,dd) form.
-            rpt_titulos_fornecedor1.RecordSelectionFormula = "{ct_pag1.id_fornecedor} = '" & Replace(frm_rel_titulos_fornecedor.txt_fornecedor.Text, "'", "''") & "' and {ct_pag1.data_lancamento} >= date(" & Format(frm_rel_titulos_fornecedor.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") and {ct_pag1.data_lancamento} <= date(" & Format(frm_rel_titulos_fornecedor.dt_data_final.Value, "yyyy,MM,dd").ToString & ") and {ct_pag1.status} = '" & Replace(frm_rel_titulos_fornecedor.cmb_status.Text, "'", "''") & "'"
+            rpt_titulos_fornecedor1.RecordSelectionFormula = "{ct_pag1.id_fornecedor} = '" & Replace(frm_rel_titulos_fornecedor.txt_fornecedor.Text, "'", "''") & "' and {ct_pag1.data_lancamento} >= date(" & Format(frm_rel_titulos_fornecedor.dt_data_inicial.Value, "yyyy,MM,dd") & ") and {ct_pag1.data_lancamento} <= date(" & Format(frm_rel_titulos_fornecedor.dt_data_final.Value, "yyyy,MM,dd") & ") and {ct_pag1.status} = '" & Replace(frm_rel_titulos_fornecedor.cmb_status.Text, "'", "''") & "'"
 
         Else
 
-            rpt_titulos_fornecedor1.RecordSelectionFormula = "{ct_pag1.id_fornecedor} = '" & Replace(frm_rel_titulos_fornecedor.txt_fornecedor.Text, "'", "''") & "' and {ct_pag1.data_lancamento} >= date(" & Format(frm_rel_titulos_fornecedor.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") and {ct_pag1.data_lancamento} <= date(" & Format(frm_rel_titulos_fornecedor.dt_data_final.Value, "yyyy,MM,dd").ToString & ")"
+            rpt_titulos_fornecedor1.RecordSelectionFormula = "{ct_pag1.id_fornecedor} = '" & Replace(frm_rel_titulos_fornecedor.txt_fornecedor.Text, "'", "''") & "' and {ct_pag1.data_lancamento} >= date(" & Format(frm_rel_titulos_fornecedor.dt_data_inicial.Value, "yyyy,MM,dd") & ") and {ct_pag1.data_lancamento} <= date(" & Format(frm_rel_titulos_fornecedor.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
         End If
 

@@ -12,8 +12,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp_mostra
                        "{ct_pag1.razao_social} <= " & "'" & frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_final.Text.Replace("'", "''") & _
                        "'" & " and " & "{ct_pag1.id_ccusto} >= " & "'" & frm_rel_titulos_vencer_vencido_cp.txt_ccusto_inicial.Text.Replace("'", "''") & "'" & " and " & _
                        "{ct_pag1.id_ccusto} <= " & "'" & frm_rel_titulos_vencer_vencido_cp.txt_ccusto_final.Text.Replace("'", "''") & "'" & " and " & _
-                       "{ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" & " and " & _
-                       "{ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd").ToString & ") "
+                       "{ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd") & ")" & " and " & _
+                       "{ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd") & ") "
 
         Else
             ' Open bills are filtered by due date.
@@ -24,8 +24,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp_mostra
                        "'" & " and " & "{ct_pag1.id_ccusto} >= " & "'" & frm_rel_titulos_vencer_vencido_cp.txt_ccusto_inicial.Text.Replace("'", "''") & "'" & " and " & _
                        "{ct_pag1.id_ccusto} <= " & "'" & frm_rel_titulos_vencer_vencido_cp.txt_ccusto_final.Text.Replace("'", "''") & "'" & " and " & _
                         "{ct_pag1.status} = " & "'" & "Aberto" & "'" & " and " & _
-                       "{ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" & " and " & _
-                       "{ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd").ToString & ") "
+                       "{ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd") & ")" & " and " & _
+                       "{ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd") & ") "
             Else
                 ' Paid bills are filtered by payment date, not due date.
                 If frm_rel_titulos_vencer_vencido_cp.cmb_status.Text = "Pago" Then
@@ -35,8 +35,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp_mostra
                            "'" & " and " & "{ct_pag1.id_ccusto} >= " & "'" & frm_rel_titulos_vencer_vencido_cp.txt_ccusto_inicial.Text.Replace("'", "''") & "'" & " and " & _
                            "{ct_pag1.id_ccusto} <= " & "'" & frm_rel_titulos_vencer_vencido_cp.txt_ccusto_final.Text.Replace("'", "''") & "'" & " and " & _
                             "{ct_pag1.status} = " & "'" & "Pago" & "'" & " and " & _
-                           "{ct_pag1.data_pagamento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" & " and " & _
-                           "{ct_pag1.data_pagamento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd").ToString & ") "
+                           "{ct_pag1.data_pagamento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd") & ")" & " and " & _
+                           "{ct_pag1.data_pagamento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd") & ") "
                 End If
             End If
         End If

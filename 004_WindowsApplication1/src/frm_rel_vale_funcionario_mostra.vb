@@ -12,9 +12,9 @@ Public Class frm_rel_vale_funcionario_mostra
                                "'" & " and " & _
                                "{vale_funcionario1.vale_descontado} = " & "'" & frm_pesq_vale_funcionario.cmb_status.Text.Replace("'", "''") & _
                                "'" & " and " & "{vale_funcionario1.data_para_desconto} >= date(" & _
-                               Format(frm_pesq_vale_funcionario.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" & " and " & _
+                               Format(frm_pesq_vale_funcionario.dt_data_inicial.Value, "yyyy,MM,dd") & ")" & " and " & _
                            "{vale_funcionario1.data_para_desconto} <= date(" & _
-                           Format(frm_pesq_vale_funcionario.dt_data_final.Value, "yyyy,MM,dd").ToString & ") "
+                           Format(frm_pesq_vale_funcionario.dt_data_final.Value, "yyyy,MM,dd") & ") "
 
         ' Refresh reruns the report with the formula just set.
         relatorio.ReportSource = rpt_vale_funcionario1

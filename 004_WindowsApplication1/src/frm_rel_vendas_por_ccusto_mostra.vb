@@ -8,8 +8,8 @@ Public Class frm_rel_vendas_por_ccusto_mostra
         ' are compared as text, so '10' sorts before '9'. All filters come from the frm_rel_vendas
         ' default instance.
         rpt_venda_por_ccusto1.RecordSelectionFormula = "{venda_a1.data_venda} >= " & _
-        "date(" & Format(frm_rel_vendas.dt_data_inicial.Value, "yyyy,MM,dd").ToString & _
-        ") and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas.dt_data_final.Value, "yyyy,MM,dd").ToString & _
+        "date(" & Format(frm_rel_vendas.dt_data_inicial.Value, "yyyy,MM,dd") & _
+        ") and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas.dt_data_final.Value, "yyyy,MM,dd") & _
         ") and {venda_a1.id_usuario} >= '" & TextoFormula(frm_rel_vendas.txt_id_usuario_inicial.Text) & "' " & _
         " and {venda_a1.id_usuario} <= '" & TextoFormula(frm_rel_vendas.txt_id_usuario_final.Text) & "'" & _
         " and {venda_a1.id_ccusto} >= '" & TextoFormula(frm_rel_vendas.txt_ccusto_inicial.Text) & _

@@ -11,8 +11,8 @@ Public Class frm_rel_vendas_por_cliente_mostra
 
             ' Both dates are inclusive. Doubling quotes keeps a typed quote inside the string
             ' literal.
-            .RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & Format(frm_rel_vendas_por_cliente.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") " & _
-            "and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas_por_cliente.dt_data_final.Value, "yyyy,MM,dd").ToString & ") " & _
+            .RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & Format(frm_rel_vendas_por_cliente.dt_data_inicial.Value, "yyyy,MM,dd") & ") " & _
+            "and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas_por_cliente.dt_data_final.Value, "yyyy,MM,dd") & ") " & _
             "and {venda_a1.id_cliente} = '" & frm_rel_vendas_por_cliente.txt_cliente.Text.Replace("'", "''") & "' " & _
             "and {venda_a1.id_venda} <> ''"
 

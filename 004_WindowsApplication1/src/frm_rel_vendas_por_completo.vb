@@ -7,8 +7,8 @@ Public Class frm_rel_vendas_por_completo
 
             ' Ids are quoted, so they compare as text: '10' sorts before '9'. Empty boxes match
             ' only empty ids, not every id. Quotes are doubled so they stay inside the literal.
-            .RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & Format(frm_rel_vendas.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") " & _
-            "and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas.dt_data_final.Value, "yyyy,MM,dd").ToString & ") " & _
+            .RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & Format(frm_rel_vendas.dt_data_inicial.Value, "yyyy,MM,dd") & ") " & _
+            "and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas.dt_data_final.Value, "yyyy,MM,dd") & ") " & _
             "and {venda_a1.id_usuario} >= '" & frm_rel_vendas.txt_id_usuario_inicial.Text.Replace("'", "''") & "'  and {venda_a1.id_usuario} <= '" & frm_rel_vendas.txt_id_usuario_final.Text.Replace("'", "''") & "' " & _
             "and {venda_a1.id_ccusto} >= '" & frm_rel_vendas.txt_ccusto_inicial.Text.Replace("'", "''") & "' " & _
             "and {venda_a1.id_ccusto} <= '" & frm_rel_vendas.txt_ccusto_final.Text.Replace("'", "''") & "' " & _

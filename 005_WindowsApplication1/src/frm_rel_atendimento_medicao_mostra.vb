@@ -11,10 +11,10 @@ Public Class frm_rel_atendimento_medicao_mostra
             ' The yyyy,MM,dd format gives the three arguments Crystal's date() expects. Single
             ' quotes are doubled so typed text stays inside its literal. Both ends of each range
             ' are included and compared as text, so "10" sorts before "9".
-            rpt_atendimento_medicao1.RecordSelectionFormula = "{atendimento1.data_medicao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
-                                                          " and {atendimento1.data_medicao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_final.Value, "yyyy,MM,dd").ToString & ")" & _
-                                                          " and {atendimento1.data_apresentacao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
-                                                          " and {atendimento1.data_apresentacao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_final.Value, "yyyy,MM,dd").ToString & ")" & _
+            rpt_atendimento_medicao1.RecordSelectionFormula = "{atendimento1.data_medicao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_inicial.Value, "yyyy,MM,dd") & ")" & _
+                                                          " and {atendimento1.data_medicao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_final.Value, "yyyy,MM,dd") & ")" & _
+                                                          " and {atendimento1.data_apresentacao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_inicial.Value, "yyyy,MM,dd") & ")" & _
+                                                          " and {atendimento1.data_apresentacao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_final.Value, "yyyy,MM,dd") & ")" & _
                                                           " and {atendimento1.id_usuario} >= '" & Replace(frm_rel_atendimento_medicao.txt_usuario_inicial.Text, "'", "''") & "'" & _
                                                           " and  {atendimento1.id_usuario} <= '" & Replace(frm_rel_atendimento_medicao.txt_usuario_final.Text, "'", "''") & "' " & _
                                                           " and {atendimento1.id_empresa} >= '" & Replace(frm_rel_atendimento_medicao.TXT_EMPRESA_INICIAL.Text, "'", "''") & "'" & _
@@ -25,10 +25,10 @@ Public Class frm_rel_atendimento_medicao_mostra
             relatorio.Refresh()
 
         Else
-            rpt_atendimento_medicao1.RecordSelectionFormula = "{atendimento1.data_medicao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
-                                                          " and {atendimento1.data_medicao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_final.Value, "yyyy,MM,dd").ToString & ")" & _
-                                                          " and {atendimento1.data_apresentacao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
-                                                          " and {atendimento1.data_apresentacao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_final.Value, "yyyy,MM,dd").ToString & ")" & _
+            rpt_atendimento_medicao1.RecordSelectionFormula = "{atendimento1.data_medicao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_inicial.Value, "yyyy,MM,dd") & ")" & _
+                                                          " and {atendimento1.data_medicao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_medicao_final.Value, "yyyy,MM,dd") & ")" & _
+                                                          " and {atendimento1.data_apresentacao} >= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_inicial.Value, "yyyy,MM,dd") & ")" & _
+                                                          " and {atendimento1.data_apresentacao} <= date(" & Format(frm_rel_atendimento_medicao.dt_data_apresentacao_final.Value, "yyyy,MM,dd") & ")" & _
                                                           " and {atendimento1.id_usuario} >= '" & Replace(frm_rel_atendimento_medicao.txt_usuario_inicial.Text, "'", "''") & "'" & _
                                                           " and  {atendimento1.id_usuario} <= '" & Replace(frm_rel_atendimento_medicao.txt_usuario_final.Text, "'", "''") & "'" & _
                                                           " and {atendimento1.status} = '" & Replace(frm_rel_atendimento_medicao.cmb_status.Text, "'", "''") & "'" & _

@@ -10,8 +10,8 @@ Public Class frm_rel_bruto_periodo_mostra
 
         ' Every range includes both ends and is compared as text. Quotes are doubled to keep the
         ' Crystal literals intact. Sales with an empty id_venda are always excluded.
-        rpt_bruto_periodo1.RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & Format(frm_rel_vendas.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
-                                                      " and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas.dt_data_final.Value, "yyyy,MM,dd").ToString & ")" & _
+        rpt_bruto_periodo1.RecordSelectionFormula = "{venda_a1.data_venda} >= date(" & Format(frm_rel_vendas.dt_data_inicial.Value, "yyyy,MM,dd") & ")" & _
+                                                      " and {venda_a1.data_venda} <= date(" & Format(frm_rel_vendas.dt_data_final.Value, "yyyy,MM,dd") & ")" & _
                                                       " and {venda_a1.id_usuario} >= '" & Replace(frm_rel_vendas.txt_id_usuario_inicial.Text, "'", "''") & "' " & _
                                                       " and {venda_a1.id_usuario} <= '" & Replace(frm_rel_vendas.txt_id_usuario_final.Text, "'", "''") & "'" & _
                                                       " and {venda_a1.id_ccusto} >= '" & Replace(frm_rel_vendas.txt_ccusto_inicial.Text, "'", "''") & "'" & _

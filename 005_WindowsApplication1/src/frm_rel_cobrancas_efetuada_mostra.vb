@@ -4,10 +4,10 @@ Public Class frm_rel_cobrancas_efetuada_mostra
         ' Both date ranges include their end days. Dates are written as "yyyy,MM,dd" to fit
         ' Crystal's date(y,m,d) call. Customer ids are quoted, so they compare as text: '10' sorts
         ' before '9'.
-        rpt_cobrancas_efetuadas1.RecordSelectionFormula = "{cobranca_cliente1.data_cobranca} >= date(" & Format(frm_rel_cobrancas_efetuadas.dt_data_cobranca_inicial.Value, "yyyy,MM,dd").ToString & ")" _
-            & " and {cobranca_cliente1.data_cobranca} <= date(" & Format(frm_rel_cobrancas_efetuadas.dt_data_cobranca_final.Value, "yyyy,MM,dd").ToString & ")" _
-            & " and {cobranca_cliente1.ligar_em} >= date(" & Format(frm_rel_cobrancas_efetuadas.dt_ligar_em_inicial.Value, "yyyy,MM,dd").ToString & ")" _
-            & " and {cobranca_cliente1.ligar_em} <= date(" & Format(frm_rel_cobrancas_efetuadas.dt_ligar_em_final.Value, "yyyy,MM,dd").ToString & ")" _
+        rpt_cobrancas_efetuadas1.RecordSelectionFormula = "{cobranca_cliente1.data_cobranca} >= date(" & Format(frm_rel_cobrancas_efetuadas.dt_data_cobranca_inicial.Value, "yyyy,MM,dd") & ")" _
+            & " and {cobranca_cliente1.data_cobranca} <= date(" & Format(frm_rel_cobrancas_efetuadas.dt_data_cobranca_final.Value, "yyyy,MM,dd") & ")" _
+            & " and {cobranca_cliente1.ligar_em} >= date(" & Format(frm_rel_cobrancas_efetuadas.dt_ligar_em_inicial.Value, "yyyy,MM,dd") & ")" _
+            & " and {cobranca_cliente1.ligar_em} <= date(" & Format(frm_rel_cobrancas_efetuadas.dt_ligar_em_final.Value, "yyyy,MM,dd") & ")" _
             & " and {cobranca_cliente1.id_cliente} >= '" & TextoFormula(frm_rel_cobrancas_efetuadas.txt_cliente_inicial.Text) & "'" _
             & " and {cobranca_cliente1.id_cliente} <= '" & TextoFormula(frm_rel_cobrancas_efetuadas.txt_cliente_final.Text) & "'" _
             & " and {empresa1.id_empresa} = '" & vID_EMPRESA & "'"

@@ -47,10 +47,10 @@ Public Class frm_rel_fluxo_caixa
             End If
             TB.Close()
 
-            Me.txt_total_saldo_bancario.Text = Format(vValor, "#0.00").ToString
+            Me.txt_total_saldo_bancario.Text = Format(vValor, "#0.00")
         Else
             vValor = 0
-            Me.txt_total_saldo_bancario.Text = Format(vValor, "#0.00").ToString
+            Me.txt_total_saldo_bancario.Text = Format(vValor, "#0.00")
         End If
 
 
@@ -203,11 +203,11 @@ do while dt_data_inicial.value <= dt_data_final.Value
 
         Dim tmp_reg As New DataGridViewRow
         tmp_reg.CreateCells(Me.dbg_fluxo)
-        tmp_reg.Cells(0).Value = Format(dt_data_inicial.Value, "dd/MM/yyyy").ToString
-        tmp_reg.Cells(1).Value = Format(vValor, "##0.00").ToString
-        tmp_reg.Cells(2).Value = Format(vSoma1, "##0.00").ToString
-        tmp_reg.Cells(3).Value = Format(vSoma2, "##0.00").ToString
-        tmp_reg.Cells(4).Value = Format(vSoma_Total, "##0.00").ToString
+        tmp_reg.Cells(0).Value = Format(dt_data_inicial.Value, "dd/MM/yyyy")
+        tmp_reg.Cells(1).Value = Format(vValor, "##0.00")
+        tmp_reg.Cells(2).Value = Format(vSoma1, "##0.00")
+        tmp_reg.Cells(3).Value = Format(vSoma2, "##0.00")
+        tmp_reg.Cells(4).Value = Format(vSoma_Total, "##0.00")
         ' Carries the day's closing balance forward as the next day's opening balance.
         vValor = vSoma_Total
         Me.dbg_fluxo.Rows.Add(tmp_reg)
@@ -220,8 +220,8 @@ do while dt_data_inicial.value <= dt_data_final.Value
         tmp_ac.CreateCells(Me.dbg_fluxo)
         ' The totals row has no date or updated balance, so those cells stay Nothing.
         tmp_ac.Cells(1).Value = "Total................."
-        tmp_ac.Cells(2).Value = Format(vTotal_Receber, "##0.00").ToString
-        tmp_ac.Cells(3).Value = Format(vTotal_Pagar, "##0.00").ToString
+        tmp_ac.Cells(2).Value = Format(vTotal_Receber, "##0.00")
+        tmp_ac.Cells(3).Value = Format(vTotal_Pagar, "##0.00")
 
         Me.dbg_fluxo.Rows.Add(tmp_ac)
 

@@ -5,7 +5,7 @@ Public Class frm_rel_perca_produto_mostra
         ' Apostrophes are doubled so a name containing one stays inside the quoted formula string.
         ' Both bounds are inclusive, and dates are written as date(yyyy,MM,dd).
         rpt_perca_produto1.RecordSelectionFormula = "{perca_produto1.descricao_produto} >= '" & Replace(frm_rel_perca_produto.cmb_produto_inicial.Text, "'", "''") & "' and {perca_produto1.descricao_produto} <= '" & Replace(frm_rel_perca_produto.cmb_produto_final.Text, "'", "''") & _
-        "' and {perca_produto1.data_lancamento} >= date(" & Format(frm_rel_perca_produto.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") and {perca_produto1.data_lancamento} <= date(" & Format(frm_rel_perca_produto.dt_data_final.Value, "yyyy,MM,dd").ToString & ")"
+        "' and {perca_produto1.data_lancamento} >= date(" & Format(frm_rel_perca_produto.dt_data_inicial.Value, "yyyy,MM,dd") & ") and {perca_produto1.data_lancamento} <= date(" & Format(frm_rel_perca_produto.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
         relatorio.ReportSource = rpt_perca_produto1
         relatorio.Refresh()

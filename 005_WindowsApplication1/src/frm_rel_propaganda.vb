@@ -10,7 +10,7 @@ Public Class frm_rel_propaganda
     Private Sub Montar_Relatorio()
         ' All four bounds are inclusive, and a record must fall in both the service-date and
         ' sale-date ranges. Format gives year,month,day arguments for Crystal's date().
-        rpt_investimento_propaganda1.RecordSelectionFormula = "{atendimento1.data_emissao} >= date(" & Format(dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") and {atendimento1.data_emissao} <= date(" & Format(dt_data_final.Value, "yyyy,MM,dd").ToString & ") and {atendimento1.data_venda} >= date(" & Format(dt_data_venda_inicial.Value, "yyyy,MM,dd").ToString & ") and {atendimento1.data_venda} <= date(" & Format(dt_data_venda_final.Value, "yyyy,MM,dd").ToString & ") "
+        rpt_investimento_propaganda1.RecordSelectionFormula = "{atendimento1.data_emissao} >= date(" & Format(dt_data_inicial.Value, "yyyy,MM,dd") & ") and {atendimento1.data_emissao} <= date(" & Format(dt_data_final.Value, "yyyy,MM,dd") & ") and {atendimento1.data_venda} >= date(" & Format(dt_data_venda_inicial.Value, "yyyy,MM,dd") & ") and {atendimento1.data_venda} <= date(" & Format(dt_data_venda_final.Value, "yyyy,MM,dd") & ") "
         relatorio.ReportSource = rpt_investimento_propaganda1
         Me.relatorio.Refresh()
     End Sub

@@ -11,7 +11,7 @@ Public Class frm_rel_titulo_vencer_vencido_cr_mostra
         rpt_titulos_vencer_vencidos_cr1.RecordSelectionFormula = "{ct_rec1.razao_social} >= '" & Replace(frm_rel_titulo_vencer_vencido_cr.cmb_cliente_inicial.Text, "'", "''") & "' and {ct_rec1.razao_social} <= '" & Replace(frm_rel_titulo_vencer_vencido_cr.cmb_cliente_final.Text, "'", "''") & "' " & _
         "and {ct_rec1.id_ccusto} >= '" & Replace(frm_rel_titulo_vencer_vencido_cr.txt_ccusto_inicial.Text, "'", "''") & "' and {ct_rec1.id_ccusto} <= '" & Replace(frm_rel_titulo_vencer_vencido_cr.txt_ccusto_final.Text, "'", "''") & "' " & _
         "and {ct_rec1.status} = '" & Replace(frm_rel_titulo_vencer_vencido_cr.cmb_status.Text, "'", "''") & "' " & _
-        "and {ct_rec1.data_vencimento} >= date(" & Format(frm_rel_titulo_vencer_vencido_cr.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") and {ct_rec1.data_vencimento} <= date(" & Format(frm_rel_titulo_vencer_vencido_cr.dt_data_final.Value, "yyyy,MM,dd").ToString & ") " & _
+        "and {ct_rec1.data_vencimento} >= date(" & Format(frm_rel_titulo_vencer_vencido_cr.dt_data_inicial.Value, "yyyy,MM,dd") & ") and {ct_rec1.data_vencimento} <= date(" & Format(frm_rel_titulo_vencer_vencido_cr.dt_data_final.Value, "yyyy,MM,dd") & ") " & _
         "and {ct_rec1.id_fp} >= '" & Replace(frm_rel_titulo_vencer_vencido_cr.txt_fp_inicial.Text, "'", "''") & "' and {ct_rec1.id_fp} <= '" & Replace(frm_rel_titulo_vencer_vencido_cr.txt_fp_final.Text, "'", "''") & "' " & _
         "AND {ct_rec1.id_empresa} >= '" & Replace(frm_rel_titulo_vencer_vencido_cr.TXT_EMPRESA_INICIAL.Text, "'", "''") & "' " & _
         "and {ct_rec1.id_empresa} <= '" & Replace(frm_rel_titulo_vencer_vencido_cr.TXT_EMPRESA_FINAL.Text, "'", "''") & "' " & _

@@ -9,9 +9,9 @@ Public Class frm_rel_titulos_cliente_mostra
             rpt_titulos_cliente1.RecordSelectionFormula = _
              "{ct_rec1.id_cliente} = '" & frm_rel_titulos_cliente.txt_cliente.Text.Replace("'", "''") & "'" & _
              " and {ct_rec1.data_vencimento} >= date(" & _
-            Format(frm_rel_titulos_cliente.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
+            Format(frm_rel_titulos_cliente.dt_data_inicial.Value, "yyyy,MM,dd") & ")" & _
             " and {ct_rec1.data_vencimento} <= date(" & _
-            Format(frm_rel_titulos_cliente.dt_data_final.Value, "yyyy,MM,dd").ToString & ")" & _
+            Format(frm_rel_titulos_cliente.dt_data_final.Value, "yyyy,MM,dd") & ")" & _
              " and {ct_rec1.status} = '" & frm_rel_titulos_cliente.cmb_status.Text.Replace("'", "''") & "'" & _
              " and {ct_rec1.id_empresa} >= '" & frm_rel_titulos_cliente.TXT_EMPRESA_INICIAL.Text.Replace("'", "''") & "'" & _
              " and {ct_rec1.id_empresa} <= '" & frm_rel_titulos_cliente.TXT_EMPRESA_FINAL.Text.Replace("'", "''") & "'" & _
@@ -22,9 +22,9 @@ Public Class frm_rel_titulos_cliente_mostra
             rpt_titulos_cliente1.RecordSelectionFormula = _
              "{ct_rec1.id_cliente} = '" & frm_rel_titulos_cliente.txt_cliente.Text.Replace("'", "''") & "'" & _
              " and {ct_rec1.data_vencimento} >= date(" & _
-            Format(frm_rel_titulos_cliente.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" & _
+            Format(frm_rel_titulos_cliente.dt_data_inicial.Value, "yyyy,MM,dd") & ")" & _
             " and {ct_rec1.data_vencimento} <= date(" & _
-            Format(frm_rel_titulos_cliente.dt_data_final.Value, "yyyy,MM,dd").ToString & ")" & _
+            Format(frm_rel_titulos_cliente.dt_data_final.Value, "yyyy,MM,dd") & ")" & _
              " and {ct_rec1.id_empresa} >= '" & frm_rel_titulos_cliente.TXT_EMPRESA_INICIAL.Text.Replace("'", "''") & "'" & _
              " and {ct_rec1.id_empresa} <= '" & frm_rel_titulos_cliente.TXT_EMPRESA_FINAL.Text.Replace("'", "''") & "'" & _
              " and {empresa1.id_empresa} = '" & vID_EMPRESA & "'"

@@ -18,8 +18,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp_fp_resumido_mostra
 
             Me.rpt_rel_contas_pagar_resumido1.RecordSelectionFormula = ("{ct_pag1.razao_social} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_inicial.Text) & _
                                                                        "' and {ct_pag1.razao_social} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_final.Text) & _
-                                                                       "' and {ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd").ToString & _
-                                                                       ") and {ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd").ToString & _
+                                                                       "' and {ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd") & _
+                                                                       ") and {ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd") & _
                                                                        ") and {empresa1.id_empresa} = '" & vID_EMPRESA & _
                                                                        "' and {ct_pag1.id_empresa} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_INICIAL.Text) & _
                                                                        "' and {ct_pag1.id_empresa} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_FINAL.Text) & "'")
@@ -32,8 +32,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp_fp_resumido_mostra
             Me.rpt_rel_contas_pagar_resumido1.RecordSelectionFormula = ("{ct_pag1.razao_social} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_inicial.Text) & _
                    "' and {ct_pag1.razao_social} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_final.Text) & _
                                                                        "' and {ct_pag1.status} = '" & frm_rel_titulos_vencer_vencido_cp.cmb_status.Text & _
-                                                                       "' and {ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd").ToString & _
-                                                                       ") and {ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd").ToString & _
+                                                                       "' and {ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd") & _
+                                                                       ") and {ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd") & _
                                                                        ") and {empresa1.id_empresa} = '" & vID_EMPRESA & _
                                                                        "' and {ct_pag1.id_empresa} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_INICIAL.Text) & _
                                                                        "' and {ct_pag1.id_empresa} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_FINAL.Text) & "'")
@@ -48,8 +48,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp_fp_resumido_mostra
                 Me.rpt_rel_contas_pagar_resumido1.RecordSelectionFormula = ("{ct_pag1.razao_social} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_inicial.Text) & _
                         "' and {ct_pag1.razao_social} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_final.Text) & _
                                                                            "' and {ct_pag1.status} = '" & frm_rel_titulos_vencer_vencido_cp.cmb_status.Text & _
-                                                                           "' and {ct_pag1.data_pagamento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd").ToString & _
-                                                                           ") and {ct_pag1.data_pagamento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd").ToString & _
+                                                                           "' and {ct_pag1.data_pagamento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd") & _
+                                                                           ") and {ct_pag1.data_pagamento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd") & _
                                                                            ") and {empresa1.id_empresa} = '" & vID_EMPRESA & _
                                                                            "' and {ct_pag1.id_empresa} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_INICIAL.Text) & _
                                                                            "' and {ct_pag1.id_empresa} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_FINAL.Text) & "'")
@@ -61,8 +61,8 @@ Public Class frm_rel_titulos_vencer_vencido_cp_fp_resumido_mostra
                 Me.rpt_rel_contas_pagar_resumido1.RecordSelectionFormula = ("{ct_pag1.razao_social} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_inicial.Text) & _
                        "' and {ct_pag1.razao_social} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.cmb_fornecedor_final.Text) & _
                                                                            "' and {ct_pag1.status} = '" & frm_rel_titulos_vencer_vencido_cp.cmb_status.Text & _
-                                                                           "' and {ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd").ToString & _
-                                                                           ") and {ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd").ToString & _
+                                                                           "' and {ct_pag1.data_vencimento} >= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_inicial.Value, "yyyy,MM,dd") & _
+                                                                           ") and {ct_pag1.data_vencimento} <= date(" & Format(frm_rel_titulos_vencer_vencido_cp.dt_data_final.Value, "yyyy,MM,dd") & _
                                                                            ") and {empresa1.id_empresa} = '" & vID_EMPRESA & _
                                                                            "' and {ct_pag1.id_empresa} >= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_INICIAL.Text) & _
                                                                            "' and {ct_pag1.id_empresa} <= '" & EscapaFormula(frm_rel_titulos_vencer_vencido_cp.TXT_EMPRESA_FINAL.Text) & "'")
