@@ -12,9 +12,9 @@ Public Class frm_rel_titulos_cliente_mostra
         If frm_rel_titulos_cliente.cmb_status.Text <> "" Then
             ' Doubled single quotes keep the text inside the quoted Crystal literal. Both due-date
             ' bounds are inclusive, built as Crystal's Date(year, month, day).
-            rpt_titulos_cliente1.RecordSelectionFormula = "{ct_rec1.id_cliente} = '" + Replace(frm_rel_titulos_cliente.txt_cliente.Text, "'", "''") + "' and {ct_rec1.data_vencimento} >= date(" + Format(CType(frm_rel_titulos_cliente.dt_data_inicial.Value, Date), "yyyy,MM,dd") + ") and {ct_rec1.data_vencimento} <= date(" + Format(CType(frm_rel_titulos_cliente.dt_data_final.Value, Date), "yyyy,MM,dd") + ") and {ct_rec1.status} = '" + Replace(frm_rel_titulos_cliente.cmb_status.Text, "'", "''") + "'"
+            rpt_titulos_cliente1.RecordSelectionFormula = "{ct_rec1.id_cliente} = '" + Replace(frm_rel_titulos_cliente.txt_cliente.Text, "'", "''") + "' and {ct_rec1.data_vencimento} >= date(" + Format(frm_rel_titulos_cliente.dt_data_inicial.Value, "yyyy,MM,dd") + ") and {ct_rec1.data_vencimento} <= date(" + Format(frm_rel_titulos_cliente.dt_data_final.Value, "yyyy,MM,dd") + ") and {ct_rec1.status} = '" + Replace(frm_rel_titulos_cliente.cmb_status.Text, "'", "''") + "'"
         Else
-            rpt_titulos_cliente1.RecordSelectionFormula = "{ct_rec1.id_cliente} = '" + Replace(frm_rel_titulos_cliente.txt_cliente.Text, "'", "''") + "' and {ct_rec1.data_vencimento} >= date(" + Format(CType(frm_rel_titulos_cliente.dt_data_inicial.Value, Date), "yyyy,MM,dd") + ") and {ct_rec1.data_vencimento} <= date(" + Format(CType(frm_rel_titulos_cliente.dt_data_final.Value, Date), "yyyy,MM,dd") + ")"
+            rpt_titulos_cliente1.RecordSelectionFormula = "{ct_rec1.id_cliente} = '" + Replace(frm_rel_titulos_cliente.txt_cliente.Text, "'", "''") + "' and {ct_rec1.data_vencimento} >= date(" + Format(frm_rel_titulos_cliente.dt_data_inicial.Value, "yyyy,MM,dd") + ") and {ct_rec1.data_vencimento} <= date(" + Format(frm_rel_titulos_cliente.dt_data_final.Value, "yyyy,MM,dd") + ")"
         End If
 
         relatorio.ReportSource = rpt_titulos_cliente1
