@@ -107,18 +107,18 @@ Public Class frm_rel_agenda_vendedor
     ''' apresentação, previsão, ligar em, usuário.
     ''' </summary>
     Private Sub Carregar_Linha_Grid()
-        Dim r As New DataGridViewRow
+        Dim Linha As New DataGridViewRow
         ' If a field fails, its cell stays empty and the row is still added.
         On Error Resume Next
-        r.CreateCells(dbg_vendedor)
-        r.Cells(0).Value = TB.Fields("id_atendimento").Value
-        r.Cells(1).Value = TB.Fields("nome_cliente").Value
-        r.Cells(2).Value = Format(TB.Fields("data_medicao").Value, "dd/MM/yyyy")
-        r.Cells(3).Value = Format(TB.Fields("data_apresentacao").Value, "dd/MM/yyyy")
-        r.Cells(4).Value = Format(TB.Fields("data_previsao_fechamento").Value, "dd/MM/yyyy")
-        r.Cells(5).Value = Format(TB.Fields("ligar_em").Value, "dd/MM/yyyy")
-        r.Cells(6).Value = TB.Fields("id_usuario").Value
-        dbg_vendedor.Rows.Add(r)
+        Linha.CreateCells(dbg_vendedor)
+        Linha.Cells(0).Value = TB.Fields("id_atendimento").Value
+        Linha.Cells(1).Value = TB.Fields("nome_cliente").Value
+        Linha.Cells(2).Value = Format(TB.Fields("data_medicao").Value, "dd/MM/yyyy")
+        Linha.Cells(3).Value = Format(TB.Fields("data_apresentacao").Value, "dd/MM/yyyy")
+        Linha.Cells(4).Value = Format(TB.Fields("data_previsao_fechamento").Value, "dd/MM/yyyy")
+        Linha.Cells(5).Value = Format(TB.Fields("ligar_em").Value, "dd/MM/yyyy")
+        Linha.Cells(6).Value = TB.Fields("id_usuario").Value
+        dbg_vendedor.Rows.Add(Linha)
     End Sub
 
     Private Function Dentro_Periodo(ByVal campo As String) As Boolean

@@ -159,18 +159,18 @@ Partial Public Class frm_rel_apura_resultado
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Do While TB.EOF = False
-                    Dim rows As New DataGridViewRow()
+                    Dim row As New DataGridViewRow()
                     cmb_codigo_assistencia.Items.Add(TB.Fields("id_ordem").Value)
-                    rows.CreateCells(dbg_assistencia)
-                    rows.Cells(0).Value = TB.Fields("id_ordem").Value
-                    rows.Cells(1).Value = TB.Fields("data_emissao").Value
-                    rows.Cells(2).Value = TB.Fields("id_usuario").Value
-                    rows.Cells(3).Value = TB.Fields("produto").Value
-                    rows.Cells(4).Value = TB.Fields("defeito").Value
-                    rows.Cells(5).Value = TB.Fields("status").Value
-                    rows.Cells(6).Value = TB.Fields("solicitado_por").Value
-                    rows.Cells(7).Value = TB.Fields("observacao").Value
-                    dbg_assistencia.Rows.Add(rows)
+                    row.CreateCells(dbg_assistencia)
+                    row.Cells(0).Value = TB.Fields("id_ordem").Value
+                    row.Cells(1).Value = TB.Fields("data_emissao").Value
+                    row.Cells(2).Value = TB.Fields("id_usuario").Value
+                    row.Cells(3).Value = TB.Fields("produto").Value
+                    row.Cells(4).Value = TB.Fields("defeito").Value
+                    row.Cells(5).Value = TB.Fields("status").Value
+                    row.Cells(6).Value = TB.Fields("solicitado_por").Value
+                    row.Cells(7).Value = TB.Fields("observacao").Value
+                    dbg_assistencia.Rows.Add(row)
                     TB.MoveNext()
                 Loop
             End If

@@ -180,18 +180,18 @@ Partial Public Class frm_rel_apura_resultado
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 While Not TB.EOF
-                    Dim LinhaProduto As New DataGridViewRow
+                    Dim Linha_Assistencia As New DataGridViewRow
                     cmb_codigo_assistencia.Items.Add(TB.Fields("id_ordem").Value)
-                    LinhaProduto.CreateCells(dbg_assistencia)
-                    LinhaProduto.Cells(0).Value = TB.Fields("id_ordem").Value
-                    LinhaProduto.Cells(1).Value = TB.Fields("data_emissao").Value
-                    LinhaProduto.Cells(2).Value = TB.Fields("id_usuario").Value
-                    LinhaProduto.Cells(3).Value = TB.Fields("produto").Value
-                    LinhaProduto.Cells(4).Value = TB.Fields("defeito").Value
-                    LinhaProduto.Cells(5).Value = TB.Fields("status").Value
-                    LinhaProduto.Cells(6).Value = TB.Fields("solicitado_por").Value
-                    LinhaProduto.Cells(7).Value = TB.Fields("observacao").Value
-                    dbg_assistencia.Rows.Add(LinhaProduto)
+                    Linha_Assistencia.CreateCells(dbg_assistencia)
+                    Linha_Assistencia.Cells(0).Value = TB.Fields("id_ordem").Value
+                    Linha_Assistencia.Cells(1).Value = TB.Fields("data_emissao").Value
+                    Linha_Assistencia.Cells(2).Value = TB.Fields("id_usuario").Value
+                    Linha_Assistencia.Cells(3).Value = TB.Fields("produto").Value
+                    Linha_Assistencia.Cells(4).Value = TB.Fields("defeito").Value
+                    Linha_Assistencia.Cells(5).Value = TB.Fields("status").Value
+                    Linha_Assistencia.Cells(6).Value = TB.Fields("solicitado_por").Value
+                    Linha_Assistencia.Cells(7).Value = TB.Fields("observacao").Value
+                    dbg_assistencia.Rows.Add(Linha_Assistencia)
                     TB.MoveNext()
                 End While
             End If

@@ -278,16 +278,16 @@ Public Class frm_rel_etiqueta_produto
     ''' product.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim dx As DataGridViewRow
+        Dim dr As DataGridViewRow
 
-        dx = New DataGridViewRow
-        dx.CreateCells(dbg_filtragem)
-        dx.Cells(0).Value = txt_id_produto.Text
-        dx.Cells(1).Value = txt_barras.Text
-        dx.Cells(2).Value = cmb_produto.Text
-        dx.Cells(3).Value = txt_quantidade.Text
-        dx.Cells(4).Value = txt_valor.Text
-        dbg_filtragem.Rows.Add(dx)
+        dr = New DataGridViewRow
+        dr.CreateCells(dbg_filtragem)
+        dr.Cells(0).Value = txt_id_produto.Text
+        dr.Cells(1).Value = txt_barras.Text
+        dr.Cells(2).Value = cmb_produto.Text
+        dr.Cells(3).Value = txt_quantidade.Text
+        dr.Cells(4).Value = txt_valor.Text
+        dbg_filtragem.Rows.Add(dr)
 
         cmb_produto.Text = ""
         txt_barras.Text = ""
@@ -316,11 +316,11 @@ Public Class frm_rel_etiqueta_produto
     ''' decimals, so 5 becomes 5.00 using the current culture's separator.
     ''' </summary>
     Private Sub txt_valor_LostFocus(sender As Object, e As EventArgs) Handles txt_valor.LostFocus
-        Dim aux As Double
+        Dim valor As Double
 
         If txt_valor.Text <> "" Then
-            aux = txt_valor.Text
-            txt_valor.Text = aux.ToString("#0.00")
+            valor = txt_valor.Text
+            txt_valor.Text = valor.ToString("#0.00")
         Else
             txt_valor.Text = "0,00"
         End If

@@ -155,15 +155,15 @@ do while dt_data_inicial.value <= dt_data_final.Value
 
         ' Restores the start date after the loop has left the picker one day past the final date.
         dt_data_inicial.Value = dt_help.Value
-        Dim tmp_i As New DataGridViewRow
-        tmp_i.CreateCells(Me.dbg_fluxo)
-        tmp_i.Cells(0).Value = "----------------------"
-        tmp_i.Cells(1).Value = "----------------------"
-        tmp_i.Cells(2).Value = "----------------------"
-        tmp_i.Cells(3).Value = "----------------------"
-        tmp_i.Cells(4).Value = "----------------------"
+        Dim Linha_Separador As New DataGridViewRow
+        Linha_Separador.CreateCells(Me.dbg_fluxo)
+        Linha_Separador.Cells(0).Value = "----------------------"
+        Linha_Separador.Cells(1).Value = "----------------------"
+        Linha_Separador.Cells(2).Value = "----------------------"
+        Linha_Separador.Cells(3).Value = "----------------------"
+        Linha_Separador.Cells(4).Value = "----------------------"
         vValor = vSoma_Total
-        Me.dbg_fluxo.Rows.Add(tmp_i)
+        Me.dbg_fluxo.Rows.Add(Linha_Separador)
         Mostrar_Acumulo()
 
         ' With "#.00" a zero total shows as ".00", while 12.5 shows as "12.50".
@@ -201,29 +201,29 @@ do while dt_data_inicial.value <= dt_data_final.Value
 
     Private Sub Atualizar_Grid()
 
-        Dim tmp_reg As New DataGridViewRow
-        tmp_reg.CreateCells(Me.dbg_fluxo)
-        tmp_reg.Cells(0).Value = Format(dt_data_inicial.Value, "dd/MM/yyyy")
-        tmp_reg.Cells(1).Value = Format(vValor, "##0.00")
-        tmp_reg.Cells(2).Value = Format(vSoma1, "##0.00")
-        tmp_reg.Cells(3).Value = Format(vSoma2, "##0.00")
-        tmp_reg.Cells(4).Value = Format(vSoma_Total, "##0.00")
+        Dim Linha_Dia As New DataGridViewRow
+        Linha_Dia.CreateCells(Me.dbg_fluxo)
+        Linha_Dia.Cells(0).Value = Format(dt_data_inicial.Value, "dd/MM/yyyy")
+        Linha_Dia.Cells(1).Value = Format(vValor, "##0.00")
+        Linha_Dia.Cells(2).Value = Format(vSoma1, "##0.00")
+        Linha_Dia.Cells(3).Value = Format(vSoma2, "##0.00")
+        Linha_Dia.Cells(4).Value = Format(vSoma_Total, "##0.00")
         ' Carries the day's closing balance forward as the next day's opening balance.
         vValor = vSoma_Total
-        Me.dbg_fluxo.Rows.Add(tmp_reg)
+        Me.dbg_fluxo.Rows.Add(Linha_Dia)
 
     End Sub
 
 
     Private Sub Mostrar_Acumulo()
-        Dim tmp_ac As New DataGridViewRow
-        tmp_ac.CreateCells(Me.dbg_fluxo)
+        Dim Linha_Total As New DataGridViewRow
+        Linha_Total.CreateCells(Me.dbg_fluxo)
         ' The totals row has no date or updated balance, so those cells stay Nothing.
-        tmp_ac.Cells(1).Value = "Total................."
-        tmp_ac.Cells(2).Value = Format(vTotal_Receber, "##0.00")
-        tmp_ac.Cells(3).Value = Format(vTotal_Pagar, "##0.00")
+        Linha_Total.Cells(1).Value = "Total................."
+        Linha_Total.Cells(2).Value = Format(vTotal_Receber, "##0.00")
+        Linha_Total.Cells(3).Value = Format(vTotal_Pagar, "##0.00")
 
-        Me.dbg_fluxo.Rows.Add(tmp_ac)
+        Me.dbg_fluxo.Rows.Add(Linha_Total)
 
     End Sub
 
