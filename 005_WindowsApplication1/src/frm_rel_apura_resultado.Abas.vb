@@ -110,9 +110,7 @@ Partial Public Class frm_rel_apura_resultado
     End Sub
 
     Private Sub bt_atualizar_custo_Click(sender As Object, e As EventArgs) Handles bt_atualizar_custo.Click
-        Dim contador As Integer = dbg_produto_adquirido.RowCount - 1
-
-        For i = 0 To contador
+        For i = 0 To dbg_produto_adquirido.RowCount - 1
             vPesquisa2 = dbg_produto_adquirido.Rows(i).Cells("id_interno").Value
             If vPesquisa2 <> "" Then
 
