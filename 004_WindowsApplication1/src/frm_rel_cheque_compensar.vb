@@ -27,8 +27,7 @@ Public Class frm_rel_cheque_compensar
             ' Marking the key handled keeps Enter from reaching the focused control; the queued
             ' TAB then moves focus in TabIndex order: initial date, final date, account, Gerar.
             e.Handled = True
-            Dim tecla As String = "{TAB}"
-            SendKeys.Send(tecla)
+            SendKeys.Send("{TAB}")
         End If
     End Sub
 
