@@ -11,13 +11,13 @@ Public Class FrmVendaAjustarFornecedor
         If vPesquisa0 <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmdVenda As New ADODB.Command
             cmdVenda.ActiveConnection = Conexao
             cmdVenda.CommandText = "Select * from venda_b where id_interno = ?"
             ' Size is kept at least 1 so an empty id still gives a valid varchar parameter.
             cmdVenda.Parameters.Append(cmdVenda.CreateParameter("id_interno", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(lbl_id_interno.Text)), lbl_id_interno.Text))
-            TB.Open(cmdVenda, , 2, 3)
+            TB.Open(cmdVenda, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
 
@@ -40,8 +40,8 @@ Public Class FrmVendaAjustarFornecedor
         On Error Resume Next
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from familia where carregar_cc = 'Sim' order by descricao_familia ", Conexao, 2, 4)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from familia where carregar_cc = 'Sim' order by descricao_familia ", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
 
         If TB.RecordCount > 0 Then
 
@@ -73,12 +73,12 @@ Public Class FrmVendaAjustarFornecedor
         If cmb_fornecedor.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmdFamilia As New ADODB.Command
             cmdFamilia.ActiveConnection = Conexao
             cmdFamilia.CommandText = "Select * from familia where descricao_familia = ?"
             cmdFamilia.Parameters.Append(cmdFamilia.CreateParameter("descricao_familia", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_fornecedor.Text)), cmb_fornecedor.Text))
-            TB.Open(cmdFamilia, , 2, 4)
+            TB.Open(cmdFamilia, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
 
             If TB.RecordCount > 0 Then
 

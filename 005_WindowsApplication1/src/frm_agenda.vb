@@ -16,8 +16,8 @@ Partial Public Class frm_agenda
             ' query, note and update below all use the padded form.
             Me.Txt_Id_Venda.Text = Me.Txt_Id_Venda.Text.PadLeft(9, "0")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from venda_a where id_venda = '" & Texto_Sql(Me.Txt_Id_Venda.Text) & "'", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from venda_a where id_venda = '" & Texto_Sql(Me.Txt_Id_Venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' If no sale matches the ID, nothing is marked and no message is shown.
             If TB.RecordCount > 0 Then
                 ' Each branch that lacks a clearance stores its warning in txt_informacao first,
@@ -83,8 +83,8 @@ Partial Public Class frm_agenda
                 ' This check runs whether or not a value was saved above. It only warns and never
                 ' reverts the update.
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open("Select * from venda_b where id_venda = '" & Texto_Sql(Me.Txt_Id_Venda.Text) & "' and id_interno = '" & CInt(Me.TxtIdInterno.Text) & "'", Conexao, 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from venda_b where id_venda = '" & Texto_Sql(Me.Txt_Id_Venda.Text) & "' and id_interno = '" & CInt(Me.TxtIdInterno.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                     If TB.Fields("valor_promob").Value < TB.Fields("valor_revisado").Value Then
@@ -122,8 +122,8 @@ Partial Public Class frm_agenda
         Call Rotina_Filtrar()
 
         TBPesq1 = New ADODB.Recordset
-        TBPesq1.CursorLocation = 3
-        TBPesq1.Open("Select * from permissao where id_usuario = '" & Texto_Sql(vUsuario) & "'", Conexao, 2, 3)
+        TBPesq1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TBPesq1.Open("Select * from permissao where id_usuario = '" & Texto_Sql(vUsuario) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' Stays in force until Load ends. Errors from here on, including ones raised in the
         ' procedures called below, are skipped instead of raised.
@@ -181,8 +181,8 @@ Partial Public Class frm_agenda
     ''' </summary>
     Private Sub Carregar_Assistencias()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from ordem_servico where status = 'Aberto' order by id_ordem desc", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from ordem_servico where status = 'Aberto' order by id_ordem desc", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While Not TB.EOF
@@ -208,8 +208,8 @@ Partial Public Class frm_agenda
     ''' </summary>
     Private Sub Rotina_Filtrar_Astec()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from ordem_servico where status = 'Aberto' order by id_ordem desc", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from ordem_servico where status = 'Aberto' order by id_ordem desc", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While Not TB.EOF
@@ -230,8 +230,8 @@ Partial Public Class frm_agenda
     Private Sub Rotina_Configurar_Venda()
         If frm_menu.TXT_ID_EMPRESA.Text <> "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from empresa where id_empresa = ?", frm_menu.TXT_ID_EMPRESA.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from empresa where id_empresa = ?", frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             TB.MoveFirst()
             On Error Resume Next
             vModelo_Venda = TB.Fields("modelo_venda").Value
@@ -250,8 +250,8 @@ Partial Public Class frm_agenda
         Me.dbg_venda_a.Rows.Clear()
         vSoma_Total = 0
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from venda_a where id_usuario = '" & Texto_Sql(vUsuario) & "' and orc_val = 'ven'", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from venda_a where id_usuario = '" & Texto_Sql(vUsuario) & "' and orc_val = 'ven'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While Not TB.EOF
@@ -264,10 +264,10 @@ Partial Public Class frm_agenda
                     objRow.Cells(1).Value = TB.Fields("razao_social").Value
                     objRow.Cells(2).Value = TB.Fields("quantidade_ambiente").Value
                     TBPesq = New ADODB.Recordset
-                    TBPesq.CursorLocation = 3
+                    TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     ' Counts the sale's rooms with a table value above 10. Column 3 is then
                     ' compared with the sold room count in column 2.
-                    TBPesq.Open("Select * from venda_b where id_venda = '" & Texto_Sql(TB.Fields("id_venda").Value) & "' and valor_promob > '" & "10" & "'", Conexao, 2, 3)
+                    TBPesq.Open("Select * from venda_b where id_venda = '" & Texto_Sql(TB.Fields("id_venda").Value) & "' and valor_promob > '" & "10" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     objRow.Cells(3).Value = TBPesq.RecordCount
                     TBPesq.Close()
                     objRow.Cells(4).Value = Format(TB.Fields("total_geral").Value, "#0.00")

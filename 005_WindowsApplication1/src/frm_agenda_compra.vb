@@ -18,7 +18,7 @@ Public Class frm_agenda_compra
         TB.CursorLocation = CursorLocationEnum.adUseClient
         ' Lists sold items ('ven') not yet planned that have no supplier order number. Setting
         ' that number takes an item off the list.
-        TB.Open("Select * from venda_b where produto_planejado = 'Nao' and numero_pedido_fornecedor = '' and orc_val = 'ven'", Conexao, 2, 3)
+        TB.Open("Select * from venda_b where produto_planejado = 'Nao' and numero_pedido_fornecedor = '' and orc_val = 'ven'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -75,7 +75,7 @@ Public Class frm_agenda_compra
             cmd_venda.ActiveConnection = Conexao
             cmd_venda.CommandText = "select * from venda_a where id_venda = ?"
             cmd_venda.Parameters.Append(cmd_venda.CreateParameter("id_venda", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vPesquisa0)), vPesquisa0))
-            TB.Open(cmd_venda, , 2, 3)
+            TB.Open(cmd_venda, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' The menu's company box is switched to this sale's company while the reprint form
                 ' opens. The original value, kept in vPesquisa1, is put back right after.
@@ -127,7 +127,7 @@ Public Class frm_agenda_compra
 
         TB = New Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from requisicao_compra_b where produto_comprado = 'Nao'", Conexao, 2, 3)
+        TB.Open("Select * from requisicao_compra_b where produto_comprado = 'Nao'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -170,7 +170,7 @@ Public Class frm_agenda_compra
         TB.CursorLocation = CursorLocationEnum.adUseClient
         ' Called only from Load, and the grid is not cleared first. Calling it again would append
         ' duplicate rows.
-        TB.Open("Select * from ordem_servico where status = 'Aberto' order by id_ordem desc", Conexao, 2, 3)
+        TB.Open("Select * from ordem_servico where status = 'Aberto' order by id_ordem desc", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim DBG As Windows.Forms.DataGridViewRow
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -188,7 +188,7 @@ Public Class frm_agenda_compra
 
                 TBPesq = New Recordset
                 TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-                TBPesq.Open("Select * from montagem where id_venda = '" & TB.Fields("id_venda").Value & "'", Conexao, 2, 3)
+                TBPesq.Open("Select * from montagem where id_venda = '" & TB.Fields("id_venda").Value & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
                     Dim vAux_Pesquisa As String = ""
@@ -382,7 +382,7 @@ Public Class frm_agenda_compra
                 cmd_aniversario.CommandText = "Select * from cliente where mid(data_nascimento,9,2) = ? and mid(data_nascimento,6,2) = ?"
                 cmd_aniversario.Parameters.Append(cmd_aniversario.CreateParameter("dia", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_dia.Text)), txt_dia.Text))
                 cmd_aniversario.Parameters.Append(cmd_aniversario.CreateParameter("mes", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_mes.Text)), txt_mes.Text))
-                TB.Open(cmd_aniversario, , 2, 4)
+                TB.Open(cmd_aniversario, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockBatchOptimistic)
 
                 Dim dbg_row As Windows.Forms.DataGridViewRow
                 If TB.RecordCount > 0 Then
@@ -427,7 +427,7 @@ Public Class frm_agenda_compra
         TB = New Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
         ' Only sales with an empty feedback field are listed.
-        TB.Open("Select * from venda_a where data_venda >= '" & Format(dt_data_venda.Value, "yyyy/MM/dd") & "' and feedback = '" & "'", Conexao, 2, 4)
+        TB.Open("Select * from venda_a where data_venda >= '" & Format(dt_data_venda.Value, "yyyy/MM/dd") & "' and feedback = '" & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockBatchOptimistic)
 
         Dim dbg_row As Windows.Forms.DataGridViewRow
         If TB.RecordCount > 0 Then
@@ -444,7 +444,7 @@ Public Class frm_agenda_compra
 
                 TBPesq = New Recordset
                 TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-                TBPesq.Open("Select * from cliente where id_cliente = '" & TB.Fields("id_cliente").Value & "'", Conexao, 2, 3)
+                TBPesq.Open("Select * from cliente where id_cliente = '" & TB.Fields("id_cliente").Value & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
