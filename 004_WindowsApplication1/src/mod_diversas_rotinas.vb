@@ -10,11 +10,11 @@ Module mod_diversas_rotinas
             SoNumeros = Keyascii
         End If
         Select Case Keyascii
-            Case 8
+            Case Keys.Back
                 SoNumeros = Keyascii
-            Case 13
+            Case Keys.Enter
                 SoNumeros = Keyascii
-            Case 32
+            Case Keys.Space
                 SoNumeros = Keyascii
         End Select
     End Function
