@@ -207,8 +207,8 @@ Partial Public Class frm_cad_vendas
                     vPreco = 0
                     vNovo_Valor_Unitario = 0
                     vNovo_Valor_Total = 0
-                    vInteger = 0
-                    vInteger = TB.Fields("id_interno").Value
+                    vId_Interno_Item = 0
+                    vId_Interno_Item = TB.Fields("id_interno").Value
                     vQuantidade = 0
                     vQuantidade = TB.Fields("quantidade").Value
                     vPreco = TB.Fields("valor_fixo").Value
@@ -228,7 +228,7 @@ Partial Public Class frm_cad_vendas
                     ' Every value goes in as text, so decimal commas are swapped for dots before
                     ' binding. For example, a unit price of 180,5 is sent as "180.5". The argument
                     ' order must follow the order of the ? markers.
-                    Criar_Comando_Sql(sql, Replace(vQuantidade, ",", "."), Replace(vNovo_Valor_Unitario, ",", "."), Replace(vNovo_Valor_Total, ",", "."), Replace(txt_desconto_aplicar.Text, ",", "."), vInteger).Execute()
+                    Criar_Comando_Sql(sql, Replace(vQuantidade, ",", "."), Replace(vNovo_Valor_Unitario, ",", "."), Replace(vNovo_Valor_Total, ",", "."), Replace(txt_desconto_aplicar.Text, ",", "."), vId_Interno_Item).Execute()
                     TB.MoveNext()
                 Loop
                 TB.Close()

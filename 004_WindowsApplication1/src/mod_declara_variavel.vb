@@ -104,7 +104,7 @@ Module mod_declara_variavel
     Public vPreco As Double
     Public vNovo_Valor_Unitario As Double
     Public vNovo_Valor_Total As Double
-    Public vInteger As Double
+    Public vId_Interno_Item As Double
     Public vValor_Vale_Parcial As Double
     Public vValor_Vale_Final As Double
     Public vTotal_Receber As Double

@@ -194,8 +194,8 @@ Partial Public Class frm_cad_vendas
                     vPreco = 0
                     vNovo_Valor_Unitario = 0
                     vNovo_Valor_Total = 0
-                    vInteger = 0
-                    vInteger = TB.Fields("id_interno").Value
+                    vId_Interno_Item = 0
+                    vId_Interno_Item = TB.Fields("id_interno").Value
                     vQuantidade = 0
                     vQuantidade = TB.Fields("quantidade").Value
                     vPreco = TB.Fields("valor_fixo").Value
@@ -209,7 +209,7 @@ Partial Public Class frm_cad_vendas
                     vNovo_Valor_Unitario = vPreco - (vPreco * (txt_desconto_aplicar.Text / 100))
                     vNovo_Valor_Total = vNovo_Valor_Unitario * vQuantidade
                     ' id_interno is concatenated as an Integer, so only digits reach the SQL.
-                    sql = "update venda_b set quantidade = ?, valor_final = ?, valor_total = ?, perc_desconto = ? where id_interno = " & vInteger
+                    sql = "update venda_b set quantidade = ?, valor_final = ?, valor_total = ?, perc_desconto = ? where id_interno = " & vId_Interno_Item
                     ' The values are sent as text, and Double-to-string conversion follows the
                     ' current culture, so commas are swapped for the decimal point MySQL expects.
                     ' For example, 180,5 becomes "180.5".
