@@ -5,12 +5,12 @@
 Public Class frm_sol_m2
 
     Private Sub txt_medida_1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_medida_1.KeyPress
-        Dim G As Short
+        Dim KeyAscii As Short
 
-        G = CShort(Asc(e.KeyChar))
+        KeyAscii = CShort(Asc(e.KeyChar))
         ' The keystroke is dropped whenever SoNumeros returns 0.
-        G = SoNumeros(G)
-        If G = 0 Then
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -27,11 +27,11 @@ Public Class frm_sol_m2
     End Sub
 
     Private Sub txt_medida_2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_medida_2.KeyPress
-        Dim G As Short
+        Dim KeyAscii As Short
 
-        G = CShort(Asc(e.KeyChar))
-        G = SoNumeros(G)
-        If G = 0 Then
+        KeyAscii = CShort(Asc(e.KeyChar))
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -115,11 +115,11 @@ Public Class frm_sol_m2
     End Sub
 
     Private Sub txt_quantidade_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_quantidade.KeyPress
-        Dim G As Short
+        Dim KeyAscii As Short
 
-        G = CShort(Asc(e.KeyChar))
-        G = SoNumeros(G)
-        If G = 0 Then
+        KeyAscii = CShort(Asc(e.KeyChar))
+        KeyAscii = SoNumeros(KeyAscii)
+        If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
