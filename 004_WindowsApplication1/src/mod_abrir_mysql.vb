@@ -54,8 +54,7 @@ Module mod_abrir_mysql
                 .Open(MyConex.STRCom)
             End With
             Diagnostics.Debug.Print(Replace(.STRCom, ";PWD=" & .Senha, ";PWD=***"))
-            ' 1 is the ADO open state.
-            If Conexao.State = 1 Then
+            If Conexao.State = ObjectStateEnum.adStateOpen Then
                 .bConex = True
                 Conexao_Mysql = True
                 .MensConex = "Conectado com Sucesso ao Server: MySQL " & _
