@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 ''' <summary>
-''' What the start mends under Mono, through the user's real mouse (xdotool on the tests' X display) and the
+''' What the start does under Mono, through the user's real mouse (xdotool on the tests' X display) and the
 ''' message loop: a double-click on a search grid's row reaches its CellContentDoubleClick, an exception
 ''' that a handler leaves shows the exception dialog while the program goes on, and a closed search hands the menu back to its screen.
 ''' </summary>

@@ -199,7 +199,7 @@ Public Class Telas
     End Sub
 
     <Fact>
-    Public Sub Visores_Que_Faltavam_Mostram_O_Documento_Pedido()
+    Public Sub Visores_Mostram_O_Documento_Pedido()
         vPesquisa0 = "000007701"
         vModelo_Venda = "MPlanej1"
         vPesquisa1 = IO.Path.GetTempFileName()
