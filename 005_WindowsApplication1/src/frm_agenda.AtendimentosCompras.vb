@@ -136,8 +136,7 @@ Partial Public Class frm_agenda
         vPesquisa0 = dbg_produto_planejado.Item(5, dbg_produto_planejado.CurrentRow.Index).Value
         If vPesquisa0 <> "" Then
             vPesquisa1 = MsgBox("Deseja realmente excluir?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirma?")
-            ' 7 is the No answer of MsgBox.
-            If vPesquisa1 = 7 Then Exit Sub
+            If vPesquisa1 = vbNo Then Exit Sub
             ' The row is not deleted. A supplier order number makes it stop matching the
             ' empty-order filter, so it leaves the list on the reload below.
             Criar_Comando("update venda_b set numero_pedido_fornecedor = '999999' where id_interno = ?", vPesquisa0).Execute()

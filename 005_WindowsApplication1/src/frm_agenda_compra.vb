@@ -342,8 +342,7 @@ Public Class frm_agenda_compra
         If vPesquisa0 <> "" Then
             vPesquisa1 = MsgBox("Deseja realmente excluir?", MsgBoxStyle.Question + vbYesNo, "Confirma?")
 
-            ' 7 is the No answer of a Yes/No message box.
-            If vPesquisa1 = 7 Then
+            If vPesquisa1 = vbNo Then
                 Exit Sub
             Else
                 Dim cmd_pedido As New Command
