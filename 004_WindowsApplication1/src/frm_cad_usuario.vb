@@ -102,10 +102,10 @@ Partial Public Class frm_cad_usuario
 
 
     Private Sub Carregar_Estado()
-        Dim estagio_sigla As String()
-        estagio_sigla = New String() {"SP", "AC", "AL", "AP", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PB", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
+        Dim lista_estado As String()
+        lista_estado = New String() {"SP", "AC", "AL", "AP", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PB", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
         ' Binding selects the first entry, so SP is the default state.
-        cmb_uf.DataSource = estagio_sigla
+        cmb_uf.DataSource = lista_estado
     End Sub
 
     Private Sub limpar_form()
