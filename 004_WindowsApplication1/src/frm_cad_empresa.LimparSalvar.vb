@@ -108,39 +108,39 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     ''' <summary>
-    ''' Binds a fixed list of state abbreviations. Dim a(26) holds 27 entries, indexes 0 to 26. SP
+    ''' Binds a fixed list of state abbreviations. lista_estado(26) holds 27 entries, indexes 0 to 26. SP
     ''' comes first, so it is the item shown when the combo is first bound.
     ''' </summary>
     Private Sub Carregar_Estado()
-        Dim a(26) As String
-        a(0) = "SP"
-        a(1) = "AC"
-        a(2) = "AL"
-        a(3) = "AM"
-        a(4) = "BA"
-        a(5) = "CE"
-        a(6) = "DF"
-        a(7) = "ES"
-        a(8) = "GO"
-        a(9) = "MA"
-        a(10) = "MT"
-        a(11) = "MS"
-        a(12) = "MG"
-        a(13) = "PA"
-        a(14) = "PR"
-        a(15) = "PE"
-        a(16) = "PI"
-        a(17) = "RJ"
-        a(18) = "RN"
-        a(19) = "RS"
-        a(20) = "RO"
-        a(21) = "RR"
-        a(22) = "SC"
-        a(23) = "SE"
-        a(24) = "TO"
-        a(25) = "AP"
-        a(26) = "PB"
-        cmb_uf.DataSource = a
+        Dim lista_estado(26) As String
+        lista_estado(0) = "SP"
+        lista_estado(1) = "AC"
+        lista_estado(2) = "AL"
+        lista_estado(3) = "AM"
+        lista_estado(4) = "BA"
+        lista_estado(5) = "CE"
+        lista_estado(6) = "DF"
+        lista_estado(7) = "ES"
+        lista_estado(8) = "GO"
+        lista_estado(9) = "MA"
+        lista_estado(10) = "MT"
+        lista_estado(11) = "MS"
+        lista_estado(12) = "MG"
+        lista_estado(13) = "PA"
+        lista_estado(14) = "PR"
+        lista_estado(15) = "PE"
+        lista_estado(16) = "PI"
+        lista_estado(17) = "RJ"
+        lista_estado(18) = "RN"
+        lista_estado(19) = "RS"
+        lista_estado(20) = "RO"
+        lista_estado(21) = "RR"
+        lista_estado(22) = "SC"
+        lista_estado(23) = "SE"
+        lista_estado(24) = "TO"
+        lista_estado(25) = "AP"
+        lista_estado(26) = "PB"
+        cmb_uf.DataSource = lista_estado
     End Sub
 
     Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click
@@ -264,9 +264,9 @@ Partial Public Class frm_cad_empresa
     ''' "Brasil" is the only country offered, and cmb_pais_LostFocus has a code only for that name.
     ''' </summary>
     Private Sub Carregar_Pais()
-        Dim a(0) As String
-        a(0) = "Brasil"
-        cmb_pais.DataSource = a
+        Dim lista_pais(0) As String
+        lista_pais(0) = "Brasil"
+        cmb_pais.DataSource = lista_pais
     End Sub
 
     ''' <summary>
