@@ -199,7 +199,7 @@ Partial Public Class frm_cad_produto
         Me.txt_produto_ref.Text, _
         Me.cmb_produto_ref.Text, _
         Replace(Me.txt_quantidade_ref.Text, ",", "."), _
-        Me.txt_caminho_imagem.Text.ToString, _
+        Me.txt_caminho_imagem.Text, _
         Me.txt_garantia.Text, _
         Me.cmb_produto_planejado.Text, _
         Me.txt_descricao_origem_sit_icms.Text, Me.cmb_descricao_origem_sit_icms.Text, _
