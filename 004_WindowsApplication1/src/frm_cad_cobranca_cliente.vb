@@ -3,13 +3,13 @@ Public Class frm_cad_cobranca_cliente
     Private Sub frm_cad_cobranca_cliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview is set on the form, so these keys arrive here before the focused control gets
-        ' them. 113 and 116 are the Keys values of F2 and F5, matching the "Salvar [F2]" and
+        ' them. F2 and F5 match the "Salvar [F2]" and
         ' "Limpar [F5]" captions.
-        If e.KeyCode = 113 Then
+        If e.KeyCode = Keys.F2 Then
 
             Rotina_Salvar()
 
-        ElseIf e.KeyCode = 116 Then
+        ElseIf e.KeyCode = Keys.F5 Then
 
             Rotina_Limpar()
 

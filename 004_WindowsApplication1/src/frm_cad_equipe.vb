@@ -73,13 +73,13 @@ Public Class frm_cad_equipe
     Private Sub frm_cad_equipe_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' 113, 114 and 116 are F2, F3 and F5, and 27 is Esc, matching the button captions; the
         ' form only sees these because KeyPreview is on.
-        If e.KeyCode = 113 Then
+        If e.KeyCode = Keys.F2 Then
             Call Rotina_Salvar()
-        ElseIf e.KeyCode = 114 Then
+        ElseIf e.KeyCode = Keys.F3 Then
             Call Rotina_Excluir_Equipe()
-        ElseIf e.KeyCode = 116 Then
+        ElseIf e.KeyCode = Keys.F5 Then
             Call Rotina_Limpar()
-        ElseIf e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
 

@@ -8,11 +8,11 @@ Public Class frm_cad_valor_promob_venda
     End Sub
 
     Private Sub frm_cad_valor_promob_venda_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        ' 122 is F11 and 27 is Esc; KeyPreview lets the form see these before the focused box. F11
+        ' KeyPreview lets the form see F11 and Esc before the focused box. F11
         ' saves without refreshing the grid.
-        If e.KeyCode = 122 Then
+        If e.KeyCode = Keys.F11 Then
             Salvar_Valor()
-        ElseIf e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

@@ -8,16 +8,16 @@ Partial Public Class frm_cad_vendas
     Public WithEvents GroupBox1 As GroupBox
 
     Private Sub frm_cad_vendas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = 113 Then 'F2
+        If e.KeyCode = Keys.F2 Then
             Rotina_Salvar()
-        ElseIf e.KeyCode = 114 Then 'F3
+        ElseIf e.KeyCode = Keys.F3 Then
             ' Shows the shared form instance as a child window of the main menu.
             vNome_Formulario = "frm_cad_vendas"
             frm_cad_vendas_pesq.MdiParent = frm_menu
             frm_cad_vendas_pesq.Show()
-        ElseIf e.KeyCode = 116 Then 'F5
+        ElseIf e.KeyCode = Keys.F5 Then
             Rotina_Limpar()
-        ElseIf e.KeyCode = 117 Then 'F6
+        ElseIf e.KeyCode = Keys.F6 Then
             frm_pesq_produto.MdiParent = frm_menu
             frm_pesq_produto.Show()
         ElseIf e.KeyCode = Keys.Escape Then
