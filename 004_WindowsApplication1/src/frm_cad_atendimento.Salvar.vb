@@ -9,7 +9,7 @@ Partial Public Class frm_cad_atendimento
         ' distance when the final one is smaller.
         If txt_km_inicial.Text <> "" And txt_km_final.Text <> "" Then
             If CInt(txt_km_final.Text) < CInt(txt_km_inicial.Text) Then
-                MsgBox("KM final não pode ser menor que KM inicial.", 16, "Erro.")
+                MsgBox("KM final não pode ser menor que KM inicial.", MsgBoxStyle.Critical, "Erro.")
                 txt_km_inicial.Focus()
                 GoTo Final
             End If
@@ -235,7 +235,7 @@ Final:
 
         Exit Sub
 TrataErro:
-        MsgBox(Err.Description, 16, "Erro.")
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Erro.")
         vErroGravacao = True
         Exit Sub
 
@@ -267,7 +267,7 @@ TrataErro:
         Exit Sub
 
 TrataErro:
-        MsgBox(Err.Description, 16, "Erro.")
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Erro.")
         vErroGravacao = True
         Exit Sub
 
@@ -330,7 +330,7 @@ TrataErro:
     ''' </summary>
     Private Sub Rotina_Perda()
         If txt_motivo_fechamento.Text = "" Then
-            MsgBox("Informe o motivo de fechamento.", 64, "Informação.")
+            MsgBox("Informe o motivo de fechamento.", MsgBoxStyle.Information, "Informação.")
             txt_motivo_fechamento.Focus()
             Exit Sub
         End If

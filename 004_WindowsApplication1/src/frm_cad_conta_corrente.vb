@@ -98,7 +98,7 @@ Public Class frm_cad_conta_corrente
                 txt_id_banco.Text = TB.Fields("id_banco").Value
             Else
                 txt_id_banco.Text = ""
-                MsgBox("Pesquisa não encontrada.", 64, "Informação.")
+                MsgBox("Pesquisa não encontrada.", MsgBoxStyle.Information, "Informação.")
                 cmb_descricao_banco.Focus()
             End If
             TB.Close()
@@ -189,15 +189,15 @@ Public Class frm_cad_conta_corrente
         '#bloco de crica
         '#bloco de crica
         If cmb_id_conta.Text = "" Then
-            MsgBox("Informe o numero da conta corrente.", 64, "Informação.")
+            MsgBox("Informe o numero da conta corrente.", MsgBoxStyle.Information, "Informação.")
             cmb_id_conta.Focus()
             Exit Sub
         ElseIf txt_nome_titular.Text = "" Then
-            MsgBox("Informe o nome do titular.", 64, "Informação.")
+            MsgBox("Informe o nome do titular.", MsgBoxStyle.Information, "Informação.")
             txt_nome_titular.Focus()
             Exit Sub
         ElseIf txt_id_banco.Text = "" Then
-            MsgBox("Informe o banco.", 64, "Informação")
+            MsgBox("Informe o banco.", MsgBoxStyle.Information, "Informação")
             cmb_descricao_banco.Focus()
             Exit Sub
         End If
@@ -229,7 +229,7 @@ Public Class frm_cad_conta_corrente
             Carregar_Conta_Corrente()
             Rotina_Limpar()
         Else
-            MsgBox("Informe qual conta será excluída.", 64, "Informação.")
+            MsgBox("Informe qual conta será excluída.", MsgBoxStyle.Information, "Informação.")
             cmb_id_conta.Focus()
             Exit Sub
         End If

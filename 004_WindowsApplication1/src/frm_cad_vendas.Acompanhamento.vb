@@ -118,7 +118,7 @@ Partial Public Class frm_cad_vendas
                 Me.txt_usuario_2.Text = TBPesq.Fields("id_usuario").Value
             Else
                 ' When no user matches, txt_usuario_2 keeps its previous value.
-                MsgBox("Usuário não encontrado.", 16, "Erro.")
+                MsgBox("Usuário não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
             TBPesq.Close()
         End If
@@ -127,7 +127,7 @@ Partial Public Class frm_cad_vendas
         Exit Sub
 
 ErrPesq:
-        MsgBox("Erro de pesquisa.", 16, "Erro")
+        MsgBox("Erro de pesquisa.", MsgBoxStyle.Critical, "Erro")
     End Sub
 
     Private Sub cmb_usuario_3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_usuario_3.LostFocus
@@ -142,7 +142,7 @@ ErrPesq:
             If TBPesq.RecordCount > 0 Then
                 Me.txt_usuario_3.Text = TBPesq.Fields("id_usuario").Value
             Else
-                MsgBox("Usuário não encontrado.", 16, "Erro.")
+                MsgBox("Usuário não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
             TBPesq.Close()
         End If
@@ -151,7 +151,7 @@ ErrPesq:
         Exit Sub
 
 ErrPesq:
-        MsgBox("Erro de pesquisa.", 16, "Erro")
+        MsgBox("Erro de pesquisa.", MsgBoxStyle.Critical, "Erro")
     End Sub
 
     Private Sub cmb_captador_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_captador.LostFocus
@@ -166,7 +166,7 @@ ErrPesq:
             If TBPesq.RecordCount > 0 Then
                 Me.txt_captador.Text = TBPesq.Fields("id_usuario").Value
             Else
-                MsgBox("Usuário não encontrado.", 16, "Erro.")
+                MsgBox("Usuário não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
             TBPesq.Close()
         End If
@@ -175,7 +175,7 @@ ErrPesq:
         Exit Sub
 
 ErrPesq:
-        MsgBox("Erro de pesquisa.", 16, "Erro")
+        MsgBox("Erro de pesquisa.", MsgBoxStyle.Critical, "Erro")
     End Sub
 
     Private Sub cmb_fp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_fp.SelectedIndexChanged

@@ -136,7 +136,7 @@ L0:
 
                 txt_limite_cobranca.Text = valor.ToString("#0.00")
             Else
-                MsgBox("Dado inválido", 16, "Erro.")
+                MsgBox("Dado inválido", MsgBoxStyle.Critical, "Erro.")
                 txt_limite_cobranca.Text = "0,00"
             End If
         Else
@@ -153,7 +153,7 @@ L0:
 
                 txt_renda_principal.Text = valor.ToString("#0.00")
             Else
-                MsgBox("Dado inválido", 16, "Erro.")
+                MsgBox("Dado inválido", MsgBoxStyle.Critical, "Erro.")
                 txt_renda_principal.Text = "0,00"
             End If
         Else

@@ -399,7 +399,7 @@ Partial Public Class frm_cad_cliente
     Private Sub txt_outras_rendas_LostFocus(sender As Object, e As EventArgs) Handles txt_outras_rendas.LostFocus
         Dim resultado As Double
         If txt_outras_rendas.Text <> "" AndAlso Not IsNumeric(txt_outras_rendas.Text) Then
-            MsgBox("Dado inválido", 16, "Erro.")
+            MsgBox("Dado inválido", MsgBoxStyle.Critical, "Erro.")
             txt_outras_rendas.Text = ""
         End If
         If txt_outras_rendas.Text <> "" Then

@@ -71,7 +71,7 @@ Partial Public Class frm_cad_nfe
             Next
             On Error GoTo 0
             If vFalha_Linha Then
-                MsgBox("Nem todos os produtos foram gravados na nota; os valores não foram ajustados.", 64, "Informação.")
+                MsgBox("Nem todos os produtos foram gravados na nota; os valores não foram ajustados.", MsgBoxStyle.Information, "Informação.")
                 Exit Sub
             End If
 

@@ -89,11 +89,11 @@ Public Class frm_cad_valores_convencionais
                 End If
                 TB.Close()
             Else
-                MsgBox("Informe um valor maior que 0 para alteração.", 64, "Informação.")
+                MsgBox("Informe um valor maior que 0 para alteração.", MsgBoxStyle.Information, "Informação.")
             End If
 
         Else
-            MsgBox("Informe um codigo de produto válido.", 64, "Informação.")
+            MsgBox("Informe um codigo de produto válido.", MsgBoxStyle.Information, "Informação.")
         End If
     End Sub
 

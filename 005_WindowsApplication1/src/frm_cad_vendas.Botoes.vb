@@ -81,7 +81,7 @@ Partial Public Class frm_cad_vendas
             TB.Open(Criar_Comando("Select * from atendimento where id_atendimento = ?", txt_atendimento.Text), , 2, 3)
             If TB.RecordCount > 0 Then
                 If TB.Fields("status").Value = "Perdido" Then
-                    MsgBox("Este atendimento consta como perdido.", 64, "Informação.")
+                    MsgBox("Este atendimento consta como perdido.", MsgBoxStyle.Information, "Informação.")
                 Else
 
                     On Error Resume Next
@@ -297,7 +297,7 @@ Partial Public Class frm_cad_vendas
                 frm_rel_anexo_um_resumido.Show()
             End If
         Else
-            MsgBox("Campo id da venda não foi identificado.", 64, "Informação.")
+            MsgBox("Campo id da venda não foi identificado.", MsgBoxStyle.Information, "Informação.")
             txt_id_venda.Focus()
         End If
     End Sub
@@ -337,7 +337,7 @@ Partial Public Class frm_cad_vendas
             TB.CursorLocation = 3
             TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda_pesq.Text), , 2, 3)
             If TB.RecordCount = 0 Then
-                MsgBox("Registro não encontrado.", 16, "Erro.")
+                MsgBox("Registro não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
             TB.Close()
         End If
@@ -367,7 +367,7 @@ Partial Public Class frm_cad_vendas
         If txt_id_venda_pesq.Text <> "" Then
             frm_cad_descontos_venda.Show()
         Else
-            MsgBox("Informe o pedido de venda que será usado para ser informado o desconto para calculo de comissão.", 64, "Informação.")
+            MsgBox("Informe o pedido de venda que será usado para ser informado o desconto para calculo de comissão.", MsgBoxStyle.Information, "Informação.")
             txt_id_venda_pesq.Focus()
         End If
     End Sub
@@ -380,7 +380,7 @@ Partial Public Class frm_cad_vendas
         If txt_id_venda_pesq.Text <> "" Then
             frm_cad_cheques_venda.Show()
         Else
-            MsgBox("Informe o código do pedido.", 64, "Informação.")
+            MsgBox("Informe o código do pedido.", MsgBoxStyle.Information, "Informação.")
             txt_id_venda_pesq.Focus()
         End If
     End Sub
@@ -402,7 +402,7 @@ Partial Public Class frm_cad_vendas
         If txt_id_venda_pesq.Text <> "" Then
             frm_rel_carne_mostra.Show()
         Else
-            MsgBox("Escolha o titulo para fazer a impressão do carne.", 64, "Informação.")
+            MsgBox("Escolha o titulo para fazer a impressão do carne.", MsgBoxStyle.Information, "Informação.")
         End If
     End Sub
 End Class

@@ -109,7 +109,7 @@ Partial Public Class frm_cad_vendas
         If Not TB.Fields("mensagem_limite_cliente").Value = "" Then
             vMensagem_Limite_Cliente = TB.Fields("mensagem_limite_cliente").Value
         Else
-            MsgBox("Informe em Sobre/Empresa se quer que apareça a mensagem do limite do cliente.", 64, "Informação.")
+            MsgBox("Informe em Sobre/Empresa se quer que apareça a mensagem do limite do cliente.", MsgBoxStyle.Information, "Informação.")
             vMensagem_Limite_Cliente = "Não"
         End If
 
@@ -404,14 +404,14 @@ Partial Public Class frm_cad_vendas
                 Definindo_Id_do_Orcamento()
 
             Else
-                MsgBox("Usuário não encontrado.", 16, "Erro.")
+                MsgBox("Usuário não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
 
             TBPesq.Close()
 
         Else
             ' Leaving the combo empty shows this error every time focus leaves it.
-            MsgBox("Obrigatório informar o código do usuário.", 16, "Erro.")
+            MsgBox("Obrigatório informar o código do usuário.", MsgBoxStyle.Critical, "Erro.")
         End If
 
 
@@ -420,7 +420,7 @@ Partial Public Class frm_cad_vendas
 
 Erro_Cod_usuario:
 
-        MsgBox("Erro de pesquisa.", 16, "Erro")
+        MsgBox("Erro de pesquisa.", MsgBoxStyle.Critical, "Erro")
     End Sub
 
 End Class
