@@ -1,4 +1,0 @@
-Partial Class frm_cad_empresa
-    Inherits System.Windows.Forms.Form
-
-End Class
