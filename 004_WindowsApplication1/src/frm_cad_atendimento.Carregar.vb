@@ -218,7 +218,7 @@ Partial Public Class frm_cad_atendimento
         cmb_carro.Text = TB.Fields("id_carro").Value
         ' Four-digit groups with no thousands separator and two decimals, using the machine's
         ' decimal mark. For example, 1234.5 becomes "1234,50" where the mark is a comma.
-        cmb_perspectiva.Text = Format(TB.Fields("perspectiva_investimento").Value, "####0.00").ToString
+        cmb_perspectiva.Text = Format(TB.Fields("perspectiva_investimento").Value, "####0.00")
         cmb_condicao_pagamento.Text = TB.Fields("condicao_pagamento").Value
         txt_concorrentes.Text = TB.Fields("concorrentes").Value
         txt_urgencia.Text = TB.Fields("urgencia_compra").Value

@@ -80,11 +80,11 @@ Public Class frm_cad_atendimento_pesq
     x.CreateCells(dbg_atendimento)
     x.Cells(0).Value = TB.Fields("id_atendimento").Value
     x.Cells(1).Value = TB.Fields("id_usuario").Value
-    x.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+    x.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
     x.Cells(3).Value = TB.Fields("nome_cliente").Value
     x.Cells(4).Value = TB.Fields("telefone_01").Value
     ' With this format, 1500.5 shows as 1500.50, using the current culture's decimal separator.
-    x.Cells(5).Value = Format(TB.Fields("perspectiva_investimento").Value, "####0.00").ToString
+    x.Cells(5).Value = Format(TB.Fields("perspectiva_investimento").Value, "####0.00")
     x.Cells(6).Value = TB.Fields("status").Value
     x.Cells(7).Value = TB.Fields("celular_01").Value
     x.Cells(8).Value = TB.Fields("interesse").Value
@@ -217,10 +217,10 @@ Public Class frm_cad_atendimento_pesq
     x.CreateCells(dbg_atendimento)
     x.Cells(0).Value = TB.Fields("id_atendimento").Value
     x.Cells(1).Value = TB.Fields("id_usuario").Value
-    x.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+    x.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
     x.Cells(3).Value = TB.Fields("nome_cliente").Value
     x.Cells(4).Value = TB.Fields("telefone_01").Value
-    x.Cells(5).Value = Format(TB.Fields("perspectiva_investimento").Value, "####0.00").ToString
+    x.Cells(5).Value = Format(TB.Fields("perspectiva_investimento").Value, "####0.00")
     x.Cells(6).Value = TB.Fields("status").Value
     x.Cells(7).Value = TB.Fields("celular_01").Value
     x.Cells(8).Value = TB.Fields("interesse").Value

@@ -71,7 +71,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
                 linha.Cells(2).Value = TB.Fields("id_fornecedor").Value
                 linha.Cells(3).Value = TB.Fields("razao_social").Value
                 ' Formats the amount to two decimals, e.g. 1234.5 shows as "1234.50".
-                linha.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+                linha.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00")
                 linha.Cells(5).Value = TB.Fields("data_vencimento").Value
                 linha.Cells(6).Value = TB.Fields("status").Value
                 dbg_cp.Rows.Add(linha)

@@ -65,7 +65,7 @@ Public Class frm_cad_baixa_varios_titulos_cr
                 row.Cells(1).Value = TB.Fields("id_parcela").Value
                 row.Cells(2).Value = TB.Fields("id_cliente").Value
                 row.Cells(3).Value = TB.Fields("razao_social").Value
-                row.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+                row.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00")
                 row.Cells(5).Value = TB.Fields("data_vencimento").Value
                 row.Cells(6).Value = TB.Fields("status").Value
                 dbg_cp.Rows.Add(row)

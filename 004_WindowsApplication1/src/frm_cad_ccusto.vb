@@ -48,7 +48,7 @@ Public Class frm_cad_ccusto
                     txt_descricao.Text = TB.Fields("descricao_ccusto").Value
                 End If
                 If TB.Fields("comissao_ccusto").Value > 0 Then
-                    txt_perc_comissao.Text = Format(TB.Fields("comissao_ccusto").Value, "#0.00").ToString
+                    txt_perc_comissao.Text = Format(TB.Fields("comissao_ccusto").Value, "#0.00")
                 Else
                     txt_perc_comissao.Text = ""
                 End If

@@ -227,8 +227,8 @@ Partial Public Class frm_cad_cliente
         cmb_status_cliente.Text = TB.Fields("status_cliente").Value
         ' The format gives two decimals and no grouping. For example, 1234.5 shows as 1234.50,
         ' with the decimal mark taken from the current culture.
-        txt_limite_cobranca.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00").ToString
-        txt_valor_aberto.Text = Format(TB.Fields("valor_aberto").Value, "####0.00").ToString
+        txt_limite_cobranca.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00")
+        txt_valor_aberto.Text = Format(TB.Fields("valor_aberto").Value, "####0.00")
         txt_empresa_profissional.Text = TB.Fields("empresa_profissional").Value
         txt_endereco_profissional.Text = TB.Fields("endereco_profissional").Value
         txt_bairro_profissional.Text = TB.Fields("bairro_profissional").Value
@@ -240,8 +240,8 @@ Partial Public Class frm_cad_cliente
         txt_telefone_profissional_1.Text = TB.Fields("telefone_profissional_1").Value
         txt_telefone_profissional_2.Text = TB.Fields("telefone_profissional_2").Value
         txt_tempo_servico_profissional.Text = TB.Fields("tempo_servico_profissional").Value
-        txt_renda_principal.Text = Format(TB.Fields("renda_principal").Value, "####0.00").ToString
-        txt_outras_rendas.Text = Format(TB.Fields("outras_rendas").Value, "####0.00").ToString
+        txt_renda_principal.Text = Format(TB.Fields("renda_principal").Value, "####0.00")
+        txt_outras_rendas.Text = Format(TB.Fields("outras_rendas").Value, "####0.00")
         txt_endereco_entrega.Text = TB.Fields("endereco_entrega").Value
 
         txt_codigo_transportadora.Text = TB.Fields("codigo_transportadora").Value

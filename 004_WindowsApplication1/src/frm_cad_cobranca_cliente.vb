@@ -206,7 +206,7 @@ Erro_Gravacao:
         ' "####0.00" gives at least one integer digit and two decimals, using the current
         ' culture's separator. For example, 1234.5 becomes "1234.50", or "1234,50" under a comma
         ' culture.
-        txt_valor_divida.Text = Format(TB.Fields("saldo").Value, "####0.00").ToString
+        txt_valor_divida.Text = Format(TB.Fields("saldo").Value, "####0.00")
 
         TB.Close()
 
@@ -229,8 +229,8 @@ Erro_Gravacao:
                 ' vencimento.
                 row.Cells(0).Value = TB.Fields("id_titulo").Value
                 row.Cells(1).Value = TB.Fields("id_parcela").Value
-                row.Cells(2).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
-                row.Cells(3).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                row.Cells(2).Value = Format(TB.Fields("valor_total").Value, "####0.00")
+                row.Cells(3).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
 
                 dbg_titulos.Rows.Add(row)
 

@@ -203,9 +203,9 @@ Public Class frm_cad_comissao_variavel
         If TB.RecordCount > 0 Then
 
             txt_id.Text = TB.Fields("id_codigo").Value
-            txt_valor_inicial.Text = Format(TB.Fields("valor_inicial").Value, "0.00").ToString
-            txt_valor_final.Text = Format(TB.Fields("valor_final").Value, "0.00").ToString
-            txt_percentual.Text = Format(TB.Fields("percentual").Value, "0.00").ToString
+            txt_valor_inicial.Text = Format(TB.Fields("valor_inicial").Value, "0.00")
+            txt_valor_final.Text = Format(TB.Fields("valor_final").Value, "0.00")
+            txt_percentual.Text = Format(TB.Fields("percentual").Value, "0.00")
 
         End If
 

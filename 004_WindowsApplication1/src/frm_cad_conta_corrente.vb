@@ -173,8 +173,8 @@ Public Class frm_cad_conta_corrente
         ' The bank description is stored on the account row itself, so it is read from there and
         ' not from the banco table.
         cmb_descricao_banco.Text = TB.Fields("descricao_banco").Value
-        txt_saldo.Text = Format(TB.Fields("saldo").Value, "###0.00").ToString
-        txt_limite.Text = Format(TB.Fields("limite").Value, "###0.00").ToString
+        txt_saldo.Text = Format(TB.Fields("saldo").Value, "###0.00")
+        txt_limite.Text = Format(TB.Fields("limite").Value, "###0.00")
 
         Somar_Com_Limite()
     End Sub

@@ -27,7 +27,7 @@ Public Class frm_cad_credito_cliente
         txt_id_cliente.Text = ""
         txt_valor.Text = ""
         cmb_razao_cliente.Text = ""
-        dt_data.Value = Format(Now, "dd/MM/yyyy").ToString
+        dt_data.Value = Format(Now, "dd/MM/yyyy")
     End Sub
 
     Private Sub bt_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_sair.Click

@@ -121,8 +121,8 @@ Public Class frm_cad_custo_adicional_venda
                 txt_id_cliente.Text = TB.Fields("id_cliente").Value
                 txt_razao_cliente.Text = TB.Fields("razao_social").Value
                 dt_data_venda.Value = TB.Fields("data_venda").Value
-                txt_custo_anterior.Text = Format(TB.Fields("custo_adicional").Value, "####0.00").ToString
-                txt_valor_venda.Text = Format(TB.Fields("total_geral").Value, "####0.00").ToString
+                txt_custo_anterior.Text = Format(TB.Fields("custo_adicional").Value, "####0.00")
+                txt_valor_venda.Text = Format(TB.Fields("total_geral").Value, "####0.00")
             Else
                 MsgBox("Venda não encontrada.", MsgBoxStyle.Information, "Erro.")
                 txt_id_venda.Text = ""
@@ -153,8 +153,8 @@ Public Class frm_cad_custo_adicional_venda
                 row.Cells(0).Value = TB.Fields("quantidade").Value
                 row.Cells(1).Value = TB.Fields("id_produto").Value
                 row.Cells(2).Value = TB.Fields("descricao").Value
-                row.Cells(3).Value = Format(TB.Fields("Valor_unitario").Value, "##0.00").ToString
-                row.Cells(4).Value = Format(TB.Fields("custo_adicional").Value, "##0.00").ToString
+                row.Cells(3).Value = Format(TB.Fields("Valor_unitario").Value, "##0.00")
+                row.Cells(4).Value = Format(TB.Fields("custo_adicional").Value, "##0.00")
                 row.Cells(5).Value = TB.Fields("referente").Value
                 row.Cells(6).Value = TB.Fields("id_interno").Value
 
@@ -344,7 +344,7 @@ Public Class frm_cad_custo_adicional_venda
                 ' When no product matches, txt_id_produto and the unit value keep their earlier
                 ' values.
                 txt_id_produto.Text = TB.Fields("id_produto").Value
-                txt_valor_unitario.Text = Format(TB.Fields("valor_custo").Value, "###0.00").ToString
+                txt_valor_unitario.Text = Format(TB.Fields("valor_custo").Value, "###0.00")
             End If
             TB.Close()
         End If

@@ -26,10 +26,10 @@ Partial Public Class frm_cad_empresa
         cmb_bandeira.Text = TB.Fields("bandeira").Value
         ' Format with "#0.00" always shows two decimals and at least one integer digit, e.g. 5
         ' becomes "5,00" or "5.00" depending on the current culture's decimal separator.
-        txt_maior_desconto.Text = Format(TB.Fields("maior_desconto").Value, "#0.00").ToString
-        txt_margem_minima_atacado.Text = Format(TB.Fields("margem_minima_atacado").Value, "#0.00").ToString
-        txt_margem_minima_varejo.Text = Format(TB.Fields("margem_minima_varejo").Value, "#0.00").ToString
-        txt_qtd_max_parc_vista.Text = Format(TB.Fields("qtde_max_parc_vista").Value, "#0.00").ToString
+        txt_maior_desconto.Text = Format(TB.Fields("maior_desconto").Value, "#0.00")
+        txt_margem_minima_atacado.Text = Format(TB.Fields("margem_minima_atacado").Value, "#0.00")
+        txt_margem_minima_varejo.Text = Format(TB.Fields("margem_minima_varejo").Value, "#0.00")
+        txt_qtd_max_parc_vista.Text = Format(TB.Fields("qtde_max_parc_vista").Value, "#0.00")
         cmb_imprimir_em.Text = TB.Fields("imprimir_em").Value
         cmb_obrigatorio_dados_cliente.Text = TB.Fields("obrigatorio_dados_cliente").Value
         cmb_sistema_comissao.Text = TB.Fields("sistema_comissao").Value
@@ -46,7 +46,7 @@ Partial Public Class frm_cad_empresa
         txt_prox_nfe.Text = TB.Fields("prox_nfe").Value
         txt_prox_lote.Text = TB.Fields("prox_lote").Value
         cmb_optante_simples.Text = TB.Fields("optante_simples").Value
-        txt_aliquota_icms.Text = Format(TB.Fields("aliquota_icms").Value, "#0.00").ToString
+        txt_aliquota_icms.Text = Format(TB.Fields("aliquota_icms").Value, "#0.00")
         txt_codigo_municipio.Text = TB.Fields("codigo_municipio").Value
         txt_cod_mod_dcto_fiscal.Text = TB.Fields("cod_mod_dcto_fiscal").Value
         txt_serie.Text = TB.Fields("serie").Value
@@ -57,10 +57,10 @@ Partial Public Class frm_cad_empresa
         cmb_id_atendimento_na_venda.Text = TB.Fields("id_atendimento_na_venda").Value
         cmb_alterar_coeficiente.Text = TB.Fields("alterar_coeficiente").Value
         cmb_agendamento_obrigatorio.Text = TB.Fields("agendamento_obrigatorio").Value
-        txt_desconto_01.Text = Format(TB.Fields("desconto_01").Value, "##0.00").ToString
-        txt_desconto_02.Text = Format(TB.Fields("desconto_02").Value, "##0.00").ToString
-        txt_desconto_03.Text = Format(TB.Fields("desconto_03").Value, "##0.00").ToString
-        txt_desconto_04.Text = Format(TB.Fields("desconto_04").Value, "##0.00").ToString
+        txt_desconto_01.Text = Format(TB.Fields("desconto_01").Value, "##0.00")
+        txt_desconto_02.Text = Format(TB.Fields("desconto_02").Value, "##0.00")
+        txt_desconto_03.Text = Format(TB.Fields("desconto_03").Value, "##0.00")
+        txt_desconto_04.Text = Format(TB.Fields("desconto_04").Value, "##0.00")
         txt_prox_montagem.Text = TB.Fields("prox_montagem").Value
         txt_prox_pos_venda.Text = TB.Fields("prox_pos_venda").Value
         cmb_modelo_venda.Text = TB.Fields("modelo_venda").Value
@@ -93,7 +93,7 @@ Partial Public Class frm_cad_empresa
         cmb_autonumeracao_oc.Text = TB.Fields("autonumeracao_oc").Value
         ' "##0.00" produces the same text as "#0.00", e.g. 12.5 becomes "12,50" under a
         ' comma-decimal culture.
-        txt_percentual_vale_funcionario.Text = Format(TB.Fields("percentual_vale_funcionario").Value, "##0.00").ToString
+        txt_percentual_vale_funcionario.Text = Format(TB.Fields("percentual_vale_funcionario").Value, "##0.00")
 
         cmb_modelo_montagem.Text = TB.Fields("modelo_montagem").Value
 

@@ -59,7 +59,7 @@ Public Class frm_cad_financeira
                 txt_nome.Text = ""
                 If TB.Fields("nome").Value <> "" Then txt_nome.Text = TB.Fields("nome").Value
                 ' A rate of zero or less shows as zero.
-                If TB.Fields("taxa").Value > 0 Then txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00").ToString Else txt_taxa.Text = "0,00"
+                If TB.Fields("taxa").Value > 0 Then txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00") Else txt_taxa.Text = "0,00"
             Else
                 txt_nome.Text = ""
                 txt_taxa.Text = "0,00"

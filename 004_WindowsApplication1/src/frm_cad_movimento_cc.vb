@@ -146,7 +146,7 @@ Public Class frm_cad_movimento_cc
                 lbl_banco.Text = TB.Fields("descricao_banco").Value
                 ' Formatting follows the current culture's decimal separator, which CDbl reads
                 ' back in Rotina_Salvar.
-                txt_saldo.Text = Format(TB.Fields("saldo").Value, "###0.00").ToString
+                txt_saldo.Text = Format(TB.Fields("saldo").Value, "###0.00")
             Else
                 lbl_titular.Text = ""
                 lbl_banco.Text = ""
@@ -278,7 +278,7 @@ Public Class frm_cad_movimento_cc
                 TB.CursorLocation = CursorLocationEnum.adUseClient
                 TB.Open("Select * from ct_pag where id_titulo = '" & TextoSql(txt_id_titulo.Text) & "' and id_parcela = '" & TextoSql(txt_id_parcela.Text) & "' and id_fornecedor = '" & TextoSql(txt_id_fornecedor.Text) & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
-                    MsgBox("Titulo de numero: " & txt_id_titulo.Text & " parcela: " & txt_id_parcela.Text & " Fornecedor: " & txt_id_fornecedor.Text & " Valor do título R$. " & Format(TB.Fields("valor_principal").Value, "##0.00").ToString & ".", MsgBoxStyle.Information, "Informação.")
+                    MsgBox("Titulo de numero: " & txt_id_titulo.Text & " parcela: " & txt_id_parcela.Text & " Fornecedor: " & txt_id_fornecedor.Text & " Valor do título R$. " & Format(TB.Fields("valor_principal").Value, "##0.00") & ".", MsgBoxStyle.Information, "Informação.")
                     txt_id_historico.Text = TB.Fields("id_historico_conta").Value
                     cmb_historico.Text = TB.Fields("descricao_historico").Value
                     txt_valor_movimento.Text = Format(TB.Fields("valor_principal").Value, "#0.00")

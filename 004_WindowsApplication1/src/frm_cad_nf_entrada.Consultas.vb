@@ -125,15 +125,15 @@ Partial Public Class frm_cad_nf_entrada
         cmb_condicao_pagamento.Text = TB.Fields("descricao_cp").Value
         ' "###0.00" gives two decimals with no thousands separator, for example 1234.5 becomes
         ' "1234.50" and 0 becomes "0.00".
-        txt_base_calculo_icms.Text = Format(TB.Fields("base_calculo_icms").Value, "###0.00").ToString
-        txt_valor_icms.Text = Format(TB.Fields("valor_icms").Value, "####0.00").ToString
-        txt_base_icms_subst.Text = Format(TB.Fields("base_calculo_icms_subst").Value, "###0.00").ToString
-        txt_valor_total_prod.Text = Format(TB.Fields("valor_total_produtos").Value, "####0.00").ToString
-        txt_valor_frete.Text = Format(TB.Fields("valor_frete").Value, "###0.00").ToString
-        txt_valor_seguro.Text = Format(TB.Fields("valor_seguro").Value, "###0.00").ToString
-        txt_outras_despesas.Text = Format(TB.Fields("outras_despesas").Value, "###0.00").ToString
-        txt_valor_total_ipi.Text = Format(TB.Fields("valor_total_ipi").Value, "###0.00").ToString
-        txt_valor_total_nota.Text = Format(TB.Fields("valor_total_nota").Value, "###0.00").ToString
+        txt_base_calculo_icms.Text = Format(TB.Fields("base_calculo_icms").Value, "###0.00")
+        txt_valor_icms.Text = Format(TB.Fields("valor_icms").Value, "####0.00")
+        txt_base_icms_subst.Text = Format(TB.Fields("base_calculo_icms_subst").Value, "###0.00")
+        txt_valor_total_prod.Text = Format(TB.Fields("valor_total_produtos").Value, "####0.00")
+        txt_valor_frete.Text = Format(TB.Fields("valor_frete").Value, "###0.00")
+        txt_valor_seguro.Text = Format(TB.Fields("valor_seguro").Value, "###0.00")
+        txt_outras_despesas.Text = Format(TB.Fields("outras_despesas").Value, "###0.00")
+        txt_valor_total_ipi.Text = Format(TB.Fields("valor_total_ipi").Value, "###0.00")
+        txt_valor_total_nota.Text = Format(TB.Fields("valor_total_nota").Value, "###0.00")
         'transportadora'
         txt_transportadora.Text = TB.Fields("id_transportadora").Value
         cmb_transportadora.Text = TB.Fields("razao_social_transportadora").Value
@@ -144,11 +144,11 @@ Partial Public Class frm_cad_nf_entrada
         txt_insc_transportadora.Text = TB.Fields("inscricao_transportadora").Value
         txt_placa_veiculo_transportadora.Text = TB.Fields("placa_veiculo").Value
         cmb_uf_transportadora.Text = TB.Fields("uf_veiculo").Value
-        txt_quantidade_transportadora.Text = Format(TB.Fields("quantidade_volume").Value, "###0.00").ToString
+        txt_quantidade_transportadora.Text = Format(TB.Fields("quantidade_volume").Value, "###0.00")
         txt_especie_transportadora.Text = TB.Fields("especie").Value
         txt_marca_transportadora.Text = TB.Fields("marca").Value
-        txt_peso_bruto_transportadora.Text = Format(TB.Fields("peso_bruto").Value, "####0.00").ToString
-        txt_peso_liquido_transportadora.Text = Format(TB.Fields("peso_liquido").Value, "####0.00").ToString
+        txt_peso_bruto_transportadora.Text = Format(TB.Fields("peso_bruto").Value, "####0.00")
+        txt_peso_liquido_transportadora.Text = Format(TB.Fields("peso_liquido").Value, "####0.00")
         'outras informações'
         txt_ordem_compra.Text = TB.Fields("id_ordem_compra").Value
         txt_numero_pedido_fabrica.Text = TB.Fields("id_pedido_fabrica").Value

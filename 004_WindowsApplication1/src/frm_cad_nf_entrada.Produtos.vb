@@ -33,8 +33,8 @@ Partial Public Class frm_cad_nf_entrada
                 txt_cod_prod.Text = TB.Fields("id_produto").Value
                 txt_barras.Text = Convert.ToString(TB.Fields("codigo_barras").Value)
                 txt_um.Text = TB.Fields("unidade_medida").Value
-                txt_aliquota_icms.Text = Format(TB.Fields("mais_icms").Value, "####0.00").ToString
-                txt_aliquota_ipi.Text = Format(TB.Fields("mais_ipi").Value, "####0.00").ToString
+                txt_aliquota_icms.Text = Format(TB.Fields("mais_icms").Value, "####0.00")
+                txt_aliquota_ipi.Text = Format(TB.Fields("mais_ipi").Value, "####0.00")
             Else
                 MsgBox(("Registro não encontrado."), MsgBoxStyle.Information, "Informação.")
                 cmb_descricao_produto.Focus()
@@ -178,10 +178,10 @@ Partial Public Class frm_cad_nf_entrada
         If CDbl(txt_quantidade.Text) > 0 And CDbl(txt_vlr_unitario.Text) > 0 Then
             txt_vlr_total.Text = Format((CDbl(txt_quantidade.Text) * CDbl(txt_vlr_unitario.Text)), "###0.0000")
             If CDbl(txt_aliquota_icms.Text) > 0 Then
-                txt_vlr_icms.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_icms.Text) / 100)), "###0.00").ToString
+                txt_vlr_icms.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_icms.Text) / 100)), "###0.00")
             End If
             If CDbl(txt_aliquota_ipi.Text) > 0 Then
-                txt_vlr_ipi.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_ipi.Text) / 100)), "###0.00").ToString
+                txt_vlr_ipi.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_ipi.Text) / 100)), "###0.00")
             End If
         End If
     End Sub

@@ -275,8 +275,8 @@ Partial Public Class frm_cad_nfe
                             ' Totals are added onto whatever the boxes already hold, because they
                             ' are not zeroed in this procedure; running it twice counts the same
                             ' sales twice.
-                            txt_vlr_total_prod.Text = Format(CDbl(txt_vlr_total_prod.Text) + TBPesq.Fields("valor_total").Value, "##0.00").ToString
-                            txt_vlr_total_nf.Text = Format(CDbl(txt_vlr_total_nf.Text) + TBPesq.Fields("valor_total").Value, "##0.00").ToString
+                            txt_vlr_total_prod.Text = Format(CDbl(txt_vlr_total_prod.Text) + TBPesq.Fields("valor_total").Value, "##0.00")
+                            txt_vlr_total_nf.Text = Format(CDbl(txt_vlr_total_nf.Text) + TBPesq.Fields("valor_total").Value, "##0.00")
                             TBPesq.MoveNext()
                         Loop
                     End If
@@ -327,7 +327,7 @@ Partial Public Class frm_cad_nfe
                 ' The ratio is rounded to two decimals before the seven-decimal display, e.g.
                 ' 150,00 sold over 100,00 cost gives 1.50, shown as 1.5000000.
                 vMarkup = Format(txt_vlr_total_prod.Text / vSoma_Total, "##0.00")
-                txt_markup.Text = Format(vMarkup, "#0.0000000").ToString
+                txt_markup.Text = Format(vMarkup, "#0.0000000")
             End If
 
         End If

@@ -33,7 +33,7 @@ Partial Public Class frm_cad_nfe
             r.CreateCells(dbg_dividir_parcelamento)
 
             r.Cells(0).Value = Format(vValor_Parcelas, "###0.00")
-            vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+            vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy")
             r.Cells(1).Value = vData_Vencimento
 
             dbg_dividir_parcelamento.Rows.Add(r)
@@ -73,20 +73,20 @@ Partial Public Class frm_cad_nfe
                     ' A first-installment offset of zero resets the start date to today, ignoring
                     ' the picker.
                     If CInt(txt_primeira_parcela.Text) = 0 Then
-                        dt_inicial_vencimento.Value = Format(Now, "dd/MM/yyyy").ToString
+                        dt_inicial_vencimento.Value = Format(Now, "dd/MM/yyyy")
                         vData_Vencimento = dt_inicial_vencimento.Value
                     Else
                         vData_Vencimento = Format(dt_inicial_vencimento.Value, "dd/MM/yyyy")
                         vData_Vencimento = vData_Vencimento.AddDays(CInt(txt_primeira_parcela.Text))
-                        dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                        dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy")
                     End If
                 Else
                     vData_Vencimento = Format(dt_inicial_vencimento.Value, "dd/MM/yyyy")
                     vData_Vencimento = vData_Vencimento.AddDays(CInt(txt_intervalo.Text))
-                    dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                    dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy")
                 End If
 
-                r.Cells(1).Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                r.Cells(1).Value = Format(vData_Vencimento, "dd/MM/yyyy")
 
                 dbg_dividir_parcelamento.Rows.Add(r)
                 vContador = vContador + 1

@@ -78,7 +78,7 @@ Public Class frm_cad_observacao_usuario
                     ' cod_interno because the delete handler reads it.
                     linha.Cells(0).Value = (.Fields("cod_interno").Value)
                     ' Shown as dd/MM/yyyy, while Rotina_Salvar writes yyyy/MM/dd.
-                    linha.Cells(1).Value = Format((.Fields("data_cadastro").Value), "dd/MM/yyyy").ToString
+                    linha.Cells(1).Value = Format((.Fields("data_cadastro").Value), "dd/MM/yyyy")
                     linha.Cells(2).Value = .Fields("id_usuario").Value
                     linha.Cells(3).Value = .Fields("nome_usuario").Value
                     linha.Cells(4).Value = .Fields("observacao").Value

@@ -58,39 +58,39 @@ Partial Public Class frm_cad_produto
         End If
         ' "####0.00" always gives two decimals and at least one integer digit, e.g. 12.5 ->
         ' "12.50" and 0 -> "0.00".
-        If TB.Fields("valor_base").Value <> "" Then txt_valor_base.Text = Format(TB.Fields("valor_base").Value, "####0.00").ToString
-        If TB.Fields("desconto_a").Value <> "" Then txt_desconto_a.Text = Format(TB.Fields("desconto_a").Value, "####0.00").ToString
-        If TB.Fields("desconto_b").Value <> "" Then txt_desconto_b.Text = Format(TB.Fields("desconto_b").Value, "####0.00").ToString
-        If TB.Fields("desconto_c").Value <> "" Then txt_desconto_c.Text = Format(TB.Fields("desconto_c").Value, "####0.00").ToString
-        If TB.Fields("mais_ipi").Value <> "" Then txt_mais_ipi.Text = Format(TB.Fields("mais_ipi").Value, "####0.00").ToString
-        If TB.Fields("mais_icms").Value <> "" Then txt_mais_icms.Text = Format(TB.Fields("mais_icms").Value, "####0.00").ToString
-        If TB.Fields("mais_frete").Value <> "" Then txt_mais_frete.Text = Format(TB.Fields("mais_frete").Value, "####0.00").ToString
-        If TB.Fields("mais_outros").Value <> "" Then txt_mais_outros.Text = Format(TB.Fields("mais_outros").Value, "####0.00").ToString
-        If TB.Fields("valor_custo").Value <> "" Then txt_valor_custos.Text = Format(TB.Fields("valor_custo").Value, "####0.00").ToString
-        If TB.Fields("perc_atacado").Value <> "" Then txt_perc_atacado.Text = Format(TB.Fields("perc_atacado").Value, "####0.00").ToString
-        If TB.Fields("perc_varejo").Value <> "" Then txt_perc_varejo.Text = Format(TB.Fields("perc_varejo").Value, "####0.00").ToString
-        If TB.Fields("valor_atacado").Value <> "" Then txt_valor_atacado.Text = Format(TB.Fields("valor_atacado").Value, "####0.00").ToString
-        If TB.Fields("valor_varejo").Value <> "" Then txt_valor_varejo.Text = Format(TB.Fields("valor_varejo").Value, "####0.00").ToString
-        If TB.Fields("estoque_a").Value <> "" Then txt_estoque_a.Text = Format(TB.Fields("estoque_a").Value, "####0.00").ToString
-        If TB.Fields("estoque_b").Value <> "" Then txt_estoque_b.Text = Format(TB.Fields("estoque_b").Value, "####0.00").ToString
-        If TB.Fields("estoque_minimo").Value <> "" Then txt_estoque_minimo.Text = Format(TB.Fields("estoque_minimo").Value, "####0.00").ToString
-        If TB.Fields("estoque_maximo").Value <> "" Then txt_estoque_maximo.Text = Format(TB.Fields("estoque_maximo").Value, "####0.00").ToString
+        If TB.Fields("valor_base").Value <> "" Then txt_valor_base.Text = Format(TB.Fields("valor_base").Value, "####0.00")
+        If TB.Fields("desconto_a").Value <> "" Then txt_desconto_a.Text = Format(TB.Fields("desconto_a").Value, "####0.00")
+        If TB.Fields("desconto_b").Value <> "" Then txt_desconto_b.Text = Format(TB.Fields("desconto_b").Value, "####0.00")
+        If TB.Fields("desconto_c").Value <> "" Then txt_desconto_c.Text = Format(TB.Fields("desconto_c").Value, "####0.00")
+        If TB.Fields("mais_ipi").Value <> "" Then txt_mais_ipi.Text = Format(TB.Fields("mais_ipi").Value, "####0.00")
+        If TB.Fields("mais_icms").Value <> "" Then txt_mais_icms.Text = Format(TB.Fields("mais_icms").Value, "####0.00")
+        If TB.Fields("mais_frete").Value <> "" Then txt_mais_frete.Text = Format(TB.Fields("mais_frete").Value, "####0.00")
+        If TB.Fields("mais_outros").Value <> "" Then txt_mais_outros.Text = Format(TB.Fields("mais_outros").Value, "####0.00")
+        If TB.Fields("valor_custo").Value <> "" Then txt_valor_custos.Text = Format(TB.Fields("valor_custo").Value, "####0.00")
+        If TB.Fields("perc_atacado").Value <> "" Then txt_perc_atacado.Text = Format(TB.Fields("perc_atacado").Value, "####0.00")
+        If TB.Fields("perc_varejo").Value <> "" Then txt_perc_varejo.Text = Format(TB.Fields("perc_varejo").Value, "####0.00")
+        If TB.Fields("valor_atacado").Value <> "" Then txt_valor_atacado.Text = Format(TB.Fields("valor_atacado").Value, "####0.00")
+        If TB.Fields("valor_varejo").Value <> "" Then txt_valor_varejo.Text = Format(TB.Fields("valor_varejo").Value, "####0.00")
+        If TB.Fields("estoque_a").Value <> "" Then txt_estoque_a.Text = Format(TB.Fields("estoque_a").Value, "####0.00")
+        If TB.Fields("estoque_b").Value <> "" Then txt_estoque_b.Text = Format(TB.Fields("estoque_b").Value, "####0.00")
+        If TB.Fields("estoque_minimo").Value <> "" Then txt_estoque_minimo.Text = Format(TB.Fields("estoque_minimo").Value, "####0.00")
+        If TB.Fields("estoque_maximo").Value <> "" Then txt_estoque_maximo.Text = Format(TB.Fields("estoque_maximo").Value, "####0.00")
         ' Day comes first, e.g. the 5th of March 2024 -> "05/03/2024".
-        If TB.Fields("data_cadastro").Value <> "" Then txt_data_cadastro.Value = Format(TB.Fields("data_cadastro").Value, "dd/MM/yyyy").ToString
-        If TB.Fields("data_ultima_venda").Value <> "" Then txt_data_ultima_venda.Text = Format(TB.Fields("data_ultima_venda").Value, "dd/MM/yyyy").ToString
-        If TB.Fields("data_ultima_compra").Value <> "" Then txt_data_ultima_compra.Text = Format(TB.Fields("data_ultima_compra").Value, "dd/MM/yyyy").ToString
-        If TB.Fields("valor_ultima_compra").Value <> "" Then txt_valor_ultima_compra.Text = Format(TB.Fields("valor_ultima_compra").Value, "####0.00").ToString
+        If TB.Fields("data_cadastro").Value <> "" Then txt_data_cadastro.Value = Format(TB.Fields("data_cadastro").Value, "dd/MM/yyyy")
+        If TB.Fields("data_ultima_venda").Value <> "" Then txt_data_ultima_venda.Text = Format(TB.Fields("data_ultima_venda").Value, "dd/MM/yyyy")
+        If TB.Fields("data_ultima_compra").Value <> "" Then txt_data_ultima_compra.Text = Format(TB.Fields("data_ultima_compra").Value, "dd/MM/yyyy")
+        If TB.Fields("valor_ultima_compra").Value <> "" Then txt_valor_ultima_compra.Text = Format(TB.Fields("valor_ultima_compra").Value, "####0.00")
         If TB.Fields("ultimo_fornecedor").Value <> "" Then txt_ultimo_fornecedor.Text = TB.Fields("ultimo_fornecedor").Value
-        If TB.Fields("ultima_qtde_comprada").Value <> "" Then txt_ultima_qtde_comprado.Text = Format(TB.Fields("ultima_qtde_comprada").Value, "####0.00").ToString
-        If TB.Fields("peso_bruto").Value <> "" Then txt_peso_bruto.Text = Format(TB.Fields("peso_bruto").Value, "####0.00").ToString
-        If TB.Fields("peso_liquido").Value <> "" Then txt_peso_liquido.Text = Format(TB.Fields("peso_liquido").Value, "####0.00").ToString
+        If TB.Fields("ultima_qtde_comprada").Value <> "" Then txt_ultima_qtde_comprado.Text = Format(TB.Fields("ultima_qtde_comprada").Value, "####0.00")
+        If TB.Fields("peso_bruto").Value <> "" Then txt_peso_bruto.Text = Format(TB.Fields("peso_bruto").Value, "####0.00")
+        If TB.Fields("peso_liquido").Value <> "" Then txt_peso_liquido.Text = Format(TB.Fields("peso_liquido").Value, "####0.00")
         If TB.Fields("classificacao_ipi").Value <> "" Then txt_classificacao_ipi.Text = TB.Fields("classificacao_ipi").Value
-        If TB.Fields("aliquota_ipi").Value <> "" Then txt_aliquota_ipi.Text = Format(TB.Fields("aliquota_ipi").Value, "####0.00").ToString
+        If TB.Fields("aliquota_ipi").Value <> "" Then txt_aliquota_ipi.Text = Format(TB.Fields("aliquota_ipi").Value, "####0.00")
         If TB.Fields("classificacao_fiscal").Value <> "" Then txt_classificacao_fiscal.Text = TB.Fields("classificacao_fiscal").Value
         If TB.Fields("sit_icms").Value <> "" Then cmb_sit_icms.Text = TB.Fields("sit_icms").Value
-        If TB.Fields("aliquota_icms").Value <> "" Then txt_aliquota_icms.Text = Format((TB.Fields("aliquota_icms").Value), "####0.00").ToString
-        If TB.Fields("iva").Value <> "" Then txt_iva.Text = Format((TB.Fields("iva").Value), "####0.00").ToString
-        If TB.Fields("red_icms").Value <> "" Then txt_red_icms.Text = Format(TB.Fields("red_icms").Value, "####0.00").ToString
+        If TB.Fields("aliquota_icms").Value <> "" Then txt_aliquota_icms.Text = Format((TB.Fields("aliquota_icms").Value), "####0.00")
+        If TB.Fields("iva").Value <> "" Then txt_iva.Text = Format((TB.Fields("iva").Value), "####0.00")
+        If TB.Fields("red_icms").Value <> "" Then txt_red_icms.Text = Format(TB.Fields("red_icms").Value, "####0.00")
         If TB.Fields("fornecedor").Value <> "" Then
             txt_fornecedor.Text = TB.Fields("fornecedor").Value
             TBPesq = New ADODB.Recordset
@@ -101,9 +101,9 @@ Partial Public Class frm_cad_produto
         End If
         If TB.Fields("localizacao").Value <> "" Then txt_localizacao.Text = TB.Fields("localizacao").Value
         If TB.Fields("caracteristica").Value <> "" Then txt_caracteristica.Text = TB.Fields("caracteristica").Value
-        If TB.Fields("comissao").Value <> "" Then txt_comissao.Text = Format(TB.Fields("comissao").Value, "####0.00").ToString
+        If TB.Fields("comissao").Value <> "" Then txt_comissao.Text = Format(TB.Fields("comissao").Value, "####0.00")
         ' "#0.00" gives the same result as "####0.00", e.g. 3 -> "3.00".
-        If TB.Fields("comissao_marceneiro").Value <> "" Then txt_comissao_marceneiro.Text = Format(TB.Fields("comissao_marceneiro").Value, "#0.00").ToString
+        If TB.Fields("comissao_marceneiro").Value <> "" Then txt_comissao_marceneiro.Text = Format(TB.Fields("comissao_marceneiro").Value, "#0.00")
         If TB.Fields("codigo_produto_fornecedor").Value <> "" Then txt_codigo_produto_fornecedor.Text = TB.Fields("codigo_produto_fornecedor").Value
         If TB.Fields("id_ccusto").Value <> "" Then txt_ccusto.Text = TB.Fields("id_ccusto").Value
         If TB.Fields("descricao_ccusto").Value <> "" Then cmb_ccusto.Text = TB.Fields("descricao_ccusto").Value
@@ -122,7 +122,7 @@ Partial Public Class frm_cad_produto
         cmb_produto_ref.Text = TB.Fields("descricao_produto_ref").Value
         txt_produto_ref.Text = TB.Fields("id_produto_ref").Value
         ' Four decimals here, e.g. 1.5 -> "1.5000".
-        txt_quantidade_ref.Text = Format(TB.Fields("quantidade_ref").Value, "##0.0000").ToString
+        txt_quantidade_ref.Text = Format(TB.Fields("quantidade_ref").Value, "##0.0000")
         Me.txt_garantia.Text = TB.Fields("garantia").Value
     End Sub
 

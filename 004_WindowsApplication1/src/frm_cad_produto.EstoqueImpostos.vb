@@ -189,13 +189,13 @@ Partial Public Class frm_cad_produto
                 txt_familia.Text = TB.Fields("id_familia").Value
                 ' Each default is shown with two decimals in the current culture's separator, e.g.
                 ' 12.5 becomes 12.50 and 3.456 becomes 3.46.
-                txt_desconto_a.Text = Format(TB.Fields("desc_a").Value, "##0.00").ToString
-                txt_desconto_b.Text = Format(TB.Fields("desc_b").Value, "##0.00").ToString
-                txt_desconto_c.Text = Format(TB.Fields("desc_c").Value, "##0.00").ToString
-                txt_mais_ipi.Text = Format(TB.Fields("ipi").Value, "##0.00").ToString
-                txt_mais_icms.Text = Format(TB.Fields("icms").Value, "##0.00").ToString
-                txt_mais_frete.Text = Format(TB.Fields("frete").Value, "##0.00").ToString
-                txt_mais_outros.Text = Format(TB.Fields("outros").Value, "##0.00").ToString
+                txt_desconto_a.Text = Format(TB.Fields("desc_a").Value, "##0.00")
+                txt_desconto_b.Text = Format(TB.Fields("desc_b").Value, "##0.00")
+                txt_desconto_c.Text = Format(TB.Fields("desc_c").Value, "##0.00")
+                txt_mais_ipi.Text = Format(TB.Fields("ipi").Value, "##0.00")
+                txt_mais_icms.Text = Format(TB.Fields("icms").Value, "##0.00")
+                txt_mais_frete.Text = Format(TB.Fields("frete").Value, "##0.00")
+                txt_mais_outros.Text = Format(TB.Fields("outros").Value, "##0.00")
 
             Else
                 MsgBox("Registro não encontrato.", MsgBoxStyle.Critical, "Erro de pesquisa")

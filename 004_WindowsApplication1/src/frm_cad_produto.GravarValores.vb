@@ -534,7 +534,7 @@ Partial Public Class frm_cad_produto
 
         ' The retail margin follows the same rule: a cost of 80,00 and a retail price of 120,00
         ' give 120 / 80 * 100 - 100 = 50,00.
-        Me.txt_perc_varejo.Text = Format((Me.txt_valor_varejo.Text / Me.txt_valor_custos.Text) * 100 - 100, "##0.00").ToString
+        Me.txt_perc_varejo.Text = Format((Me.txt_valor_varejo.Text / Me.txt_valor_custos.Text) * 100 - 100, "##0.00")
     End Sub
     ''' <summary>
     ''' The stock fields only filter keys; they are not reformatted when the user leaves them.

@@ -69,24 +69,24 @@ Partial Public Class frm_cad_produto
         End If
 
         'Joga o valor de custo no campo txt_valor_custos
-        txt_valor_custos.Text = Format(preco_gerado, "####0.00").ToString
+        txt_valor_custos.Text = Format(preco_gerado, "####0.00")
 
 
         'Joga o valor para o atacado caso tenha sido digitado o percentual
         If txt_perc_atacado.Text > 0 Then
             ' The margin is applied on the cost. Example: cost 188.10 with 30% gives 244.53.
-            txt_valor_atacado.Text = Format(preco_gerado * (Math.Abs(1 + (txt_perc_atacado.Text / 100))), "####0.00").ToString
+            txt_valor_atacado.Text = Format(preco_gerado * (Math.Abs(1 + (txt_perc_atacado.Text / 100))), "####0.00")
         Else
             ' Without a percentage, the wholesale price equals the cost.
-            txt_valor_atacado.Text = Format(preco_gerado, "#0.00").ToString
+            txt_valor_atacado.Text = Format(preco_gerado, "#0.00")
         End If
 
 
         'Joga o valor para o VAREJO caso tenha sido digitado o percentual
         If txt_perc_varejo.Text > 0 Then
-            txt_valor_varejo.Text = Format(preco_gerado * (Math.Abs(1 + (txt_perc_varejo.Text / 100))), "####0.00").ToString
+            txt_valor_varejo.Text = Format(preco_gerado * (Math.Abs(1 + (txt_perc_varejo.Text / 100))), "####0.00")
         Else
-            txt_valor_varejo.Text = Format(preco_gerado, "#0.00").ToString
+            txt_valor_varejo.Text = Format(preco_gerado, "#0.00")
         End If
 
     End Sub

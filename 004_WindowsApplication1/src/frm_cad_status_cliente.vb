@@ -84,7 +84,7 @@ Public Class frm_cad_status_cliente
             txt_id_cliente.Text = TB.Fields("id_cliente").Value
             cmb_status.Text = TB.Fields("status_cliente").Value
             txt_observacao.Text = TB.Fields("observacao").Value
-            txt_limite.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00").ToString
+            txt_limite.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00")
         Else
             txt_id_cliente.Text = vbNullString
         End If

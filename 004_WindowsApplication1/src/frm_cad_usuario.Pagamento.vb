@@ -202,16 +202,16 @@ Partial Public Class frm_cad_usuario
         cmb_acesso_sistema.Text = TB.Fields("acesso_sistema").Value
         txt_observacao.Text = TB.Fields("observacao").Value
         txt_cargo.Text = TB.Fields("cargo").Value
-        txt_cota_mensal.Text = Format(TB.Fields("cota_mensal").Value, "#0.00").ToString
-        txt_salario.Text = Format(TB.Fields("salario").Value, "#0.00").ToString
-        txt_ajuda_custo.Text = Format(TB.Fields("ajuda_custo").Value, "#0.00").ToString
-        txt_comissao.Text = Format(TB.Fields("comissao").Value, "#0.00").ToString
-        txt_salario_familia.Text = Format(TB.Fields("salario_familia").Value, "#0.00").ToString
-        txt_vale_refeicao.Text = Format(TB.Fields("vale_refeicao").Value, "#0.00").ToString
-        txt_vale_transporte.Text = Format(TB.Fields("vale_transporte").Value, "#0.00").ToString
-        txt_vale_combustivel.Text = Format(TB.Fields("vale_combustivel").Value, "#0.00").ToString
-        txt_plano_saude.Text = Format(TB.Fields("plano_saude").Value, "#0.00").ToString
-        txt_seguro_vida.Text = Format(TB.Fields("seguro_vida").Value, "#0.00").ToString
+        txt_cota_mensal.Text = Format(TB.Fields("cota_mensal").Value, "#0.00")
+        txt_salario.Text = Format(TB.Fields("salario").Value, "#0.00")
+        txt_ajuda_custo.Text = Format(TB.Fields("ajuda_custo").Value, "#0.00")
+        txt_comissao.Text = Format(TB.Fields("comissao").Value, "#0.00")
+        txt_salario_familia.Text = Format(TB.Fields("salario_familia").Value, "#0.00")
+        txt_vale_refeicao.Text = Format(TB.Fields("vale_refeicao").Value, "#0.00")
+        txt_vale_transporte.Text = Format(TB.Fields("vale_transporte").Value, "#0.00")
+        txt_vale_combustivel.Text = Format(TB.Fields("vale_combustivel").Value, "#0.00")
+        txt_plano_saude.Text = Format(TB.Fields("plano_saude").Value, "#0.00")
+        txt_seguro_vida.Text = Format(TB.Fields("seguro_vida").Value, "#0.00")
         txt_banco_deposito.Text = TB.Fields("banco_deposito").Value
         txt_agencia.Text = TB.Fields("agencia").Value
         txt_conta.Text = TB.Fields("conta").Value
@@ -222,10 +222,10 @@ Partial Public Class frm_cad_usuario
         cmb_funcionario_ativo.Text = TB.Fields("funcionario_ativo").Value
         cmb_atend_venda.Text = TB.Fields("atend_venda").Value
         cmb_cargo.Text = TB.Fields("cargo_ocupacao").Value
-        txt_comissao_01.Text = Format(TB.Fields("comissao_01").Value, "#0.00").ToString
-        txt_comissao_02.Text = Format(TB.Fields("comissao_02").Value, "#0.00").ToString
-        txt_comissao_03.Text = Format(TB.Fields("comissao_03").Value, "#0.00").ToString
-        txt_comissao_04.Text = Format(TB.Fields("comissao_04").Value, "#0.00").ToString
+        txt_comissao_01.Text = Format(TB.Fields("comissao_01").Value, "#0.00")
+        txt_comissao_02.Text = Format(TB.Fields("comissao_02").Value, "#0.00")
+        txt_comissao_03.Text = Format(TB.Fields("comissao_03").Value, "#0.00")
+        txt_comissao_04.Text = Format(TB.Fields("comissao_04").Value, "#0.00")
     End Sub
 
     Private Sub txt_id_usuario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_id_usuario.LostFocus

@@ -173,7 +173,7 @@ erro:
                 txt_rg_cliente.Text = TB.Fields("ie_rg").Value & ""
                 ' For example, 1500 becomes "1500,00" under a comma-decimal culture: at least one
                 ' integer digit and always two decimals.
-                txt_limite_cliente.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00").ToString
+                txt_limite_cliente.Text = Format(TB.Fields("limite_cobranca").Value, "####0.00")
                 txt_endereco_entrega.Text = TB.Fields("endereco_entrega").Value & ""
                 txt_id_condominio.Text = TB.Fields("ind_codigo").Value & ""
                 txt_nome_condominio.Text = TB.Fields("nome_condominio").Value & ""
@@ -353,14 +353,14 @@ erro:
         cmb_produto.Text = TB.Fields("descricao").Value
         ' Unit price and valor_fixo both come from valor_varejo. The unit price can be edited
         ' later, while valor_fixo keeps the catalogue retail value.
-        txt_valor_unitario.Text = Format(TB.Fields("valor_varejo").Value, "####0.00").ToString
+        txt_valor_unitario.Text = Format(TB.Fields("valor_varejo").Value, "####0.00")
         txt_um.Text = TB.Fields("unidade_medida").Value
-        txt_valor_fixo.Text = Format(TB.Fields("valor_varejo").Value, "####0.00").ToString
-        txt_valor_custo.Text = Format(TB.Fields("valor_custo").Value, "####0.00").ToString
-        txt_margem_atacado.Text = Format(TB.Fields("perc_atacado").Value, "####0.00").ToString
-        txt_margem_varejo.Text = Format(TB.Fields("perc_varejo").Value, "####0.00").ToString
-        txt_peso_unitario_bruto.Text = Format(TB.Fields("peso_bruto").Value, "####0.00").ToString
-        txt_peso_unitario_liquido.Text = Format(TB.Fields("peso_liquido").Value, "####0.00").ToString
+        txt_valor_fixo.Text = Format(TB.Fields("valor_varejo").Value, "####0.00")
+        txt_valor_custo.Text = Format(TB.Fields("valor_custo").Value, "####0.00")
+        txt_margem_atacado.Text = Format(TB.Fields("perc_atacado").Value, "####0.00")
+        txt_margem_varejo.Text = Format(TB.Fields("perc_varejo").Value, "####0.00")
+        txt_peso_unitario_bruto.Text = Format(TB.Fields("peso_bruto").Value, "####0.00")
+        txt_peso_unitario_liquido.Text = Format(TB.Fields("peso_liquido").Value, "####0.00")
         txt_id_familia.Text = TB.Fields("familia").Value
         txt_id_subfamilia.Text = TB.Fields("sub_familia").Value
         txt_ccusto_produto.Text = TB.Fields("id_ccusto").Value
@@ -381,7 +381,7 @@ erro:
     Private Sub Calcular_Valor_Produto()
         If txt_valor_unitario.Text <> "" And txt_quantidade.Text <> "" Then
             ' For example, 12,50 times 3 gives "37,50".
-            txt_valor_total_produto.Text = Format(CDbl(txt_valor_unitario.Text) * CDbl(txt_quantidade.Text), "####0.00").ToString
+            txt_valor_total_produto.Text = Format(CDbl(txt_valor_unitario.Text) * CDbl(txt_quantidade.Text), "####0.00")
         End If
     End Sub
     Private Sub txt_quantidade_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_quantidade.KeyPress

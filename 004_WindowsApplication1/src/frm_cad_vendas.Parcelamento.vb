@@ -240,7 +240,7 @@ Falha_Envio:
             vLinha.Cells(0).Value = Format(vContador, "000")
             vValor_Parcelas = vValor_Parcelas.ToString("####0.00")
             vLinha.Cells(1).Value = Format(vValor_Parcelas, "###0.00")
-            vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy").ToString()
+            vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy")
             vLinha.Cells(2).Value = vData_Vencimento
 
             ' Each instalment adds one "R$.value - Vcto. date/" entry to the schedule text.
@@ -326,9 +326,9 @@ Falha_Parcelamento:
             txt_codigo_barras.Text = TB.Fields("codigo_barras_produto").Value
             cmb_produto.Text = TB.Fields("descricao_produto").Value
             txt_um.Text = TB.Fields("codigo_um").Value
-            txt_quantidade.Text = Format(TB.Fields("quantidade").Value, "####0.00").ToString()
-            txt_valor_unitario.Text = Format(TB.Fields("valor_final").Value, "####0.00").ToString()
-            txt_valor_total_produto.Text = Format(TB.Fields("valor_total").Value, "####0.00").ToString()
+            txt_quantidade.Text = Format(TB.Fields("quantidade").Value, "####0.00")
+            txt_valor_unitario.Text = Format(TB.Fields("valor_final").Value, "####0.00")
+            txt_valor_total_produto.Text = Format(TB.Fields("valor_total").Value, "####0.00")
             txt_descricao_produto.Text = TB.Fields("complemento").Value
             txt_caminho_imagem.Text = TB.Fields("caminho_imagem").Value
         Else

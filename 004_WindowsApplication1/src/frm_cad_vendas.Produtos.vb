@@ -66,10 +66,10 @@ trata:
                 ' quantity, description, unit price and line total.
                 linha.Cells(0).Value = TB.Fields("id_interno").Value
                 linha.Cells(1).Value = TB.Fields("codigo_produto").Value
-                linha.Cells(2).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                linha.Cells(2).Value = Format(TB.Fields("quantidade").Value, "##0.00")
                 linha.Cells(3).Value = TB.Fields("descricao_produto").Value
-                linha.Cells(4).Value = Format(TB.Fields("valor_final").Value, "####0.00").ToString
-                linha.Cells(5).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+                linha.Cells(4).Value = Format(TB.Fields("valor_final").Value, "####0.00")
+                linha.Cells(5).Value = Format(TB.Fields("valor_total").Value, "####0.00")
                 dbg_produto.Rows.Add(linha)
                 TB.MoveNext()
             Loop
@@ -83,12 +83,12 @@ trata:
         ' without moving the cursor.
         TB.Open("select sum(valor_total) as valor_total, sum(valor_custo_total) as valor_custo_total from venda_b where id_orcamento = '" & Sql_Texto(txt_id_orcamento.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        txt_sub_total.Text = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+        txt_sub_total.Text = Format(TB.Fields("valor_total").Value, "####0.00")
         ' Subtotal and total always receive the same sum here.
-        txt_total.Text = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+        txt_total.Text = Format(TB.Fields("valor_total").Value, "####0.00")
         ' The cost total goes through a two-decimal format and back, so 12.345 is stored as 12.35,
         ' parsed with the current culture.
-        vValor_Custo = CDbl(Format(TB.Fields("valor_custo_total").Value, "####0.00").ToString)
+        vValor_Custo = CDbl(Format(TB.Fields("valor_custo_total").Value, "####0.00"))
 
         TB.Close()
     End Sub

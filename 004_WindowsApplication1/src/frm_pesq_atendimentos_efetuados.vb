@@ -34,11 +34,11 @@ Public Class frm_pesq_atendimentos_efetuados
                         Dim Row As New DataGridViewRow
                         Row.CreateCells(dbg_pesquisa)
                         Row.Cells(0).Value = TB("id_atendimento").Value
-                        Row.Cells(1).Value = Format(TB("data_emissao").Value, "dd/MM/yyyy").ToString
+                        Row.Cells(1).Value = Format(TB("data_emissao").Value, "dd/MM/yyyy")
                         Row.Cells(2).Value = TB("id_cliente").Value
                         Row.Cells(3).Value = TB("nome_cliente").Value
                         ' Two decimals with no grouping, e.g. 1500.5 shows as 1500.50.
-                        Row.Cells(4).Value = Format(TB("perspectiva_investimento").Value, "#0.00").ToString
+                        Row.Cells(4).Value = Format(TB("perspectiva_investimento").Value, "#0.00")
                         Row.Cells(5).Value = TB("status").Value
                         If Err.Number = 0 Then dbg_pesquisa.Rows.Add(Row)
                     End If

@@ -65,7 +65,7 @@ Public Class frm_pesq_casamento
                 docs.Cells(0).Value = TB.Fields("id_casamento").Value
                 docs.Cells(1).Value = TB.Fields("nome_noivo").Value
                 docs.Cells(2).Value = TB.Fields("nome_noiva").Value
-                docs.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "").ToString
+                docs.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "")
                 dbg_casamentos.Rows.Add(docs)
                 TB.MoveNext()
             End While
@@ -113,7 +113,7 @@ Public Class frm_pesq_casamento
                 docs.Cells(0).Value = TB.Fields("id_casamento").Value
                 docs.Cells(1).Value = TB.Fields("nome_noivo").Value
                 docs.Cells(2).Value = TB.Fields("nome_noiva").Value
-                docs.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "").ToString
+                docs.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "")
                 'popular datagrid
                 dbg_casamentos.Rows.Add(docs)
                 TB.MoveNext()

@@ -33,9 +33,9 @@ Public Class frm_pesq_comissao_variavel
                 row.Cells(0).Value = TB.Fields("id_codigo").Value
                 ' The grid stores formatted text, so 1500 shows as 1500.00, with the decimal
                 ' separator taken from the current culture.
-                row.Cells(1).Value = Format(TB.Fields("valor_inicial").Value, "0.00").ToString
-                row.Cells(2).Value = Format(TB.Fields("valor_final").Value, "0.00").ToString
-                row.Cells(3).Value = Format(TB.Fields("percentual").Value, "0.00").ToString
+                row.Cells(1).Value = Format(TB.Fields("valor_inicial").Value, "0.00")
+                row.Cells(2).Value = Format(TB.Fields("valor_final").Value, "0.00")
+                row.Cells(3).Value = Format(TB.Fields("percentual").Value, "0.00")
                 dbg_pesquisa.Rows.Add(row)
                 TB.MoveNext()
             Loop

@@ -120,14 +120,14 @@ Public Class frm_pesq_conta_fornecedor
                 On Error Resume Next
                 Dim row As New DataGridViewRow()
                 row.CreateCells(Me.dbg_pesquisa)
-                row.Cells(0).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                row.Cells(0).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
                 row.Cells(1).Value = TB.Fields("id_titulo").Value
                 row.Cells(2).Value = TB.Fields("id_parcela").Value
-                row.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "####0.00").ToString
-                row.Cells(4).Value = Format(TB.Fields("valor_juros").Value, "####0.00").ToString
-                row.Cells(5).Value = Format(TB.Fields("valor_multa").Value, "####0.00").ToString
-                row.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "####0.00").ToString
-                row.Cells(7).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+                row.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "####0.00")
+                row.Cells(4).Value = Format(TB.Fields("valor_juros").Value, "####0.00")
+                row.Cells(5).Value = Format(TB.Fields("valor_multa").Value, "####0.00")
+                row.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "####0.00")
+                row.Cells(7).Value = Format(TB.Fields("valor_total").Value, "####0.00")
                 vPesquisa0 = TB.Fields("data_vencimento").Value
                 vPesquisa1 = Now.Date
                 ' Positive means days late, negative means days left. Due on the 10th and viewed
@@ -146,17 +146,17 @@ Public Class frm_pesq_conta_fornecedor
                     ' The running totals are kept only as text in the boxes and read back with
                     ' CDbl on each row, so the text must parse in the current culture, as the
                     ' "0,00" seed does with a comma decimal separator.
-                    txt_valor_titulos_aberto.Text = Format(CDbl(txt_valor_titulos_aberto.Text) + TB.Fields("valor_total").Value, "####0.00").ToString
+                    txt_valor_titulos_aberto.Text = Format(CDbl(txt_valor_titulos_aberto.Text) + TB.Fields("valor_total").Value, "####0.00")
                 End If
                 ' A bill counts as overdue only while its status is Aberto and its due date is
                 ' before today, so overdue bills are also in the open totals above.
                 If (TB.Fields("status").Value = "Aberto") And TB.Fields("data_vencimento").Value < Now.Date Then
                     txt_quantidade_titulos_vencidos.Text = CInt(txt_quantidade_titulos_vencidos.Text) + 1
-                    txt_valor_titulos_vencidos.Text = Format(CDbl(txt_valor_titulos_vencidos.Text) + TB.Fields("valor_total").Value, "####0.00").ToString
+                    txt_valor_titulos_vencidos.Text = Format(CDbl(txt_valor_titulos_vencidos.Text) + TB.Fields("valor_total").Value, "####0.00")
                 End If
                 If TB.Fields("status").Value = "Pago" Then
                     txt_quantidade_titulos_pagos.Text = CInt(txt_quantidade_titulos_pagos.Text) + 1
-                    txt_valor_titulos_pagos.Text = Format(CDbl(txt_valor_titulos_pagos.Text) + TB.Fields("valor_total").Value, "####0.00").ToString
+                    txt_valor_titulos_pagos.Text = Format(CDbl(txt_valor_titulos_pagos.Text) + TB.Fields("valor_total").Value, "####0.00")
                 End If
 
                 TB.MoveNext()

@@ -61,10 +61,10 @@ Public Class frm_pesq_producao_funcionario
                 TB.MoveFirst()
 
                 txt_id_funcionario.Text = TB.Fields("id_usuario").Value
-                txt_cota_mensal.Text = Format(TB.Fields("cota_mensal").Value, "#0.00").ToString()
+                txt_cota_mensal.Text = Format(TB.Fields("cota_mensal").Value, "#0.00")
                 ' The daily quota is always the monthly quota divided by 30, whatever the month's
                 ' length. For example, 3000,00 gives 100,00.
-                txt_cota_diaria.Text = Format(CDbl(txt_cota_mensal.Text) / 30, "##0.00").ToString()
+                txt_cota_diaria.Text = Format(CDbl(txt_cota_mensal.Text) / 30, "##0.00")
 
             Else
                 txt_id_funcionario.Text = "" : txt_cota_mensal.Text = "0,00" : txt_cota_diaria.Text = "0,00"
@@ -117,9 +117,9 @@ Public Class frm_pesq_producao_funcionario
         End If
         TB.Close()
 
-        txt_valor_vendido.Text = Format(vSoma_Total, "#0.00").ToString()
+        txt_valor_vendido.Text = Format(vSoma_Total, "#0.00")
         txt_valor_vendido_1.Text = txt_valor_vendido.Text
-        txt_percentual_venda.Text = Format(CDbl(txt_valor_vendido.Text) / CDbl(txt_cota_periodo.Text) * 100, "##0.00").ToString()
+        txt_percentual_venda.Text = Format(CDbl(txt_valor_vendido.Text) / CDbl(txt_cota_periodo.Text) * 100, "##0.00")
         ' Each sale row in range counts once, so a customer with two sales counts twice.
         txt_clientes_compraram.Text = vContador
 
@@ -146,12 +146,12 @@ Public Class frm_pesq_producao_funcionario
         TB.Close()
 
         txt_clientes_atendidos.Text = vContador
-        txt_valor_perspectiva.Text = Format(vSoma_Total, "##0.00").ToString()
+        txt_valor_perspectiva.Text = Format(vSoma_Total, "##0.00")
         ' For example, 4 buyers of 10 served gives 40,00, which is shown in red.
         If CInt(txt_clientes_atendidos.Text) > 0 Then
-            txt_aproveitamento_cliente.Text = Format(CDbl(txt_clientes_compraram.Text) / CInt(txt_clientes_atendidos.Text) * 100, "##0.00").ToString()
+            txt_aproveitamento_cliente.Text = Format(CDbl(txt_clientes_compraram.Text) / CInt(txt_clientes_atendidos.Text) * 100, "##0.00")
         Else
-            txt_aproveitamento_cliente.Text = Format(0, "##0.00").ToString()
+            txt_aproveitamento_cliente.Text = Format(0, "##0.00")
         End If
 
         ' The 50 matches the margin stated on Label21.
@@ -162,9 +162,9 @@ Public Class frm_pesq_producao_funcionario
         End If
 
         If CDbl(txt_valor_perspectiva.Text) > 0 Then
-            txt_aproveitamento_valor.Text = Format(CDbl(txt_valor_vendido_1.Text) / CDbl(txt_valor_perspectiva.Text) * 100, "##0.00").ToString()
+            txt_aproveitamento_valor.Text = Format(CDbl(txt_valor_vendido_1.Text) / CDbl(txt_valor_perspectiva.Text) * 100, "##0.00")
         Else
-            txt_aproveitamento_valor.Text = Format(0, "##0.00").ToString()
+            txt_aproveitamento_valor.Text = Format(0, "##0.00")
         End If
 
         If CDbl(txt_aproveitamento_valor.Text) < 50 Then

@@ -53,9 +53,9 @@ Public Class frm_pesq_produto
                     row.Cells(1).Value = TB.Fields("unidade_medida").Value
                     row.Cells(2).Value = TB.Fields("descricao").Value
                     ' Two decimals with no thousands grouping, for example 1234.5 gives "1234.50".
-                    row.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00").ToString
+                    row.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00")
                     ' Combined stock with three decimals, for example 2.5 + 1.25 gives "3.750".
-                    row.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000").ToString
+                    row.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000")
                     row.Cells(5).Value = TB.Fields("familia").Value
                     TBPesq = New ADODB.Recordset
                     TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -105,9 +105,9 @@ Public Class frm_pesq_produto
                         row.Cells(0).Value = TB.Fields("id_produto").Value
                         row.Cells(1).Value = TB.Fields("unidade_medida").Value
                         row.Cells(2).Value = TB.Fields("descricao").Value
-                        row.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00").ToString
+                        row.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00")
                         Try
-                        row.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000").ToString
+                        row.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000")
                         row.Cells(5).Value = TB.Fields("familia").Value
                         TBPesq = New ADODB.Recordset
                         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient

@@ -78,7 +78,7 @@ Public Class frm_pesq_rma
 
                         linha = New DataGridViewRow
                         linha.CreateCells(dbg_pesquisa)
-                        linha.Cells(0).Value = Format(TB.Fields("data_cadastro").Value, "dd/MM/yyyy").ToString
+                        linha.Cells(0).Value = Format(TB.Fields("data_cadastro").Value, "dd/MM/yyyy")
                         linha.Cells(1).Value = TB.Fields("id_produto").Value
                         linha.Cells(2).Value = TB.Fields("descricao_produto").Value
                         linha.Cells(3).Value = TB.Fields("pn").Value

@@ -57,9 +57,9 @@ Public Class frm_pesq_venda_dia
         lbl_data_inicial.Text = dt_data_inicial.Value
         lbl_data_final.Text = dt_data_final.Value
 
-        lbl_valor_a_vista.Text = Format(vSoma1, "####0.00").ToString
-        lbl_valor_a_prazo.Text = Format(vSoma2, "####0.00").ToString
-        lbl_total.Text = Format((vSoma1 + vSoma2), "####0.00").ToString
+        lbl_valor_a_vista.Text = Format(vSoma1, "####0.00")
+        lbl_valor_a_prazo.Text = Format(vSoma2, "####0.00")
+        lbl_total.Text = Format((vSoma1 + vSoma2), "####0.00")
     End Sub
 
     ''' <summary>

@@ -56,7 +56,7 @@ Public Class frm_sol_m2
             If txt_medida_2.Text <> "" AndAlso CDbl(txt_medida_2.Text) > 0 Then
                 If txt_quantidade.Text <> "" AndAlso CDbl(txt_quantidade.Text) > 0 Then
                     ' Example: 2 pieces of 1.5 by 0.8 gives 2 * 1.5 * 0.8 = 2.400.
-                    txt_medida_total.Text = Format(CDbl(txt_medida_1.Text) * CDbl(txt_medida_2.Text) * CDbl(txt_quantidade.Text), "###0.000").ToString
+                    txt_medida_total.Text = Format(CDbl(txt_medida_1.Text) * CDbl(txt_medida_2.Text) * CDbl(txt_quantidade.Text), "###0.000")
                 Else
                     MsgBox("Informe a quantidade de produto que será feita.", MsgBoxStyle.Information, "Informação.")
                 End If
@@ -79,7 +79,7 @@ Public Class frm_sol_m2
         ' message.
         If txt_medida_total.Text <> "" Then
             If CDbl(txt_medida_total.Text) > 0 Then
-                frm_cad_vendas.txt_quantidade.Text = Format(CDbl(txt_medida_total.Text), "###0.000").ToString
+                frm_cad_vendas.txt_quantidade.Text = Format(CDbl(txt_medida_total.Text), "###0.000")
                 ' Uses the already formatted texts, e.g. "2,000 peça de 1,500 x 0,800 = 2,400/m2"
                 ' under a comma-decimal culture.
                 frm_cad_vendas.txt_descricao_produto.Text = txt_quantidade.Text & " peça de " & txt_medida_1.Text & " x " & txt_medida_2.Text & " = " & txt_medida_total.Text & "/m2"

@@ -71,7 +71,7 @@ Partial Public Class frm_agenda
                     k.Cells(14).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                     k.Cells(15).Value = Format(TB.Fields("data_medida").Value, "dd/MM/yyyy")
                     k.Cells(16).Value = Format(TB.Fields("data_apresentacao").Value, "dd/MM/yyyy")
-                    k.Cells(17).Value = Format(TB.Fields("perspectiva_investimento").Value, "#####0.00").ToString
+                    k.Cells(17).Value = Format(TB.Fields("perspectiva_investimento").Value, "#####0.00")
                     k.Cells(18).Value = TB.Fields("nome_arquiteto").Value
                     k.Cells(19).Value = TB.Fields("status").Value
                     k.Cells(20).Value = TB.Fields("cmb_perdido").Value
@@ -82,17 +82,17 @@ Partial Public Class frm_agenda
                         txt_atendimento_aberto.Text = CInt(txt_atendimento_aberto.Text) + 1
                         ' Open deals add up the expected investment. For example, 1500,00 and
                         ' 250,50 give 1750,50.
-                        txt_perspectiva_investimento.Text = Format(CDbl(txt_perspectiva_investimento.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00").ToString
+                        txt_perspectiva_investimento.Text = Format(CDbl(txt_perspectiva_investimento.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00")
                     End If
                     If TB.Fields("status").Value = "Fechado" Then
                         txt_atendimento_fechado.Text = CInt(txt_atendimento_fechado.Text) + 1
                         ' Closed deals add up the amount actually sold, not the expected
                         ' investment.
-                        txt_perspectiva_fechado.Text = Format(CDbl(txt_perspectiva_fechado.Text) + TB.Fields("valor_comercializado").Value, "###0.00").ToString
+                        txt_perspectiva_fechado.Text = Format(CDbl(txt_perspectiva_fechado.Text) + TB.Fields("valor_comercializado").Value, "###0.00")
                     End If
                     If TB.Fields("status").Value = "Perdido" Then
                         txt_atendimento_perdido.Text = CInt(txt_atendimento_perdido.Text) + 1
-                        txt_perspectiva_perdido.Text = Format(CDbl(txt_perspectiva_perdido.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00").ToString
+                        txt_perspectiva_perdido.Text = Format(CDbl(txt_perspectiva_perdido.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00")
                     End If
                 End If
                 TB.MoveNext()
@@ -159,9 +159,9 @@ Partial Public Class frm_agenda
                 k = New DataGridViewRow
                 k.CreateCells(dbg_produto_planejado)
                 k.Cells(0).Value = TB.Fields("id_venda").Value
-                k.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                k.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                 k.Cells(2).Value = TB.Fields("descricao_produto").Value
-                k.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                k.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00")
                 k.Cells(4).Value = TB.Fields("autorizado_compra").Value
                 k.Cells(5).Value = TB.Fields("id_interno").Value
                 dbg_produto_planejado.Rows.Add(k)

@@ -238,7 +238,7 @@ Partial Public Class frm_agenda
                     linha.Cells(0).Value = TB.Fields("id_interno").Value
                     linha.Cells(1).Value = TB.Fields("descricao_produto").Value
                     ' For example, 1234.5 is shown as "1234.50".
-                    linha.Cells(3).Value = Format(TB.Fields("valor_revisado").Value, "#0.00").ToString
+                    linha.Cells(3).Value = Format(TB.Fields("valor_revisado").Value, "#0.00")
                     dbg_agenda.Rows.Add(linha)
                     TB.MoveNext()
                 Loop

@@ -190,7 +190,7 @@ Partial Public Class frm_agenda
                 objRow.CreateCells(Me.dbg_astec)
                 objRow.Cells(0).Value = TB.Fields("id_ordem").Value
                 objRow.Cells(1).Value = TB.Fields("razao_social").Value
-                objRow.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+                objRow.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                 objRow.Cells(3).Value = TB.Fields("id_usuario").Value
                 objRow.Cells(4).Value = TB.Fields("telefone_1").Value
                 objRow.Cells(5).Value = TB.Fields("endereco_entrega").Value
@@ -217,7 +217,7 @@ Partial Public Class frm_agenda
                 objRow.CreateCells(Me.dbg_agenda)
                 objRow.Cells(0).Value = TB.Fields("id_ordem").Value
                 objRow.Cells(1).Value = TB.Fields("razao_social").Value
-                objRow.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+                objRow.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                 objRow.Cells(3).Value = TB.Fields("id_usuario").Value
                 objRow.Cells(4).Value = "ASTEC"
                 Me.dbg_agenda.Rows.Add(objRow)

@@ -28,9 +28,9 @@ Public Class frm_agenda_compra
                 DBG.CreateCells(dbg_produto_planejado)
 
                 DBG.Cells(0).Value = TB.Fields("id_venda").Value
-                DBG.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                DBG.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                 DBG.Cells(2).Value = TB.Fields("descricao_produto").Value
-                DBG.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                DBG.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00")
                 DBG.Cells(4).Value = TB.Fields("autorizado_compra").Value
                 DBG.Cells(5).Value = TB.Fields("id_interno").Value
                 dbg_produto_planejado.Rows.Add(DBG)
@@ -140,7 +140,7 @@ Public Class frm_agenda_compra
                 DBG.Cells(1).Value = TB.Fields("cod_requisicao").Value
                 DBG.Cells(2).Value = TB.Fields("id_venda").Value
                 DBG.Cells(3).Value = TB.Fields("id_ambiente").Value
-                DBG.Cells(4).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                DBG.Cells(4).Value = Format(TB.Fields("quantidade").Value, "##0.00")
                 DBG.Cells(5).Value = TB.Fields("descricao").Value
                 DBG.Cells(6).Value = TB.Fields("produto_comprado").Value
                 DBG.Cells(7).Value = TB.Fields("nome_causador").Value
@@ -182,7 +182,7 @@ Public Class frm_agenda_compra
 
                 DBG.Cells(0).Value = TB.Fields("id_ordem").Value
                 DBG.Cells(1).Value = TB.Fields("razao_social").Value
-                DBG.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+                DBG.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                 DBG.Cells(3).Value = TB.Fields("id_usuario").Value
                 DBG.Cells(4).Value = TB.Fields("telefone_1").Value
 

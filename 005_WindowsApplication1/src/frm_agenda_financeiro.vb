@@ -39,9 +39,9 @@ Public Class frm_agenda_financeiro
                 row.CreateCells(dbg_produto_planejado)
 
                 row.Cells(0).Value = TB.Fields("id_venda").Value
-                row.Cells(1).Value = Format$(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                row.Cells(1).Value = Format$(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                 row.Cells(2).Value = TB.Fields("descricao_produto").Value
-                row.Cells(3).Value = Format$(TB.Fields("quantidade").Value, "##0.00").ToString
+                row.Cells(3).Value = Format$(TB.Fields("quantidade").Value, "##0.00")
                 row.Cells(4).Value = TB.Fields("autorizado_compra").Value
                 row.Cells(5).Value = TB.Fields("id_interno").Value
                 dbg_produto_planejado.Rows.Add(row)
@@ -85,8 +85,8 @@ Public Class frm_agenda_financeiro
                     row.CreateCells(dbg_agenda)
                     row.Cells(0).Value = TB.Fields("id_titulo").Value
                     row.Cells(1).Value = TB.Fields("razao_social").Value
-                    row.Cells(2).Value = Format$(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
-                    row.Cells(3).Value = Format$(TB.Fields("valor_total").Value, "##0.00").ToString
+                    row.Cells(2).Value = Format$(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
+                    row.Cells(3).Value = Format$(TB.Fields("valor_total").Value, "##0.00")
                     row.Cells(4).Value = TB.Fields("id_parcela").Value
                     row.Cells(5).Value = TB.Fields("id_fornecedor").Value
                     dbg_agenda.Rows.Add(row)
@@ -105,7 +105,7 @@ Public Class frm_agenda_financeiro
             ' are open but none fall in the range, a "0.00" row is still added.
             Dim row2 As New DataGridViewRow
             row2.CreateCells(dbg_agenda)
-            row2.Cells(3).Value = Format$(vSoma_Total, "#0.00").ToString
+            row2.Cells(3).Value = Format$(vSoma_Total, "#0.00")
             dbg_agenda.Rows.Add(row2)
         End If
         TB.Close()
@@ -208,7 +208,7 @@ Public Class frm_agenda_financeiro
                 row.Cells(1).Value = TB.Fields("cod_requisicao").Value
                 row.Cells(2).Value = TB.Fields("id_venda").Value
                 row.Cells(3).Value = TB.Fields("id_ambiente").Value
-                row.Cells(4).Value = Format$(TB.Fields("quantidade").Value, "##0.00").ToString
+                row.Cells(4).Value = Format$(TB.Fields("quantidade").Value, "##0.00")
                 row.Cells(5).Value = TB.Fields("descricao").Value
                 row.Cells(6).Value = TB.Fields("produto_comprado").Value
                 row.Cells(7).Value = TB.Fields("nome_causador").Value
@@ -252,7 +252,7 @@ Public Class frm_agenda_financeiro
                 row.CreateCells(dbg_astec)
                 row.Cells(0).Value = TB.Fields("id_ordem").Value
                 row.Cells(1).Value = TB.Fields("razao_social").Value
-                row.Cells(2).Value = Format$(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+                row.Cells(2).Value = Format$(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                 row.Cells(3).Value = TB.Fields("id_usuario").Value
                 row.Cells(4).Value = TB.Fields("telefone_1").Value
 

@@ -179,8 +179,8 @@ Public Class frm_baixa_montagem
                 txt_erro_projeto.Text = TB.Fields("erro_projeto").Value
                 txt_erro_fabrica.Text = TB.Fields("erro_fabrica").Value
                 txt_observacao_termino.Text = TB.Fields("observacao_termino").Value
-                txt_valor_bruto.Text = Format(TB.Fields("valor_bruto").Value, "##0.00").ToString
-                txt_valor_liquido.Text = Format(TB.Fields("valor_liquido").Value, "##0.00").ToString
+                txt_valor_bruto.Text = Format(TB.Fields("valor_bruto").Value, "##0.00")
+                txt_valor_liquido.Text = Format(TB.Fields("valor_liquido").Value, "##0.00")
             End If
             TB.Close()
 

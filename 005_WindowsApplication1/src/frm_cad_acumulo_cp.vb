@@ -35,7 +35,7 @@ Public Class frm_cad_acumulo_cp
         dbg_itens2.Cells(3).Value = TB.Fields("razao_social").Value
         ' This uses the culture's separators on purpose, since Somar_Valor_Titulo reads it back
         ' with CDbl and Valor_Sql rewrites it for SQL.
-        dbg_itens2.Cells(4).Value = Format(TB.Fields("valor_total").Value, "##,0.00").ToString
+        dbg_itens2.Cells(4).Value = Format(TB.Fields("valor_total").Value, "##,0.00")
         dbg_itens2.Cells(5).Value = TB.Fields("id_historico_conta").Value
         dbg_itens2.Cells(6).Value = TB.Fields("descricao_historico").Value
         dbg_itens2.Cells(7).Value = TB.Fields("id_conta_contabil").Value
@@ -249,7 +249,7 @@ Public Class frm_cad_acumulo_cp
         dbg_itens2.Cells(1).Value = TB.Fields("id_parcela").Value
         dbg_itens2.Cells(2).Value = TB.Fields("id_fornecedor").Value
         dbg_itens2.Cells(3).Value = TB.Fields("razao_social").Value
-        dbg_itens2.Cells(4).Value = Format(TB.Fields("valor_total").Value, "##,0.00").ToString
+        dbg_itens2.Cells(4).Value = Format(TB.Fields("valor_total").Value, "##,0.00")
         dbg_itens2.Cells(5).Value = TB.Fields("id_historico_conta").Value
         dbg_itens2.Cells(6).Value = TB.Fields("descricao_historico").Value
         dbg_itens2.Cells(7).Value = TB.Fields("id_conta_contabil").Value

@@ -146,7 +146,7 @@ Public Class frm_cad_arquiteto
         txt_email.Text = TB.Fields("e_mail").Value
         ' Format uses the current culture's decimal separator, so 7.5 shows as "7,50" under a
         ' comma culture, which matches the "0,00" default.
-        txt_comissao.Text = Format(TB.Fields("comissao").Value, "####0.00").ToString
+        txt_comissao.Text = Format(TB.Fields("comissao").Value, "####0.00")
         dt_data.Value = TB.Fields("data_nascimento").Value
 
         txt_empresa_arquiteto.Text = TB.Fields("empresa_arquiteto").Value

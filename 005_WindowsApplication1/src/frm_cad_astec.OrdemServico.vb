@@ -70,7 +70,7 @@ Partial Public Class frm_cad_astec
         txt_defeito_os.Text = TB.Fields("defeito").Value
         ' "####0.00" always gives two decimals, so 1234.5 becomes "1234.50". The decimal separator
         ' follows the current culture.
-        txt_valor_os.Text = Format(TB.Fields("valor").Value, "####0.00").ToString
+        txt_valor_os.Text = Format(TB.Fields("valor").Value, "####0.00")
         txt_id_venda_os.Text = TB.Fields("id_venda").Value
         cmb_status_os.Text = TB.Fields("status").Value
         txt_solicitado_por_os.Text = TB.Fields("solicitado_por").Value
@@ -114,14 +114,14 @@ Partial Public Class frm_cad_astec
                 objlinha.Cells(1).Value = TB.Fields("id_venda").Value
                 objlinha.Cells(2).Value = TB.Fields("id_cliente").Value
                 objlinha.Cells(3).Value = TB.Fields("razao_social").Value
-                objlinha.Cells(4).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+                objlinha.Cells(4).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                 objlinha.Cells(5).Value = TB.Fields("id_usuario").Value
                 objlinha.Cells(6).Value = TB.Fields("status").Value
                 ' Once reached, this stays active for the rest of the routine, including every
                 ' later row. When data_execucao is null, CDate fails, cell 7 stays empty and the
                 ' row is still added.
                 On Error Resume Next
-                objlinha.Cells(7).Value = Format(CDate(TB.Fields("data_execucao").Value), "dd/MM/yyyy").ToString
+                objlinha.Cells(7).Value = Format(CDate(TB.Fields("data_execucao").Value), "dd/MM/yyyy")
                 dbg_pesq_os.Rows.Add(objlinha)
                 TB.MoveNext()
             Loop
@@ -280,7 +280,7 @@ Partial Public Class frm_cad_astec
                         Dim objlinha As New DataGridViewRow
                         objlinha.CreateCells(dbg_compras_cliente)
                         objlinha.Cells(0).Value = TB.Fields("id_venda").Value
-                        objlinha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                        objlinha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                         dbg_compras_cliente.Rows.Add(objlinha)
                     End If
                     TB.MoveNext()

@@ -119,13 +119,13 @@ Public Class frm_cad_atendimento_pesq
         prow.Cells(0).Value = TB.Fields.Item("id_atendimento").Value
         prow.Cells(1).Value = TB.Fields.Item("id_usuario").Value
         prow.Cells(2).Value = TB.Fields.Item("nome_vendedor").Value
-        prow.Cells(3).Value = Format(TB.Fields.Item("data_emissao").Value, "dd/MM/yyyy").ToString
+        prow.Cells(3).Value = Format(TB.Fields.Item("data_emissao").Value, "dd/MM/yyyy")
         prow.Cells(4).Value = TB.Fields.Item("nome_cliente").Value
         ' Address and number are joined with a comma, e.g. "Rua A" and 12 give "Rua A,12".
         prow.Cells(5).Value = TB.Fields.Item("endereco").Value & "," & TB.Fields.Item("numero_cliente").Value
         prow.Cells(6).Value = TB.Fields.Item("telefone_01").Value
         ' No thousands separator, two decimals: 1234.5 shows as 1234.50.
-        prow.Cells(7).Value = Format(TB.Fields.Item("perspectiva_investimento").Value, "####0.00").ToString
+        prow.Cells(7).Value = Format(TB.Fields.Item("perspectiva_investimento").Value, "####0.00")
         ' Column 8 is the grid column named "fechado", which Carregar_Cores reads by that name.
         prow.Cells(8).Value = TB.Fields.Item("status").Value ' Carregar cores de acordo com Status
         prow.Cells(9).Value = TB.Fields.Item("celular_01").Value
@@ -134,7 +134,7 @@ Public Class frm_cad_atendimento_pesq
             vContador = vContador + 1
             vSoma_Total = vSoma_Total + TB.Fields.Item("perspectiva_investimento").Value
             Me.lbl_qtde_projetos_em_aberto.Text = vContador
-            Me.lbl_valores_projetos_em_aberto.Text = Format(vSoma_Total, "##0.00").ToString
+            Me.lbl_valores_projetos_em_aberto.Text = Format(vSoma_Total, "##0.00")
         End If
         Me.dbg_atendimento.Rows.Add(prow)
     End Sub
@@ -256,11 +256,11 @@ Public Class frm_cad_atendimento_pesq
         prow.Cells(0).Value = TB.Fields.Item("id_atendimento").Value
         prow.Cells(1).Value = TB.Fields.Item("id_usuario").Value
         prow.Cells(2).Value = TB.Fields.Item("nome_vendedor").Value
-        prow.Cells(3).Value = Format(TB.Fields.Item("data_emissao").Value, "dd/MM/yyyy").ToString
+        prow.Cells(3).Value = Format(TB.Fields.Item("data_emissao").Value, "dd/MM/yyyy")
         prow.Cells(4).Value = TB.Fields.Item("nome_cliente").Value
         prow.Cells(5).Value = TB.Fields.Item("endereco").Value & "," & TB.Fields.Item("numero_cliente").Value
         prow.Cells(6).Value = TB.Fields.Item("telefone_01").Value
-        prow.Cells(7).Value = Format(TB.Fields.Item("perspectiva_investimento").Value, "####0.00").ToString
+        prow.Cells(7).Value = Format(TB.Fields.Item("perspectiva_investimento").Value, "####0.00")
         prow.Cells(8).Value = TB.Fields.Item("status").Value ' Carregar cores de acordo com Status
         prow.Cells(9).Value = TB.Fields.Item("celular_01").Value
         prow.Cells(10).Value = TB.Fields.Item("interesse").Value
@@ -269,7 +269,7 @@ Public Class frm_cad_atendimento_pesq
             vContador = vContador + 1
             vSoma_Total = vSoma_Total + TB.Fields.Item("perspectiva_investimento").Value
             Me.lbl_qtde_projetos_em_aberto.Text = vContador
-            Me.lbl_valores_projetos_em_aberto.Text = Format(vSoma_Total, "##0.00").ToString
+            Me.lbl_valores_projetos_em_aberto.Text = Format(vSoma_Total, "##0.00")
         End If
         Me.dbg_atendimento.Rows.Add(prow)
     End Sub

@@ -66,8 +66,8 @@ Public Class frm_cad_baixa_varios_titulos_cp
                 lin.Cells(3).Value = TB.Fields("razao_social").Value
                 ' The amount is stored as text with two decimals and no thousands separator. The
                 ' click handler reads it back from this cell.
-                lin.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
-                lin.Cells(5).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                lin.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00")
+                lin.Cells(5).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
                 lin.Cells(6).Value = TB.Fields("status").Value
                 ' Cell 7 is the image column used as the click target, so no value is set there.
                 lin.Cells(8).Value = TB.Fields("id_empresa").Value
@@ -191,7 +191,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
                 TB.Open("Select * from conta_corrente where id_conta = '" & Texto_Sql(cmb_conta_corrente.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     ' The balance is rounded to two decimals through text before use.
-                    vSaldo_atual = Format(TB.Fields("saldo").Value, "###0.00").ToString
+                    vSaldo_atual = Format(TB.Fields("saldo").Value, "###0.00")
                     vPesquisa0 = dbg_cp.CurrentRow.Cells(0).Value
                     vPesquisa1 = dbg_cp.CurrentRow.Cells(1).Value
                     vPesquisa2 = dbg_cp.CurrentRow.Cells(2).Value

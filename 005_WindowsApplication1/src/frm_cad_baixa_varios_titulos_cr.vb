@@ -66,8 +66,8 @@ Public Class frm_cad_baixa_varios_titulos_cr
                 nova_linha.Cells(1).Value = TB.Fields!id_parcela.Value
                 nova_linha.Cells(2).Value = TB.Fields!id_cliente.Value
                 nova_linha.Cells(3).Value = TB.Fields!razao_social.Value
-                nova_linha.Cells(4).Value = Format(TB.Fields!valor_total.Value, "####0.00").ToString
-                nova_linha.Cells(5).Value = Format(TB.Fields!data_vencimento.Value, "dd/MM/yyyy").ToString()
+                nova_linha.Cells(4).Value = Format(TB.Fields!valor_total.Value, "####0.00")
+                nova_linha.Cells(5).Value = Format(TB.Fields!data_vencimento.Value, "dd/MM/yyyy")
                 nova_linha.Cells(6).Value = TB.Fields!status.Value
                 ' Cell 7 is the Baixa image column and keeps its fixed image. Cell 8 must be
                 ' filled because the update uses it as part of the key.

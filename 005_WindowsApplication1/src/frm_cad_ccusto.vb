@@ -51,7 +51,7 @@ Public Class frm_cad_ccusto
                 If TB.Fields("descricao_ccusto").Value <> "" Then txt_descricao.Text = TB.Fields("descricao_ccusto").Value
 
                 ' A commission of zero or less clears the box.
-                If TB.Fields("comissao_ccusto").Value > 0 Then txt_perc_comissao.Text = Format(TB.Fields("comissao_ccusto").Value, "#0.00").ToString Else txt_perc_comissao.Text = ""
+                If TB.Fields("comissao_ccusto").Value > 0 Then txt_perc_comissao.Text = Format(TB.Fields("comissao_ccusto").Value, "#0.00") Else txt_perc_comissao.Text = ""
             Else
                 ' No record exists for this code, so the fields are cleared and data from a
                 ' previously loaded code is not saved under the new one.

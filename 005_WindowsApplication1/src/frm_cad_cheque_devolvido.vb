@@ -104,8 +104,8 @@ Public Class frm_cad_cheque_devolvido
                 data.CreateCells(dbg_cheque_devolvido)
 
                 data.Cells(0).Value = TB.Fields("cnpj").Value
-                data.Cells(1).Value = Format(TB.Fields("valor").Value, "###0.00").ToString
-                data.Cells(2).Value = Format(TB.Fields("data").Value, "dd/MM/yyyy").ToString
+                data.Cells(1).Value = Format(TB.Fields("valor").Value, "###0.00")
+                data.Cells(2).Value = Format(TB.Fields("data").Value, "dd/MM/yyyy")
                 data.Cells(3).Value = TB.Fields("observacao").Value
 
                 dbg_cheque_devolvido.Rows.Add(data)

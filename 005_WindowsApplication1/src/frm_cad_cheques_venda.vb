@@ -331,7 +331,7 @@ Erro_Gravar:
         txt_banco.Text = TB.Fields("id_banco").Value
         txt_agencia.Text = TB.Fields("agencia").Value
         txt_compensacao.Text = TB.Fields("comp").Value
-        txt_valor.Text = Format(TB.Fields("valor_cheque").Value, "#0.00").ToString
+        txt_valor.Text = Format(TB.Fields("valor_cheque").Value, "#0.00")
         txt_id_cliente.Text = TB.Fields("id_cliente").Value
         cmb_nome_cliente.Text = TB.Fields("nome_cliente").Value
         txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value

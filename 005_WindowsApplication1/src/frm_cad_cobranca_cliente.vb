@@ -137,7 +137,7 @@ Erro_Gravar:
         On Error Resume Next
         ' The amount is formatted with the current culture's decimal separator. For example,
         ' 1234.5 shows as "1234,50" under a comma culture.
-        txt_valor_divida.Text = Format(TB.Fields("saldo").Value, "####0.00").ToString
+        txt_valor_divida.Text = Format(TB.Fields("saldo").Value, "####0.00")
         TB.Close()
         'Preencher Titulos 
         dbg_titulos.Rows.Clear()
@@ -150,8 +150,8 @@ Erro_Gravar:
                 dr.CreateCells(dbg_titulos)
                 dr.Cells(0).Value = TB.Fields("id_titulo").Value
                 dr.Cells(1).Value = TB.Fields("id_parcela").Value
-                dr.Cells(2).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
-                dr.Cells(3).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                dr.Cells(2).Value = Format(TB.Fields("valor_total").Value, "####0.00")
+                dr.Cells(3).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
                 dbg_titulos.Rows.Add(dr)
                 TB.MoveNext()
             Loop

@@ -216,11 +216,11 @@ Public Class frm_cad_comissao_variavel
 
             txt_id.Text = TB("id_codigo").Value
 
-            txt_valor_inicial.Text = Format(TB("valor_inicial").Value, "0.00").ToString
+            txt_valor_inicial.Text = Format(TB("valor_inicial").Value, "0.00")
 
-            txt_valor_final.Text = Format(TB("valor_final").Value, "0.00").ToString
+            txt_valor_final.Text = Format(TB("valor_final").Value, "0.00")
 
-            txt_percentual.Text = Format(TB("percentual").Value, "0.00").ToString
+            txt_percentual.Text = Format(TB("percentual").Value, "0.00")
 
         End If
 

@@ -601,11 +601,11 @@ Erro:
         TBPesq.Close()
 
 
-        txt_valor_principal.Text = Format(TB.Fields("valor_principal").Value, "#0.00").ToString
-        txt_valor_juros.Text = Format(TB.Fields("valor_juros").Value, "#0.00").ToString
-        txt_valor_multa.Text = Format(TB.Fields("valor_multa").Value, "#0.00").ToString
-        txt_valor_desconto.Text = Format(TB.Fields("valor_desconto").Value, "#0.00").ToString
-        txt_valor_total.Text = Format(TB.Fields("valor_total").Value, "#0.00").ToString
+        txt_valor_principal.Text = Format(TB.Fields("valor_principal").Value, "#0.00")
+        txt_valor_juros.Text = Format(TB.Fields("valor_juros").Value, "#0.00")
+        txt_valor_multa.Text = Format(TB.Fields("valor_multa").Value, "#0.00")
+        txt_valor_desconto.Text = Format(TB.Fields("valor_desconto").Value, "#0.00")
+        txt_valor_total.Text = Format(TB.Fields("valor_total").Value, "#0.00")
 
         dt_data_vencimento.Value = TB.Fields("data_vencimento").Value
 

@@ -102,7 +102,7 @@ Public Class frm_cad_custo_adicional_venda
                 txt_id_cliente.Text = TB.Fields("id_cliente").Value & ""
                 txt_razao_cliente.Text = TB.Fields("razao_social").Value & ""
                 dt_data_venda.Value = TB.Fields("data_venda").Value
-                txt_valor_venda.Text = Format(TB.Fields("total_geral").Value, "####0.00").ToString
+                txt_valor_venda.Text = Format(TB.Fields("total_geral").Value, "####0.00")
             Else
                 MsgBox("Venda não encontrada.", vbInformation, "Erro.")
                 txt_id_venda.Text = ""
@@ -171,8 +171,8 @@ Public Class frm_cad_custo_adicional_venda
                 linha.Cells(0).Value = TB.Fields("quantidade").Value
                 linha.Cells(1).Value = TB.Fields("id_produto").Value
                 linha.Cells(2).Value = TB.Fields("descricao").Value
-                linha.Cells(3).Value = Format(TB.Fields("Valor_unitario").Value, "##0.00").ToString
-                linha.Cells(4).Value = Format(TB.Fields("custo_adicional").Value, "##0.00").ToString
+                linha.Cells(3).Value = Format(TB.Fields("Valor_unitario").Value, "##0.00")
+                linha.Cells(4).Value = Format(TB.Fields("custo_adicional").Value, "##0.00")
                 linha.Cells(5).Value = TB.Fields("referente").Value
                 linha.Cells(6).Value = TB.Fields("id_interno").Value
                 dbg_custo_adicional.Rows.Add(linha)
@@ -374,7 +374,7 @@ Public Class frm_cad_custo_adicional_venda
             TB.Open("Select * from produto where descricao = '" & Sql_Texto(cmb_descricao.Text) & "'", Conexao, 2, 3)
             If TB.RecordCount > 0 Then
                 txt_id_produto.Text = TB.Fields("id_produto").Value
-                txt_valor_unitario.Text = Format(TB.Fields("valor_custo").Value, "###0.00").ToString
+                txt_valor_unitario.Text = Format(TB.Fields("valor_custo").Value, "###0.00")
             End If
             TB.Close()
         End If

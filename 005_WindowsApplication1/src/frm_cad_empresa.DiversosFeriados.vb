@@ -26,7 +26,7 @@ Partial Public Class frm_cad_empresa
                 On Error Resume Next
                 ' The cell holds formatted text rather than a date value, so sorting this column
                 ' compares the strings day first.
-                Linha.Cells(0).Value = Format(TB.Fields("data_feriado").Value, "dd/MM/yyyy").ToString
+                Linha.Cells(0).Value = Format(TB.Fields("data_feriado").Value, "dd/MM/yyyy")
                 Linha.Cells(1).Value = TB.Fields("motivo_feriado").Value
                 dbg_feriados.Rows.Add(Linha)
                 TB.MoveNext()

@@ -37,10 +37,10 @@ Partial Public Class frm_cad_empresa
         cmb_bandeira.Text = TB.Fields.Item("bandeira").Value
         ' These limits use "#0.00", and the discount fields below use "##0.00". Both give at least
         ' one integer digit and two decimals.
-        txt_maior_desconto.Text = Format(TB.Fields.Item("maior_desconto").Value, "#0.00").ToString
-        txt_margem_minima_atacado.Text = Format(TB.Fields.Item("margem_minima_atacado").Value, "#0.00").ToString
-        txt_margem_minima_varejo.Text = Format(TB.Fields.Item("margem_minima_varejo").Value, "#0.00").ToString
-        txt_qtd_max_parc_vista.Text = Format(TB.Fields.Item("qtde_max_parc_vista").Value, "#0.00").ToString
+        txt_maior_desconto.Text = Format(TB.Fields.Item("maior_desconto").Value, "#0.00")
+        txt_margem_minima_atacado.Text = Format(TB.Fields.Item("margem_minima_atacado").Value, "#0.00")
+        txt_margem_minima_varejo.Text = Format(TB.Fields.Item("margem_minima_varejo").Value, "#0.00")
+        txt_qtd_max_parc_vista.Text = Format(TB.Fields.Item("qtde_max_parc_vista").Value, "#0.00")
         cmb_imprimir_em.Text = TB.Fields.Item("imprimir_em").Value
         cmb_obrigatorio_dados_cliente.Text = TB.Fields.Item("obrigatorio_dados_cliente").Value
         cmb_sistema_comissao.Text = TB.Fields.Item("sistema_comissao").Value
@@ -57,7 +57,7 @@ Partial Public Class frm_cad_empresa
         txt_prox_nfe.Text = TB.Fields.Item("prox_nfe").Value
         txt_prox_lote.Text = TB.Fields.Item("prox_lote").Value
         cmb_optante_simples.Text = TB.Fields.Item("optante_simples").Value
-        txt_aliquota_icms.Text = Format(TB.Fields.Item("aliquota_icms").Value, "#0.00").ToString
+        txt_aliquota_icms.Text = Format(TB.Fields.Item("aliquota_icms").Value, "#0.00")
         txt_codigo_municipio.Text = TB.Fields.Item("codigo_municipio").Value
         txt_cod_mod_dcto_fiscal.Text = TB.Fields.Item("cod_mod_dcto_fiscal").Value
         txt_serie.Text = TB.Fields.Item("serie").Value
@@ -68,10 +68,10 @@ Partial Public Class frm_cad_empresa
         cmb_id_atendimento_na_venda.Text = TB.Fields.Item("id_atendimento_na_venda").Value
         cmb_alterar_coeficiente.Text = TB.Fields.Item("alterar_coeficiente").Value
         cmb_agendamento_obrigatorio.Text = TB.Fields.Item("agendamento_obrigatorio").Value
-        txt_desconto_01.Text = Format(TB.Fields.Item("desconto_01").Value, "##0.00").ToString
-        txt_desconto_02.Text = Format(TB.Fields.Item("desconto_02").Value, "##0.00").ToString
-        txt_desconto_03.Text = Format(TB.Fields.Item("desconto_03").Value, "##0.00").ToString
-        txt_desconto_04.Text = Format(TB.Fields.Item("desconto_04").Value, "##0.00").ToString
+        txt_desconto_01.Text = Format(TB.Fields.Item("desconto_01").Value, "##0.00")
+        txt_desconto_02.Text = Format(TB.Fields.Item("desconto_02").Value, "##0.00")
+        txt_desconto_03.Text = Format(TB.Fields.Item("desconto_03").Value, "##0.00")
+        txt_desconto_04.Text = Format(TB.Fields.Item("desconto_04").Value, "##0.00")
         txt_prox_montagem.Text = TB.Fields.Item("prox_montagem").Value
         txt_prox_pos_venda.Text = TB.Fields.Item("prox_pos_venda").Value
         cmb_modelo_venda.Text = TB.Fields.Item("modelo_venda").Value
@@ -101,7 +101,7 @@ Partial Public Class frm_cad_empresa
         txt_programacao_entrega.Text = TB.Fields.Item("programacao_entrega").Value
         txt_programacao_montagem.Text = TB.Fields.Item("programacao_montagem").Value
         cmb_autonumeracao_oc.Text = TB.Fields.Item("autonumeracao_oc").Value
-        txt_percentual_vale_funcionario.Text = Format(TB.Fields.Item("percentual_vale_funcionario").Value, "##0.00").ToString
+        txt_percentual_vale_funcionario.Text = Format(TB.Fields.Item("percentual_vale_funcionario").Value, "##0.00")
         cmb_modelo_montagem.Text = TB.Fields.Item("modelo_montagem").Value
         cmb_imprimir_no_pdv.Text = TB.Fields.Item("imprimir_no_pdv").Value
         cmb_porta.Text = TB.Fields.Item("porta_impressao").Value
@@ -115,17 +115,17 @@ Partial Public Class frm_cad_empresa
         txt_contrato.Text = TB.Fields.Item("contrato").Value
         TXT_SMTP_EMPRESA.Text = TB.Fields.Item("smtp_empresa").Value
         TXT_PORTA.Text = TB.Fields.Item("porta").Value
-        txt_comissao_montador.Text = Format(TB.Fields.Item("comissao_montador").Value, "##0.00").ToString
-        txt_imposto_acumulado.Text = Format(TB.Fields.Item("imposto_acumulado").Value, "##0.00").ToString
+        txt_comissao_montador.Text = Format(TB.Fields.Item("comissao_montador").Value, "##0.00")
+        txt_imposto_acumulado.Text = Format(TB.Fields.Item("imposto_acumulado").Value, "##0.00")
         cmb_ref_obrigatoria.Text = TB.Fields.Item("referencia_obrigatoria").Value
         cmb_sistema_comissao_montador.Text = TB.Fields.Item("sistema_comissao_montador").Value
-        txt_valor_acrescimo_nota.Text = Format(TB.Fields.Item("valor_acrescimo_nota").Value, "##0.00").ToString
+        txt_valor_acrescimo_nota.Text = Format(TB.Fields.Item("valor_acrescimo_nota").Value, "##0.00")
 
-        txt_media_consumo.Text = Format(TB.Fields.Item("media_consumo").Value, "##0.00").ToString
-        txt_valor_combustivel.Text = Format(TB.Fields.Item("valor_combustivel").Value, "##0.00").ToString
-        txt_aditivo_consumo.Text = Format(TB.Fields.Item("aditivo_consumo").Value, "##0.00").ToString
-        txt_medida_dc.Text = Format(TB.Fields.Item("medida_dc").Value, "##0.00").ToString
-        txt_medida_fc.Text = Format(TB.Fields.Item("medida_fc").Value, "##0.00").ToString
+        txt_media_consumo.Text = Format(TB.Fields.Item("media_consumo").Value, "##0.00")
+        txt_valor_combustivel.Text = Format(TB.Fields.Item("valor_combustivel").Value, "##0.00")
+        txt_aditivo_consumo.Text = Format(TB.Fields.Item("aditivo_consumo").Value, "##0.00")
+        txt_medida_dc.Text = Format(TB.Fields.Item("medida_dc").Value, "##0.00")
+        txt_medida_fc.Text = Format(TB.Fields.Item("medida_fc").Value, "##0.00")
         txt_prazo_entrega_futura.Text = TB.Fields.Item("prazo_entrega_futura").Value
         txt_contrato_banco.Text = TB.Fields.Item("contrato_banco").Value
         txt_taxa_juros.Text = TB.Fields.Item("taxa_juros").Value
@@ -133,9 +133,9 @@ Partial Public Class frm_cad_empresa
         cmb_data_entrega_automatica.Text = TB.Fields.Item("data_entrega_automatica").Value
 
         cmb_agenda_vendas.Text = TB.Fields.Item("agenda_vendas").Value
-        txt_taxa_promob_30.Text = Format(TB.Fields.Item("taxa_promob_30").Value, "##0.00").ToString
-        txt_taxa_promob_60.Text = Format(TB.Fields.Item("taxa_promob_60").Value, "##0.00").ToString
-        txt_taxa_promob_90.Text = Format(TB.Fields.Item("taxa_promob_90").Value, "##0.00").ToString
+        txt_taxa_promob_30.Text = Format(TB.Fields.Item("taxa_promob_30").Value, "##0.00")
+        txt_taxa_promob_60.Text = Format(TB.Fields.Item("taxa_promob_60").Value, "##0.00")
+        txt_taxa_promob_90.Text = Format(TB.Fields.Item("taxa_promob_90").Value, "##0.00")
 
     End Sub
 

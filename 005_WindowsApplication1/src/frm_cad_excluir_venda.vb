@@ -123,7 +123,7 @@ Public Class frm_cad_excluir_venda
                 txt_descricao_fp.Text = TB.Fields("descricao_fp").Value
                 txt_id_cp.Text = TB.Fields("id_cp").Value
                 txt_descricao_cp.Text = TB.Fields("descricao_cp").Value
-                txt_total.Text = Format(TB.Fields("total_geral").Value, "###0.00").ToString
+                txt_total.Text = Format(TB.Fields("total_geral").Value, "###0.00")
                 txt_id_orcamento.Text = TB.Fields("id_orcamento").Value
                 txt_motivo.Focus()
             Else

@@ -69,7 +69,7 @@ Public Class frm_cad_financeira
                 End If
                 ' A rate of zero or less shows as zero.
                 If TB.Fields("taxa").Value > 0 Then
-                    txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00").ToString
+                    txt_taxa.Text = Format(TB.Fields("taxa").Value, "#0.00")
                 Else
                     txt_taxa.Text = "0,00"
                 End If

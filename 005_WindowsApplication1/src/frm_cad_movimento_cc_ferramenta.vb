@@ -77,20 +77,20 @@ Public Class frm_cad_movimento_cc_ferramenta
                     Dim xrowcancel As New DataGridViewRow
                     xrowcancel.CreateCells(dbg_movimento_cc)
                     xrowcancel.Cells(0).Value = TB.Fields("id_interno").Value
-                    xrowcancel.Cells(1).Value = Format(TB.Fields("data_lancamento").Value, "dd/MM/yyyy").ToString
+                    xrowcancel.Cells(1).Value = Format(TB.Fields("data_lancamento").Value, "dd/MM/yyyy")
                     xrowcancel.Cells(2).Value = TB.Fields("complemento").Value
-                    xrowcancel.Cells(3).Value = Format(TB.Fields("saldo_anterior").Value, "#0.00").ToString
+                    xrowcancel.Cells(3).Value = Format(TB.Fields("saldo_anterior").Value, "#0.00")
                     If TB.Fields("valor_credito").Value > 0 Then
-                        xrowcancel.Cells(4).Value = Format((TB.Fields("valor_credito").Value), "#0.00").ToString
+                        xrowcancel.Cells(4).Value = Format((TB.Fields("valor_credito").Value), "#0.00")
                     Else
                         xrowcancel.Cells(4).Value = "0,00"
                     End If
                     If TB.Fields("valor_debito").Value > 0 Then
-                        xrowcancel.Cells(5).Value = Format((TB.Fields("valor_debito").Value), "#0.00").ToString
+                        xrowcancel.Cells(5).Value = Format((TB.Fields("valor_debito").Value), "#0.00")
                     Else
                         xrowcancel.Cells(5).Value = "0,00"
                     End If
-                    xrowcancel.Cells(6).Value = Format(TB.Fields("saldo_atual").Value, "#0.00").ToString
+                    xrowcancel.Cells(6).Value = Format(TB.Fields("saldo_atual").Value, "#0.00")
                     dbg_movimento_cc.Rows.Add(xrowcancel)
                     TB.MoveNext()
                 Loop

@@ -36,15 +36,15 @@ Partial Public Class frm_cad_nf_entrada
         cmb_condicao_pagamento.Text = TB.Fields.Item("descricao_cp").Value
         ' The ###0.00 formats give two decimals and no thousands separator, e.g. 1234.5 becomes
         ' 1234.50.
-        txt_base_calculo_icms.Text = Format(TB.Fields.Item("base_calculo_icms").Value, "###0.00").ToString
-        txt_valor_icms.Text = Format(TB.Fields.Item("valor_icms").Value, "####0.00").ToString
-        txt_base_icms_subst.Text = Format(TB.Fields.Item("base_calculo_icms_subst").Value, "###0.00").ToString
-        txt_valor_total_prod.Text = Format(TB.Fields.Item("valor_total_produtos").Value, "####0.00").ToString
-        txt_valor_frete.Text = Format(TB.Fields.Item("valor_frete").Value, "###0.00").ToString
-        txt_valor_seguro.Text = Format(TB.Fields.Item("valor_seguro").Value, "###0.00").ToString
-        txt_outras_despesas.Text = Format(TB.Fields.Item("outras_despesas").Value, "###0.00").ToString
-        txt_valor_total_ipi.Text = Format(TB.Fields.Item("valor_total_ipi").Value, "###0.00").ToString
-        txt_valor_total_nota.Text = Format(TB.Fields.Item("valor_total_nota").Value, "###0.00").ToString
+        txt_base_calculo_icms.Text = Format(TB.Fields.Item("base_calculo_icms").Value, "###0.00")
+        txt_valor_icms.Text = Format(TB.Fields.Item("valor_icms").Value, "####0.00")
+        txt_base_icms_subst.Text = Format(TB.Fields.Item("base_calculo_icms_subst").Value, "###0.00")
+        txt_valor_total_prod.Text = Format(TB.Fields.Item("valor_total_produtos").Value, "####0.00")
+        txt_valor_frete.Text = Format(TB.Fields.Item("valor_frete").Value, "###0.00")
+        txt_valor_seguro.Text = Format(TB.Fields.Item("valor_seguro").Value, "###0.00")
+        txt_outras_despesas.Text = Format(TB.Fields.Item("outras_despesas").Value, "###0.00")
+        txt_valor_total_ipi.Text = Format(TB.Fields.Item("valor_total_ipi").Value, "###0.00")
+        txt_valor_total_nota.Text = Format(TB.Fields.Item("valor_total_nota").Value, "###0.00")
         txt_transportadora.Text = TB.Fields.Item("id_transportadora").Value
         cmb_transportadora.Text = TB.Fields.Item("razao_social_transportadora").Value
         txt_endereco_tranportadora.Text = TB.Fields.Item("endereco_transportadora").Value
@@ -54,11 +54,11 @@ Partial Public Class frm_cad_nf_entrada
         txt_insc_transportadora.Text = TB.Fields.Item("inscricao_transportadora").Value
         txt_placa_veiculo_transportadora.Text = TB.Fields.Item("placa_veiculo").Value
         cmb_uf_transportadora.Text = TB.Fields.Item("uf_veiculo").Value
-        txt_quantidade_transportadora.Text = Format(TB.Fields.Item("quantidade_volume").Value, "###0.00").ToString
+        txt_quantidade_transportadora.Text = Format(TB.Fields.Item("quantidade_volume").Value, "###0.00")
         txt_especie_transportadora.Text = TB.Fields.Item("especie").Value
         txt_marca_transportadora.Text = TB.Fields.Item("marca").Value
-        txt_peso_bruto_transportadora.Text = Format(TB.Fields.Item("peso_bruto").Value, "####0.00").ToString
-        txt_peso_liquido_transportadora.Text = Format(TB.Fields.Item("peso_liquido").Value, "####0.00").ToString
+        txt_peso_bruto_transportadora.Text = Format(TB.Fields.Item("peso_bruto").Value, "####0.00")
+        txt_peso_liquido_transportadora.Text = Format(TB.Fields.Item("peso_liquido").Value, "####0.00")
         txt_ordem_compra.Text = TB.Fields.Item("id_ordem_compra").Value
         txt_numero_pedido_fabrica.Text = TB.Fields.Item("id_pedido_fabrica").Value
         txt_id_venda_loja.Text = TB.Fields.Item("id_venda").Value
@@ -165,7 +165,7 @@ Partial Public Class frm_cad_nf_entrada
                 ' 33.33 on every row.
                 vValor_Parcelas = vValor_Parcelas.ToString("#0.00")
                 rowout.Cells.Item(1).Value = Format(vValor_Parcelas, "#0.00")
-                rowout.Cells.Item(2).Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                rowout.Cells.Item(2).Value = Format(vData_Vencimento, "dd/MM/yyyy")
                 dbg_vencimentos.Rows.Add(rowout)
             Else
                 vData_Vencimento = vData_Vencimento.AddMonths(1)
@@ -175,7 +175,7 @@ Partial Public Class frm_cad_nf_entrada
                 rowout.Cells.Item(0).Value = Format(vContador, "000")
                 vValor_Parcelas = vValor_Parcelas.ToString("#0.00")
                 rowout.Cells.Item(1).Value = Format(vValor_Parcelas, "#0.00")
-                rowout.Cells.Item(2).Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                rowout.Cells.Item(2).Value = Format(vData_Vencimento, "dd/MM/yyyy")
                 dbg_vencimentos.Rows.Add(rowout)
 
             End If
@@ -355,8 +355,8 @@ Partial Public Class frm_cad_nf_entrada
                 txt_barras.Text = Convert.ToString(TB.Fields.Item("codigo_barras").Value)
                 txt_um.Text = TB.Fields.Item("unidade_medida").Value
                 ' Only the description lookup fills the ICMS and IPI rates and vNCM.
-                txt_aliquota_icms.Text = Format(TB.Fields.Item("mais_icms").Value, "####0.00").ToString
-                txt_aliquota_ipi.Text = Format(TB.Fields.Item("mais_ipi").Value, "####0.00").ToString
+                txt_aliquota_icms.Text = Format(TB.Fields.Item("mais_icms").Value, "####0.00")
+                txt_aliquota_ipi.Text = Format(TB.Fields.Item("mais_ipi").Value, "####0.00")
                 vNCM = TB.Fields.Item("ncm").Value
             Else
                 MsgBox("Registro não encontrado.", vbOKOnly + vbInformation, "Informação.")

@@ -149,11 +149,11 @@ Partial Public Class frm_cad_nf_entrada
             If CDbl(txt_aliquota_icms.Text) > 0 Then
                 ' The tax is based on the total as formatted to 4 decimals in the text box, not on
                 ' the raw product.
-                txt_vlr_icms.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_icms.Text) / 100)), "###0.00").ToString
+                txt_vlr_icms.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_icms.Text) / 100)), "###0.00")
             End If
 
             If CDbl(txt_aliquota_ipi.Text) > 0 Then
-                txt_vlr_ipi.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_ipi.Text) / 100)), "###0.00").ToString
+                txt_vlr_ipi.Text = Format((CDbl(txt_vlr_total.Text) * (CDbl(txt_aliquota_ipi.Text) / 100)), "###0.00")
             End If
         End If
     End Sub

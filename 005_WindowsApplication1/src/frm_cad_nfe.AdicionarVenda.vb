@@ -164,8 +164,8 @@ Partial Public Class frm_cad_nfe
                                         ' "##0.00" always gives two decimals with no thousands
                                         ' grouping and uses the current culture's separator, so
                                         ' 1234.5 becomes 1234,50 under a comma culture.
-                                        linha.Cells(5).Value = Format(TBPesq1.Fields("valor_final").Value, "##0.00").ToString
-                                        linha.Cells(6).Value = Format(TBPesq1.Fields("valor_total").Value, "##0.00").ToString
+                                        linha.Cells(5).Value = Format(TBPesq1.Fields("valor_final").Value, "##0.00")
+                                        linha.Cells(6).Value = Format(TBPesq1.Fields("valor_total").Value, "##0.00")
                                         'pegar o NCM do produto
                                         TBPesq = New ADODB.Recordset
                                         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient

@@ -272,8 +272,8 @@ Partial Public Class frm_cad_nfe
                     If TBPesq.RecordCount > 0 Then
                         TBPesq.MoveFirst()
                         Do While Not TBPesq.EOF
-                            txt_vlr_total_prod.Text = Format(CDbl(txt_vlr_total_prod.Text) + TBPesq.Fields("valor_total").Value, "##0.00").ToString
-                            txt_vlr_total_nf.Text = Format(CDbl(txt_vlr_total_nf.Text) + TBPesq.Fields("valor_total").Value, "##0.00").ToString
+                            txt_vlr_total_prod.Text = Format(CDbl(txt_vlr_total_prod.Text) + TBPesq.Fields("valor_total").Value, "##0.00")
+                            txt_vlr_total_nf.Text = Format(CDbl(txt_vlr_total_nf.Text) + TBPesq.Fields("valor_total").Value, "##0.00")
                             TBPesq.MoveNext()
                         Loop
                     End If
@@ -323,7 +323,7 @@ Partial Public Class frm_cad_nfe
                 ' The markup is sale value divided by cost, rounded to two places first. For
                 ' example, 100 / 30 gives 3.33, not 3.3333333.
                 vMarkup = Format(CDbl(txt_vlr_total_prod.Text) / CDbl(vSoma_Total), "##0.00")
-                txt_markup.Text = Format(vMarkup, "#0.0000000").ToString
+                txt_markup.Text = Format(vMarkup, "#0.0000000")
             End If
         End If
     End Sub

@@ -288,7 +288,7 @@ Partial Public Class frm_cad_nfe
             Dim RowIVA As New DataGridViewRow
             RowIVA.CreateCells(dbg_dividir_parcelamento)
             RowIVA.Cells(0).Value = Format(vValor_Parcelas, "###0.00")
-            vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+            vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy")
             RowIVA.Cells(1).Value = vData_Vencimento
             RowIVA.Cells(2).Value = "001"
             dbg_dividir_parcelamento.Rows.Add(RowIVA)
@@ -312,7 +312,7 @@ Partial Public Class frm_cad_nfe
                 If vContador = 1 Then
                     If CInt(txt_primeira_parcela.Text) = 0 Then
                         vData_Vencimento = Format(Now, "dd/MM/yyyy")
-                        dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                        dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy")
                     Else
 
                         ' dt_inicial_vencimento is overwritten with each due date, so the next row
@@ -321,14 +321,14 @@ Partial Public Class frm_cad_nfe
                         ' first shown in the picker.
                         vData_Vencimento = Format(dt_inicial_vencimento.Value, "dd/MM/yyyy")
                         vData_Vencimento = vData_Vencimento.AddDays(CInt(txt_primeira_parcela.Text))
-                        dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                        dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy")
                     End If
                 Else
                     vData_Vencimento = Format(dt_inicial_vencimento.Value, "dd/MM/yyyy")
                     vData_Vencimento = vData_Vencimento.AddDays(CInt(txt_intervalo.Text))
-                    dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                    dt_inicial_vencimento.Value = Format(vData_Vencimento, "dd/MM/yyyy")
                 End If
-                RowIVA.Cells(1).Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                RowIVA.Cells(1).Value = Format(vData_Vencimento, "dd/MM/yyyy")
                 ' Installment numbers are padded to three digits, so 7 becomes "007".
                 RowIVA.Cells(2).Value = vContador.ToString.PadLeft(3, "0"c)
                 dbg_dividir_parcelamento.Rows.Add(RowIVA)

@@ -151,10 +151,10 @@ Partial Public Class frm_cad_ordem_compra
             dt_prazo_entrega.Value = TB.Fields("prazo_entrega").Value
             cmb_frete.Text = TB.Fields("frete").Value
             txt_contato.Text = TB.Fields("contato").Value
-            txt_subtotal.Text = Format(TB.Fields("sub_total").Value, "####0.00").ToString
-            txt_valor_ipi_total.Text = Format(TB.Fields("total_ipi").Value, "####0.00").ToString
-            txt_valor_frete.Text = Format(TB.Fields("total_frete").Value, "####0.00").ToString
-            txt_valor_total.Text = Format(TB.Fields("valor_total").Value, "###0.00").ToString
+            txt_subtotal.Text = Format(TB.Fields("sub_total").Value, "####0.00")
+            txt_valor_ipi_total.Text = Format(TB.Fields("total_ipi").Value, "####0.00")
+            txt_valor_frete.Text = Format(TB.Fields("total_frete").Value, "####0.00")
+            txt_valor_total.Text = Format(TB.Fields("valor_total").Value, "###0.00")
             txt_requisicao_compra.Text = TB.Fields("cod_requisicao").Value
             txt_numero_pedido_fornecedor.Text = TB.Fields("numero_pedido_fornecedor").Value
             txt_id_venda.Text = TB.Fields("id_venda").Value
@@ -182,8 +182,8 @@ Partial Public Class frm_cad_ordem_compra
 
                 txt_id_produto.Text = TB.Fields("id_produto").Value
                 txt_cod_um.Text = TB.Fields("unidade_medida").Value
-                txt_valor_unitario.Text = Format(TB.Fields("valor_base").Value, "####0.00").ToString
-                txt_percentual_ipi.Text = Format(TB.Fields("mais_ipi").Value, "###0.00").ToString()
+                txt_valor_unitario.Text = Format(TB.Fields("valor_base").Value, "####0.00")
+                txt_percentual_ipi.Text = Format(TB.Fields("mais_ipi").Value, "###0.00")
 
             Else
 
@@ -204,10 +204,10 @@ Partial Public Class frm_cad_ordem_compra
     Private Sub Calcular_Valor_Unitario()
         ' The text boxes are converted to numbers using the current culture. For example, 3 ×
         ' 12,50 = 37,50, and with 10 % IPI the IPI is 3,75.
-        txt_valor_total_unitario.Text = Format(txt_quantidade_unitario.Text * txt_valor_unitario.Text, "####0.00").ToString()
+        txt_valor_total_unitario.Text = Format(txt_quantidade_unitario.Text * txt_valor_unitario.Text, "####0.00")
         ' When the rate is zero, the IPI value box is not touched.
         If txt_percentual_ipi.Text > 0 Then
-            txt_valor_ipi_unitario.Text = Format(txt_valor_total_unitario.Text * (txt_percentual_ipi.Text / 100), "####0.00").ToString()
+            txt_valor_ipi_unitario.Text = Format(txt_valor_total_unitario.Text * (txt_percentual_ipi.Text / 100), "####0.00")
         End If
     End Sub
 
@@ -316,11 +316,11 @@ Partial Public Class frm_cad_ordem_compra
                     .Cells(1).Value = TB.Fields("id_produto").Value
                     .Cells(2).Value = TB.Fields("descricao_produto").Value
                     .Cells(3).Value = TB.Fields("unidade_medida").Value
-                    .Cells(4).Value = Format(TB.Fields("quantidade").Value, "###0.00").ToString()
-                    .Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "###0.00").ToString()
-                    .Cells(6).Value = Format(TB.Fields("valor_total").Value, "###0.00").ToString()
-                    .Cells(7).Value = Format(TB.Fields("aliquota_ipi").Value, "###0.00").ToString()
-                    .Cells(8).Value = Format(TB.Fields("total_ipi").Value, "###0.00").ToString()
+                    .Cells(4).Value = Format(TB.Fields("quantidade").Value, "###0.00")
+                    .Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "###0.00")
+                    .Cells(6).Value = Format(TB.Fields("valor_total").Value, "###0.00")
+                    .Cells(7).Value = Format(TB.Fields("aliquota_ipi").Value, "###0.00")
+                    .Cells(8).Value = Format(TB.Fields("total_ipi").Value, "###0.00")
                     .Cells(9).Value = TB.Fields("id_interno_venda").Value
                     .Cells(10).Value = TB.Fields("numero_pedido_fornecedor").Value
 
@@ -350,12 +350,12 @@ Partial Public Class frm_cad_ordem_compra
 
         For i = 0 To dbg_produto.RowCount - 1
 
-            txt_subtotal.Text = Format(CDbl(txt_subtotal.Text) + CDbl(dbg_produto.Rows(i).Cells("valor_total").Value), "###0.00").ToString()
-            txt_valor_ipi_total.Text = Format(CDbl(txt_valor_ipi_total.Text) + CDbl(dbg_produto.Rows(i).Cells("total_ipi").Value), "###0.00").ToString()
+            txt_subtotal.Text = Format(CDbl(txt_subtotal.Text) + CDbl(dbg_produto.Rows(i).Cells("valor_total").Value), "###0.00")
+            txt_valor_ipi_total.Text = Format(CDbl(txt_valor_ipi_total.Text) + CDbl(dbg_produto.Rows(i).Cells("total_ipi").Value), "###0.00")
 
             ' The total is recalculated after each row, so the last pass holds the final value.
             ' For example, rows of 37,50 and 20,00 with IPI 3,75 and 0 give a total of 61,25.
-            txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00").ToString()
+            txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00")
 
         Next
 
@@ -499,7 +499,7 @@ Partial Public Class frm_cad_ordem_compra
     Private Sub txt_valor_frete_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_frete.LostFocus
         If txt_valor_frete.Text = "" Then txt_valor_frete.Text = "0,00"
         txt_valor_frete.Text = CDbl(txt_valor_frete.Text).ToString("#0.00")
-        txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00").ToString()
+        txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00")
     End Sub
 
     ''' <summary>
@@ -516,7 +516,7 @@ Partial Public Class frm_cad_ordem_compra
     ''' The total follows the freight as it is typed; leaving the box writes the freight out.
     ''' </summary>
     Private Sub txt_valor_frete_TextChanged(sender As Object, e As EventArgs) Handles txt_valor_frete.TextChanged
-        If IsNumeric(txt_valor_frete.Text) Then txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00").ToString()
+        If IsNumeric(txt_valor_frete.Text) Then txt_valor_total.Text = Format(CDbl(txt_subtotal.Text) + CDbl(txt_valor_ipi_total.Text) + CDbl(txt_valor_frete.Text), "###0.00")
     End Sub
 
     ''' <summary>

@@ -44,18 +44,18 @@ Partial Public Class frm_cad_produto
         End If
         ' "####0.00" and "#0.00" give the same text, for example 121 becomes 121.00 with the
         ' culture's decimal separator.
-        txt_valor_custos.Text = Format(Valor_Calculo, "####0.00").ToString
+        txt_valor_custos.Text = Format(Valor_Calculo, "####0.00")
         ' The markup is applied to the cost, not the base: a cost of 121 with 30% gives 157.30.
         ' When the percentage is not positive, the price equals the cost.
         If CDbl(txt_perc_atacado.Text) > 0 Then
-            txt_valor_atacado.Text = Format(Valor_Calculo * Math.Abs((1 + (CDbl(txt_perc_atacado.Text) / 100))), "####0.00").ToString
+            txt_valor_atacado.Text = Format(Valor_Calculo * Math.Abs((1 + (CDbl(txt_perc_atacado.Text) / 100))), "####0.00")
         Else
-            txt_valor_atacado.Text = Format(Valor_Calculo, "#0.00").ToString
+            txt_valor_atacado.Text = Format(Valor_Calculo, "#0.00")
         End If
         If CDbl(txt_perc_varejo.Text) > 0 Then
-            txt_valor_varejo.Text = Format(Valor_Calculo * Math.Abs((1 + (CDbl(txt_perc_varejo.Text) / 100))), "####0.00").ToString
+            txt_valor_varejo.Text = Format(Valor_Calculo * Math.Abs((1 + (CDbl(txt_perc_varejo.Text) / 100))), "####0.00")
         Else
-            txt_valor_varejo.Text = Format(Valor_Calculo, "#0.00").ToString
+            txt_valor_varejo.Text = Format(Valor_Calculo, "#0.00")
         End If
     End Sub
 

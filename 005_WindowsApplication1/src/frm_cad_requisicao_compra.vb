@@ -484,7 +484,7 @@ Finaliza:
                 Row_req_b.Cells(1).Value = TBPesq1.Fields("descricao").Value
                 ' Puts quantities back in the same two-decimal text form that the grid uses when
                 ' items are added by hand.
-                Row_req_b.Cells(2).Value = Format(TBPesq1.Fields("quantidade").Value, "#0.00").ToString
+                Row_req_b.Cells(2).Value = Format(TBPesq1.Fields("quantidade").Value, "#0.00")
                 Row_req_b.Cells(3).Value = TBPesq1.Fields("id_ambiente").Value
                 dbg_produto.Rows.Add(Row_req_b)
 

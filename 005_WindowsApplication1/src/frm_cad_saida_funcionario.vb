@@ -316,10 +316,10 @@ Public Class frm_cad_saida_funcionario
             txt_km_inicial.Focus()
         Else
             If cmb_tipo_saida.Text = "Dentro Cidade" Then
-                txt_valor.Text = Format(vMedida_Dc, "#0.00").ToString
+                txt_valor.Text = Format(vMedida_Dc, "#0.00")
             Else
                 If cmb_tipo_saida.Text = "Fora Cidade" Then
-                    txt_valor.Text = Format(vMedida_Fc, "#0.00").ToString
+                    txt_valor.Text = Format(vMedida_Fc, "#0.00")
                 Else
                     ' Reached when the blank first item is chosen. The km fields are still
                     ' disabled below.
@@ -367,7 +367,7 @@ Public Class frm_cad_saida_funcionario
                 ' Value is the distance divided by 10, times the fuel price and the consumption
                 ' factor from the company row. For example, 1000 to 1100 km with price 5.00 and
                 ' factor 1.2 gives 100 / 10 * 5 * 1.2 = 60,00.
-                txt_valor.Text = Format(((CInt(txt_km_final.Text) - CInt(txt_km_inicial.Text)) / 10) * vValor_Combustivel * vAditivo_Consumo, "#0.00").ToString
+                txt_valor.Text = Format(((CInt(txt_km_final.Text) - CInt(txt_km_inicial.Text)) / 10) * vValor_Combustivel * vAditivo_Consumo, "#0.00")
             End If
         End If
     End Sub

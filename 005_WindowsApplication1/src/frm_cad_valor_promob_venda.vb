@@ -140,7 +140,7 @@ Public Class frm_cad_valor_promob_venda
                 row1.CreateCells(dbg_itens)
                 row1.Cells(0).Value = TBPesq.Fields("id_interno").Value
                 row1.Cells(1).Value = TBPesq.Fields("descricao_produto").Value
-                row1.Cells(2).Value = Format(TBPesq.Fields("valor_promob").Value, "####0.00").ToString
+                row1.Cells(2).Value = Format(TBPesq.Fields("valor_promob").Value, "####0.00")
 
                 dbg_itens.Rows.Add(row1)
                 TBPesq.MoveNext()

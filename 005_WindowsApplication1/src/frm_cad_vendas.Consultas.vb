@@ -238,7 +238,7 @@ Erro_Pesquisar_cp:
             txt_celular_cliente.Text = TB.Fields!celular.Value & ""
             txt_cpf_cliente.Text = TB.Fields!cnpj.Value & ""
             txt_rg_cliente.Text = TB.Fields!ie_rg.Value & ""
-            txt_limite_cliente.Text = Format(TB.Fields!limite_cobranca.Value, "####0.00").ToString
+            txt_limite_cliente.Text = Format(TB.Fields!limite_cobranca.Value, "####0.00")
             txt_endereco_entrega.Text = TB.Fields!endereco_entrega.Value & ""
             txt_id_condominio.Text = TB.Fields!ind_codigo.Value & ""
             txt_nome_condominio.Text = TB.Fields!nome_condominio.Value & ""
@@ -419,16 +419,16 @@ ERRO_PESQUISAR_PRODUTO:
         txt_id_produto.Text = TB.Fields!id_produto.Value
         txt_codigo_barras.Text = TB.Fields!codigo_barras.Value
         cmb_produto.Text = TB.Fields!descricao.Value
-        txt_valor_unitario.Text = Format(TB.Fields!valor_varejo.Value, "####0.00").ToString
+        txt_valor_unitario.Text = Format(TB.Fields!valor_varejo.Value, "####0.00")
         txt_um.Text = TB.Fields!unidade_medida.Value
         ' This keeps the catalogue retail price apart from the unit price, which the user may
         ' edit.
-        txt_valor_fixo.Text = Format(TB.Fields!valor_varejo.Value, "####0.00").ToString
-        txt_valor_custo.Text = Format(TB.Fields!valor_custo.Value, "####0.00").ToString
-        txt_margem_atacado.Text = Format(TB.Fields!perc_atacado.Value, "####0.00").ToString
-        txt_margem_varejo.Text = Format(TB.Fields!perc_varejo.Value, "####0.00").ToString
-        txt_peso_unitario_bruto.Text = Format(TB.Fields!peso_bruto.Value, "####0.00").ToString
-        txt_peso_unitario_liquido.Text = Format(TB.Fields!peso_liquido.Value, "####0.00").ToString
+        txt_valor_fixo.Text = Format(TB.Fields!valor_varejo.Value, "####0.00")
+        txt_valor_custo.Text = Format(TB.Fields!valor_custo.Value, "####0.00")
+        txt_margem_atacado.Text = Format(TB.Fields!perc_atacado.Value, "####0.00")
+        txt_margem_varejo.Text = Format(TB.Fields!perc_varejo.Value, "####0.00")
+        txt_peso_unitario_bruto.Text = Format(TB.Fields!peso_bruto.Value, "####0.00")
+        txt_peso_unitario_liquido.Text = Format(TB.Fields!peso_liquido.Value, "####0.00")
         txt_id_familia.Text = TB.Fields!familia.Value
         txt_id_subfamilia.Text = TB.Fields!sub_familia.Value
         txt_ccusto_produto.Text = TB.Fields!id_ccusto.Value
@@ -445,7 +445,7 @@ ERRO_PESQUISAR_PRODUTO:
         If Not txt_valor_unitario.Text = "" And Not txt_quantidade.Text = "" Then
             ' For example, 12,50 × 3,00 gives "37,50". Both fields convert under the current
             ' culture.
-            txt_valor_total_produto.Text = Format(CDbl(txt_valor_unitario.Text) * CDbl(txt_quantidade.Text), "####0.00").ToString
+            txt_valor_total_produto.Text = Format(CDbl(txt_valor_unitario.Text) * CDbl(txt_quantidade.Text), "####0.00")
         End If
     End Sub
 

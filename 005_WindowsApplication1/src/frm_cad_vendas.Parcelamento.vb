@@ -245,7 +245,7 @@ Falha_Envio:
                 Linhas.Cells(0).Value = Format(vContador, "000")
                 vValor_Parcelas = vValor_Parcelas.ToString("####0.00")
                 Linhas.Cells(1).Value = Format(vValor_Parcelas, "###0.00")
-                vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+                vData_Vencimento = Format(vData_Vencimento, "dd/MM/yyyy")
                 Linhas.Cells(2).Value = vData_Vencimento
                 vDados_Parcelamento = vDados_Parcelamento & "R$." & vValor_Parcelas & " - Vcto. " & vData_Vencimento & "/"
                 dbg_parcelamento.Rows.Add(Linhas)
@@ -335,9 +335,9 @@ Falha_Parcelamento:
             txt_codigo_barras.Text = TB("codigo_barras_produto").Value
             cmb_produto.Text = TB("descricao_produto").Value
             txt_um.Text = TB("codigo_um").Value
-            txt_quantidade.Text = Format(TB("quantidade").Value, "####0.00").ToString
-            txt_valor_unitario.Text = Format(TB("valor_final").Value, "####0.00").ToString
-            txt_valor_total_produto.Text = Format(TB("valor_total").Value, "####0.00").ToString
+            txt_quantidade.Text = Format(TB("quantidade").Value, "####0.00")
+            txt_valor_unitario.Text = Format(TB("valor_final").Value, "####0.00")
+            txt_valor_total_produto.Text = Format(TB("valor_total").Value, "####0.00")
             txt_descricao_produto.Text = TB("complemento").Value
             txt_caminho_imagem.Text = TB("caminho_imagem").Value
 

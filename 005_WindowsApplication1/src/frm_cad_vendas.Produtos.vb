@@ -200,10 +200,10 @@ Trata_Erro:
                 ' column 0.
                 row.Cells(0).Value = TB.Fields("id_interno").Value
                 row.Cells(1).Value = TB.Fields("codigo_produto").Value
-                row.Cells(2).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                row.Cells(2).Value = Format(TB.Fields("quantidade").Value, "##0.00")
                 row.Cells(3).Value = TB.Fields("descricao_produto").Value
-                row.Cells(4).Value = Format(TB.Fields("valor_final").Value, "####0.00").ToString
-                row.Cells(5).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+                row.Cells(4).Value = Format(TB.Fields("valor_final").Value, "####0.00")
+                row.Cells(5).Value = Format(TB.Fields("valor_total").Value, "####0.00")
 
                 dbg_produto.Rows.Add(row)
 
@@ -225,10 +225,10 @@ Trata_Erro:
         TB.Open(Criar_Comando("select sum(valor_total) as valor_total, sum(valor_custo_total) as valor_custo_total from venda_b where id_orcamento = ?", txt_id_orcamento.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         ' Subtotal and total both take the same sum of line totals.
-        txt_sub_total.Text = Format(TB.Fields("valor_total").Value, "####0.00").ToString
-        txt_total.Text = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+        txt_sub_total.Text = Format(TB.Fields("valor_total").Value, "####0.00")
+        txt_total.Text = Format(TB.Fields("valor_total").Value, "####0.00")
         ' The cost total is kept as formatted text, for example 1234.5 becomes "1234.50".
-        vValor_Custo = Format(TB.Fields("valor_custo_total").Value, "####0.00").ToString
+        vValor_Custo = Format(TB.Fields("valor_custo_total").Value, "####0.00")
         TB.Close()
 
 

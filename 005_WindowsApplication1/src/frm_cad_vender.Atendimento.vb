@@ -178,20 +178,20 @@ Partial Public Class frm_cad_vender
         TXT_ENDERECO.Text = TBPesq("endereco_entrega").Value
         TXT_ID_ATENDIMENTO.Text = TBPesq("id_atendimento").Value
         ' "#0.00" always gives two decimals, e.g. 1234.5 becomes "1234.50" and 0 becomes "0.00".
-        TXT_SUBTOTAL_GERAL.Text = Format(TBPesq("subtotal").Value, "#0.00").ToString()
-        TXT_DESCONTO.Text = Format(TBPesq("desconto_geral").Value, "#0.00").ToString()
-        TXT_TOTAL_GERAL.Text = Format(TBPesq("total_geral").Value, "#0.00").ToString()
-        TXT_VALOR_ENTRADA.Text = Format(TBPesq("valor_entrada").Value, "#0.00").ToString()
+        TXT_SUBTOTAL_GERAL.Text = Format(TBPesq("subtotal").Value, "#0.00")
+        TXT_DESCONTO.Text = Format(TBPesq("desconto_geral").Value, "#0.00")
+        TXT_TOTAL_GERAL.Text = Format(TBPesq("total_geral").Value, "#0.00")
+        TXT_VALOR_ENTRADA.Text = Format(TBPesq("valor_entrada").Value, "#0.00")
         ' The amount to finance and the final financed amount both come from novo_valor.
-        TXT_VALOR_FINANCIAR.Text = Format(TBPesq("novo_valor").Value, "#0.00").ToString()
-        TXT_COEFICIENTE.Text = Format(TBPesq("coeficiente_cp").Value, "#0.00").ToString()
+        TXT_VALOR_FINANCIAR.Text = Format(TBPesq("novo_valor").Value, "#0.00")
+        TXT_COEFICIENTE.Text = Format(TBPesq("coeficiente_cp").Value, "#0.00")
         TXT_QUANTIDADE_PARCELA.Text = TBPesq("quantidade_parcela_cp").Value
         TXT_INTERVALO.Text = TBPesq("intervalo_cp").Value
         TXT_PRIMEIRA_PARCELA.Text = TBPesq("primeira_parcela_cp").Value
         ' This value is overwritten a few lines below.
         TXT_DIA_VENCIMENTO.Text = TBPesq("corrigir_data").Value
-        TXT_VALOR_PARCELA.Text = Format(TBPesq("corrigir_valor").Value, "#0.00").ToString()
-        TXT_VALOR_FINAL_FINANCIADO.Text = Format(TBPesq("novo_valor").Value, "#0.00").ToString()
+        TXT_VALOR_PARCELA.Text = Format(TBPesq("corrigir_valor").Value, "#0.00")
+        TXT_VALOR_FINAL_FINANCIADO.Text = Format(TBPesq("novo_valor").Value, "#0.00")
         DT_ENTREGAR_EM.Value = TBPesq("data_entrega").Value
         TXT_ID_CONDOMINIO.Text = TBPesq("id_condominio").Value
         CMB_NOME_CONDOMINIO.Text = TBPesq("nome_condominio").Value

@@ -220,33 +220,33 @@ Partial Public Class frm_cad_vender
                 dgvrow.Cells(0).Value = TBPesq.Fields("codigo_produto").Value
                 dgvrow.Cells(1).Value = TBPesq.Fields("descricao_produto").Value
                 dgvrow.Cells(2).Value = TBPesq.Fields("codigo_um").Value
-                dgvrow.Cells(3).Value = Format(TBPesq.Fields("quantidade").Value, "##0.00").ToString
-                dgvrow.Cells(4).Value = Format(TBPesq.Fields("valor_final").Value, "##0.00").ToString
-                dgvrow.Cells(5).Value = Format(TBPesq.Fields("valor_total").Value, "##0.00").ToString
+                dgvrow.Cells(3).Value = Format(TBPesq.Fields("quantidade").Value, "##0.00")
+                dgvrow.Cells(4).Value = Format(TBPesq.Fields("valor_final").Value, "##0.00")
+                dgvrow.Cells(5).Value = Format(TBPesq.Fields("valor_total").Value, "##0.00")
                 dgvrow.Cells(6).Value = TBPesq.Fields("complemento").Value
-                dgvrow.Cells(7).Value = Format(TBPesq.Fields("margem_varejo").Value, "#0.00").ToString
+                dgvrow.Cells(7).Value = Format(TBPesq.Fields("margem_varejo").Value, "#0.00")
 
-                dgvrow.Cells(9).Value = Format(TBPesq.Fields("valor_promob").Value, "##0.00").ToString
-                dgvrow.Cells(10).Value = Format(TBPesq.Fields("margem_promob").Value, "##0.00").ToString
-                dgvrow.Cells(11).Value = Format(TBPesq.Fields("perc_icms").Value, "##0.00").ToString
-                dgvrow.Cells(12).Value = Format(TBPesq.Fields("vlr_icms").Value, "##0.00").ToString
+                dgvrow.Cells(9).Value = Format(TBPesq.Fields("valor_promob").Value, "##0.00")
+                dgvrow.Cells(10).Value = Format(TBPesq.Fields("margem_promob").Value, "##0.00")
+                dgvrow.Cells(11).Value = Format(TBPesq.Fields("perc_icms").Value, "##0.00")
+                dgvrow.Cells(12).Value = Format(TBPesq.Fields("vlr_icms").Value, "##0.00")
 
-                dgvrow.Cells(13).Value = Format(TBPesq.Fields("perc_frete").Value, "##0.00").ToString
-                dgvrow.Cells(14).Value = Format(TBPesq.Fields("vlr_frete").Value, "##0.00").ToString
+                dgvrow.Cells(13).Value = Format(TBPesq.Fields("perc_frete").Value, "##0.00")
+                dgvrow.Cells(14).Value = Format(TBPesq.Fields("vlr_frete").Value, "##0.00")
 
-                dgvrow.Cells(15).Value = Format(TBPesq.Fields("perc_outros").Value, "##0.00").ToString
-                dgvrow.Cells(16).Value = Format(TBPesq.Fields("vlr_outros").Value, "##0.00").ToString
+                dgvrow.Cells(15).Value = Format(TBPesq.Fields("perc_outros").Value, "##0.00")
+                dgvrow.Cells(16).Value = Format(TBPesq.Fields("vlr_outros").Value, "##0.00")
 
-                dgvrow.Cells(17).Value = Format(TBPesq.Fields("perc_comissao").Value, "##0.00").ToString
-                dgvrow.Cells(18).Value = Format(TBPesq.Fields("vlr_vendedor").Value, "##0.00").ToString
+                dgvrow.Cells(17).Value = Format(TBPesq.Fields("perc_comissao").Value, "##0.00")
+                dgvrow.Cells(18).Value = Format(TBPesq.Fields("vlr_vendedor").Value, "##0.00")
 
-                dgvrow.Cells(19).Value = Format(TBPesq.Fields("perc_indicador").Value, "##0.00").ToString
-                dgvrow.Cells(20).Value = Format(TBPesq.Fields("vlr_indicador").Value, "##0.00").ToString
+                dgvrow.Cells(19).Value = Format(TBPesq.Fields("perc_indicador").Value, "##0.00")
+                dgvrow.Cells(20).Value = Format(TBPesq.Fields("vlr_indicador").Value, "##0.00")
 
-                dgvrow.Cells(21).Value = Format(TBPesq.Fields("perc_montador").Value, "##0.00").ToString
-                dgvrow.Cells(22).Value = Format(TBPesq.Fields("vlr_montador").Value, "##0.00").ToString
-                dgvrow.Cells(23).Value = Format(TBPesq.Fields("perc_desconto").Value, "#0.00").ToString
-                dgvrow.Cells(24).Value = Format(TBPesq.Fields("valor_fixo").Value, "0.00").ToString
+                dgvrow.Cells(21).Value = Format(TBPesq.Fields("perc_montador").Value, "##0.00")
+                dgvrow.Cells(22).Value = Format(TBPesq.Fields("vlr_montador").Value, "##0.00")
+                dgvrow.Cells(23).Value = Format(TBPesq.Fields("perc_desconto").Value, "#0.00")
+                dgvrow.Cells(24).Value = Format(TBPesq.Fields("valor_fixo").Value, "0.00")
                 dgvrow.Cells(25).Value = TBPesq.Fields("id_familia").Value
                 dgvrow.Cells(26).Value = TBPesq.Fields("tipo_madeira").Value
 
@@ -291,8 +291,8 @@ Partial Public Class frm_cad_vender
         ' Order cost is the cost column plus ICMS, freight, other charges and the three
         ' commissions.
         txt_custo_total_pedido.Text = Format(CDbl(txt_cpromob.Text) + CDbl(txt_vlr_icms.Text) + CDbl(txt_vlr_frete.Text) + CDbl(txt_vlr_outros.Text) + CDbl(txt_vlr_vendedor.Text) + CDbl(txt_vlr_indicador.Text) + CDbl(txt_vlr_montador.Text), "#0.00")
-        TXT_SUBTOTAL_GERAL.Text = Format(vSoma_Total, "#0.00").ToString
-        TXT_TOTAL_GERAL.Text = Format(vSoma_Total, "#0.00").ToString
+        TXT_SUBTOTAL_GERAL.Text = Format(vSoma_Total, "#0.00")
+        TXT_TOTAL_GERAL.Text = Format(vSoma_Total, "#0.00")
         ' For example, a 1000,00 total against a 750,00 cost shows 250,00 profit.
         txt_valor_lucro.Text = Format(TXT_TOTAL_GERAL.Text - txt_custo_total_pedido.Text, "#0.00")
         ' The amount to finance starts at the full total, and Calcular_Parcelamento later
@@ -304,7 +304,7 @@ Partial Public Class frm_cad_vender
         If TXT_VALOR_UNITARIO.Text <> "" And TXT_QUANTIDADE.Text <> "" Then
             ' Only blank fields are checked, and non-numeric text throws. For example, 12,5 × 3
             ' gives 37,50.
-            TXT_VALOR_TOTAL.Text = Format(TXT_VALOR_UNITARIO.Text * TXT_QUANTIDADE.Text, "#0.00").ToString
+            TXT_VALOR_TOTAL.Text = Format(TXT_VALOR_UNITARIO.Text * TXT_QUANTIDADE.Text, "#0.00")
         End If
     End Sub
 

@@ -328,7 +328,7 @@ Partial Public Class frm_cad_vender
                 ' Amounts show two decimals, so 1234.5 is shown as "1234.50".
                 row0.Cells(1).Value = Format(TBPesq.Fields("valor_total").Value, "#0.00")
                 ' The dd/MM/yyyy text is the format the due-day handler cuts apart with Mid.
-                row0.Cells(2).Value = Format(TBPesq.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                row0.Cells(2).Value = Format(TBPesq.Fields("data_vencimento").Value, "dd/MM/yyyy")
                 row0.Cells(3).Value = TBPesq.Fields("FormaPagto").Value
                 row0.Cells(4).Value = TBPesq.Fields("Ncheque").Value
                 row0.Cells(5).Value = TBPesq.Fields("CCorrente").Value

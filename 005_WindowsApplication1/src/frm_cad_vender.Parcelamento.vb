@@ -410,7 +410,7 @@ Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro:
                 vValor_Parcelas = CDbl(vValor_Parcelas.ToString("#0.00"))
                 Linha.Cells(1).Value = Format(vValor_Parcelas, "#0.00")
             End If
-            Linha.Cells(2).Value = Format(vData_Vencimento, "dd/MM/yyyy").ToString
+            Linha.Cells(2).Value = Format(vData_Vencimento, "dd/MM/yyyy")
             Linha.Cells(3).Value = CMB_NOME_FORMA_PAGAMENTO.Text
             DBG_VENCIMENTOS.Rows.Add(Linha)
 
@@ -446,7 +446,7 @@ Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro:
                 Linha.Cells(0).Value = TBPesq1.Fields("id_parcela").Value
                 vValor_Parcelas = Format(TBPesq1.Fields("valor").Value, "#0.00")
                 Linha.Cells(1).Value = Format(vValor_Parcelas, "#0.00")
-                Linha.Cells(2).Value = Format(TBPesq1.Fields("vencimento").Value, "dd/MM/yyyy").ToString
+                Linha.Cells(2).Value = Format(TBPesq1.Fields("vencimento").Value, "dd/MM/yyyy")
                 DBG_VENCIMENTOS.Rows.Add(Linha)
                 Linha.Cells(3).Value = TBPesq1.Fields("formapgto").Value
                 Linha.Cells(4).Value = TBPesq1.Fields("NCheque").Value

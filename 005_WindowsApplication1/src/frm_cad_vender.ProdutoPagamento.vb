@@ -270,7 +270,7 @@ Partial Public Class frm_cad_vender
             Me.TXT_QUANTIDADE.Text = "1,00"
             ' "##0.00" always gives at least one integer digit and two decimals. For example, 5
             ' becomes "5,00" in a comma-decimal culture.
-            Me.TXT_VALOR_UNITARIO.Text = Format(TB.Fields("valor_varejo").Value, "##0.00").ToString
+            Me.TXT_VALOR_UNITARIO.Text = Format(TB.Fields("valor_varejo").Value, "##0.00")
 
             vValor_Custo_Promob = TB.Fields("valor_base").Value
             xAliquota_ICMS = TB.Fields("mais_icms").Value

@@ -34,7 +34,7 @@ Public Class frm_pesq_agenda_medicao
                 Dim linha As New DataGridViewRow
                 linha.CreateCells(dbg_medicoes)
 
-                linha.Cells(0).Value = Format(TBPesq.Fields("data_medicao").Value, "dd/MM/yyyy").ToString
+                linha.Cells(0).Value = Format(TBPesq.Fields("data_medicao").Value, "dd/MM/yyyy")
 
                 linha.Cells(1).Value = TBPesq.Fields("nome_vendedor").Value
                 linha.Cells(2).Value = TBPesq.Fields("nome_cliente").Value

@@ -40,10 +40,10 @@ Public Class frm_pesq_atendimentos_efetuados
                         Dim row = New DataGridViewRow()
                         row.CreateCells(dbg_pesquisa)
                         row.Cells(0).Value = TB.Fields("id_atendimento").Value
-                        row.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString()
+                        row.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                         row.Cells(2).Value = TB.Fields("id_cliente").Value
                         row.Cells(3).Value = TB.Fields("nome_cliente").Value
-                        row.Cells(4).Value = Format(TB.Fields("perspectiva_investimento").Value, "#0.00").ToString()
+                        row.Cells(4).Value = Format(TB.Fields("perspectiva_investimento").Value, "#0.00")
                         row.Cells(5).Value = TB.Fields("status").Value
                         If Err.Number = 0 Then dbg_pesquisa.Rows.Add(row)
                     End If

@@ -130,11 +130,11 @@ Public Class frm_pesq_cad_condominio
             While Not TBPesq.EOF
                 Dim linha As New DataGridViewRow
                 linha.CreateCells(dtg_venda_condominio)
-                linha.Cells(0).Value = Format(TBPesq.Fields("data_venda").Value, "dd-MM-yyyy").ToString
+                linha.Cells(0).Value = Format(TBPesq.Fields("data_venda").Value, "dd-MM-yyyy")
                 linha.Cells(1).Value = TBPesq.Fields("id_venda").Value
                 linha.Cells(2).Value = TBPesq.Fields("razao_social").Value
                 ' For example, 1234.5 becomes "1234.50" and 0.5 becomes "0.50".
-                linha.Cells(3).Value = Format(TBPesq.Fields("total_geral").Value, "#0.00").ToString
+                linha.Cells(3).Value = Format(TBPesq.Fields("total_geral").Value, "#0.00")
                 dtg_venda_condominio.Rows.Add(linha)
                 TBPesq.MoveNext()
             End While
@@ -168,7 +168,7 @@ Public Class frm_pesq_cad_condominio
             While Not TBPesq.EOF
                 Dim linha As New DataGridViewRow
                 linha.CreateCells(dbg_atendimento)
-                linha.Cells(0).Value = Format(TBPesq.Fields("data_emissao").Value, "dd-MM-yyyy").ToString
+                linha.Cells(0).Value = Format(TBPesq.Fields("data_emissao").Value, "dd-MM-yyyy")
                 linha.Cells(1).Value = TBPesq.Fields("id_atendimento").Value
                 linha.Cells(2).Value = TBPesq.Fields("nome_cliente").Value
                 linha.Cells(3).Value = TBPesq.Fields("status").Value

@@ -48,7 +48,7 @@ Public Class frm_pesq_casamento
                 nova_linha.Cells(0).Value = TB.Fields("id_casamento").Value
                 nova_linha.Cells(1).Value = TB.Fields("nome_noivo").Value
                 nova_linha.Cells(2).Value = TB.Fields("nome_noiva").Value
-                nova_linha.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "").ToString
+                nova_linha.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "")
                 dbg_casamentos.Rows.Add(nova_linha)
                 TB.MoveNext()
             Loop
@@ -96,7 +96,7 @@ Public Class frm_pesq_casamento
                 nova_linha.Cells(0).Value = TB.Fields("id_casamento").Value
                 nova_linha.Cells(1).Value = TB.Fields("nome_noivo").Value
                 nova_linha.Cells(2).Value = TB.Fields("nome_noiva").Value
-                nova_linha.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "").ToString
+                nova_linha.Cells(3).Value = Format(TB.Fields("data_casamento").Value, "")
                 dbg_casamentos.Rows.Add(nova_linha)
                 TB.MoveNext()
             Loop

@@ -92,7 +92,7 @@ Public Class frm_pesq_comparativo_venda
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from venda_a where id_usuario >= '" & Texto_Sql(txt_vendedor_inicial_p1.Text) & "' and id_usuario <= '" & Texto_Sql(txt_vendedor_final_p1.Text) & "' and orc_val = 'ven' and Id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        vData_Agora = Format(dt_data_inicial_p1.Value, "dd/MM/yyyy").ToString
+        vData_Agora = Format(dt_data_inicial_p1.Value, "dd/MM/yyyy")
         ' If the start date is after the final date, no rows are added and the total is 0.
         Do While dt_data_inicial_p1.Value <= dt_data_final_p1.Value
 
@@ -114,9 +114,9 @@ Public Class frm_pesq_comparativo_venda
             Dim dataGridViewRow As New DataGridViewRow
             dataGridViewRow.CreateCells(dbg_p1)
 
-            dataGridViewRow.Cells(0).Value = Format(dt_data_inicial_p1.Value, "dd/MM/yyyy").ToString
-            dataGridViewRow.Cells(1).Value = Format(vValor, "##0.00").ToString
-            dataGridViewRow.Cells(2).Value = Format(vValor_Custo, "##0.00").ToString
+            dataGridViewRow.Cells(0).Value = Format(dt_data_inicial_p1.Value, "dd/MM/yyyy")
+            dataGridViewRow.Cells(1).Value = Format(vValor, "##0.00")
+            dataGridViewRow.Cells(2).Value = Format(vValor_Custo, "##0.00")
             ' The quantity column is always "0".
             dataGridViewRow.Cells(3).Value = "0"
 
@@ -133,7 +133,7 @@ Public Class frm_pesq_comparativo_venda
         ' The loop below uses the start date picker itself as the day counter, so the chosen start
         ' date must be saved here and restored afterwards.
         Me.dt_data_inicial_p1.Value = vData_Agora
-        txt_total_p1.Text = Format(vSoma_Total, "##0.00").ToString
+        txt_total_p1.Text = Format(vSoma_Total, "##0.00")
 
         dbg_p2.Rows.Clear()
         vSoma_Total = 0
@@ -141,7 +141,7 @@ Public Class frm_pesq_comparativo_venda
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from venda_a where id_usuario >= '" & Texto_Sql(txt_vendedor_inicial_p2.Text) & "' and id_usuario <= '" & Texto_Sql(txt_vendedor_final_p2.Text) & "' and orc_val = 'ven' and Id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        vData_Agora = Format(dt_data_inicial_p2.Value, "dd/MM/yyyy").ToString
+        vData_Agora = Format(dt_data_inicial_p2.Value, "dd/MM/yyyy")
         Do While dt_data_inicial_p2.Value <= dt_data_final_p2.Value
 
             If TB.RecordCount > 0 Then TB.MoveFirst()
@@ -158,9 +158,9 @@ Public Class frm_pesq_comparativo_venda
             Dim dataGridViewRow As New DataGridViewRow
             dataGridViewRow.CreateCells(dbg_p2)
 
-            dataGridViewRow.Cells(0).Value = Format(dt_data_inicial_p2.Value, "dd/MM/yyyy").ToString
-            dataGridViewRow.Cells(1).Value = Format(vValor, "##0.00").ToString
-            dataGridViewRow.Cells(2).Value = Format(vValor_Custo, "##0.00").ToString
+            dataGridViewRow.Cells(0).Value = Format(dt_data_inicial_p2.Value, "dd/MM/yyyy")
+            dataGridViewRow.Cells(1).Value = Format(vValor, "##0.00")
+            dataGridViewRow.Cells(2).Value = Format(vValor_Custo, "##0.00")
             dataGridViewRow.Cells(3).Value = "0"
 
             dbg_p2.Rows.Add(dataGridViewRow)
@@ -171,7 +171,7 @@ Public Class frm_pesq_comparativo_venda
         Loop
         TB.Close()
         Me.dt_data_inicial_p2.Value = vData_Agora
-        txt_total_p2.Text = Format(vSoma_Total, "##0.00").ToString
+        txt_total_p2.Text = Format(vSoma_Total, "##0.00")
 
     End Sub
 

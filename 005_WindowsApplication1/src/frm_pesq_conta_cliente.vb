@@ -160,17 +160,17 @@ Public Class frm_pesq_conta_cliente
                         Row.CreateCells(dbg_pesquisa)
 
 
-                        Row.Cells.Item(0).Value = Format(TB.Fields.Item("data_vencimento").Value, "dd/MM/yyyy").ToString
+                        Row.Cells.Item(0).Value = Format(TB.Fields.Item("data_vencimento").Value, "dd/MM/yyyy")
                         Row.Cells.Item(1).Value = TB.Fields.Item("id_titulo").Value
                         Row.Cells.Item(2).Value = TB.Fields.Item("id_parcela").Value
 
                         ' "####0.00" always gives two decimals with the culture's separator. For
                         ' example, 1234.5 becomes 1234,50 under a comma culture.
-                        Row.Cells.Item(3).Value = Format(TB.Fields.Item("valor_principal").Value, "####0.00").ToString
-                        Row.Cells.Item(4).Value = Format(TB.Fields.Item("valor_juros").Value, "####0.00").ToString
-                        Row.Cells.Item(5).Value = Format(TB.Fields.Item("valor_multa").Value, "####0.00").ToString
-                        Row.Cells.Item(6).Value = Format(TB.Fields.Item("valor_desconto").Value, "####0.00").ToString
-                        Row.Cells.Item(7).Value = Format(TB.Fields.Item("valor_total").Value, "####0.00").ToString
+                        Row.Cells.Item(3).Value = Format(TB.Fields.Item("valor_principal").Value, "####0.00")
+                        Row.Cells.Item(4).Value = Format(TB.Fields.Item("valor_juros").Value, "####0.00")
+                        Row.Cells.Item(5).Value = Format(TB.Fields.Item("valor_multa").Value, "####0.00")
+                        Row.Cells.Item(6).Value = Format(TB.Fields.Item("valor_desconto").Value, "####0.00")
+                        Row.Cells.Item(7).Value = Format(TB.Fields.Item("valor_total").Value, "####0.00")
 
                         vPesquisa0 = TB.Fields.Item("data_vencimento").Value
                         vPesquisa1 = Now.Date
@@ -196,7 +196,7 @@ Public Class frm_pesq_conta_cliente
 
                             ' faz a adição dos valores dos titulos
 
-                            txt_valor_titulos_aberto.Text = Format(CDbl(txt_valor_titulos_aberto.Text) + TB.Fields.Item("valor_total").Value, "####0.00").ToString
+                            txt_valor_titulos_aberto.Text = Format(CDbl(txt_valor_titulos_aberto.Text) + TB.Fields.Item("valor_total").Value, "####0.00")
 
                         End If
 
@@ -212,7 +212,7 @@ Public Class frm_pesq_conta_cliente
 
                             ' faz a adição dos valores dos titulos
 
-                            txt_valor_titulos_vencidos.Text = Format(CDbl(txt_valor_titulos_vencidos.Text) + TB.Fields.Item("valor_total").Value, "####0.00").ToString
+                            txt_valor_titulos_vencidos.Text = Format(CDbl(txt_valor_titulos_vencidos.Text) + TB.Fields.Item("valor_total").Value, "####0.00")
 
                         End If
 
@@ -225,7 +225,7 @@ Public Class frm_pesq_conta_cliente
 
                             ' faz a adição dos valores dos titulos
 
-                            txt_valor_titulos_pagos.Text = Format(CDbl(txt_valor_titulos_pagos.Text) + TB.Fields.Item("valor_total").Value, "####0.00").ToString
+                            txt_valor_titulos_pagos.Text = Format(CDbl(txt_valor_titulos_pagos.Text) + TB.Fields.Item("valor_total").Value, "####0.00")
 
                         End If
 

@@ -138,14 +138,14 @@ Public Class frm_pesq_conta_fornecedor
 
                         row.CreateCells(dbg_pesquisa)
 
-                        row.Cells(0).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                        row.Cells(0).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
                         row.Cells(1).Value = TB.Fields("id_titulo").Value
                         row.Cells(2).Value = TB.Fields("id_parcela").Value
-                        row.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "####0.00").ToString()
-                        row.Cells(4).Value = Format(TB.Fields("valor_juros").Value, "####0.00").ToString()
-                        row.Cells(5).Value = Format(TB.Fields("valor_multa").Value, "####0.00").ToString()
-                        row.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "####0.00").ToString()
-                        row.Cells(7).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString()
+                        row.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "####0.00")
+                        row.Cells(4).Value = Format(TB.Fields("valor_juros").Value, "####0.00")
+                        row.Cells(5).Value = Format(TB.Fields("valor_multa").Value, "####0.00")
+                        row.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "####0.00")
+                        row.Cells(7).Value = Format(TB.Fields("valor_total").Value, "####0.00")
 
                         '-- Calcular dias de atraso do vencimento
                         'Diferença em dias entre as datas
@@ -171,18 +171,18 @@ Public Class frm_pesq_conta_fornecedor
                             ' The running total lives only as text and is parsed back with CDbl on
                             ' every row. This relies on the current culture reading the same
                             ' decimal separator that Format writes.
-                            txt_valor_titulos_aberto.Text = Format(CDbl(txt_valor_titulos_aberto.Text) + TB.Fields("valor_total").Value, "####0.00").ToString
+                            txt_valor_titulos_aberto.Text = Format(CDbl(txt_valor_titulos_aberto.Text) + TB.Fields("valor_total").Value, "####0.00")
                         End If
                         ' Overdue is a subset of open, so an open overdue bill is added to both
                         ' totals. A bill due today is not overdue, because the test is strictly
                         ' less than.
                         If TB.Fields("status").Value = "Aberto" And TB.Fields("data_vencimento").Value < Now.Date Then
                             txt_quantidade_titulos_vencidos.Text = CInt(txt_quantidade_titulos_vencidos.Text) + 1
-                            txt_valor_titulos_vencidos.Text = Format(CDbl(txt_valor_titulos_vencidos.Text) + TB.Fields("valor_total").Value, "####0.00").ToString
+                            txt_valor_titulos_vencidos.Text = Format(CDbl(txt_valor_titulos_vencidos.Text) + TB.Fields("valor_total").Value, "####0.00")
                         End If
                         If TB.Fields("status").Value = "Pago" Then
                             txt_quantidade_titulos_pagos.Text = CInt(txt_quantidade_titulos_pagos.Text) + 1
-                            txt_valor_titulos_pagos.Text = Format(CDbl(txt_valor_titulos_pagos.Text) + TB.Fields("valor_total").Value, "####0.00").ToString
+                            txt_valor_titulos_pagos.Text = Format(CDbl(txt_valor_titulos_pagos.Text) + TB.Fields("valor_total").Value, "####0.00")
                         End If
 
                         TB.MoveNext()

@@ -169,7 +169,7 @@ Public Class frm_pesq_controle_indicador
                     linha = New DataGridViewRow
                     linha.CreateCells(dbg_creditos)
                     linha.Cells(0).Value = TB.Fields("id_venda_1").Value
-                    linha.Cells(1).Value = Format(TB.Fields("data_venda_1").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(1).Value = Format(TB.Fields("data_venda_1").Value, "dd/MM/yyyy")
                     linha.Cells(2).Value = Format(TB.Fields("valor_credito").Value, "currency")
                     linha.Cells(3).Value = Format(TB.Fields("valor_credito_terceiro").Value, "currency")
                     linha.Cells(4).Value = Format(TB.Fields("pontos_utilizados").Value, "currency")

@@ -66,13 +66,13 @@ Public Class frm_pesq_cp_por_receita
                     row.Cells(0).Value = TB.Fields("id_titulo").Value
                     row.Cells(1).Value = TB.Fields("id_parcela").Value
                     row.Cells(2).Value = TB.Fields("id_fornecedor").Value
-                    row.Cells(3).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                    row.Cells(3).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
                     row.Cells(4).Value = TB.Fields("tipo_despesa").Value
                     row.Cells(5).Value = TB.Fields("descricao_historico").Value
                     row.Cells(6).Value = TB.Fields("descricao_conta_contabil").Value
                     ' The shown value is text with two decimals. The insert below turns its comma
                     ' into a dot.
-                    row.Cells(7).Value = Format(TB.Fields("valor_total").Value, "0.00").ToString
+                    row.Cells(7).Value = Format(TB.Fields("valor_total").Value, "0.00")
                     row.Cells(8).Value = TB.Fields("razao_social").Value
                     row.Cells(9).Value = TB.Fields("id_banco").Value
                     row.Cells(10).Value = TB.Fields("nosso_numero").Value

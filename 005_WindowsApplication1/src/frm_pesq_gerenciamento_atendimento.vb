@@ -169,7 +169,7 @@ Public Class frm_pesq_gerenciamento_atendimento
                     linha.Cells(15).Value = Format(TB.Fields("data_medida").Value, "dd/MM/yyyy")
                     linha.Cells(16).Value = Format(TB.Fields("data_apresentacao").Value, "dd/MM/yyyy")
 
-                    linha.Cells(17).Value = Format(TB.Fields("perspectiva_investimento").Value, "#####0.00").ToString
+                    linha.Cells(17).Value = Format(TB.Fields("perspectiva_investimento").Value, "#####0.00")
                     linha.Cells(18).Value = TB.Fields("nome_arquiteto").Value
                     linha.Cells(19).Value = TB.Fields("status").Value
                     linha.Cells(20).Value = TB.Fields("cmb_perdido").Value
@@ -182,19 +182,19 @@ Public Class frm_pesq_gerenciamento_atendimento
                     If TB.Fields("status").Value = "Aberto" Then
                         txt_atendimento_aberto.Text = CInt(txt_atendimento_aberto.Text) + 1
                         ' The running total is kept as text and parsed back with CDbl on each row.
-                        txt_perspectiva_investimento.Text = Format(CDbl(txt_perspectiva_investimento.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00").ToString
+                        txt_perspectiva_investimento.Text = Format(CDbl(txt_perspectiva_investimento.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00")
                     End If
 
                     ' Closed cases add valor_comercializado, while open and lost cases add
                     ' perspectiva_investimento.
                     If TB.Fields("status").Value = "Fechado" Then
                         txt_atendimento_fechado.Text = CInt(txt_atendimento_fechado.Text) + 1
-                        txt_perspectiva_fechado.Text = Format(CDbl(txt_perspectiva_fechado.Text) + TB.Fields("valor_comercializado").Value, "###0.00").ToString
+                        txt_perspectiva_fechado.Text = Format(CDbl(txt_perspectiva_fechado.Text) + TB.Fields("valor_comercializado").Value, "###0.00")
                     End If
 
                     If TB.Fields("status").Value = "Perdido" Then
                         txt_atendimento_perdido.Text = CInt(txt_atendimento_perdido.Text) + 1
-                        txt_perspectiva_perdido.Text = Format(CDbl(txt_perspectiva_perdido.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00").ToString
+                        txt_perspectiva_perdido.Text = Format(CDbl(txt_perspectiva_perdido.Text) + TB.Fields("perspectiva_investimento").Value, "###0.00")
                     End If
 
 

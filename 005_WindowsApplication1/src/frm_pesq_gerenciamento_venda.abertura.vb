@@ -148,10 +148,10 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 linha = New DataGridViewRow
                 linha.CreateCells(dbg_produto_planejado)
                 linha.Cells(0).Value = TB.Fields("id_venda").Value
-                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                 linha.Cells(2).Value = TB.Fields("descricao_produto").Value
                 ' Quantities show two decimals, e.g. 1.5 becomes "1.50".
-                linha.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                linha.Cells(3).Value = Format(TB.Fields("quantidade").Value, "##0.00")
                 linha.Cells(4).Value = TB.Fields("autorizado_compra").Value
                 linha.Cells(5).Value = TB.Fields("id_interno").Value
 
@@ -249,11 +249,11 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     linha = New DataGridViewRow
                     linha.CreateCells(dbg_previsao_montagem)
                     linha.Cells(0).Value = TB.Fields("id_venda").Value
-                    linha.Cells(1).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(1).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy")
                     linha.Cells(2).Value = TB.Fields("razao_social").Value
-                    linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
+                    linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00")
                     linha.Cells(4).Value = TB.Fields("observacao_entrega").Value
-                    linha.Cells(5).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(5).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                     linha.Cells(6).Value = TB.Fields("id_empresa").Value
                     linha.Cells(7).Value = TB.Fields("nome_usuario").Value
                     dbg_previsao_montagem.Rows.Add(linha)
@@ -306,9 +306,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 linha = New DataGridViewRow
                 linha.CreateCells(dbg_contratos_pendentes)
                 linha.Cells(0).Value = TB.Fields("id_venda").Value
-                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                 linha.Cells(2).Value = TB.Fields("razao_social").Value
-                linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
+                linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00")
                 linha.Cells(4).Value = TB.Fields("id_empresa").Value
                 linha.Cells(5).Value = TB.Fields("nome_usuario").Value
                 dbg_contratos_pendentes.Rows.Add(linha)
@@ -337,9 +337,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 linha = New DataGridViewRow
                 linha.CreateCells(dbg_financeiro_pendente)
                 linha.Cells(0).Value = TB.Fields("id_venda").Value
-                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                 linha.Cells(2).Value = TB.Fields("razao_social").Value
-                linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00").ToString
+                linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "##0.00")
                 linha.Cells(4).Value = TB.Fields("id_empresa").Value
                 linha.Cells(5).Value = TB.Fields("nome_usuario").Value
                 dbg_financeiro_pendente.Rows.Add(linha)

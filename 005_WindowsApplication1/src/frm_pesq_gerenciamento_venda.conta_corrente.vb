@@ -71,7 +71,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
         ' Total is subtotal minus discount, e.g. 1000,00 - 50,00 = 950,00. Empty boxes are set to
         ' "0,00" first so CDbl does not fail.
-        txt_total.Text = Format(CDbl(txt_subtotal.Text) - CDbl(txt_desconto.Text), "##0.00").ToString()
+        txt_total.Text = Format(CDbl(txt_subtotal.Text) - CDbl(txt_desconto.Text), "##0.00")
 
     End Sub
 
@@ -296,8 +296,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
         txt_id_ped_fabrica.Text = TB.Fields("id_fabrica").Value
         ' The stored debit is already net of the discount, so the discount is added back here
         ' and Efetuar_Soma gives the stored debit again as the total.
-        txt_subtotal.Text = Format(CDbl(TB.Fields("debito").Value) + CDbl(TB.Fields("desconto").Value), "##0.00").ToString()
-        txt_desconto.Text = Format(TB.Fields("desconto").Value, "##0.00").ToString()
+        txt_subtotal.Text = Format(CDbl(TB.Fields("debito").Value) + CDbl(TB.Fields("desconto").Value), "##0.00")
+        txt_desconto.Text = Format(TB.Fields("desconto").Value, "##0.00")
 
         ' The total shown is recomputed from the stored debit and discount rather than read from
         ' the table.
@@ -340,12 +340,12 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     Linha.Cells(4).Value = TB.Fields("cliente").Value
                     Linha.Cells(5).Value = TB.Fields("ambiente").Value
                     Linha.Cells(6).Value = TB.Fields("id_fabrica").Value
-                    Linha.Cells(7).Value = Format(TB.Fields("debito").Value, "##.00").ToString()
-                    Linha.Cells(8).Value = Format(TB.Fields("desconto").Value, "##.00").ToString()
-                    Linha.Cells(9).Value = Format(TB.Fields("credito").Value, "##.00").ToString()
+                    Linha.Cells(7).Value = Format(TB.Fields("debito").Value, "##.00")
+                    Linha.Cells(8).Value = Format(TB.Fields("desconto").Value, "##.00")
+                    Linha.Cells(9).Value = Format(TB.Fields("credito").Value, "##.00")
                     Linha.Cells(10).Value = TB.Fields("forma_pagto").Value
-                    Linha.Cells(11).Value = Format(TB.Fields("saldo").Value, "##.00").ToString()
-                    Linha.Cells(12).Value = Format(TB.Fields("royates").Value, "##0.00").ToString()
+                    Linha.Cells(11).Value = Format(TB.Fields("saldo").Value, "##.00")
+                    Linha.Cells(12).Value = Format(TB.Fields("royates").Value, "##0.00")
                     Linha.Cells(13).Value = TB.Fields("royates_pago").Value
                     dbg_conta_corrente.Rows.Add(Linha)
 

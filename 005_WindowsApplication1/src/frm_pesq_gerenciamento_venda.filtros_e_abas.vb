@@ -286,7 +286,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 linha.Cells(3).Value = TB.Fields("id_ambiente").Value
                 ' The quantity is shown with two decimals, so 3.5 becomes "3.50". Column 6 is left
                 ' unset.
-                linha.Cells(4).Value = (Format(TB.Fields("quantidade").Value, "##0.00").ToString())
+                linha.Cells(4).Value = (Format(TB.Fields("quantidade").Value, "##0.00"))
                 linha.Cells(5).Value = TB.Fields("descricao").Value
                 linha.Cells(7).Value = TB.Fields("produto_comprado").Value
                 linha.Cells(8).Value = TB.Fields("nome_causador").Value

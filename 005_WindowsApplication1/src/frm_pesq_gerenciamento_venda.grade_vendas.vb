@@ -26,7 +26,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 NovaLinha.Cells(2).Value = (TBPesq.Fields("descricao_produto").Value)
                 NovaLinha.Cells(3).Value = (TBPesq.Fields("numero_pedido_fornecedor").Value)
 
-                NovaLinha.Cells(4).Value = (Format(TBPesq.Fields("valor_custo").Value, "####0.00").ToString)
+                NovaLinha.Cells(4).Value = (Format(TBPesq.Fields("valor_custo").Value, "####0.00"))
 
                 If (TBPesq.Fields("valor_custo").Value > 0) And (TBPesq.Fields("valor_revisado").Value > 0) Then
                     ' Cost as a percentage of the revised price. For example, cost 400 and revised
@@ -39,21 +39,21 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     NovaLinha.Cells(5).Value = ("0,00")
                 End If
 
-                NovaLinha.Cells(6).Value = (Format(TBPesq.Fields("valor_promob").Value, "####0.00").ToString)
-                NovaLinha.Cells(7).Value = (Format(TBPesq.Fields("valor_revisado").Value, "####0.00").ToString)
+                NovaLinha.Cells(6).Value = (Format(TBPesq.Fields("valor_promob").Value, "####0.00"))
+                NovaLinha.Cells(7).Value = (Format(TBPesq.Fields("valor_revisado").Value, "####0.00"))
 
                 ' List minus revised price. For example, 1200 and 1000 give 200.00.
-                NovaLinha.Cells(8).Value = (Format(TBPesq.Fields("valor_promob").Value - TBPesq.Fields("valor_revisado").Value, "##0.00").ToString)
+                NovaLinha.Cells(8).Value = (Format(TBPesq.Fields("valor_promob").Value - TBPesq.Fields("valor_revisado").Value, "##0.00"))
 
                 ' Percentage of the total above the list price. For example, total 1100 and list
                 ' 1000 give 10.00. The result is negative when the total is below the list price.
-                NovaLinha.Cells(9).Value = (Format(((((TBPesq.Fields("valor_total").Value) / (TBPesq.Fields("valor_promob").Value)) - 1) * 100), "##0.00").ToString)
+                NovaLinha.Cells(9).Value = (Format(((((TBPesq.Fields("valor_total").Value) / (TBPesq.Fields("valor_promob").Value)) - 1) * 100), "##0.00"))
 
                 ' Total times VCoeficienteLiquido over cost. For example, total 1000, coefficient
                 ' 0.8 and cost 400 give 2.00.
-                NovaLinha.Cells(10).Value = (Format(((((TBPesq.Fields("valor_total").Value) * (VCoeficienteLiquido)) / (TBPesq.Fields("valor_custo").Value))), "#0.00").ToString)
+                NovaLinha.Cells(10).Value = (Format(((((TBPesq.Fields("valor_total").Value) * (VCoeficienteLiquido)) / (TBPesq.Fields("valor_custo").Value))), "#0.00"))
 
-                NovaLinha.Cells(11).Value = (Format(TBPesq.Fields("valor_total").Value, "###0.00").ToString)
+                NovaLinha.Cells(11).Value = (Format(TBPesq.Fields("valor_total").Value, "###0.00"))
 
                 NovaLinha.Cells(12).Value = (TBPesq.Fields("id_deposito").Value)
                 NovaLinha.Cells(13).Value = CInt(TBPesq.Fields("volume_fornecedor").Value)
@@ -107,7 +107,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TBPesq1.Close()
 
                 ' The arrival date is shown as day/month/year text.
-                NovaLinha.Cells(22).Value = (Format(TBPesq.Fields("data_chegada_mercadoria").Value, "dd/MM/yyyy").ToString)
+                NovaLinha.Cells(22).Value = (Format(TBPesq.Fields("data_chegada_mercadoria").Value, "dd/MM/yyyy"))
                 NovaLinha.Cells(23).Value = (TBPesq.Fields("id_familia").Value)
 
                 dbg_venda_b.Rows.Add(NovaLinha)
@@ -300,22 +300,22 @@ Partial Public Class frm_pesq_gerenciamento_venda
             ' current text, so the labels must already hold numbers before this runs.
             If dbg_venda.Rows(Vlinha).Cells(44).Value = "" Then
 
-                txt_valor_total_venda.Text = Format(CDbl(txt_valor_total_venda.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(5).Value), "#0.00").ToString
-                lbl_soma_valor_promob.Text = Format(CDbl(lbl_soma_valor_promob.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(6).Value), "#0.00").ToString
-                lbl_soma_valor_revisado.Text = Format(CDbl(lbl_soma_valor_revisado.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(7).Value), "#0.00").ToString
-                lbl_soma_valor_diferenca.Text = Format(CDbl(lbl_soma_valor_diferenca.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(8).Value), "#0.00").ToString
-                lbl_soma_valor_venda.Text = Format(CDbl(lbl_soma_valor_venda.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(10).Value), "#0.00").ToString
-                lbl_soma_valor_liquido.Text = Format(CDbl(lbl_soma_valor_liquido.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(11).Value), "#0.00").ToString
-                lbl_soma_valor_custo.Text = Format(CDbl(lbl_soma_valor_custo.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(12).Value), "#0.00").ToString
-                lbl_soma_valor_venda_convencional.Text = Format(CDbl(lbl_soma_valor_venda_convencional.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(15).Value), "#0.00").ToString
-                lbl_soma_valor_liquido_convencional.Text = Format(CDbl(lbl_soma_valor_liquido_convencional.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(16).Value), "#0.00").ToString
-                lbl_soma_valor_custo_convencional.Text = Format(CDbl(lbl_soma_valor_custo_convencional.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(17).Value), "#0.00").ToString
+                txt_valor_total_venda.Text = Format(CDbl(txt_valor_total_venda.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(5).Value), "#0.00")
+                lbl_soma_valor_promob.Text = Format(CDbl(lbl_soma_valor_promob.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(6).Value), "#0.00")
+                lbl_soma_valor_revisado.Text = Format(CDbl(lbl_soma_valor_revisado.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(7).Value), "#0.00")
+                lbl_soma_valor_diferenca.Text = Format(CDbl(lbl_soma_valor_diferenca.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(8).Value), "#0.00")
+                lbl_soma_valor_venda.Text = Format(CDbl(lbl_soma_valor_venda.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(10).Value), "#0.00")
+                lbl_soma_valor_liquido.Text = Format(CDbl(lbl_soma_valor_liquido.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(11).Value), "#0.00")
+                lbl_soma_valor_custo.Text = Format(CDbl(lbl_soma_valor_custo.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(12).Value), "#0.00")
+                lbl_soma_valor_venda_convencional.Text = Format(CDbl(lbl_soma_valor_venda_convencional.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(15).Value), "#0.00")
+                lbl_soma_valor_liquido_convencional.Text = Format(CDbl(lbl_soma_valor_liquido_convencional.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(16).Value), "#0.00")
+                lbl_soma_valor_custo_convencional.Text = Format(CDbl(lbl_soma_valor_custo_convencional.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(17).Value), "#0.00")
 
                 ' Cells 15, 16 and 17 are summed twice, into the "convencional" labels above and
                 ' into these three.
-                lbl_soma_valor_custo_venda.Text = Format(CDbl(lbl_soma_valor_custo_venda.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(15).Value), "#0.00").ToString
-                lbl_soma_valor_custo_impostos.Text = Format(CDbl(lbl_soma_valor_custo_impostos.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(16).Value), "#0.00").ToString
-                lbl_soma_valor_margem.Text = Format(CDbl(lbl_soma_valor_margem.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(17).Value), "#0.00").ToString
+                lbl_soma_valor_custo_venda.Text = Format(CDbl(lbl_soma_valor_custo_venda.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(15).Value), "#0.00")
+                lbl_soma_valor_custo_impostos.Text = Format(CDbl(lbl_soma_valor_custo_impostos.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(16).Value), "#0.00")
+                lbl_soma_valor_margem.Text = Format(CDbl(lbl_soma_valor_margem.Text) + CDbl(dbg_venda.Rows(Vlinha).Cells(17).Value), "#0.00")
 
             End If
 

@@ -49,7 +49,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
                 linha.Cells(0).Value = TB.Fields("id_interno").Value
                 linha.Cells(1).Value = TB.Fields("id_venda_1").Value
-                linha.Cells(2).Value = Format(TB.Fields("data_venda_1").Value, "dd/MM/yyyy").ToString
+                linha.Cells(2).Value = Format(TB.Fields("data_venda_1").Value, "dd/MM/yyyy")
                 linha.Cells(3).Value = TB.Fields("id_cliente_1").Value
                 linha.Cells(4).Value = TB.Fields("razao_social_1").Value
                 linha.Cells(5).Value = Format(TB.Fields("valor_credito").Value, "currency")
@@ -58,8 +58,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 ' The balance is credit plus third-party credit minus points used; for example 100
                 ' + 20 - 30 gives 90. The same formula fills txt_total when a row is opened.
                 linha.Cells(8).Value = Format((TB.Fields("valor_credito").Value + TB.Fields("valor_credito_terceiro").Value - TB.Fields("pontos_utilizados").Value), "currency")
-                linha.Cells(9).Value = Format(TB.Fields("valor_bruto_venda").Value, "##0.00").ToString
-                linha.Cells(10).Value = Format(TB.Fields("valor_liquido_venda").Value, "##0.00").ToString
+                linha.Cells(9).Value = Format(TB.Fields("valor_bruto_venda").Value, "##0.00")
+                linha.Cells(10).Value = Format(TB.Fields("valor_liquido_venda").Value, "##0.00")
                 linha.Cells(11).Value = TB.Fields("status").Value
                 linha.Cells(12).Value = TB.Fields("tipo_indicador").Value
 

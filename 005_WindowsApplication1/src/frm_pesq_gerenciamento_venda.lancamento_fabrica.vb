@@ -148,12 +148,12 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     linha = New DataGridViewRow
                     linha.CreateCells(dbg_venda_vendedor)
                     linha.Cells(0).Value = TB.Fields("id_venda").Value
-                    linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(1).Value = Format(TB.Fields("data_venda").Value, "dd/MM/yyyy")
                     linha.Cells(2).Value = TB.Fields("razao_social").Value
                     linha.Cells(3).Value = Format(TB.Fields("total_geral").Value, "Currency")
                     linha.Cells(4).Value = Format(TB.Fields("valor_liquido_venda").Value, "Currency")
                     linha.Cells(5).Value = TB.Fields("nome_usuario").Value
-                    linha.Cells(6).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(6).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy")
 
                     ' For example, sales of 1000 and 500 give a total row of 1500.
                     vTotal = vTotal + TB.Fields("total_geral").Value

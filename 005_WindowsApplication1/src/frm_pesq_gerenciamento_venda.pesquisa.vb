@@ -48,7 +48,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 If TB.Fields("id_ordem").Value <> "" Then
                     linha.CreateCells(dbg_assistencia_pendente)
                     linha.Cells(0).Value = TB.Fields("id_ordem").Value
-                    linha.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+                    linha.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                     linha.Cells(3).Value = TB.Fields("razao_social").Value
                     linha.Cells(4).Value = TB.Fields("modelo_os").Value
                     linha.Cells(5).Value = TB.Fields("id_venda").Value
@@ -180,7 +180,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 Dim linha As New DataGridViewRow
                 linha.CreateCells(dbg_anotacao)
                 linha.Cells(0).Value = TB.Fields("id_venda").Value
-                linha.Cells(1).Value = Format(TB.Fields("data_lancamento").Value, "dd/MM/yyyy").ToString
+                linha.Cells(1).Value = Format(TB.Fields("data_lancamento").Value, "dd/MM/yyyy")
                 linha.Cells(2).Value = TB.Fields("id_usuario").Value
                 ' The sale number is repeated in the note text, so it also shows in the note
                 ' column.

@@ -66,7 +66,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 TBPesq.Close()
                 blank.Cells(4).Value = TB.Fields("descricao_produto").Value
 
-                blank.Cells(5).Value = Format(TB.Fields("data_montagem_terminada").Value, "dd/MM/yyyy").ToString
+                blank.Cells(5).Value = Format(TB.Fields("data_montagem_terminada").Value, "dd/MM/yyyy")
 
                 blank.Cells(6).Value = Format(TB.Fields("valor_para_montador").Value, "Currency")
 
@@ -238,7 +238,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
                 blank1.Cells(1).Value = Format(vValor_Parcelas, "#0.00")
 
-                blank1.Cells(2).Value = Format(TBPesq1.Fields("vencimento").Value, "dd/MM/yyyy").ToString
+                blank1.Cells(2).Value = Format(TBPesq1.Fields("vencimento").Value, "dd/MM/yyyy")
                 blank1.Cells(3).Value = TBPesq1.Fields("falta").Value
 
                 DBG_VENCIMENTOS.Rows.Add(blank1)
@@ -288,7 +288,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 ' empty cell 19 gives black text, and the empty cell 8 reads as 0.
                 blank.Cells(1).Value = TBPesq1.Fields("quantidade").Value
                 blank.Cells(2).Value = TBPesq1.Fields("descricao").Value
-                blank.Cells(4).Value = Format(TBPesq1.Fields("custo_adicional").Value, "####0.00").ToString
+                blank.Cells(4).Value = Format(TBPesq1.Fields("custo_adicional").Value, "####0.00")
 
                 dbg_venda_b.Rows.Add(blank)
 
@@ -363,7 +363,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 blank.Cells(1).Value = TB.Fields("cod_requisicao").Value
                 blank.Cells(2).Value = TB.Fields("id_venda").Value
                 blank.Cells(3).Value = TB.Fields("id_ambiente").Value
-                blank.Cells(4).Value = Format(TB.Fields("quantidade").Value, "##0.00").ToString
+                blank.Cells(4).Value = Format(TB.Fields("quantidade").Value, "##0.00")
                 blank.Cells(5).Value = TB.Fields("descricao").Value
                 blank.Cells(6).Value = TB.Fields("produto_comprado").Value
                 blank.Cells(7).Value = TB.Fields("nome_causador").Value

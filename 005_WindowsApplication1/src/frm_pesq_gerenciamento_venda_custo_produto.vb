@@ -41,7 +41,7 @@ Public Class frm_pesq_gerenciamento_venda_custo_produto
                         dbRow.CreateCells(dbg_itens)
                         dbRow.Cells(0).Value = TBPesq.Fields("id_interno").Value
                         dbRow.Cells(1).Value = TBPesq.Fields("descricao_produto").Value
-                        dbRow.Cells(2).Value = Format(TBPesq.Fields("valor_final").Value, "#0.00").ToString()
+                        dbRow.Cells(2).Value = Format(TBPesq.Fields("valor_final").Value, "#0.00")
 
                         TBPesq1 = New ADODB.Recordset
                         TBPesq1.CursorLocation = CursorLocationEnum.adUseClient

@@ -114,7 +114,7 @@ Public Class frm_pesq_hist_atendimento
                 ' is still added.
                 On Error Resume Next
                 Row.CreateCells(dtg_historico)
-                Row.Cells(0).Value = Format(TB.Fields("data_lancamento").Value, "dd/MM/yyyy").ToString
+                Row.Cells(0).Value = Format(TB.Fields("data_lancamento").Value, "dd/MM/yyyy")
                 Row.Cells(1).Value = TB.Fields("comentario").Value
                 Row.Cells(2).Value = Format(TB.Fields("ligar_novamente_em").Value, "dd/MM/yyyy")
                 Row.Cells(3).Value = TB.Fields("id_usuario").Value

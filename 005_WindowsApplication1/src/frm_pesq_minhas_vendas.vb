@@ -56,7 +56,7 @@ Public Class frm_pesq_minhas_vendas
 
                 linha2.Cells(2).Value = TB.Fields("razao_social").Value
 
-                linha2.Cells(3).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy").ToString
+                linha2.Cells(3).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy")
                 linha2.Cells(4).Value = Format(TB.Fields("valor_liquido_venda").Value, "Currency")
 
                 total_geral = total_geral + TB.Fields("total_geral").Value

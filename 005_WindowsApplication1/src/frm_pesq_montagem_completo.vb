@@ -77,7 +77,7 @@ Public Class frm_pesq_montagem_completo
                         Itens.Cells(3).Value = TB.Fields("id_montagem").Value
                         Itens.Cells(4).Value = TB.Fields("id_cliente").Value & " - " & TB.Fields("nome_cliente").Value
                         Itens.Cells(5).Value = TB.Fields("ambiente").Value
-                        Itens.Cells(6).Value = Format(TB.Fields("data_termino_montagem").Value, "dd/MM/yyyy").ToString
+                        Itens.Cells(6).Value = Format(TB.Fields("data_termino_montagem").Value, "dd/MM/yyyy")
 
                         dbg_montagem_anterior.Rows.Add(Itens)
 
@@ -93,7 +93,7 @@ Public Class frm_pesq_montagem_completo
                         Itens.Cells(3).Value = TB.Fields("id_montagem").Value
                         Itens.Cells(4).Value = TB.Fields("id_cliente").Value & " - " & TB.Fields("nome_cliente").Value
                         Itens.Cells(5).Value = TB.Fields("ambiente").Value
-                        Itens.Cells(6).Value = Format(TB.Fields("data_termino_montagem").Value, "dd/MM/yyyy").ToString
+                        Itens.Cells(6).Value = Format(TB.Fields("data_termino_montagem").Value, "dd/MM/yyyy")
 
                         dbg_montagem.Rows.Add(Itens)
 
@@ -108,7 +108,7 @@ Public Class frm_pesq_montagem_completo
                         Itens.Cells(3).Value = TB.Fields("id_montagem").Value
                         Itens.Cells(4).Value = TB.Fields("id_cliente").Value & " - " & TB.Fields("nome_cliente").Value
                         Itens.Cells(5).Value = TB.Fields("ambiente").Value
-                        Itens.Cells(6).Value = Format(TB.Fields("data_termino_montagem").Value, "dd/MM/yyyy").ToString
+                        Itens.Cells(6).Value = Format(TB.Fields("data_termino_montagem").Value, "dd/MM/yyyy")
 
                         dbg_montagem_posterior.Rows.Add(Itens)
 

@@ -47,13 +47,13 @@ Public Class frm_pesq_ordem_compra
                 Dim linha As New DataGridViewRow
                 linha.CreateCells(Me.dbg_oc)
                 linha.Cells(0).Value = TB.Fields("id_ordem_compra").Value
-                linha.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd-MM-yyyy").ToString
+                linha.Cells(1).Value = Format(TB.Fields("data_emissao").Value, "dd-MM-yyyy")
                 linha.Cells(2).Value = TB.Fields("id_fornecedor").Value
                 linha.Cells(3).Value = TB.Fields("razao_social").Value
                 linha.Cells(4).Value = TB.Fields("descricao_cp").Value
                 linha.Cells(5).Value = TB.Fields("descricao_fp").Value
                 ' Two fixed decimals with no thousands separator, e.g. 1234.5 shows as "1234.50".
-                linha.Cells(6).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+                linha.Cells(6).Value = Format(TB.Fields("valor_total").Value, "####0.00")
                 linha.Cells(7).Value = TB.Fields("prazo_entrega").Value
                 Me.dbg_oc.Rows.Add(linha)
                 TB.MoveNext()
@@ -109,7 +109,7 @@ Public Class frm_pesq_ordem_compra
                     linha.Cells(3).Value = TB.Fields("razao_social").Value
                     linha.Cells(4).Value = TB.Fields("descricao_cp").Value
                     linha.Cells(5).Value = TB.Fields("descricao_fp").Value
-                    linha.Cells(6).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
+                    linha.Cells(6).Value = Format(TB.Fields("valor_total").Value, "####0.00")
                     linha.Cells(7).Value = TB.Fields("prazo_entrega").Value
                     Me.dbg_oc.Rows.Add(linha)
                     TB.MoveNext()

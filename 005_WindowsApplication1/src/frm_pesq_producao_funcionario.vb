@@ -76,10 +76,10 @@ Public Class frm_pesq_producao_funcionario
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             txt_id_funcionario.Text = TB.Fields("id_usuario").Value
-            txt_cota_mensal.Text = Format(TB.Fields("cota_mensal").Value, "#0.00").ToString
+            txt_cota_mensal.Text = Format(TB.Fields("cota_mensal").Value, "#0.00")
             ' Daily quota is the monthly quota over a fixed 30 days, for example 900,00 / 30 =
             ' 30,00.
-            txt_cota_diaria.Text = Format(txt_cota_mensal.Text / 30, "##0.00").ToString
+            txt_cota_diaria.Text = Format(txt_cota_mensal.Text / 30, "##0.00")
         Else
             txt_id_funcionario.Text = ""
             txt_cota_mensal.Text = "0,00"
@@ -130,9 +130,9 @@ Public Class frm_pesq_producao_funcionario
             Loop
         End If
         TB.Close()
-        txt_valor_vendido.Text = Format(vSoma_Total, "#0.00").ToString
+        txt_valor_vendido.Text = Format(vSoma_Total, "#0.00")
         txt_valor_vendido_1.Text = txt_valor_vendido.Text
-        txt_percentual_venda.Text = Format(((txt_valor_vendido.Text / txt_cota_periodo.Text) * 100), "##0.00").ToString
+        txt_percentual_venda.Text = Format(((txt_valor_vendido.Text / txt_cota_periodo.Text) * 100), "##0.00")
         ' Counts one per sale row inside the period.
         txt_clientes_compraram.Text = vContador
 
@@ -186,12 +186,12 @@ Public Class frm_pesq_producao_funcionario
         Else
             txt_participacao_vendedor.Text = Format(0, "0.00")
         End If
-        txt_valor_perspectiva.Text = Format(vSoma_Total, "##0.00").ToString
+        txt_valor_perspectiva.Text = Format(vSoma_Total, "##0.00")
         ' Customers who bought over customers served, for example 6 of 12 gives 50,00.
         If CInt(txt_clientes_atendidos.Text) > 0 Then
-            txt_aproveitamento_cliente.Text = Format(((txt_clientes_compraram.Text / CInt(txt_clientes_atendidos.Text)) * 100), "##0.00").ToString
+            txt_aproveitamento_cliente.Text = Format(((txt_clientes_compraram.Text / CInt(txt_clientes_atendidos.Text)) * 100), "##0.00")
         Else
-            txt_aproveitamento_cliente.Text = Format(0, "##0.00").ToString
+            txt_aproveitamento_cliente.Text = Format(0, "##0.00")
         End If
         ' The cut-off of 50 matches the notice shown in Label21. Exactly 50 stays black.
         If txt_aproveitamento_cliente.Text < 50 Then
@@ -202,9 +202,9 @@ Public Class frm_pesq_producao_funcionario
 
         ' Sold over expected value, for example 500,00 sold against 1000,00 expected gives 50,00.
         If CDbl(txt_valor_perspectiva.Text) > 0 Then
-            txt_aproveitamento_valor.Text = Format(((txt_valor_vendido_1.Text / CDbl(txt_valor_perspectiva.Text)) * 100), "##0.00").ToString
+            txt_aproveitamento_valor.Text = Format(((txt_valor_vendido_1.Text / CDbl(txt_valor_perspectiva.Text)) * 100), "##0.00")
         Else
-            txt_aproveitamento_valor.Text = Format(0, "##0.00").ToString
+            txt_aproveitamento_valor.Text = Format(0, "##0.00")
         End If
         If txt_aproveitamento_valor.Text < 50 Then
             txt_aproveitamento_valor.ForeColor = Color.Red

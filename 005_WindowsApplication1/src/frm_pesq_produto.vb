@@ -57,10 +57,10 @@ Public Class frm_pesq_produto
                     linha.Cells(0).Value = TB.Fields("id_produto").Value
                     linha.Cells(1).Value = TB.Fields("unidade_medida").Value
                     linha.Cells(2).Value = TB.Fields("descricao").Value
-                    linha.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00").ToString
+                    linha.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00")
                     ' Total stock is estoque_a plus estoque_b, shown to three decimals, so 2.5 and
                     ' 1 give 3.500.
-                    linha.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000").ToString
+                    linha.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000")
 
                     linha.Cells(5).Value = TB.Fields("familia").Value
                     TBPesq = New ADODB.Recordset
@@ -103,9 +103,9 @@ Public Class frm_pesq_produto
                     linha.Cells(0).Value = TB.Fields("id_produto").Value
                     linha.Cells(1).Value = TB.Fields("unidade_medida").Value
                     linha.Cells(2).Value = TB.Fields("descricao").Value
-                    linha.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00").ToString
+                    linha.Cells(3).Value = Format(TB.Fields("valor_varejo").Value, "###0.00")
                     Try
-                    linha.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000").ToString
+                    linha.Cells(4).Value = Format(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, "###0.000")
                     linha.Cells(5).Value = TB.Fields("familia").Value
                     TBPesq = New ADODB.Recordset
                     TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient

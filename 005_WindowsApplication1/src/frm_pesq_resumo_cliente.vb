@@ -104,13 +104,13 @@ Public Class frm_pesq_resumo_cliente
                 dbg_Vencimento_Venda.CreateCells(Me.dbg_venda_a)
                 ' Cell indexes must match the column order set in the designer.
                 dbg_Vencimento_Venda.Cells(0).Value = TBPesq.Fields("id_venda").Value
-                dbg_Vencimento_Venda.Cells(1).Value = Format(TBPesq.Fields("data_venda").Value, "dd/MM/yyyy").ToString()
-                dbg_Vencimento_Venda.Cells(2).Value = Format(TBPesq.Fields("total_geral").Value, "####0.00").ToString()
-                dbg_Vencimento_Venda.Cells(3).Value = Format(TBPesq.Fields("data_entrega").Value, "dd/MM/yyyy").ToString()
+                dbg_Vencimento_Venda.Cells(1).Value = Format(TBPesq.Fields("data_venda").Value, "dd/MM/yyyy")
+                dbg_Vencimento_Venda.Cells(2).Value = Format(TBPesq.Fields("total_geral").Value, "####0.00")
+                dbg_Vencimento_Venda.Cells(3).Value = Format(TBPesq.Fields("data_entrega").Value, "dd/MM/yyyy")
                 dbg_Vencimento_Venda.Cells(4).Value = TBPesq.Fields("nome_usuario").Value
                 dbg_Vencimento_Venda.Cells(5).Value = TBPesq.Fields("descricao_fp").Value
                 dbg_Vencimento_Venda.Cells(6).Value = TBPesq.Fields("descricao_cp").Value
-                Me.txt_valor_total_compra.Text = Format(CDbl(Me.txt_valor_total_compra.Text) + TBPesq.Fields("total_geral").Value, "#0.00").ToString()
+                Me.txt_valor_total_compra.Text = Format(CDbl(Me.txt_valor_total_compra.Text) + TBPesq.Fields("total_geral").Value, "#0.00")
 
                 'adicionando linha ao grid
                 Me.dbg_venda_a.Rows.Add(dbg_Vencimento_Venda)
@@ -149,8 +149,8 @@ Public Class frm_pesq_resumo_cliente
                         dbg_Assistencia_Servico.Cells(1).Value = TBPesq.Fields("descricao_produto").Value
                         dbg_Assistencia_Servico.Cells(2).Value = TBPesq.Fields("um").Value
                         dbg_Assistencia_Servico.Cells(3).Value = TBPesq.Fields("quantidade").Value
-                        dbg_Assistencia_Servico.Cells(4).Value = Format(TBPesq.Fields("valor_final").Value, "#0.00").ToString()
-                        dbg_Assistencia_Servico.Cells(5).Value = Format(TBPesq.Fields("valor_total").Value, "#0.00").ToString()
+                        dbg_Assistencia_Servico.Cells(4).Value = Format(TBPesq.Fields("valor_final").Value, "#0.00")
+                        dbg_Assistencia_Servico.Cells(5).Value = Format(TBPesq.Fields("valor_total").Value, "#0.00")
                         dbg_Assistencia_Servico.Cells(6).Value = TBPesq.Fields("complemento").Value
                         'adicionando linha ao grid
                         Me.dbg_Venda_b.Rows.Add(dbg_Assistencia_Servico)
@@ -181,11 +181,11 @@ Public Class frm_pesq_resumo_cliente
 
                 dbg_Os_Servico.Cells(0).Value = TBPesq.Fields("id_ordem").Value
                 dbg_Os_Servico.Cells(1).Value = TBPesq.Fields("id_venda").Value
-                dbg_Os_Servico.Cells(2).Value = Format(TBPesq.Fields("data_emissao").Value, "dd/MM/yyyy").ToString()
+                dbg_Os_Servico.Cells(2).Value = Format(TBPesq.Fields("data_emissao").Value, "dd/MM/yyyy")
                 dbg_Os_Servico.Cells(3).Value = TBPesq.Fields("defeito").Value
                 dbg_Os_Servico.Cells(4).Value = TBPesq.Fields("observacao").Value
                 dbg_Os_Servico.Cells(5).Value = TBPesq.Fields("solicitado_por").Value
-                dbg_Os_Servico.Cells(6).Value = Format(TBPesq.Fields("data_agendamento").Value, "dd/MM/yyyy").ToString()
+                dbg_Os_Servico.Cells(6).Value = Format(TBPesq.Fields("data_agendamento").Value, "dd/MM/yyyy")
                 dbg_Os_Servico.Cells(7).Value = TBPesq.Fields("status").Value
                 dbg_Os_Servico.Cells(8).Value = TBPesq.Fields("montador").Value
 
@@ -213,7 +213,7 @@ Public Class frm_pesq_resumo_cliente
 
                 dbg_Montagem.Cells(0).Value = TBPesq.Fields("id_montagem").Value
                 dbg_Montagem.Cells(1).Value = TBPesq.Fields("id_venda").Value
-                dbg_Montagem.Cells(2).Value = Format(TBPesq.Fields("data_emissao").Value, "dd/MM/yyyy").ToString()
+                dbg_Montagem.Cells(2).Value = Format(TBPesq.Fields("data_emissao").Value, "dd/MM/yyyy")
                 dbg_Montagem.Cells(3).Value = TBPesq.Fields("ambiente").Value
                 dbg_Montagem.Cells(4).Value = TBPesq.Fields("status").Value
                 dbg_Montagem.Cells(5).Value = TBPesq.Fields("id_equipe").Value

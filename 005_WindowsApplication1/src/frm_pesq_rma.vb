@@ -66,7 +66,7 @@ Public Class frm_pesq_rma
                     Dim dbg_pesquisa_linha As New DataGridViewRow
                     dbg_pesquisa_linha.CreateCells(Me.dbg_pesquisa)
 
-                    dbg_pesquisa_linha.Cells(0).Value = Format(TB.Fields("data_cadastro").Value, "dd/MM/yyyy").ToString
+                    dbg_pesquisa_linha.Cells(0).Value = Format(TB.Fields("data_cadastro").Value, "dd/MM/yyyy")
                     dbg_pesquisa_linha.Cells(1).Value = TB.Fields("id_produto").Value
                     dbg_pesquisa_linha.Cells(2).Value = TB.Fields("descricao_produto").Value
                     dbg_pesquisa_linha.Cells(3).Value = TB.Fields("pn").Value

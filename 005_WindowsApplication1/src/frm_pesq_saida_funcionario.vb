@@ -71,7 +71,7 @@ Public Class frm_pesq_saida_funcionario
             NewRow.CreateCells(Me.dbg_pesquisa)
 
             NewRow.Cells(0).Value = TBPesq.Fields("id_interno").Value
-            NewRow.Cells(1).Value = Format(TBPesq.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+            NewRow.Cells(1).Value = Format(TBPesq.Fields("data_emissao").Value, "dd/MM/yyyy")
             NewRow.Cells(2).Value = TBPesq.Fields("id_atendimento").Value
             NewRow.Cells(3).Value = TBPesq.Fields("id_venda").Value
             NewRow.Cells(4).Value = TBPesq.Fields("id_usuario").Value

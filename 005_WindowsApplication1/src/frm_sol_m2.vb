@@ -69,7 +69,7 @@ Public Class frm_sol_m2
                 If txt_quantidade.Text <> "" AndAlso CDbl(txt_quantidade.Text) > 0 Then
                     ' Total is medida 1 times medida 2 times the piece count, kept to three
                     ' decimals; for example 2.5 x 1.2 x 3 gives 9.000.
-                    txt_medida_total.Text = Format((CDbl(txt_medida_1.Text) * CDbl(txt_medida_2.Text) * CDbl(txt_quantidade.Text)), "###0.000").ToString
+                    txt_medida_total.Text = Format((CDbl(txt_medida_1.Text) * CDbl(txt_medida_2.Text) * CDbl(txt_quantidade.Text)), "###0.000")
 
                 Else
                     MsgBox("Informe a quantidade de produto que será feita.", MsgBoxStyle.Information, "Informação.")
@@ -96,7 +96,7 @@ Public Class frm_sol_m2
         If txt_medida_total.Text <> "" Then
             ' A total of zero or less does nothing: no message, and the form stays open.
             If CDbl(txt_medida_total.Text) > 0 Then
-                frm_cad_vendas.txt_quantidade.Text = Format(CDbl(txt_medida_total.Text), "###0.000").ToString
+                frm_cad_vendas.txt_quantidade.Text = Format(CDbl(txt_medida_total.Text), "###0.000")
                 ' The description reuses the texts as shown, so the values carry the three
                 ' decimals set on losing focus.
                 frm_cad_vendas.txt_descricao_produto.Text = txt_quantidade.Text + " peça de " + txt_medida_1.Text + " x " + txt_medida_2.Text + " = " + txt_medida_total.Text + "/m2"
