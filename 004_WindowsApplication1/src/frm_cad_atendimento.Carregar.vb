@@ -21,10 +21,10 @@ Partial Public Class frm_cad_atendimento
         TB = New ADODB.Recordset
         ' 3 is a client-side cursor, which gives a real RecordCount instead of -1. The
         ' RecordCount > 0 checks rely on this.
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Only active users are scanned, in id order, and the first one flagged na_vez is
         ' shown. If none is flagged, both labels keep their previous text.
-        TB.Open("Select * from usuario where funcionario_ativo = 'Sim' order by id_usuario", Conexao, 2, 3)
+        TB.Open("Select * from usuario where funcionario_ativo = 'Sim' order by id_usuario", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While TB.EOF = False
@@ -42,8 +42,8 @@ Partial Public Class frm_cad_atendimento
 
     Private Sub Carregar_Condominio()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("select * from condominio order by nome_condominio", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("select * from condominio order by nome_condominio", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             ' The blank first entry lets the choice be cleared. It is added only when the
             ' table has rows, so an empty table gives an empty list.
@@ -58,8 +58,8 @@ Partial Public Class frm_cad_atendimento
 
     Private Sub Carregar_CP()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from condicao_pagamento order by descricao_cp", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from condicao_pagamento order by descricao_cp", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             cmb_condicao_pagamento.Items.Add("")
             Do While TB.EOF = False
@@ -72,8 +72,8 @@ Partial Public Class frm_cad_atendimento
 
     Private Sub Carregar_Cliente()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("select * from cliente order by razao_social", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             cmb_nome_cliente.Items.Add("")
             Do While TB.EOF = False
@@ -86,8 +86,8 @@ Partial Public Class frm_cad_atendimento
 
     Private Sub Carregar_Vendedor()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_usuario.Items.Add("")
@@ -108,8 +108,8 @@ Partial Public Class frm_cad_atendimento
 
     Private Sub Carregar_Captador()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_captador.Items.Add("")
@@ -191,8 +191,8 @@ Partial Public Class frm_cad_atendimento
         ' The visit stores only the user id, so the name shown in the combo is looked up
         ' separately.
         TBPesq = New ADODB.Recordset
-        TBPesq.CursorLocation = 3
-        TBPesq.Open(Comando_Sql("Select * from usuario where id_usuario = ?", txt_id_usuario.Text), , 2, 3)
+        TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TBPesq.Open(Comando_Sql("Select * from usuario where id_usuario = ?", txt_id_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
             cmb_usuario.Text = TBPesq.Fields("nome").Value
@@ -270,8 +270,8 @@ Partial Public Class frm_cad_atendimento
     Private Sub cmb_usuario_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_usuario.LostFocus
         If cmb_usuario.Text <> "" Then 'Só entra se o nome preenchido.
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Comando_Sql("Select * from usuario where nome = ?", cmb_usuario.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Comando_Sql("Select * from usuario where nome = ?", cmb_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then 'Só entra se tiver registro na tabela usuario
                 txt_id_usuario.Text = TB.Fields("id_usuario").Value
                 ' The turn rules apply only when vNA_VEZ is "Sim". Otherwise any user found by
@@ -283,8 +283,8 @@ Partial Public Class frm_cad_atendimento
                             ' keeps the turn where it is.
                             If txt_id_atendimento.Text = "" Then 'Só entra se não houver Id de atendimento na variável.
                                 TBPesq = New ADODB.Recordset
-                                TBPesq.CursorLocation = 3
-                                TBPesq.Open("Select * from usuario where cargo = 'Vendedor' and funcionario_ativo = 'Sim' order by id_usuario", Conexao, 2, 3)
+                                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                                TBPesq.Open("Select * from usuario where cargo = 'Vendedor' and funcionario_ativo = 'Sim' order by id_usuario", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                                 If TBPesq.RecordCount > 0 Then
                                     TBPesq.MoveFirst()
                                     Do While TBPesq.EOF = False
@@ -331,10 +331,10 @@ Partial Public Class frm_cad_atendimento
     Private Sub cmb_nome_cliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_nome_cliente.LostFocus
         If cmb_nome_cliente.Text <> "" Then 'Só entra se houver um nome digitado.
             TB = New ADODB.Recordset 'Cliente ja é cadastrado
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Only an exact razao_social match fills the fields. With no match, the fields
             ' stay as typed and the client is handled as new.
-            TB.Open(Comando_Sql("Select * from cliente where razao_social = ?", cmb_nome_cliente.Text), , 2, 3)
+            TB.Open(Comando_Sql("Select * from cliente where razao_social = ?", cmb_nome_cliente.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then 'Só entra se tiver registro na tabela cliente com o nome procurado.
                 txt_id_cliente.Text = TB.Fields("id_cliente").Value
                 ' The street and house number are joined into one field. For example, street

@@ -96,8 +96,8 @@ Partial Public Class frm_cad_atendimento
         TB = New ADODB.Recordset
         ' Client-side cursor (3), so RecordCount below is the real row count; the open arguments 2
         ' and 3 ask for a dynamic, optimistic recordset.
-        TB.CursorLocation = 3
-        TB.Open("select * from arquiteto order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("select * from arquiteto order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' The blank first entry lets the architect be left unselected; on an empty table nothing
         ' is added, not even the blank.

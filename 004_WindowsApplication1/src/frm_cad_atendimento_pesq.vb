@@ -47,7 +47,7 @@ Public Class frm_cad_atendimento_pesq
     If TB IsNot Nothing AndAlso TB.State <> ObjectStateEnum.adStateClosed Then TB.Close()
     TB = New Recordset
     ' 3 is adUseClient. A client cursor gives a real RecordCount, which the > 0 check relies on.
-    TB.CursorLocation = 3
+    TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
     TB.Open("Select * from atendimento", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
     If TB.RecordCount > 0 Then
       TB.MoveFirst()
@@ -152,7 +152,7 @@ Public Class frm_cad_atendimento_pesq
       dbg_atendimento.Rows.Clear()
       If TB IsNot Nothing AndAlso TB.State <> ObjectStateEnum.adStateClosed Then TB.Close()
       TB = New Recordset
-      TB.CursorLocation = 3
+      TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
       ' Matches every name that sorts at or after the typed text, not only names starting with it,
       ' so "Maria" also lists "Pedro".
       TB.Open("Select * from atendimento where nome_cliente >= '" & Texto_Sql(txt_pesquisa.Text) & "' order by nome_cliente", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -185,7 +185,7 @@ Public Class frm_cad_atendimento_pesq
       dbg_atendimento.Rows.Clear()
       If TB IsNot Nothing AndAlso TB.State <> ObjectStateEnum.adStateClosed Then TB.Close()
       TB = New Recordset
-      TB.CursorLocation = 3
+      TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
       TB.Open("Select * from atendimento where nome_cliente >= '" & Texto_Sql(txt_pesquisa.Text) & "' and status = '" & Texto_Sql(cmb_status.Text) & "' order by nome_cliente", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
       If TB.RecordCount > 0 Then
         TB.MoveFirst()

@@ -51,7 +51,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
         cmd.Parameters.Append(cmd.CreateParameter("data_final", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Format(dt_data_final.Value, "yyyy-MM-dd")))
         cmd.Parameters.Append(cmd.CreateParameter("fornecedor_inicial", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, txt_cliente_inicial.Text))
         cmd.Parameters.Append(cmd.CreateParameter("fornecedor_final", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, txt_cliente_final.Text))
-        TB.Open(cmd, , 2, 3)
+        TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' RecordCount is reliable here because the cursor is client-side. With no matching rows
         ' the grid is left empty.

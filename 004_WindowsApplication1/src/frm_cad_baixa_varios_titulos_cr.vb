@@ -45,7 +45,7 @@ Public Class frm_cad_baixa_varios_titulos_cr
 
     Private Sub Carregar_Grid()
         ' Client-side cursor (3) so RecordCount returns the real row count used below.
-        TB = New ADODB.Recordset : TB.CursorLocation = 3
+        TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = Conexao
         cmd.CommandText = "Select * from ct_rec where data_vencimento >= ? and data_vencimento <= ? and id_cliente >= ? and id_cliente <= ? and status = 'Aberto'"
@@ -53,7 +53,7 @@ Public Class frm_cad_baixa_varios_titulos_cr
         cmd.Parameters.Append(Parametro(cmd, Format(dt_data_final.Value, "yyyy-MM-dd")))
         cmd.Parameters.Append(Parametro(cmd, txt_cliente_inicial.Text))
         cmd.Parameters.Append(Parametro(cmd, txt_cliente_final.Text))
-        TB.Open(cmd, , 2, 3)
+        TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' When no open title matches, both customer fields and the grid are cleared. This also
         ' happens after the last listed title is settled.
         If TB.RecordCount > 0 Then

@@ -93,8 +93,8 @@ Public Class frm_cad_banco
                 TB = New ADODB.Recordset
                 ' A client-side cursor (3) gives a real RecordCount. The check below depends on
                 ' that count to choose between insert and update.
-                TB.CursorLocation = 3
-                TB.Open(Criar_Comando("Select * from banco where id_banco = ?", txt_id_banco.Text), , 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open(Criar_Comando("Select * from banco where id_banco = ?", txt_id_banco.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' An id with no row is inserted. Any existing row with that id is overwritten by
                 ' the update.
                 If TB.RecordCount = 0 Then
@@ -194,8 +194,8 @@ Public Class frm_cad_banco
         'Valida
         If txt_id_banco.Text <> "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from banco where id_banco = ?", txt_id_banco.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from banco where id_banco = ?", txt_id_banco.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Atualizar_Form reads the current row of TB, so it is only called when a row was
             ' found.
             If TB.RecordCount > 0 Then

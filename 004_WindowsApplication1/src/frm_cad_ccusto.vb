@@ -35,10 +35,10 @@ Public Class frm_cad_ccusto
             ' box.
             txt_codigo.Text = Format(txt_codigo.Text.PadLeft(6, "0"c), "")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' A client-side cursor (3) is needed for RecordCount to hold the real row count; the
             ' found/not-found test below relies on it.
-            TB.Open(Criar_Comando("Select * from centro_custo where id_ccusto = ?", txt_codigo.Text), , 2, 3)
+            TB.Open(Criar_Comando("Select * from centro_custo where id_ccusto = ?", txt_codigo.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 If TB.Fields("id_ccusto").Value <> "" Then
@@ -78,8 +78,8 @@ Erro:
 
                 Dim cmd As ADODB.Command
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open(Criar_Comando("Select * from centro_custo where id_ccusto = ?", txt_codigo.Text), , 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open(Criar_Comando("Select * from centro_custo where id_ccusto = ?", txt_codigo.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' Whether the code already exists decides between insert and update.
                 If TB.RecordCount = 0 Then
                     sql = "insert into centro_custo(id_ccusto,descricao_ccusto,comissao_ccusto) values (?,?,?)"

@@ -13,12 +13,12 @@ Partial Public Class frm_cad_cliente
         TB = New ADODB.Recordset
         ' Client-side cursor (adUseClient) keeps RecordCount a real row count; a server cursor may
         ' report -1, and the If below would then skip filling the form.
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = Conexao
         cmd.CommandText = "Select * from atendimento where id_atendimento = ?"
         cmd.Parameters.Append(cmd.CreateParameter("id_atendimento", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, vPesquisa0))
-        TB.Open(cmd, , 2, 3)
+        TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Try
         If TB.RecordCount > 0 Then
             TB.MoveFirst()

@@ -108,8 +108,8 @@ Public Class frm_cad_cp
         TB = New ADODB.Recordset
         ' 3 is a client-side cursor. With it, RecordCount gives the real row count, which the
         ' checks below depend on.
-        TB.CursorLocation = 3
-        TB.Open("select * from financeira order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("select * from financeira order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
 
@@ -136,8 +136,8 @@ Public Class frm_cad_cp
         If cmb_financeira.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select codigo from financeira where nome = '" & Sql_Texto(cmb_financeira.Text) & "'", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select codigo from financeira where nome = '" & Sql_Texto(cmb_financeira.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
 
@@ -177,8 +177,8 @@ Public Class frm_cad_cp
             ' matches the box's MaxLength of 6.
             txt_codigo.Text = Format(txt_codigo.Text.PadLeft(6, "0"), "")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from condicao_pagamento where id_cp = '" & Sql_Texto(txt_codigo.Text) & "'", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from condicao_pagamento where id_cp = '" & Sql_Texto(txt_codigo.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' When the code is not found, whatever is typed stays on the form, so the next save
             ' inserts it as a new record.
@@ -240,8 +240,8 @@ Pot_Err:
             If txt_descricao.Text <> "" Then
 
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open("Select * from condicao_pagamento where id_cp = '" & Sql_Texto(txt_codigo.Text) & "'", Conexao, 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from condicao_pagamento where id_cp = '" & Sql_Texto(txt_codigo.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 ' The query only decides between update and insert. An existing id_cp is
                 ' overwritten in place.
@@ -398,8 +398,8 @@ Pot_Err:
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from condicao_pagamento", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from condicao_pagamento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             Do While Not TB.EOF

@@ -68,8 +68,8 @@ Public Class frm_cad_custo_adicional_venda
 
         TB = New ADODB.Recordset
         ' 3 is a client-side cursor, so RecordCount holds the real row count for the check below.
-        TB.CursorLocation = 3
-        TB.Open("Select * from produto order by descricao", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from produto order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -112,8 +112,8 @@ Public Class frm_cad_custo_adicional_venda
             txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0"c)
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' This stays active until the Sub ends. A field that cannot be assigned is
                 ' skipped, and the rest of the sale data is still loaded.
@@ -142,8 +142,8 @@ Public Class frm_cad_custo_adicional_venda
     Private Sub Carregar_Grid()
         dbg_custo_adicional.Rows.Clear()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open(Criar_Comando("Select * from custo_adicional_venda where id_venda = ?", txt_id_venda.Text), , 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Criar_Comando("Select * from custo_adicional_venda where id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -248,8 +248,8 @@ Public Class frm_cad_custo_adicional_venda
         Criar_Comando(sql, Replace(CDbl(txt_custo_adicionar.Text), ",", "."), txt_id_venda.Text).Execute()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open(Criar_Comando("Select * from produto where id_produto = ?", txt_id_produto.Text), , 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Criar_Comando("Select * from produto where id_produto = ?", txt_id_produto.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             ' The kardex row is written before estoque_b is lowered, so it records pre-save stock.
@@ -338,8 +338,8 @@ Public Class frm_cad_custo_adicional_venda
     Private Sub cmb_descricao_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_descricao.LostFocus
         If cmb_descricao.Text <> "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from produto where descricao = ?", cmb_descricao.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from produto where descricao = ?", cmb_descricao.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' When no product matches, txt_id_produto and the unit value keep their earlier
                 ' values.

@@ -151,7 +151,7 @@ Public Class frm_cad_descontos_venda
             vPesquisa0 = frm_cad_vendas.txt_id_venda_pesq.Text
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from empresa", Conexao, 2, 3)
+            TB.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             TB.MoveFirst()
 
             If CDbl(txt_desconto_01.Text) > TB("desconto_01").Value Then

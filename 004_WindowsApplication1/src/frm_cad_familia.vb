@@ -103,8 +103,8 @@ Public Class frm_cad_familia
             TB = New ADODB.Recordset
             ' A client-side cursor (3) is needed for RecordCount to hold the real row count that
             ' the checks below depend on.
-            TB.CursorLocation = 3
-            TB.Open(Novo_Comando("Select * from familia where id_familia = ?", txt_codigo.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Novo_Comando("Select * from familia where id_familia = ?", txt_codigo.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 Call Atualizar_Form()
@@ -140,8 +140,8 @@ L0:
             If txt_codigo.Text = "" Then
 
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open("Select * from familia order by id_familia", Conexao, 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from familia order by id_familia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
 

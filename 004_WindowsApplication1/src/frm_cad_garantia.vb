@@ -29,8 +29,8 @@ Public Class frm_cad_garantia
 
         TB = New ADODB.Recordset
         ' A client cursor (3) gives the real RecordCount, which decides between update and insert.
-        TB.CursorLocation = 3
-        TB.Open("Select * from garantia", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from garantia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -47,8 +47,8 @@ Public Class frm_cad_garantia
     Private Sub Rotina_Gravar()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from garantia", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from garantia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()

@@ -81,13 +81,13 @@ Public Class frm_cad_horas_extras
         End If
         TB = New ADODB.Recordset
         ' A client-side cursor is used so that RecordCount holds the real row count.
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = Conexao
         cmd.CommandText = "Select * from usuario where nome = ?"
         ' Size is kept at least 1 because ADO refuses a variable-length parameter of size zero.
         cmd.Parameters.Append(cmd.CreateParameter("nome", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_nome_usuario.Text)), cmb_nome_usuario.Text))
-        TB.Open(cmd, , 2, 3)
+        TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' If several users share the name, the first row returned supplies the id.
         If TB.RecordCount > 0 Then
             txt_id_usuario.Text = TB.Fields("id_usuario").Value
@@ -143,8 +143,8 @@ Public Class frm_cad_horas_extras
     End Sub
     Private Sub Carregar_Funcionario()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF

@@ -40,10 +40,10 @@ Partial Public Class frm_cad_nf_entrada
         If Me.txt_n_nota_fiscal.Text <> "" And Me.txt_fornecedor.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Client-side cursor (CursorLocation 3) makes RecordCount an exact count, so the check
             ' below can rely on it.
-            TB.Open(Comando_Nota("Select * from nf_compra_b where numero_nf = ? and id_fornecedor = ?"), , 2, 3)
+            TB.Open(Comando_Nota("Select * from nf_compra_b where numero_nf = ? and id_fornecedor = ?"), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 vPergunta = MsgBox("Existem produtos lançados. Deseja excluir?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exclusão")
 

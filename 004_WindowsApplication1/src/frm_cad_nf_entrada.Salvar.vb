@@ -89,10 +89,10 @@ Partial Public Class frm_cad_nf_entrada
         End If
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Cursor location 3 keeps the cursor on the client, so RecordCount below holds the real
         ' row count.
-        TB.Open(Criar_Comando("Select * from nf_compra_b where id_fornecedor = ? and numero_nf = ?", txt_fornecedor.Text, txt_n_nota_fiscal.Text), , 2, 3)
+        TB.Open(Criar_Comando("Select * from nf_compra_b where id_fornecedor = ? and numero_nf = ?", txt_fornecedor.Text, txt_n_nota_fiscal.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -111,7 +111,7 @@ Partial Public Class frm_cad_nf_entrada
                 ' The On Error Resume Next above stays active until the On Error GoTo 0 below.
                 ' Until then, a failing statement is skipped and the next one runs.
                 TBPesq = New ADODB.Recordset
-                TBPesq.CursorLocation = 3
+                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBPesq.Open(Criar_Comando("Select * from produto where id_produto = ?", TB.Fields("id_produto").Value), , 2, 3)
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()

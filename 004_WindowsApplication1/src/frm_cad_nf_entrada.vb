@@ -142,7 +142,7 @@ Partial Public Class frm_cad_nf_entrada
         ' Cursor type 2 is adOpenDynamic and lock type 3 is adLockOptimistic, but the client-side
         ' cursor set above makes ADO return a static snapshot, which is what lets RecordCount give
         ' the real row count instead of -1.
-        TB.Open("Select * from historico_conta order by descricao_historico", Conexao, 2, 3)
+        TB.Open("Select * from historico_conta order by descricao_historico", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         ' The blank first entry is added only when the table has rows, so an empty table leaves
@@ -169,7 +169,7 @@ Partial Public Class frm_cad_nf_entrada
 
         ' Only descricao_conta_contabil is added to the combo, so a selection can be matched back
         ' to its row only by that description text.
-        TB.Open("Select * from conta_contabil order by descricao_conta_contabil", Conexao, 2, 3)
+        TB.Open("Select * from conta_contabil order by descricao_conta_contabil", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         If TB.RecordCount > 0 Then
@@ -191,7 +191,7 @@ Partial Public Class frm_cad_nf_entrada
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        TB.Open("Select * from produto order by descricao", Conexao, 2, 3)
+        TB.Open("Select * from produto order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         If TB.RecordCount > 0 Then
@@ -212,7 +212,7 @@ Partial Public Class frm_cad_nf_entrada
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        TB.Open("Select * from transportadora order by razao_social_transportadora", Conexao, 2, 3)
+        TB.Open("Select * from transportadora order by razao_social_transportadora", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         ' No MoveFirst here, which is fine because a freshly opened recordset already sits on its
@@ -234,7 +234,7 @@ Partial Public Class frm_cad_nf_entrada
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        TB.Open("Select * from condicao_pagamento order by descricao_cp", Conexao, 2, 3)
+        TB.Open("Select * from condicao_pagamento order by descricao_cp", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         If TB.RecordCount > 0 Then

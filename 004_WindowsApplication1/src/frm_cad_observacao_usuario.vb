@@ -64,10 +64,10 @@ Public Class frm_cad_observacao_usuario
         With TB
             ' Client-side cursor (3), so RecordCount holds the real row count that the check below
             ' relies on.
-            .CursorLocation = 3
+            .CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' The connection comes from the command, so none is passed here; 2 and 3 are the
             ' cursor and lock types.
-            .Open(Criar_Comando("Select * from observacao_usuario where id_usuario = ?", txt_id_usuario.Text), , 2, 3)
+            .Open(Criar_Comando("Select * from observacao_usuario where id_usuario = ?", txt_id_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If .RecordCount > 0 Then
                 TB.MoveFirst()
                 Dim linha As DataGridViewRow
@@ -99,8 +99,8 @@ Public Class frm_cad_observacao_usuario
     Private Sub Carregar_Usuario()
         TB = New ADODB.Recordset
         With TB
-            .CursorLocation = 3
-            .Open("Select * from usuario order by nome", Conexao, 2, 3)
+            .CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            .Open("Select * from usuario order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If .RecordCount > 0 Then
                 ' The blank first entry exists only when at least one user was read.
                 cmb_nome_usuario.Items.Add("")
@@ -117,8 +117,8 @@ Public Class frm_cad_observacao_usuario
         If cmb_nome_usuario.Text <> "" Then
             TB = New ADODB.Recordset
             With TB
-                .CursorLocation = 3
-                .Open(Criar_Comando("Select * from usuario where nome = ?", cmb_nome_usuario.Text), , 2, 3)
+                .CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                .Open(Criar_Comando("Select * from usuario where nome = ?", cmb_nome_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If .RecordCount > 0 Then
                     ' Names are looked up by text; with duplicate names the first row's id is
                     ' used.

@@ -30,7 +30,7 @@ Partial Public Class frm_cad_permissao
     Private Sub Carregar_Usuario()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from usuario order by nome", Conexao, 2, 3)
+        TB.Open("Select * from usuario order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
 
@@ -66,7 +66,7 @@ Partial Public Class frm_cad_permissao
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' 2 and 3 are the ADO dynamic cursor and optimistic lock values, as in the other
             ' queries here.
-            TB.Open(cmd_usuario, , 2, 3)
+            TB.Open(cmd_usuario, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 ' If several users share a name, the id comes from the first matching row.
@@ -89,7 +89,7 @@ Partial Public Class frm_cad_permissao
         cmd_permissao.Parameters.Append(cmd_permissao.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_usuario.Text)), txt_id_usuario.Text))
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open(cmd_permissao, , 2, 3)
+        TB.Open(cmd_permissao, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             ' TB still holds the permission rows during this call and is closed only after it
             ' returns.

@@ -108,10 +108,10 @@ Public Class frm_cad_subfamilia
             If txt_codigo.Text = "" Then
 
                 TB = New ADODB.RecordsetClass
-                TB.CursorLocation = 3
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' Sorting by code puts the highest code last, because codes are always padded to
                 ' six digits.
-                TB.Open("Select * from subfamilia order by id_subfamilia", Conexao, 2, 3)
+                TB.Open("Select * from subfamilia order by id_subfamilia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
                     TB.MoveLast()
@@ -160,8 +160,8 @@ Public Class frm_cad_subfamilia
             txt_codigo.Text = txt_codigo.Text.PadLeft(6, "0")
 
             TB = New ADODB.RecordsetClass
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from subfamilia where id_subfamilia = ?", txt_codigo.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from subfamilia where id_subfamilia = ?", txt_codigo.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 Call Atualizar_Form()

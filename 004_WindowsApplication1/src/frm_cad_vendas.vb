@@ -93,8 +93,8 @@ Partial Public Class frm_cad_vendas
         TB = New ADODB.Recordset
         ' 3 is adUseClient. A client cursor makes RecordCount return the real row count that the
         ' loaders check. In Open, 2 and 3 are adOpenDynamic and adLockOptimistic.
-        TB.CursorLocation = 3
-        TB.Open("Select * from empresa", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         TB.MoveFirst()
         ' Up to TB.Close below, a missing or unreadable column is skipped and leaves its
         ' variable unchanged. MoveFirst above runs before this, so an empty empresa table still
@@ -155,8 +155,8 @@ Partial Public Class frm_cad_vendas
     Private Sub carregar_financeira()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from financeira order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from financeira order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             ' The blank first entry lets the user leave the finance company unset.
             cmb_financeira.Items.Add("")
@@ -173,8 +173,8 @@ Partial Public Class frm_cad_vendas
     Private Sub Carregar_Cliente()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from cliente order by razao_social", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             prg_carregando.Minimum = 0
             ' Maximum counts every row, including inactive clients that are not listed, so the bar
@@ -203,8 +203,8 @@ Partial Public Class frm_cad_vendas
     Private Sub Carregar_Centro_Custo()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from centro_custo", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from centro_custo", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             prg_carregando.Minimum = 0
             prg_carregando.Maximum = TB.RecordCount
@@ -227,8 +227,8 @@ Partial Public Class frm_cad_vendas
     Private Sub Carregar_Forma_Pagamento()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from forma_pagamento", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from forma_pagamento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             prg_carregando.Minimum = 0
             prg_carregando.Maximum = TB.RecordCount
@@ -254,14 +254,14 @@ Partial Public Class frm_cad_vendas
     Private Sub Carregar_Condicao_Pagamento()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim cmdPesquisa As New ADODB.Command
         cmdPesquisa.ActiveConnection = Conexao
         cmdPesquisa.CommandText = "Select * from condicao_pagamento where nome = ?"
         ' The size is kept at least 1 so that an empty text still builds a valid adVarChar
         ' parameter.
         cmdPesquisa.Parameters.Append(cmdPesquisa.CreateParameter("nome", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_financeira.Text)), cmb_financeira.Text))
-        TB.Open(cmdPesquisa, , 2, 3)
+        TB.Open(cmdPesquisa, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             prg_carregando.Minimum = 0
             prg_carregando.Maximum = TB.RecordCount
@@ -284,8 +284,8 @@ Partial Public Class frm_cad_vendas
     Private Sub Carregar_Produto()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from produto order by descricao", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from produto order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             prg_carregando.Minimum = 0
             prg_carregando.Maximum = TB.RecordCount
@@ -308,8 +308,8 @@ Partial Public Class frm_cad_vendas
     Private Sub Carregar_Usuario()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             prg_carregando.Minimum = 0
             prg_carregando.Maximum = TB.RecordCount
@@ -352,12 +352,12 @@ Partial Public Class frm_cad_vendas
         ' An empty seller is rejected, while an empty cost centre below is accepted silently.
         If cmb_usuario.Text <> "" Then
             TBPesq = New ADODB.Recordset
-            TBPesq.CursorLocation = 3
+            TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmdPesquisa As New ADODB.Command
             cmdPesquisa.ActiveConnection = Conexao
             cmdPesquisa.CommandText = "select * from usuario where nome = ?"
             cmdPesquisa.Parameters.Append(cmdPesquisa.CreateParameter("nome", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_usuario.Text)), cmb_usuario.Text))
-            TBPesq.Open(cmdPesquisa, , 2, 3)
+            TBPesq.Open(cmdPesquisa, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPesq.RecordCount > 0 Then
                 ' The quote number is taken only after a seller id is found.
                 txt_usuario.Text = TBPesq.Fields("id_usuario").Value
@@ -387,8 +387,8 @@ Erro:
             ' the same quote does not use up a second number.
             If txt_id_orcamento.Text = "" Then
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open("Select * from empresa", Conexao, 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                     If TB.Fields("prox_orcamento").Value <> "" Then
@@ -426,12 +426,12 @@ Erro:
         ' An empty cost centre does nothing, so txt_ccusto keeps its earlier id.
         If cmb_ccusto.Text <> "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmdPesquisa As New ADODB.Command
             cmdPesquisa.ActiveConnection = Conexao
             cmdPesquisa.CommandText = "Select * from centro_custo where descricao_ccusto = ?"
             cmdPesquisa.Parameters.Append(cmdPesquisa.CreateParameter("descricao_ccusto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_ccusto.Text)), cmb_ccusto.Text))
-            TB.Open(cmdPesquisa, , 2, 3)
+            TB.Open(cmdPesquisa, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 txt_ccusto.Text = TB.Fields("id_ccusto").Value
                 ' On a match, focus moves on to the client. On a miss, focus goes back so that an

@@ -83,7 +83,7 @@ Public Class frm_cad_cp
     Private Sub Carregar_Financeira()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("select * from financeira order by nome", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
@@ -107,7 +107,7 @@ Public Class frm_cad_cp
         If Me.cmb_financeira.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Criar_Comando("Select codigo from financeira where nome = ?", Me.cmb_financeira.Text), System.Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
@@ -140,7 +140,7 @@ Public Class frm_cad_cp
             txt_codigo.Text = Format(txt_codigo.Text.PadLeft(6, "0"))
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Criar_Comando("Select * from condicao_pagamento where id_cp = ?", txt_codigo.Text), System.Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
             ' With no match the typed values stay on screen, and saving will insert a new record.
@@ -211,7 +211,7 @@ L0:
             If txt_descricao.Text <> "" Then
 
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open(Criar_Comando("Select * from condicao_pagamento where id_cp = ?", txt_codigo.Text), System.Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
                 ' Whether the code already exists decides between update and insert, as the code
@@ -354,7 +354,7 @@ L0:
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from condicao_pagamento", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then

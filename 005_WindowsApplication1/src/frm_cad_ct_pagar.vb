@@ -59,7 +59,7 @@ Public Class frm_cad_ct_pagar
 
         TB = CreateObject("ADODB.Recordset")
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from tipo_despesa order by tipo_despesa", Conexao, 2, 3)
+        TB.Open("Select * from tipo_despesa order by tipo_despesa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -74,7 +74,7 @@ Public Class frm_cad_ct_pagar
     Private Sub Carregar_Historico_Conta()
         TB = CreateObject("ADODB.Recordset")
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from historico_conta order by descricao_historico", Conexao, 2, 3)
+        TB.Open("Select * from historico_conta order by descricao_historico", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             ' A blank first item lets the user clear the selection.
@@ -94,7 +94,7 @@ Public Class frm_cad_ct_pagar
         TB.CursorLocation = CursorLocationEnum.adUseClient
         ' Only accounts under the selected history are listed. With no history chosen, the list is
         ' filtered on an empty id.
-        TB.Open("Select * from conta_contabil where id_historico_conta = '" & Texto_Sql(txt_id_historico_conta.Text) & "' order by descricao_conta_contabil", Conexao, 2, 3)
+        TB.Open("Select * from conta_contabil where id_historico_conta = '" & Texto_Sql(txt_id_historico_conta.Text) & "' order by descricao_conta_contabil", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_descricao_conta_contabil.Items.Add("")
@@ -109,7 +109,7 @@ Public Class frm_cad_ct_pagar
     Private Sub Carregar_Centro_Custo()
         TB = CreateObject("ADODB.Recordset")
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from centro_custo order by descricao_ccusto", Conexao, 2, 4)
+        TB.Open("Select * from centro_custo order by descricao_ccusto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_id_custo.Items.Add("")
@@ -130,7 +130,7 @@ Public Class frm_cad_ct_pagar
         'Carregar forma de pagamento
         TB = CreateObject("ADODB.Recordset")
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from forma_pagamento order by descricao_fp", Conexao, 2, 4)
+        TB.Open("Select * from forma_pagamento order by descricao_fp", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_id_fp.Items.Add("")
@@ -149,7 +149,7 @@ Public Class frm_cad_ct_pagar
     Private Sub Carregar_Banco()
         TB = CreateObject("ADODB.Recordset")
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from banco order by descricao_banco", Conexao, 2, 4)
+        TB.Open("Select * from banco order by descricao_banco", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_id_banco.Items.Add("")
@@ -167,7 +167,7 @@ Public Class frm_cad_ct_pagar
     Private Sub Carregar_fornecedor()
         TB = CreateObject("ADODB.Recordset")
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from fornecedor order by razao_social", Conexao, 2, 4)
+        TB.Open("Select * from fornecedor order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_razao_social.Items.Add("")
@@ -240,7 +240,7 @@ Public Class frm_cad_ct_pagar
             TB.CursorLocation = CursorLocationEnum.adUseClient
             ' The description picked is turned into its id here. The greyed id box is what gets
             ' saved, and it is filled only by this lookup or by loading a row.
-            TB.Open("Select * from forma_pagamento where descricao_fp = '" & Texto_Sql(cmb_id_fp.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from forma_pagamento where descricao_fp = '" & Texto_Sql(cmb_id_fp.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_fp.Text = TB.Fields("id_fp").Value
@@ -256,7 +256,7 @@ Public Class frm_cad_ct_pagar
         If cmb_id_banco.Text <> "" Then
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from banco where descricao_banco = '" & Texto_Sql(cmb_id_banco.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from banco where descricao_banco = '" & Texto_Sql(cmb_id_banco.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_banco.Text = TB.Fields("id_banco").Value
@@ -272,7 +272,7 @@ Public Class frm_cad_ct_pagar
         If cmb_id_custo.Text <> "" Then
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from centro_custo where descricao_ccusto = '" & Texto_Sql(cmb_id_custo.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from centro_custo where descricao_ccusto = '" & Texto_Sql(cmb_id_custo.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_custo.Text = TB.Fields("id_ccusto").Value
@@ -409,7 +409,7 @@ Public Class frm_cad_ct_pagar
             txt_id_fornecedor.Text = txt_id_fornecedor.Text.PadLeft(6, "0")
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from fornecedor where id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, 3, 3)
+            TB.Open("Select * from fornecedor where id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -426,7 +426,7 @@ Public Class frm_cad_ct_pagar
         If cmb_razao_social.Text <> "" Then
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from fornecedor where razao_social = '" & Texto_Sql(cmb_razao_social.Text) & "'", Conexao, 3, 3)
+            TB.Open("Select * from fornecedor where razao_social = '" & Texto_Sql(cmb_razao_social.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -447,7 +447,7 @@ Public Class frm_cad_ct_pagar
         If txt_id_titulo.Text <> "" And txt_id_parcela.Text <> "" And txt_id_fornecedor.Text <> "" Then
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, 3, 3)
+            TB.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 ' An existing title, instalment and supplier is loaded onto the form. From then
@@ -501,7 +501,7 @@ Public Class frm_cad_ct_pagar
                             ' The lookup includes id_empresa. The same title, instalment and
                             ' supplier under another company is therefore inserted as a new row,
                             ' not updated.
-                            TB.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, 2, 3)
+                            TB.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                             vFalha_Gravacao = False
                             If TB.RecordCount > 0 Then
                                 Alterar_Bd()
@@ -591,7 +591,7 @@ Erro:
 
         TBPesq = CreateObject("ADODB.Recordset")
         TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from fornecedor where id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, 3, 3)
+        TBPesq.Open("Select * from fornecedor where id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
@@ -613,7 +613,7 @@ Erro:
         'Pesquisar a forma de pagamento direto do banco de dados.
         TBPesq = CreateObject("ADODB.Recordset")
         TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from forma_pagamento where id_fp = '" & Texto_Sql(txt_id_fp.Text) & "'", Conexao, 3, 3)
+        TBPesq.Open("Select * from forma_pagamento where id_fp = '" & Texto_Sql(txt_id_fp.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TBPesq.RecordCount > 0 Then
 
@@ -628,7 +628,7 @@ Erro:
         'Pesquisar o banco direto do banco de dados.
         TBPesq = CreateObject("ADODB.Recordset")
         TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from banco where id_banco = '" & Texto_Sql(txt_id_banco.Text) & "'", Conexao, 3, 3)
+        TBPesq.Open("Select * from banco where id_banco = '" & Texto_Sql(txt_id_banco.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TBPesq.RecordCount > 0 Then
 
@@ -643,7 +643,7 @@ Erro:
         txt_id_custo.Text = TB.Fields("id_ccusto").Value
         TBPesq = CreateObject("ADODB.Recordset")
         TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from centro_custo where id_ccusto = '" & Texto_Sql(txt_id_custo.Text) & "'", Conexao, 3, 3)
+        TBPesq.Open("Select * from centro_custo where id_ccusto = '" & Texto_Sql(txt_id_custo.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TBPesq.RecordCount > 0 Then
 
@@ -731,7 +731,7 @@ Erro:
 
         ' Only the starting instalment is checked for an existing row. Higher numbers in the range
         ' are not looked up before the inserts.
-        TB.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, 2, 3)
+        TB.Open("Select * from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             MsgBox("Já existem lançamentos com este titulo para o fornecedor.", MsgBoxStyle.Information, "Informação.")
         Else
@@ -968,7 +968,7 @@ Erro:
         If cmb_descricao_historico_conta.Text <> "" Then
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from historico_conta where descricao_historico = '" & Texto_Sql(cmb_descricao_historico_conta.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from historico_conta where descricao_historico = '" & Texto_Sql(cmb_descricao_historico_conta.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' Choosing a history also sets its debit/credit flag, which is saved with the
                 ' bill.
@@ -996,7 +996,7 @@ Erro:
         If cmb_descricao_conta_contabil.Text <> "" Then
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from conta_contabil where descricao_conta_contabil = '" & Texto_Sql(cmb_descricao_conta_contabil.Text) & "'", Conexao, 3, 2)
+            TB.Open("Select * from conta_contabil where descricao_conta_contabil = '" & Texto_Sql(cmb_descricao_conta_contabil.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             If TB.RecordCount > 0 Then
                 On Error Resume Next
                 txt_id_conta_contabil.Text = TB.Fields("id_conta_contabil").Value
@@ -1021,7 +1021,7 @@ Erro:
             txt_id_permuta.Text = txt_id_permuta.Text.PadLeft(9, "0"c)
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from permuta where id_permuta = '" & Texto_Sql(txt_id_permuta.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from permuta where id_permuta = '" & Texto_Sql(txt_id_permuta.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount = 0 Then
                 MsgBox("Não foi encontrado id a permuta.", MsgBoxStyle.Information, "Permuta.")

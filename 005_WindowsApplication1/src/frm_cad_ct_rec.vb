@@ -53,7 +53,7 @@ Public Class frm_cad_ct_rec
         ' cursor and lock arguments 2, 3 and 4 have no effect on a client cursor beyond the lock
         ' mode.
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from tipo_despesa order by tipo_despesa", Conexao, 2, 3)
+        TB.Open("Select * from tipo_despesa order by tipo_despesa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
@@ -68,7 +68,7 @@ Public Class frm_cad_ct_rec
 
     Private Sub Carregar_Historico_Conta()
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from historico_conta order by descricao_historico", Conexao, 2, 3)
+        TB.Open("Select * from historico_conta order by descricao_historico", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_descricao_historico_conta.Items.Add("")
@@ -87,7 +87,7 @@ Public Class frm_cad_ct_rec
     Private Sub Carregar_Conta_Contabil()
         cmb_descricao_conta_contabil.Items.Clear()
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from conta_contabil WHERE ID_HISTORICO_CONTA = '" & Texto_Sql(txt_id_historico_conta.Text) & "' order by descricao_conta_contabil", Conexao, 2, 3)
+        TB.Open("Select * from conta_contabil WHERE ID_HISTORICO_CONTA = '" & Texto_Sql(txt_id_historico_conta.Text) & "' order by descricao_conta_contabil", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_descricao_conta_contabil.Items.Add("")
@@ -101,7 +101,7 @@ Public Class frm_cad_ct_rec
 
     Private Sub Carregar_Centro_Custo()
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from centro_custo order by descricao_ccusto", Conexao, 2, 4)
+        TB.Open("Select * from centro_custo order by descricao_ccusto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_id_custo.Items.Add("")
@@ -117,7 +117,7 @@ Public Class frm_cad_ct_rec
 
     Private Sub Carregar_Forma_Pagamento()
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from forma_pagamento order by descricao_fp", Conexao, 2, 4)
+        TB.Open("Select * from forma_pagamento order by descricao_fp", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_id_fp.Items.Add("")
@@ -133,7 +133,7 @@ Public Class frm_cad_ct_rec
 
     Private Sub Carregar_Banco()
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from banco order by descricao_banco", Conexao, 2, 4)
+        TB.Open("Select * from banco order by descricao_banco", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_id_banco.Items.Add("")
@@ -147,7 +147,7 @@ Public Class frm_cad_ct_rec
 
     Private Sub Carregar_Cliente()
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from cliente order by razao_social", Conexao, 2, 4)
+        TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             ' The blank first entry lets the user select "no client". The other lookup lists
@@ -212,7 +212,7 @@ Public Class frm_cad_ct_rec
     Private Sub cmb_id_fp_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_id_fp.LostFocus
         If cmb_id_fp.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from forma_pagamento where descricao_fp = '" & Texto_Sql(cmb_id_fp.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from forma_pagamento where descricao_fp = '" & Texto_Sql(cmb_id_fp.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_fp.Text = TB.Fields("id_fp").Value
@@ -230,7 +230,7 @@ Public Class frm_cad_ct_rec
     Private Sub cmb_id_banco_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_id_banco.LostFocus
         If cmb_id_banco.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from banco where descricao_banco = '" & Texto_Sql(cmb_id_banco.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from banco where descricao_banco = '" & Texto_Sql(cmb_id_banco.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_banco.Text = TB.Fields("id_banco").Value
@@ -248,7 +248,7 @@ Public Class frm_cad_ct_rec
     Private Sub cmb_id_custo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_id_custo.LostFocus
         If cmb_id_custo.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from centro_custo where descricao_ccusto = '" & Texto_Sql(cmb_id_custo.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from centro_custo where descricao_ccusto = '" & Texto_Sql(cmb_id_custo.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_custo.Text = TB.Fields("id_ccusto").Value
@@ -363,7 +363,7 @@ Public Class frm_cad_ct_rec
     Private Sub txt_id_cliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_id_cliente.LostFocus
         If txt_id_cliente.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from cliente where id_cliente = '" & Texto_Sql(txt_id_cliente.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from cliente where id_cliente = '" & Texto_Sql(txt_id_cliente.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 cmb_razao_social.Text = TB.Fields("razao_social").Value
@@ -377,7 +377,7 @@ Public Class frm_cad_ct_rec
     Private Sub cmb_razao_social_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_razao_social.LostFocus
         If cmb_razao_social.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from cliente where razao_social = '" & Texto_Sql(cmb_razao_social.Text) & "'", Conexao, 2, 4)
+            TB.Open("Select * from cliente where razao_social = '" & Texto_Sql(cmb_razao_social.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_id_cliente.Text = TB.Fields("id_cliente").Value
@@ -426,7 +426,7 @@ Public Class frm_cad_ct_rec
                     If txt_valor_total.Text > 0 Then
                         If txt_id_custo.Text <> "" Then
                             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                            TB.Open("Select * from ct_rec where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'", Conexao, 2, 3)
+                            TB.Open("Select * from ct_rec where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                             Dim vSalvou_Ok As Boolean
                             If TB.RecordCount > 0 Then
@@ -548,7 +548,7 @@ Trata_Erro:
         txt_id_parcela.Text = TB.Fields("id_parcela").Value
         txt_id_cliente.Text = TB.Fields("id_cliente").Value
         TBPesq = New ADODB.Recordset : TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from cliente where id_cliente = '" & Texto_Sql(txt_id_cliente.Text) & "'", Conexao, 2, 4)
+        TBPesq.Open("Select * from cliente where id_cliente = '" & Texto_Sql(txt_id_cliente.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
             cmb_razao_social.Text = TBPesq.Fields("razao_social").Value
@@ -564,7 +564,7 @@ Trata_Erro:
 
         txt_id_fp.Text = TB.Fields("id_fp").Value
         TBPesq = New ADODB.Recordset : TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from forma_pagamento where id_fp = '" & Texto_Sql(txt_id_fp.Text) & "'", Conexao, 2, 4)
+        TBPesq.Open("Select * from forma_pagamento where id_fp = '" & Texto_Sql(txt_id_fp.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
             cmb_id_fp.Text = TBPesq.Fields("descricao_fp").Value
@@ -573,7 +573,7 @@ Trata_Erro:
 
         txt_id_banco.Text = TB.Fields("id_banco").Value
         TBPesq = New ADODB.Recordset : TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from banco where id_banco = '" & Texto_Sql(txt_id_banco.Text) & "'", Conexao, 2, 4)
+        TBPesq.Open("Select * from banco where id_banco = '" & Texto_Sql(txt_id_banco.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
             cmb_id_banco.Text = TBPesq.Fields("descricao_banco").Value
@@ -582,7 +582,7 @@ Trata_Erro:
 
         txt_id_custo.Text = TB.Fields("id_ccusto").Value
         TBPesq = New ADODB.Recordset : TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from centro_custo where id_ccusto = '" & Texto_Sql(txt_id_custo.Text) & "'", Conexao, 2, 4)
+        TBPesq.Open("Select * from centro_custo where id_ccusto = '" & Texto_Sql(txt_id_custo.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
             cmb_id_custo.Text = TBPesq.Fields("descricao_ccusto").Value
@@ -628,7 +628,7 @@ Trata_Erro:
         ' data in place for an insert.
         If txt_id_titulo.Text <> "" And txt_id_parcela.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from ct_rec where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from ct_rec where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Call Atualizar_Form()
@@ -768,7 +768,7 @@ Trata_Erro:
     Private Sub txt_linha_digitavel_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_linha_digitavel.LostFocus
         If txt_linha_digitavel.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from ct_rec where leitura_cheque = '" & Texto_Sql(txt_linha_digitavel.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from ct_rec where leitura_cheque = '" & Texto_Sql(txt_linha_digitavel.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 vPesquisa0 = MsgBox("Foi encontrado um cheque. Deseja ver?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Cheque encontrado.")
                 If vPesquisa0 = vbYes Then
@@ -786,7 +786,7 @@ Trata_Erro:
     Private Sub cmb_descricao_historico_conta_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_descricao_historico_conta.LostFocus
         If cmb_descricao_historico_conta.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from historico_conta where descricao_historico = '" & Texto_Sql(cmb_descricao_historico_conta.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from historico_conta where descricao_historico = '" & Texto_Sql(cmb_descricao_historico_conta.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 txt_id_historico_conta.Text = TB.Fields("id_historico_conta").Value
                 lbl_dc.Text = TB.Fields("d_c").Value
@@ -805,7 +805,7 @@ Trata_Erro:
     Private Sub cmb_descricao_conta_contabil_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_descricao_conta_contabil.LostFocus
         If cmb_descricao_conta_contabil.Text <> "" Then
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from conta_contabil where descricao_conta_contabil = '" & Texto_Sql(cmb_descricao_conta_contabil.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from conta_contabil where descricao_conta_contabil = '" & Texto_Sql(cmb_descricao_conta_contabil.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' From here to the end of the procedure, a missing or Null column does not stop
                 ' the other fields from being set. The flag comes from somar_balancete but is
@@ -830,7 +830,7 @@ Trata_Erro:
         If txt_id_permuta.Text <> "" Then
             txt_id_permuta.Text = txt_id_permuta.Text.PadLeft(9, "0")
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from permuta where id_permuta = '" & Texto_Sql(txt_id_permuta.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from permuta where id_permuta = '" & Texto_Sql(txt_id_permuta.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
                 MsgBox("Não foi encontrado id da permuta.", MsgBoxStyle.Information, "Permuta.")
             End If

@@ -54,7 +54,7 @@ Public Class frm_cad_custo_adicional_venda
     Private Sub Carregar_Produto()
         ' With a client cursor RecordCount is known at once, which the "> 0" checks rely on.
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from produto order by descricao", Conexao, 2, 3)
+        TB.Open("Select * from produto order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -93,7 +93,7 @@ Public Class frm_cad_custo_adicional_venda
             ' "000000123".
             txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0")
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 ' From here to the end of the procedure, errors are skipped silently, including
@@ -118,7 +118,7 @@ Public Class frm_cad_custo_adicional_venda
 
             'buscando o custo anterior e atualizando o total/
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from custo_adicional_venda where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from custo_adicional_venda where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' With no cost rows txt_custo_anterior is set to zero. This sum is not
             ' filtered by company, unlike Carregar_Grid.
             If TB.RecordCount > 0 Then
@@ -141,7 +141,7 @@ Public Class frm_cad_custo_adicional_venda
     Private Sub Atualizar_Grid_Ambientes()
         dbg_itens.Rows.Clear()
         TBPesq = New ADODB.Recordset : TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from venda_b where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'", Conexao, 2, 3)
+        TBPesq.Open("Select * from venda_b where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TBPesq.RecordCount > 0 Then
             TBPesq.MoveFirst()
             Do While Not TBPesq.EOF
@@ -162,7 +162,7 @@ Public Class frm_cad_custo_adicional_venda
 
         TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Only cost lines of this sale and of the company selected in the menu are listed.
-        TB.Open("Select * from custo_adicional_venda where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "' and id_empresa = '" & Sql_Texto(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, 2, 3)
+        TB.Open("Select * from custo_adicional_venda where id_venda = '" & Sql_Texto(txt_id_venda.Text) & "' and id_empresa = '" & Sql_Texto(frm_menu.TXT_ID_EMPRESA.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -285,7 +285,7 @@ Public Class frm_cad_custo_adicional_venda
         ' The product is read before its stock is lowered below, so the kardex row gets the stock
         ' before and after this line. For example, estoque_a 10, estoque_b 5 and quantity 2 give
         ' 15 and 13. Only estoque_b is lowered afterwards.
-        TB.Open("Select * from produto where id_produto = '" & Sql_Texto(txt_id_produto.Text) & "'", Conexao, 2, 3)
+        TB.Open("Select * from produto where id_produto = '" & Sql_Texto(txt_id_produto.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' If the product id is not found, no kardex row is written. The stock update below then
         ' matches no row.
         If TB.RecordCount > 0 Then
@@ -371,7 +371,7 @@ Public Class frm_cad_custo_adicional_venda
             TB = New ADODB.Recordset : TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Products are looked up by description. If none matches, the previous id and price
             ' stay. If several match, the first row is used.
-            TB.Open("Select * from produto where descricao = '" & Sql_Texto(cmb_descricao.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from produto where descricao = '" & Sql_Texto(cmb_descricao.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 txt_id_produto.Text = TB.Fields("id_produto").Value
                 txt_valor_unitario.Text = Format(TB.Fields("valor_custo").Value, "###0.00")

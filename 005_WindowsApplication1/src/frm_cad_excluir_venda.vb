@@ -42,7 +42,7 @@ Public Class frm_cad_excluir_venda
     Private Function Senha_Confere() As Boolean
         Dim rs As New ADODB.Recordset
         Dim confere As Boolean = False
-        rs.CursorLocation = 3
+        rs.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         rs.Open(Comando("Select * from usuario where id_usuario = ?", txt_usuario.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs.RecordCount > 0 Then
             rs.MoveFirst()
@@ -58,7 +58,7 @@ Public Class frm_cad_excluir_venda
         If txt_usuario.Text <> "" Then
             If txt_senha.Text <> "" Then
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB.Open(Comando("Select * from usuario where id_usuario = ?", txt_usuario.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
@@ -111,7 +111,7 @@ Public Class frm_cad_excluir_venda
         If txt_id_venda.Text <> "" Then
             txt_id_venda.Text = txt_id_venda.Text.PadLeft(9, "0")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Comando("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -149,7 +149,7 @@ Public Class frm_cad_excluir_venda
         vSoma_Total = 0
         'Rotina para verificar se tem custo lançados
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Comando("select * from venda_b where id_venda = ?", txt_id_venda.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -193,13 +193,13 @@ Public Class frm_cad_excluir_venda
 
         'Reintegra estoque dos produtos
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Comando("Select * from venda_b where id_venda = ?", txt_id_venda.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
                 TBPesq = New ADODB.Recordset
-                TBPesq.CursorLocation = 3
+                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBPesq.Open(Comando("select * from produto where id_produto = ?", TB.Fields("codigo_produto").Value), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If TBPesq.RecordCount > 0 Then
                     On Error Resume Next

@@ -72,7 +72,7 @@ Public Class frm_cad_liberacao_financeira
     Private Sub Carregar_Empresa()
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from empresa order by razao_social", Conexao, 2, 3)
+        TB.Open("Select * from empresa order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -117,7 +117,7 @@ Public Class frm_cad_liberacao_financeira
             TB.CursorLocation = CursorLocationEnum.adUseClient
             ' This lookup filters by sale id only; a sale of another company than the menu's,
             ' which the updates in Rotina_Salvar would not reach, counts as not found below.
-            TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , 2, 3)
+            TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
@@ -150,7 +150,7 @@ Public Class frm_cad_liberacao_financeira
         If CMB_RAZAO_EMPRESA.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open(Criar_Comando("Select * from empresa where razao_social = ?", CMB_RAZAO_EMPRESA.Text), , 2, 3)
+            TB.Open(Criar_Comando("Select * from empresa where razao_social = ?", CMB_RAZAO_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 TXT_ID_EMPRESA.Text = TB.Fields("id_empresa").Value

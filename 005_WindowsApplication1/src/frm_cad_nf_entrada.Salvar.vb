@@ -85,8 +85,8 @@ Partial Public Class frm_cad_nf_entrada
             End If
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from nf_compra_b where id_fornecedor = '" & txt_fornecedor.Text & "' and numero_nf = '" & txt_n_nota_fiscal.Text & "'", Conexao, 3, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from nf_compra_b where id_fornecedor = '" & txt_fornecedor.Text & "' and numero_nf = '" & txt_n_nota_fiscal.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 While TB.EOF = False
@@ -103,8 +103,8 @@ Partial Public Class frm_cad_nf_entrada
 
                     On Error Resume Next
                     TBPesq = New ADODB.Recordset
-                    TBPesq.CursorLocation = 3
-                    TBPesq.Open("Select * from produto where id_produto = '" & TB.Fields("id_produto").Value & "'", Conexao, 3, 3)
+                    TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                    TBPesq.Open("Select * from produto where id_produto = '" & TB.Fields("id_produto").Value & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPesq.RecordCount > 0 Then
                         TBPesq.MoveFirst()
 
@@ -120,8 +120,8 @@ Partial Public Class frm_cad_nf_entrada
 
                     If cmb_alimentar_custo.Text = "Sim" Then
                         TBPesq = New ADODB.Recordset
-                        TBPesq.CursorLocation = 3
-                        TBPesq.Open("Select * from venda_b where id_interno = '" & TB.Fields("id_interno_venda").Value & "'", Conexao, 3, 3)
+                        TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                        TBPesq.Open("Select * from venda_b where id_interno = '" & TB.Fields("id_interno_venda").Value & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TBPesq.RecordCount > 0 Then
                             If CDbl(TBPesq.Fields("valor_promob").Value) > 0 Then
                                 vValor = 0
@@ -150,8 +150,8 @@ Partial Public Class frm_cad_nf_entrada
 
             Else
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open("Select * from nf_compra_b where id_fornecedor = '" & txt_fornecedor.Text & "' and numero_nf = '" & txt_n_nota_fiscal.Text & "'", Conexao, 3, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from nf_compra_b where id_fornecedor = '" & txt_fornecedor.Text & "' and numero_nf = '" & txt_n_nota_fiscal.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                     While TB.EOF = False

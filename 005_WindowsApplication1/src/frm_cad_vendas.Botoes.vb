@@ -5,8 +5,8 @@ Partial Public Class frm_cad_vendas
         TB = New ADODB.Recordset
         ' A client-side cursor (3) makes RecordCount return the real row count, which the checks
         ' below depend on.
-        TB.CursorLocation = 3
-        TB.Open(Criar_Comando("Select * from venda_a where id_orcamento = ?", txt_id_orcamento.Text), , 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Criar_Comando("Select * from venda_a where id_orcamento = ?", txt_id_orcamento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             ' An order whose orc_val is "ven" is shown read-only: saving and adding products are
@@ -77,8 +77,8 @@ Partial Public Class frm_cad_vendas
             ' Longer input is left unchanged.
             txt_atendimento.Text = txt_atendimento.Text.PadLeft(6, "0")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from atendimento where id_atendimento = ?", txt_atendimento.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from atendimento where id_atendimento = ?", txt_atendimento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 If TB.Fields("status").Value = "Perdido" Then
                     MsgBox("Este atendimento consta como perdido.", MsgBoxStyle.Information, "Informação.")
@@ -143,13 +143,13 @@ Partial Public Class frm_cad_vendas
             txt_valor_unitario.Text = "0,00"
             txt_valor_total_produto.Text = "0,00"
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             If txt_codigo_barras.Text.Length = 8 Then
                 ' An 8-character code keeps only the six middle characters, so "12345678" becomes
                 ' "234567". The shortened code is written back to the box before the lookup.
                 txt_codigo_barras.Text = txt_codigo_barras.Text.Substring(1, 6)
             End If
-            TB.Open(Criar_Comando("Select * from produto where codigo_barras = ?", txt_codigo_barras.Text), , 2, 3)
+            TB.Open(Criar_Comando("Select * from produto where codigo_barras = ?", txt_codigo_barras.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 ' This is called before TB.Close, while TB is still positioned on the product
                 ' found.
@@ -185,8 +185,8 @@ Partial Public Class frm_cad_vendas
         If (txt_desconto_aplicar.Text > 0) = True Then
             txt_sub_total.Text = "0,00"
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from venda_b where id_orcamento = ?", txt_id_orcamento.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from venda_b where id_orcamento = ?", txt_id_orcamento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Do While TB.EOF = False
@@ -334,8 +334,8 @@ Partial Public Class frm_cad_vendas
             ' The sale id is zero-padded to nine digits, so "123" becomes "000000123".
             txt_id_venda_pesq.Text = txt_id_venda_pesq.Text.PadLeft(9, "0")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda_pesq.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_id_venda_pesq.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If

@@ -14,7 +14,7 @@ Partial Public Class frm_cad_vender
         TB = New ADODB.Recordset
         ' A value of 3 is adUseClient. A client-side cursor makes RecordCount return the real row
         ' count, which the checks below depend on.
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from venda_a where servico_terminado = 'Nao' and orc_val = 'ven'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic,
                 ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
@@ -79,7 +79,7 @@ Partial Public Class frm_cad_vender
         If cmb_familia.Text <> "" Then
             Try
                     TB = New ADODB.Recordset
-                    TB.CursorLocation = 3
+                    TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     TB.Open(Criar_Comando("Select * from familia where descricao_familia = ?", cmb_familia.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                             ADODB.LockTypeEnum.adLockOptimistic)
                     If TB.RecordCount > 0 Then
@@ -243,7 +243,7 @@ Partial Public Class frm_cad_vender
 
     Private Sub DT_DATA_MEDICAO_LostFocus(sender As Object, e As EventArgs) Handles DT_DATA_MEDICAO.LostFocus
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Here the date filter runs in the SQL, so RecordCount is already the number of open
         ' measurements on that day.
         TB.Open("Select * from atendimento where status = 'Aberto' and data_medicao = '" & Format(DT_DATA_MEDICAO.Value, "yyyy-MM-dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic,
@@ -270,7 +270,7 @@ Partial Public Class frm_cad_vender
         Call frm_acesso.Carregar_Dados_Conexao
         If cmb_captador.Text <> "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Criar_Comando("Select * from usuario where nome = ?", cmb_captador.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                                 ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
@@ -385,7 +385,7 @@ Partial Public Class frm_cad_vender
     ''' </summary>
     Private Sub Consultar_ID_Venda_Indicador()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_idvenda_indicador.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                                 ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
@@ -470,7 +470,7 @@ Partial Public Class frm_cad_vender
     Private Sub cmb_concorrente_1_LostFocus(sender As Object, e As EventArgs) Handles cmb_concorrente_1.LostFocus
         cmb_concorrente_1.Text = cmb_concorrente_1.Text.ToUpper()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from concorrente where concorrente = ?", cmb_concorrente_1.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                             ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount = 0 AndAlso cmb_concorrente_1.Text <> "" Then
@@ -489,7 +489,7 @@ Partial Public Class frm_cad_vender
     Private Sub cmb_concorrente_2_LostFocus(sender As Object, e As EventArgs) Handles cmb_concorrente_2.LostFocus
         cmb_concorrente_2.Text = cmb_concorrente_2.Text.ToUpper()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from concorrente where concorrente = ?", cmb_concorrente_2.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                             ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount = 0 AndAlso cmb_concorrente_2.Text <> "" Then
@@ -509,7 +509,7 @@ Partial Public Class frm_cad_vender
     Private Sub cmb_concorrente_3_LostFocus(sender As Object, e As EventArgs) Handles cmb_concorrente_3.LostFocus
         cmb_concorrente_3.Text = cmb_concorrente_3.Text.ToUpper()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from concorrente where concorrente = ?", cmb_concorrente_3.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                             ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount = 0 AndAlso cmb_concorrente_3.Text <> "" Then
@@ -541,7 +541,7 @@ Partial Public Class frm_cad_vender
         If txt_venda_relacionada.Text <> "" Then
             txt_venda_relacionada.Text = txt_venda_relacionada.Text.PadLeft(9, "0")
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_venda_relacionada.Text), , ADODB.CursorTypeEnum.adOpenDynamic,
                         ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then

@@ -26,7 +26,7 @@ Partial Public Class frm_cad_vender
         If TXT_ID_ATENDIMENTO.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Only attendances whose status is Aberto or Espera can be marked lost. Any other
             ' status shows "not found".
             TB.Open(Criar_Comando("Select * from atendimento where id_atendimento = ? and (status = 'Aberto' or status = 'Espera')", TXT_ID_ATENDIMENTO.Text), , 2, 3)
@@ -123,7 +123,7 @@ Partial Public Class frm_cad_vender
             frm_acesso.Carregar_Dados_Conexao()
 
             TBPesq = New ADODB.Recordset
-            TBPesq.CursorLocation = 3
+            TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' The same reference is bound to all ten placeholders. Adding or removing a condition
             ' means changing the count of values too.
             TBPesq.Open(Criar_Comando("Select * from atendimento where cpf_cliente = ?" & _
@@ -146,7 +146,7 @@ Partial Public Class frm_cad_vender
                     If TBPesq.Fields("status").Value = "Aberto" Then
 
                         TBPesq1 = New ADODB.Recordset
-                        TBPesq1.CursorLocation = 3
+                        TBPesq1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                         ' Appending "" turns a null seller ID into an empty string before it is
                         ' bound as a String parameter.
                         TBPesq1.Open(Criar_Comando("Select * from usuario where id_usuario = ?", TBPesq.Fields("id_usuario").Value & ""), , 2, 3)
@@ -212,8 +212,8 @@ Partial Public Class frm_cad_vender
     Private Sub Carregar_Produto()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from produto where produto_ativo = 'Sim' order by descricao", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from produto where produto_ativo = 'Sim' order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             Me.CMB_NOME_PRODUTO.Items.Clear()
@@ -247,8 +247,8 @@ Partial Public Class frm_cad_vender
         frm_acesso.Carregar_Dados_Conexao()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open(Criar_Comando("Select * from produto where descricao = ?", Me.CMB_NOME_PRODUTO.Text), , 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Criar_Comando("Select * from produto where descricao = ?", Me.CMB_NOME_PRODUTO.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             ' From here on, a failing field read is skipped instead of raising an error.
@@ -282,8 +282,8 @@ Partial Public Class frm_cad_vender
             vProduto_Planejado = TB.Fields("produto_planejado").Value
 
             TBPesq = New ADODB.Recordset
-            TBPesq.CursorLocation = 3
-            TBPesq.Open(Criar_Comando("Select * from familia where id_familia = ?", txt_id_familia.Text), , 2, 3)
+            TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TBPesq.Open(Criar_Comando("Select * from familia where id_familia = ?", txt_id_familia.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPesq.RecordCount > 0 Then
 
                 TBPesq.MoveFirst()
@@ -339,8 +339,8 @@ Partial Public Class frm_cad_vender
         If CMB_NOME_FORMA_PAGAMENTO.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from forma_pagamento where descricao_fp = ?", Me.CMB_NOME_FORMA_PAGAMENTO.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from forma_pagamento where descricao_fp = ?", Me.CMB_NOME_FORMA_PAGAMENTO.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
 
                 Me.TXT_ID_FORMA_PAGAMENTO.Text = TB.Fields("id_fp").Value
@@ -378,8 +378,8 @@ Partial Public Class frm_cad_vender
         If CMB_NOME_FINANCEIRA.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from financeira where nome = ?", Me.CMB_NOME_FINANCEIRA.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from financeira where nome = ?", Me.CMB_NOME_FINANCEIRA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
 
                 TB.MoveFirst()
@@ -408,8 +408,8 @@ Partial Public Class frm_cad_vender
         CMB_NOME_CONDICAO_PAGAMENTO.Items.Clear()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open(Criar_Comando("Select * from condicao_pagamento where nome = ?", CMB_NOME_FINANCEIRA.Text), , 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Criar_Comando("Select * from condicao_pagamento where nome = ?", CMB_NOME_FINANCEIRA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             Me.CMB_NOME_CONDICAO_PAGAMENTO.Items.Add("")
@@ -443,8 +443,8 @@ Partial Public Class frm_cad_vender
         If CMB_NOME_FINANCEIRA.Text <> "" Then
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from condicao_pagamento where descricao_cp = ?", Me.CMB_NOME_CONDICAO_PAGAMENTO.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from condicao_pagamento where descricao_cp = ?", Me.CMB_NOME_CONDICAO_PAGAMENTO.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
 
                 Me.TXT_ID_CONDICAO_PAGAMENTO.Text = TB.Fields("id_cp").Value

@@ -10,13 +10,13 @@ Partial Public Class frm_cad_vender
         TB = New ADODB.Recordset
         ' A client-side cursor (3) makes RecordCount return the real row count. The insert/update
         ' choice depends on it.
-        TB.CursorLocation = 3
-        TB.Open(Criar_Comando("Select * from venda_a where id_orcamento = ?", TXT_ID_ORCAMENTO.Text), , 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Criar_Comando("Select * from venda_a where id_orcamento = ?", TXT_ID_ORCAMENTO.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' No quote row with this id means insert. Otherwise the same row is updated.
         If TB.RecordCount = 0 Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from atendimento order by id_atendimento", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from atendimento order by id_atendimento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveLast()
                 ' The new service-visit id is the last id plus one, zero-padded to six digits. For
@@ -193,8 +193,8 @@ Partial Public Class frm_cad_vender
     Private Sub Gravar_Atendimento()
         If TXT_ID_ATENDIMENTO.Text = "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from atendimento order by id_atendimento", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from atendimento order by id_atendimento", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveLast()
                 TXT_ID_ATENDIMENTO.Text = TB.Fields.Item("id_atendimento").Value + 1
@@ -214,8 +214,8 @@ Partial Public Class frm_cad_vender
 
         Else
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
-            TB.Open(Criar_Comando("Select * from atendimento where id_atendimento = ?", TXT_ID_ATENDIMENTO.Text), , 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Criar_Comando("Select * from atendimento where id_atendimento = ?", TXT_ID_ATENDIMENTO.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 Call Rotina_Alterar_Atendimento()
             End If
@@ -262,8 +262,8 @@ Partial Public Class frm_cad_vender
     End Sub
     Private Sub Gravar_Rastreamento()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open(Criar_Comando("Select * from rastreio_atendimento where id_atendimento = ? and id_empresa = ?", TXT_ID_ATENDIMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text), , 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open(Criar_Comando("Select * from rastreio_atendimento where id_atendimento = ? and id_empresa = ?", TXT_ID_ATENDIMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' An existing row is updated with the same id it already has, so no column value changes.
         If TB.RecordCount > 0 Then
             sql = "update rastreio_atendimento set id_atendimento = ? where id_atendimento = ? and id_empresa = ?"

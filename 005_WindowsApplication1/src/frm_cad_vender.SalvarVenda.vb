@@ -100,7 +100,7 @@ Partial Public Class frm_cad_vender
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from venda_a where ID_VENDA = '" & TXT_ID_VENDA.Text & "'", Conexao, 2, 3)
+        TB.Open("Select * from venda_a where ID_VENDA = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount = 0 Then
             DT_DATA_EMISSAO.Value = Now
@@ -108,7 +108,7 @@ Partial Public Class frm_cad_vender
 
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPesq.Open("Select * from empresa where id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'", Conexao, 2, 3)
+            TBPesq.Open("Select * from empresa where id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPesq.RecordCount > 0 Then
                 TBPesq.MoveFirst()
 
@@ -175,7 +175,7 @@ Partial Public Class frm_cad_vender
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from venda_a where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, 2, 3)
+        TB.Open("Select * from venda_a where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             Do While TB.EOF = False
 
@@ -198,7 +198,7 @@ Partial Public Class frm_cad_vender
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from venda_b where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, 2, 3)
+        TBPesq.Open("Select * from venda_b where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         sql = "update venda_a set quantidade_ambiente = '" & TBPesq.RecordCount & "' where id_venda = '" & TXT_ID_VENDA.Text & "'"
         Conexao.Execute(sql)
@@ -216,7 +216,7 @@ Partial Public Class frm_cad_vender
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from acompanhamento where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, 2, 3)
+        TB.Open("Select * from acompanhamento where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount = 0 Then
 
             sql = "insert into acompanhamento(id_venda,data_lancamento,id_cliente,nome_cliente,entrega_inicial_prev,conferencia_medida_prev,liberacao_financeira_prev," & _
@@ -229,13 +229,13 @@ Partial Public Class frm_cad_vender
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from venda_b where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, 2, 3)
+        TB.Open("Select * from venda_b where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While TB.EOF = False
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TBPesq.Open("select * from produto where id_produto = '" & TB.Fields("codigo_produto").Value & "'", Conexao, 2, 3)
+                TBPesq.Open("select * from produto where id_produto = '" & TB.Fields("codigo_produto").Value & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TBPesq.RecordCount > 0 Then
 
@@ -295,7 +295,7 @@ Partial Public Class frm_cad_vender
         If vMensagem_Limite_Cliente = "Sim" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from  cliente where id_cliente = '" & TXT_ID_CLIENTE.Text & "'", Conexao, 2, 3)
+            TB.Open("Select * from  cliente where id_cliente = '" & TXT_ID_CLIENTE.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 If TB.Fields("valor_aberto").Value > TB.Fields("limite_cobranca").Value Then
                     MsgBox("Limite de compra do cliente ultrapassado. VERIFIQUE.", vbCritical, "Limite.")
@@ -437,7 +437,7 @@ Partial Public Class frm_cad_vender
             If TotalX > 2500 Then
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open("Select * from controle_indicador where id_venda_1 = '" & TXT_ID_VENDA.Text & "'", Conexao, 2, 3)
+                TB.Open("Select * from controle_indicador where id_venda_1 = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TB.RecordCount = 0 Then
                     Dim xx As Integer
@@ -456,7 +456,7 @@ Partial Public Class frm_cad_vender
                 If txt_idvenda_indicador.Text <> "" Then
                     TB = New ADODB.Recordset
                     TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TB.Open("Select * from controle_indicador where id_venda_1 = '" & txt_idvenda_indicador.Text & "'", Conexao, 2, 3)
+                    TB.Open("Select * from controle_indicador where id_venda_1 = '" & txt_idvenda_indicador.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     Dim y, w As Integer
                     If TB.RecordCount > 0 Then
                         TB.MoveFirst()
@@ -467,7 +467,7 @@ Partial Public Class frm_cad_vender
                     Else
                         TBPesq = New ADODB.Recordset
                         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TBPesq.Open("Select * from venda_a where id_venda = '" & txt_idvenda_indicador.Text & "'", Conexao, 2, 3)
+                        TBPesq.Open("Select * from venda_a where id_venda = '" & txt_idvenda_indicador.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TBPesq.RecordCount > 0 Then
                             TBPesq.MoveFirst()
                             vStatus_Ponto_Terceiro = 1

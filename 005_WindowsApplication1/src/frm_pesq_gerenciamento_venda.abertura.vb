@@ -78,9 +78,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
         TB = New ADODB.Recordset
         ' A client-side cursor (3) is what makes RecordCount return the real row count checked
         ' below.
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' TB is shared by every loader, so each call replaces the previous recordset.
-        TB.Open("Select * from deposito", Conexao, 2, 3)
+        TB.Open("Select * from deposito", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -93,8 +93,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
     Private Sub Carregar_Cliente_Credito()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from cliente order by razao_social", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -109,8 +109,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
     ''' </summary>
     Private Sub Carregar_Arquiteto_Credito()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from arquiteto order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from arquiteto order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -128,7 +128,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         ' into the SQL text; callers must create TBPesq and set its cursor location before
         ' calling.
         Comando.Parameters.Append(Comando.CreateParameter("id_venda", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Id_Venda))
-        TBPesq.Open(Comando, , 2, 3)
+        TBPesq.Open(Comando, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
 
     Private Sub Rotina_Filtrar_Produtos()
@@ -136,10 +136,10 @@ Partial Public Class frm_pesq_gerenciamento_venda
         dbg_produto_planejado.Rows.Clear()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Lists sale items that are not planned, have no supplier order number and belong to
         ' records with orc_val 'ven'.
-        TB.Open("Select * from venda_b where produto_planejado = 'Nao' and numero_pedido_fornecedor = '' and orc_val = 'ven'", Conexao, 2, 3)
+        TB.Open("Select * from venda_b where produto_planejado = 'Nao' and numero_pedido_fornecedor = '' and orc_val = 'ven'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             Dim linha As DataGridViewRow
 
@@ -157,7 +157,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
 
                 TBPesq = New ADODB.Recordset
-                TBPesq.CursorLocation = 3
+                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' The customer name comes from the sale header; if no header matches, cell 6 stays
                 ' empty.
                 Abrir_TBPesq("Select * from venda_a where id_venda = ?", TB.Fields("id_venda").Value)
@@ -203,8 +203,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
     End Sub
     Private Sub Carregar_Vendedor()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from usuario where cargo = 'Vendedor' or cargo = 'Gerente' order by nome", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from usuario where cargo = 'Vendedor' or cargo = 'Gerente' order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -226,9 +226,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
         dbg_previsao_montagem.Rows.Clear()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Ordered by delivery date, so the nearest deliveries come first.
-        TB.Open("Select * from venda_a where servico_terminado = 'Nao' and orc_val = 'Ven' order by data_entrega", Conexao, 2, 3)
+        TB.Open("Select * from venda_a where servico_terminado = 'Nao' and orc_val = 'Ven' order by data_entrega", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
 
@@ -238,7 +238,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             Do While Not TB.EOF
 
                 TBPesq = New ADODB.Recordset
-                TBPesq.CursorLocation = 3
+                TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' A sale is listed only if at least one of its items is planned, and it gets one
                 ' row however many planned items it has.
                 Abrir_TBPesq("Select * from venda_b where id_venda = ? and produto_planejado = '" & "Sim" & "'", TB.Fields("id_venda").Value)
@@ -280,7 +280,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 dbg_previsao_montagem.Rows(I).DefaultCellStyle.BackColor = Color.LightSkyBlue
             End If
             TBPesq = New ADODB.Recordset
-            TBPesq.CursorLocation = 3
+            TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Any purchase-invoice line that references this sale turns the row's text red; the
             ' background colour set above is kept.
             Abrir_TBPesq("Select * from nf_compra_b where id_venda = ?", dbg_previsao_montagem.Rows(I).Cells(0).Value)
@@ -296,9 +296,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
         dbg_contratos_pendentes.Rows.Clear()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Records with an empty id_venda are left out of the pending contracts.
-        TB.Open("Select * from venda_a where contrato_ok = 'Nao' and id_venda <> ''", Conexao, 2, 3)
+        TB.Open("Select * from venda_a where contrato_ok = 'Nao' and id_venda <> ''", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             Dim linha As DataGridViewRow
             TB.MoveFirst()
@@ -324,8 +324,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
         dbg_financeiro_pendente.Rows.Clear()
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from venda_a where cheque_pre_recebido = 'Nao' and orc_val = 'ven'", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from venda_a where cheque_pre_recebido = 'Nao' and orc_val = 'ven'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             TB.MoveFirst()

@@ -61,8 +61,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
         If txt_codigo_venda.Text <> "" Then
             TB = New Recordset
             ' Client-side cursor, so RecordCount is known after Open.
-            TB.CursorLocation = 3
-            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Flips between Sim and Nao, and stamps liberacao_financeira_real with today's date in
             ' both directions. Any other value changes nothing.
             If TB.Fields("cheque_pre_recebido").Value = "Sim" Then
@@ -87,7 +87,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
     Private Sub bt_libera_montagem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_libera_montagem.Click
         If txt_codigo_venda.Text <> "" Then
             TB = New Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, 0, -1)
             ' Toggles only between Nao and LbM. A sale already marked Sim or anything else is left
             ' as is.
@@ -122,8 +122,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
     Private Sub bt_finalizado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_finalizado.Click
         If txt_codigo_venda.Text <> "" Then
             TB = New Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.Fields("finalizado").Value = "Nao" Then
                 sql = "update venda_a set servico_terminado = 'Sim' where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'"
                 Conexao.Execute(sql)
@@ -198,7 +198,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 vValorRoyates = 0
                 vTaxaRoyates = 0
                 TBPesqX = New Recordset
-                TBPesqX.CursorLocation = 3
+                TBPesqX.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBPesqX.Open("Select * from conta_corrente_fabrica where id_interno_produto = '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells("idint").Value) & "'", Conexao, 2, 3)
 
                 ' A product gets a debit only when conta_corrente_fabrica has no row for its
@@ -206,7 +206,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 ' the same product.
                 If TBPesqX.RecordCount = 0 Then
                     TBX = New Recordset
-                    TBX.CursorLocation = 3
+                    TBX.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     ' Cell 15 keys both this supplier lookup and the family lookup by description
                     ' below.
                     TBX.Open("Select * from conta_corrente_fabrica where id_fornecedor = '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(15).Value) & "' order by id_interno", Conexao, 2, 3)
@@ -219,7 +219,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     End If
 
                     TBX = New Recordset
-                    TBX.CursorLocation = 3
+                    TBX.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     TBX.Open("select * from familia where descricao_familia = '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(15).Value) & "'", Conexao, 2, 3)
                     If TBX.RecordCount > 0 Then
                         TBX.MoveFirst()
@@ -233,13 +233,13 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
                         vsomatotalsaldo -= dbg_venda_b.Rows(Contador).Cells(4).Value
                         TBX = New Recordset
-                        TBX.CursorLocation = 3
+                        TBX.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                         TBX.Open("select * from conta_corrente_fabrica where id_interno_produto = '" & Sql_Texto(dbg_venda_b.Rows(Contador).Cells(0).Value) & "'", Conexao, 2, 3)
                         If TBX.RecordCount = 0 Then
 
                             TBPesq1X = New Recordset
-                            TBPesq1X.CursorLocation = 3
-                            TBPesq1X.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, 2, 3)
+                            TBPesq1X.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                            TBPesq1X.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                             If TBPesq1X.RecordCount > 0 Then
                                 TBPesq1X.MoveFirst()
                             End If
@@ -268,8 +268,8 @@ Partial Public Class frm_pesq_gerenciamento_venda
     Private Sub bt_contrato_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_contrato_ok.Click
         If txt_codigo_venda.Text <> "" Then
             TB = New Recordset
-            TB.CursorLocation = 3
-            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, 2, 3)
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Toggles contrato_ok between Nao and Sim, then reloads the contract summary so the
             ' screen shows the new state.
             If TB.Fields("contrato_ok").Value = "Nao" Then

@@ -35,9 +35,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
         ' The checkbox switches between open orders of model 'AsOrc' only and every other open
         ' order.
         If chk_assistencia__em_espera.Checked = False Then
-            TB.Open("Select * from ordem_servico where status = 'Aberto' and modelo_os <> 'AsOrc'", Conexao, 3, 3)
+            TB.Open("Select * from ordem_servico where status = 'Aberto' and modelo_os <> 'AsOrc'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Else
-            TB.Open("Select * from ordem_servico where status = 'Aberto' and modelo_os = 'AsOrc'", Conexao, 3, 3)
+            TB.Open("Select * from ordem_servico where status = 'Aberto' and modelo_os = 'AsOrc'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         End If
 
         If TB.RecordCount > 0 Then
@@ -172,7 +172,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
 
-        TB.Open("Select * from anotacao where resolvido = 'Nao'", Conexao, 3, 3)
+        TB.Open("Select * from anotacao where resolvido = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -204,7 +204,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
 
-        TB.Open("Select * from empresa order by razao_social", Conexao, 3, 3)
+        TB.Open("Select * from empresa order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
@@ -221,7 +221,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
 
-        TB.Open("Select * from usuario where cargo = 'Montador' order by nome", Conexao, 3, 3)
+        TB.Open("Select * from usuario where cargo = 'Montador' order by nome", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
@@ -237,7 +237,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
     Private Sub Carregar_Forma_pagamento()
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from forma_pagamento order by descricao_fp", Conexao, 3, 4)
+        TB.Open("Select * from forma_pagamento order by descricao_fp", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             ' The blank entry goes only into cmb_forma_pagto and only when at least one method
@@ -262,7 +262,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
         ' Only families marked carregar_cc = 'Sim' are offered.
-        TB.Open("Select * from familia where carregar_cc = 'Sim' order by descricao_familia ", Conexao, 3, 4)
+        TB.Open("Select * from familia where carregar_cc = 'Sim' order by descricao_familia ", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             cmb_razao_social.Items.Add("")
@@ -328,9 +328,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 dt_data_inicial.Text = "01/01/2000"
             End If
             If txt_empresa.Text = "" Then
-                TB.Open("Select * from venda_a where orc_val = 'ven' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, 3, 3)
+                TB.Open("Select * from venda_a where orc_val = 'ven' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             Else
-                TB.Open("Select * from venda_a where orc_val = 'ven' and id_empresa = '" & Escapar_Sql(txt_empresa.Text) & "' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, 3, 3)
+                TB.Open("Select * from venda_a where orc_val = 'ven' and id_empresa = '" & Escapar_Sql(txt_empresa.Text) & "' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             End If
 
         Else
@@ -339,7 +339,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 dt_data_inicial.Value = ("01/01/2000")
 
                 If txt_empresa.Text = "" Then
-                    TB.Open("Select * from venda_a where orc_val = 'ven' and razao_social >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and razao_social <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, 3, 3)
+                    TB.Open("Select * from venda_a where orc_val = 'ven' and razao_social >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and razao_social <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "' order by id_venda", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 Else
                     TB.Open(Criar_Comando("Select * from venda_a where orc_val = 'ven' and id_empresa = ? and razao_social >= ? and razao_social <= ? and data_venda >= ? and data_venda <= ? order by id_venda", txt_empresa.Text, txt_filtro_inicial.Text, txt_filtro_final.Text, Format(dt_data_inicial.Value, "yyyy-MM-dd"), Format(dt_data_final.Value, "yyyy-MM-dd")), , 3, 3)
                 End If
@@ -353,9 +353,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
                         ' Only items with mercadoria_entregue = 'Nao' are returned. The result
                         ' stays open in TBPesq, and the method exits before the venda_a grid,
                         ' colours and date reset.
-                        TBPesq.Open("Select * from venda_b where orc_val = 'ven' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and id_deposito >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and id_deposito <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and mercadoria_entregue = 'Nao' order by id_venda", Conexao, 3, 3)
+                        TBPesq.Open("Select * from venda_b where orc_val = 'ven' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and id_deposito >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and id_deposito <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and mercadoria_entregue = 'Nao' order by id_venda", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     Else
-                        TBPesq.Open("Select * from venda_b where orc_val = 'ven' and id_empresa = '" & Escapar_Sql(txt_empresa.Text) & "' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and id_deposito >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and id_deposito <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and mercadoria_entregue = 'Nao' order by id_venda", Conexao, 3, 3)
+                        TBPesq.Open("Select * from venda_b where orc_val = 'ven' and id_empresa = '" & Escapar_Sql(txt_empresa.Text) & "' and id_venda >= '" & Escapar_Sql(txt_venda_inicial.Text) & "' and id_venda <= '" & Escapar_Sql(txt_venda_final.Text) & "' and id_deposito >= '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and id_deposito <= '" & Escapar_Sql(txt_filtro_final.Text) & "' and mercadoria_entregue = 'Nao' order by id_venda", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     End If
 
                     Carregar_Dados_Venda_B()
@@ -364,16 +364,16 @@ Partial Public Class frm_pesq_gerenciamento_venda
                     Exit Sub
                 Else
                     If cmb_filtro.Text = "Vendedor" Then
-                        TB.Open("Select * from venda_a where orc_val = 'ven' and id_usuario = '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and  data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, 3, 3)
+                        TB.Open("Select * from venda_a where orc_val = 'ven' and id_usuario = '" & Escapar_Sql(txt_filtro_inicial.Text) & "' and  data_venda >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and  data_venda <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     Else
                         If cmb_filtro.Text = "Forma Pagamento" Then
                             ' This search has no date, sale number or company limits.
-                            TB.Open("Select * from venda_a where orc_val = 'ven' and descricao_fp = '" & Escapar_Sql(cmb_forma_pagamento.Text) & "'", Conexao, 3, 3)
+                            TB.Open("Select * from venda_a where orc_val = 'ven' and descricao_fp = '" & Escapar_Sql(cmb_forma_pagamento.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                         Else
                             If cmb_filtro.Text = "Fornecedor" Then
                                 TBPesq = New ADODB.Recordset
                                 TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-                                TBPesq.Open("Select * from venda_b where id_familia = '" & Escapar_Sql(txt_filtro_inicial.Text) & "'  and orc_val = 'ven'", Conexao, 3, 3)
+                                TBPesq.Open("Select * from venda_b where id_familia = '" & Escapar_Sql(txt_filtro_inicial.Text) & "'  and orc_val = 'ven'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
                                 Carregar_Dados_Venda_B()
                                 Ajustar_Tela_Venda_B()
@@ -383,7 +383,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
                                 If cmb_filtro.Text = "N.Ped.Fabrica" Then
                                     TBPesq = New ADODB.Recordset
                                     TBPesq.CursorLocation = CursorLocationEnum.adUseClient
-                                    TBPesq.Open("Select * from venda_b where numero_pedido_fornecedor = '" & Escapar_Sql(txt_filtro_inicial.Text) & "'", Conexao, 3, 3)
+                                    TBPesq.Open("Select * from venda_b where numero_pedido_fornecedor = '" & Escapar_Sql(txt_filtro_inicial.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
                                     Carregar_Dados_Venda_B()
                                     Ajustar_Tela_Venda_B()
