@@ -62,7 +62,7 @@ Partial Public Class Alsalia_SPED_FI
             ' Style 16 shows a critical, modal box and stops the run until it is closed. The
             ' exception is not thrown again; the caller learns that this line is missing from the
             ' False result.
-            MsgBox("Erro no sistema Função Registro 1200: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1200: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
             Return False
         End Try
     End Function
@@ -103,7 +103,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1210 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1210: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1210: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -125,7 +125,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1220 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1220: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1220: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -153,7 +153,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1300 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1300: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1300: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -239,7 +239,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1500 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1500: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1500: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -299,7 +299,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1501 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1501: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1501: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -318,7 +318,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1502 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1502: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1502: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -365,7 +365,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1600 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1600: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1600: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -400,7 +400,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1610 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1610: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1610: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -422,7 +422,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1620 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1620: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1620: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -450,7 +450,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1700 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1700: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1700: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -486,7 +486,7 @@ Partial Public Class Alsalia_SPED_FI
             Conta1800 += 1
             Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro 1800: " & Err.Number & " - " & Err.Description, 16, "TalroLio")
+            MsgBox("Erro no sistema Função Registro 1800: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 

@@ -114,8 +114,8 @@ Erro:
     Private Sub Rotina_Excluir()
         If txt_codigo.Text <> "" Then
             ' 36 is Yes/No buttons plus the question icon; 6 is the Yes answer.
-            vPergunta = MsgBox("Deseja realmente excluir?", 36, "Exclusão.")
-            If vPergunta = 6 Then
+            vPergunta = MsgBox("Deseja realmente excluir?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exclusão.")
+            If vPergunta = vbYes Then
                 Dim cmd As ADODB.Command = Criar_Comando("delete from centro_custo where id_ccusto = ?", txt_codigo.Text)
                 cmd.Execute()
                 Limpar_Formulario_CC()

@@ -363,7 +363,7 @@ Public Class frm_cad_custo_adicional_venda
         vPesquisa2 = MsgBox("Deseja realmente excluir?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Pergunta")
 
         ' 6 is the Yes result of MsgBox.
-        If vPesquisa2 = 6 Then
+        If vPesquisa2 = vbYes Then
             ' Stock goes back to estoque_b only. Sale totals are lowered in the database, and
             ' valor_custo follows the checkbox as it is now, not as it was when the row was saved.
             Criar_Comando("delete FROM custo_adicional_venda where id_interno = ?", CInt(vPesquisa0)).Execute()

@@ -165,7 +165,7 @@ Public Class frm_cad_equipe
         If txt_id_equipe.Text <> "" Then
             vPergunta = MsgBox("Deseja realmente excluir a equipe?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Pergunta.")
             ' 6 is the Yes result.
-            If vPergunta = 6 Then
+            If vPergunta = vbYes Then
                 Criar_Comando("delete from equipe_montagem where id_equipe = ?", txt_id_equipe.Text).Execute()
                 ' Rotina_Limpar also clears the grid, so no reload is needed.
                 Call Rotina_Limpar()

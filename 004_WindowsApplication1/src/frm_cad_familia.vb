@@ -232,7 +232,7 @@ L0:
             vPergunta = MsgBox("Deseja realmente excluir?", vbQuestion + vbYesNo, "Exclusão.")
 
             ' 6 is the Yes answer of the message box.
-            If vPergunta = 6 Then
+            If vPergunta = vbYes Then
 
                 Novo_Comando("delete from familia where id_familia = ?", txt_codigo.Text).Execute()
                 limpar_form()

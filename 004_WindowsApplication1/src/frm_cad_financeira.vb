@@ -115,7 +115,7 @@ Erro:
         If txt_codigo.Text <> "" Then
             vPergunta = MsgBox("Deseja realmente excluir?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exclusão.")
             ' 6 is the Yes answer of a Yes/No box.
-            If vPergunta = 6 Then
+            If vPergunta = vbYes Then
                 Criar_Comando("delete from financeira where codigo = ?", txt_codigo.Text).Execute()
                 Rotina_Limpar()
                 txt_codigo.Text = ""

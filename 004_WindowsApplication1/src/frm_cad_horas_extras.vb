@@ -92,7 +92,7 @@ Public Class frm_cad_horas_extras
         If TB.RecordCount > 0 Then
             txt_id_usuario.Text = TB.Fields("id_usuario").Value
         Else
-            MsgBox("Registro não encontrado.", 64, "Informação.")
+            MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
         End If
         TB.Close()
     End Sub
@@ -164,25 +164,25 @@ Public Class frm_cad_horas_extras
     End Sub
     Private Sub Rotina_Salvar()
         If cmb_mes.Text = "" Then
-            MsgBox("Selecione o mês", 64, "Informação.")
+            MsgBox("Selecione o mês", MsgBoxStyle.Information, "Informação.")
             cmb_mes.Focus()
         ElseIf cmb_ano.Text = "" Then
-            MsgBox("Selecione o ano", 64, "Informação.")
+            MsgBox("Selecione o ano", MsgBoxStyle.Information, "Informação.")
             cmb_ano.Focus()
         ElseIf cmb_nome_usuario.Text = "" Then
-            MsgBox("Informe o nome do funcionário", 64, "Informação")
+            MsgBox("Informe o nome do funcionário", MsgBoxStyle.Information, "Informação")
             cmb_nome_usuario.Focus()
         ElseIf dt_hora_50.CustomFormat = " " Then
-            MsgBox("Informe a hora 50%.", 64, "Informação.")
+            MsgBox("Informe a hora 50%.", MsgBoxStyle.Information, "Informação.")
             dt_hora_50.Focus()
         ElseIf dt_hora_100.CustomFormat = " " Then
-            MsgBox("Informe a hora 100%.", 64, "Informação.")
+            MsgBox("Informe a hora 100%.", MsgBoxStyle.Information, "Informação.")
             dt_hora_100.Focus()
         ElseIf txt_valor_50.Text = "" OrElse txt_valor_50.Text <= 0 Then
-            MsgBox("Informe valor maior que 0,00 ( zero ).", 64, "Informação.")
+            MsgBox("Informe valor maior que 0,00 ( zero ).", MsgBoxStyle.Information, "Informação.")
             txt_valor_50.Focus()
         ElseIf txt_valor_100.Text = "" OrElse txt_valor_100.Text <= 0 Then
-            MsgBox("Informe valor maior que 0,00 ( zero ).", 64, "Informação.")
+            MsgBox("Informe valor maior que 0,00 ( zero ).", MsgBoxStyle.Information, "Informação.")
             txt_valor_100.Focus()
         Else
             Gravar_BD()

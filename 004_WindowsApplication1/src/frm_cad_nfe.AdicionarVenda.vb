@@ -32,7 +32,7 @@ Partial Public Class frm_cad_nfe
                 ' '000000000' working mark, is shown as the issued number and the sale is not
                 ' loaded again.
                 If TB.Fields("numero_nf").Value <> "00000NFNE" Then
-                    MsgBox("Emitido NFe para esta solicitação. Nota numero: " & TB.Fields("numero_nf").Value, 64, "Informação.")
+                    MsgBox("Emitido NFe para esta solicitação. Nota numero: " & TB.Fields("numero_nf").Value, MsgBoxStyle.Information, "Informação.")
                 Else
 
                     If txt_cliente_codigo.Text = "" Then
@@ -51,73 +51,73 @@ Partial Public Class frm_cad_nfe
                             If TBPesq.Fields("cnpj").Value <> "" Then
                                 txt_cnpj_dados_cliente.Text = TBPesq.Fields("cnpj").Value
                             Else
-                                MsgBox("Verifique o CNPJ do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o CNPJ do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("endereco").Value <> "" Then
                                 txt_endereco_dados_cliente.Text = TBPesq.Fields("endereco").Value
                             Else
-                                MsgBox("Verifique o endereço do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o endereço do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("bairro").Value <> "" Then
                                 txt_bairro_dados_cliente.Text = TBPesq.Fields("bairro").Value
                             Else
-                                MsgBox("Verifique o bairro do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o bairro do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("cep").Value <> "" Then
                                 txt_cep_dados_cliente.Text = TBPesq.Fields("cep").Value
                             Else
-                                MsgBox("Verifique o CEP do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o CEP do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("cidade").Value <> "" Then
                                 txt_municipio_dados_cliente.Text = TBPesq.Fields("cidade").Value
                             Else
-                                MsgBox("Verifique a cidade do cliente.", 64, "Informação.")
+                                MsgBox("Verifique a cidade do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("telefone_1").Value <> "" Then
                                 txt_fone_fax_dados_cliente.Text = TBPesq.Fields("telefone_1").Value
                             Else
-                                MsgBox("Verifique o telefone do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o telefone do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("uf").Value <> "" Then
                                 txt_uf_dados_cliente.Text = TBPesq.Fields("uf").Value
                             Else
-                                MsgBox("Verifique a UF do cliente.", 64, "Informação.")
+                                MsgBox("Verifique a UF do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("ie_rg").Value <> "" Then
                                 txt_inscricao_dados_cliente.Text = TBPesq.Fields("ie_rg").Value
                             Else
-                                MsgBox("Verifique a inscrição do cliente.", 64, "Informação.")
+                                MsgBox("Verifique a inscrição do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("codigo_municipio").Value <> "" Then
                                 txt_cod_mun_cliente.Text = TBPesq.Fields("codigo_municipio").Value
                             Else
-                                MsgBox("Verifique o código do município do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o código do município do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("numero").Value <> "" Then
                                 txt_numero_dados_cliente.Text = TBPesq.Fields("numero").Value
                             Else
-                                MsgBox("Verifique o numero do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o numero do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("pais").Value <> "" Then
                                 txt_pais.Text = TBPesq.Fields("pais").Value
                             Else
-                                MsgBox("Verifique o pais do cliente.", 64, "Informação.")
+                                MsgBox("Verifique o pais do cliente.", MsgBoxStyle.Information, "Informação.")
                             End If
 
                             If TBPesq.Fields("e_mail_nfe").Value <> "" Then
                                 txt_email_nfe.Text = TBPesq.Fields("e_mail_nfe").Value
                             Else
-                                MsgBox("Verifique o email para entrega da NFE.", 64, "Informação.")
+                                MsgBox("Verifique o email para entrega da NFE.", MsgBoxStyle.Information, "Informação.")
                             End If
                         End If
                         TBPesq.Close()
@@ -195,7 +195,7 @@ Partial Public Class frm_cad_nfe
                         ' Only the first sale loaded sets the customer. Any later sale must have
                         ' the same id_cliente, or it is rejected and left unmarked.
                         If txt_cliente_codigo.Text <> TB.Fields("id_cliente").Value Then
-                            MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", 64, "Informação.")
+                            MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", MsgBoxStyle.Information, "Informação.")
                             txt_id_venda.Text = ""
                             txt_id_venda.Focus()
                         Else
@@ -210,7 +210,7 @@ Partial Public Class frm_cad_nfe
                 bt_gerar.Enabled = True
                 bt_salvar.Enabled = False
             Else
-                MsgBox("Registro de venda não encontrado.", 64, "Informação.")
+                MsgBox("Registro de venda não encontrado.", MsgBoxStyle.Information, "Informação.")
                 txt_id_venda.Text = ""
                 txt_id_venda.Focus()
             End If
@@ -226,7 +226,7 @@ Partial Public Class frm_cad_nfe
                 ' The CFOP is accepted from either the combo or the text box, and only both being
                 ' empty stops generation.
                 If cmb_cfop.Text = "" And txt_cfop.Text = "" Then
-                    MsgBox("Informe o CFOP que será usado para emissão da nota fiscal.", 64, "Informação.")
+                    MsgBox("Informe o CFOP que será usado para emissão da nota fiscal.", MsgBoxStyle.Information, "Informação.")
                     cmb_cfop.Focus()
                 Else
                     Gerar_Valores_NFe()
@@ -241,11 +241,11 @@ Partial Public Class frm_cad_nfe
                     bt_salvar.Enabled = True
                 End If
             Else
-                MsgBox("Informe a condição de pagamento.", 64, "Informação.")
+                MsgBox("Informe a condição de pagamento.", MsgBoxStyle.Information, "Informação.")
                 cmb_cond_pgto.Focus()
             End If
         Else
-            MsgBox("Informe a forma de pagamento.", 64, "Informação.")
+            MsgBox("Informe a forma de pagamento.", MsgBoxStyle.Information, "Informação.")
             cmb_forma_pgto.Focus()
         End If
     End Sub
@@ -278,8 +278,8 @@ Partial Public Class frm_cad_nfe
                     If txt_peso_liquido.Text <> "" Then
                         ' 68 is Yes/No buttons with the information icon, and 6 is the Yes answer.
                         ' Answering No changes nothing.
-                        vPesquisa0 = MsgBox("Deseja imprimir a nota fiscal eletronica?", 68, "Informação.")
-                        If vPesquisa0 = 6 Then
+                        vPesquisa0 = MsgBox("Deseja imprimir a nota fiscal eletronica?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Informação.")
+                        If vPesquisa0 = vbYes Then
                             Dividir_Parcelamento()
                             ' The invoice and batch numbers are reserved only after the user
                             ' confirms. From here on a failure leaves the counters already
@@ -324,22 +324,22 @@ Partial Public Class frm_cad_nfe
                             tab_controle.SelectedTab = TabPage1
                         End If
                     Else
-                        MsgBox("Informe o peso líquido.", 64, "Informação.")
+                        MsgBox("Informe o peso líquido.", MsgBoxStyle.Information, "Informação.")
                         tab_controle.SelectedTab = TabPage2
                         txt_peso_liquido.Focus()
                     End If
                 Else
-                    MsgBox("Informe o peso bruto.", 64, "Informação.")
+                    MsgBox("Informe o peso bruto.", MsgBoxStyle.Information, "Informação.")
                     tab_controle.SelectedTab = TabPage2
                     txt_peso_bruto.Focus()
                 End If
             Else
-                MsgBox("Informe a quantidade de volume que será transportada.", 64, "Informação.")
+                MsgBox("Informe a quantidade de volume que será transportada.", MsgBoxStyle.Information, "Informação.")
                 tab_controle.SelectedTab = TabPage2
                 txt_quantidade.Focus()
             End If
         Else
-            MsgBox("Informe quem irá pagar o frete.", 64, "Informação.")
+            MsgBox("Informe quem irá pagar o frete.", MsgBoxStyle.Information, "Informação.")
             tab_controle.SelectedTab = TabPage2
             cmb_frete_por_conta.Focus()
         End If

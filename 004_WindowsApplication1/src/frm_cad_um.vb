@@ -139,7 +139,7 @@ erro:
             ' Adding 32 shows the question icon, and 6 is the Yes answer.
             vPergunta = MsgBox("Deseja realmente excluir?", vbYesNo + 32, "Exclusão")
 
-            If vPergunta = 6 Then
+            If vPergunta = vbYes Then
                 Criar_Comando("delete from um where id_um = ?", txt_codigo.Text).Execute()
                 Call limpar_form()
                 txt_codigo.Focus()

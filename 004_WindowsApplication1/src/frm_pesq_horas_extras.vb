@@ -131,12 +131,12 @@ Public Class frm_pesq_horas_extras
                 TB.Close()
 
             Else
-                MsgBox("Selecione o status do funcionário.", 64, "Informação.")
+                MsgBox("Selecione o status do funcionário.", MsgBoxStyle.Information, "Informação.")
                 Exit Sub
             End If
 
         Else
-            MsgBox("Selecione o nome do funcionário.", 64, "Informação.")
+            MsgBox("Selecione o nome do funcionário.", MsgBoxStyle.Information, "Informação.")
             Exit Sub
 
         End If

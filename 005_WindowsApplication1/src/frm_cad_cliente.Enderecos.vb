@@ -101,7 +101,7 @@ Partial Public Class frm_cad_cliente
                 TB.MoveFirst()
                 txt_cod_municipio.Text = TB.Fields("codigo").Value
             Else
-                MsgBox("Município não encontrado.", 16, "Erro.")
+                MsgBox("Município não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
             TB.Close()
         End If
@@ -170,7 +170,7 @@ Partial Public Class frm_cad_cliente
                 ' description shown in the combo.
                 txt_forma_pagamento_cobranca.Text = TB.Fields("id_fp").Value
             Else
-                MsgBox("Registro não encontrado.", 16, "Erro.")
+                MsgBox("Registro não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
             TB.Close()
         End If
@@ -186,7 +186,7 @@ Partial Public Class frm_cad_cliente
                 TB.MoveFirst()
                 txt_condicao_pagamento_cobranca.Text = TB.Fields("id_cp").Value
             Else
-                MsgBox("Registro não encontrado.", 16, "Erro.")
+                MsgBox("Registro não encontrado.", MsgBoxStyle.Critical, "Erro.")
             End If
             TB.Close()
         End If
@@ -209,7 +209,7 @@ Partial Public Class frm_cad_cliente
                 TB.MoveFirst()
                 txt_codigo_transportadora.Text = TB.Fields("id_transportadora").Value
             Else
-                MsgBox("Registro não encontrado.", 16, "Erro.")
+                MsgBox("Registro não encontrado.", MsgBoxStyle.Critical, "Erro.")
                 ' The name and the code are cleared on a miss so a carrier that does not exist is
                 ' neither shown nor saved.
                 cmb_transportadora.Text = ""
@@ -273,7 +273,7 @@ Partial Public Class frm_cad_cliente
 ' returns focus to the id field.
 erro:
         If Not TB Is Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
-        MsgBox("Dado inválido", 16, "Erro.")
+        MsgBox("Dado inválido", MsgBoxStyle.Critical, "Erro.")
         txt_id_cliente.Focus()
     End Sub
 
@@ -282,14 +282,14 @@ erro:
         ' The email is required only when the vObrigatorio_Email_Cliente setting is "Sim". Fewer
         ' than six characters counts as missing.
         If vObrigatorio_Email_Cliente = "Sim" And Len(txt_email.Text) < 6 Then
-            MsgBox("Obrigatório informar o email do cliente.", 64, "Informação.")
+            MsgBox("Obrigatório informar o email do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_email.Focus()
             Exit Sub
         End If
         ' A birth date equal to the registration date is treated as never filled in, since both
         ' pickers can show the same day when untouched.
         If Format(dt_data_nascimento.Value, "dd/MM/yyyy") = Format(dt_data_cadastro.Value, "dd/MM/yyyy") Then
-            MsgBox("Data de nascimento inválida. Informe uma data correta", 64, "Informação.")
+            MsgBox("Data de nascimento inválida. Informe uma data correta", MsgBoxStyle.Information, "Informação.")
             dt_data_nascimento.Focus()
             Exit Sub
         End If
@@ -299,17 +299,17 @@ erro:
         IdadeDiferenca = DateDiff(DateInterval.Year, dt_data_nascimento.Value, dt_data_cadastro.Value)
         If dt_data_cadastro.Value.Date < dt_data_nascimento.Value.Date.AddYears(CInt(IdadeDiferenca)) Then IdadeDiferenca = IdadeDiferenca - 1
         If IdadeDiferenca < 18 Then
-            MsgBox("Cliente menor de idade. Informe uma data correta.", 64, "Informação.")
+            MsgBox("Cliente menor de idade. Informe uma data correta.", MsgBoxStyle.Information, "Informação.")
             dt_data_nascimento.Focus()
             Exit Sub
         End If
         If txt_cnpj.Text = "" Then
-            MsgBox("Obrigatório informar o cpf do cliente.", 64, "Informação.")
+            MsgBox("Obrigatório informar o cpf do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_cnpj.Focus()
             Exit Sub
         End If
         If txt_razao_social.Text = "" Then
-            MsgBox("Informe o nome/razão social do cliente.", 16, "Erro.")
+            MsgBox("Informe o nome/razão social do cliente.", MsgBoxStyle.Critical, "Erro.")
             txt_razao_social.Focus()
             Exit Sub
         End If
@@ -339,7 +339,7 @@ erro:
             ' through Alterar_Bd never reach this check.
             TB.Open("Select * from cliente where cnpj = '" & Escapar_Sql(txt_cnpj.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
-                MsgBox("Já existe registro com esse C.P.F./C.N.P.J. Código do cliente: " & TB.Fields("id_cliente").Value, 64, "Informação.")
+                MsgBox("Já existe registro com esse C.P.F./C.N.P.J. Código do cliente: " & TB.Fields("id_cliente").Value, MsgBoxStyle.Information, "Informação.")
                 TB.Close()
                 limpar_form()
                 txt_id_cliente.Focus()

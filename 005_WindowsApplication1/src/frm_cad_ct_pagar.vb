@@ -539,7 +539,7 @@ Public Class frm_cad_ct_pagar
         If txt_id_titulo.Text <> "" And txt_id_parcela.Text <> "" And txt_id_fornecedor.Text <> "" Then
             vPergunta = MsgBox("Deseja realmente excluir?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Erro.")
             ' 6 is the Yes answer of the Yes/No message box.
-            If vPergunta = 6 Then
+            If vPergunta = vbYes Then
                 ' The delete matches on title, instalment, supplier and id_empresa.
                 Conexao.Execute("delete from ct_pag where id_titulo = '" & Texto_Sql(txt_id_titulo.Text) & "' and id_parcela = '" & Texto_Sql(txt_id_parcela.Text) & "' and id_fornecedor = '" & Texto_Sql(txt_id_fornecedor.Text) & "' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'")
                 limpar_form()

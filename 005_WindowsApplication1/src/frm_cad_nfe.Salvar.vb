@@ -7,147 +7,147 @@ Partial Public Class frm_cad_nfe
         ' The checks run in order. The first one that fails stops the save and, for most, focuses
         ' its field.
         If cmb_cfop.Text = "" Then
-            MsgBox("Informe a C.F.O.P. para emissão da nota.", 64, "Informação")
+            MsgBox("Informe a C.F.O.P. para emissão da nota.", MsgBoxStyle.Information, "Informação")
             cmb_cfop.Focus()
             Exit Sub
         End If
 
         If txt_cond_pgto.Text = "" Then
-            MsgBox("Informe a condição de pagamento para emissão da nota.", 64, "Informação.")
+            MsgBox("Informe a condição de pagamento para emissão da nota.", MsgBoxStyle.Information, "Informação.")
             cmb_cond_pgto.Focus()
             Exit Sub
         End If
 
         ' Only the exact text "0,00" counts as zero, so "0" or "0.00" pass this check.
         If txt_vlr_total_nf.Text = "" Or txt_vlr_total_nf.Text = "0,00" Then
-            MsgBox("Valor da nota incorreto. Verifique.", 64, "Informação.")
+            MsgBox("Valor da nota incorreto. Verifique.", MsgBoxStyle.Information, "Informação.")
             Exit Sub
         End If
 
         If txt_modelo.Text = "" Then
-            MsgBox("Modelo da nota fiscal não informado. Verifique.", 64, "Informação.")
+            MsgBox("Modelo da nota fiscal não informado. Verifique.", MsgBoxStyle.Information, "Informação.")
             txt_modelo.Focus()
             Exit Sub
         End If
 
         If txt_serie_nfe.Text = "" Then
-            MsgBox("Série da nota fiscal não informada. Verifique.", 64, "Informação.")
+            MsgBox("Série da nota fiscal não informada. Verifique.", MsgBoxStyle.Information, "Informação.")
             txt_serie_nfe.Focus()
             Exit Sub
         End If
 
         If cmb_forma_emissao.Text = "" Then
-            MsgBox("Forma de emissão da nota fiscal não informada. Verifique.", 64, "Informação.")
+            MsgBox("Forma de emissão da nota fiscal não informada. Verifique.", MsgBoxStyle.Information, "Informação.")
             cmb_forma_emissao.Focus()
             Exit Sub
         End If
 
         If cmb_finalidade.Text = "" Then
-            MsgBox("Finalidade da emissão da nota fiscal não informada. Verifique.", 64, "Informação.")
+            MsgBox("Finalidade da emissão da nota fiscal não informada. Verifique.", MsgBoxStyle.Information, "Informação.")
             cmb_finalidade.Focus()
             Exit Sub
         End If
 
         If cmb_tipo_emissao.Text = "" Then
-            MsgBox("Tipo de emissão da nota fiscal não informado. Verifique.", 64, "Informação.")
+            MsgBox("Tipo de emissão da nota fiscal não informado. Verifique.", MsgBoxStyle.Information, "Informação.")
             cmb_tipo_emissao.Focus()
             Exit Sub
         End If
 
         If cmb_frete_por_conta.Text = "" Then
-            MsgBox("Escolha por conta de quem será o frete.", 64, "Informação.")
+            MsgBox("Escolha por conta de quem será o frete.", MsgBoxStyle.Information, "Informação.")
             cmb_frete_por_conta.Focus()
             Exit Sub
         End If
 
         If txt_quantidade.Text = "" Then
-            MsgBox("Informe a quantidade de volumes.", 64, "Informação.")
+            MsgBox("Informe a quantidade de volumes.", MsgBoxStyle.Information, "Informação.")
             txt_quantidade.Focus()
             Exit Sub
         End If
 
         If txt_peso_bruto.Text = "" Then
-            MsgBox("Informe o peso bruto do produto.", 64, "Informação.")
+            MsgBox("Informe o peso bruto do produto.", MsgBoxStyle.Information, "Informação.")
             txt_peso_bruto.Focus()
             Exit Sub
         End If
 
         If txt_peso_liquido.Text = "" Then
-            MsgBox("Informe o peso líquido do produto.", 64, "Informação,")
+            MsgBox("Informe o peso líquido do produto.", MsgBoxStyle.Information, "Informação,")
             txt_peso_liquido.Focus()
             Exit Sub
         End If
 
         If cmb_tipo_pagamento.Text = "" Then
-            MsgBox("Informe como será feito o pagamento.", 64, "Informação.")
+            MsgBox("Informe como será feito o pagamento.", MsgBoxStyle.Information, "Informação.")
             cmb_tipo_pagamento.Focus()
             Exit Sub
         End If
 
         If txt_cnpj_dados_cliente.Text = "" Then
-            MsgBox("Informe o CNPJ/CPF do cliente.", 64, "Informação.")
+            MsgBox("Informe o CNPJ/CPF do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_cnpj_dados_cliente.Focus()
             Exit Sub
         End If
 
         If txt_endereco_dados_cliente.Text = "" Then
-            MsgBox("Informe o endereço do cliente.", 64, "Informação.")
+            MsgBox("Informe o endereço do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_endereco_dados_cliente.Focus()
             Exit Sub
         End If
 
         If txt_numero_dados_cliente.Text = "" Then
-            MsgBox("Informe o numero do endereço.", 64, "Informação.")
+            MsgBox("Informe o numero do endereço.", MsgBoxStyle.Information, "Informação.")
             txt_numero_dados_cliente.Focus()
             Exit Sub
         End If
 
         If txt_bairro_dados_cliente.Text = "" Then
-            MsgBox("Informe o bairro do cliente.", 64, "Informação.")
+            MsgBox("Informe o bairro do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_bairro_dados_cliente.Focus()
             Exit Sub
         End If
 
         If txt_cep_dados_cliente.Text = "" Then
-            MsgBox("Informe o CEP do cleinte.", 64, "Informação.")
+            MsgBox("Informe o CEP do cleinte.", MsgBoxStyle.Information, "Informação.")
             txt_cep_dados_cliente.Focus()
             Exit Sub
         End If
 
         ' The CEP must be exactly 8 characters, so a formatted value with a hyphen is rejected.
         If Len(txt_cep_dados_cliente.Text) <> 8 Then
-            MsgBox("Quantidade de numeros do CEP incorreto.", 64, "Informação.")
+            MsgBox("Quantidade de numeros do CEP incorreto.", MsgBoxStyle.Information, "Informação.")
             txt_cep_dados_cliente.Focus()
             Exit Sub
         End If
 
         If txt_municipio_dados_cliente.Text = "" Then
-            MsgBox("Informe o município do cliente.", 64, "Informação.")
+            MsgBox("Informe o município do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_municipio_dados_cliente.Focus()
             Exit Sub
         End If
 
         If txt_fone_fax_dados_cliente.Text = "" Then
-            MsgBox("Informe o telefone do cliente.", 64, "Informação.")
+            MsgBox("Informe o telefone do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_fone_fax_dados_cliente.Focus()
             Exit Sub
         End If
 
         ' Any text of 8 or more characters passes, and digits are not checked.
         If Len(txt_fone_fax_dados_cliente.Text) < 8 Then
-            MsgBox("Quantidade de número no telefone inválido.", 64, "Informação.")
+            MsgBox("Quantidade de número no telefone inválido.", MsgBoxStyle.Information, "Informação.")
             txt_fone_fax_dados_cliente.Focus()
             Exit Sub
         End If
 
         If txt_pais.Text = "" Then
-            MsgBox("Informe o País de destino da nota.", 64, "Informação.")
+            MsgBox("Informe o País de destino da nota.", MsgBoxStyle.Information, "Informação.")
             txt_pais.Focus()
             Exit Sub
         End If
 
         If txt_cod_mun_cliente.Text = "" Then
-            MsgBox("Informe o código do municipio do cliente.", 64, "Informação.")
+            MsgBox("Informe o código do municipio do cliente.", MsgBoxStyle.Information, "Informação.")
             txt_cod_mun_cliente.Focus()
             Exit Sub
         End If
@@ -163,32 +163,32 @@ Partial Public Class frm_cad_nfe
             If dbg_produto_nf.Rows(vCont).Cells(3).Value <> "" Then
 
                 If dbg_produto_nf.Rows(vCont).Cells(7).Value = "" Then
-                    MsgBox("Falta NCM do produto.", 64, "Informação")
+                    MsgBox("Falta NCM do produto.", MsgBoxStyle.Information, "Informação")
                     Exit Sub
                 End If
 
                 If dbg_produto_nf.Rows(vCont).Cells(8).Value = "" Then
-                    MsgBox("Falta CFOP do produto.", 64, "Informação")
+                    MsgBox("Falta CFOP do produto.", MsgBoxStyle.Information, "Informação")
                     Exit Sub
                 End If
 
                 If dbg_produto_nf.Rows(vCont).Cells(9).Value = "" Then
-                    MsgBox("Falta origem do produto.", 64, "Informação")
+                    MsgBox("Falta origem do produto.", MsgBoxStyle.Information, "Informação")
                     Exit Sub
                 End If
 
                 If dbg_produto_nf.Rows(vCont).Cells(10).Value = "" Then
-                    MsgBox("Falta CST do produto.", 64, "Informação")
+                    MsgBox("Falta CST do produto.", MsgBoxStyle.Information, "Informação")
                     Exit Sub
                 End If
 
                 If dbg_produto_nf.Rows(vCont).Cells(11).Value = "" Then
-                    MsgBox("Falta PIS do produto.", 64, "Informação")
+                    MsgBox("Falta PIS do produto.", MsgBoxStyle.Information, "Informação")
                     Exit Sub
                 End If
 
                 If dbg_produto_nf.Rows(vCont).Cells(12).Value = "" Then
-                    MsgBox("Falta COFINS do produto.", 64, "Informação")
+                    MsgBox("Falta COFINS do produto.", MsgBoxStyle.Information, "Informação")
                     Exit Sub
                 End If
 
@@ -201,7 +201,7 @@ Partial Public Class frm_cad_nfe
         ' number.
         If Mid(cmb_finalidade.Text, 1, 1) = "4" Then
             If txt_nota_fiscal_referencia.Text = "" Then
-                MsgBox("Informe o numero da nota fiscal de referencia.", 64, "Informação.")
+                MsgBox("Informe o numero da nota fiscal de referencia.", MsgBoxStyle.Information, "Informação.")
                 txt_nota_fiscal_referencia.Focus()
                 Exit Sub
             End If
@@ -211,7 +211,7 @@ Partial Public Class frm_cad_nfe
         ' 4 + 64 asks Yes/No with an information icon, and 6 is the Yes answer. Answering No saves
         ' nothing.
         vPesquisa0 = MsgBox("Deseja imprimir a nota fiscal eletronica?", 4 + 64, "Informação.")
-        If vPesquisa0 = 6 Then
+        If vPesquisa0 = vbYes Then
 
             Call Dividir_Parcelamento()
 
@@ -409,7 +409,7 @@ Partial Public Class frm_cad_nfe
                 txt_placa_veiculo.Text = TB.Fields("placa_veiculo").Value & ""
             Else
                 ' The carrier fields are left as they were.
-                MsgBox("Registro não encontrado.", 64, "Informação.")
+                MsgBox("Registro não encontrado.", MsgBoxStyle.Information, "Informação.")
             End If
             TB.Close()
         End If

@@ -63,7 +63,7 @@ Public Class frm_cad_tipo_despesa
         If txt_id_interno.Text <> "" Then
             vPesquisa0 = MsgBox("Deseja realmente excluir?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Exclusão.")
             ' 7 is the No answer, so the form is cleared and nothing is deleted.
-            If vPesquisa0 = 7 Then
+            If vPesquisa0 = vbNo Then
                 Rotina_Limpar()
                 Exit Sub
             End If

@@ -68,7 +68,7 @@ Public Class frm_pesq_resumo_atendimento
                 txt_id_usuario.Text = TB("id_usuario").Value
             Else
                 txt_id_usuario.Text = ""
-                MsgBox("Usuário não encontrado.", 64, "Informação")
+                MsgBox("Usuário não encontrado.", MsgBoxStyle.Information, "Informação")
             End If
             TB.Close()
         End If
