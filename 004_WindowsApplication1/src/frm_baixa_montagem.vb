@@ -183,7 +183,7 @@ Public Class frm_baixa_montagem
 
     Private Sub frm_baixa_montagem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter acts like Tab; KeyPreview lets the form see keys before the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             System.Windows.Forms.SendKeys.Send("{TAB}")
         End If

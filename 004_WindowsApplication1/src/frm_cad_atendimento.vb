@@ -85,7 +85,7 @@ Partial Public Class frm_cad_atendimento
     Private Sub frm_cad_atendimento_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter is swallowed here and sent on as Tab, so pressing Enter moves to the next field
         ' instead of reaching the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             Windows.Forms.SendKeys.Send("{TAB}")
         End If

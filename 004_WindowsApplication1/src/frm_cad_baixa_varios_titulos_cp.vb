@@ -95,7 +95,7 @@ Public Class frm_cad_baixa_varios_titulos_cp
 
     Private Sub frm_cad_baixa_varios_titulos_cp_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves to the next control. This only reaches the form because KeyPreview is on.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -94,7 +94,7 @@ Public Class frm_cad_baixa_varios_titulos_cr
 
     Private Sub frm_cad_baixa_varios_titulos_cr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next control instead of reaching the focused one.
-        If e.KeyChar = Convert.ToChar(13) Then : e.Handled = True : SendKeys.Send("{TAB}")
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then : e.Handled = True : SendKeys.Send("{TAB}")
         End If
     End Sub
 

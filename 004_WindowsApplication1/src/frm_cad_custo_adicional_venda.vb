@@ -18,7 +18,7 @@ Public Class frm_cad_custo_adicional_venda
     Private Sub frm_cad_custo_adicional_venda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves to the next control. This works on every control because KeyPreview is set
         ' on the form.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")  ' send focus to next ctrl
         End If

@@ -19,7 +19,7 @@ Public Class frm_cad_falta_funcionario
 
     Private Sub frm_cad_falta_funcionario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         'verificação para simular o enter
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' Stops the Enter key's default handling, so Enter moves to the next field like Tab.
             e.Handled = True
             SendKeys.Send("{TAB}")

@@ -23,7 +23,7 @@ Public Class frm_cad_horas_extras
     Private Sub frm_cad_horas_extras_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter is swallowed and turned into Tab so that it moves to the next field instead of
         ' being typed.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -77,7 +77,7 @@ Public Class frm_cad_perca_produto
     End Sub
 
     Private Sub frm_cad_perca_produto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             ' Enter moves to the next field like Tab. KeyPreview lets the form see keys before the
             ' focused control.

@@ -27,7 +27,7 @@ Partial Class frm_cad_produto
 
         ' Enter acts like Tab to move between fields. Marking the key handled stops the Enter from
         ' reaching the control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -54,7 +54,7 @@ Partial Public Class frm_cad_usuario
     Private Sub frm_cad_usuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' Enter moves focus to the next control like Tab. Marking it handled keeps the Enter
         ' character from reaching the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

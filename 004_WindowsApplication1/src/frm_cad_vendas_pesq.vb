@@ -18,7 +18,7 @@ Public Class frm_cad_vendas_pesq
     Private Sub frm_cad_vendas_pesq_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves focus like Tab; KeyPreview lets the form see the key before the focused
         ' control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             System.Windows.Forms.SendKeys.Send("{TAB}")
         End If

@@ -7,9 +7,9 @@ Public Class frm_rel_ordem_compra
 
     Private Sub frm_rel_ordem_compra_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so F4 (115) and Esc (27) reach the form whichever control has focus.
-        If e.KeyCode = 115 Then 'f4 para pesquisa
+        If e.KeyCode = Keys.F4 Then 'f4 para pesquisa
             frm_rel_lst_ordem_compra_mostra.Show()
-        ElseIf e.KeyCode = 27 Then 'Esc para sair da pesquisa
+        ElseIf e.KeyCode = Keys.Escape Then 'Esc para sair da pesquisa
             Me.Close()
         End If
 

@@ -4,7 +4,7 @@ Option Explicit On
 Public Class frm_acesso
 
 	Private Sub frm_acesso_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-		If e.KeyChar = Convert.ToChar(13) Then
+		If e.KeyChar = Convert.ToChar(Keys.Enter) Then
 			e.Handled = True
 			SendKeys.Send("{TAB}")
 		End If

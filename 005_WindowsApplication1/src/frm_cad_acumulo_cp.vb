@@ -98,7 +98,7 @@ Public Class frm_cad_acumulo_cp
     Private Sub frm_cad_acumulo_cp_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts as Tab, which fires the LostFocus handlers that pad the keys and run the
         ' lookup.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

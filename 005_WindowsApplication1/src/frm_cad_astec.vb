@@ -14,7 +14,7 @@ Partial Public Class frm_cad_astec
     Private Sub frm_cad_config_venda_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Chr(13) is Enter. Marking it handled keeps it from reaching the control, and the TAB
         ' moves focus to the next field.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

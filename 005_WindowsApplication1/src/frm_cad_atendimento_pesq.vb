@@ -17,7 +17,7 @@ Public Class frm_cad_atendimento_pesq
 
         ' Enter (char 13) moves focus to the next control like Tab. Setting Handled stops the key
         ' from also reaching the control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

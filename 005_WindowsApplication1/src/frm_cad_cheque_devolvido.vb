@@ -17,7 +17,7 @@ Public Class frm_cad_cheque_devolvido
     Private Sub frm_cad_cheque_devolvido_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter is swallowed and turned into Tab, so it moves to the next field in tab order
         ' instead of beeping or confirming.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

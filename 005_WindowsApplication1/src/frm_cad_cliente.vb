@@ -32,7 +32,7 @@ Partial Public Class frm_cad_cliente
     Private Sub frm_cad_cliente_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves focus to the next control like Tab; marking it handled keeps the keystroke
         ' from reaching the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -64,7 +64,7 @@ Public Class frm_cad_cp
     Private Sub frm_cad_cp_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Because KeyPreview is on, the form sees Enter before the focused control and turns it
         ' into Tab to step through the fields.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

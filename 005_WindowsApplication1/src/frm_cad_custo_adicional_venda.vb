@@ -18,7 +18,7 @@ Public Class frm_cad_custo_adicional_venda
 
     Private Sub frm_cad_custo_adicional_venda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next field instead of reaching the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

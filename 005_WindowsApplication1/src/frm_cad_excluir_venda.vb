@@ -97,7 +97,7 @@ Public Class frm_cad_excluir_venda
     End Sub
 
     Private Sub frm_cad_excluir_venda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -16,7 +16,7 @@ Public Class frm_cad_falta_funcionario
     Private Sub frm_cad_falta_funcionario_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next control like Tab; this works because KeyPreview is set on the
         ' form.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

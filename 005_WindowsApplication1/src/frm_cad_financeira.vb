@@ -16,7 +16,7 @@ Public Class frm_cad_financeira
     Private Sub frm_cad_financeira_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' KeyPreview lets the form see Enter first. Enter moves to the next field like Tab, and
         ' marking it handled stops the key's default action.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -19,7 +19,7 @@ Public Class frm_cad_horas_extras
 
     Private Sub frm_cad_horas_extras_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview lets the form see Enter first, so Enter moves to the next control like Tab.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -44,7 +44,7 @@ Partial Public Class frm_cad_nf_entrada
     Private Sub frm_cad_nf_entrada_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next control, as Tab does. Handled stops the key from reaching the
         ' focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -19,7 +19,7 @@ Partial Public Class frm_cad_nfe
     Private Sub frm_cad_nfe_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter (13) moves to the next control as Tab would. Handled stops the key from being
         ' processed further.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

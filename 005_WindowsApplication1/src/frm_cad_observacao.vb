@@ -22,7 +22,7 @@ Public Class frm_cad_observacao
     Private Sub frm_cad_observacao_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts like Tab. This and the function keys in KeyDown only reach the form because
         ' KeyPreview is set on it.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -105,7 +105,7 @@ Public Class frm_cad_saida_funcionario
     Private Sub frm_cad_saida_funcionario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves to the next field. KeyPreview is set on the form so this sees keys before
         ' the focused control.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

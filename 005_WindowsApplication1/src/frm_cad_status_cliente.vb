@@ -46,7 +46,7 @@ Public Class frm_cad_status_cliente
     Private Sub frm_cad_status_cliente_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves focus to the next control, like Tab. KeyPreview lets the form see this
         ' first.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

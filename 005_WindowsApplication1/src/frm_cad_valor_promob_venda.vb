@@ -72,7 +72,7 @@ Public Class frm_cad_valor_promob_venda
     End Sub
     Private Sub frm_cad_valor_promob_venda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next control; Handled stops the default Enter handling.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

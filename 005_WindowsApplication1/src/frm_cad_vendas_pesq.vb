@@ -12,7 +12,7 @@ Public Class frm_cad_vendas_pesq
     Private Sub frm_cad_vendas_pesq_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts like Tab. KeyPreview lets the form see the key before the focused control
         ' does.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -64,7 +64,7 @@ Partial Public Class frm_cad_vender
     Private Sub frm_cad_vender_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter (char 13) is marked handled and sent on as Tab, so Enter moves to the next field
         ' and the form's default key handling never sees it.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If
