@@ -34,8 +34,8 @@ Partial Public Class LerXmlNFE
                         _NFE.Total.vlII = Replace(RsICMSTOT.InnerText, ".", ",")
                     ElseIf UCase(RsICMSTOT.name) = UCase("vIPI") Then
                         _NFE.Total.vlIPI = Replace(RsICMSTOT.InnerText, ".", ",")
-                    ElseIf UCase(RsICMSTOT.name) = UCase("vSeg") Then
-                        _NFE.Total.vlSeg = Replace(RsICMSTOT.InnerText, ".", ",")
+                    ElseIf UCase(RsICMSTOT.name) = UCase("vFrete") Then
+                        _NFE.Total.vlFrete = Replace(RsICMSTOT.InnerText, ".", ",")
                     ElseIf UCase(RsICMSTOT.name) = UCase("vPIS") Then
                         _NFE.Total.VlPis = Replace(RsICMSTOT.InnerText, ".", ",")
                     ElseIf UCase(RsICMSTOT.name) = UCase("vCOFINS") Then

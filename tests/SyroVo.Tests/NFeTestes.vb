@@ -159,6 +159,25 @@ Public Class NFeTestes
         Next
     End Sub
 
+    ''' <summary>The freight and insurance totals of the note each reach their own box of the DANFE.</summary>
+    <Fact>
+    Public Sub Danfe_Com_Frete_E_Seguro_Nos_Totais()
+        Dim chave As String = NovaNFe()
+        Dim arquivo As String = Arquivos & "NFe" & chave & ".xml"
+        Dim xml As XDocument = XDocument.Load(arquivo), ns As XNamespace = xml.Root.Name.Namespace
+        xml.Descendants(ns + "ICMSTot").Single.Element(ns + "vProd").AddAfterSelf(New XElement(ns + "vFrete", "5.00"), New XElement(ns + "vSeg", "1.50"))
+        xml.Save(arquivo)
+        Dim tela As SyroVo.Nfe_ImprimirDanfeRetrato = Nothing
+        Using t As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, Sub()
+                                   tela = If(tela, Windows.Forms.Application.OpenForms.OfType(Of SyroVo.Nfe_ImprimirDanfeRetrato).FirstOrDefault)
+                                   tela?.Close()
+                               End Sub
+            NF.Danfe(arquivo, True)
+        End Using
+        Assert.Equal({"5,00", "1,50"}, {tela.Valores_Nota.VALOR_FRETE, tela.Valores_Nota.VALOR_SEGURO})
+    End Sub
+
     ''' <summary>The page that Mono's preview makes of the document, as its dark (True) and light pixels.</summary>
     Private Shared Function Previa(doc As Drawing.Printing.PrintDocument) As Boolean(,)
         Dim controle As New Drawing.Printing.PreviewPrintController
