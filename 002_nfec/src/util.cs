@@ -194,7 +194,7 @@ namespace nfec
                  strTexto = strTexto.Replace("ª", "");
          
              }        
-            return retiraAcentos(strTexto);
+            return strTexto != null ? retiraAcentos(strTexto) : strTexto;
         }//fim 
 
         /// <summary>

@@ -55,6 +55,13 @@ namespace nfec.Tests
         }
 
         [Fact]
+        public void Chave_De_Acesso_Sem_CNPJ()
+        {
+            // A missing CNPJ passes through the text cleaning as an empty one does.
+            Assert.Equal(NF.ChaveAcessoNFe("35", "2011/08/04", "", 55, 1, 4755, 1, 68111622), NF.ChaveAcessoNFe("35", "2011/08/04", null, 55, 1, 4755, 1, 68111622));
+        }
+
+        [Fact]
         public void Assinatura_E_Validacao()
         {
             File.WriteAllText(P + "/canc.xml", "<cancNFe xmlns=\"http://www.portalfiscal.inf.br/nfe\" versao=\"2.00\"><infCanc Id=\"ID1\"><xJust>TESTE</xJust></infCanc></cancNFe>");
