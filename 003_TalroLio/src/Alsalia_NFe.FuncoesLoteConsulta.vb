@@ -162,7 +162,7 @@ Partial Public Class Alsalia_NFe
             DigitoVerificador = GerarDigito(Chave46Dig)
             'Gerar chave Completa
             Chave43Dig = (Chave43Dig & Serie.ToString("000") & nNF.ToString("000000000") & cNF.ToString("000000000") & DigitoVerificador.ToString("0"))
-            ' ConsultarChave, CriarXMLDistNFe and CriarXMLDistCancelamento read this field, so it
+            ' ConsultarChave and CriarXMLDistCancelamento read this field, so it
             ' must hold the current invoice's key before those are called.
             NFeChave = (Chave43Dig)
 
@@ -410,14 +410,16 @@ Partial Public Class Alsalia_NFe
                 'build the complete path and filename to save the group distribution XML from the NFe
                 Dim ArquivoXML As String
                 ' ProtocoloNFe is concatenated as raw text after the NFe element, so it must
-                ' already be a well-formed XML fragment. The same protocol is used for every file.
+                ' already be a well-formed XML fragment. Only the NFe whose key it names is written.
                 Dim XmlDistNFe As String = "<?xml version=""1.0"" encoding=""UTF-8"" ?>" &
                                            "<nfeProc versao=""2.00"" xmlns=""http://www.portalfiscal.inf.br/nfe"">" &
                                             XmlNFe & ProtocoloNFe &
                                            "</nfeProc>"
 
-                ' The file name comes from NFeChave, not from the file being read.
-                ArquivoXML = LocalAutoriza & NFeChave & "-proc-NFe.xml"
+                ' The file name comes from the key in the Id of the NFe being read.
+                Dim ChaveNFe As String = Mid(ElementoNFe.Item("infNFe").GetAttribute("Id"), 4)
+                If Not ProtocoloNFe.Contains(ChaveNFe) Then Continue For
+                ArquivoXML = LocalAutoriza & ChaveNFe & "-proc-NFe.xml"
 
                 sw = File.CreateText((ArquivoXML))
                 sw.Write(XmlDistNFe)
