@@ -91,13 +91,13 @@ Partial Public Class Alsalia_NFe
 
         ElseIf TpEmissao = "6" Then
             If Ambiente = 1 Then
-                URLRecepcao = "https://www.scan.fazenda.gov.br/NfeRecepcao2/NfeRecepcao2.asmx"
-                URLRetRecepcao = "https://www.scan.fazenda.gov.br/NfeRetRecepcao2/NfeRetRecepcao2.asmx"
-                URLCancelamento = "https://www.scan.fazenda.gov.br/NfeCancelamento2/NfeCancelamento2.asmx"
-                URLInutilizacao = "https://www.scan.fazenda.gov.br/NfeInutilizacao2/NfeInutilizacao2.asmx"
-                URLConsultaProtocolo = "https://www.scan.fazenda.gov.br/NfeConsulta2/NfeConsulta2.asmx"
-                URLStatusServico = "https://www.scan.fazenda.gov.br/NFeStatusServico2/NFeStatusServico2.asmx"
-                URLEvento = "https://www.scan.fazenda.gov.br/RecepcaoEvento/RecepcaoEvento.asmx"
+                URLRecepcao = "https://www.svc.fazenda.gov.br/NfeRecepcao2/NfeRecepcao2.asmx"
+                URLRetRecepcao = "https://www.svc.fazenda.gov.br/NfeRetRecepcao2/NfeRetRecepcao2.asmx"
+                URLCancelamento = "https://www.svc.fazenda.gov.br/NfeCancelamento2/NfeCancelamento2.asmx"
+                URLInutilizacao = "https://www.svc.fazenda.gov.br/NfeInutilizacao2/NfeInutilizacao2.asmx"
+                URLConsultaProtocolo = "https://www.svc.fazenda.gov.br/NfeConsulta2/NfeConsulta2.asmx"
+                URLStatusServico = "https://www.svc.fazenda.gov.br/NFeStatusServico2/NFeStatusServico2.asmx"
+                URLEvento = "https://www.svc.fazenda.gov.br/RecepcaoEvento/RecepcaoEvento.asmx"
                 URLConsultaCadastro = ""
             Else
                 ' The "6" test addresses use their own test host, with no path prefix before the
