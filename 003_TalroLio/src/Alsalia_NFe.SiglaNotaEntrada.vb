@@ -165,9 +165,9 @@ Partial Public Class Alsalia_NFe
                 For Each nNode3 As XmlNode In rEditx
                     Dim nElement3 As XmlElement = CType(nNode3, XmlElement)
 
-                    TpEmissao = nElement3.GetElementsByTagName("CNPJ")(0).InnerText
-                    Ambiente = nElement3.GetElementsByTagName("xNome")(0).InnerText
-                    Estado = nElement3.GetElementsByTagName("xFant")(0).InnerText
+                    Cad_CNPJ = nElement3.GetElementsByTagName("CNPJ")(0).InnerText
+                    Cad_Razao = nElement3.GetElementsByTagName("xNome")(0).InnerText
+                    Cad_Fantasia = nElement3.GetElementsByTagName("xFant")(0).InnerText
                 Next
             Next
 
