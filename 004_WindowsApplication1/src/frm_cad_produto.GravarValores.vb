@@ -511,9 +511,11 @@ Partial Public Class frm_cad_produto
 
         ' Here the margin is derived from the price rather than the price from the margin, so
         ' Calcular_Preco_Produto is not called. Example: a cost of 80,00 and a wholesale price of
-        ' 100,00 give 100 / 80 * 100 - 100 = 25,00. A cost of zero gives infinity or NaN from the
-        ' Double division instead of an error.
-        Me.txt_perc_atacado.Text = Format((Me.txt_valor_atacado.Text / Me.txt_valor_custos.Text) * 100 - 100, "##0.00")
+        ' 100,00 give 100 / 80 * 100 - 100 = 25,00. A cost of zero gives no margin, so the box
+        ' keeps its value.
+        If Me.txt_valor_custos.Text <> 0 Then
+            Me.txt_perc_atacado.Text = Format((Me.txt_valor_atacado.Text / Me.txt_valor_custos.Text) * 100 - 100, "##0.00")
+        End If
     End Sub
     Private Sub txt_valor_varejo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor_varejo.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
@@ -534,7 +536,9 @@ Partial Public Class frm_cad_produto
 
         ' The retail margin follows the same rule: a cost of 80,00 and a retail price of 120,00
         ' give 120 / 80 * 100 - 100 = 50,00.
-        Me.txt_perc_varejo.Text = Format((Me.txt_valor_varejo.Text / Me.txt_valor_custos.Text) * 100 - 100, "##0.00")
+        If Me.txt_valor_custos.Text <> 0 Then
+            Me.txt_perc_varejo.Text = Format((Me.txt_valor_varejo.Text / Me.txt_valor_custos.Text) * 100 - 100, "##0.00")
+        End If
     End Sub
     ''' <summary>
     ''' The stock fields only filter keys; they are not reformatted when the user leaves them.

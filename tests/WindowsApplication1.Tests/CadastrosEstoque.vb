@@ -118,6 +118,29 @@ Public Class CadastrosEstoque
         f.Close()
     End Sub
 
+    ''' <summary>With the cost still zero, typing the wholesale and retail prices leaves each margin a number, and the product is saved with its prices.</summary>
+    <Fact>
+    Public Sub Produto_Com_Custo_Zero_Mantem_A_Margem()
+        Menu(Function(m) m.ProdutosToolStripMenuItem)
+        Conexao.Execute("delete from kardex where descricao like 'PRODUTO J1%'")
+        Conexao.Execute("delete from produto where descricao like 'PRODUTO J1%'")
+        Dim f = Forms.frm_cad_produto
+        Using New Dialogos
+            f.txt_descricao.Text = "produto j1 sem custo"
+            Sair(f.txt_descricao)
+            f.txt_valor_atacado.Text = "100,00"
+            Sair(f.txt_valor_atacado)
+            f.txt_valor_varejo.Text = "120,00"
+            Sair(f.txt_valor_varejo)
+            Assert.Equal({"0,00", "0,00"}, {f.txt_perc_atacado.Text, f.txt_perc_varejo.Text})
+            f.bt_salvar.PerformClick()
+        End Using
+        Assert.Equal("1", Ler("count(*)", "produto where descricao = 'PRODUTO J1 SEM CUSTO' and valor_atacado = 100 and valor_varejo = 120 and perc_atacado = 0").ToString)
+        Conexao.Execute("delete from kardex where descricao like 'PRODUTO J1%'")
+        Conexao.Execute("delete from produto where descricao like 'PRODUTO J1%'")
+        f.Close()
+    End Sub
+
     ''' <summary>A product found by its code shows each of its two measures in its own box.</summary>
     <Fact>
     Public Sub Produto_Mostra_Suas_Duas_Medidas()
