@@ -323,7 +323,7 @@ Partial Public Class frm_cad_cliente
             ' This replaces the form-level TB, so any record it was positioned on is lost.
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open(Comando_Parametro("Select * from cliente where cnpj = ?", txt_cnpj.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open(Comando_Parametro("Select * from cliente where cnpj = ? and id_cliente <> ?", txt_cnpj.Text, txt_id_cliente.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' On a duplicate the whole form is cleared and focus goes to the id field.
             If TB.RecordCount > 0 Then
                 MsgBox("Já existe registro com esse C.P.F./C.N.P.J.", MsgBoxStyle.Information, "Informação.")
