@@ -76,7 +76,8 @@ Partial Public Class Alsalia_ECF
             End If
 
             If Impressora = "DATAREGIS" Then
-                iRetorno = DataRegis_LeData(CanalSerial, Data)
+                Data = DataRegis_LeData(CanalSerial, "Data")
+                Hora = DataRegis_LeHora(CanalSerial, "Hora")
                 If Hora <> "" Then
                     Hora = Mid(Hora, 1, 2) + ":" + Mid(Hora, 3, 2) + ":" + Mid(Hora, 5, 2)
                 End If

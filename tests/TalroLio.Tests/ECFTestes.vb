@@ -1,4 +1,4 @@
-''' <summary>The fiscal-printer jobs of Alsalia_ECF as a Bematech printer, on the device stand-in.</summary>
+''' <summary>The fiscal-printer jobs of Alsalia_ECF as a Bematech printer (the clock also as a DATAREGIS one), on the device stand-in.</summary>
 Public Class ECFTestes
     Implements IClassFixture(Of Ambiente)
 
@@ -79,5 +79,16 @@ Public Class ECFTestes
         Ambiente.Mensagens.Clear()
         Assert.False(ECF.Status_Conferir())
         Assert.Contains("não confere", Ambiente.Mensagens.Single)
+    End Sub
+
+    ''' <summary>A DATAREGIS printer's clock is read twice, once for the date and once for the time.</summary>
+    <Fact>
+    Public Sub Data_E_Hora_Da_DataRegis()
+        Dim dataregis As New Global.TalroLio.Alsalia_ECF With {.Impressora = "DATAREGIS"}
+        Ambiente.Chamadas()
+        Dim dh As String = dataregis.Consultar_DtHrECF()
+        Assert.Equal(2, Feitas("DLLG2_ExecutaComando").Length)
+        Assert.NotEqual("", dh)
+        Assert.DoesNotContain("  ", dh)
     End Sub
 End Class
