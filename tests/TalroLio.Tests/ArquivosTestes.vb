@@ -65,6 +65,27 @@ Public Class ArquivosTestes
         Assert.Contains("|M300|01|1,00|01|1,00|1,00|012024|05012024|", l)
     End Sub
 
+    ''' <summary>The retention, event, adjustment and payment dates given as dd/MM/yyyy text are written as ddMMyyyy.</summary>
+    <Fact>
+    Public Sub SPED_Datas_De_Retencao_Evento_Ajuste_E_Recolhimento()
+        Dim s As New Global.TalroLio.Alsalia_SPED_FI With {.Arquivo = Ambiente.Pasta & "sped-fiscal-datas.txt"}
+        s.Registro_0000("009", "0", "01/03/2026", "31/03/2026", "EMPRESA TESTE", "11.222.333/0001-81", "", "SP", "111111111111", "3550308", "", "", "A", "1")
+        s.Registro_F600("1", "15/03/2026", "100", "1", "5952", "0", "11222333000181", "0,65", "3", "0")
+        s.Registro_F800("1", "15/03/2026", "11222333000181", "03/2026", "1", "1", "1", "100")
+        s.Registro_M110("0", "10", "5", "1", "AJUSTE", "15/03/2026")
+        s.Registro_1600("022026", "1", "1", "0", "0", "0", "1", "", "", "15/03/2026")
+        Dim l() As String = File.ReadAllLines(s.Arquivo)
+        Dim campos = Function(r As String) l.Single(Function(x) x.StartsWith("|" & r & "|")).Split("|"c)
+        Assert.Equal("15032026", campos("F600")(3))
+        Assert.Equal({"15032026", "032026"}, {campos("F800")(3), campos("F800")(5)})
+        Assert.Equal("15032026", campos("M110")(7))
+        Assert.Equal("15032026", campos("1600")(11))
+        Dim pc As New Global.TalroLio.Alsalia_SPED_PC With {.Arquivo = Ambiente.Pasta & "sped-pc-datas.txt"}
+        pc.Registro_0000("002", "0", "0", "", "01/03/2026", "31/03/2026", "EMPRESA TESTE", "11222333000181", "SP", "3550308", "", "00", "1")
+        pc.Registro_1600("022026", "1", "1", "0", "0", "0", "1", "", "", "15/03/2026")
+        Assert.Equal("15032026", File.ReadAllLines(pc.Arquivo).Single(Function(x) x.StartsWith("|1600|")).Split("|"c)(11))
+    End Sub
+
     <Fact>
     Public Sub Sintegra_Registros_De_126_Posicoes()
         Dim s As New Global.TalroLio.Alsalia_Sintegra With {.ArquivoSintegra = Ambiente.Pasta & "sintegra.txt"}
