@@ -173,8 +173,8 @@ Partial Public Class frm_cad_vendas
                     End If
                     ' VB adds numerically here, so "000000123" + 1 is stored as "124" without
                     ' padding. The padding to nine digits is applied again on the next read.
-                    sql = "update empresa set prox_venda = '" & txt_id_venda.Text + 1 & "'"
-                    Conexao.Execute(sql)
+                    sql = "update empresa set prox_venda = ?"
+                    Comando_Sql(sql, txt_id_venda.Text + 1).Execute()
                 Else
                     MsgBox("Erro no cadastro da empresa. Falta registro.", MsgBoxStyle.Critical, "Erro.")
                     Me.Close()

@@ -152,6 +152,36 @@ Public Class Vendas
         Assert.Equal(10.0, Valor("select estoque_b v from produto where id_produto = '990201'"))
     End Sub
 
+    ''' <summary>A client's name and an observation with an apostrophe: the quote saved with them as typed, reopened by the search screen and saved as the sale, its instalments and follow-up under the same name.</summary>
+    <Fact>
+    Public Sub Apostrofo_No_Cliente_E_Na_Observacao_Gravado_No_Orcamento_E_Na_Venda()
+        Conexao.Execute("update cliente set razao_social = 'CLIENTE D''AVILA' where id_cliente = '990201'")
+        Dim venda As String
+        Using d As New Dialogos
+            Dim f = Pedido_Em_Vender("VENDEDOR J2", "CCUSTO J2", "CLIENTE D'AVILA", "FP J2", "FIN J2", "CP J2 3X", "PRODUTO J2", "2")
+            Dim orc As String = f.txt_id_orcamento.Text
+            f.txt_observacao.Text = "PORTA D'AGUA"
+            f.opt_orcamento.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            Assert.Equal("CLIENTE D'AVILA|PORTA D'AGUA", Valor("select concat(razao_social, '|', observacao) v from venda_a where orc_val = 'orc' and id_orcamento = '" & orc & "'"))
+            f.bt_pesquisar.PerformClick()
+            Dim p = Forms.frm_cad_vendas_pesq
+            p.cmb_procurar_por.Text = "Orçamento"
+            p.txt_pesquisa.Text = orc
+            p.bt_pesquisar.PerformClick()
+            Escolher(p.dbg_pesquisa, 0, orc, "CellMouseDoubleClick")
+            f.txt_observacao.Text = "PORTA D'AGUA"
+            f.opt_venda.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            venda = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal("CLIENTE D'AVILA|PORTA D'AGUA", Valor("select concat(razao_social, '|', observacao) v from venda_a where id_venda = '" & venda & "'"))
+        Assert.Equal(3, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and razao_social = 'CLIENTE D''AVILA'"))
+        Assert.Equal(1, Valor("select count(*) v from acompanhamento where id_venda = '" & venda & "' and nome_cliente = 'CLIENTE D''AVILA'"))
+    End Sub
+
     ''' <summary>A sale of the menu's company (as the agenda's sales screen writes it) with two open instalments; "Vender" opened with its number typed in the sale box.</summary>
     Private Function Venda_Da_Empresa() As frm_cad_vendas
         vId_Empresa_Menu = "992"
