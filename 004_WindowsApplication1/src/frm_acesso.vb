@@ -106,7 +106,17 @@ Public Class frm_acesso
                             vAtend_Venda = "Unico"
                         End If
                         On Error GoTo 0
-                        If Convert.ToString(.Fields("senha").Value) = txt_senha.Text Then
+                        If Senha_Confere(txt_senha.Text, Convert.ToString(.Fields("senha").Value)) Then
+                            'Senha gravada em texto, antes da cifra: passa a ser gravada cifrada
+                            If Convert.ToString(.Fields("senha").Value) = txt_senha.Text Then
+                                Dim cmdSenha As New ADODB.Command
+                                cmdSenha.ActiveConnection = Conexao
+                                cmdSenha.CommandText = "update usuario set senha = ? where id_usuario = ?"
+                                Dim cifrada As String = Senha_Cifrada(txt_senha.Text)
+                                cmdSenha.Parameters.Append(cmdSenha.CreateParameter("senha", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(cifrada), cifrada))
+                                cmdSenha.Parameters.Append(cmdSenha.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(vUsuario) + 1, vUsuario))
+                                cmdSenha.Execute()
+                            End If
                             If Convert.ToString(.Fields("acesso_sistema").Value) = "Sim" Then
                                 Me.Visible = False
                                 frm_menu.Show()

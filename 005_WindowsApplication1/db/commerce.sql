@@ -1939,8 +1939,9 @@ update ordem_servico set ultimo_contato = null where ultimo_contato = 0;
 alter table usuario modify cargo_ocupacao char(12) not null default '';
 alter table empresa modify modelo_venda char(10) not null default '';
 
--- The login lets in only a user found in usuario; this first one is added only while usuario is empty.
+-- The login lets in only a user found in usuario; this first one is added only while usuario is empty. Its
+-- password, admin, is stored as Senha_Cifrada (mod_diversas_rotinas) stores every user's: salted PBKDF2.
 -- Everything else but bacen starts empty: the menu opens frm_cad_empresa while empresa has no row, and a user with
 -- no permissao row keeps every menu entry.
 insert into usuario (id_usuario, senha, nome, acesso_sistema)
-  select 'ADMIN', 'admin', 'ADMINISTRADOR', 'Sim' from dual where not exists (select 1 from usuario);
+  select 'ADMIN', 'pbkdf2$yzBwurnI87y7v7ijh1rNpA==$uGuT0D/HxHRfQ6FCn5Y0U8vYjIvlAhiODaHbRahfF7Q=', 'ADMINISTRADOR', 'Sim' from dual where not exists (select 1 from usuario);

@@ -98,7 +98,16 @@ Public Class frm_acesso
 					If vAtend_Venda = "" Then
 						vAtend_Venda = "Unico"
 					End If
-					If CStr(TB.Fields("senha").Value & "") = txt_senha.Text Then
+					If Senha_Confere(txt_senha.Text, CStr(TB.Fields("senha").Value & "")) Then
+						'Senha gravada em texto, antes da cifra: passa a ser gravada cifrada
+						If CStr(TB.Fields("senha").Value & "") = txt_senha.Text Then
+							Dim cmdSenha As New ADODB.Command
+							cmdSenha.ActiveConnection = Conexao
+							cmdSenha.CommandText = "update usuario set senha = ? where id_usuario = ?"
+							Adicionar_Parametro_Texto(cmdSenha, Senha_Cifrada(txt_senha.Text))
+							Adicionar_Parametro_Texto(cmdSenha, vUsuario)
+							cmdSenha.Execute()
+						End If
 						If TB.Fields("acesso_sistema").Value & "" = "Sim" Then
 							Call Atualizar_Tabelas()
 							Me.Visible = False
