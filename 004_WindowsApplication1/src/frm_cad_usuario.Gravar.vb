@@ -6,7 +6,7 @@ Partial Public Class frm_cad_usuario
     End Function
 
     Private Sub Alterar_Bd()
-        sql = "update usuario set senha = '" & Texto_Sql(txt_senha.Text) & "', " & _
+        sql = "update usuario set senha = " & If(txt_senha.Text = "", "senha", "'" & Texto_Sql(Senha_Cifrada(txt_senha.Text)) & "'") & ", " & _
               "nome = '" & Texto_Sql(txt_nome.Text) & "', " & _
                 "endereco = '" & Texto_Sql(txt_endereco.Text) & "', " & _
                 "bairro = '" & Texto_Sql(txt_bairro.Text) & "', " & _

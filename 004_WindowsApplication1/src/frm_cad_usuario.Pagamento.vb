@@ -176,7 +176,7 @@ Partial Public Class frm_cad_usuario
         limpar_form()
         On Error Resume Next
         txt_id_usuario.Text = TB.Fields("id_usuario").Value
-        txt_senha.Text = TB.Fields("senha").Value
+        'A senha gravada é cifrada: não volta ao formulário; deixada em branco, a gravação mantém a gravada
         txt_data_admissao.Text = TB.Fields("data_admissao").Value
         txt_nome.Text = TB.Fields("nome").Value
         txt_endereco.Text = TB.Fields("endereco").Value
@@ -289,7 +289,7 @@ erro:
                                     "conta,hora_entrada_1,hora_saida_1,hora_entrada_2,hora_saida_2,funcionario_ativo,atend_venda,cargo_ocupacao," & _
                                     "comissao_01,comissao_02,comissao_03,comissao_04) values ('" & _
         Texto_Sql(txt_id_usuario.Text) & "', '" & _
-        Texto_Sql(txt_senha.Text) & "', '" & _
+        Texto_Sql(Senha_Cifrada(txt_senha.Text)) & "', '" & _
         Format(txt_data_admissao.Value, "yyyy-MM-dd") & "','" & _
         Texto_Sql(txt_nome.Text) & "','" & _
         Texto_Sql(txt_endereco.Text) & "','" & _

@@ -31,7 +31,7 @@ Partial Public Class frm_cad_usuario
         & " hora_entrada_01_domingo,hora_saida_01_domingo,hora_entrada_02_domingo,hora_saida_02_domingo,hora_total_domingo," _
         & " id_empresa_acesso,nome_empresa_acesso) values (" _
         & Parametro(cmd, txt_id_usuario.Text) & ", " _
-        & Parametro(cmd, txt_senha.Text) & ", " _
+        & Parametro(cmd, Senha_Cifrada(txt_senha.Text)) & ", " _
         & Parametro(cmd, Format(txt_data_admissao.Value, "yyyy-MM-dd")) & "," _
         & Parametro(cmd, txt_nome.Text) & "," _
         & Parametro(cmd, txt_endereco.Text) & "," _
@@ -85,7 +85,7 @@ Partial Public Class frm_cad_usuario
 
     Private Sub Alterar_Bd()
         Dim cmd As ADODB.Command = Novo_Comando()
-        sql = "update usuario set senha = " & Parametro(cmd, txt_senha.Text) & ", nome = " & Parametro(cmd, txt_nome.Text) & ", endereco = " & Parametro(cmd, txt_endereco.Text) & ", bairro = " & Parametro(cmd, txt_bairro.Text) & ", data_admissao = " & Parametro(cmd, Format(txt_data_admissao.Value, "yyyy-MM-dd")) & ", cidade = " & Parametro(cmd, txt_cidade.Text) & ", uf = " & Parametro(cmd, cmb_uf.Text) & ", cep = " & Parametro(cmd, txt_cep.Text) & ", telefone = " & Parametro(cmd, txt_telefone.Text) & ", celular = " & Parametro(cmd, txt_celular.Text) & ", " _
+        sql = "update usuario set senha = " & If(txt_senha.Text = "", "senha", Parametro(cmd, Senha_Cifrada(txt_senha.Text))) & ", nome = " & Parametro(cmd, txt_nome.Text) & ", endereco = " & Parametro(cmd, txt_endereco.Text) & ", bairro = " & Parametro(cmd, txt_bairro.Text) & ", data_admissao = " & Parametro(cmd, Format(txt_data_admissao.Value, "yyyy-MM-dd")) & ", cidade = " & Parametro(cmd, txt_cidade.Text) & ", uf = " & Parametro(cmd, cmb_uf.Text) & ", cep = " & Parametro(cmd, txt_cep.Text) & ", telefone = " & Parametro(cmd, txt_telefone.Text) & ", celular = " & Parametro(cmd, txt_celular.Text) & ", " _
         & "email = " & Parametro(cmd, txt_email.Text) & ", cpf = " & Parametro(cmd, txt_cpf.Text) & ", rg = " & Parametro(cmd, txt_rg.Text) & ", titulo_eleitor = " & Parametro(cmd, txt_titulo_eleitor.Text) & ", " _
          & "ctps = " & Parametro(cmd, txt_ctps.Text) & ", serie = " & Parametro(cmd, txt_serie.Text) & ", pis = " & Parametro(cmd, txt_pis.Text) & ", " _
          & "cnh = " & Parametro(cmd, txt_cnh.Text) & ", data_nascimento = " & Parametro(cmd, Format(dt_data_nascimento.Value, "yyyy-MM-dd")) & ", naturalidade = " & Parametro(cmd, txt_naturalidade.Text) & ", estado_civil = " & Parametro(cmd, cmb_estado_civil.Text) & ", nome_pai = " & Parametro(cmd, txt_nome_pai.Text) & ", nome_mae = " & Parametro(cmd, txt_nome_mae.Text) & ", acesso_sistema = " & Parametro(cmd, cmb_acesso_sistema.Text) & ", observacao = " & Parametro(cmd, txt_observacao.Text) & ", cargo = " & Parametro(cmd, txt_cargo.Text) & ", " _

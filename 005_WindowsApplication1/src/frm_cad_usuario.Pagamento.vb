@@ -136,7 +136,7 @@ Partial Public Class frm_cad_usuario
         limpar_form()
         On Error Resume Next
         txt_id_usuario.Text = TB.Fields("id_usuario").Value
-        txt_senha.Text = TB.Fields("senha").Value
+        'A senha gravada é cifrada: não volta ao formulário; deixada em branco, a gravação mantém a gravada
         txt_data_admissao.Text = TB.Fields("data_admissao").Value
         txt_nome.Text = TB.Fields("nome").Value
         txt_endereco.Text = TB.Fields("endereco").Value

@@ -18,7 +18,7 @@ Public Class CadastrosPessoal
         f.Show()
     End Sub
 
-    ''' <summary>A salesman saved with no commission gets the program's warning (answered Yes); the user is found, changed and deleted with his permissions.</summary>
+    ''' <summary>A salesman saved with no commission gets the program's warning (answered Yes), his password stored hashed; the user is found (the password box left blank), changed with the password kept and deleted with his permissions.</summary>
     <Fact>
     Public Sub Usuario()
         Menu(Function(m) m.FuncionáriosToolStripMenuItem)
@@ -33,7 +33,9 @@ Public Class CadastrosPessoal
             f.txt_senha.Text = "segredo"
             f.bt_salvar.PerformClick()
             Assert.Contains(d.Textos, Function(t) t.StartsWith("Não foi informado o valor de comissão"))
-            Assert.Equal("segredo", Ler("senha", "usuario where id_usuario = 'J1USER' and nome = 'USUARIO J1'"))
+            Dim gravada As String = Ler("senha", "usuario where id_usuario = 'J1USER' and nome = 'USUARIO J1'")
+            Assert.NotEqual("segredo", gravada)
+            Assert.True(Senha_Confere("segredo", gravada))
             vOnde_Vou = ""
             Dim p = Forms.frm_pesq_usuario
             p.Show()
@@ -42,9 +44,11 @@ Public Class CadastrosPessoal
             Escolher(p.dbg_pesquisa, "J1USER", "CellContentDoubleClick")
             Sair(f.txt_id_usuario)
             Assert.Equal("USUARIO J1", f.txt_nome.Text)
+            Assert.Equal("", f.txt_senha.Text)
             f.txt_nome.Text = "USUARIO J1 B"
             f.bt_salvar.PerformClick()
             Assert.Equal("USUARIO J1 B", Ler("nome", "usuario where id_usuario = 'J1USER'"))
+            Assert.True(Senha_Confere("segredo", Ler("senha", "usuario where id_usuario = 'J1USER'")))
             f.txt_id_usuario.Text = "J1USER"
             f.bt_excluir.PerformClick()
         End Using
