@@ -165,7 +165,7 @@ Partial Public Class frm_cad_atendimento
                 TBPesq.MoveFirst()
                 Do Until TBPesq.EOF
                     If TBPesq.Fields("na_vez").Value = "Sim" Then
-                        If TBPesq.Fields("senha").Value = txt_senha.Text Then
+                        If Senha_Confere(txt_senha.Text, TBPesq.Fields("senha").Value) Then
 
                             sql = "update usuario set na_vez = 'Nao' where id_usuario = ?"
                             criar_comando(sql, lbl_id_usuario.Text).Execute()

@@ -149,4 +149,27 @@ Public Class Atendimento
         End Using
         Assert.Equal(0, Valor("select count(*) v from ordem_servico where id_cliente = '990202'"))
     End Sub
+
+    ''' <summary>"Avançar minha vez" takes the hashed password of the seller whose turn it is: a wrong one is refused, the right one passes the turn to the next seller.</summary>
+    <Fact>
+    Public Sub Avancar_A_Vez_Confere_A_Senha_Cifrada()
+        Conexao.Execute("delete from usuario where id_usuario in ('0G1A', '0G1B')")
+        Conexao.Execute("insert into usuario (id_usuario, nome, senha, cargo, funcionario_ativo, na_vez) values ('0G1A', 'VENDEDOR G1A', '" & Senha_Cifrada("a1") & "', 'Vendedor', 'Sim', 'Sim'), ('0G1B', 'VENDEDOR G1B', '', 'Vendedor', 'Sim', 'Nao')")
+        vNA_VEZ = "Sim"
+        Using d As New Dialogos
+            Forms.frm_menu.Show()
+            Forms.frm_menu.AtendimentoToolStripMenuItem.PerformClick()
+            Dim f = Forms.frm_cad_atendimento
+            Assert.Equal("0G1A", f.lbl_id_usuario.Text)
+            f.txt_senha.Text = "a2"
+            f.bt_pular_vez.PerformClick()
+            Assert.Contains("Senha inválida", d.Textos)
+            f.txt_senha.Text = "a1"
+            f.bt_pular_vez.PerformClick()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal({"Nao", "Sim"}, {Valor("select na_vez v from usuario where id_usuario = '0G1A'"), Valor("select na_vez v from usuario where id_usuario = '0G1B'")})
+        Conexao.Execute("delete from usuario where id_usuario in ('0G1A', '0G1B')")
+    End Sub
 End Class
