@@ -304,7 +304,7 @@ Partial Public Class frm_cad_vender
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
 
-                    If txt_libera_senha.Text = TB.Fields("senha").Value Then
+                    If Senha_Confere(txt_libera_senha.Text, TB.Fields("senha").Value) Then
                         ' Access requires the stored text to be exactly "Sim". A password that
                         ' does not match shows no message.
                         If TB.Fields("acesso_apura_venda").Value = "Sim" Then

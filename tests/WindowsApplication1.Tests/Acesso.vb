@@ -70,4 +70,25 @@ Public Class Acesso
         Assert.True(Senha_Confere("p1", gravada))
         Conexao.Execute("delete from usuario where id_usuario = 'G1P'")
     End Sub
+
+    ''' <summary>Vender's "apura venda" unlock takes a user's hashed password: a wrong one leaves the cost columns hidden, the right one shows them.</summary>
+    <Fact>
+    Public Sub Liberar_Apuracao_Confere_A_Senha_Cifrada()
+        Usuario_Cifrado()
+        Menu()
+        Dim v = Forms.frm_cad_vender
+        v.MdiParent = Forms.frm_menu
+        Using New Dialogos
+            v.Show()
+            v.txt_libera_usuario.Text = "G1H"
+            v.txt_libera_senha.Text = "h2"
+            v.bt_libera_apuracao.PerformClick()
+            Assert.False(v.DBG_PRODUTOS.Columns(9).Visible)
+            v.txt_libera_senha.Text = "h1"
+            v.bt_libera_apuracao.PerformClick()
+            Assert.True(v.DBG_PRODUTOS.Columns(9).Visible)
+        End Using
+        v.Close()
+        Conexao.Execute("delete from usuario where id_usuario = 'G1H'")
+    End Sub
 End Class
