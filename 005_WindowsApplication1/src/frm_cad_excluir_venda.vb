@@ -46,7 +46,7 @@ Public Class frm_cad_excluir_venda
         rs.Open(Comando("Select * from usuario where id_usuario = ?", txt_usuario.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs.RecordCount > 0 Then
             rs.MoveFirst()
-            If rs.Fields("senha").Value = txt_senha.Text Then
+            If mod_diversas_rotinas.Senha_Confere(txt_senha.Text, rs.Fields("senha").Value) Then
                 confere = True
             End If
         End If
@@ -62,7 +62,7 @@ Public Class frm_cad_excluir_venda
                 TB.Open(Comando("Select * from usuario where id_usuario = ?", txt_usuario.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
-                    If TB.Fields("senha").Value = txt_senha.Text Then
+                    If mod_diversas_rotinas.Senha_Confere(txt_senha.Text, TB.Fields("senha").Value) Then
                         grp_venda.Enabled = True
                         txt_id_venda.Focus()
                     Else

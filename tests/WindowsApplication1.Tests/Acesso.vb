@@ -71,6 +71,31 @@ Public Class Acesso
         Conexao.Execute("delete from usuario where id_usuario = 'G1P'")
     End Sub
 
+    ''' <summary>Excluir Venda checks a hashed password twice: at OK (a wrong one refused, the right one opens the sale's fields) and again at Excluir (here of a sale that does not exist).</summary>
+    <Fact>
+    Public Sub Excluir_Venda_Confere_A_Senha_Cifrada()
+        Usuario_Cifrado()
+        Menu(Function(m) m.ExcluirVendaToolStripMenuItem)
+        Dim x = Forms.frm_cad_excluir_venda
+        Using d As New Dialogos
+            x.txt_usuario.Text = "G1H"
+            x.txt_senha.Text = "h2"
+            x.bt_ok.PerformClick()
+            Assert.Contains("Senha inválida.", d.Textos)
+            Assert.False(x.grp_venda.Enabled)
+            x.txt_senha.Text = "h1"
+            x.bt_ok.PerformClick()
+            Assert.True(x.grp_venda.Enabled)
+            d.Textos.Clear()
+            x.txt_id_venda.Text = "G1NENHUMA"
+            x.bt_excluir.PerformClick()
+            Assert.DoesNotContain("Senha inválida.", d.Textos)
+            Assert.Contains("Venda não encontrada. Verifique se foi informado CODIGO DA VENDA E DA EMPRESA.", d.Textos)
+        End Using
+        x.Close()
+        Conexao.Execute("delete from usuario where id_usuario = 'G1H'")
+    End Sub
+
     ''' <summary>Vender's "apura venda" unlock takes a user's hashed password: a wrong one leaves the cost columns hidden, the right one shows them.</summary>
     <Fact>
     Public Sub Liberar_Apuracao_Confere_A_Senha_Cifrada()
