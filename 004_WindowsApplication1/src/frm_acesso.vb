@@ -36,8 +36,8 @@ Public Class frm_acesso
         MyConex.Driver = "{MySQL ODBC 3.51 Driver}"
         MyConex.Name = "Conexão com Mysql"
         MyConex.Host = vLocal_Acesso
-        MyConex.User = "root"
-        MyConex.Senha = "DB_PASSWORD"
+        MyConex.User = My.Settings.Usuario_Banco
+        MyConex.Senha = My.Settings.Senha_Banco
         MyConex.Porta = 3374
         MyConex.Banco = "commerce"
         Conexao_Mysql()
