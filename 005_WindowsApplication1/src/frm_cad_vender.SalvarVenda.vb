@@ -86,8 +86,8 @@ Partial Public Class frm_cad_vender
         'Utilizado para identificar se é alteração ou pedido novo.
 
         If TXT_ID_ATENDIMENTO.Text <> "" Then
-            sql = "update rastreio_atendimento set id_venda = '" & TXT_ID_VENDA.Text & "' where id_atendimento = '" & TXT_ID_ATENDIMENTO.Text & "' and id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'"
-            Conexao.Execute(sql)
+            sql = "update rastreio_atendimento set id_venda = ? where id_atendimento = ? and id_empresa = ?"
+            Criar_Comando(sql, TXT_ID_VENDA.Text, TXT_ID_ATENDIMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
         End If
 
         Gerar_Id_Orcamento()
@@ -95,20 +95,20 @@ Partial Public Class frm_cad_vender
 
         vNumero_Contrato = Me.TXT_ID_VENDA.Text
 
-        sql = "delete from parcelamento where id_orcamento = '" & TXT_ID_ORCAMENTO.Text & "'"
-        Conexao.Execute(sql)
+        sql = "delete from parcelamento where id_orcamento = ?"
+        Criar_Comando(sql, TXT_ID_ORCAMENTO.Text).Execute()
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from venda_a where ID_VENDA = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TB.Open(Criar_Comando("Select * from venda_a where ID_VENDA = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount = 0 Then
             DT_DATA_EMISSAO.Value = Now
-            Conexao.Execute("delete from venda_a where id_orcamento = '" & TXT_ID_ORCAMENTO.Text & "' and id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'")
+            Criar_Comando("delete from venda_a where id_orcamento = ? and id_empresa = ?", TXT_ID_ORCAMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
 
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPesq.Open("Select * from empresa where id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TBPesq.Open(Criar_Comando("Select * from empresa where id_empresa = ?", frm_menu.TXT_ID_EMPRESA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPesq.RecordCount > 0 Then
                 TBPesq.MoveFirst()
 
@@ -150,24 +150,52 @@ Partial Public Class frm_cad_vender
                         "razao_social_empresa,nome_arquiteto, id_financeira,nome_financeira,permitir_alteracao," & _
                         "vlr_icms,vlr_frete,vlr_outros,vlr_vendedor,vlr_indicador,vlr_montador,valor_liquido_venda," & _
                         "produto_chegou,pedido_pago, finalizado,contrato_ok,contrato_banco,venda_cancelada,id_venda_relacionada,emitir_boleto,boleto_emitido,nome_do_computador)" & _
-                        " values ('" & TXT_ID_ORCAMENTO.Text & "','" & Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd") & "','" & TXT_ID_CLIENTE.Text & "','" & CMB_NOME_CLIENTE.Text & "','" & TXT_ID_CONDICAO_PAGAMENTO.Text & "', '" & CMB_NOME_CONDICAO_PAGAMENTO.Text & "','" & CInt(TXT_QUANTIDADE_PARCELA.Text) & "','0.00','" & CInt(TXT_INTERVALO.Text) & "','" & Replace(TXT_COEFICIENTE.Text, ",", ".") & "','" & Replace(TXT_PRIMEIRA_PARCELA.Text, ",", ".") & "','" & TXT_ID_FORMA_PAGAMENTO.Text & "','" & CMB_NOME_FORMA_PAGAMENTO.Text & "','" & TXT_ENDERECO_ENTREGA.Text & "','" & TXT_ID_VENDEDOR.Text & "', '" & CMB_NOME_VENDEDOR.Text & "','Nao','00000NFNE','" & Replace(TXT_TOTAL_GERAL.Text, ",", ".") & _
-                                "','" & txt_observacao.Text & "','" & Replace(TXT_DESCONTO.Text, ",", ".") & "','" & Replace(TXT_SUBTOTAL_GERAL.Text, ",", ".") & "','ven','" & TXT_ID_VENDA.Text & "','" & TXT_ID_CCUSTO.Text & _
-                                "','" & CMB_NOME_CCUSTO.Text & "','" & Replace(vValor_Custo, ",", ".") & "','" & Format(DT_ENTREGAR_EM.Value, "yyyy-MM-dd") & "', '0.00','0.00','" & Replace(TXT_VALOR_PARCELA.Text, ",", ".") & _
-                                "','00','" & Replace(TXT_VALOR_FINAL_FINANCIADO.Text, ",", ".") & "','" & Replace(CStr(CDbl(TXT_VALOR_FINAL_FINANCIADO.Text) - CDbl(TXT_TOTAL_GERAL.Text)), ",", ".") & "','" & Replace(TXT_VALOR_ENTRADA.Text, ",", ".") & "', '" & vDados_Parcelamento & _
-                                "','0.00','Nao','Nao','Nao','Nao','" & TXT_ID_ATENDIMENTO.Text & "','Nao','0.00','0.00','0.00','0.00','Nao','" & TXT_ID_ARQUITETO.Text & _
-                                "','" & TXT_ID_CONDOMINIO.Text & "','" & CMB_NOME_CONDOMINIO.Text & "', '" & vId_Historico_Conta & "','" & vDescricao_Historico & "','" & vD_C & "','" & vId_Conta_Contabil & "','" & vDescricao_Conta_Contabil & "','" & vLancar_Balancete & "','" & "','" & "','" & "','" & "','" & "','" & "','" & vTipo_Despesa & "','" & _
-                                frm_menu.TXT_ID_EMPRESA.Text & "','" & frm_menu.CMB_RAZAO_EMPRESA.Text & "','" & CMB_NOME_ARQUITETO.Text & "', '" & TXT_ID_FINANCEIRA.Text & "','" & CMB_NOME_FINANCEIRA.Text & "','Nao','" & _
-                                Replace(txt_vlr_icms.Text, ",", ".") & "','" & Replace(txt_vlr_frete.Text, ",", ".") & "','" & Replace(txt_vlr_outros.Text, ",", ".") & "', '" & Replace(txt_vlr_vendedor.Text, ",", ".") & "','" & Replace(txt_vlr_indicador.Text, ",", _
-                                ".") & "','" & Replace(txt_vlr_montador.Text, ",", ".") & "', '" & Replace(vvalor_liquido, ",", ".") & "','Nao','Nao','Nao','Nao','" & TBPesq.Fields("contrato_banco").Value & "','" & "N" & "', " & "'" & txt_venda_relacionada.Text & "','" & cmb_emitir_boleto.Text & "','" & vBoletoEmitido & "','" & vNomeDoComputador & "')"
+                        " values (?,?,?,?,?, ?,?,'0.00',?,?,?,?,?,?,?, ?,'Nao','00000NFNE',?,?,?,?,'ven',?,?,?,?,?, '0.00','0.00',?,'00',?,?,?, ?,'0.00','Nao','Nao'," & _
+                        "'Nao','Nao',?,'Nao','0.00','0.00','0.00','0.00','Nao',?,?,?, ?,?,?,?,?,?,'','','','','','',?,?,?,?, ?,?,'Nao',?,?,?, ?,?,?, ?,'Nao','Nao'," & _
+                        "'Nao','Nao',?,'N', ?,?,?,?)"
 
                 Debug.Print(sql)
-                Conexao.Execute(sql)
+                Criar_Comando(sql, TXT_ID_ORCAMENTO.Text, Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd"), TXT_ID_CLIENTE.Text, CMB_NOME_CLIENTE.Text, _
+                        TXT_ID_CONDICAO_PAGAMENTO.Text, CMB_NOME_CONDICAO_PAGAMENTO.Text, CInt(TXT_QUANTIDADE_PARCELA.Text), CInt(TXT_INTERVALO.Text), _
+                        Replace(TXT_COEFICIENTE.Text, ",", "."), Replace(TXT_PRIMEIRA_PARCELA.Text, ",", "."), TXT_ID_FORMA_PAGAMENTO.Text, _
+                        CMB_NOME_FORMA_PAGAMENTO.Text, TXT_ENDERECO_ENTREGA.Text, TXT_ID_VENDEDOR.Text, CMB_NOME_VENDEDOR.Text, Replace(TXT_TOTAL_GERAL.Text, ",", "."), _
+                        txt_observacao.Text, Replace(TXT_DESCONTO.Text, ",", "."), Replace(TXT_SUBTOTAL_GERAL.Text, ",", "."), TXT_ID_VENDA.Text, TXT_ID_CCUSTO.Text, _
+                        CMB_NOME_CCUSTO.Text, Replace(vValor_Custo, ",", "."), Format(DT_ENTREGAR_EM.Value, "yyyy-MM-dd"), Replace(TXT_VALOR_PARCELA.Text, ",", "."), _
+                        Replace(TXT_VALOR_FINAL_FINANCIADO.Text, ",", "."), Replace(CStr(CDbl(TXT_VALOR_FINAL_FINANCIADO.Text) - CDbl(TXT_TOTAL_GERAL.Text)), ",", "."), _
+                        Replace(TXT_VALOR_ENTRADA.Text, ",", "."), vDados_Parcelamento, TXT_ID_ATENDIMENTO.Text, TXT_ID_ARQUITETO.Text, TXT_ID_CONDOMINIO.Text, _
+                        CMB_NOME_CONDOMINIO.Text, vId_Historico_Conta, vDescricao_Historico, vD_C, vId_Conta_Contabil, vDescricao_Conta_Contabil, vLancar_Balancete, _
+                        vTipo_Despesa, frm_menu.TXT_ID_EMPRESA.Text, frm_menu.CMB_RAZAO_EMPRESA.Text, CMB_NOME_ARQUITETO.Text, TXT_ID_FINANCEIRA.Text, _
+                        CMB_NOME_FINANCEIRA.Text, Replace(txt_vlr_icms.Text, ",", "."), Replace(txt_vlr_frete.Text, ",", "."), Replace(txt_vlr_outros.Text, ",", "."), _
+                        Replace(txt_vlr_vendedor.Text, ",", "."), Replace(txt_vlr_indicador.Text, ",", "."), Replace(txt_vlr_montador.Text, ",", "."), _
+                        Replace(vvalor_liquido, ",", "."), TBPesq.Fields("contrato_banco").Value, txt_venda_relacionada.Text, cmb_emitir_boleto.Text, vBoletoEmitido, _
+                        vNomeDoComputador).Execute()
             End If
         Else
-            sql = "update venda_a set id_cliente = '" & TXT_ID_CLIENTE.Text & "', razao_social = '" & CMB_NOME_CLIENTE.Text & "', id_cp = '" & TXT_ID_CONDICAO_PAGAMENTO.Text & "', descricao_cp = '" & CMB_NOME_CONDICAO_PAGAMENTO.Text & "', quantidade_parcela_cp = '" & TXT_QUANTIDADE_PARCELA.Text & "', acrescimo_cp = '0.00', intervalo_cp = '" & TXT_INTERVALO.Text & "', coeficiente_cp = '" & Replace(TXT_COEFICIENTE.Text, ",", ".") & "', primeira_parcela_cp = '" & TXT_PRIMEIRA_PARCELA.Text & "', id_fp = '" & TXT_ID_FORMA_PAGAMENTO.Text & "', id_historico_conta = '" & vId_Historico_Conta & "', descricao_historico = '" & vDescricao_Historico & "', d_c = '" & vD_C & "', id_conta_contabil = '" & vId_Conta_Contabil & "', descricao_conta_contabil = '" & vDescricao_Conta_Contabil & "', lancar_balancete = '" & vLancar_Balancete & "', descricao_fp = '" & CMB_NOME_FORMA_PAGAMENTO.Text & "', endereco_entrega = '" & TXT_ENDERECO_ENTREGA.Text & "', id_usuario = '" & TXT_ID_VENDEDOR.Text & "', nome_usuario = '" & CMB_NOME_VENDEDOR.Text & "', autenticado = 'Nao', numero_nf = '00000NFNE', total_geral = '" & Replace(TXT_SUBTOTAL_GERAL.Text, ",", ".") & "',  observacao = '" & "', desconto_geral = '" & Replace(TXT_DESCONTO.Text, ",", ".") & "', subtotal = '" & Replace(TXT_SUBTOTAL_GERAL.Text, ",", ".") & "', orc_val = 'ven', id_venda = '" & TXT_ID_VENDA.Text & "', id_ccusto = '" & TXT_ID_CCUSTO.Text & "', descricao_ccusto = '" & CMB_NOME_CCUSTO.Text & "', valor_custo = '" & Replace(vValor_Custo, ",", ".") & "', data_entrega = '" & Format(DT_ENTREGAR_EM.Value, "yyyy-MM-dd") & "', valor_recebido = '0.00', valor_troco = '0.00', corrigir_valor = '" & Replace(TXT_VALOR_PARCELA.Text, ",", ".") & "', corrigir_data = '00', novo_valor = '" & Replace(TXT_VALOR_FINAL_FINANCIADO.Text, ",", ".") & "', valor_juros = '" & Replace(CStr(CDbl(TXT_VALOR_FINAL_FINANCIADO.Text) - CDbl(TXT_TOTAL_GERAL.Text)), ",", ".") & "', valor_entrada = '" & Replace(TXT_VALOR_ENTRADA.Text, ",", ".") & "', dados_financeiros = '" & vDados_Parcelamento & "', valor_frete = '0.00', cheque_pre_recebido = 'Nao', rel_cheque_recebido = 'Nao', servico_terminado = 'Nao', pos_venda = 'Nao', impresso_anexo_um = 'Nao', mercadoria_entregue = 'Nao', id_venda = '" & TXT_ID_VENDA.Text & "', id_usuario_2 = '" & "', nome_usuario_2 = '" & "', id_usuario_3 = '" & "', nome_usuario_3 = '" & "', id_captador = '" & "', nome_captador = '" & "', id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "', razao_social_empresa = '" & frm_menu.CMB_RAZAO_EMPRESA.Text & "', permitir_alteracao = 'Nao', vlr_icms = '" & Replace(txt_vlr_icms.Text, ",", ".") & "', vlr_frete = '" & Replace(txt_vlr_frete.Text, ",", ".") & "', vlr_outros = '" & Replace(txt_vlr_outros.Text, ",", ".") & "', vlr_vendedor = '" & Replace(txt_vlr_vendedor.Text, ",", ".") & "', vlr_indicador = '" & Replace(txt_vlr_indicador.Text, ",", ".") & "', vlr_montador = '" & Replace(txt_vlr_montador.Text, ",", ".") & "', observacao = '" & txt_observacao.Text & "', id_venda_relacionada = '" & txt_venda_relacionada.Text & "', emitir_boleto = '" & cmb_emitir_boleto.Text & "',boleto_emitido = '" & vBoletoEmitido & "', nome_do_computador = '" & vNomeDoComputador & "', valor_liquido_venda = '" & Replace(CStr(CDbl(TXT_VALOR_PARCELA.Text) / CDbl(TXT_COEFICIENTE.Text) + CDbl(TXT_VALOR_ENTRADA.Text)), ",", ".") & "' where id_orcamento = '" & TXT_ID_ORCAMENTO.Text & "'"
+            sql = "update venda_a set id_cliente = ?, razao_social = ?, id_cp = ?, descricao_cp = ?, quantidade_parcela_cp = ?, acrescimo_cp = '0.00'," & _
+                    " intervalo_cp = ?, coeficiente_cp = ?, primeira_parcela_cp = ?, id_fp = ?, id_historico_conta = ?, descricao_historico = ?, d_c = ?," & _
+                    " id_conta_contabil = ?, descricao_conta_contabil = ?, lancar_balancete = ?, descricao_fp = ?, endereco_entrega = ?, id_usuario = ?," & _
+                    " nome_usuario = ?, autenticado = 'Nao', numero_nf = '00000NFNE', total_geral = ?,  observacao = '', desconto_geral = ?, subtotal = ?," & _
+                    " orc_val = 'ven', id_venda = ?, id_ccusto = ?, descricao_ccusto = ?, valor_custo = ?, data_entrega = ?, valor_recebido = '0.00'," & _
+                    " valor_troco = '0.00', corrigir_valor = ?, corrigir_data = '00', novo_valor = ?, valor_juros = ?, valor_entrada = ?, dados_financeiros = ?," & _
+                    " valor_frete = '0.00', cheque_pre_recebido = 'Nao', rel_cheque_recebido = 'Nao', servico_terminado = 'Nao', pos_venda = 'Nao'," & _
+                    " impresso_anexo_um = 'Nao', mercadoria_entregue = 'Nao', id_venda = ?, id_usuario_2 = '', nome_usuario_2 = '', id_usuario_3 = ''," & _
+                    " nome_usuario_3 = '', id_captador = '', nome_captador = '', id_empresa = ?, razao_social_empresa = ?, permitir_alteracao = 'Nao'," & _
+                    " vlr_icms = ?, vlr_frete = ?, vlr_outros = ?, vlr_vendedor = ?, vlr_indicador = ?, vlr_montador = ?, observacao = ?," & _
+                    " id_venda_relacionada = ?, emitir_boleto = ?,boleto_emitido = ?, nome_do_computador = ?, valor_liquido_venda = ? where id_orcamento = ?"
 
             Debug.Print(sql)
-            Conexao.Execute(sql)
+            Criar_Comando(sql, TXT_ID_CLIENTE.Text, CMB_NOME_CLIENTE.Text, TXT_ID_CONDICAO_PAGAMENTO.Text, CMB_NOME_CONDICAO_PAGAMENTO.Text, TXT_QUANTIDADE_PARCELA.Text, _
+                    TXT_INTERVALO.Text, Replace(TXT_COEFICIENTE.Text, ",", "."), TXT_PRIMEIRA_PARCELA.Text, TXT_ID_FORMA_PAGAMENTO.Text, vId_Historico_Conta, _
+                    vDescricao_Historico, vD_C, vId_Conta_Contabil, vDescricao_Conta_Contabil, vLancar_Balancete, CMB_NOME_FORMA_PAGAMENTO.Text, _
+                    TXT_ENDERECO_ENTREGA.Text, TXT_ID_VENDEDOR.Text, CMB_NOME_VENDEDOR.Text, Replace(TXT_SUBTOTAL_GERAL.Text, ",", "."), _
+                    Replace(TXT_DESCONTO.Text, ",", "."), Replace(TXT_SUBTOTAL_GERAL.Text, ",", "."), TXT_ID_VENDA.Text, TXT_ID_CCUSTO.Text, CMB_NOME_CCUSTO.Text, _
+                    Replace(vValor_Custo, ",", "."), Format(DT_ENTREGAR_EM.Value, "yyyy-MM-dd"), Replace(TXT_VALOR_PARCELA.Text, ",", "."), _
+                    Replace(TXT_VALOR_FINAL_FINANCIADO.Text, ",", "."), Replace(CStr(CDbl(TXT_VALOR_FINAL_FINANCIADO.Text) - CDbl(TXT_TOTAL_GERAL.Text)), ",", "."), _
+                    Replace(TXT_VALOR_ENTRADA.Text, ",", "."), vDados_Parcelamento, TXT_ID_VENDA.Text, frm_menu.TXT_ID_EMPRESA.Text, frm_menu.CMB_RAZAO_EMPRESA.Text, _
+                    Replace(txt_vlr_icms.Text, ",", "."), Replace(txt_vlr_frete.Text, ",", "."), Replace(txt_vlr_outros.Text, ",", "."), _
+                    Replace(txt_vlr_vendedor.Text, ",", "."), Replace(txt_vlr_indicador.Text, ",", "."), Replace(txt_vlr_montador.Text, ",", "."), txt_observacao.Text, _
+                    txt_venda_relacionada.Text, cmb_emitir_boleto.Text, vBoletoEmitido, vNomeDoComputador, _
+                    Replace(CStr(CDbl(TXT_VALOR_PARCELA.Text) / CDbl(TXT_COEFICIENTE.Text) + CDbl(TXT_VALOR_ENTRADA.Text)), ",", "."), TXT_ID_ORCAMENTO.Text).Execute()
 
         End If
 
@@ -175,7 +203,7 @@ Partial Public Class frm_cad_vender
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from venda_a where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             Do While TB.EOF = False
 
@@ -187,8 +215,9 @@ Partial Public Class frm_cad_vender
                     vValor = Format(TB.Fields("valor_liquido_venda").Value / TB.Fields("total_geral").Value, "##0.00000")
                     vValor = Format(vValor * 0.975, "##0.0000")
 
-                    Conexao.Execute("update venda_b set valor_deflacionado = (valor_total) *'" & Replace(CStr(vValor), ",", ".") & "' where id_venda = '" & TXT_ID_VENDA.Text & "'")
-                    Conexao.Execute("update venda_b set valor_deflacionado_montagem = (valor_total) *'" & Replace(CStr(vValor), ",", ".") & "' where id_venda = '" & TXT_ID_VENDA.Text & "'")
+                    Criar_Comando("update venda_b set valor_deflacionado = (valor_total) *? where id_venda = ?", Replace(CStr(vValor), ",", "."), TXT_ID_VENDA.Text).Execute()
+                    Criar_Comando("update venda_b set valor_deflacionado_montagem = (valor_total) *? where id_venda = ?", Replace(CStr(vValor), ",", "."), _
+                            TXT_ID_VENDA.Text).Execute()
                 End If
 
                 TB.MoveNext()
@@ -198,10 +227,10 @@ Partial Public Class frm_cad_vender
 
         TBPesq = New ADODB.Recordset
         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPesq.Open("Select * from venda_b where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TBPesq.Open(Criar_Comando("Select * from venda_b where id_venda = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        sql = "update venda_a set quantidade_ambiente = '" & TBPesq.RecordCount & "' where id_venda = '" & TXT_ID_VENDA.Text & "'"
-        Conexao.Execute(sql)
+        sql = "update venda_a set quantidade_ambiente = ? where id_venda = ?"
+        Criar_Comando(sql, TBPesq.RecordCount, TXT_ID_VENDA.Text).Execute()
 
         Zerando_Dados_Acompanhamento()
 
@@ -216,26 +245,31 @@ Partial Public Class frm_cad_vender
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from acompanhamento where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TB.Open(Criar_Comando("Select * from acompanhamento where id_venda = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount = 0 Then
 
             sql = "insert into acompanhamento(id_venda,data_lancamento,id_cliente,nome_cliente,entrega_inicial_prev,conferencia_medida_prev,liberacao_financeira_prev," & _
-                    "revisao_projeto_prev,implantacao_pedido_prev,chegada_mercadoria_prev,programacao_entrega_prev, programacao_montagem_prev,id_venda_b,observacao,id_empresa,razao_social_empresa) values ('" & TXT_ID_VENDA.Text & "', '" & Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd") & "','" & TXT_ID_CLIENTE.Text & "', '" & CMB_NOME_CLIENTE.Text & "','" & Format(DT_ENTREGAR_EM.Value, "yyyy-MM-dd") & "', '" & Format(CDate(vConferencia_Medida_str), "yyyy-MM-dd") & "','" & _
-                    Format(CDate(vLiberacao_Financeira_str), "yyyy-MM-dd") & "','" & Format(CDate(vRevisao_Projeto_str), "yyyy-MM-dd") & "','" & Format(CDate(vImplantacao_Pedido_str), "yyyy-MM-dd") & "', '" & Format(CDate(vChegada_Mercadoria_str), "yyyy-MM-dd") & "','" & Format(CDate(vProgramacao_Entrega_str), "yyyy-MM-dd") & "','" & Format(CDate(vProgramacao_Montagem_str), "yyyy-MM-dd") & "','" & "','" & "','" & frm_menu.TXT_ID_EMPRESA.Text & "','" & frm_menu.CMB_RAZAO_EMPRESA.Text & "')"
-            Conexao.Execute(sql)
+                    "revisao_projeto_prev,implantacao_pedido_prev,chegada_mercadoria_prev,programacao_entrega_prev, programacao_montagem_prev,id_venda_b," & _
+                    "observacao,id_empresa,razao_social_empresa) values (?, ?,?, ?,?, ?,?,?,?, ?,?,?,'','',?,?)"
+            Criar_Comando(sql, TXT_ID_VENDA.Text, Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd"), TXT_ID_CLIENTE.Text, CMB_NOME_CLIENTE.Text, _
+                    Format(DT_ENTREGAR_EM.Value, "yyyy-MM-dd"), Format(CDate(vConferencia_Medida_str), "yyyy-MM-dd"), _
+                    Format(CDate(vLiberacao_Financeira_str), "yyyy-MM-dd"), Format(CDate(vRevisao_Projeto_str), "yyyy-MM-dd"), _
+                    Format(CDate(vImplantacao_Pedido_str), "yyyy-MM-dd"), Format(CDate(vChegada_Mercadoria_str), "yyyy-MM-dd"), _
+                    Format(CDate(vProgramacao_Entrega_str), "yyyy-MM-dd"), Format(CDate(vProgramacao_Montagem_str), "yyyy-MM-dd"), frm_menu.TXT_ID_EMPRESA.Text, _
+                    frm_menu.CMB_RAZAO_EMPRESA.Text).Execute()
         End If
 
         vNumero_Contrato = TXT_ID_VENDA.Text
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from venda_b where id_venda = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TB.Open(Criar_Comando("Select * from venda_b where id_venda = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While TB.EOF = False
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TBPesq.Open("select * from produto where id_produto = '" & TB.Fields("codigo_produto").Value & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                TBPesq.Open(Criar_Comando("select * from produto where id_produto = ?", TB.Fields("codigo_produto").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TBPesq.RecordCount > 0 Then
 
@@ -254,29 +288,20 @@ Partial Public Class frm_cad_vender
                             " descricao_movimento," & _
                             "valor," & _
                             "id_empresa," & _
-                            "razao_social_empresa) values ('" & TB.Fields("codigo_produto").Value & "','" & _
-                                                                TB.Fields("descricao_produto").Value & "','" & _
-                                                                TB.Fields("codigo_um").Value & "','" & _
-                                                                Replace(TB.Fields("quantidade").Value, ",", ".") & "', " & "'" & _
-                                                                Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value, ",", ".") & "','" & _
-                                                                Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value - TB.Fields("quantidade").Value, ",", ".") & "', " & _
-                                                                "'" & Format(Now, "yyyy/MM/dd") & "','" & _
-                                                                TXT_ID_VENDA.Text & "','" & _
-                                                                "VENDA" & "','" & _
-                                                                "Venda normal do produto. Valor final de venda." & "','" & _
-                                                                Replace(TB.Fields("valor_final").Value, ",", ".") & "', " & _
-                                                                "'" & frm_menu.TXT_ID_EMPRESA.Text & "','" & _
-                                                                frm_menu.CMB_RAZAO_EMPRESA.Text & _
-                            "')"
+                            "razao_social_empresa) values (?,?,?,?, ?,?, ?,?,'VENDA','Venda normal do produto. Valor final de venda.',?, ?,?)"
 
-                    Conexao.Execute(sql)
+                    Criar_Comando(sql, TB.Fields("codigo_produto").Value, TB.Fields("descricao_produto").Value, TB.Fields("codigo_um").Value, _
+                            Replace(TB.Fields("quantidade").Value, ",", "."), Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value, ",", "."), _
+                            Replace(TBPesq.Fields("estoque_a").Value + TBPesq.Fields("estoque_b").Value - TB.Fields("quantidade").Value, ",", "."), _
+                            Format(Now, "yyyy/MM/dd"), TXT_ID_VENDA.Text, Replace(TB.Fields("valor_final").Value, ",", "."), frm_menu.TXT_ID_EMPRESA.Text, _
+                            frm_menu.CMB_RAZAO_EMPRESA.Text).Execute()
                 End If
 
                 TBPesq.Close()
 
-                sql = "update produto set estoque_b = estoque_b - '" & Replace(CStr(CDbl(TB.Fields("quantidade").Value)), ",", ".") & "' where id_produto = " & TB.Fields("codigo_produto").Value
+                sql = "update produto set estoque_b = estoque_b - ? where id_produto = ?"
                 Debug.Print(sql)
-                Conexao.Execute(sql)
+                Criar_Comando(sql, Replace(CStr(CDbl(TB.Fields("quantidade").Value)), ",", "."), TB.Fields("codigo_produto").Value).Execute()
 
                 TB.MoveNext()
             Loop
@@ -286,16 +311,16 @@ Partial Public Class frm_cad_vender
 
         If TXT_ID_CLIENTE.Text <> "000000" Then
             If TXT_ID_CONDICAO_PAGAMENTO.Text <> "000000" Then
-                sql = "update cliente set valor_aberto = valor_aberto + '" & Replace(CStr(CDbl(TXT_TOTAL_GERAL.Text)), ",", ".") & "' where id_cliente = " & TXT_ID_CLIENTE.Text
+                sql = "update cliente set valor_aberto = valor_aberto + ? where id_cliente = ?"
                 Debug.Print(sql)
-                Conexao.Execute(sql)
+                Criar_Comando(sql, Replace(CStr(CDbl(TXT_TOTAL_GERAL.Text)), ",", "."), TXT_ID_CLIENTE.Text).Execute()
             End If
         End If
 
         If vMensagem_Limite_Cliente = "Sim" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from  cliente where id_cliente = '" & TXT_ID_CLIENTE.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open(Criar_Comando("Select * from  cliente where id_cliente = ?", TXT_ID_CLIENTE.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 If TB.Fields("valor_aberto").Value > TB.Fields("limite_cobranca").Value Then
                     MsgBox("Limite de compra do cliente ultrapassado. VERIFIQUE.", vbCritical, "Limite.")
@@ -304,16 +329,16 @@ Partial Public Class frm_cad_vender
             TB.Close()
         End If
 
-        sql = "update atendimento set status = 'Fechado', valor_comercializado = '" & Replace(TXT_TOTAL_GERAL.Text, ",", ".") & "', data_venda =  '" & Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd") & "' where id_atendimento = '" & TXT_ID_ATENDIMENTO.Text & "' and id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'"
-        Conexao.Execute(sql)
+        sql = "update atendimento set status = 'Fechado', valor_comercializado = ?, data_venda =  ? where id_atendimento = ? and id_empresa = ?"
+        Criar_Comando(sql, Replace(TXT_TOTAL_GERAL.Text, ",", "."), Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd"), TXT_ID_ATENDIMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
 
         If TXT_ID_VENDA.Text <> "" Then
-            sql = "delete from ct_rec where id_titulo = '" & TXT_ID_VENDA.Text & "' and id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'"
+            sql = "delete from ct_rec where id_titulo = ? and id_empresa = ?"
             Debug.Print(sql)
-            Conexao.Execute(sql)
+            Criar_Comando(sql, TXT_ID_VENDA.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
 
-            sql = "delete from parcelamento where id_orcamento = '" & TXT_ID_ORCAMENTO.Text & "' and id_empresa = '" & frm_menu.TXT_ID_EMPRESA.Text & "'"
-            Conexao.Execute(sql)
+            sql = "delete from parcelamento where id_orcamento = ? and id_empresa = ?"
+            Criar_Comando(sql, TXT_ID_ORCAMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
 
             vDados_Parcelamento = ""
             Dim vCabecalho_Cheque As String
@@ -329,25 +354,25 @@ Partial Public Class frm_cad_vender
 
                     End If
 
-                    sql = "insert into ct_rec(id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_juros,valor_multa," & _
-                          " valor_desconto,valor_total,data_vencimento,id_fp,data_lancamento,boleto_emitido,duplicata_emitida," & _
-                          " status,id_ccusto,id_historico_conta,descricao_historico,d_c,id_conta_contabil,descricao_conta_contabil,lancar_balancete,tipo_despesa,id_empresa,razao_social_empresa, descricao_fp,emitir_boleto) values('" & _
-                          TXT_ID_VENDA.Text & "', " & "'" & DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value & "', " & _
-                          "'" & TXT_ID_CLIENTE.Text & "','" & CMB_NOME_CLIENTE.Text & "', " & _
-                          "'" & Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", ".") & "','" & "0.00" & "', " & _
-                          "'" & "0.00" & "','" & "0.00" & "','" & Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", ".") & "','" & Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy/MM/dd") & "', " & _
-                          "'" & TXT_ID_FORMA_PAGAMENTO.Text & "', '" & Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd") & "','" & "Nao" & "','" & "Nao" & "','" & "Aberto" & "','" & TXT_ID_CCUSTO.Text & "', '" & vId_Historico_Conta & "', " & _
-                           "'" & vDescricao_Historico & "','" & vD_C & "','" & vId_Conta_Contabil & "','" & vDescricao_Conta_Contabil & "','" & vLancar_Balancete & "','" & vTipo_Despesa & "','" & frm_menu.TXT_ID_EMPRESA.Text & "','" & frm_menu.CMB_RAZAO_EMPRESA.Text & "','" & CMB_NOME_FORMA_PAGAMENTO.Text & "','" & cmb_emitir_boleto.Text & "')"
+                    sql = "insert into ct_rec(id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_juros,valor_multa, valor_desconto,valor_total," & _
+                            "data_vencimento,id_fp,data_lancamento,boleto_emitido,duplicata_emitida, status,id_ccusto,id_historico_conta,descricao_historico,d_c," & _
+                            "id_conta_contabil,descricao_conta_contabil,lancar_balancete,tipo_despesa,id_empresa,razao_social_empresa, descricao_fp," & _
+                            "emitir_boleto) values(?, ?, ?,?, ?,'0.00', '0.00','0.00',?,?, ?, ?,'Nao','Nao','Aberto',?, ?, ?,?,?,?,?,?,?,?,?,?)"
 
-                    Conexao.Execute(sql)
+                    Criar_Comando(sql, TXT_ID_VENDA.Text, DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value, TXT_ID_CLIENTE.Text, CMB_NOME_CLIENTE.Text, _
+                            Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", "."), Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", "."), _
+                            Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy/MM/dd"), TXT_ID_FORMA_PAGAMENTO.Text, _
+                            Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd"), TXT_ID_CCUSTO.Text, vId_Historico_Conta, vDescricao_Historico, vD_C, vId_Conta_Contabil, _
+                            vDescricao_Conta_Contabil, vLancar_Balancete, vTipo_Despesa, frm_menu.TXT_ID_EMPRESA.Text, frm_menu.CMB_RAZAO_EMPRESA.Text, _
+                            CMB_NOME_FORMA_PAGAMENTO.Text, cmb_emitir_boleto.Text).Execute()
 
-                    sql = "insert into parcelamento(id_orcamento,id_parcela,valor,vencimento,id_empresa,FormaPgto,NCheque,CCorrente,Banco,Agencia) values('" & _
-                          TXT_ID_ORCAMENTO.Text & "', " & "'" & DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value & "', " & _
-                          "'" & Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", ".") & "', " & _
-                          "'" & Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy-MM-dd") & "', '" & frm_menu.TXT_ID_EMPRESA.Text & "', " & _
-                          "'" & DBG_VENCIMENTOS.Rows(i).Cells("formapagto").Value & "','" & DBG_VENCIMENTOS.Rows(i).Cells("NCheque").Value & "','" & DBG_VENCIMENTOS.Rows(i).Cells("CCorrente").Value & "', " & _
-                          "'" & DBG_VENCIMENTOS.Rows(i).Cells("banco").Value & "', '" & DBG_VENCIMENTOS.Rows(i).Cells("Agencia").Value & "')"
-                    Conexao.Execute(sql)
+                    sql = "insert into parcelamento(id_orcamento,id_parcela,valor,vencimento,id_empresa,FormaPgto,NCheque,CCorrente,Banco,Agencia) values(?, ?, ?, ?," & _
+                            " ?, ?,?,?, ?, ?)"
+                    Criar_Comando(sql, TXT_ID_ORCAMENTO.Text, DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value, _
+                            Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", "."), _
+                            Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy-MM-dd"), frm_menu.TXT_ID_EMPRESA.Text, _
+                            DBG_VENCIMENTOS.Rows(i).Cells("formapagto").Value, DBG_VENCIMENTOS.Rows(i).Cells("NCheque").Value, _
+                            DBG_VENCIMENTOS.Rows(i).Cells("CCorrente").Value, DBG_VENCIMENTOS.Rows(i).Cells("banco").Value, DBG_VENCIMENTOS.Rows(i).Cells("Agencia").Value).Execute()
 
                     Dim vDados_Vencimento, vDados_Valor, vDados_FPagto, vDados_NCheque, vDados_CCorrente, vDados_Banco, vDados_Agencia As String
 
@@ -369,24 +394,24 @@ Partial Public Class frm_cad_vender
                     vDados_Parcelamento = vDados_Parcelamento & vbCrLf & vDados_Cheque
                 Else
 
-                    sql = "insert into ct_rec(id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_juros,valor_multa," & _
-                          " valor_desconto,valor_total,data_vencimento,id_fp,data_lancamento,boleto_emitido,duplicata_emitida," & _
-                          " status,id_ccusto,id_historico_conta,descricao_historico,d_c,id_conta_contabil,descricao_conta_contabil,lancar_balancete,tipo_despesa,id_empresa,razao_social_empresa,descricao_fp,emitir_boleto) values('" & _
-                          TXT_ID_VENDA.Text & "', " & "'" & DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value & "', " & _
-                          "'" & TXT_ID_CLIENTE.Text & "','" & CMB_NOME_CLIENTE.Text & "', " & _
-                          "'" & Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", ".") & "','" & "0.00" & "', " & _
-                          "'" & "0.00" & "','" & "0.00" & "','" & Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", ".") & "','" & Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy/MM/dd") & "', " & _
-                          "'" & TXT_ID_FORMA_PAGAMENTO.Text & "', '" & Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd") & "','" & "Nao" & "','" & "Nao" & "','" & "Aberto" & "','" & TXT_ID_CCUSTO.Text & "', '" & vId_Historico_Conta & "', " & _
-                           "'" & vDescricao_Historico & "','" & vD_C & "','" & vId_Conta_Contabil & "','" & vDescricao_Conta_Contabil & "','" & vLancar_Balancete & "','" & vTipo_Despesa & "','" & frm_menu.TXT_ID_EMPRESA.Text & "','" & frm_menu.CMB_RAZAO_EMPRESA.Text & "','" & CMB_NOME_FORMA_PAGAMENTO.Text & "','" & cmb_emitir_boleto.Text & "')"
+                    sql = "insert into ct_rec(id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_juros,valor_multa, valor_desconto,valor_total," & _
+                            "data_vencimento,id_fp,data_lancamento,boleto_emitido,duplicata_emitida, status,id_ccusto,id_historico_conta,descricao_historico,d_c," & _
+                            "id_conta_contabil,descricao_conta_contabil,lancar_balancete,tipo_despesa,id_empresa,razao_social_empresa,descricao_fp," & _
+                            "emitir_boleto) values(?, ?, ?,?, ?,'0.00', '0.00','0.00',?,?, ?, ?,'Nao','Nao','Aberto',?, ?, ?,?,?,?,?,?,?,?,?,?)"
 
-                    Conexao.Execute(sql)
+                    Criar_Comando(sql, TXT_ID_VENDA.Text, DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value, TXT_ID_CLIENTE.Text, CMB_NOME_CLIENTE.Text, _
+                            Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", "."), Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", "."), _
+                            Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy/MM/dd"), TXT_ID_FORMA_PAGAMENTO.Text, _
+                            Format(DT_DATA_EMISSAO.Value, "yyyy-MM-dd"), TXT_ID_CCUSTO.Text, vId_Historico_Conta, vDescricao_Historico, vD_C, vId_Conta_Contabil, _
+                            vDescricao_Conta_Contabil, vLancar_Balancete, vTipo_Despesa, frm_menu.TXT_ID_EMPRESA.Text, frm_menu.CMB_RAZAO_EMPRESA.Text, _
+                            CMB_NOME_FORMA_PAGAMENTO.Text, cmb_emitir_boleto.Text).Execute()
 
-                    sql = "insert into parcelamento(id_orcamento,id_parcela,valor,vencimento,id_empresa,FormaPgto,NCheque,CCorrente) values('" & _
-                          TXT_ID_ORCAMENTO.Text & "', " & "'" & DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value & "', " & _
-                          "'" & Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", ".") & "', " & _
-                          "'" & Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy-MM-dd") & "', '" & frm_menu.TXT_ID_EMPRESA.Text & "', " & _
-                          "'" & DBG_VENCIMENTOS.Rows(i).Cells("formapagto").Value & "','" & DBG_VENCIMENTOS.Rows(i).Cells("NCheque").Value & "','" & DBG_VENCIMENTOS.Rows(i).Cells("CCorrente").Value & "')"
-                    Conexao.Execute(sql)
+                    sql = "insert into parcelamento(id_orcamento,id_parcela,valor,vencimento,id_empresa,FormaPgto,NCheque,CCorrente) values(?, ?, ?, ?, ?, ?,?,?)"
+                    Criar_Comando(sql, TXT_ID_ORCAMENTO.Text, DBG_VENCIMENTOS.Rows(i).Cells("parcela").Value, _
+                            Replace(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value, ",", "."), _
+                            Format(CDate(DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value), "yyyy-MM-dd"), frm_menu.TXT_ID_EMPRESA.Text, _
+                            DBG_VENCIMENTOS.Rows(i).Cells("formapagto").Value, DBG_VENCIMENTOS.Rows(i).Cells("NCheque").Value, _
+                            DBG_VENCIMENTOS.Rows(i).Cells("CCorrente").Value).Execute()
                     vDados_Cheque = " Dt.Vcto. " & DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value & " Vlr. R$. " & Format(CDbl(DBG_VENCIMENTOS.Rows(i).Cells("valor").Value), "#0.00")
 
                     If DBG_VENCIMENTOS.Rows(i).Cells("NCheque").Value <> "" Then
@@ -403,8 +428,8 @@ Partial Public Class frm_cad_vender
             Next
         End If
 
-        sql = "update venda_a set dados_financeiros = '" & vDados_Parcelamento & "' where id_venda = '" & TXT_ID_VENDA.Text & "'"
-        Conexao.Execute(sql)
+        sql = "update venda_a set dados_financeiros = ? where id_venda = ?"
+        Criar_Comando(sql, vDados_Parcelamento, TXT_ID_VENDA.Text).Execute()
 
         DBG_VENCIMENTOS.Rows.Clear()
 
@@ -437,18 +462,22 @@ Partial Public Class frm_cad_vender
             If TotalX > 2500 Then
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open("Select * from controle_indicador where id_venda_1 = '" & TXT_ID_VENDA.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                TB.Open(Criar_Comando("Select * from controle_indicador where id_venda_1 = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TB.RecordCount = 0 Then
                     Dim xx As Integer
 
                     xx = TotalX / 100
 
-                    Conexao.Execute("insert into controle_indicador (id_venda_1,data_venda_1,valor_bruto_venda,valor_liquido_venda,id_cliente_1,razao_social_1,id_cliente_2,razao_social_2,valor_credito,id_venda_2,telefone_cliente_2,status,valor_credito_terceiro,tipo_indicador,pontos_utilizados) values ('" & TXT_ID_VENDA.Text & "', '" & Format(DT_DATA_EMISSAO.Value, "yyyy/MM/dd") & "','" & Replace(TXT_TOTAL_GERAL.Text, ",", ".") & "','" & Replace(TotalX, ",", ".") & "','" & TXT_ID_CLIENTE.Text & "','" & CMB_NOME_CLIENTE.Text & "','" & vIdCod_Indicador & "', '" & vNome_Indicador & "','" & xx & "','" & "','" & TXT_TELEFONE_01.Text & "', '" & "0" & "','0','" & "C" & "','0')")
+                    Criar_Comando("insert into controle_indicador (id_venda_1,data_venda_1,valor_bruto_venda,valor_liquido_venda,id_cliente_1,razao_social_1,id_cliente_2,razao_social_2,valor_credito,id_venda_2,telefone_cliente_2,status,valor_credito_terceiro,tipo_indicador,pontos_utilizados) values (?, ?,?,?,?,?,?, ?,?,'',?, '0','0','C','0')", TXT_ID_VENDA.Text, _
+                            Format(DT_DATA_EMISSAO.Value, "yyyy/MM/dd"), Replace(TXT_TOTAL_GERAL.Text, ",", "."), Replace(TotalX, ",", "."), TXT_ID_CLIENTE.Text, _
+                            CMB_NOME_CLIENTE.Text, vIdCod_Indicador, vNome_Indicador, xx, TXT_TELEFONE_01.Text).Execute()
 
                     If TXT_ID_ARQUITETO.Text <> "" Then
                         xx = xx / 2
-                        Conexao.Execute("insert into controle_indicador (id_venda_1,data_venda_1,valor_bruto_venda,valor_liquido_venda,id_cliente_1,razao_social_1,id_cliente_2,razao_social_2,valor_credito,id_venda_2,telefone_cliente_2,status,valor_credito_terceiro,tipo_indicador,pontos_utilizados) values ('" & TXT_ID_VENDA.Text & "', '" & Format(DT_DATA_EMISSAO.Value, "yyyy/MM/dd") & "','" & Replace(TXT_TOTAL_GERAL.Text, ",", ".") & "','" & Replace(TotalX, ",", ".") & "','" & TXT_ID_ARQUITETO.Text & "','" & CMB_NOME_ARQUITETO.Text & "','" & vIdCod_Indicador & "', '" & vNome_Indicador & "','" & xx & "','" & "','" & TXT_TELEFONE_01.Text & "', '" & vStatus_Ponto & "','0','" & "A" & "','0')")
+                        Criar_Comando("insert into controle_indicador (id_venda_1,data_venda_1,valor_bruto_venda,valor_liquido_venda,id_cliente_1,razao_social_1,id_cliente_2,razao_social_2,valor_credito,id_venda_2,telefone_cliente_2,status,valor_credito_terceiro,tipo_indicador,pontos_utilizados) values (?, ?,?,?,?,?,?, ?,?,'',?, ?,'0','A','0')", TXT_ID_VENDA.Text, _
+                                Format(DT_DATA_EMISSAO.Value, "yyyy/MM/dd"), Replace(TXT_TOTAL_GERAL.Text, ",", "."), Replace(TotalX, ",", "."), TXT_ID_ARQUITETO.Text, _
+                                CMB_NOME_ARQUITETO.Text, vIdCod_Indicador, vNome_Indicador, xx, TXT_TELEFONE_01.Text, vStatus_Ponto).Execute()
                     End If
 
                 End If
@@ -456,29 +485,32 @@ Partial Public Class frm_cad_vender
                 If txt_idvenda_indicador.Text <> "" Then
                     TB = New ADODB.Recordset
                     TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TB.Open("Select * from controle_indicador where id_venda_1 = '" & txt_idvenda_indicador.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    TB.Open(Criar_Comando("Select * from controle_indicador where id_venda_1 = ?", txt_idvenda_indicador.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     Dim y, w As Integer
                     If TB.RecordCount > 0 Then
                         TB.MoveFirst()
                         w = TotalX / 100 / 2
                         y = TB.Fields("valor_credito_terceiro").Value
-                        Conexao.Execute("update controle_indicador set valor_credito_terceiro = '" & y + w & "' where id_venda_1 = '" & txt_idvenda_indicador.Text & "'")
-                        Conexao.Execute("update controle_indicador set status = '1' where id_venda_1 = '" & txt_idvenda_indicador.Text & "' and status = '0'")
+                        Criar_Comando("update controle_indicador set valor_credito_terceiro = ? where id_venda_1 = ?", y + w, txt_idvenda_indicador.Text).Execute()
+                        Criar_Comando("update controle_indicador set status = '1' where id_venda_1 = ? and status = '0'", txt_idvenda_indicador.Text).Execute()
                     Else
                         TBPesq = New ADODB.Recordset
                         TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TBPesq.Open("Select * from venda_a where id_venda = '" & txt_idvenda_indicador.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                        TBPesq.Open(Criar_Comando("Select * from venda_a where id_venda = ?", txt_idvenda_indicador.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TBPesq.RecordCount > 0 Then
                             TBPesq.MoveFirst()
                             vStatus_Ponto_Terceiro = 1
                             w = TBPesq.Fields("valor_liquido_venda").Value / 100
-                            Conexao.Execute("insert into controle_indicador (id_venda_1,valor_bruto_venda,valor_liquido_venda,id_cliente_1,razao_social_1,id_cliente_2,razao_social_2,valor_credito,id_venda_2,telefone_cliente_2,status,valor_credito_terceiro,tipo_indicador,pontos_utilizados,data_venda_1) values ('" & txt_idvenda_indicador.Text & "', '" & Replace(TBPesq.Fields("total_geral").Value, ",", ".") & "','" & Replace(TBPesq.Fields("valor_liquido_venda").Value, ",", ".") & "','" & TBPesq.Fields("id_cliente").Value & "','" & TBPesq.Fields("razao_social").Value & "','" & "" & "', " & "'" & "" & "','" & w & "','" & "" & "','" & "" & "', '" & vStatus_Ponto_Terceiro & "','" & "0" & "','" & "C" & "','" & "0" & "','" & Format(TBPesq.Fields("data_venda").Value, "yyyy/MM/dd") & "')")
+                            Criar_Comando("insert into controle_indicador (id_venda_1,valor_bruto_venda,valor_liquido_venda,id_cliente_1,razao_social_1,id_cliente_2,razao_social_2,valor_credito,id_venda_2,telefone_cliente_2,status,valor_credito_terceiro,tipo_indicador,pontos_utilizados,data_venda_1) values (?, ?,?,?,?,'', '',?,'','', ?,'0','C','0',?)", txt_idvenda_indicador.Text, _
+                                    Replace(TBPesq.Fields("total_geral").Value, ",", "."), Replace(TBPesq.Fields("valor_liquido_venda").Value, ",", "."), _
+                                    TBPesq.Fields("id_cliente").Value, TBPesq.Fields("razao_social").Value, w, vStatus_Ponto_Terceiro, _
+                                    Format(TBPesq.Fields("data_venda").Value, "yyyy/MM/dd")).Execute()
 
                             w = TotalX / 100 / 2
                             y = TB.Fields("valor_credito_terceiro").Value
-                            Conexao.Execute("update controle_indicador set valor_credito_terceiro = '" & y + w & "' where id_venda_1 = '" & txt_idvenda_indicador.Text & "'")
+                            Criar_Comando("update controle_indicador set valor_credito_terceiro = ? where id_venda_1 = ?", y + w, txt_idvenda_indicador.Text).Execute()
 
-                            Conexao.Execute("update controle_indicador set status = '1' where id_venda_1 = '" & txt_idvenda_indicador.Text & "' and status = '0'")
+                            Criar_Comando("update controle_indicador set status = '1' where id_venda_1 = ? and status = '0'", txt_idvenda_indicador.Text).Execute()
                         End If
                     End If
                 End If
@@ -488,7 +520,7 @@ Partial Public Class frm_cad_vender
         End If
 
         If txt_venda_relacionada.Text <> "" Then
-            Conexao.Execute("update venda_a set id_venda_relacionada = '" & TXT_ID_VENDA.Text & "' where id_venda = '" & txt_venda_relacionada.Text & "'")
+            Criar_Comando("update venda_a set id_venda_relacionada = ? where id_venda = ?", TXT_ID_VENDA.Text, txt_venda_relacionada.Text).Execute()
         End If
 
         If vModelo_Venda = "MPlanej" Or vModelo_Venda = "MPlanejRS" Then

@@ -84,13 +84,13 @@ Public Class VendasAgenda
     End Sub
 
     ''' <summary>The sales screen's sale saved with the cost centre, payment, finance company, two instalments without boleto and the delivery address.</summary>
-    Private Shared Sub Salvar_Venda(v As frm_cad_vender)
+    Private Shared Sub Salvar_Venda(v As frm_cad_vender, Optional endereco As String = "RUA J2, 9 - CENTRO")
         v.CMB_NOME_CCUSTO.SelectedItem = "CCUSTO AGENDA J2"
         v.CMB_NOME_FORMA_PAGAMENTO.SelectedItem = "FP AGENDA J2"
         Digitar(v.CMB_NOME_FINANCEIRA, "FIN AGENDA J2")
         Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 2X")
         Ctl(v, "cmb_emitir_boleto").Text = "Nao"
-        v.TXT_ENDERECO_ENTREGA.Text = "RUA J2, 9 - CENTRO"
+        v.TXT_ENDERECO_ENTREGA.Text = endereco
         v.BT_SALVAR.PerformClick()
     End Sub
 
@@ -255,6 +255,37 @@ Public Class VendasAgenda
             Assert.Equal("Perdido/ACHOU CARO", Valor("select concat(status, '/', motivo_fechamento) v from atendimento where id_atendimento = '" & id & "'"))
             Assert.Equal(1, Valor("select count(*) v from historico_atendimento where id_atendimento = '" & id & "' and comentario = 'Venda perdida'"))
         End Using
+    End Sub
+
+    ''' <summary>A sale whose client name, observation, delivery address, product name and product description carry an apostrophe, saved by the sales screen, keeps each text as typed; the stock card gets the product's line.</summary>
+    <Fact>
+    Public Sub Venda_Com_Apostrofo_Grava_Os_Textos_Como_Digitados()
+        Conexao.Execute("update cliente set razao_social = 'CLIENTE D''AGENDA J2' where id_cliente = '990204'")
+        Conexao.Execute("update atendimento set nome_cliente = 'CLIENTE D''AGENDA J2' where id_atendimento = '990390'")
+        Conexao.Execute("update produto set descricao = 'ARMARIO D''OESTE J2' where id_produto = '990204'")
+        Using d As New Dialogos
+            Entrar()
+            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            Assert.Equal("CLIENTE D'AGENDA J2", v.CMB_NOME_CLIENTE.Text)
+            v.CMB_STATUS.Text = "ven"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO D'OESTE J2")
+            v.TXT_DESCRICAO_PRODUTO.Text = "PORTAS D'AGUA"
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            v.txt_observacao.Text = "ENTREGAR NA CASA D'ELA"
+            Salvar_Venda(v, "RUA D'AJUDA, 9 - CENTRO")
+            v.Close()
+            Forms.frm_agenda.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
+        Assert.Equal("CLIENTE D'AGENDA J2/ENTREGAR NA CASA D'ELA/RUA D'AJUDA, 9 - CENTRO", Valor("select concat(razao_social, '/', observacao, '/', endereco_entrega) v from venda_a where orc_val = 'ven' and id_cliente = '990204'"))
+        Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
+        Assert.Equal("ARMARIO D'OESTE J2 em madeira /PORTAS D'AGUA", Valor("select concat(descricao_produto, '/', complemento) v from venda_b where id_venda = '" & venda & "'"))
+        Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and razao_social = 'CLIENTE D''AGENDA J2'"))
+        Assert.Equal(1, Valor("select count(*) v from kardex where id_produto = '990204' and id_documento = '" & venda & "' and descricao like 'ARMARIO D''OESTE J2 em madeira%'"))
     End Sub
 
     ''' <summary>The sales screen's instalment simulator: the down payment comes off the discounted price before the instalments are worked out.</summary>
