@@ -7,7 +7,7 @@ Public Class VendasAgenda
     Private ReadOnly Empresa001 As Boolean
 
     Public Sub New()
-        MyBase.New({"delete from usuario where id_usuario = 'J2G'", "delete from empresa where id_empresa = '992'", "delete from cliente where id_cliente = '990204'",
+        MyBase.New({"delete from usuario where id_usuario in ('J2G', 'J2M')", "delete from empresa where id_empresa = '992'", "delete from cliente where id_cliente = '990204'",
                      "delete from produto where id_produto = '990204'", "delete from familia where id_familia = '9902'", "delete from centro_custo where id_ccusto = '9903'", "delete from forma_pagamento where id_fp = '9903'",
                      "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')", "delete from rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
                      "delete from atendimento where id_atendimento = '990390' or id_cliente = '990204'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
@@ -286,6 +286,26 @@ Public Class VendasAgenda
         Assert.Equal("ARMARIO D'OESTE J2 em madeira /PORTAS D'AGUA", Valor("select concat(descricao_produto, '/', complemento) v from venda_b where id_venda = '" & venda & "'"))
         Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and razao_social = 'CLIENTE D''AGENDA J2'"))
         Assert.Equal(1, Valor("select count(*) v from kardex where id_produto = '990204' and id_documento = '" & venda & "' and descricao like 'ARMARIO D''OESTE J2 em madeira%'"))
+    End Sub
+
+    ''' <summary>The salesperson's agenda report: a user logged in who is no manager types a manager's code and is refused; the report stays on her own agenda.</summary>
+    <Fact>
+    Public Sub Agenda_Do_Vendedor_Recusa_Outro_Codigo_A_Quem_Nao_E_Gerente()
+        Conexao.Execute("insert into usuario (id_usuario, nome, cargo) values ('J2M', 'GERENTE J2', 'Gerente')")
+        Using d As New Dialogos
+            Entrar()
+            Forms.frm_agenda.Close()
+            Dim f = Forms.frm_rel_agenda_vendedor
+            f.Show()
+            Assert.Equal("VENDEDORA J2", f.txt_nome_usuario.Text)
+            f.txt_id_usuario.Text = "J2M"
+            Sair(f.txt_id_usuario)
+            Assert.Equal("VENDEDORA J2", f.txt_nome_usuario.Text)
+            Assert.Contains("Você não tem permissão para alterar código.", d.Textos)
+            f.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
     End Sub
 
     ''' <summary>The sales screen's instalment simulator: the down payment comes off the discounted price before the instalments are worked out.</summary>
