@@ -167,7 +167,7 @@ Partial Public Class Alsalia_NFe
 
                     Cad_CNPJ = nElement3.GetElementsByTagName("CNPJ")(0).InnerText
                     Cad_Razao = nElement3.GetElementsByTagName("xNome")(0).InnerText
-                    Cad_Fantasia = nElement3.GetElementsByTagName("xFant")(0).InnerText
+                    Cad_Fantasia = nElement3.GetElementsByTagName("xFant")(0)?.InnerText
                 Next
             Next
 
