@@ -124,20 +124,26 @@ Public Class NFeTestes
     ''' <summary>
     ''' The DANFE as Frm_Nfe shows it, in the preview window. Its page, drawn again through a preview controller
     ''' as Mono's preview draws it, keeps every label and value inside the boxes' frame, and the key, both parties
-    ''' and the total each put ink on it; the item's CST column holds its origin and ICMS CST.
+    ''' and the total each put ink on it; the item's CST column holds its origin and ICMS CST; the note's freight
+    ''' and insurance totals each reach their own box.
     ''' </summary>
     <Fact>
     Public Sub Danfe_Visualizada_Com_Os_Dados_Nos_Quadros()
         Dim chave As String = NovaNFe()
+        Dim arquivo As String = Arquivos & "NFe" & chave & ".xml"
+        Dim xml As XDocument = XDocument.Load(arquivo), ns As XNamespace = xml.Root.Name.Namespace
+        xml.Descendants(ns + "ICMSTot").Single.Element(ns + "vProd").AddAfterSelf(New XElement(ns + "vFrete", "5.00"), New XElement(ns + "vSeg", "1.50"))
+        xml.Save(arquivo)
         Dim tela As SyroVo.Nfe_ImprimirDanfeRetrato = Nothing
         Using t As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
             AddHandler t.Tick, Sub()
                                    tela = If(tela, Windows.Forms.Application.OpenForms.OfType(Of SyroVo.Nfe_ImprimirDanfeRetrato).FirstOrDefault)
                                    tela?.Close()
                                End Sub
-            NF.Danfe(Arquivos & "NFe" & chave & ".xml", True)
+            NF.Danfe(arquivo, True)
         End Using
         Assert.Equal("000", tela.AddProdutosDanfe(0).DCST)
+        Assert.Equal({"5,00", "1,50"}, {tela.Valores_Nota.VALOR_FRETE, tela.Valores_Nota.VALOR_SEGURO})
         Dim doc As Drawing.Printing.PrintDocument = tela.Controls.OfType(Of Windows.Forms.PrintPreviewControl).Single.Document
         Dim pagina(,) As Boolean = Previa(doc)
         Dim w As Integer = pagina.GetLength(0), h As Integer = pagina.GetLength(1)
@@ -157,25 +163,6 @@ Public Class NFeTestes
             Assert.False(sem.Cast(Of Boolean).SequenceEqual(pagina.Cast(Of Boolean)))
             pagina = sem
         Next
-    End Sub
-
-    ''' <summary>The freight and insurance totals of the note each reach their own box of the DANFE.</summary>
-    <Fact>
-    Public Sub Danfe_Com_Frete_E_Seguro_Nos_Totais()
-        Dim chave As String = NovaNFe()
-        Dim arquivo As String = Arquivos & "NFe" & chave & ".xml"
-        Dim xml As XDocument = XDocument.Load(arquivo), ns As XNamespace = xml.Root.Name.Namespace
-        xml.Descendants(ns + "ICMSTot").Single.Element(ns + "vProd").AddAfterSelf(New XElement(ns + "vFrete", "5.00"), New XElement(ns + "vSeg", "1.50"))
-        xml.Save(arquivo)
-        Dim tela As SyroVo.Nfe_ImprimirDanfeRetrato = Nothing
-        Using t As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
-            AddHandler t.Tick, Sub()
-                                   tela = If(tela, Windows.Forms.Application.OpenForms.OfType(Of SyroVo.Nfe_ImprimirDanfeRetrato).FirstOrDefault)
-                                   tela?.Close()
-                               End Sub
-            NF.Danfe(arquivo, True)
-        End Using
-        Assert.Equal({"5,00", "1,50"}, {tela.Valores_Nota.VALOR_FRETE, tela.Valores_Nota.VALOR_SEGURO})
     End Sub
 
     ''' <summary>The page that Mono's preview makes of the document, as its dark (True) and light pixels.</summary>

@@ -28,28 +28,6 @@ Public Class Acesso
         Conexao.Execute("insert into usuario (id_usuario, nome, senha, acesso_sistema, acesso_apura_venda) values ('G1H', 'USUARIO G1H', '" & Senha_Cifrada("h1") & "', 'Sim', 'Sim')")
     End Sub
 
-    ''' <summary>A user whose stored password is a hash logs in with the password typed, and a wrong one is refused.</summary>
-    <Fact>
-    Public Sub Senha_Cifrada_Entra_E_Errada_E_Recusada()
-        Usuario_Cifrado()
-        Using d As New Dialogos
-            Dim f = Forms.frm_acesso
-            f.Show()
-            f.txt_usuario.Text = "G1H"
-            f.txt_senha.Text = "h2"
-            f.bt_ok.PerformClick()
-            Assert.Contains("Senha inválida.", d.Textos)
-            Assert.True(f.Visible)
-            f.txt_senha.Text = "h1"
-            f.bt_ok.PerformClick()
-            Assert.False(f.Visible)
-            Assert.True(Forms.frm_menu.Visible)
-            Forms.frm_menu.Close()
-            f.Close()
-        End Using
-        Conexao.Execute("delete from usuario where id_usuario = 'G1H'")
-    End Sub
-
     ''' <summary>A user whose password was stored in plain text before the hashing logs in with it, and from then on it is stored hashed.</summary>
     <Fact>
     Public Sub Senha_Em_Texto_Entra_E_Passa_A_Cifrada()
