@@ -11,8 +11,9 @@ Partial Public Class frm_cad_vendas
         On Error GoTo Falha_Envio
         Dim EnviarEmail As New MailMessage
         EnviarEmail.To.Add(New MailAddress("contato@empresa.example"))
+        EnviarEmail.From = New MailAddress("contato@empresa.example")
 
-        Dim EnvioSMTP As New SmtpClient("contato@empresa.example")
+        Dim EnvioSMTP As New SmtpClient(My.Settings.Servidor_SMTP, My.Settings.Porta_SMTP)
         EnviarEmail.IsBodyHtml = True
         EnviarEmail.Subject = "Titulo"
         EnviarEmail.Body = "envio de email"

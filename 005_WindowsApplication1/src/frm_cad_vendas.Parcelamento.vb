@@ -12,6 +12,7 @@ Partial Public Class frm_cad_vendas
         Dim Cliente_SMPT As System.Net.Mail.SmtpClient
 
         Email.To.Add(New System.Net.Mail.MailAddress("contato@empresa.example"))
+        Email.From = New System.Net.Mail.MailAddress("contato@empresa.example")
         Cliente_SMPT = New System.Net.Mail.SmtpClient(My.Settings.Servidor_SMTP, My.Settings.Porta_SMTP)
         Email.IsBodyHtml = True
         Email.Subject = "Titulo"
