@@ -85,5 +85,8 @@ Public Class frm_rel_titulo_fornecedor
         End If
     End Sub
 
+    Private Sub bt_gerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_gerar.Click
+        Rotina_Gerar()
+    End Sub
 
 End Class

@@ -110,6 +110,21 @@ Public Class Relatorios
         Assert.DoesNotContain("<= ''", t)
     End Sub
 
+    ''' <summary>The Gerar button of the supplier-titles form opens the report, as F4 does.</summary>
+    <Fact>
+    Public Sub Titulo_Fornecedor_Gera_Pelo_Botao()
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909881'")
+        Conexao.Execute("insert into fornecedor (id_fornecedor, razao_social) values ('909881', 'FORNECEDOR T8 GERAR')")
+        Dim f = Forms.frm_rel_titulo_fornecedor
+        f.Show()
+        f.cmb_fornecedor.Text = "FORNECEDOR T8 GERAR"
+        f.bt_gerar.PerformClick()
+        Dim aberto As Boolean = Forms.frm_rel_titulos_fornecedor_mostra.Visible
+        f.Close()
+        Conexao.Execute("delete from fornecedor where id_fornecedor = '909881'")
+        Assert.True(aberto)
+    End Sub
+
     <Fact>
     Public Sub Receitas_E_Despesas_Filtra_Todas_As_Contas_E_Mostra_O_Saldo()
         Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'T8CC'")
