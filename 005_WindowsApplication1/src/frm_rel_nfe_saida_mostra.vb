@@ -8,4 +8,8 @@ Public Class frm_rel_nfe_saida_mostra
         ' Reloads the data so the new selection formula takes effect.
         Me.relatorio.Refresh()
     End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
 End Class

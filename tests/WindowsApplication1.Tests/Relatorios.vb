@@ -125,6 +125,15 @@ Public Class Relatorios
         Assert.True(aberto)
     End Sub
 
+    ''' <summary>The Fechar button closes the outgoing NF-e report window.</summary>
+    <Fact>
+    Public Sub Nfe_De_Saida_Fecha_Pelo_Botao()
+        Dim f = Forms.frm_rel_nfe_saida_mostra
+        f.Show()
+        f.Button1.PerformClick()
+        Assert.False(f.Visible)
+    End Sub
+
     <Fact>
     Public Sub Receitas_E_Despesas_Filtra_Todas_As_Contas_E_Mostra_O_Saldo()
         Conexao.Execute("delete from movimento_conta_corrente where id_conta_corrente = 'T8CC'")
