@@ -2,9 +2,10 @@ Partial Public Class frm_cad_empresa
     Inherits System.Windows.Forms.Form
 
     Private Sub atualizar_form()
-        ' With On Error Resume Next, any field that fails to load is skipped and its control keeps
-        ' its previous text, while the rest still load. A failure can come from a missing column
-        ' or a DBNull that cannot become a String.
+        ' The form is cleared first, so a field that fails to load (a missing column or a DBNull
+        ' that cannot become a String) keeps its cleared value, not the company shown before. With
+        ' On Error Resume Next the rest still load.
+        Call limpar_form()
         On Error Resume Next
         txt_razao_social.Text = TB.Fields("razao_social").Value
         txt_nome_fantasia.Text = TB.Fields("nome_fantasia").Value

@@ -10,11 +10,12 @@ Partial Public Class frm_cad_empresa
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Copies the current empresa record in TB into the form. On Error Resume Next means a field
-    ''' that fails to read or convert is skipped and its control keeps its previous text, while the
-    ''' remaining fields still load.
+    ''' Copies the current empresa record in TB into the form. limpar_form clears it first, so a field
+    ''' it clears that then fails to read or convert keeps its cleared value, not the company shown
+    ''' before. On Error Resume Next lets the remaining fields still load.
     ''' </summary>
     Private Sub atualizar_form()
+        Call limpar_form()
         On Error Resume Next
 
         txt_razao_social.Text = TB.Fields.Item("razao_social").Value
