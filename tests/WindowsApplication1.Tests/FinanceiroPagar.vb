@@ -131,6 +131,24 @@ Partial Public Class Financeiro
         f.Close()
     End Sub
 
+    ''' <summary>Settling the last open bill of the range empties the grid: the paid row is not left there to be settled again.</summary>
+    <Fact>
+    Public Sub Baixa_De_Varios_Titulos_A_Pagar_Do_Ultimo_Esvazia_A_Grade()
+        Titulo("ct_pag", "0000J3019", "001", "2031-09-10", 300)
+        Forms.frm_menu.BaixaDeVáriosTítulosContasAPagarToolStripMenuItem.PerformClick()
+        Dim f = Forms.frm_cad_baixa_varios_titulos_cp
+        f.dt_data_inicial.Value = #9/1/2031#
+        f.dt_data_final.Value = #9/30/2031#
+        Digitar(f.txt_cliente_inicial, "J3F001")
+        Digitar(f.txt_cliente_final, "J3F001")
+        f.bt_pesquisar.PerformClick()
+        Assert.Equal({"001"}, Coluna(f.dbg_cp, 1))
+        Clicar(f.dbg_cp, "CellContentClick", 7, 0)
+        Assert.Equal("Pago", Ler("status", "ct_pag where id_titulo = '0000J3019'"))
+        Assert.Empty(Coluna(f.dbg_cp, 1))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub Pesquisa_Titulos_Do_Fornecedor()
         Titulo("ct_pag", "0000J3013", "001", "2020-07-10", 15)
