@@ -351,6 +351,17 @@ Public Class CadastrosParametros
         Conexao.Execute("delete from empresa where id_empresa = '987'")
     End Sub
 
+    ''' <summary>A discount box left holding text that is no number (pasted, two decimal commas) is set to zero.</summary>
+    <Fact>
+    Public Sub Empresa_Desconto_Que_Nao_E_Numero_Fica_Zero()
+        Menu(Function(m) m.EmpresaToolStripMenuItem1)
+        Dim f = Forms.frm_cad_empresa
+        f.txt_desconto_01.Text = "1,,5"
+        Sair(f.txt_desconto_01)
+        Assert.Equal("0,00", f.txt_desconto_01.Text)
+        f.Close()
+    End Sub
+
     ''' <summary>The company's progressive commission bands, opened from the company screen, saved, found, changed and deleted.</summary>
     <Fact>
     Public Sub Comissao_Variavel()
