@@ -52,6 +52,34 @@ Public Class CadastrosClientes
         f.Close()
     End Sub
 
+    ''' <summary>Another workstation's new client is being written (its insert not yet committed) while this one saves a new client: each keeps a code of its own.</summary>
+    <Fact>
+    Public Sub Clientes_Novos_De_Duas_Estacoes_Tem_Codigos_Diferentes()
+        Menu(Function(m) m.CadastroManutençãoDeClienteToolStripMenuItem)
+        Conexao.Execute("delete from cliente where razao_social like 'CLIENTE J1 ESTACAO%'")
+        Dim outra As New ADODB.Connection
+        outra.Open(Conexao.ConnectionString)
+        outra.Execute("start transaction")
+        outra.Execute("insert into cliente (id_cliente, razao_social, cnpj) select lpad(coalesce(max(id_cliente), 0) + 1, 6, '0'), 'CLIENTE J1 ESTACAO B', '90987000003' from cliente")
+        Dim commit = Threading.Tasks.Task.Run(Sub()
+                                                  Threading.Thread.Sleep(1000)
+                                                  outra.Execute("commit")
+                                              End Sub)
+        Dim f = Forms.frm_cad_cliente
+        Using d As New Dialogos
+            f.txt_razao_social.Text = "CLIENTE J1 ESTACAO A"
+            f.txt_email.Text = "j1@cliente.example"
+            f.dt_data_nascimento.Value = #5/10/1980#
+            f.txt_cnpj.Text = "90987000002"
+            f.bt_salvar.PerformClick()
+        End Using
+        commit.Wait()
+        outra.Close()
+        Assert.Equal(2, CInt(Ler("count(distinct id_cliente)", "cliente where razao_social like 'CLIENTE J1 ESTACAO%'")))
+        Conexao.Execute("delete from cliente where razao_social like 'CLIENTE J1 ESTACAO%'")
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub Status_Do_Cliente()
         Cliente_De_Teste()
