@@ -71,6 +71,10 @@ Public Class frm_cad_credito_cliente
         End If
     End Sub
 
+    Private Sub cmb_razao_cliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_razao_cliente.TextChanged
+        txt_id_cliente.Text = ""
+    End Sub
+
     Private Sub txt_valor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor.KeyPress
         Dim keyascii As Short = Asc(e.KeyChar)
         keyascii = SoNumeros(keyascii)

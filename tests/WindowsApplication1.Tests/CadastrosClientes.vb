@@ -132,6 +132,28 @@ Public Class CadastrosClientes
         Conexao.Execute("delete from cliente where id_cliente = '909870'")
     End Sub
 
+    ''' <summary>A client chosen and then replaced by a name that no client has: the save asks for a valid client and writes no credit to the first one.</summary>
+    <Fact>
+    Public Sub Credito_Para_Nome_Que_Nao_Existe_Nao_Vai_Ao_Cliente_Anterior()
+        Cliente_De_Teste()
+        Conexao.Execute("delete from ct_rec where id_cliente = '909870'")
+        Menu(Function(m) m.CadastroCréditoClienteToolStripMenuItem)
+        Dim f = Forms.frm_cad_credito_cliente
+        f.cmb_razao_cliente.Text = "CLIENTE J1 TESTE"
+        Sair(f.cmb_razao_cliente)
+        Using d As New Dialogos
+            f.cmb_razao_cliente.Text = "CLIENTE J1 OUTRO"
+            Sair(f.cmb_razao_cliente)
+            f.txt_valor.Text = "50"
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Informe um nome de cliente válido.", d.Textos)
+            f.Close()
+        End Using
+        Assert.Null(Ler("1", "ct_rec where id_cliente = '909870'"))
+        Conexao.Execute("delete from ct_rec where id_cliente = '909870'")
+        Conexao.Execute("delete from cliente where id_cliente = '909870'")
+    End Sub
+
     ''' <summary>Choosing the client shows its open titles and past collections; the new collection is saved.</summary>
     <Fact>
     Public Sub Cobranca()
