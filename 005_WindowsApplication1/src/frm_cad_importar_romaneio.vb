@@ -313,7 +313,7 @@ Public Class frm_cad_importar_romaneio
 
     Private Sub Salvar_K1()
 
-        Dim vPed As Integer
+        Dim vPed As String
 
         Dim contador As Integer = dbg_itens.RowCount - 1
 
@@ -331,8 +331,10 @@ Public Class frm_cad_importar_romaneio
             TB.Open(Novo_Comando("Select * from ped_romaneio where chave_unica = ?", vChave), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
 
-                ' 999999 is stored as pedido when no sale matches, so the row is still inserted.
+                ' 999999 is stored as pedido and no client when no sale matches, so the row is
+                ' still inserted.
                 vPed = 999999
+                vPesquisa3 = ""
 
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -353,9 +355,9 @@ Public Class frm_cad_importar_romaneio
                 End If
 
 
-                sql = "insert into ped_romaneio (data,pedido,ean,status,desativado,cadastro_id,descricao,conferido,fornecedor,cliente,romaneio ) values (?, ?, ?, '0', '0', ?, ?, '0', ?, ?, ?)"
+                sql = "insert into ped_romaneio (data,pedido,ean,status,desativado,cadastro_id,descricao,conferido,fornecedor,cliente,romaneio,chave_unica ) values (?, ?, ?, '0', '0', ?, ?, '0', ?, ?, ?, ?)"
                 ' The description is cut to at most 200 characters.
-                Novo_Comando(sql, Format(dt_data_emissao.Value, "yyyy/MM/dd"), CStr(vPed), dbg_itens.Rows(i).Cells(9).Value, vUsuario, Mid(dbg_itens.Rows(i).Cells(5).Value, 1, 200), cmb_fornecedor.Text, vPesquisa3, dbg_itens.Rows(i).Cells(1).Value).Execute()
+                Novo_Comando(sql, Format(dt_data_emissao.Value, "yyyy/MM/dd"), CStr(vPed), dbg_itens.Rows(i).Cells(9).Value, vUsuario, Mid(dbg_itens.Rows(i).Cells(5).Value, 1, 200), cmb_fornecedor.Text, vPesquisa3, dbg_itens.Rows(i).Cells(1).Value, vChave).Execute()
 
 
             End If
@@ -387,6 +389,8 @@ Public Class frm_cad_importar_romaneio
             TB.Open(Novo_Comando("Select * from ped_romaneio where chave_unica = ?", vPed), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
 
+                ' A package whose order no sale holds is stored with no client.
+                vPesquisa3 = ""
                 TBPesq = New ADODB.Recordset
                 TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBPesq.Open(Novo_Comando("Select * from venda_b where numero_pedido_fornecedor = ?", txt_numero_pedido_celmar.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -501,8 +505,8 @@ Public Class frm_cad_importar_romaneio
             On Error Resume Next
             If dbg_itens.Rows(i).IsNewRow Then Continue For
 
-            ' MyHome uses the same key columns as K1 (1 and 9). Unlike K1, it also stores
-            ' chave_unica and skips rows with no matching sale.
+            ' MyHome uses the same key columns as K1 (1 and 9). Unlike K1, it skips rows with no
+            ' matching sale.
             Dim vChave As String = dbg_itens.Rows(i).Cells(1).Value & cmb_fornecedor.Text & dbg_itens.Rows(i).Cells(9).Value
 
             TB = New ADODB.Recordset

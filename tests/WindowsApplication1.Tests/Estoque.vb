@@ -184,4 +184,40 @@ Public Class Estoque
         Assert.Equal("GAVETA J4", Ler("descricao", "ped_romaneio where chave_unica = 'PJ4Kless7890000000442'"))
         Executa("delete from ped_romaneio where pedido = 'J44000001'")
     End Sub
+
+    ''' <summary>The K1 manifest (order, romaneio, ..., description, ..., EAN) loaded from its file.</summary>
+    Private Shared Function Romaneio_K1(ParamArray linhas() As String) As frm_cad_importar_romaneio
+        Executa("delete from ped_romaneio where romaneio = 'RJ4K1'")
+        Dim arquivo = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(arquivo, linhas)
+        Pelo_Menu()
+        Dim f = Forms.frm_cad_importar_romaneio
+        f.Show()
+        f.cmb_fornecedor.Text = "K1"
+        f.txt_arquivo.Text = arquivo
+        f.bt_carregar.PerformClick()
+        Return f
+    End Function
+
+    ''' <summary>A K1 manifest saved with F2 and then with the save button: each volume is written once.</summary>
+    <Fact>
+    Public Sub Romaneio_K1_Salvo_Duas_Vezes_Grava_Cada_Volume_Uma_Vez()
+        Produto_E_Venda()
+        Dim f = Romaneio_K1("PJ4;RJ4K1;2;3;4;PORTA J4;6;7;8;7890000000451")
+        Cadastros.Evento(f, "KeyDown", New KeyEventArgs(Keys.F2))
+        f.bt_salvar.PerformClick()
+        Assert.Equal(1, CInt(Ler("count(*)", "ped_romaneio where romaneio = 'RJ4K1'")))
+        Executa("delete from ped_romaneio where romaneio = 'RJ4K1'")
+    End Sub
+
+    ''' <summary>A K1 row whose order no sale holds, after one whose order the sale J44000001 holds: the first is written with that sale and its client, the second with pedido 999999 and no client.</summary>
+    <Fact>
+    Public Sub Romaneio_K1_Sem_Venda_Nao_Leva_O_Cliente_Da_Linha_Anterior()
+        Produto_E_Venda()
+        Dim f = Romaneio_K1("PJ4;RJ4K1;2;3;4;PORTA J4;6;7;8;7890000000451", "PJ4X;RJ4K1;2;3;4;GAVETA J4;6;7;8;7890000000452")
+        f.bt_salvar.PerformClick()
+        Assert.Equal("CLIENTE J4", Ler("cliente", "ped_romaneio where romaneio = 'RJ4K1' and ean = '7890000000451' and pedido = 'J44000001'"))
+        Assert.Equal("", Ler("cliente", "ped_romaneio where romaneio = 'RJ4K1' and ean = '7890000000452' and pedido = '999999'"))
+        Executa("delete from ped_romaneio where romaneio = 'RJ4K1'")
+    End Sub
 End Class
