@@ -35,7 +35,9 @@ Partial Public Class frm_cad_nfe
                     MsgBox("Emitido NFe para esta solicitação. Nota numero: " & TB.Fields("numero_nf").Value, MsgBoxStyle.Information, "Informação.")
                 Else
 
-                    If txt_cliente_codigo.Text = "" Then
+                    ' The first sale sets the customer; a later sale of the same customer is
+                    ' loaded the same way, its products added to the invoice's.
+                    If txt_cliente_codigo.Text = "" Or txt_cliente_codigo.Text = TB.Fields("id_cliente").Value Then
                         txt_cliente_codigo.Text = TB.Fields("id_cliente").Value
                         txt_cliente.Text = TB.Fields("razao_social").Value
 
@@ -192,15 +194,12 @@ Partial Public Class frm_cad_nfe
                             End If
                         End If
                     Else
-                        ' Only the first sale loaded sets the customer. Any later sale must have
-                        ' the same id_cliente, or it is rejected and left unmarked.
+                        ' A sale of another customer is rejected and left unmarked.
                         If txt_cliente_codigo.Text <> TB.Fields("id_cliente").Value Then
                             MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", MsgBoxStyle.Information, "Informação.")
                             txt_id_venda.Text = ""
                             txt_id_venda.Focus()
                         Else
-                            ' A further sale of the same customer is only marked. Its customer
-                            ' data, payment and products are not loaded again.
                             sql = "update venda_a set numero_nf = '000000000' where id_venda = ?"
                             Criar_Comando(sql, txt_id_venda.Text).Execute()
                         End If

@@ -31,8 +31,9 @@ Partial Public Class frm_cad_nfe
                     MsgBox("Emitido NFe para esta solicitação. Nota numero: " & TB.Fields("numero_nf").Value, vbInformation, "Informação.")
                 Else
                     ' An empty client code means this is the first sale of the draft, and it sets
-                    ' the client that later sales must match.
-                    If txt_cliente_codigo.Text = "" Then
+                    ' the client that later sales must match. A later sale of the same client
+                    ' is loaded the same way, its items added to the draft's.
+                    If txt_cliente_codigo.Text = "" Or txt_cliente_codigo.Text = TB.Fields("id_cliente").Value Then
                         txt_cliente_codigo.Text = TB.Fields("id_cliente").Value
                         txt_cliente.Text = TB.Fields("razao_social").Value
 
@@ -210,9 +211,7 @@ Partial Public Class frm_cad_nfe
                             End If
                         End If
                     Else
-                        ' A further sale is accepted only for the client already on the form. It
-                        ' is marked as taken like the first, but its items, payment and client
-                        ' data are not loaded here.
+                        ' A sale of another client is refused.
                         If txt_cliente_codigo.Text <> TB.Fields("id_cliente").Value Then
                             MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", vbInformation, "Informação.")
                             txt_id_venda.Text = ""
