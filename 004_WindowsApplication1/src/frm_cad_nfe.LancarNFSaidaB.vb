@@ -67,8 +67,8 @@ Partial Public Class frm_cad_nfe
                                                         SqlTexto(cmb_cfop.Text) & "','" & _
                                                         "Nao" & "','" & _
                                                          "0.00" & "', " & _
-                                                        "'" & SqlTexto(TBPesq.Fields("peso_total_bruto").Value) & "','" & _
-                                                        SqlTexto(TBPesq.Fields("peso_total_liquido").Value) & "','" & _
+                                                        "'" & Replace(TBPesq.Fields("peso_total_bruto").Value, ",", ".") & "','" & _
+                                                        Replace(TBPesq.Fields("peso_total_liquido").Value, ",", ".") & "','" & _
                                                         SqlTexto(TBPesq.Fields("complemento").Value) & "', '" & _
                                                         SqlTexto(vIVA) & "','" & _
                                                         SqlTexto(vBase_ICMS) & "', '" & _

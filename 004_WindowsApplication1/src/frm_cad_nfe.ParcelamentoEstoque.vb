@@ -298,8 +298,8 @@ TRATA_ERRO:
     Private Sub Lancar_Bd_NF_Saida_A()
         ' The column list and the value list must stay in the same order. Launch, issue and exit
         ' dates all take the issue date in yyyy/MM/dd. numero is fixed to '000',
-        ' observacao_adicional to a space and nota_impressa to 'Nao'. Money fields have commas
-        ' replaced by dots.
+        ' observacao_adicional to a space and nota_impressa to 'Nao'. Money fields and weights
+        ' have commas replaced by dots.
         sql = "insert into nf_saida_a(data_lancamento,cfop,codigo_cliente,razao_social,numero_nf," & _
         "data_emissao,data_saida,base_calculo_icms,valor_icms, base_calculo_icms_subst,valor_icms_subst," & _
         "valor_frete,valor_seguro,outras_despesas,valor_total_ipi,valor_total_produtos,valor_total_nota," & _
@@ -318,7 +318,7 @@ TRATA_ERRO:
         Texto_Sql(txt_placa_veiculo.Text) & "', '" & Texto_Sql(cmb_uf_placa_veiculo.Text) & "', '" & Texto_Sql(txt_cnpj.Text) & "','" & Texto_Sql(txt_endereco.Text) & _
         "','000','" & Texto_Sql(txt_complemento.Text) & "','" & Texto_Sql(txt_municipio.Text) & "','" & Texto_Sql(cmb_uf_municipio.Text) & "', '" & _
         Texto_Sql(txt_inscricao.Text) & "','" & Texto_Sql(txt_quantidade.Text) & "','" & Texto_Sql(txt_especie.Text) & "','" & Texto_Sql(txt_marca.Text) & _
-        "','" & Texto_Sql(txt_n_carga.Text) & "','" & Texto_Sql(txt_peso_bruto.Text) & "', '" & Texto_Sql(txt_peso_liquido.Text) & _
+        "','" & Texto_Sql(txt_n_carga.Text) & "','" & Texto_Sql(Replace(txt_peso_bruto.Text, ",", ".")) & "', '" & Texto_Sql(Replace(txt_peso_liquido.Text, ",", ".")) & _
         "','" & Texto_Sql(txt_forma_pgto.Text) & "','" & Texto_Sql(cmb_forma_pgto.Text) & "','" & Texto_Sql(txt_cond_pgto.Text) & _
         "','" & Texto_Sql(cmb_cond_pgto.Text) & "', '" & Texto_Sql(txt_cnpj_dados_cliente.Text) & "', '" & Texto_Sql(txt_endereco_dados_cliente.Text) & "', '" & _
         Texto_Sql(txt_numero_dados_cliente.Text) & "','" & Texto_Sql(txt_bairro_dados_cliente.Text) & "','" & Texto_Sql(txt_cep_dados_cliente.Text) & _
