@@ -133,12 +133,10 @@ Partial Public Class frm_cad_nf_entrada
 
 
 
-        ' After the loop vIndi equals the item row count, so the volume table index is count + 9.
-        ' For example, 3 items read table 12 and 0 items read table 9. A volume read that fails
-        ' is skipped and leaves the box as it was.
+        ' The volume is the qVol of the vol table, which ReadXml names after its element. A
+        ' volume read that fails is skipped and leaves the box as it was.
         On Error Resume Next
-        vIndi = vIndi + 9
-        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
+        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item("vol").Rows(0).Item("qVol").ToString
 
     End Sub
 
@@ -194,8 +192,7 @@ Partial Public Class frm_cad_nf_entrada
 
 
         On Error Resume Next
-        vIndi = vIndi + 9
-        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
+        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item("vol").Rows(0).Item("qVol").ToString
 
     End Sub
 
@@ -251,8 +248,7 @@ Partial Public Class frm_cad_nf_entrada
 
 
         On Error Resume Next
-        vIndi = vIndi + 9
-        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
+        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item("vol").Rows(0).Item("qVol").ToString
 
     End Sub
 
@@ -308,8 +304,7 @@ Partial Public Class frm_cad_nf_entrada
 
 
         On Error Resume Next
-        vIndi = vIndi + 9
-        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item(vIndi).Rows(0).Item("volume").ToString
+        Me.txt_quantidade_transportadora.Text = vXTabla.Tables().Item("vol").Rows(0).Item("qVol").ToString
 
     End Sub
 

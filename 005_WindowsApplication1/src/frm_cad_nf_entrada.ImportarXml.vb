@@ -168,12 +168,9 @@ Partial Public Class frm_cad_nf_entrada
             End While
 
 
-            ' After the loop Cont equals the number of item rows, so the transport volume is read
-            ' from the table at that count plus 9. With 3 items this reads Tables(12), so the
-            ' position shifts with the number of items in the file.
-            Cont = Cont + 9
-
-            txt_quantidade_transportadora.Text = xDoc.Tables(Cont).Rows(0).Item("volume").ToString
+            ' The transport volume is the qVol of the vol table, which ReadXml names after its
+            ' element.
+            txt_quantidade_transportadora.Text = xDoc.Tables("vol").Rows(0).Item("qVol").ToString
 
 
         End If
@@ -257,11 +254,9 @@ Partial Public Class frm_cad_nf_entrada
                 Gravar_Produto()
             End While
 
-            ' As in IMPORTAR_NFE_20, the volume table position is the item count plus 9. With 5
-            ' items this reads Tables(14).
-            Cont = Cont + 9
-
-            txt_quantidade_transportadora.Text = xDoc.Tables(Cont).Rows(0).Item("volume").ToString
+            ' The transport volume is the qVol of the vol table, which ReadXml names after its
+            ' element.
+            txt_quantidade_transportadora.Text = xDoc.Tables("vol").Rows(0).Item("qVol").ToString
         End If
 
     End Sub
@@ -479,11 +474,9 @@ Partial Public Class frm_cad_nf_entrada
                 Gravar_Produto()
             End While
 
-            ' The volume table position is the item count plus 9. With 2 items this reads
-            ' Tables(11).
-            Cont = Cont + 9
-
-            txt_quantidade_transportadora.Text = xDoc.Tables(Cont).Rows(0).Item("volume").ToString
+            ' The transport volume is the qVol of the vol table, which ReadXml names after its
+            ' element.
+            txt_quantidade_transportadora.Text = xDoc.Tables("vol").Rows(0).Item("qVol").ToString
 
         End If
 
