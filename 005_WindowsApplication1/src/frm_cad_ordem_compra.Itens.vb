@@ -71,6 +71,7 @@ Partial Public Class frm_cad_ordem_compra
                     TB.MoveFirst()
 
                     Call Atualizar_Form_Ordem_Compra()
+                    vPesquisa3 = txt_id_ordem_compra.Text
                     Call Carregar_Grid_Ordem_Compra()
 
                     vStatus = "Alteracao"
@@ -106,6 +107,7 @@ Partial Public Class frm_cad_ordem_compra
                     TB.MoveFirst()
 
                     Call Atualizar_Form_Ordem_Compra()
+                    vPesquisa3 = txt_id_ordem_compra.Text
                     Call Carregar_Grid_Ordem_Compra()
 
                     vStatus = "Alteracao"
@@ -369,9 +371,10 @@ Partial Public Class frm_cad_ordem_compra
         Call Limpar_Form_A()
         Call Limpar_Form_B()
         txt_id_ordem_compra.Focus()
-        ' Totals are calculated from the loaded rows before the grid is emptied.
+        ' The totals follow the emptied grid, so a cleared screen shows 0,00 and not the last order's sums.
         Call Carregar_Grid_Ordem_Compra()
         dbg_produto.Rows.Clear()
+        Call Somar_Itens()
     End Sub
 
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
@@ -381,8 +384,8 @@ Partial Public Class frm_cad_ordem_compra
         ' The order number must be final before the staged items are moved onto it.
         Call Gerando_Numero_Ordem_Compra()
 
-        ' Every item still under the all-zero number is moved onto this order.
-        sql = "update ordem_compra_b set id_ordem_compra = '" & Texto_Sql(txt_id_ordem_compra.Text) & "' where id_ordem_compra = '000000000'"
+        ' Every item of this company still under the all-zero number is moved onto this order.
+        sql = "update ordem_compra_b set id_ordem_compra = '" & Texto_Sql(txt_id_ordem_compra.Text) & "' where id_ordem_compra = '000000000' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'"
         Conexao.Execute(sql)
 
         For x = 0 To dbg_produto.RowCount - 1

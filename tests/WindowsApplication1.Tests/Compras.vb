@@ -21,7 +21,8 @@ Public Class Compras
         Executa("delete from forma_pagamento where id_fp = 'J4'", "delete from condicao_pagamento where id_cp = 'J4'", "delete from usuario where id_usuario = 'J4U'",
                 "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'", "delete from ct_pag where id_fornecedor = 'J4F1'",
                 "delete from requisicao_compra_a where id_fornecedor = 'J4F1'", "delete from requisicao_compra_b where id_fornecedor = 'J4F1'", "delete from anotacao where id_venda = 'J44000001'",
-                "delete from ordem_compra_a where id_fornecedor = 'J4F1'", "delete from ordem_compra_b where id_ordem_compra = '000994401'")
+                "delete from ordem_compra_a where id_fornecedor = 'J4F1'", "delete from ordem_compra_b where id_ordem_compra = '000994401'",
+                "delete from ordem_compra_b where id_ordem_compra = '000000000' and id_produto = '994401'")
     End Sub
 
     <Fact>
@@ -261,5 +262,37 @@ Public Class Compras
         End Using
         Assert.Null(Ler("1", "ordem_compra_a where id_ordem_compra = '000994401'"))
         Assert.Null(Ler("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
+    End Sub
+
+    ''' <summary>An order typed in its box lists its own items, not those of the order the screens used last; cleared, the screen sums nothing.</summary>
+    <Fact>
+    Public Sub Ordem_De_Compra_Digitada_Lista_Os_Seus_Itens()
+        Executa("insert into ordem_compra_a (id_ordem_compra, id_empresa, id_fornecedor, razao_social, data_emissao) values ('000994401', '001', 'J4F1', 'FORNECEDOR J4', '2024-05-10')",
+                "insert into ordem_compra_b (id_ordem_compra, id_empresa, id_produto, descricao_produto, quantidade, valor_unitario, valor_total) values ('000994401', '001', '994401', 'PRODUTO J4', 3, 2.5, 7.5)")
+        Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
+        vAutonumeracao_OC = "Sim"
+        vPesquisa3 = "000000000"
+        Dim f = Forms.frm_cad_ordem_compra
+        Deixa(f.txt_id_ordem_compra, "994401")
+        Assert.Equal("PRODUTO J4", f.dbg_produto(2, 0).Value)
+        Assert.Equal("7,50", f.txt_valor_total.Text)
+        f.bt_limpar.PerformClick()
+        Assert.Equal("0,00", f.txt_valor_total.Text)
+    End Sub
+
+    ''' <summary>Saving an order takes the items staged in this company only; another company's staged item stays staged.</summary>
+    <Fact>
+    Public Sub Ordem_De_Compra_Gravada_Deixa_Os_Itens_De_Outra_Empresa()
+        Executa("insert into ordem_compra_b (id_ordem_compra, id_empresa, id_produto, descricao_produto, quantidade) values ('000000000', '002', '994401', 'PRODUTO J4', 1)")
+        Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
+        vAutonumeracao_OC = "Nao"
+        Dim f = Forms.frm_cad_ordem_compra
+        Using d As New Dialogos
+            Deixa(f.txt_id_ordem_compra, "994401")
+            Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
+            f.bt_salvar.PerformClick()
+            Assert.Equal({"Ordem de compra não encontrada. Será feita uma inclusão.", "Ordem de compra gravada."}, d.Textos)
+        End Using
+        Assert.Equal("000000000", Ler("id_ordem_compra", "ordem_compra_b where id_empresa = '002' and id_produto = '994401'"))
     End Sub
 End Class
