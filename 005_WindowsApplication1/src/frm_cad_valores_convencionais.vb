@@ -33,8 +33,8 @@ Public Class frm_cad_valores_convencionais
                 Dim linha As New DataGridViewRow()
                 On Error Resume Next
                 linha.CreateCells(Me.dbg_produto)
-                linha.Cells(0).Value = TBPesq.Fields("id_interno").Value
-                linha.Cells(1).Value = TBPesq.Fields("id_venda").Value
+                linha.Cells(0).Value = TBPesq.Fields("id_venda").Value
+                linha.Cells(1).Value = TBPesq.Fields("id_interno").Value
                 linha.Cells(2).Value = TBPesq.Fields("descricao_produto").Value
                 dbg_produto.Rows.Add(linha)
                 TBPesq.MoveNext()
