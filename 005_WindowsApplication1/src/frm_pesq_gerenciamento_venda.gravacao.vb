@@ -125,11 +125,11 @@ Partial Public Class frm_pesq_gerenciamento_venda
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from venda_a where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.Fields("finalizado").Value = "Nao" Then
-                sql = "update venda_a set servico_terminado = 'Sim' where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'"
+                sql = "update venda_a set finalizado = 'Sim' where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'"
                 Conexao.Execute(sql)
             Else
                 If TB.Fields("finalizado").Value = "Sim" Then
-                    sql = "update venda_a set servico_terminado = 'Nao' where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'"
+                    sql = "update venda_a set finalizado = 'Nao' where id_venda = '" & Sql_Texto(txt_codigo_venda.Text) & "'"
                     Conexao.Execute(sql)
                 End If
             End If

@@ -297,4 +297,21 @@ Public Class Vendas
         Assert.Equal(linhas, p.dbg_casamentos.Rows.Count)
         p.Close()
     End Sub
+
+    ''' <summary>The management screen's "Finalizado" button marks the sale opened there finished and leaves its service state alone.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Finalizado_Marca_A_Venda_Finalizada()
+        Conexao.Execute("insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda, finalizado, servico_terminado) values ('990000991', '001', 'ven', '990201', 'CLIENTE J2', 500, curdate(), 'Nao', 'Nao')")
+        Using New Dialogos
+            Dim g = Forms.frm_pesq_gerenciamento_venda
+            g.Show()
+            g.txt_venda_inicial.Text = "990000991"
+            g.txt_venda_final.Text = "990000991"
+            g.btn_pesquisar.PerformClick()
+            Escolher(g.dbg_venda, 0, "990000991", "CellContentClick")
+            g.bt_finalizado.PerformClick()
+            Assert.Equal("Sim Nao", Valor("select concat(finalizado, ' ', servico_terminado) v from venda_a where id_venda = '990000991'"))
+            g.Close()
+        End Using
+    End Sub
 End Class
