@@ -85,10 +85,11 @@ Public Class frm_pesq_rma
                         linha.Cells(4).Value = TB.Fields("sn").Value
                         linha.Cells(5).Value = TB.Fields("id_fornecedor").Value
                         linha.Cells(6).Value = TB.Fields("razao_social").Value
-                        linha.Cells(7).Value = TB.Fields("status").Value
-                        linha.Cells(8).Value = TB.Fields("observacao").Value
-                        ' Cell 9 holds id_interno, which the double-click handler reads back.
-                        linha.Cells(9).Value = TB.Fields("id_interno").Value
+                        linha.Cells(7).Value = TB.Fields("defeito").Value
+                        linha.Cells(8).Value = TB.Fields("status").Value
+                        linha.Cells(9).Value = TB.Fields("observacao").Value
+                        ' Cell 10 holds id_interno, which the double-click handler reads back.
+                        linha.Cells(10).Value = TB.Fields("id_interno").Value
 
                         dbg_pesquisa.Rows.Add(linha)
 
@@ -110,7 +111,7 @@ Public Class frm_pesq_rma
 
         ' The id comes from the current row, not e.RowIndex, and the registration screen reloads
         ' from it.
-        frm_cad_rma.txt_id.Text = dbg_pesquisa(9, dbg_pesquisa.CurrentRow.Index).Value
+        frm_cad_rma.txt_id.Text = dbg_pesquisa(10, dbg_pesquisa.CurrentRow.Index).Value
         frm_cad_rma.Atualizar_Form_RMA()
 
         Me.Close()

@@ -73,9 +73,10 @@ Public Class frm_pesq_rma
                     dbg_pesquisa_linha.Cells(4).Value = TB.Fields("sn").Value
                     dbg_pesquisa_linha.Cells(5).Value = TB.Fields("id_fornecedor").Value
                     dbg_pesquisa_linha.Cells(6).Value = TB.Fields("razao_social").Value
-                    dbg_pesquisa_linha.Cells(7).Value = TB.Fields("status").Value
-                    dbg_pesquisa_linha.Cells(8).Value = TB.Fields("observacao").Value
-                    dbg_pesquisa_linha.Cells(9).Value = TB.Fields("id_interno").Value
+                    dbg_pesquisa_linha.Cells(7).Value = TB.Fields("defeito").Value
+                    dbg_pesquisa_linha.Cells(8).Value = TB.Fields("status").Value
+                    dbg_pesquisa_linha.Cells(9).Value = TB.Fields("observacao").Value
+                    dbg_pesquisa_linha.Cells(10).Value = TB.Fields("id_interno").Value
                     dbg_pesquisa.Rows.Add(dbg_pesquisa_linha)
                     TB.MoveNext()
                 Loop
@@ -96,8 +97,8 @@ Public Class frm_pesq_rma
     End Function
 
     Private Sub dbg_pesquisa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellContentDoubleClick
-        ' Column 9 holds id_interno, as filled by the search loop; keep both indexes in step.
-        frm_cad_rma.txt_id.Text = dbg_pesquisa(9, dbg_pesquisa.CurrentRow.Index).Value
+        ' Column 10 holds id_interno, as filled by the search loop; keep both indexes in step.
+        frm_cad_rma.txt_id.Text = dbg_pesquisa(10, dbg_pesquisa.CurrentRow.Index).Value
         frm_cad_rma.Atualizar_Form_RMA()
         Me.Close()
 

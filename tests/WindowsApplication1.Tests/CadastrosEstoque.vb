@@ -264,4 +264,21 @@ Public Class CadastrosEstoque
         Assert.Equal(0, p.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Count(Function(l) Not l.IsNewRow))
         p.Close()
     End Sub
+
+    ''' <summary>The RMA search shows each field of the RMA found under its own column.</summary>
+    <Fact>
+    Public Sub Rma_Pesquisa_Mostra_Cada_Campo_Na_Sua_Coluna()
+        Menu()
+        Conexao.Execute("delete from rma where sn = 'SNJ1C'")
+        Conexao.Execute("insert into rma (data_cadastro, id_produto, descricao_produto, sn, defeito, status, observacao) values (curdate(), '909870', 'PRODUTO RMA J1', 'SNJ1C', 'NAO LIGA', 'Aberto', 'NOTA J1')")
+        Dim p = Forms.frm_pesq_rma
+        p.Show()
+        p.cmb_pesquisa.Text = "SN"
+        p.txt_pesquisa.Text = "SNJ1C"
+        Sair(p.txt_pesquisa)
+        Dim linha = p.dbg_pesquisa.Rows(0)
+        Assert.Equal({"NAO LIGA", "Aberto", "NOTA J1", Ler("id_interno", "rma where sn = 'SNJ1C'").ToString}, {linha.Cells("defeito").Value & "", linha.Cells("status").Value & "", linha.Cells("observacao").Value & "", linha.Cells("id_interno").Value & ""})
+        Conexao.Execute("delete from rma where sn = 'SNJ1C'")
+        p.Close()
+    End Sub
 End Class
