@@ -63,7 +63,7 @@ namespace nfec
                         
                         string strRetorno1 = string.Empty;
 
-                        while (strRetorno.IndexOf("<protNFe") > 0)
+                        while (strRetorno.IndexOf("<protNFe") >= 0)
                         {
                             strRetorno1 = strRetorno1 + RetornaValorTag(strRetorno.Substring(strRetorno.IndexOf("<protNFe")), "xMotivo") + "\r\n";
                             strRetorno = strRetorno.Substring(strRetorno.IndexOf("</protNFe>") + 10, strRetorno.Length - (strRetorno.IndexOf("</protNFe>") + 10));
@@ -114,7 +114,7 @@ namespace nfec
                         swRetorno.WriteLine(retorno);
                         swRetorno.Close();
                         string xMotivo = string.Empty;
-                        while (retorno.IndexOf("<protNFe") > 0)
+                        while (retorno.IndexOf("<protNFe") >= 0)
                         {
                             xMotivo = xMotivo + RetornaValorTag(retorno.Substring(retorno.IndexOf("<protNFe")), "xMotivo") + "\r\n";
                             retorno = retorno.Substring(retorno.IndexOf("</protNFe>") + 10, retorno.Length - (retorno.IndexOf("</protNFe>") + 10));

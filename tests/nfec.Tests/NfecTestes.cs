@@ -134,6 +134,22 @@ namespace nfec.Tests
         }
 
         [Fact]
+        public void Recibo_De_Lote_De_Duas_Notas_Da_O_Motivo_De_Cada_Uma()
+        {
+            // Two notes already authorized, sent again in one lot: each protocol of the receipt is refused on its own.
+            string[] a = Enviar(), b = Enviar();
+            string lote = "";
+            foreach (string chave in new[] { a[0], b[0] })
+            {
+                string nfe = File.ReadAllText(P + "/SIGNED/NFe" + chave + ".xml");
+                lote += nfe.Substring(nfe.IndexOf("<NFe"));
+            }
+            File.WriteAllText(P + "/lote2x" + Numero + ".xml", "<enviNFe xmlns=\"http://www.portalfiscal.inf.br/nfe\" versao=\"2.00\"><idLote>" + Numero + "</idLote>" + lote + "</enviNFe>");
+            string motivos = NF.NfeRetRecepcao(NF.NfeRecepcao(P + @"\lote2x" + Numero + ".xml").Split(';')[0]);
+            Assert.Equal("Rejeição: Duplicidade de NF-e [nRec:" + a[1].Split(';')[0] + "]\r\nRejeição: Duplicidade de NF-e [nRec:" + b[1].Split(';')[0] + "]\r\n", motivos);
+        }
+
+        [Fact]
         public void Cancelamento()
         {
             string chave = Enviar()[0];
