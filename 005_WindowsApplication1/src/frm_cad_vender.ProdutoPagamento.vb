@@ -114,11 +114,9 @@ Partial Public Class frm_cad_vender
             Exit Sub
         Else
 
-            ' The address number is appended before the length check. For example, "01234" plus
-            ' "567" gives "01234567", which passes the 8-character minimum.
-            TXT_REFERENCIA.Text = TXT_REFERENCIA.Text & TXT_NUMERO_ENDERECO.Text
-
-            If Len(TXT_REFERENCIA.Text) < 8 Then MsgBox("Quantidade de caracter inválido.", MsgBoxStyle.Information, "informação.") : TXT_REFERENCIA.Focus() : Exit Sub
+            ' The address number counts toward the 8-character minimum but is not added to the
+            ' reference. For example, "01234" with number "567" passes.
+            If Len(TXT_REFERENCIA.Text & TXT_NUMERO_ENDERECO.Text) < 8 Then MsgBox("Quantidade de caracter inválido.", MsgBoxStyle.Information, "informação.") : TXT_REFERENCIA.Focus() : Exit Sub
 
             frm_acesso.Carregar_Dados_Conexao()
 

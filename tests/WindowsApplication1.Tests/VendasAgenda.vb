@@ -257,6 +257,27 @@ Public Class VendasAgenda
         End Using
     End Sub
 
+    ''' <summary>The sales screen's reference: the client's phone typed there and left twice stays as typed and finds the client's open visit.</summary>
+    <Fact>
+    Public Sub Vender_Referencia_Fica_Como_Digitada_E_Acha_O_Atendimento_Aberto()
+        Conexao.Execute("update atendimento set telefone_01 = '1133335555' where id_atendimento = '990390'")
+        Using d As New Dialogos
+            Entrar()
+            Forms.frm_agenda.Close()
+            Dim v = Forms.frm_cad_vender
+            v.MdiParent = Forms.frm_menu
+            v.Show()
+            Digitar(v.CMB_NOME_CLIENTE, "CLIENTE AGENDA J2")
+            Digitar(v.TXT_REFERENCIA, "1133335555")
+            Sair(v.TXT_REFERENCIA)
+            Assert.Equal("1133335555", v.TXT_REFERENCIA.Text)
+            Assert.Contains("Esta referência já possui atendimento em aberto com o vendedor de código: VENDEDORA J2", d.Textos)
+            v.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
+    End Sub
+
     ''' <summary>A sale whose client name, observation, delivery address, product name and product description carry an apostrophe, saved by the sales screen, keeps each text as typed; the stock card gets the product's line.</summary>
     <Fact>
     Public Sub Venda_Com_Apostrofo_Grava_Os_Textos_Como_Digitados()
