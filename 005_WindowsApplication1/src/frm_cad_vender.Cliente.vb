@@ -373,9 +373,9 @@ Partial Public Class frm_cad_vender
 
     Private Sub TXT_PERSPECTIVA_VENDA_LostFocus(sender As Object, e As EventArgs) Handles TXT_PERSPECTIVA_VENDA.LostFocus
         'Formatar Perspectiva de Venda
-        If TXT_PERSPECTIVA_VENDA.Text <> "" Then
-            ' The text is converted with the current culture, so text that does not convert raises
-            ' an error here.
+        If IsNumeric(TXT_PERSPECTIVA_VENDA.Text) Then
+            ' The text is converted with the current culture; empty text or text that does not
+            ' convert becomes "0,00" below.
             Dim Texto As Double = TXT_PERSPECTIVA_VENDA.Text
             ' "#0.00" rounds to two places with the culture's decimal separator; under a comma
             ' culture "12,5" becomes "12,50".

@@ -118,10 +118,9 @@ Partial Public Class frm_cad_vender
 
                                 If Not CMB_MARKETING.Text = "" Then
                                     If Not TXT_AMBIENTES.Text = "" Then
-                                        ' The text is converted to a number for this test, so it
-                                        ' must be numeric. Zero or a negative value shows the
-                                        ' message.
-                                        If TXT_PERSPECTIVA_VENDA.Text > 0 Then
+                                        ' Empty or non-numeric text, zero or a negative value
+                                        ' shows the message.
+                                        If IsNumeric(TXT_PERSPECTIVA_VENDA.Text) AndAlso CDbl(TXT_PERSPECTIVA_VENDA.Text) > 0 Then
                                             If Not TXT_EMAIL.Text = "" Then
                                                 If Not TXT_CELULAR_01.Text = "" Then
                                                     If Not txt_cep_rua.Text = "" Then

@@ -278,6 +278,32 @@ Public Class VendasAgenda
         End Using
     End Sub
 
+    ''' <summary>With the visit's data required, a visit saved with F2 from the emptied expected-spend box asks for the value and saves nothing.</summary>
+    <Fact>
+    Public Sub Vender_Atendimento_Sem_Perspectiva_Pede_O_Valor()
+        Conexao.Execute("update empresa set obrigatorio_dados_ate = 'Sim' where id_empresa = '992'")
+        Using d As New Dialogos
+            Entrar()
+            Forms.frm_agenda.Close()
+            Dim v = Forms.frm_cad_vender
+            v.MdiParent = Forms.frm_menu
+            v.Show()
+            v.CMB_STATUS.Text = "ate"
+            Digitar(v.CMB_NOME_VENDEDOR, "VENDEDORA J2")
+            Digitar(v.CMB_NOME_CLIENTE, "CLIENTE AGENDA J2")
+            v.CMB_MARKETING.Text = "Outdoor"
+            v.TXT_AMBIENTES.Text = "QUARTO"
+            v.TXT_PERSPECTIVA_VENDA.Focus()
+            v.TXT_PERSPECTIVA_VENDA.Text = ""
+            Evento(v, "KeyDown", New KeyEventArgs(Keys.F2))
+            Assert.Contains("Informe quanto o cliente pretende gastar. Esse valor pode ser simbólico na primeira vez.", d.Textos)
+            Assert.Equal(0, Valor("select count(*) v from atendimento where id_cliente = '990204' and descricao = 'QUARTO'"))
+            v.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
+    End Sub
+
     ''' <summary>A sale whose client name, observation, delivery address, product name and product description carry an apostrophe, saved by the sales screen, keeps each text as typed; the stock card gets the product's line.</summary>
     <Fact>
     Public Sub Venda_Com_Apostrofo_Grava_Os_Textos_Como_Digitados()
