@@ -110,6 +110,25 @@ Public Class Compras
     End Sub
 
     <Fact>
+    Public Sub Xml_Da_NFe_2_0_Traz_O_Volume_Do_Transporte()
+        Dim arquivo = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(arquivo, "<?xml version=""1.0"" encoding=""UTF-8""?><nfeProc versao=""2.00"" xmlns=""http://www.portalfiscal.inf.br/nfe""><NFe><infNFe Id=""NFe35100511222333000181550010000044031000044030"" versao=""2.00"">" &
+            "<ide><cUF>35</cUF><nNF>4403</nNF><dEmi>2010-05-10</dEmi></ide><emit><CNPJ>11222333000181</CNPJ><xNome>FORNECEDOR J4</xNome><enderEmit><xMun>SAO PAULO</xMun></enderEmit></emit><dest><CNPJ>99888777000166</CNPJ></dest>" &
+            "<det nItem=""1""><prod><cProd>CJ4</cProd><xProd>PRODUTO J4</xProd><NCM>94036000</NCM><uCom>UN</uCom><qCom>3.0000</qCom><vUnCom>2.5000</vUnCom><vProd>7.50</vProd></prod></det>" &
+            "<transp><modFrete>0</modFrete><vol><qVol>2</qVol><esp>CAIXA</esp></vol></transp></infNFe></NFe></nfeProc>")
+        Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
+        Dim f = Forms.frm_cad_nf_entrada
+        f.tab_controle.SelectedTab = f.TabPage4
+        f.txt_arquivo_xml.Text = arquivo
+        f.cmb_versao_nota.Text = "2.0"
+        f.bt_importar.PerformClick()
+        Assert.Equal("000004403", f.txt_n_nota_fiscal.Text)
+        Assert.Equal("2", f.txt_quantidade_transportadora.Text)
+        f.Close()
+        IO.File.Delete(arquivo)
+    End Sub
+
+    <Fact>
     Public Sub Xml_De_Fornecedor_Sem_Cadastro_Ou_De_Nota_Ja_Lancada_E_Recusado()
         Executa("insert into nf_compra_a (id_fornecedor, numero_nf) values ('J4F1', '000004402')")
         Pelo_Menu(Function(m) m.NotaFiscalDeEntradaToolStripMenuItem)
