@@ -35,9 +35,10 @@ Final:
     ''' The value is reformatted with two decimals in the current culture, so "1500" becomes
     ''' "1500,00" where the decimal separator is a comma. Rotina_Gravar and Rotina_Alterar turn that
     ''' comma into a dot for SQL, giving 1500.00.
+    ''' Empty or non-numeric text becomes "0,00".
     ''' </summary>
     Private Sub cmb_perspectiva_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_perspectiva.LostFocus
-        If cmb_perspectiva.Text <> "" Then
+        If IsNumeric(cmb_perspectiva.Text) Then
             Dim s_valor As Double = CDbl(cmb_perspectiva.Text)
             cmb_perspectiva.Text = s_valor.ToString("#0.00")
         Else
@@ -66,10 +67,9 @@ Final:
                     If txt_telefone_01.Text <> "" Then
                         If cmb_como_conheceu.Text <> "" Then
                             If txt_descricao_ambiente.Text <> "" Then
-                                ' The text is converted to a number for this test. The "0,00" that
-                                ' LostFocus writes for an empty box fails it, so a budget above
-                                ' zero is always required.
-                                If cmb_perspectiva.Text > 0 Then
+                                ' Empty or non-numeric text fails this test, as does the "0,00" that
+                                ' LostFocus writes for it, so a budget above zero is always required.
+                                If IsNumeric(cmb_perspectiva.Text) AndAlso CDbl(cmb_perspectiva.Text) > 0 Then
                                     If txt_email.Text <> "" Then
                                         If txt_celular_01.Text <> "" Then
                                             If txt_id_atendimento.Text = "" Then

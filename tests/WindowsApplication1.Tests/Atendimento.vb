@@ -26,6 +26,8 @@ Public Class Atendimento
             Assert.Equal("RUA J2 - n.7", f.txt_endereco.Text)
             f.cmb_como_conheceu.Text = "Outdoor"
             f.txt_descricao_ambiente.Text = "COZINHA"
+            Digitar(f.cmb_perspectiva, "1,,5")
+            Assert.Equal("0,00", f.cmb_perspectiva.Text)
             Digitar(f.cmb_perspectiva, "15000")
             f.txt_email.Text = ""
             f.txt_celular_01.Text = "11999990000"
