@@ -195,14 +195,9 @@ Partial Public Class frm_cad_nfe
                         End If
                     Else
                         ' A sale of another customer is rejected and left unmarked.
-                        If txt_cliente_codigo.Text <> TB.Fields("id_cliente").Value Then
-                            MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", MsgBoxStyle.Information, "Informação.")
-                            txt_id_venda.Text = ""
-                            txt_id_venda.Focus()
-                        Else
-                            sql = "update venda_a set numero_nf = '000000000' where id_venda = ?"
-                            Criar_Comando(sql, txt_id_venda.Text).Execute()
-                        End If
+                        MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", MsgBoxStyle.Information, "Informação.")
+                        txt_id_venda.Text = ""
+                        txt_id_venda.Focus()
                     End If
                 End If
 

@@ -212,14 +212,9 @@ Partial Public Class frm_cad_nfe
                         End If
                     Else
                         ' A sale of another client is refused.
-                        If txt_cliente_codigo.Text <> TB.Fields("id_cliente").Value Then
-                            MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", vbInformation, "Informação.")
-                            txt_id_venda.Text = ""
-                            txt_id_venda.Focus()
-                        Else
-                            sql = "update venda_a set numero_nf = '000000000' where id_venda = '" & SqlTexto(txt_id_venda.Text) & "'"
-                            Conexao.Execute(sql)
-                        End If
+                        MsgBox("Esta solicitação de NFE não pertence a mesma pessoa/empresa.", vbInformation, "Informação.")
+                        txt_id_venda.Text = ""
+                        txt_id_venda.Focus()
                     End If
                 End If
                 bt_gerar.Enabled = True
