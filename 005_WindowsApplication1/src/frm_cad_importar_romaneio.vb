@@ -370,12 +370,12 @@ Public Class frm_cad_importar_romaneio
         Dim vPed As String
         Dim xPad As String
         ' k starts at 1, so the package suffixes run from 0000001 up to the volume count. A count
-        ' of 0 inserts nothing.
+        ' of 0, or an empty box, inserts nothing.
         Dim k As Integer = 1
 
         On Error Resume Next
 
-        While k <= txt_volume_celmar.Text
+        While k <= Val(txt_volume_celmar.Text)
 
             xPad = CStr(k)
 

@@ -220,4 +220,34 @@ Public Class Estoque
         Assert.Equal("", Ler("cliente", "ped_romaneio where romaneio = 'RJ4K1' and ean = '7890000000452' and pedido = '999999'"))
         Executa("delete from ped_romaneio where romaneio = 'RJ4K1'")
     End Sub
+
+    ''' <summary>The Celmar panel's Gravar with the volume box left empty writes no package and ends (a watchdog types 0 in the box after 10 s, so a loop that did not end stops); with volume 2 it writes two packages of the sale's client.</summary>
+    <Fact>
+    Public Sub Romaneio_Celmar_Sem_Volume_Nao_Grava_Volumes()
+        Produto_E_Venda()
+        Executa("delete from ped_romaneio where romaneio = 'RJ4C'")
+        Pelo_Menu()
+        Dim f = Forms.frm_cad_importar_romaneio
+        f.Show()
+        Deixa(f.cmb_fornecedor, "Celmar")
+        f.txt_romaneio_celmar.Text = "RJ4C"
+        f.txt_numero_pedido_celmar.Text = "PJ4"
+        f.txt_volume_celmar.Text = ""
+        Dim vigiou As Boolean = False
+        Using vigia As New Threading.Timer(Sub(x)
+                                               vigiou = True
+                                               f.txt_volume_celmar.Text = "0"
+                                           End Sub, Nothing, 10000, Threading.Timeout.Infinite)
+            f.Button2.PerformClick()
+        End Using
+        Dim gravados = CInt(Ler("count(*)", "ped_romaneio where romaneio = 'RJ4C'"))
+        Executa("delete from ped_romaneio where romaneio = 'RJ4C'")
+        Assert.False(vigiou)
+        Assert.Equal(0, gravados)
+        Deixa(f.cmb_fornecedor, "Celmar")
+        f.txt_volume_celmar.Text = "2"
+        f.Button2.PerformClick()
+        Assert.Equal(2, CInt(Ler("count(*)", "ped_romaneio where romaneio = 'RJ4C' and cliente = 'CLIENTE J4' and chave_unica in ('99RJ4C0000001', '99RJ4C0000002')")))
+        Executa("delete from ped_romaneio where romaneio = 'RJ4C'")
+    End Sub
 End Class
