@@ -79,6 +79,15 @@ Public Class frm_pesq_tit_agenda
 
     Private Sub RotinaEnviarEmail()
 
+        ' The notice goes to the row that is current when Email is pressed, however it was chosen
+        ' (the click handler below is called for it); with no row or no e-mail there is no one to
+        ' send it to.
+        If dbg_pesquisa.CurrentRow Is Nothing OrElse dbg_pesquisa.CurrentRow.Cells(6).Value & "" = "" Then
+            MsgBox("Escolha um título de cliente com e-mail.", MsgBoxStyle.Information, "Informação.")
+            Exit Sub
+        End If
+        dbg_pesquisa_CellContentClick(dbg_pesquisa, Nothing)
+
         Dim smtp As System.Net.Mail.SmtpClient = Nothing
         Dim message As System.Net.Mail.MailMessage = Nothing
         Dim attachment As System.Net.Mail.Attachment

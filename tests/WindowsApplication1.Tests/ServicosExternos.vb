@@ -42,22 +42,69 @@ Public Class ServicosExternos
         Assert.EndsWith(vbTab & "551100000000" & vbTab & "Cliente LOJA TESTE emitiu 7 SMS.", linhas(linhas.Length - 1))
     End Sub
 
+    ''' <summary>The due-notice screen searched for 10/01/2030, with titles "SX" and a number (1234,50, client SXC1) and "SY" and the number (10,00, client SXC2 with the e-mail given); returns the number.</summary>
+    Private Shared Function Titulos_A_Vencer(f As frm_pesq_tit_agenda, email2 As String) As String
+        Dim n As String = (Now.Ticks Mod 100000000).ToString("00000000")
+        Conexao.Execute("delete from cliente where id_cliente in ('SXC1', 'SXC2')")
+        Conexao.Execute("delete from ct_rec where id_cliente in ('SXC1', 'SXC2')")
+        Conexao.Execute("insert into cliente (id_cliente, razao_social, e_mail) values ('SXC1', 'CLIENTE UM', 'cliente@teste.example'), ('SXC2', 'CLIENTE DOIS', '" & email2 & "')")
+        Conexao.Execute("insert into ct_rec (id_titulo, id_parcela, id_cliente, razao_social, valor_principal, data_vencimento) values ('SX" & n & "', '001', 'SXC1', 'CLIENTE UM', 1234.5, '2030-01-10'), ('SY" & n & "', '001', 'SXC2', 'CLIENTE DOIS', 10, '2030-01-10')")
+        f.Show()
+        f.dt_data_vencimento.Value = #1/10/2030#
+        f.bt_pesquisar.PerformClick()
+        Return n
+    End Function
+
+    ''' <summary>The grid row that shows a title.</summary>
+    Private Shared Function Linha(f As frm_pesq_tit_agenda, titulo As String) As Integer
+        Return f.dbg_pesquisa.Rows.Cast(Of Windows.Forms.DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = titulo).Index
+    End Function
+
+    ''' <summary>The text of the mail that the SMTP server received for a contract.</summary>
+    Private Function Email(contrato As String) As String
+        Dim a As String = Array.Find(IO.Directory.GetFiles(IO.Path.Combine(Pasta, "mail", "new")), Function(x) IO.File.ReadAllText(x).Contains("Contrato " & contrato))
+        Return If(a Is Nothing, Nothing, IO.File.ReadAllText(a))
+    End Function
+
     <Fact>
     Public Sub Email_De_Vencimento_Chega_Ao_Servidor()
-        Dim contrato As String = "CT" & Now.Ticks
-        vPesquisa1 = "cliente@teste.example"
-        vPesquisa2 = "10/01/2030"
-        vPesquisa3 = "1234,5"
-        vPesquisa4 = contrato
         Dim f As New frm_pesq_tit_agenda
-        f.Show()
+        Dim n As String = Titulos_A_Vencer(f, "")
+        f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa(4, Linha(f, "SX" & n))
+        Cadastros.Evento(f.dbg_pesquisa, "CellContentClick", New Windows.Forms.DataGridViewCellEventArgs(4, Linha(f, "SX" & n)))
         f.Button1.PerformClick()
         f.Close()
-        Dim email As String = Array.Find(IO.Directory.GetFiles(IO.Path.Combine(Pasta, "mail", "new")), Function(a) IO.File.ReadAllText(a).Contains(contrato))
-        Dim texto As String = IO.File.ReadAllText(email)
+        Dim texto As String = Email("SX" & n)
         Assert.Contains("X-RcptTo: cliente@teste.example", texto)
-        Assert.Contains("Contrato " & contrato, texto)
         Assert.Contains("Valor 1234,50", texto)
+    End Sub
+
+    <Fact>
+    Public Sub Email_Vai_Ao_Titulo_Escolhido_Pelo_Teclado()
+        Dim f As New frm_pesq_tit_agenda
+        Dim n As String = Titulos_A_Vencer(f, "dois@teste.example")
+        f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa(4, Linha(f, "SX" & n))
+        Cadastros.Evento(f.dbg_pesquisa, "CellContentClick", New Windows.Forms.DataGridViewCellEventArgs(4, Linha(f, "SX" & n)))
+        f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa(0, Linha(f, "SY" & n))
+        f.Button1.PerformClick()
+        f.Close()
+        Assert.Null(Email("SX" & n))
+        Dim texto As String = Email("SY" & n)
+        Assert.Contains("X-RcptTo: dois@teste.example", texto)
+        Assert.Contains("Valor 10,00", texto)
+    End Sub
+
+    <Fact>
+    Public Sub Email_A_Cliente_Sem_Endereco_Avisa()
+        Dim f As New frm_pesq_tit_agenda
+        Dim n As String = Titulos_A_Vencer(f, "")
+        f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa(0, Linha(f, "SY" & n))
+        Using d As New Dialogos
+            f.Button1.PerformClick()
+            Assert.Equal({"Escolha um título de cliente com e-mail."}, d.Textos)
+        End Using
+        f.Close()
+        Assert.Null(Email("SY" & n))
     End Sub
 
     <Fact>
