@@ -267,9 +267,9 @@ Public Class frm_atualiza_sistema
         TB = New ADODB.Recordset
 
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        ' There is no ORDER BY. Processar chains balances in grid order, so the order the server
-        ' returns decides every saldo.
-        TB.Open("Select * from movimento_conta_corrente where id_conta_corrente = '130003597'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' Button11 chains balances in grid order, so the rows come by date and then by the order
+        ' they were entered, as in frm_cad_movimento_cc_ferramenta.
+        TB.Open("Select * from movimento_conta_corrente where id_conta_corrente = '130003597' order by data_lancamento, id_interno", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
 

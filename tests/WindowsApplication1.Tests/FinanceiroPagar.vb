@@ -269,4 +269,21 @@ Partial Public Class Financeiro
             Forms.frm_cad_movimento_cc.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Ajuste_De_Saldos_Encadeia_Pela_Data_Do_Lancamento()
+        Dim conta As String = "movimento_conta_corrente where id_conta_corrente = '130003597'"
+        Conexao.Execute("delete from " & conta)
+        Conexao.Execute("insert into movimento_conta_corrente (id_conta_corrente, data_lancamento, valor_debito, valor_credito) values ('130003597', '2031-07-20', 100, 0), ('130003597', '2031-07-05', 0, 50)")
+        Dim f As New frm_atualiza_sistema
+        f.Show()
+        f.Button10.PerformClick()
+        f.Button11.PerformClick()
+        f.Button12.PerformClick()
+        f.Close()
+        Assert.Equal(-13700.69, CDbl(Ler("saldo_atual", conta & " and data_lancamento = '2031-07-05'")), 2)
+        Assert.Equal(-13700.69, CDbl(Ler("saldo_anterior", conta & " and data_lancamento = '2031-07-20'")), 2)
+        Assert.Equal(-13800.69, CDbl(Ler("saldo_atual", conta & " and data_lancamento = '2031-07-20'")), 2)
+        Conexao.Execute("delete from " & conta)
+    End Sub
 End Class
