@@ -37,6 +37,8 @@ Partial Public Class frm_cad_ordem_compra
 
                         MsgBox("Verifique o cadastro de empresa. Falta o número da ordem de compra. Não será possível continuar como orçamento/venda.", MsgBoxStyle.Critical, "Erro.")
                         Me.Close()
+                        TB.Close()
+                        Exit Sub
 
                     End If
 

@@ -22,7 +22,7 @@ Public Class Compras
                 "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'", "delete from ct_pag where id_fornecedor = 'J4F1'",
                 "delete from requisicao_compra_a where id_fornecedor = 'J4F1'", "delete from requisicao_compra_b where id_fornecedor = 'J4F1'", "delete from anotacao where id_venda = 'J44000001'",
                 "delete from ordem_compra_a where id_fornecedor = 'J4F1'", "delete from ordem_compra_b where id_ordem_compra = '000994401'",
-                "delete from ordem_compra_b where id_ordem_compra = '000000000' and id_produto = '994401'")
+                "delete from ordem_compra_b where id_ordem_compra = '000000000' and id_produto = '994401'", "delete from empresa where id_empresa = '994'")
     End Sub
 
     <Fact>
@@ -297,6 +297,22 @@ Public Class Compras
         Assert.Equal("7,50", f.txt_valor_total.Text)
         f.bt_limpar.PerformClick()
         Assert.Equal("0,00", f.txt_valor_total.Text)
+    End Sub
+
+    ''' <summary>With no next order number in the company's record, leaving the empty order number gives the message and closes the screen; nothing is numbered.</summary>
+    <Fact>
+    Public Sub Ordem_De_Compra_Sem_Numero_Na_Empresa_Avisa_E_Fecha()
+        Executa("insert into empresa (id_empresa, razao_social) values ('994', 'EMPRESA J4')")
+        Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
+        Forms.frm_menu.TXT_ID_EMPRESA.Text = "994"
+        vAutonumeracao_OC = "Sim"
+        Dim f = Forms.frm_cad_ordem_compra
+        Using d As New Dialogos
+            Deixa(f.txt_id_ordem_compra, "")
+            Assert.Equal({"Verifique o cadastro de empresa. Falta o número da ordem de compra. Não será possível continuar como orçamento/venda."}, d.Textos)
+        End Using
+        Assert.False(f.Visible)
+        Assert.Equal("", Ler("prox_oc", "empresa where id_empresa = '994'"))
     End Sub
 
     ''' <summary>Saving an order takes the items staged in this company only; another company's staged item stays staged.</summary>
