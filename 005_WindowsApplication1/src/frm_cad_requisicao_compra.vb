@@ -448,6 +448,12 @@ Finaliza:
             dt_data_maxima.Value = TBPesq.Fields("data_maxima").Value
             txt_id_venda.Text = TBPesq.Fields("id_venda").Value
             txt_id_usuario.Text = TBPesq.Fields("id_usuario").Value
+            ' The user's name comes from the user record, so the name lookup below keeps this id.
+            TB = New ADODB.Recordset
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TB.Open(Comando_Sql("Select * from usuario where id_usuario = ?", txt_id_usuario.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            txt_nome_usuario.Text = If(TB.RecordCount > 0, TB.Fields("nome").Value & "", "")
+            TB.Close()
 
             txt_causador.Text = TBPesq.Fields("id_causador").Value
             cmb_causador.Text = TBPesq.Fields("nome_causador").Value

@@ -181,19 +181,15 @@ Public Class Compras
                       End Sub)
         Using d As New Dialogos
             f.bt_pesquisar.PerformClick()
-            Assert.Equal({"Informe o nome do usuário"}, d.Textos)
+            Assert.Empty(d.Textos)
         End Using
         Assert.Equal(codigo, f.txt_cod_requisicao.Text)
+        Assert.Equal("COMPRADOR J4", f.txt_nome_usuario.Text)
         Assert.Equal("PRODUTO J4", f.dbg_produto(1, 0).Value)
         f.dt_data_maxima.Value = #7/15/2031#
-        Using d As New Dialogos
-            f.bt_salvar.PerformClick()
-            Assert.Equal({"Informe seu código de usuario."}, d.Textos)
-        End Using
-        Deixa(f.txt_nome_usuario, "COMPRADOR J4")
         f.bt_salvar.PerformClick()
         Forms.frm_rel_requisicao_compra_mostra.Close()
-        Assert.Equal(#7/15/2031#, CDate(Ler("data_maxima", "requisicao_compra_a where cod_requisicao = '" & codigo & "'")))
+        Assert.Equal(#7/15/2031#, CDate(Ler("data_maxima", "requisicao_compra_a where cod_requisicao = '" & codigo & "' and id_usuario = 'J4U'")))
         Assert.Equal(1, CInt(Ler("count(*)", "requisicao_compra_b where cod_requisicao = '" & codigo & "'")))
         f.txt_cod_requisicao.Text = codigo
         f.bt_excluir.PerformClick()
