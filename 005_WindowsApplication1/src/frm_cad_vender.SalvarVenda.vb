@@ -95,8 +95,8 @@ Partial Public Class frm_cad_vender
 
         vNumero_Contrato = Me.TXT_ID_VENDA.Text
 
-        sql = "delete from parcelamento where id_orcamento = ?"
-        Criar_Comando(sql, TXT_ID_ORCAMENTO.Text).Execute()
+        sql = "delete from parcelamento where id_orcamento = ? and id_empresa = ?"
+        Criar_Comando(sql, TXT_ID_ORCAMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient

@@ -3,7 +3,7 @@ Partial Public Class frm_cad_vender
 
     Private Sub Salvar_Venda_B()
         'APAGA OS PROHDUTOS JA RELATIVO BUSCA OS PRODUTOS DO ORCAMENTO
-        Criar_Comando("delete from venda_b where id_orcamento = ?", TXT_ID_ORCAMENTO.Text).Execute()
+        Criar_Comando("delete from venda_b where id_orcamento = ? and id_empresa = ?", TXT_ID_ORCAMENTO.Text, frm_menu.TXT_ID_EMPRESA.Text).Execute()
         'SALVA AGORA OS PRODUTOS NA TABELA VENDA_B PARA QUE NA HORA DA NOTA ELE POSSA USAR
         For iv As Integer = 0 To DBG_PRODUTOS.RowCount - 1
             TBPesq = New ADODB.Recordset

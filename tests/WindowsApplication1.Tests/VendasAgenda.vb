@@ -12,7 +12,7 @@ Public Class VendasAgenda
                      "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')", "delete from rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
                      "delete from atendimento where id_atendimento = '990390' or id_cliente = '990204'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
                      "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'",
-                     "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'", "delete from controle_indicador where id_cliente_1 = '990204'", "delete from conta_corrente_fabrica where id_venda like '99000090_'"},
+                     "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'", "delete from parcelamento where formapgto = 'EMPRESA 001 J2'", "delete from controle_indicador where id_cliente_1 = '990204'", "delete from conta_corrente_fabrica where id_venda like '99000090_'"},
                    "insert into usuario (id_usuario, nome, senha, acesso_sistema, carregar_gerenciamento, cargo, cargo_ocupacao, funcionario_ativo, id_empresa_acesso, nome_empresa_acesso) values ('J2G', 'VENDEDORA J2', 'j2', 'Sim', 'Venda', 'Vendedor', 'Gerente', 'Sim', '992', 'EMPRESA J2')",
                    "insert into empresa (id_empresa, razao_social, prox_orcamento, prox_venda, alterar_coeficiente) values ('992', 'EMPRESA J2', '990001', '990001', 'Sim')",
                    "insert into cliente (id_cliente, razao_social, status_cliente, endereco, numero, bairro, cidade, uf, telefone_1, e_mail) values ('990204', 'CLIENTE AGENDA J2', 'Ativo', 'RUA J2', '9', 'CENTRO', 'SAO PAULO', 'SP', '1133335555', 'agenda@teste.example')",
@@ -41,7 +41,7 @@ Public Class VendasAgenda
         Forms.frm_acesso.bt_ok.PerformClick()
     End Sub
 
-    ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen with its closing date and the settings of the menu's company; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments; the sale found by the agenda's search (a dialog), then again by the sales screen's.</summary>
+    ''' <summary>Login of a salesperson opens her agenda; its visit opens the sales screen with its closing date and the settings of the menu's company; a quote of one product saved for the company of the visit, found by the quotes search and sold in two instalments, leaving alone the items and instalments that company 001 keeps under the same quote number; the sale found by the agenda's search (a dialog), then again by the sales screen's.</summary>
     <Fact>
     Public Sub Agenda_Abre_O_Atendimento_E_Vender_Grava_Orcamento_E_Venda()
         Using d As New Dialogos
@@ -65,10 +65,13 @@ Public Class VendasAgenda
             v.SelectNextControl(v.TXT_ID_ORCAMENTO, True, True, True, True)
             Assert.Equal({"1000,00", "ARMARIO J2"}, {v.TXT_TOTAL_GERAL.Text, v.DBG_PRODUTOS.Rows(0).Cells(1).Value})
 
+            Conexao.Execute("insert into venda_b (id_orcamento, id_empresa, id_cliente, descricao_produto) values ('" & orc & "', '001', '990204', 'ITEM DA EMPRESA 001 J2')")
+            Conexao.Execute("insert into parcelamento (id_orcamento, id_empresa, id_parcela, formapgto) values ('" & orc & "', '001', '001', 'EMPRESA 001 J2')")
             v.CMB_STATUS.Text = "ven"
             Salvar_Venda(v)
             Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
             Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "' and valor_total = 500"))
+            Assert.Equal("ITEM DA EMPRESA 001 J2/EMPRESA 001 J2", Valor("select concat(b.descricao_produto, '/', p.formapgto) v from venda_b b, parcelamento p where b.id_orcamento = '" & orc & "' and b.id_empresa = '001' and p.id_orcamento = b.id_orcamento and p.id_empresa = '001'"))
             ag.BeginInvoke(New MethodInvoker(Sub() Escolher_Venda(venda)))
             ag.Button3.PerformClick()
             Assert.Equal(venda, ag.Txt_Id_Venda.Text)
