@@ -253,7 +253,7 @@ Erro_frm_cad_forma_pagamento_Rotina_Pesquisar_Registro:
     End Sub
 
     Private Sub TXT_VALOR_ENTRADA_LostFocus(sender As Object, e As EventArgs) Handles TXT_VALOR_ENTRADA.LostFocus
-        If CDbl(TXT_VALOR_ENTRADA.Text) > 0 Then
+        If TXT_VALOR_ENTRADA.Text <> "" AndAlso CDbl(TXT_VALOR_ENTRADA.Text) > 0 Then
 
             Dim dblValor As Double
 

@@ -13,7 +13,7 @@ Partial Public Class frm_cad_vender
             Exit Sub
         End If
 
-        If TXT_PRIMEIRA_PARCELA.Text = "0" And TXT_VALOR_ENTRADA.Text = 0 Then
+        If TXT_PRIMEIRA_PARCELA.Text = "0" AndAlso TXT_VALOR_ENTRADA.Text <> "" AndAlso TXT_VALOR_ENTRADA.Text = 0 Then
             MsgBox("Dados inválidos para faturamento. Parcelamento com entrada. Valor da entrada não foi informado.", vbInformation, "Informação.")
             TXT_VALOR_ENTRADA.Focus()
             Exit Sub

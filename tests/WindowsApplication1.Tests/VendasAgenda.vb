@@ -9,7 +9,7 @@ Public Class VendasAgenda
     Public Sub New()
         MyBase.New({"delete from usuario where id_usuario in ('J2G', 'J2M')", "delete from empresa where id_empresa = '992'", "delete from cliente where id_cliente = '990204'",
                      "delete from produto where id_produto = '990204'", "delete from familia where id_familia = '9902'", "delete from centro_custo where id_ccusto = '9903'", "delete from forma_pagamento where id_fp = '9903'",
-                     "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp = '9903'", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')", "delete from rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
+                     "delete from financeira where codigo = '9903'", "delete from condicao_pagamento where id_cp in ('9903', '9904')", "delete from historico_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')", "delete from rastreio_atendimento where id_atendimento in (select id_atendimento from atendimento where id_cliente = '990204')",
                      "delete from atendimento where id_atendimento = '990390' or id_cliente = '990204'", "delete from venda_a where id_cliente = '990204'", "delete from venda_b where id_cliente = '990204'",
                      "delete from ct_rec where id_cliente = '990204'", "delete from acompanhamento where id_cliente = '990204'", "delete from kardex where id_produto = '990204'",
                      "delete from anotacao where anotacao = 'LIGAR PARA O CLIENTE J2'", "delete from parcelamento where formapgto = 'EMPRESA 001 J2'", "delete from controle_indicador where id_cliente_1 = '990204'", "delete from conta_corrente_fabrica where id_venda like '99000090_'"},
@@ -95,6 +95,37 @@ Public Class VendasAgenda
         Ctl(v, "cmb_emitir_boleto").Text = "Nao"
         v.TXT_ENDERECO_ENTREGA.Text = endereco
         v.BT_SALVAR.PerformClick()
+    End Sub
+
+    ''' <summary>A sale on a condition with a down payment whose down-payment box the salesperson empties and leaves: the save asks for the down payment and writes no sale.</summary>
+    <Fact>
+    Public Sub Venda_Com_Entrada_Vazia_Pede_A_Entrada()
+        Conexao.Execute("insert into condicao_pagamento (id_cp, descricao_cp, nome, quantidade_parcela_cp, intervalo_cp, primeira_parcela_cp, coeficiente_cp) values ('9904', 'CP AGENDA J2 ENTRADA', 'FIN AGENDA J2', '2', '30', '0', 1)")
+        Using d As New Dialogos
+            Entrar()
+            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            v.CMB_STATUS.Text = "ven"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            v.CMB_NOME_CCUSTO.SelectedItem = "CCUSTO AGENDA J2"
+            v.CMB_NOME_FORMA_PAGAMENTO.SelectedItem = "FP AGENDA J2"
+            Digitar(v.CMB_NOME_FINANCEIRA, "FIN AGENDA J2")
+            Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 ENTRADA")
+            Ctl(v, "cmb_emitir_boleto").Text = "Nao"
+            v.TXT_ENDERECO_ENTREGA.Text = "RUA J2, 9 - CENTRO"
+            v.TXT_VALOR_ENTRADA.Text = ""
+            Evento(v.TXT_VALOR_ENTRADA, "LostFocus")
+            v.BT_SALVAR.PerformClick()
+            Assert.Contains("Campo de entrada não pode ser vazio.", d.Textos)
+            v.Close()
+            Forms.frm_agenda.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
+        Assert.Equal(0, Valor("select count(*) v from venda_a where orc_val = 'ven' and id_cliente = '990204'"))
     End Sub
 
     ''' <summary>A visit saved in Atendimento for the menu's company shows on the salesperson's agenda, opens the sales screen and, sold there, ends closed.</summary>
