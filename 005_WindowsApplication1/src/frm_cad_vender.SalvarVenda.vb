@@ -187,7 +187,7 @@ Partial Public Class frm_cad_vender
             Criar_Comando(sql, TXT_ID_CLIENTE.Text, CMB_NOME_CLIENTE.Text, TXT_ID_CONDICAO_PAGAMENTO.Text, CMB_NOME_CONDICAO_PAGAMENTO.Text, TXT_QUANTIDADE_PARCELA.Text, _
                     TXT_INTERVALO.Text, Replace(TXT_COEFICIENTE.Text, ",", "."), TXT_PRIMEIRA_PARCELA.Text, TXT_ID_FORMA_PAGAMENTO.Text, vId_Historico_Conta, _
                     vDescricao_Historico, vD_C, vId_Conta_Contabil, vDescricao_Conta_Contabil, vLancar_Balancete, CMB_NOME_FORMA_PAGAMENTO.Text, _
-                    TXT_ENDERECO_ENTREGA.Text, TXT_ID_VENDEDOR.Text, CMB_NOME_VENDEDOR.Text, Replace(TXT_SUBTOTAL_GERAL.Text, ",", "."), _
+                    TXT_ENDERECO_ENTREGA.Text, TXT_ID_VENDEDOR.Text, CMB_NOME_VENDEDOR.Text, Replace(TXT_TOTAL_GERAL.Text, ",", "."), _
                     Replace(TXT_DESCONTO.Text, ",", "."), Replace(TXT_SUBTOTAL_GERAL.Text, ",", "."), TXT_ID_VENDA.Text, TXT_ID_CCUSTO.Text, CMB_NOME_CCUSTO.Text, _
                     Replace(vValor_Custo, ",", "."), Format(DT_ENTREGAR_EM.Value, "yyyy-MM-dd"), Replace(TXT_VALOR_PARCELA.Text, ",", "."), _
                     Replace(TXT_VALOR_FINAL_FINANCIADO.Text, ",", "."), Replace(CStr(CDbl(TXT_VALOR_FINAL_FINANCIADO.Text) - CDbl(TXT_TOTAL_GERAL.Text)), ",", "."), _
