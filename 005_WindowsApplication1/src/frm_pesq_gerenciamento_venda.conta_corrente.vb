@@ -221,9 +221,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
             ' atualizar status de pagto as ambientes
 
             If txt_id_ambiente.Text <> "" Then
-                ' The room is marked paid only when a room id was given. CInt throws if that box
-                ' holds non-numeric text.
-                sql = "update venda_b set produto_pago = 'Sim' where id_interno = '" & CInt(txt_id_ambiente.Text) & "'"
+                ' The room is marked paid only when a room id was given. Non-numeric text reads
+                ' as 0, which no room has.
+                sql = "update venda_b set produto_pago = 'Sim' where id_interno = '" & CInt(Val(txt_id_ambiente.Text)) & "'"
                 Conexao.Execute(sql)
             End If
 

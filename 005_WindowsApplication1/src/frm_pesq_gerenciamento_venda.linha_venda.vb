@@ -271,7 +271,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
 
         TB = New ADODB.Recordset
         TB.CursorLocation = adUseClient
-        TB.Open("Select * from venda_b where id_interno = '" & (CInt(txt_id_ambiente.Text)) & "'", Conexao, adOpenDynamic, adLockOptimistic)
+        TB.Open("Select * from venda_b where id_interno = '" & (CInt(Val(txt_id_ambiente.Text))) & "'", Conexao, adOpenDynamic, adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
 

@@ -244,6 +244,20 @@ Public Class VendasAgenda
         End Using
     End Sub
 
+    ''' <summary>The management screen's room id box left holding text that is no number: no room is found and the screen goes on.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Ambiente_Nao_Numerico_Nao_Acha_Ambiente()
+        Using New Dialogos
+            Dim g = Forms.frm_pesq_gerenciamento_venda
+            g.Show()
+            g.txt_ambiente.Text = ""
+            g.txt_id_ambiente.Text = "A1"
+            Sair(g.txt_id_ambiente)
+            Assert.Equal("", g.txt_ambiente.Text)
+            g.Close()
+        End Using
+    End Sub
+
     ''' <summary>The supplier of a sold product changed as the management screen opens it: a name that no supplier has is refused, and the product keeps its supplier.</summary>
     <Fact>
     Public Sub Ajustar_Fornecedor_Com_Nome_Desconhecido_Nao_Grava()
