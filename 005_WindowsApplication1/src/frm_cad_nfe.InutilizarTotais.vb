@@ -69,7 +69,7 @@ Partial Public Class frm_cad_nfe
             ' reason and returns False.
             If TALROLIO_NFE.NFeStatus = 107 Then
                 Inutilizar = False
-                TALROLIO_NFE.Ambiente = 1
+                TALROLIO_NFE.Ambiente = vAmbiente
                 TALROLIO_NFE.NFeDtEmissao = Format(Date.Now, "yy")
                 TALROLIO_NFE.NFeSerie = "1"
                 TALROLIO_NFE.NFeJustifica = txt_canc_motivo_nf.Text

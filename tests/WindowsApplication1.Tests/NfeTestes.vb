@@ -302,4 +302,19 @@ Public Class NfeTestes
             Assert.Contains("Inutilização de número homologado", d.Textos)
         End Using
     End Sub
+
+    ''' <summary>The program set for the test environment (vAmbiente "2", as the form's other NF-e calls send it): the voiding goes there too.</summary>
+    <Fact>
+    Public Sub Inutilizacao_No_Formulario_Da_Nota_No_Ambiente_Configurado()
+        Empresa("50")
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            vAmbiente = "2"
+            f.txt_canc_nr_nfe.Text = "000000041"
+            f.txt_canc_motivo_nf.Text = "Numeracao pulada por falha do sistema"
+            f.bt_inutilizar.PerformClick()
+            Assert.Contains("Inutilização de número homologado", d.Textos)
+        End Using
+        Assert.Contains("<tpAmb>2</tpAmb>", File.ReadAllText("c:/Renvavo/nfe_saida/log/35" & Format(Date.Now, "yy") & "1122233300018155001000000041000000041-ped-inu.xml"))
+    End Sub
 End Class
