@@ -21,6 +21,7 @@ Partial Public Class frm_cad_nfe
         ' No receivable is written while the invoice number box is empty.
         If txt_nr_nfe.Text <> "" Then
             vContador = 1
+            Dim vFalha_Parcela As Boolean = False
             For vIndex0 = 0 To dbg_dividir_parcelamento.RowCount - 1
                 ' Rows past the 24th match no branch below and keep the 0 set here as their
                 ' installment code.
@@ -74,9 +75,9 @@ Partial Public Class frm_cad_nfe
                 ElseIf vContador = 24 Then
                     vPesquisa0 = "BAE"
                 End If
-                ' From here to the end of the procedure any runtime error just moves on to the
-                ' next statement, so a failed row or insert does not stop the loop over the
-                ' remaining installments.
+                ' While the installments are stored, any runtime error just moves on to the next
+                ' statement, so a failed row or insert does not stop the loop over the remaining
+                ' installments; the user is told after it.
                 On Error Resume Next
                 ' The substitution ICMS value is added only to the first installment (code AAE);
                 ' all later installments carry just their grid value.
@@ -98,8 +99,13 @@ Partial Public Class frm_cad_nfe
                 Sql_Texto(txt_numero_nf.Text) & "', '" & vPesquisa0 & "','" & Sql_Texto(txt_cliente_codigo.Text) & "','" & Sql_Texto(txt_cliente.Text) & "','" & _
                 Replace(vValor, ",", ".") & "','0.00', '0.00','0.00','" & Replace(vValor, ",", ".") & "','" & Format(dt_inicial_vencimento.Value, "yyyy/MM/dd") & "', '" & Sql_Texto(txt_forma_pgto.Text) & "','000000','Nota fiscal','" & Format(Now, "yyyy/MM/dd") & "','Nao','Sim','Aberto')"
                 Conexao.Execute(sql)
+                If Err.Number <> 0 Then vFalha_Parcela = True
                 vContador = vContador + 1
             Next
+            On Error GoTo 0
+            If vFalha_Parcela Then
+                MsgBox("Nem todas as parcelas foram gravadas corretamente no contas a receber. Verifique.", MsgBoxStyle.Information, "Informação.")
+            End If
         End If
     End Sub
     ''' <summary>

@@ -18,6 +18,7 @@ Partial Public Class frm_cad_nfe
         If txt_nr_nfe.Text <> "" Then
             Dim vRow As Integer
             vContador = 1
+            Dim vFalha_Parcela As Boolean = False
             ' An empty grid inserts no rows.
             For vRow = 0 To dbg_dividir_parcelamento.RowCount - 1
                 vPesquisa0 = "0"
@@ -72,8 +73,8 @@ Partial Public Class frm_cad_nfe
                 ElseIf vContador = 24 Then
                     vPesquisa0 = "BAE"
                 End If
-                ' From here to the end of the method, any error is skipped and execution continues
-                ' with the next statement. A failed conversion or insert does not stop the loop.
+                ' While the installments are stored, errors are skipped, so a failed conversion or
+                ' insert does not stop the loop; the user is told after it.
                 On Error Resume Next
                 If CDbl(txt_vlr_icms_subst.Text) > 0 Then
                     ' The ICMS substitution amount is added to the first installment only. For
@@ -96,8 +97,13 @@ Partial Public Class frm_cad_nfe
                 ' Commas become dots so the value reaches SQL with a dot decimal. Dates are sent
                 ' as yyyy/MM/dd.
                 Criar_Comando_Parametros(sql, txt_numero_nf.Text, vPesquisa0, txt_cliente_codigo.Text, txt_cliente.Text, Replace(CStr(vValor), ",", "."), Replace(CStr(vValor), ",", "."), Format(dt_inicial_vencimento.Value, "yyyy/MM/dd"), txt_forma_pgto.Text, Format(Now, "yyyy/MM/dd"), frm_menu.TXT_ID_EMPRESA.Text, frm_menu.CMB_RAZAO_EMPRESA.Text).Execute()
+                If Err.Number <> 0 Then vFalha_Parcela = True
                 vContador = vContador + 1
             Next
+            On Error GoTo 0
+            If vFalha_Parcela Then
+                MsgBox("Nem todas as parcelas foram gravadas corretamente no contas a receber. Verifique.", MsgBoxStyle.Information, "Informação.")
+            End If
         End If
     End Sub
 

@@ -317,4 +317,36 @@ Public Class NfeTestes
         End Using
         Assert.Contains("<tpAmb>2</tpAmb>", File.ReadAllText("c:/Renvavo/nfe_saida/log/35" & Format(Date.Now, "yy") & "1122233300018155001000000041000000041-ped-inu.xml"))
     End Sub
+
+    ''' <summary>The ICMS-ST box emptied before the save: the first installment's value can't be worked out for the receivables, and the user is told so.</summary>
+    <Fact>
+    Public Sub Parcela_Que_Falha_No_Contas_A_Receber_E_Avisada()
+        Empresa("12")
+        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from nf_saida_b where id_empresa = '079'", "delete from ct_rec where id_empresa = '079'",
+                "delete from venda_a where id_venda = '000007906'", "delete from venda_b where id_venda = '000007906'",
+                "delete from cliente where id_cliente = '079001'", "delete from produto where id_produto = '079001'",
+                "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais, e_mail_nfe) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL', 'c@exemplo.com')",
+                "insert into produto (id_produto, descricao, valor_varejo, unidade_medida, estoque_b, ncm, id_cfop, origem_sit_icms, sit_icms, sit_pis, sit_cofins) values ('079001', 'PRODUTO NFE', 5, 'UN', 10, '84713012', '5.102', '0', '00', '07', '07')",
+                "insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp, id_empresa) values ('000007906', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA', '079')",
+                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total, id_empresa) values ('000007906', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10, '079')"}
+            Conexao.Execute(sql)
+        Next
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_id_venda.Text = "7906"
+            f.bt_adicionar.PerformClick()
+            f.cmb_cfop.Text = "5.102"
+            f.txt_cfop.Text = "VENDA"
+            f.bt_gerar.PerformClick()
+            f.cmb_tipo_emissao.Text = "1 - Saida"
+            f.cmb_frete_por_conta.Text = "9 - Sem Frete"
+            f.cmb_tipo_pagamento.Text = "0 - À Vista"
+            f.txt_quantidade.Text = "1"
+            f.txt_peso_bruto.Text = "1"
+            f.txt_peso_liquido.Text = "1"
+            f.txt_vlr_icms_subst.Text = ""
+            f.bt_salvar.PerformClick()
+            Assert.Contains("Nem todas as parcelas foram gravadas corretamente no contas a receber. Verifique.", d.Textos)
+        End Using
+    End Sub
 End Class
