@@ -71,7 +71,7 @@ Partial Public Class frm_cad_nfe
                 Inutilizar = False
                 TALROLIO_NFE.Ambiente = vAmbiente
                 TALROLIO_NFE.NFeDtEmissao = Format(Date.Now, "yy")
-                TALROLIO_NFE.NFeSerie = "1"
+                TALROLIO_NFE.NFeSerie = CInt(txt_serie_nfe.Text)
                 TALROLIO_NFE.NFeJustifica = txt_canc_motivo_nf.Text
                 TALROLIO_NFE.NFeNota = Convert.ToInt32(txt_canc_nr_nfe.Text)
                 TALROLIO_NFE.CNPJ = vCGC_EMITENTE

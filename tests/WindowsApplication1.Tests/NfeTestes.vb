@@ -349,4 +349,19 @@ Public Class NfeTestes
             Assert.Contains("Nem todas as parcelas foram gravadas corretamente no contas a receber. Verifique.", d.Textos)
         End Using
     End Sub
+
+    ''' <summary>A company whose NF-e series is 2: the number voided on the NF-e form is one of that series, as the stand-in keeps it.</summary>
+    <Fact>
+    Public Sub Inutilizacao_No_Formulario_Da_Nota_Na_Serie_Da_Empresa()
+        Empresa("50")
+        Conexao.Execute("update empresa set serie = '2' where id_empresa = '079'")
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_canc_nr_nfe.Text = "000000043"
+            f.txt_canc_motivo_nf.Text = "Numeracao pulada por falha do sistema"
+            f.bt_inutilizar.PerformClick()
+            Assert.Contains("Inutilização de número homologado", d.Textos)
+        End Using
+        Assert.Contains("serie=""2"" ini=""43""", File.ReadAllText(Path.Combine(Path.GetTempPath(), "sefaz-programa", "sefaz.xml")))
+    End Sub
 End Class
