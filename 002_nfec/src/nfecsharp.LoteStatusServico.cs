@@ -75,7 +75,9 @@ namespace nfec
                             while (!sr.EndOfStream)
                             {
                                 // Salva em arquivo final as linhas geradas pelo método TXT2XML->XMLToTXT
-                                SB_Final.Append(sr.ReadLine().Remove(0, 38));
+                                // sem a declaração <?xml ...?> que abre a linha
+                                string linha = sr.ReadLine();
+                                SB_Final.Append(linha.StartsWith("<?xml") ? linha.Remove(0, linha.IndexOf("?>") + 2) : linha);
                             }
                             sr.Close();
 

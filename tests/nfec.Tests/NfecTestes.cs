@@ -178,6 +178,46 @@ namespace nfec.Tests
             Assert.True(File.Exists(P + "/config-lote-7--nfe-1.txt"));
         }
 
+        /// <summary>Whoever sits at the screen closes each window that the library shows, until fim; the windows' titles.</summary>
+        private static List<string> Janelas(CancellationToken fim)
+        {
+            List<string> janelas = new List<string>();
+            new Thread(() =>
+            {
+                while (!fim.IsCancellationRequested)
+                {
+                    Thread.Sleep(100);
+                    try
+                    {
+                        foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Visible && f.Tag == null).ToArray())
+                        {
+                            f.Tag = "lida";
+                            f.BeginInvoke(new Action(() => { lock (janelas) janelas.Add(f.Text); f.DialogResult = DialogResult.OK; }));
+                        }
+                    }
+                    catch (InvalidOperationException) { }
+                }
+            }) { IsBackground = true }.Start();
+            return janelas;
+        }
+
+        [Fact]
+        public void Lote_De_Configuracao_De_Arquivo_Em_Varias_Linhas()
+        {
+            // The declaration that opens the file is left out; every other line goes in whole, a short one too.
+            File.WriteAllText(P + "/nfe-2.txt", "<?xml version=\"1.0\" encoding=\"UTF-8\"?>\n<NFe xmlns=\"http://www.portalfiscal.inf.br/nfe\"><infNFe Id=\"NFe35110811222333000181550010000047551681116224\" versao=\"2.00\">\n<ide><nNF>4755</nNF></ide>\n</infNFe></NFe>\n");
+            CancellationTokenSource fim = new CancellationTokenSource();
+            List<string> janelas = Janelas(fim.Token);
+            try
+            {
+                string lote = NF.GerarLote(P + @"\nfe-2.txt", 8);
+                Assert.Empty(janelas);
+                Assert.Equal("[Opcoes]\nCertificadoPFX=" + P + "\\c.pfx\nAmbiente=2\n<NFe xmlns=\"http://www.portalfiscal.inf.br/nfe\"><infNFe Id=\"NFe35110811222333000181550010000047551681116224\" versao=\"2.00\">" +
+                    "<ide><nNF>4755</nNF></ide></infNFe></NFe>[Sair]\n", File.ReadAllText(lote));
+            }
+            finally { fim.Cancel(); }
+        }
+
         [Fact]
         public void Danfe()
         {
