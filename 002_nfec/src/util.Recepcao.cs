@@ -97,7 +97,7 @@ namespace nfec
 					string arquivolotesaida =
 						pathLoteXML
 							.Substring(pathLoteXML
-								.LastIndexOf(@"\\") + 1, 20);
+								.LastIndexOf(@"\") + 1, Math.Min(20, pathLoteXML.Length - pathLoteXML.LastIndexOf(@"\") - 1));
 					string arquivoloteprocessado =
 						subkeyNFe.GetValue(@"PathNFe").ToString() ==
 							string.Empty ?
@@ -165,7 +165,7 @@ namespace nfec
 					string arquivolotesaida =
 						pathLoteXML
 							.Substring(pathLoteXML
-								.LastIndexOf(@"\\") + 1, 20);
+								.LastIndexOf(@"\") + 1, Math.Min(20, pathLoteXML.Length - pathLoteXML.LastIndexOf(@"\") - 1));
 					string arquivoloteprocessado =
 						subkeyNFe.GetValue(@"PathNFe").ToString() ==
 							string.Empty ?

@@ -219,6 +219,25 @@ namespace nfec.Tests
         }
 
         [Fact]
+        public void Lote_Com_104_Na_Resposta_Vai_Para_Lote_Com_O_Nome_Do_Arquivo()
+        {
+            // A reply that holds "104" (here a receipt's number, as the receipts go by) moves the lot sent to
+            // PathNFe as Lote-<its file name, 20 characters at most>-<nRec>-ENV.xml: the same lot is sent until one does.
+            CancellationTokenSource fim = new CancellationTokenSource();
+            List<string> janelas = Janelas(fim.Token);
+            try
+            {
+                string[] envio = Enviar();
+                string nome = "lote" + Numero + ".xml", nRec = envio[1].Split(';')[0];
+                while (nRec != "0" && !nRec.Contains("104")) nRec = NF.NfeRecepcao(P + @"\" + nome).Split(';')[0];
+                Assert.Empty(janelas);
+                Assert.True(File.Exists(P + "/Lote-" + nome.Substring(0, Math.Min(20, nome.Length)) + "-" + nRec + "-ENV.xml"));
+                Assert.False(File.Exists(P + "/" + nome));
+            }
+            finally { fim.Cancel(); }
+        }
+
+        [Fact]
         public void Danfe()
         {
             NF.NFeDanfe(P + @"\nfe.xml", P + @"\nfe.pdf", 1, false);
