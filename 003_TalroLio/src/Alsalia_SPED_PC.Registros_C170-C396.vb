@@ -6,36 +6,36 @@ Partial Public Class Alsalia_SPED_PC
     Optional ByVal Item As String = "",
     Optional ByVal CodProduto As String = "",
     Optional ByVal Descricao As String = "",
-    Optional ByVal Qde As String = "",
+    Optional ByVal Qde As String = "0,00",
     Optional ByVal Unidade As String = "",
-    Optional ByVal Valor As String = "",
-    Optional ByVal Desconto As String = "",
+    Optional ByVal Valor As String = "0,00",
+    Optional ByVal Desconto As String = "0,00",
     Optional ByVal Movimento As String = "",
     Optional ByVal CstICMS As String = "",
     Optional ByVal CFOP As String = "",
     Optional ByVal CodNatureza As String = "",
-    Optional ByVal BaseICMS As String = "",
-    Optional ByVal AliquotaICMS As String = "",
-    Optional ByVal ValorICMS As String = "",
-    Optional ByVal BaseICMSst As String = "",
-    Optional ByVal AliquotaICMSst As String = "",
-    Optional ByVal ValorICMSst As String = "",
+    Optional ByVal BaseICMS As String = "0,00",
+    Optional ByVal AliquotaICMS As String = "0,00",
+    Optional ByVal ValorICMS As String = "0,00",
+    Optional ByVal BaseICMSst As String = "0,00",
+    Optional ByVal AliquotaICMSst As String = "0,00",
+    Optional ByVal ValorICMSst As String = "0,00",
     Optional ByVal IndicaPeriodo As String = "1",
     Optional ByVal CstIPI As String = "",
     Optional ByVal CodEnquadramento As String = "",
-    Optional ByVal BaseIPI As String = "",
-    Optional ByVal AliquotaIPI As String = "",
-    Optional ByVal ValorIPI As String = "",
+    Optional ByVal BaseIPI As String = "0,00",
+    Optional ByVal AliquotaIPI As String = "0,00",
+    Optional ByVal ValorIPI As String = "0,00",
     Optional ByVal CstPIS As String = "",
-    Optional ByVal BasePIS As String = "",
-    Optional ByVal AliquotaPIS As String = "",
+    Optional ByVal BasePIS As String = "0,00",
+    Optional ByVal AliquotaPIS As String = "0,00",
     Optional ByVal QdePIS As String = "",
-    Optional ByVal ValorPIS As String = "",
+    Optional ByVal ValorPIS As String = "0,00",
     Optional ByVal CstCOFINS As String = "",
-    Optional ByVal BaseCOFINS As String = "",
+    Optional ByVal BaseCOFINS As String = "0,00",
     Optional ByVal AliquotaCOFINS As String = "",
     Optional ByVal QdeCOFINS As String = "",
-    Optional ByVal ValorCOFINS As String = "",
+    Optional ByVal ValorCOFINS As String = "0,00",
     Optional ByVal CodContaAnalitica As String = "") As Boolean Implements SPED_PC.Registro_C170
         Try
             ' On an invalid value this check shows the message and returns without writing the
@@ -63,9 +63,9 @@ Partial Public Class Alsalia_SPED_PC
             ' unchanged. The limits here are fixed widths for each field.
             Texto = Texto & Microsoft.VisualBasic.Mid$(CodProduto, 1, 60) & "|"
             Texto = Texto & Microsoft.VisualBasic.Mid$(Descricao, 1, 255) & "|"
-            ' CDbl throws on an empty or non-numeric string, so a blank Qde, Valor, Desconto or
-            ' any other unguarded numeric argument sends control to the Catch. The line is then
-            ' neither written nor counted.
+            ' An omitted numeric argument is "0,00". CDbl throws on an empty or non-numeric string,
+            ' so a blank Qde, Valor, Desconto or any other unguarded numeric argument sends control
+            ' to the Catch. The line is then neither written nor counted.
             Texto = Texto & Format(CDbl(Qde), "0.00000") & "|"
             Texto = Texto & Microsoft.VisualBasic.Mid$(Unidade, 1, 6) & "|"
             ' CDbl and Format both follow the current culture. Under a comma-decimal culture,

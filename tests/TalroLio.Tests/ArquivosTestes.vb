@@ -53,6 +53,17 @@ Public Class ArquivosTestes
         Assert.Equal("|9999|" & l.Length & "|", l.Last)
     End Sub
 
+    ''' <summary>C170 with the numeric values that the item has no use for left out: they are written as zero.</summary>
+    <Fact>
+    Public Sub SPED_PIS_COFINS_C170_Sem_Os_Valores_Que_Nao_Usa()
+        Dim s As New Global.TalroLio.Alsalia_SPED_PC With {.Arquivo = Ambiente.Pasta & "sped-pc-c170.txt"}
+        s.Registro_0000("002", "0", "0", "", "01/01/2024", "31/01/2024", "EMPRESA TESTE", "11222333000181", "SP", "3550308", "", "00", "1")
+        Assert.True(s.Registro_C170(Item:="1", CodProduto:="P1", Descricao:="PRODUTO", Qde:="2", Unidade:="UN", Valor:="20", Movimento:="0", CstICMS:="00", CFOP:="5102",
+                                    CstPIS:="01", BasePIS:="20", AliquotaPIS:="1,65", ValorPIS:="0,33", CstCOFINS:="01", BaseCOFINS:="20", AliquotaCOFINS:="7,6", ValorCOFINS:="1,52"))
+        Assert.Equal("|C170|1|P1|PRODUTO|2,00000|UN|20,00|0,00|0|000|5102||0,00|0,00|0,00|0,00|0,00|0,00|1|||0,00|0,00|0,00|01|20,00|1,6500||0,0000|0,33|01|20,00|7,6000||0,0000|1,52||",
+                     File.ReadAllLines(s.Arquivo)(2))
+    End Sub
+
     ''' <summary>C160 reaches the file, and a date given as text is written as ddMMyyyy.</summary>
     <Fact>
     Public Sub SPED_Fiscal_Grava_C160_E_Datas_Em_Texto()
