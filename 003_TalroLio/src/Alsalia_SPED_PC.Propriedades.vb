@@ -104,6 +104,7 @@ Partial Public Class Alsalia_SPED_PC
         ContaC490 = 0
         ContaC860 = 0
         ContaC870 = 0
+        ContaC880 = 0
         ContaC990 = 0
         Conta1001 = 0
         Conta1010 = 0
@@ -1040,6 +1041,15 @@ Partial Public Class Alsalia_SPED_PC
         End Get
         Set(ByVal Value As Integer)
             _ContaC870 = Value
+        End Set
+    End Property
+
+    Public Property ContaC880() As Integer Implements SPED_PC.ContaC880
+        Get
+            Return _ContaC880
+        End Get
+        Set(ByVal Value As Integer)
+            _ContaC880 = Value
         End Set
     End Property
 

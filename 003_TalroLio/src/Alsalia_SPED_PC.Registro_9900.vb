@@ -208,6 +208,10 @@ Partial Public Class Alsalia_SPED_PC
                 Conta9900 = Conta9900 + 1
                 Texto = Texto & "|9900|C870|" & ContaC870 & "|" & vbNewLine
             End If
+            If ContaC880 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C880|" & ContaC880 & "|" & vbNewLine
+            End If
 
             If ContaC990 > 0 Then
                 Conta9900 = Conta9900 + 1

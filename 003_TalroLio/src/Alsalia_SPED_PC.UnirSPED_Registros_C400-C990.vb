@@ -344,15 +344,21 @@ Implements SPED_PC
         ' There is no Try here. A CDbl failure on an empty or non-numeric value reaches the caller
         ' instead of showing a message.
         Texto = "|C880|"
-        Texto = Texto & CodProduto & "|"
         Texto = Texto & Cfop & "|"
         Texto = Texto & Format(CDbl(TotalItem), "0.00") & "|"
+        Texto = Texto & CodProduto & "|"
         Texto = Texto & CstPIS & "|"
+        Texto = Texto & Format(CDbl(BasePIS), "0.00") & "|"
+        Texto = Texto & Format(CDbl(AliquotaPIS), "0.00") & "|"
         Texto = Texto & Format(CDbl(ValorPIS), "0.00") & "|"
         Texto = Texto & CstCOFINS & "|"
+        Texto = Texto & Format(CDbl(BaseCOFINS), "0.00") & "|"
         Texto = Texto & Format(CDbl(AliquotaCOFINS), "0.00") & "|"
         Texto = Texto & Format(CDbl(ValorCOFINS), "0.00") & "|"
         Texto = Texto & Cta & "|"
+        GravaArquivo(Arquivo, Texto)
+        ContaC880 = ContaC880 + 1
+        Return True
     End Function
 
     Public Function Registro_C890(Optional ByVal Processo As String = "", Optional ByVal Origem As String = "1") As Boolean Implements SPED_PC.Registro_C890
@@ -377,7 +383,7 @@ Implements SPED_PC
             ' example, 1 C001, 1 C010, 1 C400, 2 C405 and 1 C990 give 6. A second call bumps
             ' ContaC990 again and writes a second closing line.
             ContaC990 = ContaC990 + 1
-            Texto = Texto & CStr(ContaC001 + ContaC010 + ContaC100 + ContaC110 + ContaC111 + ContaC120 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC860 + ContaC870 + ContaC990) & "|"
+            Texto = Texto & CStr(ContaC001 + ContaC010 + ContaC100 + ContaC110 + ContaC111 + ContaC120 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC860 + ContaC870 + ContaC880 + ContaC990) & "|"
             GravaArquivo(Arquivo, Texto)
             Return True
         Catch ex As Exception

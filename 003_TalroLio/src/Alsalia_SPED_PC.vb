@@ -110,6 +110,7 @@ Partial Public Class Alsalia_SPED_PC
     Private _ContaC490 As Integer
     Private _ContaC860 As Integer
     Private _ContaC870 As Integer
+    Private _ContaC880 As Integer
     Private _ContaC990 As Integer
     Private _Conta1001 As Integer
     Private _Conta1010 As Integer

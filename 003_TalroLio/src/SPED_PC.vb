@@ -101,6 +101,7 @@ Public Interface SPED_PC
     Property ContaC490 As Integer
     Property ContaC860 As Integer
     Property ContaC870 As Integer
+    Property ContaC880 As Integer
     Property ContaC990 As Integer
     Property Conta1001 As Integer
     Property Conta1010 As Integer

@@ -53,6 +53,24 @@ Public Class ArquivosTestes
         Assert.Equal("|9999|" & l.Length & "|", l.Last)
     End Sub
 
+    ''' <summary>C880 is written with every value given, in C870's order, and counted in C990, 9900 and 9999.</summary>
+    <Fact>
+    Public Sub SPED_PIS_COFINS_C880_Gravado_E_Contado()
+        Dim s As New Global.TalroLio.Alsalia_SPED_PC With {.Arquivo = Ambiente.Pasta & "sped-pc-c880.txt"}
+        s.Registro_0000("002", "0", "0", "", "01/01/2024", "31/01/2024", "EMPRESA TESTE", "11222333000181", "SP", "3550308", "", "00", "1")
+        s.Registro_C860("59", "900001", "15/01/2024", "1", "9")
+        Assert.True(s.Registro_C880("5102", "10", "P1", "03", "2", "0,8", "1,6", "03", "2", "3,7", "7,4", "1.01"))
+        s.Registro_C990()
+        s.Registro_9001("0")
+        s.Registro_9900()
+        s.Registro_9999()
+        Dim l() As String = File.ReadAllLines(s.Arquivo)
+        Assert.Equal("|C880|5102|10,00|P1|03|2,00|0,80|1,60|03|2,00|3,70|7,40|1.01|", l(3))
+        Assert.Equal("|C990|3|", l(4))
+        Assert.Contains("|9900|C880|1|", l)
+        Assert.Equal("|9999|" & l.Length & "|", l.Last)
+    End Sub
+
     ''' <summary>C170 with the numeric values that the item has no use for left out: they are written as zero.</summary>
     <Fact>
     Public Sub SPED_PIS_COFINS_C170_Sem_Os_Valores_Que_Nao_Usa()
