@@ -303,10 +303,11 @@ Public Class NfeTestes
         End Using
     End Sub
 
-    ''' <summary>The program set for the test environment (vAmbiente "2", as the form's other NF-e calls send it): the voiding goes there too.</summary>
+    ''' <summary>The program set for the test environment (vAmbiente "2", as the form's other NF-e calls send it) and a company whose NF-e series is 2: the number is voided there and in that series, as the stand-in keeps it.</summary>
     <Fact>
-    Public Sub Inutilizacao_No_Formulario_Da_Nota_No_Ambiente_Configurado()
+    Public Sub Inutilizacao_No_Formulario_Da_Nota_No_Ambiente_E_Na_Serie_Configurados()
         Empresa("50")
+        Conexao.Execute("update empresa set serie = '2' where id_empresa = '079'")
         Using d As New Dialogos, f As New frm_cad_nfe
             f.Show()
             vAmbiente = "2"
@@ -315,7 +316,8 @@ Public Class NfeTestes
             f.bt_inutilizar.PerformClick()
             Assert.Contains("Inutilização de número homologado", d.Textos)
         End Using
-        Assert.Contains("<tpAmb>2</tpAmb>", File.ReadAllText("c:/Renvavo/nfe_saida/log/35" & Format(Date.Now, "yy") & "1122233300018155001000000041000000041-ped-inu.xml"))
+        Assert.Contains("<tpAmb>2</tpAmb>", File.ReadAllText("c:/Renvavo/nfe_saida/log/35" & Format(Date.Now, "yy") & "1122233300018155002000000041000000041-ped-inu.xml"))
+        Assert.Contains("serie=""2"" ini=""41""", File.ReadAllText(Path.Combine(Path.GetTempPath(), "sefaz-programa", "sefaz.xml")))
     End Sub
 
     ''' <summary>The ICMS-ST box emptied before the save: the first installment's value can't be worked out for the receivables, and the user is told so.</summary>
@@ -348,20 +350,5 @@ Public Class NfeTestes
             f.bt_salvar.PerformClick()
             Assert.Contains("Nem todas as parcelas foram gravadas corretamente no contas a receber. Verifique.", d.Textos)
         End Using
-    End Sub
-
-    ''' <summary>A company whose NF-e series is 2: the number voided on the NF-e form is one of that series, as the stand-in keeps it.</summary>
-    <Fact>
-    Public Sub Inutilizacao_No_Formulario_Da_Nota_Na_Serie_Da_Empresa()
-        Empresa("50")
-        Conexao.Execute("update empresa set serie = '2' where id_empresa = '079'")
-        Using d As New Dialogos, f As New frm_cad_nfe
-            f.Show()
-            f.txt_canc_nr_nfe.Text = "000000043"
-            f.txt_canc_motivo_nf.Text = "Numeracao pulada por falha do sistema"
-            f.bt_inutilizar.PerformClick()
-            Assert.Contains("Inutilização de número homologado", d.Textos)
-        End Using
-        Assert.Contains("serie=""2"" ini=""43""", File.ReadAllText(Path.Combine(Path.GetTempPath(), "sefaz-programa", "sefaz.xml")))
     End Sub
 End Class

@@ -4,6 +4,12 @@ Public Class ServicosExternos
 
     Private ReadOnly Pasta As String = If(Environment.GetEnvironmentVariable("SERVIDORES"), "/tmp/servidores")
 
+    ''' <summary>The due-notice titles' clients go, so that no "SXC" code stands as the highest client code.</summary>
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
+        Conexao.Execute("delete from cliente where id_cliente in ('SXC1', 'SXC2')")
+    End Sub
+
     <Fact>
     Public Sub Backup_Grava_O_Banco_E_Restauracao_O_Devolve()
         Conexao.Execute("delete from empresa where id_empresa = '98'")
