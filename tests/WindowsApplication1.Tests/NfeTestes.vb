@@ -158,8 +158,8 @@ Public Class NfeTestes
         WindowsApplication1.My.MyProject.Forms.frm_menu.TXT_ID_EMPRESA.Text = "079"
     End Sub
 
-    ''' <summary>The sales brought into the NF-e form (CFOP 5.102, no freight, cash), its note generated and saved with the weights given (sent to the stand-in, which authorizes it).</summary>
-    Private Shared Sub Emitir(peso As String, ParamArray vendas() As String)
+    ''' <summary>The sales brought into the NF-e form (CFOP 5.102, no freight, cash), its note generated and saved with the weights given, and the ICMS-ST box's text where one is given (sent to the stand-in, which authorizes it); returns the messages shown.</summary>
+    Private Shared Function Emitir(peso As String, vendas() As String, Optional icms_subst As String = Nothing) As List(Of String)
         Using d As New Dialogos, f As New frm_cad_nfe
             f.Show()
             For Each venda In vendas
@@ -175,8 +175,20 @@ Public Class NfeTestes
             f.txt_quantidade.Text = "1"
             f.txt_peso_bruto.Text = peso
             f.txt_peso_liquido.Text = peso
+            If icms_subst IsNot Nothing Then f.txt_vlr_icms_subst.Text = icms_subst
             f.bt_salvar.PerformClick()
+            Return d.Textos
         End Using
+    End Function
+
+    ''' <summary>Company 079's notes and receivables gone, client 079001 and product 079001 (5,00) written afresh, then the rows given.</summary>
+    Private Shared Sub Cliente_E_Produto(ParamArray linhas() As String)
+        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from nf_saida_b where id_empresa = '079'", "delete from ct_rec where id_empresa = '079'",
+                "delete from cliente where id_cliente = '079001'", "delete from produto where id_produto = '079001'",
+                "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais, e_mail_nfe) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL', 'c@exemplo.com')",
+                "insert into produto (id_produto, descricao, valor_varejo, unidade_medida, estoque_b, ncm, id_cfop, origem_sit_icms, sit_icms, sit_pis, sit_cofins) values ('079001', 'PRODUTO NFE', 5, 'UN', 10, '84713012', '5.102', '0', '00', '07', '07')"}.Concat(linhas)
+            Conexao.Execute(sql)
+        Next
     End Sub
 
     ''' <summary>A sale made in "Vender" of the menu's company, its note emitted from the NF-e form through TalroLio, its key and protocol saved with it and its number with the sale; then cancelled on the cancel screen.</summary>
@@ -204,7 +216,7 @@ Public Class NfeTestes
         TB.Open("select id_venda from venda_a where id_cliente = '079001'", Conexao)
         Dim venda As String = TB.Fields("id_venda").Value
         TB.Close()
-        Emitir("1", venda)
+        Emitir("1", {venda})
         TB = New ADODB.Recordset
         TB.Open("select chave_acesso, protocolo, (select numero_nf from venda_a where id_venda = '" & venda & "') nf_venda from nf_saida_a where id_empresa = '079' and numero_nf = '000000005'", Conexao)
         Dim chave As String = TB.Fields("chave_acesso").Value, protocolo As String = TB.Fields("protocolo").Value, nf_venda As String = TB.Fields("nf_venda").Value
@@ -267,7 +279,7 @@ Public Class NfeTestes
         End Using
         Conexao.Execute("insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp) values ('000007902', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA')")
         Conexao.Execute("insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total) values ('000007902', '" & codigo & "', 'PRODUTO NFE J2', 'UN', 2, 5, 10)")
-        Emitir("1", "7902")
+        Emitir("1", {"7902"})
         Assert.Equal({"000000000", "10"}, {Ler("numero_nf", "venda_a where id_venda = '000007903'"), CStr(Ler("valor_total", "ct_rec where id_titulo = '000000006' and id_empresa = '079'"))})
         Assert.Matches("<CFOP>5102</CFOP>.*<ICMS><ICMS00><orig>0</orig><CST>00</CST>.*</ICMS><PIS><PISNT><CST>07</CST></PISNT></PIS><COFINS><COFINSNT><CST>07</CST>",
                        File.ReadAllText("c:/Renvavo/nfe_saida/log/" & Ler("chave_acesso", "nf_saida_a where id_empresa = '079' and numero_nf = '000000006'") & "-nfe.XML"))
@@ -277,16 +289,10 @@ Public Class NfeTestes
     <Fact>
     Public Sub Duas_Vendas_Do_Cliente_Numa_Nota_Com_Peso_Fracionado()
         Empresa("9")
-        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from nf_saida_b where id_empresa = '079'", "delete from ct_rec where id_empresa = '079'",
-                "delete from venda_a where id_venda in ('000007904', '000007905')", "delete from venda_b where id_venda in ('000007904', '000007905')",
-                "delete from cliente where id_cliente = '079001'", "delete from produto where id_produto = '079001'",
-                "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais, e_mail_nfe) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL', 'c@exemplo.com')",
-                "insert into produto (id_produto, descricao, valor_varejo, unidade_medida, estoque_b, ncm, id_cfop, origem_sit_icms, sit_icms, sit_pis, sit_cofins) values ('079001', 'PRODUTO NFE', 5, 'UN', 10, '84713012', '5.102', '0', '00', '07', '07')",
+        Cliente_E_Produto("delete from venda_a where id_venda in ('000007904', '000007905')", "delete from venda_b where id_venda in ('000007904', '000007905')",
                 "insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp, id_empresa) values ('000007904', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA', '079'), ('000007905', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA', '079')",
-                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total, id_empresa) values ('000007904', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10, '079'), ('000007905', '079001', 'PRODUTO NFE', 'UN', 1, 5, 5, '079')"}
-            Conexao.Execute(sql)
-        Next
-        Emitir("1,5", "7904", "7905")
+                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total, id_empresa) values ('000007904', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10, '079'), ('000007905', '079001', 'PRODUTO NFE', 'UN', 1, 5, 5, '079')")
+        Emitir("1,5", {"7904", "7905"})
         Assert.Equal(3.0, CDbl(Ler("sum(quantidade)", "nf_saida_b where id_empresa = '079' and numero_nf = '000000009'")))
         Assert.Equal({1.5, 1.5}, {CDbl(Ler("peso_bruto", "nf_saida_a where id_empresa = '079' and numero_nf = '000000009'")), CDbl(Ler("peso_liquido", "nf_saida_a where id_empresa = '079' and numero_nf = '000000009'"))})
     End Sub
@@ -324,31 +330,9 @@ Public Class NfeTestes
     <Fact>
     Public Sub Parcela_Que_Falha_No_Contas_A_Receber_E_Avisada()
         Empresa("12")
-        For Each sql As String In {"delete from nf_saida_a where id_empresa = '079'", "delete from nf_saida_b where id_empresa = '079'", "delete from ct_rec where id_empresa = '079'",
-                "delete from venda_a where id_venda = '000007906'", "delete from venda_b where id_venda = '000007906'",
-                "delete from cliente where id_cliente = '079001'", "delete from produto where id_produto = '079001'",
-                "insert into cliente (id_cliente, razao_social, cnpj, endereco, numero, bairro, cep, cidade, uf, telefone_1, ie_rg, codigo_municipio, pais, e_mail_nfe) values ('079001', 'CLIENTE NFE', '99888777000166', 'RUA B', '2', 'CENTRO', '01001000', 'SAO PAULO', 'SP', '1133335555', 'ISENTO', '3550308', 'BRASIL', 'c@exemplo.com')",
-                "insert into produto (id_produto, descricao, valor_varejo, unidade_medida, estoque_b, ncm, id_cfop, origem_sit_icms, sit_icms, sit_pis, sit_cofins) values ('079001', 'PRODUTO NFE', 5, 'UN', 10, '84713012', '5.102', '0', '00', '07', '07')",
+        Cliente_E_Produto("delete from venda_a where id_venda = '000007906'", "delete from venda_b where id_venda = '000007906'",
                 "insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp, id_empresa) values ('000007906', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA', '079')",
-                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total, id_empresa) values ('000007906', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10, '079')"}
-            Conexao.Execute(sql)
-        Next
-        Using d As New Dialogos, f As New frm_cad_nfe
-            f.Show()
-            f.txt_id_venda.Text = "7906"
-            f.bt_adicionar.PerformClick()
-            f.cmb_cfop.Text = "5.102"
-            f.txt_cfop.Text = "VENDA"
-            f.bt_gerar.PerformClick()
-            f.cmb_tipo_emissao.Text = "1 - Saida"
-            f.cmb_frete_por_conta.Text = "9 - Sem Frete"
-            f.cmb_tipo_pagamento.Text = "0 - À Vista"
-            f.txt_quantidade.Text = "1"
-            f.txt_peso_bruto.Text = "1"
-            f.txt_peso_liquido.Text = "1"
-            f.txt_vlr_icms_subst.Text = ""
-            f.bt_salvar.PerformClick()
-            Assert.Contains("Nem todas as parcelas foram gravadas corretamente no contas a receber. Verifique.", d.Textos)
-        End Using
+                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total, id_empresa) values ('000007906', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10, '079')")
+        Assert.Contains("Nem todas as parcelas foram gravadas corretamente no contas a receber. Verifique.", Emitir("1", {"7906"}, ""))
     End Sub
 End Class

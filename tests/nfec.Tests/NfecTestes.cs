@@ -87,25 +87,10 @@ namespace nfec.Tests
             File.WriteAllText(P + "/inval.xsd", "<xs:schema xmlns:xs=\"http://www.w3.org/2001/XMLSchema\" targetNamespace=\"urn:t\" elementFormDefault=\"qualified\">" +
                 "<xs:element name=\"a\"><xs:complexType><xs:sequence><xs:element name=\"b\"/></xs:sequence></xs:complexType></xs:element></xs:schema>");
             File.WriteAllText(P + "/inval.xml", "<a xmlns=\"urn:t\"><c/></a>");
-            // Whoever sits at the screen reads the window the library shows and closes it.
-            List<string> janelas = new List<string>();
-            new Thread(() =>
-            {
-                while (janelas.Count == 0)
-                {
-                    Thread.Sleep(100);
-                    try
-                    {
-                        foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Visible && f.Tag == null).ToArray())
-                        {
-                            f.Tag = "lida";
-                            f.BeginInvoke(new Action(() => { janelas.Add(f is frmMsg m ? m.txtMsg.Text : f.GetType().Name); f.DialogResult = DialogResult.Cancel; }));
-                        }
-                    }
-                    catch (InvalidOperationException) { }
-                }
-            }) { IsBackground = true }.Start();
-            Assert.False(NF.ValidarArquivoXML(P + @"\inval.xml", "inval.xsd"));
+            CancellationTokenSource fim = new CancellationTokenSource();
+            List<string> janelas = Janelas(fim.Token);
+            try { Assert.False(NF.ValidarArquivoXML(P + @"\inval.xml", "inval.xsd")); }
+            finally { fim.Cancel(); }
             Assert.Single(janelas);
             Assert.StartsWith("Erro: ", janelas[0]);
             Assert.Contains("Linha: 1", janelas[0]);
@@ -178,7 +163,7 @@ namespace nfec.Tests
             Assert.True(File.Exists(P + "/config-lote-7--nfe-1.txt"));
         }
 
-        /// <summary>Whoever sits at the screen closes each window that the library shows, until fim; the windows' titles.</summary>
+        /// <summary>Whoever sits at the screen reads each window that the library shows and closes it, until fim; the windows' texts (a message window's message, else its title).</summary>
         private static List<string> Janelas(CancellationToken fim)
         {
             List<string> janelas = new List<string>();
@@ -192,7 +177,7 @@ namespace nfec.Tests
                         foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Visible && f.Tag == null).ToArray())
                         {
                             f.Tag = "lida";
-                            f.BeginInvoke(new Action(() => { lock (janelas) janelas.Add(f.Text); f.DialogResult = DialogResult.OK; }));
+                            f.BeginInvoke(new Action(() => { lock (janelas) janelas.Add(f is frmMsg m ? m.txtMsg.Text : f.Text); f.DialogResult = DialogResult.OK; }));
                         }
                     }
                     catch (InvalidOperationException) { }
