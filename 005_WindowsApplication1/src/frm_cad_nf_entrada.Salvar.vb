@@ -70,6 +70,8 @@ Partial Public Class frm_cad_nf_entrada
                 vContador = 1
 
                 For i = 0 To rows
+                    ' The grid's empty row for a new entry is no instalment.
+                    If dbg_vencimentos.Rows(i).IsNewRow Then Continue For
                     On Error Resume Next
                     sql = "insert into ct_pag(id_titulo,id_parcela,id_fornecedor,razao_social,valor_principal,valor_juros,valor_multa,valor_desconto, " &
                           "valor_total,data_vencimento,id_fp,id_ccusto,observacao,data_lancamento,boleto_emitido,duplicata_emitida,status, " &

@@ -54,6 +54,7 @@ Public Class Compras
         Assert.Equal("MARCA J4", Ler("marca", "nf_compra_a where id_fornecedor = 'J4F1' and numero_nf = '000004401'"))
         Assert.Equal("", Ler("numero_carga", "nf_compra_a where id_fornecedor = 'J4F1' and numero_nf = '000004401'"))
         Assert.Equal(10.0, CDbl(Ler("valor_total", "ct_pag where id_fornecedor = 'J4F1' and id_titulo = '000004401' and id_parcela = '001' and status = 'Aberto'")))
+        Assert.Equal(1, CInt(Ler("count(*)", "ct_pag where id_fornecedor = 'J4F1' and id_titulo = '000004401'")))
         Assert.Equal(4.0, CDbl(Ler("ultima_qtde_comprada", "produto where id_produto = '994401'")))
         Assert.Equal("PRODUTO J4", Ler("descricao", "kardex where id_produto = '994401' and tipo_movimento = 'NFENTR' and quantidade = 4"))
         Dim estoque = CDbl(Ler("estoque_b", "produto where id_produto = '994401'"))
