@@ -4,10 +4,11 @@ Public Class ServicosExternos
 
     Private ReadOnly Pasta As String = If(Environment.GetEnvironmentVariable("SERVIDORES"), "/tmp/servidores")
 
-    ''' <summary>The due-notice titles' clients go, so that no "SXC" code stands as the highest client code.</summary>
+    ''' <summary>The due-notice titles and their clients go before the screens close (which fails on a message left unanswered), so that no "SXC" code stands as the highest client code.</summary>
     Public Overrides Sub Dispose()
-        MyBase.Dispose()
+        Conexao.Execute("delete from ct_rec where id_cliente in ('SXC1', 'SXC2')")
         Conexao.Execute("delete from cliente where id_cliente in ('SXC1', 'SXC2')")
+        MyBase.Dispose()
     End Sub
 
     <Fact>
