@@ -77,8 +77,7 @@ Public Class ServicosExternos
     Public Sub Email_De_Vencimento_Chega_Ao_Servidor()
         Dim f As New frm_pesq_tit_agenda
         Dim n As String = Titulos_A_Vencer(f, "")
-        f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa(4, Linha(f, "SX" & n))
-        Cadastros.Evento(f.dbg_pesquisa, "CellContentClick", New Windows.Forms.DataGridViewCellEventArgs(4, Linha(f, "SX" & n)))
+        Cadastros.Escolher(f.dbg_pesquisa, "SX" & n, "CellContentClick")
         f.Button1.PerformClick()
         f.Close()
         Dim texto As String = Email("SX" & n)
@@ -90,8 +89,7 @@ Public Class ServicosExternos
     Public Sub Email_Vai_Ao_Titulo_Escolhido_Pelo_Teclado()
         Dim f As New frm_pesq_tit_agenda
         Dim n As String = Titulos_A_Vencer(f, "dois@teste.example")
-        f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa(4, Linha(f, "SX" & n))
-        Cadastros.Evento(f.dbg_pesquisa, "CellContentClick", New Windows.Forms.DataGridViewCellEventArgs(4, Linha(f, "SX" & n)))
+        Cadastros.Escolher(f.dbg_pesquisa, "SX" & n, "CellContentClick")
         f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa(0, Linha(f, "SY" & n))
         f.Button1.PerformClick()
         f.Close()
