@@ -17,7 +17,7 @@ namespace nfec
 
                     Certificado certificado = new Certificado();
 
-                    if (hostWS.IndexOf("homologacao") > 0)
+                    if (hostWS.IndexOf("RetRecepcao2", StringComparison.OrdinalIgnoreCase) > 0)
                     {
                         NFeRetRecepcao2.NfeRetRecepcao2 servico = new NFeRetRecepcao2.NfeRetRecepcao2();
                         NFeRetRecepcao2.nfeCabecMsg nfeCabec = new NFeRetRecepcao2.nfeCabecMsg();

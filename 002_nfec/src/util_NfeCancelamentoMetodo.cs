@@ -11,7 +11,7 @@ namespace nfec
             string strXML;
             Microsoft.Win32.RegistryKey reg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(@"Software\nfec", true);
             Certificado cert = new Certificado();
-            if (hostWS.IndexOf("homologacao2") > 0)
+            if (hostWS.IndexOf("Cancelamento2", StringComparison.OrdinalIgnoreCase) > 0)
             {
                 nfec.NFeCancelamento2.NfeCancelamento2 ws = new nfec.NFeCancelamento2.NfeCancelamento2();
                 nfec.NFeCancelamento2.nfeCabecMsg NFeCabecMsgVer = new nfec.NFeCancelamento2.nfeCabecMsg();

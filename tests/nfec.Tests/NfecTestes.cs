@@ -119,6 +119,18 @@ namespace nfec.Tests
         }
 
         [Fact]
+        public void Recibo_No_Servico_2_De_Producao()
+        {
+            // A production host of the 2.00 service gets the 2.00 request, as the homologation host does, and its reply is kept in the 2.00 form.
+            const string chave = @"HKEY_CURRENT_USER\Software\SiNFE";
+            string[] envio = Enviar();
+            Registry.SetValue(chave, "NfeRetRecepcao", Ambiente.URL + "ws/NfeRetRecepcao2.asmx");
+            try { Assert.Contains("Autorizado o uso da NF-e", NF.NfeRetRecepcao(envio[1].Split(';')[0])); }
+            finally { Registry.SetValue(chave, "NfeRetRecepcao", Ambiente.URL + "homologacao/ws/NfeRetRecepcao2.asmx"); }
+            Assert.StartsWith("<nfeProc xmlns=\"http://www.portalfiscal.inf.br/nfe\" versao=\"2.00\"><tpAmb", File.ReadAllText(P + "/RetornoRecibo" + envio[0] + ".xml"));
+        }
+
+        [Fact]
         public void Recibo_De_Lote_De_Duas_Notas_Da_O_Motivo_De_Cada_Uma()
         {
             // Two notes already authorized, sent again in one lot: each protocol of the receipt is refused on its own.
@@ -142,6 +154,19 @@ namespace nfec.Tests
             string nProt = consulta.Substring(consulta.IndexOf("Protocolo: ") + 11);
             Assert.Equal("101 - Cancelamento de NF-e homologado", NF.NfeCancelamento(chave, nProt, "Nota emitida com erro de digitação"));
             Assert.StartsWith("101 - Cancelamento de NF-e homologado", NF.NfeConsulta(chave));
+        }
+
+        [Fact]
+        public void Cancelamento_No_Servico_2_De_Producao()
+        {
+            // A production host of the 2.00 service gets the 2.00 request, as the homologation host does, and its reply is kept in the 2.00 form.
+            const string reg = @"HKEY_CURRENT_USER\Software\NFeClass";
+            string chave = Enviar()[0];
+            string consulta = NF.NfeConsulta(chave);
+            Registry.SetValue(reg, "NfeCancelamento", Ambiente.URL + "ws/NfeCancelamento2.asmx");
+            try { Assert.Equal("101 - Cancelamento de NF-e homologado", NF.NfeCancelamento(chave, consulta.Substring(consulta.IndexOf("Protocolo: ") + 11), "Nota emitida com erro de digitação")); }
+            finally { Registry.SetValue(reg, "NfeCancelamento", Ambiente.URL + "homologacao2/ws/NfeCancelamento2.asmx"); }
+            Assert.StartsWith("<infCanc", File.ReadAllText(P + "/inu/" + chave + "-proc-cnc.xml"));
         }
 
         [Fact]
