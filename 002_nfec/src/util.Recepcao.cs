@@ -92,7 +92,7 @@ namespace nfec
 						strRetorno +
 						"</retEnviNFe>");
 				txtretorno.Close();
-				if (strRetorno.IndexOf(@"104") > 0) {
+				if (RetornaValorTag(strRetorno, "cStat") == "104") {
 					string arquivoloteentrada = pathLoteXML;
 					string arquivolotesaida =
 						pathLoteXML
@@ -160,7 +160,7 @@ namespace nfec
 						@"-RET-REC-ENV.xml");
 				txtretorno.WriteLine(lote);
 				txtretorno.Close();
-				if (lote.IndexOf(@"104") > 0) {
+				if (RetornaValorTag(lote, "cStat") == "104") {
 					string arquivoloteentrada = pathLoteXML;
 					string arquivolotesaida =
 						pathLoteXML

@@ -22,7 +22,8 @@ Module Servicos
     ''' <summary>
     ''' enviNFe: a lot that fails the lot's shape (idLote, 1 to 50 NFe, each with infNFe Id "NFe" + 44 digits
     ''' and a Signature) gets 225; otherwise every note is checked at once, a receipt is numbered and 103
-    ''' answered. The outcome of each note waits under the receipt for consReciNFe.
+    ''' answered. The outcome of each note waits under the receipt for consReciNFe; a lot that asks for the
+    ''' synchronous answer (indSinc 1) gets 104 at once, with each note's protNFe.
     ''' </summary>
     Function Recepcao(d As XmlElement, cUF As String) As String
         Dim notas As New List(Of XmlElement)
@@ -44,6 +45,13 @@ Module Servicos
             Anexar(recibo, Autorizar(nfe, cUF, nRec))
         Next
         Gravar()
+        If T(d, "indSinc") = "1" Then
+            corpo &= E("cStat", 104) & E("xMotivo", "Lote processado") & E("cUF", cUF) & E("dhRecbto", Dh())
+            For Each p As XmlNode In recibo.ChildNodes
+                corpo &= p.OuterXml
+            Next
+            Return Ret("retEnviNFe", d, corpo)
+        End If
         Return Ret("retEnviNFe", d, corpo & E("cStat", 103) & E("xMotivo", "Lote recebido com sucesso") & E("cUF", cUF) & E("dhRecbto", Dh()) &
                    "<infRec>" & E("nRec", nRec) & E("tMed", 1) & "</infRec>")
     End Function

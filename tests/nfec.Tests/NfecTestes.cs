@@ -229,10 +229,31 @@ namespace nfec.Tests
         }
 
         [Fact]
-        public void Lote_Com_104_Na_Resposta_Vai_Para_Lote_Com_O_Nome_Do_Arquivo()
+        public void Lote_Processado_Vai_Para_Lote_Com_O_Nome_Do_Arquivo()
         {
-            // A reply that holds "104" (here a receipt's number, as the receipts go by) moves the lot sent to
-            // PathNFe as Lote-<its file name, 20 characters at most>-<nRec>-ENV.xml: the same lot is sent until one does.
+            // A lot answered 104, processed (here one that asks for the synchronous answer, with a note already
+            // authorized), moves to PathNFe as Lote-<its file name, 20 characters at most>-<nRec>-ENV.xml.
+            CancellationTokenSource fim = new CancellationTokenSource();
+            List<string> janelas = Janelas(fim.Token);
+            try
+            {
+                string nfe = File.ReadAllText(P + "/SIGNED/NFe" + Enviar()[0] + ".xml");
+                string nome = "lote-sincrono-" + Numero + ".xml";
+                File.WriteAllText(P + "/" + nome, "<enviNFe xmlns=\"http://www.portalfiscal.inf.br/nfe\" versao=\"2.00\"><idLote>" + Numero + "</idLote><indSinc>1</indSinc>" +
+                    nfe.Substring(nfe.IndexOf("<NFe")) + "</enviNFe>");
+                string nRec = NF.NfeRecepcao(P + @"\" + nome).Split(';')[0];
+                Assert.Empty(janelas);
+                Assert.True(File.Exists(P + "/Lote-" + nome.Substring(0, 20) + "-" + nRec + "-ENV.xml"));
+                Assert.False(File.Exists(P + "/" + nome));
+            }
+            finally { fim.Cancel(); }
+        }
+
+        [Fact]
+        public void Lote_Recebido_Com_104_No_Numero_Do_Recibo_Fica()
+        {
+            // A lot received (103) is not processed yet, whatever its receipt's number holds: the same lot is sent
+            // until a receipt's number holds "104", and it stays where it is.
             CancellationTokenSource fim = new CancellationTokenSource();
             List<string> janelas = Janelas(fim.Token);
             try
@@ -241,8 +262,8 @@ namespace nfec.Tests
                 string nome = "lote" + Numero + ".xml", nRec = envio[1].Split(';')[0];
                 while (nRec != "0" && !nRec.Contains("104")) nRec = NF.NfeRecepcao(P + @"\" + nome).Split(';')[0];
                 Assert.Empty(janelas);
-                Assert.True(File.Exists(P + "/Lote-" + nome.Substring(0, Math.Min(20, nome.Length)) + "-" + nRec + "-ENV.xml"));
-                Assert.False(File.Exists(P + "/" + nome));
+                Assert.True(File.Exists(P + "/" + nome));
+                Assert.False(File.Exists(P + "/Lote-" + nome + "-" + nRec + "-ENV.xml"));
             }
             finally { fim.Cancel(); }
         }
