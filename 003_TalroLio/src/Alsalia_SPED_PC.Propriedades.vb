@@ -102,9 +102,15 @@ Partial Public Class Alsalia_SPED_PC
         ContaC485 = 0
         ContaC489 = 0
         ContaC490 = 0
+        ContaC491 = 0
+        ContaC495 = 0
+        ContaC499 = 0
+        ContaC609 = 0
+        ContaC830 = 0
         ContaC860 = 0
         ContaC870 = 0
         ContaC880 = 0
+        ContaC890 = 0
         ContaC990 = 0
         Conta1001 = 0
         Conta1010 = 0
@@ -1026,6 +1032,51 @@ Partial Public Class Alsalia_SPED_PC
         End Set
     End Property
 
+    Public Property ContaC491() As Integer Implements SPED_PC.ContaC491
+        Get
+            Return _ContaC491
+        End Get
+        Set(ByVal Value As Integer)
+            _ContaC491 = Value
+        End Set
+    End Property
+
+    Public Property ContaC495() As Integer Implements SPED_PC.ContaC495
+        Get
+            Return _ContaC495
+        End Get
+        Set(ByVal Value As Integer)
+            _ContaC495 = Value
+        End Set
+    End Property
+
+    Public Property ContaC499() As Integer Implements SPED_PC.ContaC499
+        Get
+            Return _ContaC499
+        End Get
+        Set(ByVal Value As Integer)
+            _ContaC499 = Value
+        End Set
+    End Property
+
+    Public Property ContaC609() As Integer Implements SPED_PC.ContaC609
+        Get
+            Return _ContaC609
+        End Get
+        Set(ByVal Value As Integer)
+            _ContaC609 = Value
+        End Set
+    End Property
+
+    Public Property ContaC830() As Integer Implements SPED_PC.ContaC830
+        Get
+            Return _ContaC830
+        End Get
+        Set(ByVal Value As Integer)
+            _ContaC830 = Value
+        End Set
+    End Property
+
     Public Property ContaC860() As Integer Implements SPED_PC.ContaC860
         Get
             Return _ContaC860
@@ -1050,6 +1101,15 @@ Partial Public Class Alsalia_SPED_PC
         End Get
         Set(ByVal Value As Integer)
             _ContaC880 = Value
+        End Set
+    End Property
+
+    Public Property ContaC890() As Integer Implements SPED_PC.ContaC890
+        Get
+            Return _ContaC890
+        End Get
+        Set(ByVal Value As Integer)
+            _ContaC890 = Value
         End Set
     End Property
 

@@ -200,6 +200,26 @@ Partial Public Class Alsalia_SPED_PC
                 Conta9900 = Conta9900 + 1
                 Texto = Texto & "|9900|C490|" & ContaC490 & "|" & vbNewLine
             End If
+            If ContaC491 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C491|" & ContaC491 & "|" & vbNewLine
+            End If
+            If ContaC495 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C495|" & ContaC495 & "|" & vbNewLine
+            End If
+            If ContaC499 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C499|" & ContaC499 & "|" & vbNewLine
+            End If
+            If ContaC609 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C609|" & ContaC609 & "|" & vbNewLine
+            End If
+            If ContaC830 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C830|" & ContaC830 & "|" & vbNewLine
+            End If
             If ContaC860 > 0 Then
                 Conta9900 = Conta9900 + 1
                 Texto = Texto & "|9900|C860|" & ContaC860 & "|" & vbNewLine
@@ -211,6 +231,10 @@ Partial Public Class Alsalia_SPED_PC
             If ContaC880 > 0 Then
                 Conta9900 = Conta9900 + 1
                 Texto = Texto & "|9900|C880|" & ContaC880 & "|" & vbNewLine
+            End If
+            If ContaC890 > 0 Then
+                Conta9900 = Conta9900 + 1
+                Texto = Texto & "|9900|C890|" & ContaC890 & "|" & vbNewLine
             End If
 
             If ContaC990 > 0 Then

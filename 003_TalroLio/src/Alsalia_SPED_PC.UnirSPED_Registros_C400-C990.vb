@@ -187,7 +187,7 @@ Implements SPED_PC
 
     Public Function Registro_C491(Optional ByVal CodProduto As String = "", Optional ByVal CstPIS As String = "", Optional ByVal Cfop As String = "", Optional ByVal Total As String = "", Optional ByVal BasePIS As String = "", Optional ByVal AliquotaPorcentoPIS As String = "", Optional ByVal QdePIS As String = "", Optional ByVal AliquotaRealPIS As String = "", Optional ByVal ValorPIS As String = "", Optional ByVal Cta As String = "") As Boolean Implements SPED_PC.Registro_C491
         Try
-            Texto = "|C495|"
+            Texto = "|C491|"
             Texto = Texto & CodProduto & "|"
             Texto = Texto & CstPIS & "|"
             Texto = Texto & Cfop & "|"
@@ -198,8 +198,11 @@ Implements SPED_PC
             Texto = Texto & AliquotaRealPIS & "|"
             Texto = Texto & ValorPIS & "|"
             Texto = Texto & Cta & "|"
+            GravaArquivo(Arquivo, Texto)
+            ContaC491 = ContaC491 + 1
+            Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro C495: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
+            MsgBox("Erro no sistema Função Registro C491: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -216,6 +219,9 @@ Implements SPED_PC
             Texto = Texto & AliquotaRealPIS & "|"
             Texto = Texto & ValorCOFINS & "|"
             Texto = Texto & Cta & "|"
+            GravaArquivo(Arquivo, Texto)
+            ContaC495 = ContaC495 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C495: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -226,6 +232,9 @@ Implements SPED_PC
             Texto = "|C499|"
             Texto = Texto & Processo & "|"
             Texto = Texto & Origem & "|"
+            GravaArquivo(Arquivo, Texto)
+            ContaC499 = ContaC499 + 1
+            Return True
         Catch ex As Exception
             MsgBox("Erro no sistema Função Registro C499: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
@@ -263,11 +272,14 @@ Implements SPED_PC
 
     Public Function Registro_C609(Optional ByVal Processo As String = "", Optional ByVal Origem As String = "1") As Boolean Implements SPED_PC.Registro_C609
         Try
-            Texto = "|C499|"
+            Texto = "|C609|"
             Texto = Texto & Processo & "|"
             Texto = Texto & Origem & "|"
+            GravaArquivo(Arquivo, Texto)
+            ContaC609 = ContaC609 + 1
+            Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro C499: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
+            MsgBox("Erro no sistema Função Registro C609: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -287,11 +299,14 @@ Implements SPED_PC
 
     Public Function Registro_C830(Optional ByVal Processo As String = "", Optional ByVal Origem As String = "1") As Boolean Implements SPED_PC.Registro_C830
         Try
-            Texto = "|C499|"
+            Texto = "|C830|"
             Texto = Texto & Processo & "|"
             Texto = Texto & Origem & "|"
+            GravaArquivo(Arquivo, Texto)
+            ContaC830 = ContaC830 + 1
+            Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro C499: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
+            MsgBox("Erro no sistema Função Registro C830: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -363,11 +378,14 @@ Implements SPED_PC
 
     Public Function Registro_C890(Optional ByVal Processo As String = "", Optional ByVal Origem As String = "1") As Boolean Implements SPED_PC.Registro_C890
         Try
-            Texto = "|C499|"
+            Texto = "|C890|"
             Texto = Texto & Processo & "|"
             Texto = Texto & Origem & "|"
+            GravaArquivo(Arquivo, Texto)
+            ContaC890 = ContaC890 + 1
+            Return True
         Catch ex As Exception
-            MsgBox("Erro no sistema Função Registro C499: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
+            MsgBox("Erro no sistema Função Registro C890: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "TalroLio")
         End Try
     End Function
 
@@ -383,7 +401,7 @@ Implements SPED_PC
             ' example, 1 C001, 1 C010, 1 C400, 2 C405 and 1 C990 give 6. A second call bumps
             ' ContaC990 again and writes a second closing line.
             ContaC990 = ContaC990 + 1
-            Texto = Texto & CStr(ContaC001 + ContaC010 + ContaC100 + ContaC110 + ContaC111 + ContaC120 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC860 + ContaC870 + ContaC880 + ContaC990) & "|"
+            Texto = Texto & CStr(ContaC001 + ContaC010 + ContaC100 + ContaC110 + ContaC111 + ContaC120 + ContaC170 + ContaC400 + ContaC405 + ContaC420 + ContaC425 + ContaC460 + ContaC470 + ContaC481 + ContaC485 + ContaC489 + ContaC490 + ContaC491 + ContaC495 + ContaC499 + ContaC609 + ContaC830 + ContaC860 + ContaC870 + ContaC880 + ContaC890 + ContaC990) & "|"
             GravaArquivo(Arquivo, Texto)
             Return True
         Catch ex As Exception

@@ -108,9 +108,15 @@ Partial Public Class Alsalia_SPED_PC
     Private _ContaC485 As Integer
     Private _ContaC489 As Integer
     Private _ContaC490 As Integer
+    Private _ContaC491 As Integer
+    Private _ContaC495 As Integer
+    Private _ContaC499 As Integer
+    Private _ContaC609 As Integer
+    Private _ContaC830 As Integer
     Private _ContaC860 As Integer
     Private _ContaC870 As Integer
     Private _ContaC880 As Integer
+    Private _ContaC890 As Integer
     Private _ContaC990 As Integer
     Private _Conta1001 As Integer
     Private _Conta1010 As Integer

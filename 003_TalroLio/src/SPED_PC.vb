@@ -99,9 +99,15 @@ Public Interface SPED_PC
     Property ContaC485 As Integer
     Property ContaC489 As Integer
     Property ContaC490 As Integer
+    Property ContaC491 As Integer
+    Property ContaC495 As Integer
+    Property ContaC499 As Integer
+    Property ContaC609 As Integer
+    Property ContaC830 As Integer
     Property ContaC860 As Integer
     Property ContaC870 As Integer
     Property ContaC880 As Integer
+    Property ContaC890 As Integer
     Property ContaC990 As Integer
     Property Conta1001 As Integer
     Property Conta1010 As Integer

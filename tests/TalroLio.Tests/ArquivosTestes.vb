@@ -71,6 +71,31 @@ Public Class ArquivosTestes
         Assert.Equal("|9999|" & l.Length & "|", l.Last)
     End Sub
 
+    ''' <summary>C491, C495 and C499 (the C490 group), C609, C830 and C890 are written with their own tags and counted in C990, 9900 and 9999.</summary>
+    <Fact>
+    Public Sub SPED_PIS_COFINS_C491_A_C890_Gravados_E_Contados()
+        Dim s As New Global.TalroLio.Alsalia_SPED_PC With {.Arquivo = Ambiente.Pasta & "sped-pc-c490.txt"}
+        s.Registro_0000("002", "0", "0", "", "01/01/2024", "31/01/2024", "EMPRESA TESTE", "11222333000181", "SP", "3550308", "", "00", "1")
+        Assert.True(s.Registro_C490("01/01/2024", "31/01/2024", "2D"))
+        Assert.True(s.Registro_C491("P1", "01", "5102", "10,00", "10,00", "1,6500", "", "", "0,17", "1.01"))
+        Assert.True(s.Registro_C495("P1", "01", "5102", "10,00", "10,00", "7,6000", "", "", "0,76", "1.01"))
+        Assert.True(s.Registro_C499("101", "1"))
+        Assert.True(s.Registro_C609("102", "1"))
+        Assert.True(s.Registro_C830("103", "1"))
+        Assert.True(s.Registro_C890("104", "1"))
+        s.Registro_C990()
+        s.Registro_9001("0")
+        s.Registro_9900()
+        s.Registro_9999()
+        Dim l() As String = File.ReadAllLines(s.Arquivo)
+        Assert.Equal({"|C490|01012024|31012024|2D|", "|C491|P1|01|5102|10,00|10,00|1,6500|||0,17|1.01|", "|C495|P1|01|5102|10,00|10,00|7,6000|||0,76|1.01|",
+                      "|C499|101|1|", "|C609|102|1|", "|C830|103|1|", "|C890|104|1|", "|C990|8|"}, l.Skip(2).Take(8))
+        For Each r As String In {"C491", "C495", "C499", "C609", "C830", "C890"}
+            Assert.Contains("|9900|" & r & "|1|", l)
+        Next
+        Assert.Equal("|9999|" & l.Length & "|", l.Last)
+    End Sub
+
     ''' <summary>C170 with the numeric values that the item has no use for left out: they are written as zero.</summary>
     <Fact>
     Public Sub SPED_PIS_COFINS_C170_Sem_Os_Valores_Que_Nao_Usa()
