@@ -1405,10 +1405,10 @@ Public Class Alsalia_Funcao
                 Letra = Chr(SOMA Mod 103 + 32)
                 StrCod128c = Inicio & StrCod128c & Letra & Final
 
-                'Corrige os codigos 32, 127 e "
+                'Corrige os codigos 32 e 127; o 128 (valor 96) fica, como o inicio (137) e o final (138)
                 StrCod128c = Replace(StrCod128c, " ", Chr(232))
                 StrCod128c = Replace(StrCod128c, Chr(127), Chr(192))
-                StrCod128c = Replace(StrCod128c, "€", "")
+                StrCod128c = Replace(StrCod128c, "€", Chr(128))
 
                 GerarCODE128C = StrCod128c
             End If

@@ -166,6 +166,14 @@ Public Class ArquivosTestes
         Assert.Equal("90" & "11222333000181" & "00111111111111" & "50" & "00000002" & "99" & "00000004" & Space(75) & "1", l.Last)
     End Sub
 
+    ''' <summary>Code 128C: every pair of digits stands as one symbol, 96 too, and so does a check value of 96 (both Chr(128)).</summary>
+    <Fact>
+    Public Sub Codigo_De_Barras_128C_Com_O_Valor_96()
+        Dim f As New Global.TalroLio.Alsalia_Funcao
+        Assert.Equal(Chr(137) & Chr(128) & Chr(130) & Chr(138), f.GerarCODE128C("96"))
+        Assert.Equal(Chr(137) & Chr(126) & Chr(128) & Chr(138), f.GerarCODE128C("94"))
+    End Sub
+
     ''' <summary>The product table of the PAF, then its MD5 and the EAD line signed with a new key pair.</summary>
     <Fact>
     Public Sub PAF_Tabela_De_Produtos_Assinada()
