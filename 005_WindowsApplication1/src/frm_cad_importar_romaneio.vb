@@ -33,7 +33,8 @@ Public Class frm_cad_importar_romaneio
         resposta = fileSelect.ShowDialog()
         nomeArquivo = fileSelect.FileName
 
-        txt_arquivo.Text = nomeArquivo
+        ' A cancelled dialog leaves the path box as it was.
+        If resposta = DialogResult.OK Then txt_arquivo.Text = nomeArquivo
 
 
     End Sub

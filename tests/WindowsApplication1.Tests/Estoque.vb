@@ -185,6 +185,32 @@ Public Class Estoque
         Executa("delete from ped_romaneio where pedido = 'J44000001'")
     End Sub
 
+    ''' <summary>The open dialog cancelled (its Cancel button clicked) after a file was chosen: the path box keeps that file, and the load reads it.</summary>
+    <Fact>
+    Public Sub Romaneio_Com_O_Dialogo_Cancelado_Carrega_O_Arquivo_Escolhido()
+        Dim arquivo = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(arquivo, "PJ4;1;2;7890000000441;4;5;6;7;PORTA J4" & vbCrLf)
+        Pelo_Menu()
+        Dim f = Forms.frm_cad_importar_romaneio
+        f.Show()
+        f.cmb_fornecedor.Text = "Kless"
+        f.txt_arquivo.Text = arquivo
+        Using cancela As New Timer With {.Interval = 10}
+            AddHandler cancela.Tick, Sub()
+                                         For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList
+                                             For Each b In d.Controls.OfType(Of Button).Where(Function(x) x.Visible AndAlso x.Text = "Cancel").ToList
+                                                 b.PerformClick()
+                                             Next
+                                         Next
+                                     End Sub
+            cancela.Start()
+            f.bt_procurar.PerformClick()
+        End Using
+        Assert.Equal(arquivo, f.txt_arquivo.Text)
+        f.bt_carregar.PerformClick()
+        Assert.Equal("PORTA J4", f.dbg_itens(8, 0).Value)
+    End Sub
+
     ''' <summary>The K1 manifest (order, romaneio, ..., description, ..., EAN) loaded from its file.</summary>
     Private Shared Function Romaneio_K1(ParamArray linhas() As String) As frm_cad_importar_romaneio
         Executa("delete from ped_romaneio where romaneio = 'RJ4K1'")
