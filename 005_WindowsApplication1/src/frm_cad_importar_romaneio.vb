@@ -52,8 +52,10 @@ Public Class frm_cad_importar_romaneio
             Me.Close()
         Else
 
-            ' A file is read only when a path has been filled in.
+            ' A file is read only when a path has been filled in, into a fresh table: another load
+            ' replaces the grid's rows.
             If txt_arquivo.Text <> "" Then
+                dt = New DataTable
                 'Function provisoria para leitura de arquivos novo
                 If cmb_fornecedor.Text = "Kless" Then
                     Carregar_Dados_Kless()
@@ -553,8 +555,7 @@ Public Class frm_cad_importar_romaneio
         ' The grid must be unbound before Rows.Clear, because clearing rows of a data-bound grid
         ' throws.
         dbg_itens.DataSource = Nothing
-        ' A fresh table is needed before another load, since adding column "1" to the old table
-        ' again throws a duplicate-name error.
+        ' The old table goes with the grid's rows (a load also starts a fresh one of its own).
         dt = New DataTable
         dbg_itens.Rows.Clear()
 

@@ -211,6 +211,17 @@ Public Class Estoque
         Assert.Equal("PORTA J4", f.dbg_itens(8, 0).Value)
     End Sub
 
+    ''' <summary>A second file loaded over the first, without clearing the screen: the grid holds the second file's lines.</summary>
+    <Fact>
+    Public Sub Romaneio_Carregado_De_Novo_Mostra_O_Outro_Arquivo()
+        Dim f = Romaneio_K1("PJ4;RJ4K1;2;3;4;PORTA J4;6;7;8;7890000000451")
+        Dim outro = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(outro, {"PJ4;RJ4K1;2;3;4;GAVETA J4;6;7;8;7890000000452", "PJ4;RJ4K1;2;3;4;TAMPO J4;6;7;8;7890000000453"})
+        f.txt_arquivo.Text = outro
+        f.bt_carregar.PerformClick()
+        Assert.Equal({"GAVETA J4", "TAMPO J4"}, f.dbg_itens.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(5).Value)))
+    End Sub
+
     ''' <summary>The K1 manifest (order, romaneio, ..., description, ..., EAN) loaded from its file.</summary>
     Private Shared Function Romaneio_K1(ParamArray linhas() As String) As frm_cad_importar_romaneio
         Executa("delete from ped_romaneio where romaneio = 'RJ4K1'")
