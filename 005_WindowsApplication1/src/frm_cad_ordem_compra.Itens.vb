@@ -242,8 +242,8 @@ Partial Public Class frm_cad_ordem_compra
 
 
                     ' A total that is already filled in is kept. It is only calculated when it is
-                    ' zero.
-                    If txt_valor_total_unitario.Text = 0 Then
+                    ' empty or zero.
+                    If txt_valor_total_unitario.Text = "" OrElse txt_valor_total_unitario.Text = 0 Then
 
                         Call Calcular_Valor_Unitario()
 

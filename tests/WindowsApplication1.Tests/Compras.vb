@@ -283,6 +283,20 @@ Public Class Compras
         Assert.Null(Ler("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
     End Sub
 
+    ''' <summary>An item added with its total box emptied: the total is worked out from the quantity and the price, as for a zero total.</summary>
+    <Fact>
+    Public Sub Ordem_De_Compra_Item_Com_O_Total_Vazio_Grava_O_Total_Calculado()
+        Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
+        Dim f = Forms.frm_cad_ordem_compra
+        Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
+        Deixa(f.cmb_descricao_produto, "PRODUTO J4")
+        Deixa(f.txt_quantidade_unitario, "3")
+        Deixa(f.txt_valor_unitario, "2,5")
+        f.txt_valor_total_unitario.Text = ""
+        f.bt_adicionar_produto.PerformClick()
+        Assert.Equal(7.5, CDbl(Ler("valor_total", "ordem_compra_b where id_ordem_compra = '000000000' and id_produto = '994401'")))
+    End Sub
+
     ''' <summary>An order typed in its box lists its own items, not those of the order the screens used last; cleared, the screen sums nothing.</summary>
     <Fact>
     Public Sub Ordem_De_Compra_Digitada_Lista_Os_Seus_Itens()
