@@ -386,9 +386,10 @@ Partial Public Class frm_cad_ordem_compra
         ' The order number must be final before the staged items are moved onto it.
         Call Gerando_Numero_Ordem_Compra()
 
-        ' Every item of this company still under the all-zero number is moved onto this order.
+        ' Every item of this company still under the all-zero number is moved onto this order, once
+        ' it has a number; without one they stay staged, and the save below asks for it.
         sql = "update ordem_compra_b set id_ordem_compra = '" & Texto_Sql(txt_id_ordem_compra.Text) & "' where id_ordem_compra = '000000000' and id_empresa = '" & Texto_Sql(frm_menu.TXT_ID_EMPRESA.Text) & "'"
-        Conexao.Execute(sql)
+        If txt_id_ordem_compra.Text <> "" Then Conexao.Execute(sql)
 
         For x = 0 To dbg_produto.RowCount - 1
 

@@ -22,7 +22,7 @@ Public Class Compras
                 "delete from nf_compra_a where id_fornecedor = 'J4F1'", "delete from nf_compra_b where id_fornecedor = 'J4F1'", "delete from ct_pag where id_fornecedor = 'J4F1'",
                 "delete from requisicao_compra_a where id_fornecedor = 'J4F1'", "delete from requisicao_compra_b where id_fornecedor = 'J4F1'", "delete from anotacao where id_venda = 'J44000001'",
                 "delete from ordem_compra_a where id_fornecedor = 'J4F1'", "delete from ordem_compra_b where id_ordem_compra = '000994401'",
-                "delete from ordem_compra_b where id_ordem_compra = '000000000' and id_produto = '994401'", "delete from empresa where id_empresa = '994'")
+                "delete from ordem_compra_b where id_ordem_compra in ('000000000', '') and id_produto = '994401'", "delete from empresa where id_empresa = '994'")
     End Sub
 
     <Fact>
@@ -327,6 +327,27 @@ Public Class Compras
         End Using
         Assert.False(f.Visible)
         Assert.Equal("", Ler("prox_oc", "empresa where id_empresa = '994'"))
+    End Sub
+
+    ''' <summary>Saved before its number is typed, the order keeps its item staged; saved with the number, the order takes it.</summary>
+    <Fact>
+    Public Sub Ordem_De_Compra_Gravada_Sem_Numero_Guarda_O_Item_Para_A_Ordem()
+        Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
+        vAutonumeracao_OC = "Nao"
+        Dim f = Forms.frm_cad_ordem_compra
+        Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
+        Deixa(f.cmb_descricao_produto, "PRODUTO J4")
+        Deixa(f.txt_quantidade_unitario, "3")
+        Deixa(f.txt_valor_unitario, "2,5")
+        f.bt_adicionar_produto.PerformClick()
+        Using d As New Dialogos
+            f.bt_salvar.PerformClick()
+            Assert.Equal({"Informe uma ordem de compra para incluir ou pesquisar alguma ordem de compra.", "Informe a ordem de compra e o fornecedor."}, d.Textos)
+            Assert.NotNull(Ler("1", "ordem_compra_b where id_ordem_compra = '000000000' and id_empresa = '001' and id_produto = '994401'"))
+            Deixa(f.txt_id_ordem_compra, "994401")
+            f.bt_salvar.PerformClick()
+        End Using
+        Assert.Equal("000994401", Ler("id_ordem_compra", "ordem_compra_b where id_empresa = '001' and id_produto = '994401'"))
     End Sub
 
     ''' <summary>Saving an order takes the items staged in this company only; another company's staged item stays staged.</summary>
