@@ -20,9 +20,11 @@ Partial Public Class frm_cad_produto
         ' Any line that raises an error, such as a failed comparison, format or image load, is
         ' skipped and filling continues. Errors raised here never reach the caller's handler.
         On Error Resume Next
+        ' The form is cleared first, so a field that is empty, Null or fails to load shows its
+        ' cleared value and not the earlier product's.
+        Call limpar_form()
 
-        ' A field with an empty value leaves its control unchanged, so text from an earlier
-        ' product can remain.
+        ' A field with an empty value leaves its control as limpar_form left it.
         If TB.Fields("id_produto").Value <> "" Then txt_codigo.Text = TB.Fields("id_produto").Value
         If TB.Fields("descricao").Value <> "" Then txt_descricao.Text = TB.Fields("descricao").Value
         If TB.Fields("codigo_barras").Value <> "" Then txt_codigo_barras.Text = TB.Fields("codigo_barras").Value
@@ -31,8 +33,8 @@ Partial Public Class frm_cad_produto
             txt_unidade_medida.Text = TB.Fields("unidade_medida").Value
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            ' Shows the unit's description next to its id. If no row matches, the combo keeps its
-            ' previous text.
+            ' Shows the unit's description next to its id. If no row matches, the combo stays
+            ' empty.
             Call Abrir_Consulta(TBPesq, "Select * from um where id_um = ?", txt_unidade_medida.Text)
             If TBPesq.RecordCount > 0 Then cmb_unidade_medida.Text = TBPesq.Fields("descricao_um").Value
             TBPesq.Close()

@@ -16,8 +16,9 @@ Partial Public Class frm_cad_produto
     ''' </summary>
     Private Sub Atualizar_Form()
         On Error Resume Next
-        ' A field that reads as empty leaves the control's current text in place; the form is not
-        ' cleared here.
+        ' The form is cleared first, so a field that reads as empty, is Null or fails to load shows
+        ' its cleared value and not the earlier product's.
+        Call limpar_form()
         If TB.Fields("id_produto").Value <> "" Then txt_codigo.Text = TB.Fields("id_produto").Value
         If TB.Fields("descricao").Value <> "" Then txt_descricao.Text = TB.Fields("descricao").Value
         If TB.Fields("codigo_barras").Value <> "" Then txt_codigo_barras.Text = TB.Fields("codigo_barras").Value
@@ -25,7 +26,7 @@ Partial Public Class frm_cad_produto
         If TB.Fields("unidade_medida").Value <> "" Then
             txt_unidade_medida.Text = TB.Fields("unidade_medida").Value
             ' The unit code is resolved to its description through a second recordset. If no row
-            ' matches, the combo keeps its previous text.
+            ' matches, the combo stays empty.
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TBPesq.Open("Select * from um where id_um = '" & SqlTexto(txt_unidade_medida.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)

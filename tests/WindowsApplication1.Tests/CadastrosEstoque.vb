@@ -155,6 +155,23 @@ Public Class CadastrosEstoque
         f.Close()
     End Sub
 
+    ''' <summary>A product found after another one shows its own empty NCM and Null last purchase date, not the other product's.</summary>
+    <Fact>
+    Public Sub Produto_Seguinte_Nao_Mostra_Os_Dados_Do_Anterior()
+        Menu(Function(m) m.ProdutosToolStripMenuItem)
+        Conexao.Execute("delete from produto where id_produto in ('909874', '909875')")
+        Conexao.Execute("insert into produto (id_produto, descricao, ncm, data_ultima_compra) values ('909874', 'PRODUTO J1 A', '94036000', '2024-03-05'), ('909875', 'PRODUTO J1 B', '', null)")
+        Dim f = Forms.frm_cad_produto
+        f.txt_codigo.Text = "909874"
+        Sair(f.txt_codigo)
+        Assert.Equal({"94036000", "05/03/2024"}, {f.txt_ncm.Text, f.txt_data_ultima_compra.Text})
+        f.txt_codigo.Text = "909875"
+        Sair(f.txt_codigo)
+        Assert.Equal({"PRODUTO J1 B", "", ""}, {f.txt_descricao.Text, f.txt_ncm.Text, f.txt_data_ultima_compra.Text})
+        Conexao.Execute("delete from produto where id_produto in ('909874', '909875')")
+        f.Close()
+    End Sub
+
     ''' <summary>A new product takes the code after the highest one, not after the row stored last.</summary>
     <Fact>
     Public Sub Produto_Novo_Nao_Repete_Um_Codigo()
