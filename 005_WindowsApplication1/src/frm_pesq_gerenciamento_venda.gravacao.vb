@@ -146,6 +146,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
         End If
 
         Dim Contador As Integer
+        Dim vFalha_Produto As Boolean = False
         ' Column positions used: 0 internal id, 3 supplier order number, 4 cost, 12 warehouse.
         ' Reordering grid columns changes what gets saved.
         For Contador = 0 To dbg_venda_b.RowCount - 1 Step 1
@@ -161,9 +162,15 @@ Partial Public Class frm_pesq_gerenciamento_venda
             ' The Double is turned into text with the current culture and commas become dots, so
             ' 1234,5 is sent as 1234.5.
             sql = "update venda_b set valor_custo =  '" & Strings.Replace(vVvalor_Custo, ",", ".") & "', id_deposito = '" & Sql_Texto(vVDeposito) & "', numero_pedido_fornecedor = '" & Sql_Texto(vVpedidofornecedor) & "' where id_interno = '" & vVvidint & "'"
-            Conexao.Execute(sql)
+            ' A row whose cells could not be read (a cost that is no number) is not updated, so it
+            ' does not get the previous row's values; the user is told after the loop.
+            If Err.Number = 0 Then Conexao.Execute(sql)
+            If Err.Number <> 0 Then vFalha_Produto = True
 
         Next
+        If vFalha_Produto Then
+            MsgBox("Nem todos os produtos da venda foram gravados. Verifique os valores.", vbInformation + vbOKOnly, "Informação.")
+        End If
         ' The form is cleared only after every row has been sent.
         Call Limpar_Form()
         cmb_razao_social.Focus()
@@ -181,6 +188,7 @@ Partial Public Class frm_pesq_gerenciamento_venda
             Conexao.Execute(sql)
         End If
         Dim Contador As Integer
+        Dim vFalha_Produto As Boolean = False
         For Contador = 0 To dbg_venda_b.RowCount - 1 Step 1
             On Error Resume Next
             Dim vVvidint As Integer = dbg_venda_b.Rows(Contador).Cells(0).Value
@@ -190,7 +198,10 @@ Partial Public Class frm_pesq_gerenciamento_venda
             Dim vVpedidofornecedor As String = dbg_venda_b.Rows(Contador).Cells(3).Value
 
             sql = "update venda_b set valor_custo =  '" & Strings.Replace(vVvalor_Custo, ",", ".") & "', id_deposito = '" & Sql_Texto(vVDeposito) & "', numero_pedido_fornecedor = '" & Sql_Texto(vVpedidofornecedor) & "' where id_interno = '" & vVvidint & "'"
-            Conexao.Execute(sql)
+            ' As in Salvando_Dados_Produtos, a row that could not be read or updated is left as
+            ' stored and posts nothing; the user is told after the loop.
+            If Err.Number = 0 Then Conexao.Execute(sql)
+            If Err.Number <> 0 Then vFalha_Produto = True : Continue For
 
             ' Only rows with a positive cost post anything to the factory current account.
             If dbg_venda_b.Rows(Contador).Cells(4).Value > 0 Then
@@ -261,6 +272,9 @@ Partial Public Class frm_pesq_gerenciamento_venda
                 End If
             End If
         Next
+        If vFalha_Produto Then
+            MsgBox("Nem todos os produtos da venda foram gravados. Verifique os valores.", vbInformation + vbOKOnly, "Informação.")
+        End If
         Call Limpar_Form()
         cmb_razao_social.Focus()
     End Sub

@@ -244,6 +244,28 @@ Public Class VendasAgenda
         End Using
     End Sub
 
+    ''' <summary>The items of a sale opened on the management screen saved with a cost that is no number in the first one: that item keeps its stored cost, the next item takes its new cost, and the user is told.</summary>
+    <Fact>
+    Public Sub Gerenciamento_Custo_Nao_Numerico_Nao_Grava_O_Produto()
+        Conexao.Execute("insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda) values ('990000909', '992', 'ven', '990204', 'CLIENTE AGENDA J2', 500, curdate())")
+        Conexao.Execute("insert into venda_b (id_venda, id_cliente, descricao_produto, id_familia, valor_custo, valor_total) values ('990000909', '990204', 'ARMARIO J2', '9902', 300, 300), ('990000909', '990204', 'GAVETEIRO J2', '9902', 200, 200)")
+        Using d As New Dialogos
+            Dim g = Forms.frm_pesq_gerenciamento_venda
+            g.Show()
+            g.txt_venda_inicial.Text = "990000909"
+            g.txt_venda_final.Text = "990000909"
+            g.btn_pesquisar.PerformClick()
+            Escolher(g.dbg_venda, 0, "990000909", "CellContentClick")
+            g.dbg_venda_b.Rows.Cast(Of DataGridViewRow).First(Function(l) "ARMARIO J2" = l.Cells(2).Value & "").Cells(4).Value = "3OO,00"
+            g.dbg_venda_b.Rows.Cast(Of DataGridViewRow).First(Function(l) "GAVETEIRO J2" = l.Cells(2).Value & "").Cells(4).Value = "250,00"
+            g.bt_salva_geral.PerformClick()
+            Assert.Equal(300.0, CDbl(Valor("select valor_custo v from venda_b where id_venda = '990000909' and descricao_produto = 'ARMARIO J2'")))
+            Assert.Equal(250.0, CDbl(Valor("select valor_custo v from venda_b where id_venda = '990000909' and descricao_produto = 'GAVETEIRO J2'")))
+            Assert.Contains("Nem todos os produtos da venda foram gravados. Verifique os valores.", d.Textos)
+            g.Close()
+        End Using
+    End Sub
+
     ''' <summary>The management screen's room id box left holding text that is no number: no room is found and the screen goes on.</summary>
     <Fact>
     Public Sub Gerenciamento_Ambiente_Nao_Numerico_Nao_Acha_Ambiente()
