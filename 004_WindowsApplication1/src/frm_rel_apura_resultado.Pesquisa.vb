@@ -16,7 +16,7 @@ Partial Public Class frm_rel_apura_resultado
         If Me.txt_codigo_venda.Text <> "" Then
             ' From here on, any failing statement is skipped and the next one runs. A Null field
             ' or a non-numeric box therefore leaves that one control with its previous text
-            ' instead of stopping the search.
+            ' instead of stopping the search; the user is told at the end.
             On Error Resume Next
             'Alimentar os campos da venda
             TB = New ADODB.Recordset
@@ -216,6 +216,7 @@ Partial Public Class frm_rel_apura_resultado
             'carregar perda de produto
             Carregar_Perda_Produto()
             Carregar_Montagem()
+            If Err.Number <> 0 Then MsgBox("Nem todos os dados da venda puderam ser carregados. Verifique.", vbInformation, "Informação.")
         Else
             ' With no sale code nothing is searched, and the cursor returns to the code box.
             Me.txt_codigo_venda.Focus()

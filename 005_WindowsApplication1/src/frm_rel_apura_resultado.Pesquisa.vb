@@ -33,7 +33,7 @@ Partial Public Class frm_rel_apura_resultado
         If txt_codigo_venda.Text <> "" Then
             ' Any failing statement below, such as assigning a Null field to a Text property or
             ' dividing text that is not numeric, is skipped and the next line runs, so that box
-            ' keeps its earlier text.
+            ' keeps its earlier text; the user is told at the end.
             On Error Resume Next
 
             'Informações Gerais
@@ -239,6 +239,7 @@ Partial Public Class frm_rel_apura_resultado
 
             Carregar_Perda_Produto()
             Carregar_Montagem()
+            If Err.Number <> 0 Then MsgBox("Nem todos os dados da venda puderam ser carregados. Verifique.", vbInformation, "Informação.")
         Else
             txt_codigo_venda.Focus()
         End If

@@ -208,6 +208,27 @@ Public Class Relatorios
         Assert.Contains("{ordem_servico1.razao_social} >= '" & primeiro & "' and {ordem_servico1.razao_social} <= '" & ultimo & "'", Visor(Forms.frm_rel_ordem_servico_mostra))
     End Sub
 
+    ''' <summary>The sale result screen searched for a sale with a delivery date, then for one without: the second search cannot fill the delivery date, and the user is told instead of seeing the first sale's date as this one's.</summary>
+    <Fact>
+    Public Sub Apuracao_De_Venda_Avisa_Quando_Nao_Carrega_Tudo()
+        Conexao.Execute("delete from venda_a where id_venda in ('T8V51', 'T8V52')")
+        Conexao.Execute("insert into venda_a (id_venda, id_empresa, orc_val, id_cliente, razao_social, total_geral, data_venda, data_entrega, coeficiente_cp, corrigir_valor) values ('T8V51', '001', 'ven', '998851', 'CLIENTE T8 A', 500, '2031-01-02', '2031-02-03', 0.1, 50), ('T8V52', '001', 'ven', '998852', 'CLIENTE T8 B', 300, '2031-01-02', null, 0.1, 30)")
+        Dim f = Forms.frm_rel_apura_resultado
+        Using d As New Dialogos
+            f.Show()
+            f.txt_codigo_venda.Text = "T8V51"
+            f.bt_pesquisar.PerformClick()
+            Assert.Equal({"CLIENTE T8 A", "500,00"}, {f.txt_nome_cliente.Text, f.txt_venda_liquida.Text})
+            Assert.Empty(d.Textos)
+            f.txt_codigo_venda.Text = "T8V52"
+            f.bt_pesquisar.PerformClick()
+            Assert.Equal({"CLIENTE T8 B", "300,00"}, {f.txt_nome_cliente.Text, f.txt_venda_liquida.Text})
+            Assert.Equal({"Nem todos os dados da venda puderam ser carregados. Verifique."}, d.Textos)
+            f.Close()
+        End Using
+        Conexao.Execute("delete from venda_a where id_venda in ('T8V51', 'T8V52')")
+    End Sub
+
     <Fact>
     Public Sub Botao_Carne_Da_Venda_Abre_O_Relatorio_Da_Venda()
         Dim f = Forms.frm_cad_vendas
