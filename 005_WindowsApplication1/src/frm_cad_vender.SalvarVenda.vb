@@ -101,6 +101,9 @@ Partial Public Class frm_cad_vender
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from venda_a where ID_VENDA = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' A sale saved before (orc_val 'ven') has already taken its stock and its client's open balance,
+        ' so saving it again moves neither.
+        Dim vVenda_Nova As Boolean = TB.RecordCount = 0 OrElse TB.Fields("orc_val").Value <> "ven"
 
         If TB.RecordCount = 0 Then
             DT_DATA_EMISSAO.Value = Now
@@ -264,7 +267,7 @@ Partial Public Class frm_cad_vender
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from venda_b where id_venda = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        If TB.RecordCount > 0 Then
+        If TB.RecordCount > 0 AndAlso vVenda_Nova Then
             TB.MoveFirst()
             Do While TB.EOF = False
                 TBPesq = New ADODB.Recordset
@@ -310,7 +313,7 @@ Partial Public Class frm_cad_vender
         TB.Close()
 
         If TXT_ID_CLIENTE.Text <> "000000" Then
-            If TXT_ID_CONDICAO_PAGAMENTO.Text <> "000000" Then
+            If TXT_ID_CONDICAO_PAGAMENTO.Text <> "000000" AndAlso vVenda_Nova Then
                 sql = "update cliente set valor_aberto = valor_aberto + ? where id_cliente = ?"
                 Debug.Print(sql)
                 Criar_Comando(sql, Replace(CStr(CDbl(TXT_TOTAL_GERAL.Text)), ",", "."), TXT_ID_CLIENTE.Text).Execute()

@@ -405,6 +405,38 @@ Public Class VendasAgenda
         Assert.Equal(1, Valor("select count(*) v from kardex where id_produto = '990204' and id_documento = '" & venda & "' and descricao like 'ARMARIO D''OESTE J2 em madeira%'"))
     End Sub
 
+    ''' <summary>A sale saved by the sales screen, opened again by its quote number and saved again with another delivery address: the product's stock, its stock card and the client's open balance move once, at the first save.</summary>
+    <Fact>
+    Public Sub Venda_Gravada_De_Novo_Move_Estoque_E_Saldo_Uma_Vez()
+        Using d As New Dialogos
+            Entrar()
+            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            v.CMB_STATUS.Text = "ven"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            Salvar_Venda(v)
+            Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
+            Assert.Equal({4.0, 1000.0}, {Valor("select estoque_b v from produto where id_produto = '990204'"), Valor("select valor_aberto v from cliente where id_cliente = '990204'")})
+            Digitar(v.TXT_ID_ORCAMENTO, orc)
+            Assert.True(v.BT_SALVAR.Enabled)
+            v.CMB_STATUS.Text = "ven"
+            Salvar_Venda(v, "RUA J2, 10 - CENTRO")
+            v.Close()
+            Forms.frm_agenda.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
+        Assert.Equal("RUA J2, 10 - CENTRO", Valor("select endereco_entrega v from venda_a where orc_val = 'ven' and id_cliente = '990204'"))
+        Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
+        Assert.Equal(2, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "'"))
+        Assert.Equal(4.0, Valor("select estoque_b v from produto where id_produto = '990204'"))
+        Assert.Equal(1, Valor("select count(*) v from kardex where id_produto = '990204' and id_documento = '" & venda & "'"))
+        Assert.Equal(1000.0, Valor("select valor_aberto v from cliente where id_cliente = '990204'"))
+    End Sub
+
     ''' <summary>The salesperson's agenda report: a user logged in who is no manager types a manager's code and is refused; the report stays on her own agenda.</summary>
     <Fact>
     Public Sub Agenda_Do_Vendedor_Recusa_Outro_Codigo_A_Quem_Nao_E_Gerente()
