@@ -437,6 +437,33 @@ Public Class VendasAgenda
         Assert.Equal(1000.0, Valor("select valor_aberto v from cliente where id_cliente = '990204'"))
     End Sub
 
+    ''' <summary>A quote with a discount, saved by the sales screen, opened again by its number and saved again: the discount stays as stored at the first save.</summary>
+    <Fact>
+    Public Sub Orcamento_Com_Desconto_Gravado_De_Novo_Mantem_O_Desconto()
+        Using d As New Dialogos
+            Entrar()
+            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            v.CMB_STATUS.Text = "orc"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            v.TXT_DESCONTO.Text = "100,00"
+            v.BT_SALVAR.PerformClick()
+            Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'orc' and id_cliente = '990204' and desconto_geral = 100")
+            Digitar(v.TXT_ID_ORCAMENTO, orc)
+            Assert.Equal("100,00", v.TXT_DESCONTO.Text)
+            v.CMB_STATUS.Text = "orc"
+            v.BT_SALVAR.PerformClick()
+            v.Close()
+            Forms.frm_agenda.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+            Assert.Equal(100.0, Valor("select desconto_geral v from venda_a where id_orcamento = '" & orc & "' and id_empresa = '992'"))
+        End Using
+    End Sub
+
     ''' <summary>The salesperson's agenda report: a user logged in who is no manager types a manager's code and is refused; the report stays on her own agenda.</summary>
     <Fact>
     Public Sub Agenda_Do_Vendedor_Recusa_Outro_Codigo_A_Quem_Nao_E_Gerente()
