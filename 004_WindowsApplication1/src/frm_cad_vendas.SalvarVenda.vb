@@ -231,6 +231,9 @@ Partial Public Class frm_cad_vendas
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Comando_Sql("Select * from venda_a where id_orcamento = ?", txt_id_orcamento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            ' A sale saved before (orc_val 'ven') has already taken its stock and its client's open
+            ' balance, so saving it again moves neither.
+            Dim vVenda_Nova As Boolean = TB.RecordCount = 0 OrElse TB.Fields("orc_val").Value <> "ven"
             If TB.RecordCount = 0 Then
                 TB.Close()
                 ' dados_financeiros receives whatever vDados_Parcelamento holds at this point. It
@@ -254,7 +257,7 @@ Partial Public Class frm_cad_vendas
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Comando_Sql("Select * from venda_b where id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            If TB.RecordCount > 0 Then
+            If TB.RecordCount > 0 AndAlso vVenda_Nova Then
                 TB.MoveFirst()
                 Do While TB.EOF = False
                     TBPesq = New ADODB.Recordset
@@ -282,7 +285,7 @@ Partial Public Class frm_cad_vendas
             TB.Close()
             ' The balance grows by the full total, entry included.
             If txt_cliente.Text <> "000000" Then
-                If txt_id_cp.Text <> "000000" Then
+                If txt_id_cp.Text <> "000000" AndAlso vVenda_Nova Then
                     sql = "update cliente set valor_aberto = valor_aberto + ? where id_cliente = ?"
                     Debug.Print(sql)
                     Comando_Sql(sql, Replace(CDbl(txt_total.Text), ",", "."), txt_cliente.Text).Execute()

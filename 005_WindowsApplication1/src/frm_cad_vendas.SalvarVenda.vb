@@ -292,6 +292,9 @@ Partial Public Class frm_cad_vendas
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 .Open(Criar_Comando("Select * from venda_a where id_orcamento = ?", txt_id_orcamento.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End With
+            ' A sale saved before (orc_val 'ven') has already taken its stock and its client's open
+            ' balance, so saving it again moves neither.
+            Dim vVenda_Nova As Boolean = TB.RecordCount = 0 OrElse TB.Fields("orc_val").Value <> "ven"
             If TB.RecordCount = 0 Then
                 TB.Close()
                 cmd = Criar_Comando("")
@@ -390,7 +393,7 @@ Partial Public Class frm_cad_vendas
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 .Open(Criar_Comando("Select * from venda_b where id_venda = ?", txt_id_venda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End With
-            If TB.RecordCount > 0 Then
+            If TB.RecordCount > 0 AndAlso vVenda_Nova Then
                 TB.MoveFirst()
                 While Not TB.EOF
                     TBPesq = New ADODB.Recordset
@@ -434,7 +437,7 @@ Partial Public Class frm_cad_vendas
             End If
             TB.Close()
             If txt_cliente.Text <> "000000" And txt_cliente.Text <> "" Then
-                If txt_id_cp.Text <> "000000" Then
+                If txt_id_cp.Text <> "000000" AndAlso vVenda_Nova Then
                     cmd = Criar_Comando("")
                     sql = "update cliente set valor_aberto = valor_aberto + " & Parametro(cmd, Replace(CStr(CDbl(txt_total.Text)), ",", ".")) & " where id_cliente = " & Parametro(cmd, txt_cliente.Text)
                     Debug.Print(sql)

@@ -152,6 +152,37 @@ Public Class Vendas
         Assert.Equal(10.0, Valor("select estoque_b v from produto where id_produto = '990201'"))
     End Sub
 
+    ''' <summary>A sale found again by the search screen (shown read-only), its finance company left again (which lets it be saved) and saved again: its stock, stock card and the client's open balance move once, at the first save.</summary>
+    <Fact>
+    Public Sub Venda_Reaberta_E_Gravada_De_Novo_Move_Estoque_E_Saldo_Uma_Vez()
+        Dim venda As String
+        Using d As New Dialogos
+            Dim f = Pedido()
+            Dim orc As String = f.txt_id_orcamento.Text
+            f.opt_venda.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            venda = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_orcamento = '" & orc & "'")
+            Assert.Equal({8.0, 200.0}, {Valor("select estoque_b v from produto where id_produto = '990201'"), Valor("select valor_aberto v from cliente where id_cliente = '990201'")})
+            f.bt_pesquisar.PerformClick()
+            Dim p = Forms.frm_cad_vendas_pesq
+            p.cmb_procurar_por.Text = "Venda"
+            p.txt_pesquisa.Text = venda
+            p.bt_pesquisar.PerformClick()
+            Escolher(p.dbg_pesquisa, 0, orc, "CellMouseDoubleClick")
+            Assert.Equal({venda, "200,00"}, {f.txt_id_venda.Text, f.txt_total.Text})
+            Assert.False(Ctl(f, "bt_salvar").Enabled)
+            Digitar(f.cmb_financeira, "FIN J2")
+            f.opt_venda.Checked = True
+            Ctl(f, "bt_salvar").PerformClick()
+            f.Close()
+            Forms.frm_menu.Close()
+        End Using
+        Assert.Equal(3, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "'"))
+        Assert.Equal(8.0, Valor("select estoque_b v from produto where id_produto = '990201'"))
+        Assert.Equal(1, Valor("select count(*) v from kardex where id_produto = '990201' and id_documento = '" & venda & "'"))
+        Assert.Equal(200.0, Valor("select valor_aberto v from cliente where id_cliente = '990201'"))
+    End Sub
+
     ''' <summary>A client's name and an observation with an apostrophe: the quote saved with them as typed, reopened by the search screen and saved as the sale, its instalments and follow-up under the same name.</summary>
     <Fact>
     Public Sub Apostrofo_No_Cliente_E_Na_Observacao_Gravado_No_Orcamento_E_Na_Venda()
