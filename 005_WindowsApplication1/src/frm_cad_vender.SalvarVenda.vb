@@ -204,6 +204,10 @@ Partial Public Class frm_cad_vender
 
         Salvar_Venda_B()
 
+        ' From here on a failed step is skipped, so that the others still run; vFalha_Venda keeps that
+        ' one failed, and the user is told of it below instead of being shown the sale as saved.
+        Dim vFalha_Venda As Boolean = False
+
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from venda_a where id_venda = ?", TXT_ID_VENDA.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -222,6 +226,7 @@ Partial Public Class frm_cad_vender
                     Criar_Comando("update venda_b set valor_deflacionado_montagem = (valor_total) *? where id_venda = ?", Replace(CStr(vValor), ",", "."), _
                             TXT_ID_VENDA.Text).Execute()
                 End If
+                If Err.Number <> 0 Then vFalha_Venda = True
 
                 TB.MoveNext()
             Loop
@@ -305,6 +310,7 @@ Partial Public Class frm_cad_vender
                 sql = "update produto set estoque_b = estoque_b - ? where id_produto = ?"
                 Debug.Print(sql)
                 Criar_Comando(sql, Replace(CStr(CDbl(TB.Fields("quantidade").Value)), ",", "."), TB.Fields("codigo_produto").Value).Execute()
+                If Err.Number <> 0 Then vFalha_Venda = True
 
                 TB.MoveNext()
             Loop
@@ -382,10 +388,10 @@ Partial Public Class frm_cad_vender
                     vDados_Vencimento = DBG_VENCIMENTOS.Rows(i).Cells("vencimento").Value
                     vDados_Valor = DBG_VENCIMENTOS.Rows(i).Cells("valor").Value
                     vDados_FPagto = Mid(DBG_VENCIMENTOS.Rows(i).Cells("FormaPagto").Value, 1, 30)
-                    vDados_NCheque = DBG_VENCIMENTOS.Rows(i).Cells("NCheque").Value
-                    vDados_CCorrente = DBG_VENCIMENTOS.Rows(i).Cells("CCorrente").Value
-                    vDados_Banco = DBG_VENCIMENTOS.Rows(i).Cells("Banco").Value
-                    vDados_Agencia = DBG_VENCIMENTOS.Rows(i).Cells("Agencia").Value
+                    vDados_NCheque = DBG_VENCIMENTOS.Rows(i).Cells("NCheque").Value & ""
+                    vDados_CCorrente = DBG_VENCIMENTOS.Rows(i).Cells("CCorrente").Value & ""
+                    vDados_Banco = DBG_VENCIMENTOS.Rows(i).Cells("Banco").Value & ""
+                    vDados_Agencia = DBG_VENCIMENTOS.Rows(i).Cells("Agencia").Value & ""
 
                     vDados_Cheque = vDados_Vencimento.PadLeft(10, " ") & vDados_Valor.PadLeft(15, " ") & "    " & vDados_FPagto.PadRight(30, " ") & vDados_NCheque.PadLeft(10, " ") & vDados_CCorrente.PadLeft(10, " ") & vDados_Banco.PadLeft(10, " ") & vDados_Agencia.PadLeft(10, " ")
 
@@ -433,6 +439,12 @@ Partial Public Class frm_cad_vender
 
         sql = "update venda_a set dados_financeiros = ? where id_venda = ?"
         Criar_Comando(sql, vDados_Parcelamento, TXT_ID_VENDA.Text).Execute()
+        If Err.Number <> 0 Then vFalha_Venda = True
+
+        If vFalha_Venda Then
+            MsgBox("A venda não foi gravada por completo (estoque, saldo do cliente ou parcelas). Verifique.", MsgBoxStyle.Critical, "Erro.")
+            Exit Sub
+        End If
 
         DBG_VENCIMENTOS.Rows.Clear()
 

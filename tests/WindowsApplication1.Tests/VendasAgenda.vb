@@ -437,6 +437,61 @@ Public Class VendasAgenda
         Assert.Equal(1000.0, Valor("select valor_aberto v from cliente where id_cliente = '990204'"))
     End Sub
 
+    ''' <summary>A sale opened again by its quote number, one due date of its instalments mistyped in the grid and saved again: that instalment can't be written, so the screen says the sale was not saved in full and keeps it, instead of showing it as saved.</summary>
+    <Fact>
+    Public Sub Venda_Com_Parcela_Nao_Gravada_Avisa_E_Fica_Na_Tela()
+        Using d As New Dialogos
+            Entrar()
+            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            v.CMB_STATUS.Text = "ven"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            Salvar_Venda(v)
+            Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
+            Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
+            Digitar(v.TXT_ID_ORCAMENTO, orc)
+            v.CMB_STATUS.Text = "ven"
+            Digitar(v.CMB_NOME_CONDICAO_PAGAMENTO, "CP AGENDA J2 2X")
+            v.DBG_VENCIMENTOS.Rows(1).Cells(2).Value = "31/02/2031"
+            v.BT_SALVAR.PerformClick()
+            Assert.Contains("A venda não foi gravada por completo (estoque, saldo do cliente ou parcelas). Verifique.", d.Textos)
+            Assert.Equal(venda, v.TXT_ID_VENDA.Text)
+            Assert.Equal(1, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "'"))
+            v.Close()
+            Forms.frm_agenda.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A sale of a company whose contract model lists the cheques (MPlanej1): its financial data holds a line for each instalment, under the header.</summary>
+    <Fact>
+    Public Sub Venda_Do_Modelo_Com_Cheques_Lista_As_Parcelas()
+        Conexao.Execute("update empresa set modelo_venda = 'MPlanej1' where id_empresa = '992'")
+        Using d As New Dialogos
+            Entrar()
+            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
+            Dim v = Forms.frm_cad_vender
+            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+            v.CMB_STATUS.Text = "ven"
+            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+            Digitar(v.TXT_QUANTIDADE, "1")
+            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            Salvar_Venda(v)
+            Assert.Empty(d.Textos)
+            v.Close()
+            Forms.frm_agenda.Close()
+            Forms.frm_menu.Close()
+            Forms.frm_acesso.Close()
+        End Using
+        Dim dados As String = Valor("select dados_financeiros v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
+        Assert.StartsWith("Vencimento ", dados)
+        Assert.Equal(2, dados.Split({vbCrLf}, StringSplitOptions.None).Count(Function(l) l.Contains("500,00    FP AGENDA J2")))
+    End Sub
+
     ''' <summary>A quote with a discount, saved by the sales screen, opened again by its number and saved again: the discount stays as stored at the first save.</summary>
     <Fact>
     Public Sub Orcamento_Com_Desconto_Gravado_De_Novo_Mantem_O_Desconto()
