@@ -100,7 +100,8 @@ Partial Public Class frm_cad_nfe
         Recalcular_Total_Nota()
     End Sub
     Private Sub dbg_produto_nf_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_produto_nf.CellEnter
-        ' Runs on every cell entry, so a blank or non-numeric cell makes CDbl throw here.
+        ' Runs on every cell entry, so a non-numeric cell makes CDbl throw here; a cleared one
+        ' counts as zero.
         Recalcular_Total_Nota()
     End Sub
     Private Sub dbg_produto_nf_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dbg_produto_nf.UserDeletedRow
@@ -119,6 +120,11 @@ Partial Public Class frm_cad_nfe
 
 
         For c = 0 To dbg_produto_nf.RowCount - 1
+            ' A cell the user cleared (empty text or DBNull) is left empty as Nothing, which CDbl
+            ' reads as 0, so the row counts as zero instead of failing here.
+            For Each vColuna As String In {"quantidade", "VlrUnit", "PERCICMS", "OUTRASDESPESAS"}
+                If "" & dbg_produto_nf.Rows(c).Cells(vColuna).Value = "" Then dbg_produto_nf.Rows(c).Cells(vColuna).Value = Nothing
+            Next
             ' Row total is unit price times quantity at two decimals, e.g. 2.50 x 3 = 7.50.
             dbg_produto_nf.Rows(c).Cells("Vlrtotal").value = Format(CDbl(dbg_produto_nf.Rows(c).Cells("VlrUnit").value) * CDbl(dbg_produto_nf.Rows(c).Cells("quantidade").value), "#0.00")
             ' Invoice total is overwritten by somar_valor after the loop.

@@ -297,6 +297,28 @@ Public Class NfeTestes
         Assert.Equal({1.5, 1.5}, {CDbl(Ler("peso_bruto", "nf_saida_a where id_empresa = '079' and numero_nf = '000000009'")), CDbl(Ler("peso_liquido", "nf_saida_a where id_empresa = '079' and numero_nf = '000000009'"))})
     End Sub
 
+    ''' <summary>A sale's item in the NF-e form, its unit price cleared by the user, then another cell entered: the item counts as zero in the note's totals.</summary>
+    <Fact>
+    Public Sub Preco_Apagado_Na_Grade_Da_Nota_Conta_Zero()
+        Empresa("13")
+        Cliente_E_Produto("delete from venda_a where id_venda = '000007907'", "delete from venda_b where id_venda = '000007907'",
+                "insert into venda_a (id_venda, id_cliente, razao_social, numero_nf, id_fp, descricao_fp, id_cp, descricao_cp, id_empresa) values ('000007907', '079001', 'CLIENTE NFE', '00000NFNE', '000001', 'DINHEIRO', '000001', 'A VISTA', '079')",
+                "insert into venda_b (id_venda, codigo_produto, descricao_produto, codigo_um, quantidade, valor_final, valor_total, id_empresa) values ('000007907', '079001', 'PRODUTO NFE', 'UN', 2, 5, 10, '079')")
+        Using d As New Dialogos, f As New frm_cad_nfe
+            f.Show()
+            f.txt_id_venda.Text = "7907"
+            f.bt_adicionar.PerformClick()
+            Dim g As DataGridView = f.dbg_produto_nf
+            g.CurrentCell = g.Rows(0).Cells("VlrUnit")
+            g.BeginEdit(True)
+            g.EditingControl.Text = ""
+            g.CurrentCell = g.Rows(0).Cells("quantidade")
+            Assert.Equal({"", "0,00", "0", "0"}, {"" & g.Rows(0).Cells("VlrUnit").Value, CStr(g.Rows(0).Cells("VlrTotal").Value), f.txt_vlr_total_prod.Text, f.txt_vlr_total_nf.Text})
+        End Using
+        Conexao.Execute("delete from venda_a where id_venda = '000007907'")
+        Conexao.Execute("delete from venda_b where id_venda = '000007907'")
+    End Sub
+
     <Fact>
     Public Sub Inutilizacao_No_Formulario_Da_Nota()
         Empresa("50")
