@@ -671,10 +671,10 @@ Module Mdl_NFe
             '!Zonas Francas
             NFE.Dest.RedIcms = 0@
             ' Any country code other than 1058 is treated as abroad: UF, municipality code and
-            ' municipality name are overwritten. For a domestic address Endereco.cMun is not
-            ' assigned here and keeps whatever value it had.
+            ' municipality name are overwritten. For a domestic address Endereco.cMun gets the
+            ' sample municipality code (the CEP's city).
             If NFE.Dest.Endereco.cPais = 1058 Then
-
+                NFE.Dest.Endereco.cMun = "3518800"
             Else
                 NFE.Dest.Endereco.UF = "EX"
                 NFE.Dest.Endereco.cMun = "9999999"

@@ -526,9 +526,9 @@ Module Mdl_NFe
             NFE.Dest.RedIcms = 0
 
             ' Any country code other than 1058 replaces the state, city code and city name with
-            ' the abroad values. The domestic branch leaves cMun as it was.
+            ' the abroad values. The domestic branch sets the sample city code (the CEP's city).
             If NFE.Dest.Endereco.cPais = 1058 Then
-
+                NFE.Dest.Endereco.cMun = "3518800"
             Else
                 NFE.Dest.Endereco.UF = "EX"
                 NFE.Dest.Endereco.cMun = "9999999"

@@ -150,6 +150,16 @@ Public Class NfeTestes
         End Using
     End Sub
 
+    ''' <summary>The test screen's note names its domestic recipient's municipality by its IBGE code, not 0.</summary>
+    <Fact>
+    Public Sub Destinatario_Da_Tela_De_Teste_Com_Codigo_Do_Municipio()
+        Using d As New Dialogos, f As New Frm_Nfe
+            f.Show()
+            Clicar(f.Btn_GerarXML)
+            Assert.Contains("<cMun>3518800</cMun><xMun>Cidade</xMun>", File.ReadAllText(Arquivos & "NFe" & NFE.IDE.numero_nfe_gerado & ".xml"))
+        End Using
+    End Sub
+
     ''' <summary>Company 079 chosen in the menu, with what the NF-e form reads of its issuer; its NF-e numbers go on from prox_nfe.</summary>
     Private Shared Sub Empresa(prox_nfe As String)
         Conexao.Execute("delete from empresa where id_empresa = '079'")
