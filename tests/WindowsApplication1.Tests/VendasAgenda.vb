@@ -97,6 +97,27 @@ Public Class VendasAgenda
         v.BT_SALVAR.PerformClick()
     End Sub
 
+    ''' <summary>Logs in, opens the agenda's visit on the sales screen and adds one ARMARIO J2 to it under the status given.</summary>
+    Private Function Vender_Armario(status As String) As frm_cad_vender
+        Entrar()
+        Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
+        Dim v = Forms.frm_cad_vender
+        v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
+        v.CMB_STATUS.Text = status
+        Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
+        Digitar(v.TXT_QUANTIDADE, "1")
+        v.BT_CADASTRAR_PRODUTO.PerformClick()
+        Return v
+    End Function
+
+    ''' <summary>Closes the sales screen, the agenda, the menu and the login.</summary>
+    Private Shared Sub Fechar(v As frm_cad_vender)
+        v.Close()
+        Forms.frm_agenda.Close()
+        Forms.frm_menu.Close()
+        Forms.frm_acesso.Close()
+    End Sub
+
     ''' <summary>A sale on a condition with a down payment whose down-payment box the salesperson empties and leaves: the save asks for the down payment and writes no sale.</summary>
     <Fact>
     Public Sub Venda_Com_Entrada_Vazia_Pede_A_Entrada()
@@ -409,14 +430,7 @@ Public Class VendasAgenda
     <Fact>
     Public Sub Venda_Gravada_De_Novo_Move_Estoque_E_Saldo_Uma_Vez()
         Using d As New Dialogos
-            Entrar()
-            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
-            Dim v = Forms.frm_cad_vender
-            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
-            v.CMB_STATUS.Text = "ven"
-            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
-            Digitar(v.TXT_QUANTIDADE, "1")
-            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            Dim v = Vender_Armario("ven")
             Salvar_Venda(v)
             Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
             Assert.Equal({4.0, 1000.0}, {Valor("select estoque_b v from produto where id_produto = '990204'"), Valor("select valor_aberto v from cliente where id_cliente = '990204'")})
@@ -424,10 +438,7 @@ Public Class VendasAgenda
             Assert.True(v.BT_SALVAR.Enabled)
             v.CMB_STATUS.Text = "ven"
             Salvar_Venda(v, "RUA J2, 10 - CENTRO")
-            v.Close()
-            Forms.frm_agenda.Close()
-            Forms.frm_menu.Close()
-            Forms.frm_acesso.Close()
+            Fechar(v)
         End Using
         Assert.Equal("RUA J2, 10 - CENTRO", Valor("select endereco_entrega v from venda_a where orc_val = 'ven' and id_cliente = '990204'"))
         Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
@@ -441,14 +452,7 @@ Public Class VendasAgenda
     <Fact>
     Public Sub Venda_Com_Parcela_Nao_Gravada_Avisa_E_Fica_Na_Tela()
         Using d As New Dialogos
-            Entrar()
-            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
-            Dim v = Forms.frm_cad_vender
-            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
-            v.CMB_STATUS.Text = "ven"
-            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
-            Digitar(v.TXT_QUANTIDADE, "1")
-            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            Dim v = Vender_Armario("ven")
             Salvar_Venda(v)
             Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
             Dim venda As String = Valor("select id_venda v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
@@ -460,10 +464,7 @@ Public Class VendasAgenda
             Assert.Contains("A venda não foi gravada por completo (estoque, saldo do cliente ou parcelas). Verifique.", d.Textos)
             Assert.Equal(venda, v.TXT_ID_VENDA.Text)
             Assert.Equal(1, Valor("select count(*) v from ct_rec where id_titulo = '" & venda & "'"))
-            v.Close()
-            Forms.frm_agenda.Close()
-            Forms.frm_menu.Close()
-            Forms.frm_acesso.Close()
+            Fechar(v)
         End Using
     End Sub
 
@@ -472,20 +473,10 @@ Public Class VendasAgenda
     Public Sub Venda_Do_Modelo_Com_Cheques_Lista_As_Parcelas()
         Conexao.Execute("update empresa set modelo_venda = 'MPlanej1' where id_empresa = '992'")
         Using d As New Dialogos
-            Entrar()
-            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
-            Dim v = Forms.frm_cad_vender
-            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
-            v.CMB_STATUS.Text = "ven"
-            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
-            Digitar(v.TXT_QUANTIDADE, "1")
-            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            Dim v = Vender_Armario("ven")
             Salvar_Venda(v)
             Assert.Empty(d.Textos)
-            v.Close()
-            Forms.frm_agenda.Close()
-            Forms.frm_menu.Close()
-            Forms.frm_acesso.Close()
+            Fechar(v)
         End Using
         Dim dados As String = Valor("select dados_financeiros v from venda_a where orc_val = 'ven' and id_cliente = '990204'")
         Assert.StartsWith("Vencimento ", dados)
@@ -496,14 +487,7 @@ Public Class VendasAgenda
     <Fact>
     Public Sub Orcamento_Com_Desconto_Gravado_De_Novo_Mantem_O_Desconto()
         Using d As New Dialogos
-            Entrar()
-            Escolher(Forms.frm_agenda.dbg_agenda, 0, "990390")
-            Dim v = Forms.frm_cad_vender
-            v.SelectNextControl(v.TXT_ID_ATENDIMENTO, True, True, True, True)
-            v.CMB_STATUS.Text = "orc"
-            Digitar(v.CMB_NOME_PRODUTO, "ARMARIO J2")
-            Digitar(v.TXT_QUANTIDADE, "1")
-            v.BT_CADASTRAR_PRODUTO.PerformClick()
+            Dim v = Vender_Armario("orc")
             v.TXT_DESCONTO.Text = "100,00"
             v.BT_SALVAR.PerformClick()
             Dim orc As String = Valor("select id_orcamento v from venda_a where orc_val = 'orc' and id_cliente = '990204' and desconto_geral = 100")
@@ -511,10 +495,7 @@ Public Class VendasAgenda
             Assert.Equal("100,00", v.TXT_DESCONTO.Text)
             v.CMB_STATUS.Text = "orc"
             v.BT_SALVAR.PerformClick()
-            v.Close()
-            Forms.frm_agenda.Close()
-            Forms.frm_menu.Close()
-            Forms.frm_acesso.Close()
+            Fechar(v)
             Assert.Equal(100.0, Valor("select desconto_geral v from venda_a where id_orcamento = '" & orc & "' and id_empresa = '992'"))
         End Using
     End Sub
