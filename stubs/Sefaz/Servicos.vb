@@ -45,13 +45,7 @@ Module Servicos
             Anexar(recibo, Autorizar(nfe, cUF, nRec))
         Next
         Gravar()
-        If T(d, "indSinc") = "1" Then
-            corpo &= E("cStat", 104) & E("xMotivo", "Lote processado") & E("cUF", cUF) & E("dhRecbto", Dh())
-            For Each p As XmlNode In recibo.ChildNodes
-                corpo &= p.OuterXml
-            Next
-            Return Ret("retEnviNFe", d, corpo)
-        End If
+        If T(d, "indSinc") = "1" Then Return Ret("retEnviNFe", d, corpo & Processado(recibo, E("dhRecbto", Dh())))
         Return Ret("retEnviNFe", d, corpo & E("cStat", 103) & E("xMotivo", "Lote recebido com sucesso") & E("cUF", cUF) & E("dhRecbto", Dh()) &
                    "<infRec>" & E("nRec", nRec) & E("tMed", 1) & "</infRec>")
     End Function
@@ -109,11 +103,15 @@ Module Servicos
         Dim nRec As String = T(d, "nRec"), recibo As XmlElement = Achar("recibo", "nRec", nRec)
         Dim corpo As String = E("tpAmb", T(d, "tpAmb")) & E("verAplic", VERAPLIC) & E("nRec", nRec)
         If recibo Is Nothing Then Return Ret("retConsReciNFe", d, corpo & E("cStat", 106) & E("xMotivo", "Lote não localizado") & E("cUF", cUF))
-        corpo &= E("cStat", 104) & E("xMotivo", "Lote processado") & E("cUF", recibo.GetAttribute("cUF"))
+        Return Ret("retConsReciNFe", d, corpo & Processado(recibo, ""))
+    End Function
+
+    ''' <summary>A processed lot's answer: 104, the receipt's cUF, what the answer puts after it (dhRecbto), and each note's protNFe.</summary>
+    Function Processado(recibo As XmlElement, depois As String) As String
+        Processado = E("cStat", 104) & E("xMotivo", "Lote processado") & E("cUF", recibo.GetAttribute("cUF")) & depois
         For Each p As XmlNode In recibo.ChildNodes
-            corpo &= p.OuterXml
+            Processado &= p.OuterXml
         Next
-        Return Ret("retConsReciNFe", d, corpo)
     End Function
 
     ''' <summary>consSitNFe: 100 authorized or 101 cancelled with what the note carries, 217 unknown, 236 bad key.</summary>
