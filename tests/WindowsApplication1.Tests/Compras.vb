@@ -283,15 +283,21 @@ Public Class Compras
         Assert.Null(Ler("1", "ordem_compra_b where id_ordem_compra = '000994401'"))
     End Sub
 
-    ''' <summary>An item added with its total box emptied: the total is worked out from the quantity and the price, as for a zero total.</summary>
-    <Fact>
-    Public Sub Ordem_De_Compra_Item_Com_O_Total_Vazio_Grava_O_Total_Calculado()
+    ''' <summary>The purchase order screen opened from the menu, with FORNECEDOR J4 and 3 of PRODUTO J4 at 2,50 typed in.</summary>
+    Private Shared Function Ordem_Com_Produto() As frm_cad_ordem_compra
         Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
         Dim f = Forms.frm_cad_ordem_compra
         Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
         Deixa(f.cmb_descricao_produto, "PRODUTO J4")
         Deixa(f.txt_quantidade_unitario, "3")
         Deixa(f.txt_valor_unitario, "2,5")
+        Return f
+    End Function
+
+    ''' <summary>An item added with its total box emptied: the total is worked out from the quantity and the price, as for a zero total.</summary>
+    <Fact>
+    Public Sub Ordem_De_Compra_Item_Com_O_Total_Vazio_Grava_O_Total_Calculado()
+        Dim f = Ordem_Com_Produto()
         f.txt_valor_total_unitario.Text = ""
         f.bt_adicionar_produto.PerformClick()
         Assert.Equal(7.5, CDbl(Ler("valor_total", "ordem_compra_b where id_ordem_compra = '000000000' and id_produto = '994401'")))
@@ -332,13 +338,8 @@ Public Class Compras
     ''' <summary>Saved before its number is typed, the order keeps its item staged; saved with the number, the order takes it.</summary>
     <Fact>
     Public Sub Ordem_De_Compra_Gravada_Sem_Numero_Guarda_O_Item_Para_A_Ordem()
-        Pelo_Menu(Function(m) m.CadastroDeOrdemDeCompraToolStripMenuItem)
+        Dim f = Ordem_Com_Produto()
         vAutonumeracao_OC = "Nao"
-        Dim f = Forms.frm_cad_ordem_compra
-        Deixa(f.cmb_fornecedor, "FORNECEDOR J4")
-        Deixa(f.cmb_descricao_produto, "PRODUTO J4")
-        Deixa(f.txt_quantidade_unitario, "3")
-        Deixa(f.txt_valor_unitario, "2,5")
         f.bt_adicionar_produto.PerformClick()
         Using d As New Dialogos
             f.bt_salvar.PerformClick()

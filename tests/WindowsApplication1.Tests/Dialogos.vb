@@ -1,5 +1,5 @@
 ''' <summary>
-''' Answers the modal dialogs that a handler opens while a test runs it: a file dialog gets Arquivo, an
+''' Answers the modal dialogs that a handler opens while a test runs it: a file dialog gets Arquivo (and its button named in Botoes), an
 ''' input box gets Texto, a message box its first button (OK or Yes), a window without buttons is left alone; the message boxes' texts are kept in Textos.
 ''' Only the latest one still open answers, so a test's own is not raced by the one its base class keeps.
 ''' </summary>
@@ -8,6 +8,7 @@ Friend Class Dialogos
 
     Public Arquivo As String = ""
     Public Texto As String = ""
+    Public Botoes As String() = {"Save", "Open"}
     Public ReadOnly Textos As New List(Of String)
     Private Shared ReadOnly Abertos As New List(Of Dialogos)
     Private WithEvents Relogio As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
@@ -27,7 +28,7 @@ Friend Class Dialogos
             For Each c As Windows.Forms.Control In f.Controls
                 If c.GetType Is GetType(Windows.Forms.ComboBox) AndAlso Not c.Text.Contains("*") Then c.Text = Arquivo
                 If TypeOf c Is Windows.Forms.TextBox Then c.Text = Texto
-                If TypeOf c Is Windows.Forms.Button AndAlso c.Visible AndAlso (botao Is Nothing OrElse c.Text = "Save" OrElse c.Text = "Open") Then botao = CType(c, Windows.Forms.Button)
+                If TypeOf c Is Windows.Forms.Button AndAlso c.Visible AndAlso (botao Is Nothing OrElse Botoes.Contains(c.Text)) Then botao = CType(c, Windows.Forms.Button)
             Next
             If botao Is Nothing Then Continue For
             f.BeginInvoke(New Windows.Forms.MethodInvoker(AddressOf botao.PerformClick))

@@ -195,15 +195,7 @@ Public Class Estoque
         f.Show()
         f.cmb_fornecedor.Text = "Kless"
         f.txt_arquivo.Text = arquivo
-        Using cancela As New Timer With {.Interval = 10}
-            AddHandler cancela.Tick, Sub()
-                                         For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList
-                                             For Each b In d.Controls.OfType(Of Button).Where(Function(x) x.Visible AndAlso x.Text = "Cancel").ToList
-                                                 b.PerformClick()
-                                             Next
-                                         Next
-                                     End Sub
-            cancela.Start()
+        Using New Dialogos With {.Botoes = {"Cancel"}}
             f.bt_procurar.PerformClick()
         End Using
         Assert.Equal(arquivo, f.txt_arquivo.Text)
